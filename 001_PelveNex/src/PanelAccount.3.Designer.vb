@@ -1,0 +1,4 @@
+Partial Class PanelAccount
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+End Class

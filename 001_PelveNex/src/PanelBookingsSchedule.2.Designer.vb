@@ -1,0 +1,57 @@
+Partial Class PanelBookingsSchedule
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Friend WithEvents tabBookings As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabAllProperties As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents sc1 As DevExpress.XtraScheduler.SchedulerControl
+    Friend WithEvents SS1 As DevExpress.XtraScheduler.SchedulerStorage
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents btnReport As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PrintingSystem1 As DevExpress.XtraPrinting.PrintingSystem
+    Friend WithEvents Link1 As DevExpress.XtraPrinting.Link
+    Friend WithEvents TrackerRescourcesPerPage As DevExpress.XtraEditors.TrackBarControl
+    Friend WithEvents lblPropertiesPerPage As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BSAllBookings As System.Windows.Forms.BindingSource
+    Friend WithEvents BSResources As System.Windows.Forms.BindingSource
+    Friend WithEvents btnContrast As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents tabColorSettings As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents pnlColors As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents colMCBookings As DevExpress.XtraEditors.ColorEdit
+    Friend WithEvents colOwnerBookings As DevExpress.XtraEditors.ColorEdit
+    Friend WithEvents BSBookingCategories As System.Windows.Forms.BindingSource
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents radColorScheme As DevExpress.XtraEditors.RadioGroup
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents gleMCs As DevExpress.XtraEditors.GridLookUpEdit
+    Friend WithEvents GridLookUpEdit1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents bsMCs As System.Windows.Forms.BindingSource
+    Friend WithEvents colMCName As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents btnRefreshMCView As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents ckShowDays As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents DateNavigator1 As DevExpress.XtraScheduler.DateNavigator
+    Friend WithEvents ckHighlightSelectedDays As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents lblAOAInfo As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btniCal As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnExport As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFilter As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnShowUnallocatedAOAProperties As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCut As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents tabTools As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents pnlMCSchedule As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents DockManager1 As DevExpress.XtraBars.Docking.DockManager
+    Friend WithEvents DockPanelUnallocatedAOABookings As DevExpress.XtraBars.Docking.DockPanel
+    Friend WithEvents DockPanel1_Container As DevExpress.XtraBars.Docking.ControlContainer
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents btnScrollScheduleToFocussedDate As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnPaste As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents ckShowOnlyAvailableInScheduler As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents BSBookings As System.Windows.Forms.BindingSource
+    Friend WithEvents GridViewBookings As DevExpress.XtraGrid.Views.BandedGrid.AdvBandedGridView
+    Friend WithEvents GridBand1 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents BandedGridColumn1 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents gleAOACategory As DevExpress.XtraEditors.Repository.RepositoryItemGridLookUpEdit
+End Class

@@ -1,0 +1,4 @@
+Partial Class PanelPropertyDetails
+    Inherits System.Windows.Forms.UserControl
+
+End Class

@@ -1,0 +1,147 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class ReportControl_PaymentsDue
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
+        Me.dteEndDate = New DevExpress.XtraEditors.DateEdit()
+        Me.btnView = New DevExpress.XtraEditors.SimpleButton()
+        Me.LabelControl2 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl3 = New DevExpress.XtraEditors.LabelControl()
+        Me.dteStartDate = New DevExpress.XtraEditors.DateEdit()
+        Me.ckIncludeBookingsWithNoPayment = New DevExpress.XtraEditors.CheckEdit()
+        CType(Me.dteEndDate.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dteEndDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dteStartDate.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dteStartDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ckIncludeBookingsWithNoPayment.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'LabelControl1
+        '
+        Me.LabelControl1.Appearance.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Center
+        Me.LabelControl1.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl1.Dock = System.Windows.Forms.DockStyle.Left
+        Me.LabelControl1.Location = New System.Drawing.Point(0, 0)
+        Me.LabelControl1.Name = "LabelControl1"
+        Me.LabelControl1.Size = New System.Drawing.Size(168, 28)
+        Me.LabelControl1.TabIndex = 0
+        Me.LabelControl1.Text = "Payments Due / Overdue"
+        '
+        'dteEndDate
+        '
+        Me.dteEndDate.EditValue = Nothing
+        Me.dteEndDate.Location = New System.Drawing.Point(449, 4)
+        Me.dteEndDate.Name = "dteEndDate"
+        Me.dteEndDate.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[False]
+        Me.dteEndDate.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
+        Me.dteEndDate.Properties.CalendarTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.dteEndDate.Properties.CalendarTimeProperties.CloseUpKey = New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.F4)
+        Me.dteEndDate.Properties.CalendarTimeProperties.PopupBorderStyle = DevExpress.XtraEditors.Controls.PopupBorderStyles.[Default]
+        Me.dteEndDate.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.HideTextEditor
+        Me.dteEndDate.Size = New System.Drawing.Size(132, 20)
+        Me.dteEndDate.TabIndex = 4
+        '
+        'btnView
+        '
+        Me.btnView.Dock = System.Windows.Forms.DockStyle.Right
+        Me.btnView.Location = New System.Drawing.Point(953, 0)
+        Me.btnView.Name = "btnView"
+        Me.btnView.Size = New System.Drawing.Size(47, 28)
+        Me.btnView.TabIndex = 5
+        Me.btnView.Text = "View"
+        '
+        'LabelControl2
+        '
+        Me.LabelControl2.Enabled = False
+        Me.LabelControl2.Location = New System.Drawing.Point(348, 8)
+        Me.LabelControl2.Name = "LabelControl2"
+        Me.LabelControl2.Size = New System.Drawing.Size(94, 13)
+        Me.LabelControl2.TabIndex = 6
+        Me.LabelControl2.Text = "Departure Date >="
+        '
+        'LabelControl3
+        '
+        Me.LabelControl3.Enabled = False
+        Me.LabelControl3.Location = New System.Drawing.Point(174, 8)
+        Me.LabelControl3.Name = "LabelControl3"
+        Me.LabelControl3.Size = New System.Drawing.Size(50, 13)
+        Me.LabelControl3.TabIndex = 8
+        Me.LabelControl3.Text = "Start Date"
+        Me.LabelControl3.Visible = False
+        '
+        'dteStartDate
+        '
+        Me.dteStartDate.EditValue = Nothing
+        Me.dteStartDate.Enabled = False
+        Me.dteStartDate.Location = New System.Drawing.Point(230, 4)
+        Me.dteStartDate.Name = "dteStartDate"
+        Me.dteStartDate.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[False]
+        Me.dteStartDate.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
+        Me.dteStartDate.Properties.CalendarTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.dteStartDate.Properties.CalendarTimeProperties.CloseUpKey = New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.F4)
+        Me.dteStartDate.Properties.CalendarTimeProperties.PopupBorderStyle = DevExpress.XtraEditors.Controls.PopupBorderStyles.[Default]
+        Me.dteStartDate.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.HideTextEditor
+        Me.dteStartDate.Size = New System.Drawing.Size(132, 20)
+        Me.dteStartDate.TabIndex = 7
+        Me.dteStartDate.Visible = False
+        '
+        'ckIncludeBookingsWithNoPayment
+        '
+        Me.ckIncludeBookingsWithNoPayment.Location = New System.Drawing.Point(610, 4)
+        Me.ckIncludeBookingsWithNoPayment.Name = "ckIncludeBookingsWithNoPayment"
+        Me.ckIncludeBookingsWithNoPayment.Properties.Caption = "Include future bookings with zero payment received?"
+        Me.ckIncludeBookingsWithNoPayment.Size = New System.Drawing.Size(283, 19)
+        Me.ckIncludeBookingsWithNoPayment.TabIndex = 9
+        '
+        'ReportControl_PaymentsDue
+        '
+        Me.Appearance.BackColor = System.Drawing.Color.White
+        Me.Appearance.BackColor2 = System.Drawing.Color.LightBlue
+        Me.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        Me.Controls.Add(Me.ckIncludeBookingsWithNoPayment)
+        Me.Controls.Add(Me.LabelControl3)
+        Me.Controls.Add(Me.dteStartDate)
+        Me.Controls.Add(Me.LabelControl2)
+        Me.Controls.Add(Me.dteEndDate)
+        Me.Controls.Add(Me.btnView)
+        Me.Controls.Add(Me.LabelControl1)
+        Me.Name = "ReportControl_PaymentsDue"
+        Me.Size = New System.Drawing.Size(1000, 28)
+        CType(Me.dteEndDate.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dteEndDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dteStartDate.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dteStartDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ckIncludeBookingsWithNoPayment.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents dteEndDate As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents btnView As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents dteStartDate As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents ckIncludeBookingsWithNoPayment As DevExpress.XtraEditors.CheckEdit
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmCylavio
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmTotalBookingSummary
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class panelAccessControl
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class panelDashBoard
+    Inherits System.Windows.Forms.UserControl
+
+End Class

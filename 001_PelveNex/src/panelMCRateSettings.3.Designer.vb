@@ -1,0 +1,4 @@
+Partial Class panelMCRateSettings
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class panelMCSpecificPropertyDetails
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+End Class

@@ -1,0 +1,102 @@
+using System;
+using nsoftware.InQB;
+using QbXml.Transactions;
+
+namespace MelmeTro.QbOps
+{
+	public class AddSalesOrder:SalesOrderBase, RSBOperation
+	{
+		private static string opName = "addsalesorder";
+		public void  Exec(RSBContext ctx)
+		{
+			nsoftware.InQB.ESalesOrder soObj = new nsoftware.InQB.ESalesOrder();
+			try
+			{
+				OpenQBConnection(ctx, soObj);
+				InsertSO(ctx, soObj);
+			}
+			catch (System.Exception e)
+			{
+				throw new ProviderException(e); 
+			}
+			finally
+			{
+				CloseQBConnection(ctx, soObj);
+			}
+		}
+		
+		public string Info()
+		{
+			InfoBuilder b = new InfoBuilder();
+			b.append("<rsb:info               desc='Adds a Sales Order in QuickBooks. Not supported when using QuickBooks Online Edition.'>");
+			b.append(NS);
+			b.append(QBBasic);
+			b.append(InWriteToFile);
+			b.append("<input name=customername  desc='Customer name this Sales Order is to be recorded under. Customer must exist in QuickBooks (in Customer list).' />");
+			b.append("<input name=customerid  desc='Customer id this Sales Order is to be recorded under. Customer must exist in QuickBooks (in Customer list).'/>");
+			b.append("<input name=referencenumber   desc='Reference number.'/>");
+			b.append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,linkedtxn'/>");
+			b.append(GetInSalesOrderInfo());
+			b.append(InCustomField);
+			b.append(OutSalesOrderInfo);
+			b.append("</rsb:info>");
+			string str = b.toString();
+			return str;
+		}
+		
+		private void  InsertSO(RSBContext ctx, ESalesOrder soObj)
+		{
+			nsoftware.InQB.ECustomer customer = new nsoftware.InQB.ECustomer();
+			try
+			{
+				OpenQBConnection(ctx, customer);
+				// Only customername is checked here, even though Info also lists customerid; an
+				// empty name stops the order before anything is set on it.
+				if (StringHelper.isNullOrEmpty(ctx.GetInput("customername")))
+				{
+					throw new ProviderException("Customer name is missing."); 
+				}
+				customer.setName(ctx.GetInput("customername"));
+				soObj.SetCustomerName(ctx.GetInput("customername"));
+				// The customer's stored billing address is passed as the default for the "billing"
+				// inputs, so a sales order gets the customer's address unless inputs override it.
+				soObj.SetBillingAddress(InputAddress(ctx, "billing", customer.getBillAddress()));
+				soObj.SetChannelCode(InputAddress(ctx, "shipping", customer.getShipAddress()));
+				GetOtherData(ctx, soObj);
+				GetItemData(ctx, soObj);
+				LogRequest(ctx, soObj);
+				// Any non-empty writetofile value means the request is written out and nothing is
+				// committed, so custom fields and output are skipped.
+				if (!StringHelper.isNullOrEmpty(ctx.GetInput("writetofile")))
+				{
+					// The full request must be generated before GetNotes is read for the file.
+					soObj.LookupCode("FullRequest=True");
+					WriteToFile(ctx, soObj.GetNotes()); 
+				}
+				else
+				{
+					soObj.CommitOrder();
+					// Custom fields and output follow CommitOrder because they depend on the saved
+					// order.
+					UpdateCustomFields(ctx, soObj);
+					PushSalesOrder(ctx, soObj);
+				}
+			}
+			catch (System.Exception e)
+			{
+				throw new ProviderException(e); 
+			}
+			finally
+			{
+				// The customer connection is closed even when the order fails.
+				CloseQBConnection(ctx, customer);
+			}
+		}
+		
+		protected internal override int GetJobType()
+		{
+			int jt = 0;
+			return jt;
+		}
+	}
+}

@@ -1,0 +1,58 @@
+namespace MelmeTro.QbOps
+{
+  using System;
+  using nsoftware.InQB;
+  using QbXml.Transactions;
+
+  /// <summary>
+  /// Searches CreditCardCredit in QuickBooks by id.
+  /// </summary>
+  public class GetCreditCardCredit : CCCreditBase, RSBOperation
+  {
+    /// <summary>
+    /// Searches Credit Card Credit in QuickBooks by id.
+    /// </summary>
+    /// <param name="ctx"> the RSBContext of a request</param>
+    /// <throws>RSBException </throws>
+    public void Exec(RSBContext ctx)
+    {
+      // Created before the try so that the finally block can always close the connection.
+      ECCCredit qbCCC = new ECCCredit();
+      try
+      {
+        OpenQBConnection(ctx, qbCCC);
+
+        String id = ctx.GetInput("id");
+        // Null or empty ids are rejected before logging.
+        if (id == null || id.Equals(""))
+          throw new ProviderException("Please enter the ID of the Bill you want to retrieve.");
+
+        LogRequest(ctx, qbCCC);
+        // Reached only with a non-empty id.
+        qbCCC.SetCardNote(id);
+
+        //Push Item
+        PushCCCredit(ctx, qbCCC);
+      }
+      finally
+      {
+        // With no catch block, exceptions propagate unwrapped. The connection is still closed.
+        CloseQBConnection(ctx, qbCCC);
+      }
+
+    } // end Exec
+    /// <returns> string </returns>
+    public String Info()
+    {
+      InfoBuilder sb = new InfoBuilder();
+      sb.Ef("<rsb:info              desc='Searches CCCharge in QuickBooks by id.'>");
+      sb.Ef(NS);
+      sb.Ef(QBBasic);
+      sb.Ef("<input name=id      \t\tdesc='The CCCharge ID.'  req='true' />");
+      sb.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,expenseitem'/>");
+      sb.Ef(OutCCCreditInfo);
+      sb.Ef("</rsb:info>");
+      return sb.Ez();
+    }
+  }
+}

@@ -1,0 +1,1112 @@
+using nsoftware.InQB;
+using QbXml.Transactions;
+using MelmeTro;
+using System;
+using System.Linq;
+
+namespace MelmeTro.QbOps
+{
+	public class ItemReceiptBase : QBBase
+	{
+		protected internal virtual string GetInItemReceiptInfo()
+		{
+		
+			InfoBuilder table = new InfoBuilder();
+
+			table.AddRow("<input name=vendorname             desc='Reference to the vendor for this transaction.'/>");
+			table.AddRow("<input name=vendorid               desc='Reference to the vendor for this transaction.'/>");
+			// Date is required only when adding.
+			table.AddRow("<input name=date                   desc='Date of transaction.'  " + ((GetJobType() == JobType.ADD) ? "req=true" : "") + "/>");
+			table.AddRow("<input name=referencenumber        desc='Reference number for the transaction.'/>");
+			table.AddRow("<input name=accountspayable        desc='Reference to the Accounts Payable account.'/>");
+			table.AddRow("<input name=accountspayableid      desc='Reference to the Accounts Payable account.'/>");
+			table.AddRow("<input name=includelinkedtxns      desc='Indicates whether to include linked transactions in the response.' />");
+			table.AddRow("<input name=memo                   desc='Memo of transaction.'/>");
+			table.AddRow("<input name=exchangerate           desc='Indicates the exchange rate for the transaction.'/>");
+			table.AddRow("<input name=istaxincluded           desc='Determines if tax is included in the transaction amount. Only available in international editions of QuickBooks.'/>");
+			// Linking to a purchase order is offered only on add; otherwise an empty row is added.
+			table.AddRow((GetJobType() == JobType.ADD) ? "<input name=linktotxnid  desc='An id for the purchase order that is being linked to this item receipt.' />" : "");
+			String data = table.GetText();
+
+			return data;
+		}
+		protected internal virtual string GetInItemLineInfo()
+		{
+			String data = "<input name=itemname#     				    desc='The name of the kind of item.' />" +
+					"<input name=itemid#     				            desc='The id of the kind of item.' />" +
+					"<input name=itemgroup#     				        desc='The name of the group of line items.' />" +
+					"<input name=itemgroupid#     				      desc='The id of the group of line items.' />" +
+					"<input name=itemdescription#     				  desc='A description of the item.' />" +
+					"<input name=itemquantity#     				      desc='The quantity of items or item group.' />" +
+					"<input name=itemtaxcode#     				    	  desc='Sales tax information for this item. This requires QBXML Version 6.0 or higher.' />" +
+					"<input name=itemtaxcodeid#     				    desc='Sales tax information for this item. This requires QBXML Version 6.0 or higher.' />" +
+					"<input name=itemamount#     				        desc='The total amount of this item.' />" +
+					"<input name=itemunitofmeasure#     				desc='Unit of measure describing the Quantity. This requires QBXML Version 7.0 or higher.' />" +
+					"<input name=itemoverrideaccount#     			desc='An account which will override the default account for the line item.' />" +
+					"<input name=itemoverrideaccountid#     		desc='An account which will override the default account for the line item.' />" +
+					"<input name=itemcost#     				          desc='Unit cost for an item.' />" +
+					"<input name=itemcustomer#     				      desc='The name of the customer who ordered the item. ' />" +
+					"<input name=itemcustomerid#     				    desc='The unique id of the customer who ordered the item. ' />" +
+					"<input name=itemclass#     				        desc='The class of item.' />" +
+					"<input name=itemclassid#     				      desc='Unique id for the class of item.' />" +
+					((GetJobType() == JobType.UPDATE) ? "<input name=itemlineid#     desc='The line id of the item. This lineId used to update this item.' />" : "") +
+					((GetJobType() == JobType.UPDATE) ? "<input name=item_behavior#   desc='The behavior for the item. This is required for updating items. There are three behaviors: Add, Delete and Update.' values='ADD,DELETE,UPDATE'/>" : "") +
+					"<input name=itembillablestatus#     				desc='Billing status of this item.' values='EMPTY,BILLABLE,NOTBILLABLE,HASBEENBILLED' />" ;
+			return data;
+		}
+
+		protected internal virtual string GetInExpenseLineInfo()
+		{
+			String data = "<input name=expenseaccount#            desc='The account that this expense line is being charged to.'/>" +
+						"<input name=expenseaccountid#               desc='The account that this expense line is being charged to.'/>" +
+						"<input name=expensememo#                    desc='A memo for this expense line.'/>" +
+						"<input name=expenseamount#     				   desc='The total amount of this expense line.' />" +
+						"<input name=expensebillablestatus#     		 desc='The billing status of this expense line. '  values='EMPTY,BILLABLE,NOTBILLABLE,HASBEENBILLED' />" +
+						"<input name=expensecustomer#     				   desc='The customer associated with this expense line.' />" +
+						"<input name=expensecustomerid#     				 desc='The unique id of the customer associated with this expense line.' />" +
+						"<input name=expenseclass#     				       desc='The class name of this expense. ' />" +
+						"<input name=expenseclassid#     				     desc='The class name of this expense. ' />" +
+						"<input name=expensetaxcode#     				     desc='Sales tax information for this item. Needs QuickBooks 2007 or higher.' />" +
+						"<input name=expensetaxcodeid#     				   desc='Sales tax information for this item. Needs QuickBooks 2007 or higher.' />" +
+						((GetJobType() == JobType.UPDATE) ? "<input name=expensebehavior#  desc='The behavior for the expense. This is required for updating expenses. There are three behaviors: Add, Delete and Update.' values='ADD,DELETE,UPDATE'/>"
+									: "") +
+						"<input name=expenselineid#                  desc='The line id of this item. The lineId can be used to update this item.'/> ";
+			return data;
+		}
+
+
+		protected internal void GetData(RSBContext ctx, EItemReceipt itemReceipt)
+		{
+
+			string referenceNumber = ctx.GetInput("referencenumber");
+			if (IsPresent(referenceNumber))
+			{
+				itemReceipt.SetAlias(referenceNumber);
+			}
+
+			string vendorName = ctx.GetInput("vendorname");
+			if (IsPresent(vendorName))
+			{
+				itemReceipt.SetSource(vendorName);
+			}
+
+			string vendorId = ctx.GetInput("vendorid");
+			if (IsPresent(vendorId))
+			{
+				itemReceipt.SetTag(vendorId);
+			}
+
+			string date = ctx.GetInput("date");
+			if (IsPresent(date))
+			{
+				itemReceipt.SetHint(NormalizeDate(date));
+			}
+			string accountsPayable = ctx.GetInput("accountspayable");
+			if (IsPresent(accountsPayable))
+			{
+				itemReceipt.SetRefNumber(accountsPayable);
+			}
+
+			string accountsPayableId = ctx.GetInput("accountspayableid");
+			if (IsPresent(accountsPayableId))
+			{
+				itemReceipt.SetTxnId(accountsPayableId);
+			}
+
+			string memo = ctx.GetInput("memo");
+			if (IsPresent(memo))
+			{
+				itemReceipt.SetNote(memo);
+			}
+
+			string includeLinkedTxns = ctx.GetInput("includelinkedtxns");
+			if (IsPresent(includeLinkedTxns))
+			{
+				itemReceipt.SetPrinted(RSBUtils.GetAsBool(includeLinkedTxns));
+			}
+
+			string exchangeRate = ctx.GetInput("exchangerate");
+			if (IsPresent(exchangeRate))
+			{
+				itemReceipt.Lookup("ExchangeRate=" + exchangeRate); 
+			}
+
+			string linkToTxnId = ctx.GetInput("linktotxnid");
+			if (IsPresent(linkToTxnId))
+			{
+				itemReceipt.SetTxnMemo(linkToTxnId);
+			}
+
+			string isTaxIncluded = ctx.GetInput("istaxincluded");
+			if (IsPresent(isTaxIncluded))
+			{
+				itemReceipt.Lookup("IsTaxIncluded=" + (StringHelper.GetAsBoolean(isTaxIncluded,false)));
+			}
+			// Item lines are read before expense lines. Both passes must finish before the
+			// empty-transaction check below can count what is left.
+			GetInItemLines(ctx, itemReceipt);
+			GetInExpenseLine(ctx, itemReceipt);
+
+			// An update that leaves no expense lines and no item lines is rejected here, after
+			// both line passes have run. Deleting the whole transaction has to go through its
+			// transaction id instead.
+			if (GetJobType() == JobType.UPDATE && itemReceipt.GetLineCount() == 0 && itemReceipt.GetSplitCount() == 0)
+			{
+				throw new ProviderException("You may not delete the last Line Item in a Transaction. If you need to delete the transaction, perform a delete using the Transaction Id.");
+			}
+		}
+
+
+		void GetInItemLines(RSBContext K, EItemReceipt E)
+		{
+			string[] lineIds = null;//record the existing lineids.
+			LineItemGroupList lineItemGroup = new LineItemGroupList();
+			int inputCount = 0;
+
+			if (GetJobType() == JobType.UPDATE)
+			{
+				// This snapshots the line ids that exist before any edit. Lookups, and the
+				// delete-absent pass, go by this snapshot, so later adds and removes on E do not
+				// change it.
+				lineIds = new String[E.GetSplitCount()];
+				for (int i = 0; i < E.GetSplitCount(); i++)
+				{
+					lineIds[i] = E.GetSplitMemo(i);
+					// Only existing lines with a non-empty value at this position are collected as
+					// line item groups. Each one is rebuilt from the footnote data and tagged with
+					// that line's category, so UpdateGroup can match request rows to it.
+					if (!StringHelper.IsEmpty(E.GetSplitLimit(i)))
+					{
+						ELineItemGroups l = new ELineItemGroups();
+						l.SetGroupIndex(0);
+						l.CreateGroup(E.GetFootnote());
+						l.SetGroupTag(E.GetSplitCategory(i));
+						lineItemGroup.Add(l);
+					}
+				}
+				// On update, the number of request rows is the count of item_behavior values. Item
+				// rows beyond that count are never read, so every row needs a behavior.
+				inputCount = K.GetInputCount("item_behavior"); //indicate the item records size.
+
+			}
+			else if (GetJobType() == JobType.ADD)
+			{
+				RSBItem inputItem = K.GetInputItem();
+				// On add, the row count is the largest count of any item* attribute. For example,
+				// itemname given 3 times and itemcost given 2 times yields 3 lines, and the
+				// missing values read as absent.
+				String[] inputAttrs = inputItem.ListAttrs("item*");
+				inputCount = 0; //reminder the max index of item in record.
+				for (int i = 0; i < inputAttrs.Length; i++)
+				{
+					if (inputItem.GetAttrCount(inputAttrs[i]) > inputCount)
+					{
+						inputCount = inputItem.GetAttrCount(inputAttrs[i]);
+					}
+				}
+				// Add starts from an empty split list so that line index i maps to the i-th
+				// request row.
+				E.ClearSplits();
+			}
+			string updatedLineIds = "";
+			for (int i = 0; i < inputCount; i++)
+			{
+				String inputLineId = K.GetInput("itemlineid", i);
+				String inputItemName = K.GetInput("itemname", i);
+				String inputItemId = K.GetInput("itemid", i);
+				String inputItemDescription = K.GetInput("itemdescription", i);
+				String inputItemQuantity = K.GetInput("itemquantity", i);
+				String inputItemUnitOfMeasure = K.GetInput("itemunitofmeasure", i);
+				String inputItemCost = K.GetInput("itemcost", i);
+				String inputItemAmount = K.GetInput("itemamount", i);
+				String inputItemCustomer = K.GetInput("itemcustomer", i);
+				String inputItemCustomerid = K.GetInput("itemcustomerid", i);
+				String inputItemClass = K.GetInput("itemclass", i);
+				String inputItemClassId = K.GetInput("itemclassid", i);
+				String inputItemTaxcode = K.GetInput("itemtaxcode", i);
+				String inputItemTaxcodeId = K.GetInput("itemtaxcodeid", i);
+				String inputItemBillablestatus = K.GetInput("itembillablestatus", i);
+				String inputItemOverrideaccount = K.GetInput("itemoverrideaccount", i);
+				String inputItemOverrideaccountId = K.GetInput("itemoverrideaccountid", i);
+				String inputItemGroupName = K.GetInput("itemgroup", i);
+				String inputItemGroupId = K.GetInput("itemgroupid", i);
+				String inputBehavior = K.GetInput("item_behavior", i);
+				int lineIndex = i;
+
+				if (GetJobType() == JobType.UPDATE)
+				{
+
+					if (StringHelper.IsEmpty(inputBehavior))
+					{
+						throw new ProviderException("The item_behavior must be specified for Update items.");
+					}
+
+					// A row that names a group or a line id is first offered to the group update.
+					// When UpdateGroup takes it, the group is rewritten after this loop and the
+					// row is not treated as a plain line.
+					if ((!StringHelper.IsEmpty(inputItemGroupName) || !StringHelper.IsEmpty(inputItemGroupId) || !StringHelper.IsEmpty(inputLineId)) && UpdateGroup(lineItemGroup, 0, K, i))
+					{//it is the item of a lineitem group, so it is handled by the group update.
+						continue;
+					}
+					else if (inputBehavior.ToUpper().Equals("ADD"))
+					{
+						// "-1" marks a line that does not exist yet. The new split is appended, so
+						// its index equals the count before AddSplit.
+						inputLineId = "-1";
+						lineIndex = E.GetSplitCount();
+						E.AddSplit();
+					}
+					else if (!StringHelper.IsEmpty(inputLineId))
+					{
+						// Ids sent for update or delete are collected as comma-joined text. The
+						// delete-absent pass keeps any old line whose id occurs anywhere in this
+						// text.
+						updatedLineIds += inputLineId + ",";
+
+						int j;
+						for (j = 0; j < lineIds.Length; j++)
+						{
+							if (lineIds[j].Equals(inputLineId))
+							{
+								lineIndex = j;
+								break;
+							}
+						}
+						// The loop only runs to the end when no snapshot id matched, so an unknown
+						// line id fails the whole request.
+						if (j == lineIds.Length)
+						{
+							throw new ProviderException("The line item of lineid " + inputLineId + " can not be found.");
+						}
+					}
+					else
+					{
+						throw new ProviderException("The itemlineid must be specified for update or delete line items.");
+					}
+
+
+					// A deleted line gets no field values and no line id written back.
+					if (inputBehavior.ToUpper().Equals("DELETE"))
+					{
+						E.RemoveSplit(lineIndex);
+						continue;
+					}
+				
+					if (inputBehavior.ToUpper().Equals("UPDATE"))
+					{
+						// Only null inputs, meaning not sent at all, are filled from the stored
+						// line. Those existing values keep deciding the group-or-item choice
+						// below. An empty string is not filled.
+						if (inputItemGroupName == null)
+						{
+							inputItemGroupName = E.GetSplitNumber(lineIndex);
+						}
+						if (inputItemGroupId == null)
+						{
+							inputItemGroupId = E.GetSplitLimit(lineIndex);
+						}
+						if (inputItemName == null)
+						{
+							inputItemName = E.GetSplitLabel(lineIndex);
+						}
+						if (inputItemId == null)
+						{
+							inputItemId = E.GetSplitPayee(lineIndex);
+						}
+						
+					}
+					// The line id is written back so the line keeps its identity. For new lines
+					// this stores the "-1" marker.
+					E.SetSplitMemo(lineIndex, inputLineId);
+				}
+				else if (GetJobType() == JobType.ADD)
+				{
+					E.AddSplit();
+				}
+				bool isGroup = false;
+
+				// When both a group and an item are given, group wins. When neither is given, the
+				// line is treated as an ordinary item.
+				if (!StringHelper.IsEmpty(inputItemGroupName) || !StringHelper.IsEmpty(inputItemGroupId))
+				{//if a group is set, it is a group line
+					isGroup = true;
+				}
+				else if (!StringHelper.IsEmpty(inputItemName) || !StringHelper.IsEmpty(inputItemId))
+				{//if item id or item is set, it is an ordinary one
+					isGroup = false;
+				}
+
+				// Quantity and unit of measure are set on both group and item lines. The fields
+				// below apply only to the branch chosen.
+				if (!StringHelper.IsEmpty(inputItemQuantity))
+				{
+					E.SetSplitNote(lineIndex, inputItemQuantity);
+				}
+
+				if (IsPresent(inputItemUnitOfMeasure))
+				{
+					E.SetSplitPercent(lineIndex, inputItemUnitOfMeasure);
+				}
+
+				if (isGroup)
+				{
+					if (!StringHelper.IsEmpty(inputItemGroupName))
+					{
+						E.SetSplitNumber(lineIndex, inputItemGroupName);
+					}
+
+					if (!StringHelper.IsEmpty(inputItemGroupId))
+					{
+						E.SetSplitLimit(lineIndex, inputItemGroupId);
+					}
+				}
+				else
+				{
+					if (!StringHelper.IsEmpty(inputItemName))
+					{
+						E.SetSplitLabel(lineIndex, inputItemName);
+					}
+
+					if (!StringHelper.IsEmpty(inputItemId))
+					{
+						E.SetSplitPayee(lineIndex, inputItemId);
+					}
+
+					if (IsPresent(inputItemDescription))
+					{
+						E.SetSplitDescription(lineIndex, inputItemDescription);
+					}
+
+					if (!StringHelper.IsEmpty(inputItemCost))
+					{
+						E.SetSplitBalance(lineIndex, inputItemCost);
+					}
+
+					if (!StringHelper.IsEmpty(inputItemAmount))
+					{
+						E.SetSplitStatus(lineIndex, inputItemAmount);
+					}
+
+					if (IsPresent(inputItemCustomer))
+					{
+						E.SetSplitTerm(lineIndex, inputItemCustomer);
+					}
+
+					if (IsPresent(inputItemCustomerid))
+					{
+						E.SetSplitRate(lineIndex, inputItemCustomerid);
+					}
+
+					if (IsPresent(inputItemClass))
+					{
+						E.SetSplitOwner(lineIndex, inputItemClass);
+					}
+
+					if (IsPresent(inputItemClassId))
+					{
+						E.SetSplitSource(lineIndex, inputItemClassId);
+					}
+
+					if (IsPresent(inputItemTaxcode))
+					{
+						E.SetSplitTarget(lineIndex, inputItemTaxcode);
+					}
+
+					if (IsPresent(inputItemTaxcodeId))
+					{
+						E.SetSplitCurrency(lineIndex, inputItemTaxcodeId);
+					}
+
+					if (!StringHelper.IsEmpty(inputItemBillablestatus))
+					{
+						E.SetSplitOrder(lineIndex, BillableStatusMapper.ParseBillableStatus(inputItemBillablestatus));
+					}
+
+					if (IsPresent(inputItemOverrideaccount))
+					{
+						E.SetSplitTotal(lineIndex, inputItemOverrideaccount);
+					}
+
+					if (IsPresent(inputItemOverrideaccountId))
+					{
+						E.SetSplitWeight(lineIndex, inputItemOverrideaccountId);
+					}
+				}//end isGroup
+
+				//	we need to calculate the amount if no inputItemAmount and update the itemqunatity or itemcost
+				if (GetJobType() == JobType.UPDATE && inputBehavior.ToUpper().Equals("UPDATE") && StringHelper.IsEmpty(inputItemAmount))
+				{
+					double dOldQty = 0.0;
+					double dOldCost = 0.0;
+
+					dOldQty = ToDouble(E.GetSplitBalance(lineIndex));
+					dOldCost = ToDouble(E.GetSplitNote(lineIndex));
+					if (dOldQty >= 0 && dOldCost >= 0)
+					{
+						//update the itemamount
+						E.SetSplitStatus(lineIndex, ToString(dOldQty * dOldCost));
+					}
+
+				}
+			}//end for results loop
+
+
+			// Group lines are applied after all request rows so their positions are not disturbed
+			// by the row loop. A "-1" group is appended at the current count; any other group is
+			// matched by line id.
+			if (GetJobType() == JobType.UPDATE)
+			{
+				for (int i = 0; i < lineItemGroup.GetCount(); i++)
+				{
+					int count = E.GetSplitCount();
+					ELineItemGroups li = (ELineItemGroups)lineItemGroup.GetItem(i);
+					String lineid = li.GetGroupTitle();
+					if (lineid.Equals("-1"))
+					{
+						E.AddSplit();
+						E.SetSplitCategory(count, li.GetGroupTag());
+					}
+					else
+					{
+						// Group line ids count as updated, so the delete-absent pass keeps them.
+						updatedLineIds += lineid + ",";
+						for (int j = 0; j < count; j++)
+						{
+							if (lineid.Equals(E.GetSplitMemo(j)))
+							{
+								E.SetSplitCategory(j, li.GetGroupTag());
+								break;
+							}
+						}
+					}
+				}
+
+
+
+				// The option is matched case-insensitively and by substring. Any value containing
+				// itemreceiptlineitems turns the pass on for item lines.
+				if (GetJobType() == JobType.UPDATE && !StringHelper.IsEmpty(K.GetInput("deleteabsentlines")))
+				{
+					String inLower = K.GetInput("deleteabsentlines").ToLower();//deleteabsentlines
+					if (inLower.Contains("itemreceiptlineitems"))
+					{
+						for (int i = 0; i < lineIds.Length; i++)
+						{
+							String lineId = lineIds[i];
+							// Old lines whose id was not mentioned in this request are removed by
+							// searching the live list by id, because indexes shift after each
+							// removal.
+							if (updatedLineIds.IndexOf(lineId) == -1)
+							{
+								for (int j = 0; j < E.GetSplitCount(); j++)
+								{
+									if (lineId.Equals(E.GetSplitMemo(j)))
+									{
+										E.RemoveSplit(j);
+										break;
+									}
+								}
+							}
+						}
+					}
+				}
+				// When rows were sent but no item line is left, the flag is set so the item lines
+				// are cleared rather than left unchanged.
+				if (inputCount > 0 && E.GetSplitCount() == 0)
+				{
+					E.Lookup("ClearItemLinesFlag=True");
+				}
+			}
+		}
+
+
+
+		void GetInExpenseLine(RSBContext K, EItemReceipt E)
+		{
+			string[] lineIds = null;//record the existing lineids.
+			int inputCount = 0;
+			if (GetJobType() == JobType.UPDATE)
+			{
+				// Expense line ids are snapshotted the same way, before any add or remove.
+				lineIds = new String[E.GetLineCount()];
+				for (int i = 0; i < E.GetLineCount(); i++)
+				{
+					lineIds[i] = E.GetLineDate(i);
+				}
+				// On update, the expense row count comes from the number of expensebehavior
+				// values.
+				inputCount = K.GetInputCount("expensebehavior"); //indicate the item records size.
+			}
+			else if (GetJobType() == JobType.ADD)
+			{
+				RSBItem inputItem = K.GetInputItem();
+				String[] inputAttrs = inputItem.ListAttrs("expense*");
+				// On add, the largest count of any expense* attribute decides how many expense
+				// lines are made.
+				inputCount = 0; //reminder the max index of item in record.
+				for (int i = 0; i < inputAttrs.Length; i++)
+				{
+					if (inputItem.GetAttrCount(inputAttrs[i]) > inputCount)
+					{
+						inputCount = inputItem.GetAttrCount(inputAttrs[i]);
+					}
+				}
+				E.ClearLines();
+			}
+
+			String updatedLineIds = "";
+			for (int i = 0; i < inputCount; i++)
+			{
+				String in_expenseaccount = K.GetInput("expenseaccount", i);
+				String in_expenseaccountid = K.GetInput("expenseaccountid", i);
+				String in_expensememo = K.GetInput("expensememo", i);
+				String in_expenseamount = K.GetInput("expenseamount", i);
+				String in_expensebillablestatus = K.GetInput("expensebillablestatus", i);
+				String in_expensecustomer = K.GetInput("expensecustomer", i);
+				String in_expensecustomerid = K.GetInput("expensecustomerid", i);
+				String in_expenseclass = K.GetInput("expenseclass", i);
+				String in_expenseclassid = K.GetInput("expenseclassid", i);
+				String in_expensetaxcode = K.GetInput("expensetaxcode", i);
+				String in_expensetaxcodeid = K.GetInput("expensetaxcodeid", i);
+				String inputLineId = K.GetInput("expenselineid", i);
+				String inputBehavior = K.GetInput("expensebehavior", i);
+				int lineIndex = i;
+
+				if (GetJobType() == JobType.UPDATE)
+				{
+
+					if (StringHelper.IsEmpty(inputBehavior))
+					{
+						throw new ProviderException("The expensebehavior must be specified for Update items.");
+					}
+					if (inputBehavior.ToUpper().Equals("ADD"))
+					{
+						// A new expense line is marked "-1" and appended at the end.
+						inputLineId = "-1";
+						lineIndex = E.GetLineCount();
+						E.AddLine();
+					}
+					else if (!StringHelper.IsEmpty(inputLineId))
+					{
+						// Ids collected here decide which old expense lines survive
+						// deleteabsentlines.
+						updatedLineIds += inputLineId + ",";
+						int j;
+						for (j = 0; j < lineIds.Length; j++)
+						{
+							if (lineIds[j].Equals(inputLineId))
+							{
+								lineIndex = j;
+								break;
+							}
+						}
+						// No snapshot id matched, so the request fails.
+						if (j == lineIds.Length)
+						{
+							throw new ProviderException("The expense item of lineid " + inputLineId + " can not be found.");
+						}
+					}
+					else
+					{
+						throw new ProviderException("The expenselineid must be specified for update or delete line items.");
+					}
+					if (inputBehavior.ToUpper().Equals("DELETE"))
+					{
+						E.RemoveLine(lineIndex); //deletes the expense line instead of setting a flag.
+						continue;
+					}
+
+					// The line id is stored back so the line keeps its identity through the
+					// update.
+					E.SetLineDate(lineIndex, inputLineId);
+				}
+				else if (GetJobType() == JobType.ADD)
+				{
+					E.AddLine();
+				}
+
+				if (!StringHelper.IsEmpty(in_expenseaccount))
+				{
+					E.SetLineName(lineIndex, in_expenseaccount);
+				}
+
+				if (!StringHelper.IsEmpty(in_expenseaccountid))
+				{
+					E.SetLineMemo(lineIndex, in_expenseaccountid);
+				}
+
+				if (IsPresent(in_expensememo))
+				{
+					E.SetLineUnit(lineIndex, in_expensememo);
+				}
+
+				if (!StringHelper.IsEmpty(in_expenseamount))
+				{
+					E.SetLineCode(lineIndex, in_expenseamount);
+				}
+
+				if (!StringHelper.IsEmpty(in_expensebillablestatus))
+				{
+					E.SetLineQuantity(lineIndex, BillableStatusMapper.ParseBillableStatus(in_expensebillablestatus));
+				}
+
+				if (IsPresent(in_expensecustomer))
+				{
+					E.SetLineReference(lineIndex, in_expensecustomer);
+				}
+
+				if (IsPresent(in_expensecustomerid))
+				{
+					E.SetLineAmount(lineIndex, in_expensecustomerid);
+				}
+
+				if (IsPresent(in_expenseclass))
+				{
+					E.SetLineAccount(lineIndex, in_expenseclass);
+				}
+
+				if (IsPresent(in_expenseclassid))
+				{
+					E.SetLineClass(lineIndex, in_expenseclassid);
+				}
+
+				if (IsPresent(in_expensetaxcode))
+				{
+					E.SetLinePrice(lineIndex, in_expensetaxcode);
+				}
+
+
+				if (IsPresent(in_expensetaxcodeid))
+				{
+					E.SetLineTax(lineIndex, in_expensetaxcodeid);
+				}
+			}
+
+
+			if (GetJobType() == JobType.UPDATE && !StringHelper.IsEmpty(K.GetInput("deleteabsentlines")))
+			{
+				String inLower = K.GetInput("deleteabsentlines").ToLower();//deleteabsentlines
+				// Only a value containing itemreceiptexpenseitems prunes expense lines. Item lines
+				// are governed by their own keyword.
+				if (inLower.Contains("itemreceiptexpenseitems"))
+				{
+					for (int i = 0; i < lineIds.Length; i++)
+					{
+						String lineId = lineIds[i];
+						if (updatedLineIds.IndexOf(lineId) == -1)
+						{
+							for (int j = 0; j < E.GetLineCount(); j++)
+							{
+								if (lineId.Equals(E.GetLineDate(j)))
+								{
+									E.RemoveLine(j);
+									break;
+								}
+							}
+						}
+					}
+				}
+			}
+
+			// Rows were sent but no expense line remains, so the lines are cleared explicitly.
+			if (GetJobType() == JobType.UPDATE && inputCount > 0 && E.GetLineCount() == 0)
+			{
+				E.Lookup("ClearExpenseLinesFlag=True");
+			}
+		}
+
+
+		/// <summary>
+		/// Custom fields are linked by name. Rows with an empty name are skipped, and a missing
+		/// value is sent as an empty string.
+		/// </summary>
+		protected internal void UpdateCustomFields(RSBContext ctx, EItemReceipt itemReceipt)
+		{
+			int customfield_num = ctx.GetInputCount("customfield_name");
+
+			bool flagx = false;
+			// SetFilter is called with the alias whenever custom field names were given, and again
+			// after at least one field was linked.
+			if (customfield_num > 0)
+			{
+				itemReceipt.SetFilter(itemReceipt.GetAlias());
+			}
+			for (int i = 0; i < customfield_num; i++)
+			{
+				String name = ctx.GetInput("customfield_name", i);
+				if (!StringHelper.IsEmpty(name))
+				{
+					String value = ctx.GetInput("customfield_value", i);
+					value = value == null ? "" : value;
+					itemReceipt.Link(name, value);
+					flagx = true;
+				}
+			}
+			if (flagx)
+			{
+				itemReceipt.SetFilter(itemReceipt.GetAlias());
+			}
+		}
+
+		protected internal void PushItemReceipt(RSBContext ctx, EItemReceipt itemReceipt)
+		{
+			PushItemReceipt(ctx, itemReceipt, "");
+		}
+
+
+		/// <summary>
+		/// The outputitem value picks one row per item line, expense line or linked transaction,
+		/// each carrying the header fields. Any other value gives one row with everything. The
+		/// value is compared case-sensitively.
+		/// </summary>
+		protected internal void PushItemReceipt(RSBContext ctx, EItemReceipt itemReceipt, String outCounter)
+		{
+			// The response is logged before any output, so the log is written even if building
+			// rows fails.
+			LogResponse(ctx, itemReceipt);
+			string outputItemLvl = ctx.GetInput("outputitem");
+			if (!StringHelper.IsEmpty(outputItemLvl) && outputItemLvl.Equals("lineitem"))
+			{
+				GetOutItemLines(ctx, itemReceipt, true, outCounter);
+			}
+			else if (!StringHelper.IsEmpty(outputItemLvl) && outputItemLvl.Equals("expenseitem"))
+			{
+				GetOutExpenseLines(ctx, itemReceipt, true, outCounter);
+			}
+			else if (!StringHelper.IsEmpty(outputItemLvl) && outputItemLvl.Equals("linkedtxn"))
+			{
+				GetOutLinkedTxns(ctx, itemReceipt, true, outCounter);
+			}
+			else
+			{
+				GetOutItemReceipt(ctx, itemReceipt);
+				GetOutLinkedTxns(ctx, itemReceipt, false, outCounter);
+				GetOutExpenseLines(ctx, itemReceipt, false, outCounter);
+				GetOutItemLines(ctx, itemReceipt, false, outCounter);
+				// In the default mode exactly one row is pushed per receipt, and rows@next carries
+				// the caller's counter.
+				ctx.SetOutput("rows@next", outCounter);
+				ctx.PushItem();
+			}
+		}
+
+		void GetOutItemReceipt(RSBContext K, EItemReceipt E)
+		{
+			K.SetOutput("id", E.GetAlias());
+			K.SetOutput("referencenumber", E.GetSecondaryNote());
+			K.SetOutput("vendorname", E.GetSource());
+			K.SetOutput("vendorid", E.GetTag());
+			if (!StringHelper.IsEmpty(E.GetHint()))
+			{
+				K.SetOutput("date", E.GetHint());
+			}
+			K.SetOutput("accountspayable", E.GetRefNumber());
+			K.SetOutput("accountspayableid", E.GetTxnDate());
+			K.SetOutput("amount", E.GetTxnId());
+			K.SetOutput("memo", E.GetNote());
+			K.SetOutput("exchangerate", E.Lookup("ExchangeRate"));
+			K.SetOutput("includelinkedtxns", E.GetPrinted() + "");
+			if (!StringHelper.IsEmpty(E.Lookup("TimeCreated")))
+			{
+				K.SetOutput("timecreated", E.Lookup("TimeCreated"));
+			}
+			if (!StringHelper.IsEmpty(E.Lookup("TimeModified")))
+			{
+				K.SetOutput("timemodified", E.Lookup("TimeModified"));
+			}
+			K.SetOutput("editsequence", E.Lookup("EditSequence"));
+			K.SetOutput("istaxincluded", E.Lookup("IsTaxIncluded"));
+			K.SetOutput("txnnumber", E.Lookup("TransactionNumber"));
+			// The linked transaction count is reported as transactioncount.
+			int count = E.GetTaxLineCount();
+			K.SetOutput("transactioncount", count + "");
+			this.ParseCustomField(K, E.GetCustomField());
+		}
+
+		void GetOutLinkedTxns(RSBContext K, EItemReceipt E, bool isOutput, String outCounter)
+		{
+			for (int i = 0; i < E.GetTaxLineCount(); i++)
+			{
+				K.SetOutput("transactionid#", E.GetTaxLineType(i));
+				if (!StringHelper.IsEmpty(E.GetTaxLineRate(i)))
+				{
+					K.SetOutput("transactiondate#", E.GetTaxLineRate(i));
+				}
+				K.SetOutput("transactionlinktype#", E.GetTaxLineAmount(i));
+				K.SetOutput("transactionreferencenumber#", E.GetTaxLineCode(i));
+				K.SetOutput("transactiontype#", E.GetTaxLineLabel(i));
+				K.SetOutput("transactionamount#", E.GetTaxLineName(i));
+				// In per-row mode the header is repeated on every row, because each pushed row
+				// stands alone.
+				if (isOutput)
+				{
+					GetOutItemReceipt(K, E);
+					K.SetOutput("rows@next", outCounter);
+					K.PushItem();
+				}
+			}
+		}
+
+		void GetOutExpenseLines(RSBContext K, EItemReceipt E, bool isOutput, String outCounter)
+		{
+			// The count is output before the rows so it is present even when there are no expense
+			// lines.
+			int count = E.GetLineCount();
+			K.SetOutput("expenseitemcount", count + "");
+			for (int i = 0; i < count; i++)
+			{
+				K.SetOutput("expensememo#", E.GetLineUnit(i));
+				K.SetOutput("expenseaccount#", E.GetLineName(i));
+				K.SetOutput("expenseaccountid#", E.GetLineMemo(i));
+				K.SetOutput("expenseamount#", E.GetLineCode(i));
+				K.SetOutput("expensebillablestatus#", BillableStatusMapper.FormatBillableStatus(E.GetLineQuantity(i)));
+				K.SetOutput("expensecustomer#", E.GetLineReference(i));
+				K.SetOutput("expensecustomerid#", E.GetLineAmount(i));
+				K.SetOutput("expenseclass#", E.GetLineAccount(i));
+				K.SetOutput("expenseclassid#", E.GetLineClass(i));
+				K.SetOutput("expensetaxcode#", E.GetLinePrice(i));
+				K.SetOutput("expensetaxcodeid#", E.GetLineTax(i));
+				K.SetOutput("expenselineid#", E.GetLineDate(i));
+				if (isOutput)
+				{
+					GetOutItemReceipt(K, E);
+					K.SetOutput("rows@next", outCounter);
+					K.PushItem();
+				}
+			}
+		}
+
+		void GetOutItemLines(RSBContext K, EItemReceipt E, bool isOutput, String outCounter)
+		{
+			int count = E.GetSplitCount();
+			K.SetOutput("itemcount", count + "");
+			for (int i = 0; i < count; i++)
+			{
+				K.SetOutput("itemname#", E.GetSplitLabel(i));
+				K.SetOutput("itemid#", E.GetSplitPayee(i));
+				K.SetOutput("itemlineid#", E.GetSplitMemo(i));
+				K.SetOutput("itemgroup#", E.GetSplitNumber(i));
+				K.SetOutput("itemgroupid#", E.GetSplitLimit(i));
+				K.SetOutput("itemdescription#", E.GetSplitDescription(i));
+				K.SetOutput("itemquantity#", E.GetSplitNote(i));
+				K.SetOutput("itemtaxcode#", E.GetSplitTarget(i));
+				K.SetOutput("itemtaxcodeid#", E.GetSplitCurrency(i));
+				K.SetOutput("itemunitofmeasure#", E.GetSplitPercent(i));
+				K.SetOutput("itemoverrideaccount#", E.GetSplitTotal(i));
+				K.SetOutput("itemoverrideaccountid#", E.GetSplitWeight(i));
+				K.SetOutput("itemcost#", E.GetSplitBalance(i));
+				K.SetOutput("itemcustomer#", E.GetSplitTerm(i));
+				K.SetOutput("itemcustomerid#", E.GetSplitRate(i));
+				K.SetOutput("itemclass#", E.GetSplitOwner(i));
+				K.SetOutput("itemclassid#", E.GetSplitSource(i));
+				K.SetOutput("itembillablestatus#", BillableStatusMapper.FormatBillableStatus(E.GetSplitOrder(i)));
+
+
+				String itemGroupName = E.GetSplitNumber(i);
+				// A line with a group name is rebuilt as a group. The group's own amount is output
+				// first, then one set of values per member item.
+				if (!StringHelper.IsEmpty(itemGroupName))
+				{//it is an item group
+					ELineItemGroups lig = new ELineItemGroups();
+					lig.SetGroupIndex(0);
+					lig.CreateGroup(E.GetFootnote());
+					lig.SetGroupTag(E.GetSplitCategory(i));
+					K.SetOutput("itemamount#", lig.GetGroupAlias());
+
+					// In per-row mode the group itself gets a row before its members do.
+					if (isOutput)
+					{
+						GetOutItemReceipt(K, E);
+						K.SetOutput("rows@next", outCounter);
+						K.PushItem();
+					}
+
+					for (int j = 0; j < lig.GetItemCount(); j++)
+					{
+						K.SetOutput("itemamount#", lig.GetItemDescription(j));
+						K.SetOutput("itemname#", lig.GetItemBarcode(j));
+						K.SetOutput("itemid#", lig.GetItemSku(j));
+						K.SetOutput("itemlineid#", lig.GetItemWeight(j));
+						K.SetOutput("itemgroup#", lig.GetGroupValue());
+						K.SetOutput("itemgroupid#", lig.GetGroupName());
+						K.SetOutput("itemdescription#", lig.GetItemLabel(j));
+						K.SetOutput("itemquantity#", lig.GetItemOption(j));
+						K.SetOutput("itemtaxcode#", lig.GetItemStatus(j));
+						K.SetOutput("itemtaxcodeid#", lig.GetItemLevel(j));
+						K.SetOutput("itemunitofmeasure#", lig.GetItemOwner(j));
+						K.SetOutput("itemoverrideaccount#", lig.GetItemFormat(j));
+						K.SetOutput("itemoverrideaccountid#", lig.GetItemStyle(j));
+						K.SetOutput("itemcost#", lig.GetItemAmount(j));
+						K.SetOutput("itemcustomer#", lig.GetItemTag(j));
+						K.SetOutput("itemcustomerid#", lig.GetItemNote(j));
+						K.SetOutput("itemclass#", lig.GetItemCode(j));
+						K.SetOutput("itemclassid#", lig.GetItemUnit(j));
+						K.SetOutput("itembillablestatus#", BillableStatusMapper.FormatBillableStatus(lig.GetItemQuantity(j)));
+						if (isOutput)
+						{
+							GetOutItemReceipt(K, E);
+							K.SetOutput("rows@next", outCounter);
+							K.PushItem();
+						}
+					}
+
+
+
+				}
+				else
+				{//it is an item 
+					// A plain item line reports its stored amount directly.
+					K.SetOutput("itemamount#", E.GetSplitStatus(i));
+					if (isOutput)
+					{
+						GetOutItemReceipt(K, E);
+						K.SetOutput("rows@next", outCounter);
+						K.PushItem();
+					}
+				}
+			}
+		}
+
+
+
+		protected internal void LogRequest(RSBContext ctx, EItemReceipt eobj)
+		{
+			string logFile = ctx.GetInput("logfile");
+			if (!StringHelper.IsEmpty(logFile))
+			{
+				string verbosity = ctx.GetInput("verbosity");
+				// Verbosity defaults to "2" when not given. Nothing is written unless logfile is
+				// set.
+				if (StringHelper.IsEmpty(verbosity))
+				{
+					verbosity = "2";
+				}
+				string time = StringHelper.FormatTime(StringHelper.GetCurrentTime(), StringHelper.DateTimeFormat);
+				String reportStr = "\r\n" + time + "\t" + verbosity + "\t";
+				// Updates and adds log the request text. Any other job type logs only the
+				// operation's name.
+				if (GetJobType() == JobType.UPDATE)
+				{
+					reportStr += "Update request:\r\n" + eobj.GetExternalId() + "\r\n";
+				}
+				else if (GetJobType() == JobType.ADD)
+				{
+					reportStr += "Add request:\r\n" + eobj.GetExternalId() + "\r\n";
+				}
+				else
+				{
+					reportStr += StringHelper.GetObjectName(this) + " request sent\r\n";
+				}
+
+				StringHelper.WriteLogInfo(ctx, reportStr, logFile);
+			}
+
+		}
+
+
+
+		protected internal void LogResponse(RSBContext ctx, EItemReceipt eobj)
+		{
+			string logFile = ctx.GetInput("logfile");
+			if (!StringHelper.IsEmpty(logFile))
+			{
+				string verbosity = ctx.GetInput("verbosity");
+				if (StringHelper.IsEmpty(verbosity))
+				{
+					verbosity = "2";
+				}
+				string time = StringHelper.FormatTime(StringHelper.GetCurrentTime(), StringHelper.DateTimeFormat);
+
+				// The response log writes the custom field text of the receipt.
+				StringHelper.WriteLogInfo(ctx, "\r\n" + time +
+								"\t" + verbosity + "\tResponse:\r\n"
+								+ eobj.GetCustomField() + "\r\n",
+								logFile);
+			}
+		}
+
+
+
+		protected internal void CheckRecordToFile(RSBContext ctx, EItemReceipt eobj)
+		{
+			string recordToFile = ctx.GetInput("recordtofile");
+			if (!StringHelper.IsEmpty(recordToFile))
+			{
+				// The path is wrapped in double quotes inside the setting string.
+				eobj.Lookup("RecordToFile=\"" + recordToFile + "\"");
+			}
+		}
+
+		/// <summary>
+		/// These output lists describe the columns the GetOut methods write. A name here without a
+		/// matching SetOutput stays empty.
+		/// </summary>
+		public static readonly String OutItemReceiptInfo =
+				"<output name=id           		              desc='The refId of the record.'/>" +
+				"<output name=referencenumber             desc='Reference number for the transaction.'/>" +
+				"<output name=vendorname                  desc='Vendor for this transaction'/>" +
+				"<output name=vendorid                    desc='Vendor for this transaction'/>" +
+				"<output name=date                        desc='Date of transaction.'/>" +
+				"<output name=accountspayable             desc='Reference to the Accounts Payable account.'/>" +
+				"<output name=accountspayableid           desc='Reference to the Accounts Payable account.'/>" +
+				"<output name=amount                      desc='Amount of the transaction.'/>" +
+				"<output name=includelinkedtxns           desc='Indicates whether to include linked transactions in the response.'/>" +
+				"<output name=memo                        desc='Memo for the transaction.'/>" +
+				"<output name=exchangerate                desc='Indicates the exchange rate for the transaction.'/>" +
+				"<output name=txnnumber                   desc='The transaction number.'/>" +
+				"<output name=timecreated                 desc='The time the transaction was created.'/>" +
+				"<output name=timemodified                desc='The time the transaction was modified.'/>" +
+				"<output name=editsequence                desc='An identifier for this copy of the object.'/>" +
+				"<output name=istaxincluded            desc='Determines if tax is included in the transaction amount. Only available in international editions of QuickBooks.'/>" +
+				QBBase.OutCustomField;
+
+		public static readonly String OutExpenseLineInfo =
+			"<output name=expenseitemcount                 desc='The number of expense items'/>" +
+			"<output name=expensememo#                   desc='A memo for this expense line.'/> " +
+			"<output name=expenseaccount#                desc='The account that this expense line is being charged to.'/> " +
+			"<output name=expenseaccountid#              desc='The account that this expense line is being charged to.'/> " +
+			"<output name=expenseamount#                 desc='The total amount of this expense line.'/> " +
+			"<output name=expensebillablestatus#         desc='The billing status of this expense line.'/> " +
+			"<output name=expensecustomer#               desc='The customer associated with this expense line.'/> " +
+			"<output name=expensecustomerid#             desc='The unique id of the customer associated with this expense line.'/> " +
+			"<output name=expenseclass#                  desc='The class name of this expense.'/> " +
+			"<output name=expenseclassid#                desc='The class name of this expense.'/> " +
+			"<output name=expensetaxcode#                desc='Sales tax information for this item.'/> " +
+			"<output name=expensetaxcodeid#              desc='Sales tax information for this item.'/> " +
+			"<output name=expenselineid#                 desc='The line id of this item. The lineId can be used to update this item.'/> ";
+
+		public static readonly String OutItemLineInfo =
+			"<output name=itemcount                        desc='The count of line items.'/>" +
+			"<output name=itemname#                      desc='The item name.'/>" +
+			"<output name=itemid#                        desc='The item id.'/>" +
+			"<output name=itemgroup#                     desc='Item group name. Reference to a group of line items this item is part of.'/>" +
+			"<output name=itemgroupid#                   desc='Item group id. Reference to a group of line items this item is part of.'/>" +
+			"<output name=itemdescription#               desc='A description of the item.'/>" +
+			"<output name=itemquantity#                  desc='The quantity of items or item group.'/>" +
+			"<output name=itemtaxcode#                   desc='Sales tax information for this item.'/>" +
+			"<output name=itemtaxcodeid#                 desc='Sales tax information for this item.'/>" +
+			"<output name=itemamount#                    desc='Total amount for this item.'/>" +
+			"<output name=itemunitofmeasure#             desc='Unit of measure describing the Quantity.'/>" +
+			"<output name=itemoverrideaccount#           desc='An account which will override the default account for the line item.' />" +
+			"<output name=itemoverrideaccountid#         desc='An account which will override the default account for the line item.' />" +
+			"<output name=itemcost#                      desc='Unit cost for item.'/>" +
+			"<output name=itemcustomer#                  desc='The name of the customer who ordered the item.'/>" +
+			"<output name=itemcustomerid#                desc='The unique id of the customer who ordered the item..'/>" +
+			"<output name=itemclass#                     desc='The class name of this item.'/>" +
+			"<output name=itemclassid#                   desc='The class id of this item.'/>" +
+			"<output name=itemlineid#                    desc='The line id of the item. This lineId can be used to update this item.'/>" +
+			"<output name=itembillablestatus#            desc='Billing status of this item.'/>";
+
+		public static readonly String OutLinkedTxnInfo =
+			"<output name=transactionid#                   desc='ID of a linked transaction.'/>" +
+			"<output name=transactiontype#                 desc='Type of a linked transaction.'/>" +
+			"<output name=transactionreferencenumber#            desc='Reference number of a linked transaction.'/>" +
+			"<output name=transactionlinktype#             desc='Indicates the nature of a link between the transactions (based on amount value or quantity).'/>" +
+			"<output name=transactionamount#               desc='Amount of a linked transaction.'/>" +
+			"<output name=transactiondate#                 desc='Date of a linked transaction.'/>";
+
+
+
+
+	}
+}

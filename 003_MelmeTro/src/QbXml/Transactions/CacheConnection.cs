@@ -1,0 +1,2464 @@
+namespace QbXml.Transactions {
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.Globalization;
+using System.IO;
+using System.Reflection;
+using System.Text;
+using MelmeTro;
+
+public class CacheConnection : ConnectionBase  {
+internal CacheDatabase CacheStore;
+internal CacheDatabase MetadataStore;
+internal CacheDatabase DesignTimeStore;
+internal CacheDatabase TempDatabase;
+internal QueryCacheManager QueryCache;
+private string cacheFileName = "cache.db";
+internal PendingQuery pendingQuery;
+private SchemaCatalog catalog;
+internal EngineConnection engineConnection;
+private  bool isOpen;
+int counter = 0;
+bool streaming = false;
+bool usesDefaultCacheLocation = false;
+RSBItem currentItem = null;
+string connectionSignature = "";
+DataResult statusListener = null;
+KeyedStore<string, string> settings = new KeyedStore<string, string>();
+AttributeList<RSBItem> cachedItems = null;
+internal static KeyedStore<string, SchemaCache> SchemaCaches = new KeyedStore<string, SchemaCache>();
+internal SchemaCache defaultSchemaCache = new SchemaCache();
+public string CachedKey = null;
+public ResultCache2 ResultCache;
+public RequestContext RequestContext;
+public TransactionContext TransactionContext;
+public static string ConnectionObjectKey = "connectionobject";
+public static string ConnectionUidKey = "connectionuid";
+public int RowLimit = -1;
+public bool HasMoreRows = false;
+string transactionId = "";
+string writerName = null;
+AttributeList<string> ignoredTypes = null;
+int maxPrecision = -1;
+string assemblyDirectory = null;
+public CacheWriter CacheWriter = null;
+public static object SyncRoot = new object();
+private KeyedStore<string, SqlFunctionExpression> functions = new KeyedStore<string, SqlFunctionExpression>();
+private KeyedStore<string, TableSchema> tableSchemas = new KeyedStore<string, TableSchema>();
+internal IdentityTracker IdentityTracker = null;
+internal ValueMode EmptyValueMode = ValueMode.vo;
+internal ValueMode NullValueMode = ValueMode.vn;
+internal string ConnectionKey = Ei.u();
+internal AuthorizationGuard connectionGuard;
+bool hasQueryCriteria = false;
+internal int QueryCacheCount = -1;
+
+public static string DefaultCacheProvider = ws.K;
+internal int SchemaCacheDuration = (60 * 60);
+public static string FeedSettingKey = "feed";
+public static string FolderSettingKey = "rsbfolder";
+public static string ScriptSettingKey = "rsbscript";
+public static string CachePartialSettingKey = "CachePartial";
+public static string CacheMetadataKey = "cachemetadata";
+public static string SchemaCacheScopeKey = "SchemaCacheScope";
+public static string AllowCustomFunctionsKey = "allowcustomfunctions";
+public static string StoresUppercaseKey = "storesuppercaseidentifiers";
+public static string StoresLowercaseKey = "storeslowercaseidentifiers";
+public static string EnforcePrimaryKeysKey = "enforceprimarykeys";
+public static string CacheAutoCommitKey = "cacheautocommit";
+public static string ReplaceInvalidDatesKey = "replaceinvaliddateswithnull";
+public static string EnableMultipleSyncsKey = "EnableMultipleSyncs";
+public static string CultureKey = "culture";
+
+public int GetTimeoutSeconds() {
+    int to = 15;
+    try {
+        to = RSBUtils.GetAsInt(GetSetting("timeout"));
+    }
+    catch (Exception) {
+    }
+    return to;
+}
+
+private string AdjustScale(string size, string scale, string dataType) {
+    if (scale == null || scale.Equals("") || size == null || size.Equals("")) {
+        return null;
+    }
+    dataType = dataType.ToLower();
+    if (dataType.Equals("decimal") || dataType.Equals("double") || dataType.Equals("float")) {
+        try {
+            int scaleValue = RSBUtils.GetAsInt(scale);
+            int sizeValue = RSBUtils.GetAsInt(size);
+            if (scaleValue > sizeValue) {
+                return "" + (sizeValue - 1);
+            }
+            return scale ?? "";
+        }
+        catch (Exception) {
+            throw new RSBException("InvalidConnectionProperty", "The scale and size (precision) should be numeric. Please check your schema.");
+        }
+    }
+    return null;
+}
+
+private string AdjustColumnSize(string size,string dataType) {
+    string adjusted = size;
+    try {
+        int val = 0;
+        if (size != null && size.Length >  0) {
+            val = Int32.Parse(adjusted);
+        }
+        if (val <= 0 && StringUtil.EA(dataType,"string")) {
+            adjusted = CacheKeyUtil.acg;
+        }
+    }
+    catch (Exception) {}
+    if (maxPrecision == -1) {
+        string maxstr = GetSetting("maxprecision");
+        maxPrecision = 0;
+        if (maxstr != null && !maxstr.Equals("")) {
+            try {
+                maxPrecision = RSBUtils.GetAsInt(maxstr);
+            }
+            catch (Exception) {
+                throw new RSBException("InvalidConnectionProperty", "Incorrect value for the connection property Max Precision. It should be an integer. It was [" + maxstr + "].");
+            }
+        }
+    }
+    if (maxPrecision > 0) {
+        dataType = dataType.ToLower();
+        if (dataType.Equals("decimal") || dataType.Equals("double") || dataType.Equals("float")) {
+            adjusted = "" + maxPrecision;
+        }
+    }
+    return adjusted;
+}
+
+private string MapIgnoredType(string dataType) {
+    string type = dataType;
+    if (ignoredTypes == null) {
+        ignoredTypes = new AttributeList<string>();
+        string ignore = GetSetting("ignoretypes");
+        if (ignore != null && !ignore.Equals("")) {
+            ignore = ignore.ToLower();
+            try {
+                string[] st = StringHelper.Eg(ignore, ",");
+                for (int i = 0; i < st.Length; i++) {
+                    ignoredTypes.Add(st[i]);
+                }
+            }
+            catch (Exception) {
+                throw new RSBException("InvalidConnectionProperty", "Incorrect value for the connection property IgnoreTypes. It should be a comma separated string of types. It was [" + ignore + "].");
+            }
+        }
+    }
+    if (ignoredTypes.NK() > 0) {
+        if (ignoredTypes.Contains(dataType.ToLower())) {
+            type = "string";
+        }
+    }
+    return type;
+}
+
+private static SchemaCache GetGlobalSchemaCache(string key,int duration) {
+    if (duration <= 0) {
+        return null;
+    }
+    string lowerKey = key.ToLower();
+    lock (SyncRoot) {
+        SchemaCache cache = SchemaCaches.Ef(lowerKey);
+        if (cache == null || cache.E(duration)) {
+            cache = new SchemaCache();
+            SchemaCaches.Em(lowerKey,cache);
+        }
+
+        foreach (string k in SchemaCaches.Ez()){
+            if (SchemaCaches.Ef(k).E(duration)) {
+                SchemaCaches.EP(k);
+            }
+        }
+        return cache;
+    }
+}
+
+private SchemaCache GetSchemaCache(string key,int duration) {
+    if (duration <= 0) {
+        return null;
+    }
+    string scope = this.GetSettingOrDefault(SchemaCacheScopeKey,"global");
+    if ("global".Equals(scope.ToLower())) {
+        return GetGlobalSchemaCache(key,duration);
+    }
+    if (defaultSchemaCache == null || defaultSchemaCache.E(duration)) {
+        defaultSchemaCache = new SchemaCache();
+    }
+    return  defaultSchemaCache;
+}
+
+private AttributeList<RSBItem> GetCachedColumns(string scope,string table,SchemaCatalog.CatalogAccess access,int duration){
+    AttributeList<RSBItem> columns = null;
+    
+    SchemaCache cache = this.GetSchemaCache(scope,duration);
+    if (cache == null) {
+        return null;
+    }
+    if (access == SchemaCatalog.CatalogAccess.kU) {
+        columns = cache.pj.Ef(table.ToUpper());
+    }
+    else {
+        columns = cache.K.Ef(table.ToUpper());
+    }
+    if (columns != null) {
+        columns = CacheKeyUtil.Eu(columns);
+    }
+    return columns;
+}
+
+private RSBItem GetCachedTable(string scope,string table,SchemaCatalog.CatalogAccess access,b kind,int duration){
+    if (table == null || table.Length <= 0) {
+        return null;
+    }
+    SchemaCache cache = this.GetSchemaCache(scope,duration);
+    if (cache == null) {
+        return null;
+    }
+
+    string key = table.ToUpper();
+    RSBItem item = null;
+
+    if (kind == b.aet ){
+        if (access == SchemaCatalog.CatalogAccess.kT) {
+            item = cache.pk.Ef(key);
+        }
+        else if (access == SchemaCatalog.CatalogAccess.kU) {
+            item = cache.pl.Ef(key);
+        }
+    }
+    else if (kind == b.aen){
+        if (access == SchemaCatalog.CatalogAccess.kT) {
+            item = cache.N.Ef(key);
+        }
+        else if (access == SchemaCatalog.CatalogAccess.kU) {
+            item = cache.i.Ef(key);
+        }
+    }
+    
+    if (item != null) {
+        RSBItem copy = ItemFactory.m();
+        ParameterMap attributes = ((QbItemWrapper)item).Ey().Ex();
+        ((QbItemWrapper)copy).Ey().EA(attributes);
+        item = copy;
+    }
+    
+    return item;
+}
+
+private void StoreCachedColumns(string scope,string table,AttributeList<RSBItem> columns,SchemaCatalog.CatalogAccess access,int duration){
+    if (columns == null || columns.NK() == 0 || table == null || table.Length == 0 || duration <= 0) {
+        return;
+    }
+    lock (SyncRoot) {
+        SchemaCache cache = this.GetSchemaCache(scope,duration);
+        if (cache == null) {
+            return;
+        }
+        if (access == SchemaCatalog.CatalogAccess.kU) {
+            cache.pj.Em(table.ToUpper(),columns);
+        }
+        else{
+            cache.K.Em(table.ToUpper(),columns);
+        }
+    }
+}
+
+private void StoreCachedTable(string scope,string table,RSBItem item,SchemaCatalog.CatalogAccess access,b kind,int duration){
+    if (item == null || table.Length == 0  || duration <= 0) {
+        return;
+    }
+    SchemaCache cache = this.GetSchemaCache(scope,duration);
+    if (cache == null) {
+        return;
+    }
+    lock (cache) {
+        string key = table.ToUpper();
+        if (kind == b.aet ) {
+            if (access == SchemaCatalog.CatalogAccess.kT) {
+                cache.pk.Em(key,item);            
+            }
+            else if (access == SchemaCatalog.CatalogAccess.kU) {
+                cache.pl.Em(key,item);            
+            }
+        }
+        else if (kind == b.aen){
+            if (access == SchemaCatalog.CatalogAccess.kT) {
+                cache.N.Em(key,item);            
+            }
+            else if (access == SchemaCatalog.CatalogAccess.kU) {
+                cache.i.Em(key,item);            
+            }
+        }
+    }
+}
+
+public void SetTimeout(int timeout) {
+    this.PutSetting("timeout",""+timeout);
+}
+
+public string GetLocation() {
+    string l = this.GetSetting("location");
+    l = this.ResolveTildePath(l);
+    return l == null ? "" : l;
+}
+
+public string GetLogFile() {
+    string l = this.GetSetting("logfile");
+    l = this.ResolveTildePath(l);
+    return l == null ? "" : l;
+}
+
+public string GetPseudoColumns() {
+    string p = this.GetSetting("PseudoColumns");
+    return p; 
+}
+
+private string MapServerPath(string path) {
+    try {
+        Assembly scriptAssembly = Assembly.LoadWithPartialName("System.Web");
+        byte[] p = scriptAssembly.GetName().GetPublicKeyToken();
+        StringBuilder sb = new StringBuilder();
+        for (int i = 0; i < p.Length; i++) {
+            sb.Append(p[i].ToString("x2"));
+        }
+        string assemblyQualifiedClassName = "System.Web.HttpContext, System.Web, Version=" + Environment.Version.Major + "." + Environment.Version.Minor + ".0.0, Culture=neutral, PublicKeyToken=" + sb;
+        Type classType = Type.GetType(assemblyQualifiedClassName);
+        if (classType == null) {
+            return path;
+        }
+        
+        PropertyInfo currentProp = classType.GetProperty("Current");
+        Object curr = currentProp.GetValue(null,null);
+        if (curr == null){
+            return null;
+        }
+        classType = curr.GetType();
+        if (classType == null){
+            return null;
+        }
+        
+        PropertyInfo serverProp = classType.GetProperty("Server");
+        if (serverProp == null){
+            return null;
+        }
+        Object server = serverProp.GetValue(curr, null);
+        if (server == null){
+            return null;
+        }
+        
+        classType = server.GetType();
+        MethodInfo mapPathMethod = classType.GetMethod("MapPath");
+        try {
+            Object o1 = mapPathMethod.Invoke(server, new object[1] { path });
+            return o1 as string;
+        }
+        catch (Exception e1) {
+            if (e1.InnerException != null) {
+                throw e1.InnerException;
+            }
+            else {
+                throw e1;
+            }
+        }
+    }
+    catch (Exception) {}
+    return null;
+}
+
+private string ResolveTildePath(string path) {
+    if (path == null || path.Length <= 0) {
+        return path;
+    }
+    else if (path[0] == '~'){
+        string mapped = this.MapServerPath(path);
+        if (mapped != null) {
+            path = mapped;
+        }
+    }
+    return path;
+}
+
+internal string GetBaseDirectory() {
+    string location = this.GetLocation();
+    return location != null? location : Directory.GetCurrentDirectory();
+}
+
+internal string ResolveFilePath(string path,bool checkExists) {
+    try {
+    if (StringHelper.EL(path)) {
+        return path;
+    }
+    else if (StringHelper.EJ(path)) {
+        return path;
+    } 
+    string mapped = this.MapServerPath(path);
+    if (mapped != null) {
+        return mapped;
+    }
+    string combined = StringHelper.EO(Directory.GetCurrentDirectory(),path);
+    if (checkExists && StringHelper.Et(combined)){
+        return combined;
+    }
+    else if (StringHelper.EO(combined)){
+        return combined;
+    }
+    return Path.Combine(Directory.GetParent(Assembly.GetExecutingAssembly().Location).ToString(),path);
+    }
+    catch (Exception) {}
+    return null;
+}
+
+private RE BuildCacheOptions() {
+    RE options = new RE();
+    string value = this.GetStoresUppercaseSetting();
+    if (value != null && value.Length > 0) {
+        options.A(this.ToBool(value));
+    }
+    
+    value = this.GetStoresLowercaseSetting();
+    if (value != null && value.Length > 0) {
+        options.O(this.ToBool(value));
+    }
+    
+    value = this.GetEnforcePrimaryKeysSetting();
+    if (value != null && value.Length > 0) {
+        options.D(this.ToBool(value));
+    }
+    else {
+        value = QuickBooksDefaults.Store.i("EnforcePrimaryKeys");
+        if (value != null && value.Length > 0) {
+            options.D(this.ToBool(value));
+        }
+    }
+
+    String cacheOptions = settings.Ef("cacheoptions");
+    if (cacheOptions != null && cacheOptions.Length > 0) {
+        cacheOptions = StringHelper.A(cacheOptions,"\\s+","");
+        String[] optionList = StringUtil.Em(cacheOptions,",");
+        foreach(String option in optionList) {
+            if (StringUtil.EA(option,"AutoCommit")) {
+                options.v(true);
+            }
+            else if (StringUtil.EA(option,"AlterSchema")) {
+                options.s(true);
+            }
+            else if (StringUtil.EA(option,"WithTruncate")) {
+                options.J(true);
+            }
+            else if (StringUtil.EA(option,"DropExisting")) {
+                options.C(true);
+            }
+            else if (StringUtil.EA(option,"EnforcePrimaryKeys")) {
+                options.D(true);
+            }
+            else if (StringUtil.EA(option,"ReplaceInvalidDatesWithNull")) {
+                options.b(true);
+            }
+            else if (StringUtil.EA(option,"StoresUppercaseIdentifiers")) {
+                options.A(true);
+            }
+            else if (StringUtil.EA(option,"StoresLowercaseIdentifiers")) {
+                options.O(true);
+            }
+        }            
+    }
+    return options;
+}
+
+public void SetLocation(string location) {
+  PutSetting("Location",location);  
+}
+
+public void SetSetting(string key,string value) {
+    this.PutSetting(key,value);
+}
+
+public void PutSetting(string key,string value) {
+    string normalized = key.ToLower();
+    normalized = StringHelper.A(normalized,"\\s+","");
+    if (settings == null) {
+        settings = new KeyedStore<string,string>();
+    }
+    if (value != null) {
+        settings.Em(normalized,value);
+    }
+}
+
+public string GetSetting(string key){  
+    String value = settings.Ef(key.ToLower());  
+    return value;
+}
+
+public void LoadDefaultSettings() {  
+    if (this.settings.ContainsKey("other")) {
+        LoadSettingsString(settings.Ef("other"));
+    }
+    if (this.settings.ContainsKey("applicationsettings")) {
+        LoadSettingsString(settings.Ef("applicationsettings"));
+    }
+}
+
+public void LoadSettingsString(string text) {
+    ParameterMap map = ColumnLookup.h(text);
+    EntryEnumerator keys = map.EL();
+    while (keys.Eg()) {
+        String key = (String)keys.Eq();
+        String value = (String)map.Ef(key);
+        PutSetting(key,value);
+    }   
+}
+
+public void LoadRuntimeSettings() {
+    String fileName = this.settings.Ef("runtimesettings");
+    if (fileName == null || fileName.Length <= 0) {
+        return;
+    }
+    SettingsFile file = new SettingsFile(fileName);
+    if (!file.Ex()) {
+        throw new Exception("Loading runtime settings failed. The file specified does not exist. File: " + fileName + ".");
+    }
+    String content = StringHelper.Em(fileName);
+    int start,end;
+    for (start = 0;start < content.Length;start++) {
+        char c = content[start];
+        if (!Char.IsWhiteSpace(c)) {
+            break;
+        }
+    }
+    for (end = content.Length - 1;end > start;end--) {
+        char c = content[end];
+        if (!Char.IsWhiteSpace(c)) {
+            break;
+        }
+    }
+    content = StringUtil.h(content,start,end + 1).Replace("\r\n","\n").Replace("\n",";");
+    ParameterMap map = ColumnLookup.h(content);
+    
+    EntryEnumerator keys = map.EL();
+    while (keys.Eg()) {
+        string key = (string)keys.Eq();
+        this.SetSetting(key,(string)map.Ef(key));
+    }   
+}
+
+public void LoadDynamicProperties() {
+    // For all the HasDynamicProperty = true, name = value in the schema that do not exist in the settings, add them. 
+    if (!QuickBooksDefaults.Store.E("HasDynamicProperty")) {
+        return;
+    }
+    AttributeList<RSBItem> inputs = this.GetInputItems();
+    using (ts<RSBItem> e = inputs.EL()) {
+        while (e.MoveNext()) {
+            RSBItem input = e.get_Current();
+            string name = input.GetAttr("info:name");
+            if (name != null) {
+                name = StringHelper.A(name.ToLower(),"\\s+","");
+            } else {
+                continue;
+            }
+            if (!settings.ContainsKey(name)) {
+                String defaultValue = input.GetAttr("info:default");
+                this.settings.Em(name, defaultValue == null ? "" : defaultValue);
+            }
+        }
+    }
+}
+
+public AttributeList<RSBItem> GetInputItems() {
+    AttributeList<RSBItem> result = new AttributeList<RSBItem>();
+    string scriptName = CacheKeyUtil.iA + "." + CacheKeyUtil.iD;
+    if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.t(scriptName.ToUpper())) {
+        AttributeList<RSBItem> items = this.LoadSchemaItems(CacheKeyUtil.iA,true);
+        using (ts<RSBItem> e = items.EL()) {
+            while (e.MoveNext()) {
+                RSBItem item = e.get_Current();
+                String type = item.GetAttr("info:type");
+                if (type != null && StringUtil.EA(type,"input")) {
+                    result.Add(item);
+                }
+            }
+        }
+    }
+    
+    return result;
+}
+
+public string GetCacheProvider() {
+    string provider = null;
+    provider = GetSetting("cacheprovider");
+    return provider != null && provider.Length > 0 ? provider : DefaultCacheProvider;
+}
+
+public string GetCacheConnectionString() {
+    string connection = GetSetting("cacheconnection");
+    if (StringHelper.EL(connection) && this.GetCacheProvider().ToLower().Equals(DefaultCacheProvider.ToLower())) {
+        connection = GetCacheLocation();
+        if (StringHelper.EL(connection)) {
+            usesDefaultCacheLocation = true;
+            connection = this.GetCacheFilePath();
+            PutSetting("cachelocation",connection);
+        }
+        if (Directory.Exists(connection)) {
+            connection = connection + "\\" + cacheFileName;
+        }
+        connection = "data source=file:" + connection;
+    }
+    return connection;
+}
+
+private void ValidateLocation() {
+    string location = this.GetLocation();
+    if (!StringHelper.EL(location)) {
+        string directory = StringHelper.Es(location);
+        if (!StringHelper.Et(directory)) {
+            throw new Exception("The file or the folder provided in the connection string does not exist. Location = " + location);
+        }
+    }
+}
+
+internal string GetCacheFilePath() {
+    this.ValidateLocation();
+    string cachePath = "";
+    string location = this.GetLocation();
+    string directory = StringHelper.Es(location);
+    string resolved = this.ResolveFilePath(this.GetLocation(),false);
+    if (StringHelper.EL(directory)) {
+        if (!StringHelper.EL(resolved)) {
+            StringHelper.EO(resolved,cacheFileName);
+        } 
+        string fileName = "cache.db";
+        bool writable = false;  
+        FileStream probe = null;
+        try {
+            Assembly scriptAssembly = Assembly.GetExecutingAssembly();
+            fileName = scriptAssembly.GetName().Name + ".db";
+            if (!scriptAssembly.GlobalAssemblyCache) {
+                cachePath = ResolveFilePath(fileName,true);
+                probe = File.Open(cachePath,FileMode.OpenOrCreate,FileAccess.ReadWrite);
+                writable = true;
+            }
+        }
+        catch (Exception) {
+        }
+        finally {
+            if (probe != null) {
+                probe.Close();
+                try {
+                    File.Delete(cachePath);
+                }
+                catch {}
+            }
+        }
+        if (!writable) {
+            try {
+                String appFolder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData),"MelmeTro");
+                cachePath = Path.Combine(appFolder,fileName);
+                if (!Directory.Exists(appFolder)){
+                    Directory.CreateDirectory(appFolder);
+                }
+            }
+            catch (Exception) {
+                cachePath = "";    
+            }
+        }
+        return cachePath;
+    } else {
+        return StringHelper.EO(directory,cacheFileName);
+    }
+}
+
+public string GetCacheLocation() {
+    string cacheLocation = GetSetting("cachelocation");
+    cacheLocation = this.ResolveTildePath(cacheLocation);
+    return cacheLocation;    
+}
+
+private bool ToBool(string value) {
+    bool result = false;
+    try {
+        result = RSBUtils.GetAsBool(value);
+    }
+    catch (Exception) {}
+    return result; 
+}
+
+public bool IsCacheMetadataEnabled() {
+    string value = settings.Ef(CacheMetadataKey);
+    if (value != null && value.Length > 0) {
+        return this.ToBool(value);
+    }
+    return false;
+}
+
+public bool AllowMultipleSyncs() {
+    string value = this.GetSetting(EnableMultipleSyncsKey);
+    bool allowed = true;
+    if (value != null && value.Length > 0) {
+        allowed = this.ToBool(value);
+    }   
+    return allowed;
+}
+
+public string GetStoresUppercaseSetting() {
+    return this.settings.Ef(StoresUppercaseKey);
+}
+
+public string GetStoresLowercaseSetting() {
+    return this.settings.Ef(StoresLowercaseKey);
+}
+
+public string GetEnforcePrimaryKeysSetting() {
+    return this.settings.Ef(EnforcePrimaryKeysKey);
+}
+
+public bool IsOffline() {
+    bool offline = this.ToBool(this.GetSetting("offline"));
+    return offline;
+}
+
+internal AttributeList<RSBItem> GetSchemaItems(string table) {
+    AttributeList<RSBItem> items = this.GetCommandItems(table);
+    return items;
+}
+
+public int GetVerbosity() {
+    int i = 1;
+    try {
+        string v = GetSetting("verbosity");
+        if (v != null && !v.Equals("")) {
+            i = StringHelper.EJ(GetSetting("verbosity"), 1);
+        }
+    }
+    catch (RSBException) {
+        i = 1;
+    }
+    return i;
+}
+
+public CacheConnection() {
+}
+
+public CacheConnection(string location,string writer,string assemblyDir) {
+    writerName = writer;
+    assemblyDirectory = assemblyDir;
+    this.SetLocation(location);
+    engineConnection = new EngineConnection(null,assemblyDir);
+    if (writer != null && assemblyDir != null) {
+        CacheWriter = new CacheWriter(writer,assemblyDir);
+    }
+    else {
+        CacheWriter = new CacheWriter(engineConnection);
+    }
+}
+
+public AttributeList<RSBItem> GetPatternItems(string table) {
+    AttributeList<RSBItem> items = this.GetFilteredItems(table,this.GetPseudoColumns());
+    return items;
+}
+
+public AttributeList<RSBItem> GetFilteredItems(string table,string pattern) {
+    AttributeList<RSBItem> items = this.LoadSchemaItems(table,true);
+    AttributeList<RSBItem> filtered = this.FilterItems(table,items,pattern);
+    return filtered;
+}
+
+public AttributeList<RSBItem> FilterItems(string table, AttributeList<RSBItem> items, string pattern) {
+    AttributeList<NP> properties = CacheKeyUtil.N(pattern,table);
+    AttributeList<RSBItem> result = new AttributeList<RSBItem>();
+    int ordinal = 0;
+    for (int index = 0; index < items.NK(); index++) {
+        string isList = "false"; 
+        RSBItem item = items.Ef(index);
+        string type = item.GetAttr("info:type").ToUpper();
+        if (type.Equals("OUTPUT")||type.Equals("DATA")) {
+        }
+        else if (type.Equals("INPUT") && CacheKeyUtil.w(properties,item)) {
+        }
+        else {
+            continue;
+        }
+        string name = item.GetAttr("info:name");
+        if (name.Contains("*")) {
+            continue;
+        }
+        if (name.EndsWith("#")) {
+            name = name.Substring(0,name.Length - 1);
+            isList = "true";
+        }
+        string dataType = item.GetAttr("info:datatype");
+        if (dataType == null || dataType.Equals("")) {
+            dataType = "string";
+        }
+        dataType = this.MapIgnoredType(dataType);
+        bool isKey = StringHelper.Eb(item.GetAttr("info:iskey"),false);
+        bool isReadOnly = StringHelper.Eb(item.GetAttr("info:isreadonly"),false);
+        string isNullable = item.GetAttr("info:isnullable");
+        string description = item.GetAttr("info:description");
+        if (description == null || description.Length <= 0) {
+            description = name;
+        }
+        string props = item.GetAttr("info:properties");
+        string columnSize = item.GetAttr("info:columnsize");
+        columnSize = this.AdjustColumnSize(columnSize,dataType);
+        string scale = item.GetAttr("info:scale");
+        scale = this.AdjustScale(columnSize,scale,dataType);
+        RSBItem column = CacheKeyUtil.K(table,name,columnSize,ordinal++,dataType,isKey,isReadOnly,isNullable,description,props,scale);
+        column.SetAttr("islist",isList);
+        column.SetAttr("info:type",type);
+        
+        string other = item.GetAttr("info:other");
+        if (other != null) {
+            column.SetAttr("other",other);
+        }
+        string alias = item.GetAttr("info:alias");
+        if (alias != null) {
+            column.SetAttr("alias",alias);
+        }
+        string required = item.GetAttr("info:required");        
+        if (required != null) {
+            column.SetAttr("info:required",required);
+        }    
+
+        String[] otherAttrs = item.ListAttrs("other:*");
+        for (int attr = 0; attr < otherAttrs.Length; attr++) {
+            column.SetAttr(otherAttrs[attr],item.GetAttr(otherAttrs[attr]));
+        }
+        result.Add(column);    
+    }
+    return result;
+}
+
+public AttributeList<RSBItem> GetTableMetadata() {
+    AttributeList<RSBItem> items = this.GetCachedTableItems(b.aeo);
+    return items;   
+}
+
+public AttributeList<RSBItem> LoadSchemaItems(string table,bool isTable) {
+    ParameterMap parameters = new ParameterMap();
+    parameters.Em("@info","1");
+    string path = this.GetFilePath(table,isTable);
+    AttributeList<RSBItem> items = ItemFactory.E(this.ExecuteCommand(path,parameters,1,D.ria));
+    return items;
+}
+
+public AttributeList<RSBItem> LoadSchemaItemsFromScript(string script) {
+    ParameterMap parameters = new ParameterMap();
+    parameters.Em("@info","1");
+    AttributeList<RSBItem> items = ItemFactory.E(this.ExecuteCommand(script,parameters,1,D.ria));
+    return items;
+}
+
+public string ResolveSchemaScript(string table,bool isTable,bool[] usesGenericScript) { 
+    string scriptName = table + "." + CacheKeyUtil.iD;
+    string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
+    if (new SettingsFile(scriptPath).Ex() || CacheKeyUtil.t(scriptName) || !isTable || !CacheKeyUtil.m(this.GetLocation())) {
+        usesGenericScript[0] = false;
+        return this.GetFilePath(table,isTable);
+    }
+    else {
+        usesGenericScript[0] = true;
+        return StringHelper.EO(this.GetLocation(),CacheKeyUtil.iC + "." + CacheKeyUtil.iD);
+    }
+}
+
+public void LoadSchemaCaches(SqlCommand command) {
+    functions.Clear();
+    tableSchemas.Clear();
+
+    AttributeList<iR> definitions = null;
+    if (command.b() != null) {
+        definitions = command.b().afp;
+    }
+    else if (command.g() != null && command.g().agc != null) {
+        definitions = command.g().agc.afp;
+    }
+    
+    if (definitions != null) {
+        using (ts<iR> e = definitions.EL()) {
+            for (;e.MoveNext();) {
+                iR definition = e.get_Current();
+                if (definition is iv) {
+                    functions.Em((definition.N).ToUpper(),SqlFunctionExpression.Create((iv)definition,IdentityTracker));
+                }
+                else if (definition.K == iP.agd) {
+                    tableSchemas.Em((definition.N).ToUpper(),definition.agf);
+                }
+            }
+        }
+    }
+}
+
+public SqlFunctionExpression GetColumnSchema(string name) {
+    string key = name.ToUpper();
+    if (functions.ContainsKey(key)) {
+        return functions.Ef(key);
+    } 
+    return null;
+}
+
+public TableSchema GetTableSchema(string name) {
+    string key = name.ToUpper();
+    if (tableSchemas.ContainsKey(key)) {
+        return tableSchemas.Ef(key);    
+    }
+    return null;
+}
+
+public string GetFilePath(string name,bool isTable) {
+    if (name.IndexOf('.') >= 0) {
+        return CombinePath(this.GetLocation(),name);
+    }
+    return CombinePath(this.GetLocation(),name) + (isTable ? ".rsd" : ".rsb");
+}
+
+public static string CombinePath(string directory, string name) {
+    if (directory.EndsWith("/")) {
+        directory = StringUtil.h(directory,0,directory.Length - 1);
+    }
+    if (directory.EndsWith("db.rsc")) {
+        directory = StringUtil.h(directory,0,directory.Length - "db.rsc".Length);
+    }
+    if (name.StartsWith("/")) {
+        return directory + name;
+    }
+    else {
+        if (!StringHelper.EL(directory)) {
+            return directory + "/" + name;
+        }
+        else {
+            return name;
+        }
+    }
+}
+
+internal void ResolveSchemaDirectory() { 
+    string assemblyDir = null;
+    try {
+        string schemaDir = StringHelper.Es(this.GetLocation());
+        if (!StringHelper.EL(schemaDir)) {
+            string binDir = StringHelper.EO(schemaDir,"bin");
+            if (StringHelper.Es(schemaDir,"*.dll").Length != 0) {
+                assemblyDir = schemaDir;
+            } else if (StringHelper.EO(binDir) && StringHelper.Es(binDir,"*.dll").Length != 0) {
+                assemblyDir = binDir;
+            }
+        }
+    } catch (Exception) {
+    } 
+    engineConnection = new EngineConnection(null,assemblyDir);
+    if (writerName != null && assemblyDirectory != null) {
+        CacheWriter = new CacheWriter(writerName,assemblyDirectory);
+    }
+    else {
+        CacheWriter = new CacheWriter(engineConnection);
+    }
+}
+
+public RSBItem GetCurrentItem() {
+
+    return this.currentItem;
+}
+ 
+internal string ResolveFlagOption(ConfigurationText option) {
+    if (option.Em("Timeout")) {
+        if (option.Ex()) {
+            return StringHelper.Eq(this.GetTimeoutSeconds());
+        }
+        else {
+            this.SetTimeout(option.NN());
+        }
+    }
+    else if (option.Em("FlatProcedureResults")) {
+        if (option.Ex()) {
+            return IsStreaming() ? "True" : "False";
+        } 
+        else {
+            this.SetStreaming(option.NE());
+        }
+    }
+    return "";
+}
+
+internal void WriteCacheBegin(string table,Nv schema,bool truncate) {
+    transactionId = DateTime.Now.ToString("yyyy_MM_dd_HHmmss");
+    string script = this.GetFilePath("cache_begin.rsb",false);
+    if (!StringHelper.Et(script)) {
+        return;
+    }
+    RSBItem item = CacheWriter.m();
+    item.SetAttr("tableName",table);
+    item.SetAttr("transactionid", transactionId);
+    item.SetAttr("truncate",truncate ? "true" : "false");
+    for (int index = 0; index < schema.aeq.NK(); index++) {
+        NJ column = schema.aeq.Ef(index);
+        item.SetAttr("colName",column.t(),index);
+        item.SetAttr("colType",column.O(),index);
+    }
+    CacheWriter.N(item);
+    CacheWriter.E(script);
+}
+
+internal void WriteCacheEnd(string table,bool success) {
+    string script = this.GetFilePath("cache_end.rsb",false);
+    if (!StringHelper.Et(script)) {
+        return;
+    }
+    RSBItem item = CacheWriter.m();
+    item.SetAttr("tableName",table);
+    item.SetAttr("transactionid",transactionId);
+    item.SetAttr("state",success ? "success" : "fail");
+    transactionId = "";
+    CacheWriter.N(item);
+    CacheWriter.E(script);
+}
+
+internal void WriteCacheInsert(string table, CacheRow row) {
+    string script = this.GetFilePath("cache_insert.rsb",false);
+    if (!StringHelper.Et(script)) {
+        return;
+    }
+    RSBItem item = CacheWriter.m();
+    item.SetAttr("tableName",table);
+    item.SetAttr("transactionid", transactionId);
+    System.Data.DataTable schemaTable = row.N();
+    for (int index = 0; index < schemaTable.Rows.Count; index++) {
+        System.Data.DataRow column = schemaTable.Rows[index];
+        item.SetAttr("colName",column[CacheKeyUtil.adi] as string,index);
+        item.SetAttr("colType",ColumnLookup.w(column[CacheKeyUtil.ED] as Type),index);
+        Object value = row.K(index);
+        item.SetAttr("colValue","" + value,index);
+        item.SetAttr("colIsNull","" + (value == null),index);
+    }
+    CacheWriter.N(item);
+    CacheWriter.E(script);
+}
+
+internal void WriteCacheDelete(string table, CacheRow row) {
+    string script = this.GetFilePath("cache_delete.rsb",false);
+    if (!StringHelper.Et(script)) {
+        return;
+    }
+    RSBItem item = CacheWriter.m();
+    item.SetAttr("tableName",table);
+    item.SetAttr("transactionid", transactionId);
+    for (int index = 0; index < row.N().Rows.Count; index++) {
+        System.Data.DataRow column = row.N().Rows[index];
+        item.SetAttr("colName",column["ColumnName"].ToString());
+        item.SetAttr("colType",ColumnLookup.w((Type)column["SystemDataType"]));
+        object value = row.K(index);
+        item.SetAttr("colValue",value == null?"":value.ToString());
+    }
+    CacheWriter.N(item);
+    CacheWriter.E(script);
+}
+
+public void ReleaseEngine() {
+    if (engineConnection != null) {
+        engineConnection.Dispose();
+    }
+}
+
+protected internal bool IsDesignFile(string fileName) {
+  return this.GetLowerExtension(fileName).Equals(".rsd");
+}
+
+public AttributeList<RSBItem> GetProcedureItems(string pattern) {
+    AttributeList<RSBItem> items = this.GetTableItemsWithData(b.aen,pattern,false);
+    return items;
+}
+
+public AttributeList<RSBItem> GetTableItems(string pattern) {
+    AttributeList<RSBItem> items = this.GetTableItemsWithData(b.aet,pattern,false);
+    return items;
+}
+
+public void TestConnection() {
+    if (ps != null) {
+        return;
+    }
+    string scriptName = CacheKeyUtil.iA + "." + CacheKeyUtil.iD;
+    if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.t(scriptName.ToUpper())) {
+        string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
+        this.ExecuteCommand(scriptPath,null,0, D.rii);
+    }
+    else {
+        throw new Exception("This provider does not support testing connections.");
+    }        
+}
+
+private string GetLowerExtension(string fileName) {
+    string extension = null;     
+    extension = this.GetExtension(fileName);
+    return extension != null ? extension.ToLower() : extension;
+}
+
+private string GetExtension(string fileName) {
+    if (fileName == null) {
+        return null;
+    }
+    int i = fileName.LastIndexOf(".");
+    if (i == -1) {
+        return "";
+    }
+    return StringUtil.h(fileName,i,fileName.Length); 
+}
+
+public string GetSettingOrDefault(string key,string defaultValue) {
+    string value = settings.Ef(key.ToLower());
+    return value == null ? defaultValue : value;    
+}
+
+public AttributeList<string> GetSettingNames() {
+    AttributeList<string> names = new AttributeList<string>();
+    EntryEnumerator keys = settings.EL();
+    while (keys.Eg()) {
+        string key = (string)keys.Eq();
+        names.Add(key);
+    }
+    return names;
+}
+
+public LineItemGroupList ExecuteCommand(string script,ParameterMap parameters, int method, D requestType) {
+    bool useOAuthForSchema = QuickBooksDefaults.Store.E("UseOAuthForSchemaQuery");
+    bool isSchemaRequest = requestType == D.ril;
+    bool isOfflineRequest = requestType == D.ria;
+    bool tryExecuteOffline = isOfflineRequest || isSchemaRequest && !useOAuthForSchema;
+    
+    bool guardInactive = this.connectionGuard == null || !this.connectionGuard.h();
+    if (!guardInactive && !tryExecuteOffline) {
+        this.connectionGuard.m();
+    }
+    return this.ExecuteQuery(script,parameters,method,requestType);  
+}
+
+internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, int method, D requestType) { 
+    if (parameters == null) {
+        parameters = new ParameterMap();
+    }
+    if (engineConnection == null) {
+        this.InitializeConnection();
+    }
+    engineConnection.NK();
+    ((QbRequestContext)engineConnection.NE()).EC().avv.aks = true;
+    ((QbRequestContext)engineConnection.NE()).EC().avv.akt = true;
+    bool infoRequested = false;
+    if (parameters.Contains("@info")) {
+        infoRequested = true;
+    }
+    L listener = new L(engineConnection.NE(),infoRequested);
+    engineConnection.Es(listener);
+
+    if (settings != null) {
+        if (requestType == D.rii) { 
+            RSBItem input = engineConnection.Ni();
+            input.CopyFrom(engineConnection.NN());
+            EntryEnumerator keys = settings.EL();
+            while (keys.Eg()) {
+                string key = (string)keys.Eq();
+                parameters.Em(key,settings.Ef(key));
+            }
+        }
+        RSBBasicItem[] contexts = null;
+        int count = 1;
+        if (this.ResultCache != null) {
+            SqlCommand command = this.ResultCache.u();
+            if (command.EE() != null) {
+                this.hasQueryCriteria = true;
+            }
+            count++;
+        }
+        if (this.RequestContext != null) {
+            count++;
+        }
+        if (this.TransactionContext != null) {
+            count++;
+        }
+        contexts = new RSBBasicItem[count];
+        count = 0;
+        contexts[count++] = new z(this);
+        if (this.ResultCache != null) {
+            contexts[count++] = this.ResultCache;
+        }
+        if (this.RequestContext != null) {
+            contexts[count++] = this.RequestContext;
+        }
+        if (this.TransactionContext != null) {
+            contexts[count++] = this.TransactionContext;
+        }
+        engineConnection.Ev(contexts);
+    }
+    switch (method) {
+    case 0:
+        parameters.Em("@x-http-method","GET");
+        break;
+    case 1:
+        parameters.Em("@x-http-method","POST");
+        break;
+    case 2:
+        parameters.Em("@x-http-method","MERGE");
+        break;
+    case 3:
+        parameters.Em("@x-http-method","DELETE");
+        break;
+    case 4:
+        parameters.Em("@x-http-method","GETDELETED");
+        break;
+    }
+    
+    engineConnection.EA((Hashtable)parameters);
+    if (requestType == D.rij && this.ResultCache != null) {
+        SqlCommand command = this.ResultCache.u();
+        
+        if (command.b() != null && command.b().afr != null){
+            Object result = command.b().afr.s();
+            if (result.Equals(false)){
+                LineItemGroupList empty = new LineItemGroupList();
+                return empty;
+            }
+            if (result.Equals(true)) {
+                command.b().afr = null;
+            }
+            else {
+                command.b().afr = (ICriterion)result;
+            } 
+        }
+        
+        if (command.J() != null) {
+            RSBItem output = engineConnection.NN();
+            ((QbItemWrapper)output).EP(true);
+            using (ts<@if> columns = command.J().K.EL()) {
+                while (columns.MoveNext()) {
+                    @if column = columns.get_Current();
+                    output.SetAttr("columnname#",column.agg);
+                    output.SetAttr("datatype#",column.N);
+                    output.SetAttr("rsbdatatype#", column.A());
+                    output.SetAttr("iskey#",""+column.agi);
+                    output.SetAttr("columnsize#",column.E ?? "");
+                    output.SetAttr("isnullable#",""+column.agh);
+                    output.SetAttr("columndefault#", column.i ?? "");
+                    output.SetAttr("autoincrement#",""+column.agj);
+                }
+            }
+        }
+    }
+
+    if (requestType == D.rig || new SettingsFile(script).Ex()) {
+        engineConnection.EJ(script);                        
+    }
+    else {
+        string baseDir = this.ResolveFilePath(this.GetLocation(),false);
+        string scriptName = StringHelper.Et(engineConnection.NE(),script);
+        string scriptPath = StringHelper.EO(baseDir,scriptName);
+        if (StringHelper.Et(scriptPath)) {
+            engineConnection.EJ(scriptPath);
+        }
+        else {
+            string embedded = PairHolder.mR(scriptName.ToUpper());
+            if (StringHelper.EL(embedded)) {
+                throw new Exception(StringHelper.Ez("Script {0} not found.",scriptName));
+            }
+            RSBContext context = engineConnection.NE();
+            QbSessionScope scope = ((QbRequestContext)context).EC();
+            uu runner = new uu((string)null);
+            scope.NA().akr = true;
+            scope.NA().P = this.GetLocation();
+            runner.K(baseDir,scriptName,embedded,null,null);
+            runner.ER(scope);
+        }
+    }
+    
+    currentItem = listener.m();
+    LineItemGroupList results = listener.h();
+    listener.u();
+    engineConnection.NK(); 
+    HasMoreRows = false;
+    if (RowLimit != -1 && results.Eq() > RowLimit && requestType == D.rij) {
+        HasMoreRows = true;
+    }
+    
+    return results;
+}
+
+public void ClearPendingQuery() {
+    pendingQuery = null;
+}
+
+internal string BuildConnectionString(bool includeHidden) {
+    StringBuilder builder = new StringBuilder();
+    LineItemGroupList keys = new LineItemGroupList();
+    EntryEnumerator e = settings.EL();
+    while (e.Eg()) {
+        string key = (string)e.Eq();
+        keys.Add(key);
+    }
+    keys.Sort();
+    for (int index = 0; index < keys.Eq(); index++) {
+        String key = (String)keys.Eh(index);
+        string value = settings.Ef(key);
+        if (value.Equals("") || key.Equals(ConnectionObjectKey)) {
+            continue;
+        }
+        if (!includeHidden && key.StartsWith("_")) {
+            continue;
+        }
+        value = "\"" + value.Replace("\"","\"\"") + "\"";
+        if (builder.Length > 0) {
+            builder.Append(";");
+        }
+        builder.Append(StringHelper.Ez("{0}={1}",key,value));
+    }
+    return builder.ToString();
+}
+
+public void SetPendingQuery(RSBItem item,ParameterMap parameters,string script,ResultCache2 cache) {
+    string token = item.GetAttr(C.ph);
+    if (token == null || token.Equals("") || pendingQuery != null && token.Equals(pendingQuery.E)) {
+        pendingQuery = null;
+    }
+    else {
+        parameters.Em(C.ph,token);
+        PendingQuery query = new PendingQuery();
+        query.E = token;
+        query.tc = parameters;
+        query.td = cache;
+        query.K = script;
+        pendingQuery = query;
+    }
+}
+
+public AttributeList<RSBItem> GetTableItemsByType(b kind,string pattern) {
+    AttributeList<RSBItem> items = this.GetTableItemsWithData(kind,pattern,false);
+    return items;
+}
+
+public AttributeList<RSBItem> GetTableItemsWithData(b kind,string pattern,bool withData) {
+    AttributeList<RSBItem> items = this.QueryTableSchema(kind,pattern,withData,true);
+    return items;
+}
+
+public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withData,bool log) {
+    InfoBuilder message = new InfoBuilder();
+    message.Ef("Executed table schema query: Table Pattern: [" + pattern + "], ");
+    long start = ClockUtil.Eq();
+    AttributeList<RSBItem> result = new AttributeList<RSBItem>();
+
+    try {
+        ParameterMap parameters = new ParameterMap();
+        AttributeList<RSBItem> tables = new AttributeList<RSBItem>();
+        AttributeList<RSBItem> metadata = new AttributeList<RSBItem>();
+        List<string> names = new List<string>();
+        RSBItem cachedTable = this.GetCachedTable(connectionSignature,pattern,SchemaCatalog.CatalogAccess.kT,kind,SchemaCacheDuration);
+        RSBItem cachedMetadata = this.GetCachedTable(connectionSignature,pattern,SchemaCatalog.CatalogAccess.kU,kind,SchemaCacheDuration);
+        if (cachedTable != null && cachedMetadata != null) {
+            metadata.Add(cachedMetadata);
+            tables.Add(cachedTable);
+            names.Add(pattern.ToUpper());
+        }
+        
+        if (tables.NK() <= 0 || metadata.NK() <= 0) {
+            string scriptFile = "";
+            string cacheTable = "";
+            
+            switch (kind) {
+            case b.aen:
+                {
+                    scriptFile = "" + CacheKeyUtil.iJ + "." + CacheKeyUtil.iD;
+                    cacheTable = CacheKeyUtil.iJ;
+                    break;
+                }
+            
+            case b.aet:
+            default:
+                {
+                    scriptFile = "" + CacheKeyUtil.@is + "." + CacheKeyUtil.iD;
+                    cacheTable = CacheKeyUtil.@is;
+                    break;
+                }
+            }
+            
+            AttributeList<RSBItem> localItems = this.GetCachedTableItems(kind);
+            RSBItem item = null;
+            
+            using (ts<RSBItem> e = localItems.EL()) {
+                for(;e.MoveNext();) {
+                    item = e.get_Current();
+                    string name = item.GetAttr(CacheKeyUtil.Ny);
+                    if (name == null || name.Length <= 0) {                    
+                        continue;
+                    }
+
+                    RSBItem table = CacheKeyUtil.K(item.GetAttr(CacheKeyUtil.Ny),kind,item.GetAttr(CacheKeyUtil.Nb));
+
+                    tables.Add(table);
+                    metadata.Add(item);
+                    names.Add(name.ToUpper());                
+                }
+            }
+            if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptFile)) || CacheKeyUtil.t(scriptFile.ToUpper())) {
+                string scriptPath = StringHelper.EO(this.GetLocation(),scriptFile);
+                if (!StringHelper.EL(pattern)) {
+                    parameters.Em("TableName",pattern);
+                }                
+                AttributeList<RSBItem> scriptItems = null;
+                DbConnection2 cacheConnection = null;
+                try {
+                    if (this.IsCacheMetadataEnabled()) {
+                        cacheConnection = this.OpenCacheConnection(this.GetCacheProvider(),this.GetCacheConnectionString());
+                        try {
+                            scriptItems = this.ReadCachedRows(cacheConnection,cacheTable,pattern);
+                        }
+                        catch (Exception) {
+                            scriptItems = null;
+                        }
+                    }
+                    if (scriptItems == null || scriptItems.NK() < 1) {
+                        LineItemGroupList rows = this.ExecuteCommand(scriptPath,parameters,0,D.ril);
+                        scriptItems = ItemFactory.E(rows);
+                        if (this.IsCacheMetadataEnabled()) {
+                            try {
+                                this.InsertCachedRows(cacheConnection,cacheTable,scriptItems);
+                            }
+                            catch (Exception) {
+                            }
+                        }                    
+                    }
+                }
+                finally{
+                    this.CloseCacheConnection(cacheConnection);
+                }
+
+                using (ts<RSBItem> e = scriptItems.EL()) {
+                    for (;e.MoveNext();) { 
+                        item = e.get_Current();
+                        string name = item.GetAttr(CacheKeyUtil.Ny);
+                        if (name == null || name.Length <= 0 || names.Contains(name.ToUpper())) {
+                            continue;
+                        }
+                        string tableName = item.GetAttr(CacheKeyUtil.Ny); 
+                        RSBItem table = CacheKeyUtil.K(tableName,kind,item.GetAttr(CacheKeyUtil.Nb));
+                        names.Add(tableName);
+                        tables.Add(table);
+                        metadata.Add(item);
+                    }
+                }
+            }
+        }
+        names.Sort();
+        
+        string nameAttr = CacheKeyUtil.Ny;
+        foreach(String name in names) {
+            using (ts<RSBItem> e = tables.EL()) {
+                for (;e.MoveNext();) {
+                    RSBItem table = e.get_Current();
+                    string tableName = table.GetAttr(nameAttr);
+                    if (!ColumnNameComparer.Ey(tableName,name)) {
+                        continue;
+                    }
+                    this.StoreCachedTable(connectionSignature,tableName,table,SchemaCatalog.CatalogAccess.kT,kind,SchemaCacheDuration);
+                    if (!StringHelper.EL(pattern) && !ColumnNameComparer.Ey(tableName,pattern)) {                
+                        continue;
+                    }
+                    if (!withData) {
+                        result.Add(table);
+                    }
+                    break;
+                }
+            }
+            using (ts<RSBItem> e = metadata.EL()) {
+                for (;e.MoveNext();) {
+                    RSBItem table = e.get_Current();
+                    string tableName = table.GetAttr(nameAttr);
+                    if (!ColumnNameComparer.Ey(tableName,name)) {
+                        continue;
+                    }
+                    this.StoreCachedTable(connectionSignature,tableName,table,SchemaCatalog.CatalogAccess.kU,kind,SchemaCacheDuration);
+
+                    if (!StringHelper.EL(pattern) && !ColumnNameComparer.Ey(tableName,pattern)) {                
+                        continue;
+                    }
+                    if (withData) {
+                        result.Add(table);
+                    }
+                    break;
+                }
+            }
+        }
+    }
+    catch (Exception ex) {
+        message.Ef("Error: "  + StringHelper.NC(ex));
+        if (log) {
+            this.WriteLog(message.Ez(),1);
+        }
+        throw ex;
+    }
+    long end = ClockUtil.Eq();
+    message.Ef("Success: " + result.NK() + " results (" + (end - start) + " ms)");
+    if (log) {
+        this.WriteLog(message.Ez(),1);
+    }
+    
+    return result;        
+}
+
+public AttributeList<RSBItem> GetCachedTableItems(b kind) {
+    bool isTable = (kind != b.aeo);
+    AttributeList<string> names = new AttributeList<string>();
+    AttributeList<RSBItem> result = new AttributeList<RSBItem>();
+    AttributeList<RSBItem> files = new AttributeList<RSBItem>();
+    if (this.GetLocation() != null && this.GetLocation() != "") {
+        files = this.GetScriptFiles();
+    }
+
+    for (int j = 0; j < files.NK(); j++) {
+        RSBItem file = files.Ef(j);
+        string name = this.GetScriptName(file.GetAttr("rsb:filename"));
+        bool isDesign = this.IsDesignFile(file.GetAttr("rsb:filename"));
+        if (isTable && isDesign) {
+            b methods = this.ParseMethods(file.GetAttr("rsb:methods"));
+            RSBItem item = ItemFactory.m();
+            if (kind == methods) {
+                names.Add(name.ToUpper());
+                item.SetAttr(CacheKeyUtil.Ny,name); 
+                item.SetAttr(CacheKeyUtil.Nb,file.GetAttr("rsb:properties"));
+                result.Add(item);
+            }
+        }
+        else if (!isTable && !isDesign) {
+            RSBItem item = ItemFactory.m();
+            names.Add(name.ToUpper());
+            item.SetAttr(CacheKeyUtil.Ny,name);
+            item.SetAttr(CacheKeyUtil.Nb,file.GetAttr("rsb:properties"));
+            result.Add(item);
+        }
+    }
+
+    AttributeList<RSBItem> embedded = this.GetEmbeddedScripts();
+    for (int j = 0; j < embedded.NK(); j++) {
+        string embeddedName = embedded.Ef(j).GetAttr("embeddedname");
+        if (names.Contains(this.GetScriptName(embeddedName.ToUpper()))) {
+            continue;
+        }
+        if (embeddedName.ToUpper().StartsWith("SYS_")) {
+            continue;
+        }
+        if (isTable && embeddedName.EndsWith(".RSD")) {
+            RSBItem item = ItemFactory.m();
+            b methods = this.ParseMethods(embedded.Ef(j).GetAttr("info:methods"));
+            if (kind == methods) {
+                names.Add(this.GetScriptName(embeddedName).ToUpper());
+                item.SetAttr(CacheKeyUtil.Ny,this.GetScriptName(embeddedName));
+                item.SetAttr(CacheKeyUtil.Nb,embedded.Ef(j).GetAttr("info:properties"));
+                result.Add(item);
+            }
+        }
+        else if (!isTable && !embeddedName.EndsWith(".RSD")) {
+            RSBItem item = ItemFactory.m();
+            names.Add(this.GetScriptName(embeddedName).ToUpper());
+            item.SetAttr(CacheKeyUtil.Ny,this.GetScriptName(embeddedName));
+            item.SetAttr(CacheKeyUtil.Nb,embedded.Ef(j).GetAttr("info:properties"));
+            result.Add(item);
+        }
+    }
+    return result;
+}
+
+private AttributeList<RSBItem> GetEmbeddedScripts() {
+    ParameterMap parameters = new ParameterMap();
+    string[] names = PairHolder.Pq();
+    parameters.Em("@info","1");
+    AttributeList<RSBItem> scripts = new AttributeList<RSBItem>();
+    for (int i = 0; i < names.Length; i++) {
+        string name = names[i];
+        if (!name.EndsWith(".RSD") && !name.EndsWith(".RSB")) {
+            continue;
+        }
+        LineItemGroupList rows = this.ExecuteCommand(name,parameters,1,D.ria);
+        RSBItem info = (RSBItem)rows.Em(0);
+        string displayName = info.GetAttr("info:name");
+        displayName = displayName.Replace(" ","");
+        if (name.EndsWith(".RSD")) {
+            displayName = displayName + ".RSD";
+        } else {
+            displayName = displayName + ".RSB";
+        }
+        info.SetAttr("embeddedname",displayName);
+        scripts.Add(info);
+    }
+    return scripts;
+}
+
+private string GetScriptName(string fileName) {
+    string name = Path.GetFileNameWithoutExtension(fileName);
+    return name;
+}
+
+private b ParseMethods(string methods) {
+    LineItemGroupList list = new LineItemGroupList();
+    if (methods == null || methods == "") {
+        return b.aen;
+    }
+    else {
+        if (methods.Contains(",")) {
+            String[] parts = StringHelper.O(methods,true,", ");
+            for(int i = 0; i < parts.Length; i++) {
+                String part = parts[i];
+                list.Add(part.ToUpper());
+            }
+            if (list.Contains("GET")) {
+                if (list.Eq() > 1) {
+                    return b.aet;
+                }
+                else {
+                    return b.aen;
+                }
+            }
+            else {
+                throw new RSBException("","Illegal method " + methods + " found in script.");
+            }
+        }
+        else {
+            if (StringUtil.EA(methods,"GET")) {
+                return b.aen;
+            }
+            else {
+                throw new RSBException("","Illegal method " + methods + " found in script.");
+            }
+        }
+    }
+}
+
+private AttributeList<RSBItem> GetScriptFiles() {
+    string directory = StringHelper.Es(this.GetLocation());
+    AttributeList<RSBItem> files = new AttributeList<RSBItem>();
+    if (directory != null && !directory.Equals("")) {
+        DirectoryInfo info = new DirectoryInfo(directory);
+        FileInfo[] entries = info.GetFiles("*.*");
+        for (int i = 0; i < entries.Length; i++) {
+            FileInfo fileInfo = entries[i];
+            string name = fileInfo.Name.ToLower();
+            if((name.EndsWith(".rsb") || name.EndsWith(".rsd")) && !name.StartsWith(CacheKeyUtil.ib)) {
+                RSBItem file = ItemFactory.m();
+                file.SetAttr("rsb:fullpath",fileInfo.FullName);
+                file.SetAttr("rsb:filename",fileInfo.Name);
+                files.Add(file);
+            }
+        }
+
+        using (ts<RSBItem> e = files.EL()) {
+            for(;e.MoveNext();) {
+                RSBItem entry = e.get_Current();
+                string fullPath = entry.GetAttr("rsb:fullpath");
+                uu script = new uu(fullPath);
+                script.Eq();
+                uL header = script.ato.ED();
+                if (header != null) {
+                    entry.SetAttr("rsb:methods",header.m);
+                    entry.SetAttr("rsb:properties",header.t);
+                }
+            }
+        }
+    }
+    return files;
+}
+
+public AttributeList<RSBItem> GetCommandItems(string table) {
+    AttributeList<RSBItem> items = this.QueryColumnSchema(table,SchemaCatalog.CatalogAccess.kT);
+    return items;
+}
+
+public AttributeList<RSBItem> GetSchemaColumnItems(string table) {
+    Nh tableType = CacheKeyUtil.i(this.GetLocation(),table);
+    AttributeList<RSBItem> result = new AttributeList<RSBItem>();
+    if (tableType == Nh.anq) {
+        AttributeList<RSBItem> items = this.GetFilteredItems(table,"*=*");
+        using (ts<RSBItem> e = items.EL()) {
+            while (e.MoveNext()) {
+                RSBItem item = e.get_Current();
+                string type = item.GetAttr("info:type");
+                if ("INPUT".Equals(type.ToUpper())) {
+                    result.Add(item);
+                }
+            }
+        }
+    }
+    else if (tableType == Nh.anr) {
+        string pseudoColumns = QuickBooksDefaults.Store.i("PseudoColumns");
+        string[] names = StringHelper.O(pseudoColumns,true,",");
+        for(int r = 0;r < names.Length;r++) {
+            string name = names[r];
+            result.Add(CacheKeyUtil.K(table,name,0,"string",false,false));
+        }
+    }
+    return result;
+}
+
+public AttributeList<RSBItem> GetColumnsForKind(string table,int kind) {
+    SchemaCatalog.CatalogAccess access = SchemaCatalog.CatalogAccess.kT;     
+    if (kind == 0) {
+        access = SchemaCatalog.CatalogAccess.kT;
+    } 
+    else if (kind == 1) {
+        access = SchemaCatalog.CatalogAccess.kU;
+    }
+    AttributeList<RSBItem> columns = this.QueryColumnSchema(table,access);
+    return columns;
+}
+
+public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.CatalogAccess access) {
+    InfoBuilder message = new InfoBuilder();
+    message.Ef("Executed column schema query: [" + table + "]. ");
+    long start = ClockUtil.Eq();
+    AttributeList<RSBItem> result = null;
+    AttributeList<RSBItem> cachedColumns = null;
+    AttributeList<RSBItem> cachedMetadata = null;
+    Nh tableType;
+    long end;
+    try {
+        cachedColumns = this.GetCachedColumns(connectionSignature,table,SchemaCatalog.CatalogAccess.kT,SchemaCacheDuration);
+        cachedMetadata = this.GetCachedColumns(connectionSignature,table,SchemaCatalog.CatalogAccess.kU,SchemaCacheDuration);
+        if (cachedColumns != null && cachedMetadata != null) {
+            if (ResultCache != null) {
+                ResultCache.ue.Em(table.ToLower(),cachedMetadata);
+                ResultCache.E.Em(table.ToLower(),cachedColumns); 
+            }
+            if (access == SchemaCatalog.CatalogAccess.kT) {
+                result = cachedColumns;
+            }
+            else {
+                result = cachedMetadata;
+            }
+        }
+        else {
+            AttributeList<RSBItem> columns = new AttributeList<RSBItem>();
+            AttributeList<RSBItem> metadata = new AttributeList<RSBItem>();
+            tableType = CacheKeyUtil.i(this.GetLocation(),table);
+            if (tableType == Nh.anr) {
+                metadata = this.GetTableColumnItems(table);
+                columns = this.BuildColumnItems(table,metadata);
+            }
+            else if (tableType == Nh.anq) {
+                columns = this.GetPatternItems(table);
+                metadata = columns;
+            }
+            if (ResultCache != null) {
+                ResultCache.ue.Em(table.ToLower(),metadata);
+                ResultCache.E.Em(table.ToLower(),columns);
+            }
+            this.StoreCachedColumns(connectionSignature,table,columns,SchemaCatalog.CatalogAccess.kT,SchemaCacheDuration);
+            this.StoreCachedColumns(connectionSignature,table,metadata,SchemaCatalog.CatalogAccess.kU,SchemaCacheDuration);
+            if (access == SchemaCatalog.CatalogAccess.kU) {
+                result = metadata;
+            }
+            else {
+                result = columns;
+            }
+        }
+        if (result.NK() <= 0) {
+            throw new Exception("Unable to retrieve columns for table [" + table + "].");
+        }
+    }
+    catch (Exception ex) {
+        message.Ef("Error: " + StringHelper.NC(ex));
+        this.WriteLog(message.Ez(),1);
+        throw ex;
+    }
+    end = ClockUtil.Eq();
+    message.Ef("Success: " + result.NK() + " results (" + (end - start) + " ms)");    
+    this.WriteLog(message.Ez(),1);
+    return result;
+}
+
+public AttributeList<RSBItem> BuildColumnItems(string table,AttributeList<RSBItem> metadata) {
+    AttributeList<RSBItem> columns = new AttributeList<RSBItem>();
+    int ordinal = 0;
+    for (int index = 0; index < metadata.NK(); index++) {
+        RSBItem item = metadata.Ef(index);
+        string dataType = item.GetAttr(CacheKeyUtil.ED);
+        dataType = this.MapIgnoredType(dataType);
+        string scale = item.GetAttr(CacheKeyUtil.acp);
+        if (scale == null) {
+            scale = item.GetAttr(CacheKeyUtil.NR);
+        }
+        if (scale == null) {
+            scale = item.GetAttr("scale");
+        }
+        string columnSize = item.GetAttr(CacheKeyUtil.Ev);
+        columnSize = this.AdjustColumnSize(columnSize,dataType);
+        scale = this.AdjustScale(columnSize,scale,dataType);
+        string isNullable = item.GetAttr(CacheKeyUtil.Eq);
+        if (isNullable == null) {
+            isNullable = item.GetAttr(CacheKeyUtil.ada);
+        }
+        RSBItem column = CacheKeyUtil.K(table,item.GetAttr(CacheKeyUtil.adi),
+                          columnSize,
+                          ordinal++,
+                          dataType,
+                          StringHelper.Eb(item.GetAttr(CacheKeyUtil.EC),false),
+                          StringHelper.Eb(item.GetAttr(CacheKeyUtil.EL),false),
+                          isNullable,
+                          item.GetAttr(CacheKeyUtil.Ez),
+                          item.GetAttr(CacheKeyUtil.NP),
+                          scale);
+                          
+        columns.Add(column);
+    }
+    return columns;
+}
+
+public AttributeList<RSBItem> GetTableColumnItems(string table) {
+    AttributeList<RSBItem> columns = new AttributeList<RSBItem>();
+    string scriptName = CacheKeyUtil.it + "." + CacheKeyUtil.iD;
+    string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
+    ParameterMap parameters = new ParameterMap();
+    parameters.Em("TableName",table); 
+    DbConnection2 cacheConnection = null;
+    try {
+        if (this.IsCacheMetadataEnabled()) {
+            cacheConnection = this.OpenCacheConnection(this.GetCacheProvider(),this.GetCacheConnectionString());
+            try {
+                columns = this.ReadCachedRows(cacheConnection,CacheKeyUtil.it,table);
+            }
+            catch (Exception) {
+            }
+        }
+        if (columns.NK() == 0 && !this.IsOffline()) {
+            LineItemGroupList rows = this.ExecuteCommand(scriptPath,parameters,0, D.ril);
+            columns = ItemFactory.E(rows);
+            if (this.IsCacheMetadataEnabled()) {
+                using (ts<RSBItem> e = columns.EL()) {
+                    for (;e.MoveNext();) {
+                        RSBItem column = e.get_Current();
+                        column.SetAttr("tablename",table);
+                    }
+                }
+                try {
+                    this.ReplaceTableRows(cacheConnection,CacheKeyUtil.it,columns,table);
+                }
+                catch (Exception) {
+                }                            
+            }
+        }
+    }
+    finally {
+        this.CloseCacheConnection(cacheConnection);        
+    }
+    return columns;
+}
+
+private void Disconnect() {
+    InfoBuilder message = new InfoBuilder();
+    message.Ef("Executed sys_disconnect: ");
+    long start = ClockUtil.Eq();
+    string scriptName = CacheKeyUtil.iO + "." + CacheKeyUtil.iD;
+    if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.t(scriptName.ToUpper())) {        
+        string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
+        ParameterMap parameters = new ParameterMap();
+        try {
+            this.ExecuteCommand(scriptPath,parameters,0,D.rif);
+        }
+        catch (Exception ex) {
+            message.Ef(" Error: " + StringHelper.NC(ex));
+            this.WriteLog(message.Ez(),1);            
+            return;
+        }                
+    }
+    long end = ClockUtil.Eq();
+    message.Ef("Success: (" + (end-start) + " ms)");
+    this.WriteLog(message.Ez(),1);            
+    return;
+}
+
+private void CloseCacheConnection(DbConnection2 connection) { 
+    if (connection == null) {
+        return;
+    }
+    connection.Ev();
+}
+
+protected internal bool ReplaceTableRows(DbConnection2 connection, string table, AttributeList<RSBItem> rows,string tableName) {
+    bool success = false;
+    if (connection == null || rows == null || rows.NK() == 0 || table == null || table.Equals("")) {
+        return success;
+    }
+    String sql;
+    try {
+        if (DbOperations.m(connection,table)) {
+            if (tableName != null && tableName.Length > 0) {
+                tableName = "tablename = '" + tableName.Replace("'","''") + "'";
+            }
+            String format = "DELETE FROM {0} WHERE ({1})";
+            sql = StringHelper.Ez(format,connection.q(table),tableName);
+            DbOperations.A(connection,sql);
+        }
+        success = this.InsertCachedRows(connection,table,rows);
+    } 
+    catch (Exception) {
+        success = false;
+    }
+    
+    return success;
+}
+
+private bool InsertCachedRows(DbConnection2 connection, string table, AttributeList<RSBItem> rows) {
+    bool success = false;
+    string paramPrefix = connection.NK();
+    int paramIndex = 1;
+    if (connection == null || rows == null || rows.NK() == 0 || table == null || table.Equals("")) {
+        return success;
+    }
+    try {
+        string columnDefs = "";
+        string columnNames = "";
+        string paramNames = "";
+        LineItemGroupList attrNames = new LineItemGroupList();
+        String[] attrs = rows.Ef(0).ListAttrs();
+        for (int index = 0; index < attrs.Length; index++) {
+            string attr = attrs[index];
+            if (!columnNames.Equals("")) {
+                columnDefs = columnDefs + ",";
+                columnNames = columnNames + ",";
+                paramNames = paramNames + ",";
+            }
+            attrNames.Add(attr);
+            columnDefs = columnDefs + connection.q(attr) + " " + connection.A("string",2000);
+            columnNames = columnNames + connection.q(attr);
+            paramNames = paramNames + paramPrefix + "p" + (paramIndex++);
+        }
+        String insertSql = "INSERT INTO " + connection.q(table) + " (" + columnNames + ") VALUES (" + paramNames + ")";
+        String createSql = "CREATE TABLE " + connection.q(table) + " (" + columnDefs + ")";
+        if (!DbOperations.m(connection,table)) {
+            DbOperations.A(connection,createSql);
+        }
+        using (ts<RSBItem> e = rows.EL()) {
+            while (e.MoveNext()) {
+                RSBItem row = e.get_Current();
+                LineItemGroupList values = new LineItemGroupList(); 
+                for(int column = 0; column < attrNames.Eq(); column++) {
+                    string attr = (string)attrNames.Em(column);
+                    object value = row.GetAttr(attr);
+                    values.Add(value);
+                }
+                DbOperations.E(connection,insertSql,values);
+            }
+        }
+        success = true;
+    }
+    catch (Exception) {
+        if (connection != null) {
+            DbOperations.t(connection,table);            
+        }
+    }
+    return success;
+}
+
+private AttributeList<RSBItem> ReadCachedRows(DbConnection2 connection,string table,string tableName) {
+    AttributeList<RSBItem> rows = new AttributeList<RSBItem>();
+    if (table == null || table.Length == 0 || connection == null) {
+        return null;
+    }
+    string sql;
+    try {
+        if (DbOperations.m(connection,table)) {
+            if (tableName != null && tableName.Length > 0) {
+                tableName = connection.q("tablename") + "= '" + tableName.Replace("'","''") + "'"; 
+            }
+            sql = DbOperations.K(connection,table,tableName);
+            connection.h(sql,false);
+            connection.ED();
+            while(connection.Ex()) {
+                DataRecord record = new DataRecord();
+                QbItemWrapper wrapper = new QbItemWrapper(record);
+                wrapper.EP(true);
+                RSBItem row = wrapper;
+                int count = connection.Eq();
+                for (int index = 0; index < count; index++) {
+                    Object value = connection.y(index);
+                    if (value == null || value == DBNull.Value) {
+                        value = "";
+                    }
+                    row.SetAttr(connection.D(index),""+value);
+                }
+                rows.Add(row);
+            }
+        }    
+    } 
+    catch (Exception) {
+        rows.Clear();
+        try {
+            DbOperations.t(connection,table);
+        }
+        catch (Exception) {
+        }
+    }
+    return rows;           
+}
+
+private DbConnection2 OpenCacheConnection(string provider,string connectionString) {
+    DbConnection2 connection = null;
+    try {
+        connection = DbOperations.h(provider,connectionString);
+    } catch (Exception) {
+        connection = null;
+    }
+    return connection;
+}
+
+public void Open() {
+    try{
+        this.InitializeConnection();    
+    }
+    catch(Exception ex) {
+        this.WriteLog("Connection failed to open.",3);
+        throw ex;
+    }
+    this.WriteLog("Connection opened successfully.",3);
+}
+
+public void InitializeConnection() {
+    this.ValidateLocation();
+    this.catalog = new SchemaCatalog(this);
+    this.connectionGuard = new AuthorizationGuard(this);
+
+    this.LoadDefaultSettings();
+    this.LoadRuntimeSettings();
+    this.ResolveSchemaDirectory();
+    this.LoadDynamicProperties();
+    int verbosity = this.GetVerbosity();
+    string provider = this.GetCacheProvider();
+    string connection = this.GetCacheConnectionString();
+    if (!StringUtil.EA(provider,DefaultCacheProvider) && StringHelper.EL(connection)) {
+        throw new Exception("You must provide the cache connection.");
+    }
+    if (!StringHelper.EL(connection)) {
+        CacheStore = new CacheDatabase(provider,connection,this.GetCacheDbType());
+        RE options = this.BuildCacheOptions();
+        CacheStore.t(options); 
+        CacheStore.aiq = this;
+    }
+    connectionSignature = this.BuildConnectionString(false);
+    
+    string processor = QuickBooksDefaults.Store.i("QueryProcessor");
+    if (!processor.Equals("")) {
+        ps = RK.Eu().t(settings);
+        ps.t(this);
+        ps.aiq = this;
+        ps.Em();
+    }
+    
+    string cacheQueryStr = GetSetting("querycache");
+    if (cacheQueryStr != null && cacheQueryStr.Length > 0) {
+        QueryCacheCount = 0;
+        try {
+            QueryCacheCount = Int32.Parse(cacheQueryStr);            
+        } catch (Exception) {
+            throw new Exception("You must provide a numeric value for QueryCache.");
+        }
+        if (QueryCacheCount > 0) {
+            QueryCache = QueryCacheManager.E(connectionSignature);
+            if (QueryCache == null){
+                QueryCache = QueryCacheManager.N(connectionSignature);
+            }
+        }
+    }
+    string schemaCache = GetSetting("schemacacheduration");
+    if (schemaCache != null && schemaCache.Length > 0) {
+        SchemaCacheDuration = 0;
+        try {
+            SchemaCacheDuration = Int32.Parse(schemaCache);            
+        } catch (Exception) {
+            throw new Exception("You must provide a numeric value for SchemaCache.");
+        }
+    }
+
+    if (this.settings.ContainsKey("emptyvaluemode")){
+        EmptyValueMode = ValueMode.E(settings.Ef("emptyvaluemode"));
+    }
+    if (this.settings.ContainsKey("nullvaluemode")){
+        NullValueMode = ValueMode.N(settings.Ef("nullvaluemode"));
+    }
+    string maxconnections = settings.Ef("maxconnections");
+    if (maxconnections != null && maxconnections.Length > 0){
+        try {            
+            int numconnections = Int32.Parse(maxconnections);
+            Eu.i(numconnections);
+        } catch (Exception){
+            throw new Exception("You must provide an integer value for MaxConnections.");
+        }                    
+    }
+    
+    this.CreateIdentityTracker();
+    Eu.u().E(ConnectionKey,this);              
+    isOpen =  true;
+}
+
+private wu GetCacheDbType() {
+    string dbType = settings.Ef("cachedbtype");
+    wu defaultType = wu.adl;
+    if (dbType == null || dbType.Length <= 0) {
+        return defaultType;
+    }
+    if (StringUtil.EA(dbType,"MySQL")) {
+        return wu.adf;
+    }
+    else if (StringUtil.EA(dbType,"SQLServer")) {
+        return wu.ade;
+    }
+    else if (StringUtil.EA(dbType,"Oracle")) {
+        return wu.adh;
+    }
+    else if (StringUtil.EA(dbType,"PostgreSQL")) {
+        return wu.adi;
+    }
+    else if (StringUtil.EA(dbType,"Generic")) {
+        return wu.adl;
+    }
+    throw new Exception("Unrecognized 'Cache DB Type' value encountered: [" + dbType + "]. Possible values are: 'MySQL', 'SQLServer', 'Oracle' and 'Generic'.");
+}
+
+internal  CacheDatabase CreateTempDatabase() {
+    string path = GetSetting(""); 
+    try {
+        if (path == null || path.Length <= 0) {
+            path = ":memory:";
+        }
+        TempDatabase = new CacheDatabase(ws.K,"data source=file:" + path);
+        TempDatabase.t(this.BuildCacheOptions());
+        TempDatabase.Em();
+    } catch (Exception ex){
+        String error = "Temp database creation failed. Error: " + StringHelper.NC(ex);
+        this.WriteLog(error,3);
+        throw new Exception(error);
+    }
+    this.WriteLog("Temp database created successfully.",3);
+    return TempDatabase;
+}
+
+private void CreateIdentityTracker() {
+    IdentityTracker = new IdentityTracker(RSBUtils.GetAsBool(this.GetSetting(AllowCustomFunctionsKey)));
+    IdentityTracker.E("SCOPE_IDENTITY",new ED(this));
+}
+
+public void ReleaseConnection() {
+    try{
+        this.ResetState();
+    }
+    finally{
+        Eu.u().N(ConnectionKey);
+        isOpen = false;
+    }
+}
+
+public void Close() {
+    try{
+        this.Disconnect();
+        this.ReleaseConnection();
+    }
+    catch(Exception ex) {
+        this.WriteLog("Connection failed to close.",3);
+        throw ex;
+    }
+    this.WriteLog("Connection closed successfully.",3);       
+}
+
+protected internal virtual void ResetState() {
+    this.ReleaseResources();
+    if (ps != null) {
+        this.ps.EA();
+    }
+    settings = new KeyedStore<string,string>();
+}
+
+protected internal void ReleaseResources() {
+    if (statusListener != null) {
+        statusListener.R();
+    }
+    if (MetadataStore != null) {
+        MetadataStore.EA();    
+    }
+    if (CacheStore != null) {
+        CacheStore.Et();
+    }
+    if (TempDatabase != null) {
+        try {
+            TempDatabase.EA();
+        } catch (Exception ex) {
+            String error = "Temp database failed to close. Error: " + StringHelper.NC(ex);
+            this.WriteLog(error,3);
+            throw new Exception(error);
+        }
+        this.WriteLog("Temp database closed successfully.",3);
+    }
+    if (engineConnection != null) {
+        engineConnection.Dispose();
+    }
+    engineConnection = null;
+    CacheWriter = null;
+}
+
+public void SetStatusListener(DataResult listener) {
+    statusListener = listener;
+}
+
+public AttributeList<RSBItem> GetCachedItemsFor(string key) {
+    if (!StringHelper.EL(CachedKey) && key != null && !key.Equals("") && !StringUtil.EA(key,CachedKey)) {
+        return new AttributeList<RSBItem>();
+    }
+    return  cachedItems;
+}
+
+public AttributeList<RSBItem> GetCachedItems() {
+    return cachedItems;
+}
+
+public void SetCachedItems(string key,AttributeList<RSBItem> items) {
+    CachedKey = key;
+    cachedItems = items;
+}
+
+public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
+    AttributeList<RSBItem> items = new AttributeList<RSBItem>();
+    if (result.ni == null) {
+        return items;
+    }
+    pendingQuery = result.ni;
+    ResultCache = pendingQuery.td;
+    InfoBuilder message = new InfoBuilder();
+    message.Ef("Executed query [" + ResultCache.u().v() + "]. NextToken: [" + pendingQuery.E + "]. ");
+    long start = ClockUtil.Eq();
+    LineItemGroupList rows = null;
+    try {
+        rows = this.ExecuteCommand(pendingQuery.K,pendingQuery.tc,0,D.rij);
+        if (rows.Eq() > 0) {
+            RSBItem last = (RSBItem)rows.Em(rows.Eq() - 1);
+            this.SetPendingQuery(last,pendingQuery.tc,pendingQuery.K,pendingQuery.td);
+        }
+        else {
+            this.ClearPendingQuery();
+        }
+        result.ni = pendingQuery;
+    }
+    catch (Exception ex) {
+        message.Ef("Error: " + StringHelper.NC(ex));
+        this.WriteLog(message.Ez(),1);
+        throw ex;
+    }
+    long end = ClockUtil.Eq();
+    message.Ef("Success: (" + (end-start) + " ms)");
+    this.WriteLog(message.Ez(),1);
+    return ItemFactory.E(rows);    
+}
+
+internal  DataResult CreateQueryListener(SqlCommand command, AttributeList<ColumnInfo> columns) {
+    DataResult result = catalog.i(command,columns);
+    return result;
+}
+
+internal void EnsureDesignTimeCache() {
+    Assembly assembly = Assembly.GetExecutingAssembly();
+    string product = null;
+    object [] attributes = assembly.GetCustomAttributes(typeof(AssemblyProductAttribute),false);
+    if (attributes.Length > 0) {
+        AssemblyProductAttribute productAttribute = attributes[0] as AssemblyProductAttribute;
+        if (productAttribute != null) {
+            product = productAttribute.Product;
+        }
+    }
+    if (product == null) {
+        product = assembly.GetName().Name;
+    }
+
+    String folder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData),"MelmeTro\\" + product);
+    DirectoryInfo directory = new DirectoryInfo(folder);
+    if (!directory.Exists) {
+        try{
+            directory.Create();
+        }
+        catch (Exception ex) {
+            throw new Exception("Unable to create the metadata which makes the design-time experience better. Detail: " + ex.Message);
+        }
+    }
+    string cachePath = Path.Combine(folder,"cache.db");
+    FileInfo cacheFile = new FileInfo(cachePath);
+    
+    if (cacheFile.Exists && (DateTime.Now.Subtract(cacheFile.LastAccessTime).TotalMinutes > 30.0)) {
+        if (DesignTimeStore != null) {
+            DesignTimeStore.EA();
+            DesignTimeStore = null;
+        } 
+        try {
+            cacheFile.Delete();
+        }
+        catch (Exception ex){
+            throw new Exception("Unable to create the metadata which makes the design-time experience better. Detail: " + ex.Message);
+        }
+    }    
+    if (DesignTimeStore == null){
+        DesignTimeStore = new CacheDatabase(wh.ahh.Eu(),"data source=file:" + cachePath);
+    }
+    cacheFile = new FileInfo(cachePath);
+    if (cacheFile.Exists) {
+        cacheFile.LastAccessTime = DateTime.Now;
+    }
+}
+
+internal  void RefreshDesignTimeCache() {
+    if (DesignTimeStore != null && !DesignTimeStore.EC() ) {
+        DesignTimeStore.Eb();
+        AttributeList<string> names = new AttributeList<string>();
+        AttributeList<RSBItem> items = this.GetTableItems(null);
+        using (ts<RSBItem> e = items.EL()) {
+            for(;e.MoveNext();) {
+                RSBItem item = e.get_Current();
+                names.Add(CacheKeyUtil.O(item));
+            }
+        }
+        using (ts<string> e = names.EL()) {
+            for(;e.MoveNext();) {
+                string name = e.get_Current();
+                AttributeList<RSBItem> columns = this.GetSchemaItems(name);
+                DesignTimeStore.h(name,false,columns);
+            }
+        }
+        names = new AttributeList<string>();
+        items = this.GetProcedureItems(null);
+        using (ts<RSBItem> e = items.EL()) {
+            for(;e.MoveNext();) {
+                RSBItem item = e.get_Current();
+                names.Add(CacheKeyUtil.O(item));
+            }
+        }
+        using (ts<string> e = names.EL()) {
+            for(;e.MoveNext();) {
+                string name = e.get_Current();
+                AttributeList<RSBItem> columns = this.GetSchemaItems(name);
+                DesignTimeStore.h(name,true,columns);
+            }
+        }
+
+        AttributeList<RSBItem> tables = this.GetTableMetadata();
+        using (ts<RSBItem> e = tables.EL()) {
+            for(;e.MoveNext();) {
+                RSBItem table = e.get_Current();
+                string name = table.GetAttr(CacheKeyUtil.Ny);
+                AttributeList<RSBItem> inputs = this.GetTableInputItems(name);
+                DesignTimeStore.b(name,inputs);
+            }
+        }
+    }
+}
+
+public void SetStreaming(bool value) {
+    this.streaming = value;
+}
+
+public bool IsStreaming() {
+    return this.streaming;
+}
+
+public AttributeList<RSBItem> GetTablesMatching(string pattern) {
+    AttributeList<RSBItem> result = new AttributeList<RSBItem>();
+    AttributeList<RSBItem> tables = this.GetCachedTableItems(b.aeo);
+    for (int index = 0; index < tables.NK(); index++) {
+        string name = tables.Ef(index).GetAttr(CacheKeyUtil.Ny);
+        if (!StringHelper.EL(pattern) && !StringUtil.EA(pattern,name)) {
+            continue;
+        }
+        RSBItem item = CacheKeyUtil.E(name);
+        result.Add(item);
+    }
+    return result;
+}
+
+public AttributeList<RSBItem> GetTableInputItems(string table) {
+    AttributeList<RSBItem> result = new AttributeList<RSBItem>();
+    AttributeList<RSBItem> items = null;
+    items = this.GetTableItemsForName(table);
+    int ordinal = 0;
+    for (int index = 0; index < items.NK(); index++) {
+        RSBItem item = items.Ef(index);
+        string type = item.GetAttr("info:type").ToUpper();
+        if (!type.Equals("INPUT")) {
+            continue;
+        }
+        string name = item.GetAttr("info:name");
+        if (name.Contains("*")) {
+            continue;
+        }
+        string xsType = item.GetAttr("xs:type");
+        if (name != null) {
+            RSBItem column = ItemFactory.m();
+            column.SetAttr(CacheKeyUtil.iN,"[" + table + "][@" + name + "]");
+            column.SetAttr(CacheKeyUtil.ii,table);
+            column.SetAttr(CacheKeyUtil.iw,"@" + name);
+            column.SetAttr(CacheKeyUtil.@if,(xsType == null || xsType.Equals("")) ? "string" : xsType);
+            column.SetAttr(CacheKeyUtil.ED,(xsType == null || xsType.Equals("")) ? "string" : xsType);
+            column.SetAttr(CacheKeyUtil.iu,item.GetAttr("info:description"));
+            column.SetAttr(CacheKeyUtil.ih,CacheKeyUtil.iy);
+            column.SetAttr(CacheKeyUtil.iR,"" + (ordinal++));
+            column.SetAttr(CacheKeyUtil.im,""+CacheKeyUtil.EP(column));
+            
+            result.Add(column);
+        }
+    }
+    return result;
+}
+
+public AttributeList<RSBItem> GetTableItemsForName(string table) {
+    AttributeList<RSBItem> tables = this.GetCachedTableItems(b.aeo);
+    AttributeList<string> names = new AttributeList<string>();
+    for (int i = 0; i < tables.NK(); i++) {
+        names.Add(tables.Ef(i).GetAttr(CacheKeyUtil.Ny).ToUpper());
+    } 
+    if (names.Contains(table.ToUpper())) {
+        return this.LoadSchemaItems(table,false);
+    }
+    else {
+        return this.LoadSchemaItemsFromScript(table);
+    }
+}
+
+public bool IsCacheEnabled() {
+    return this.ToBool(this.GetSetting(""));
+}
+
+public bool IsQueryNormalized() {
+    string value = this.GetSetting("NormalizeQuery");  
+    if (value == null || value.Length <= 0) {
+        return true; 
+    }
+    return this.ToBool(value);
+}
+
+public CultureInfo GetCultureInfo() {
+    String value = this.GetSetting(CultureKey);
+    CultureInfo cultureInfo = CultureInfo.InvariantCulture;
+    if (!string.IsNullOrEmpty(value) && !value.ToLowerInvariant().Equals("invariant")) {
+        cultureInfo = CultureInfo.GetCultureInfo(value);
+    }
+    return cultureInfo;
+}
+
+public bool IsAutoCacheEnabled() {
+    return this.ToBool(this.GetSetting("AutoCache"));
+}
+
+public bool IsOpen() {
+    return this.isOpen;
+}
+
+public void WriteLog(string message,int level) {
+    try {
+        ProviderState.K(this.ConnectionKey,message,level,this.GetLogFile(),this.GetBaseDirectory(),this.GetVerbosity());
+    }
+    catch (Exception){
+    }
+}}}

@@ -1,0 +1,1183 @@
+using System;
+using System;
+
+using MelmeTro;
+
+namespace QbXml.Transactions
+{
+    /// <summary>
+    /// Resolves QuickBooks query attributes from the criteria of a SELECT statement.
+    /// </summary>
+    class QuickBooksQueryAttributes : AttributeProviderBase
+    {
+        /// <summary>
+        /// The strings below are the attribute names callers ask for. GetQueryAttr matches them
+        /// through StringUtil.EA.
+        /// </summary>
+        private static System.String StartModifiedDateAttr = "QBStartModifiedDate";
+        private static System.String EndModifiedDateAttr = "QBEndModifiedDate";
+        private static System.String StartTxnDateAttr = "QBStartTxnDate";
+        private static System.String EndTxnDateAttr = "QBEndTxnDate";
+        private static System.String NameMatchTypeAttr = "QBNameMatchType";
+        private static System.String NameAttr = "QBName";
+        private static System.String EntityAttr = "QBEntity";
+        private static System.String ItemAttr = "QBItem";
+        private static System.String AccountAttr = "QBAccount";
+        private static System.String ClassAttr = "QBClass";
+        private static System.String ReferenceNumberMatchTypeAttr = "QBReferenceNumberMatchType";
+        private static System.String ReferenceNumberAttr = "QBReferenceNumber";
+        private static System.String MaxBalanceAttr = "QBMaxBalance";
+        private static System.String MinBalanceAttr = "QBMinBalance";
+        private static System.String AccountMatchTypeAttr = "QBAccountMatchType";
+        private static System.String EntityMatchTypeAttr = "QBEntityMatchType";
+        /// <summary>
+        /// The match-type constants for entity, item and class all hold the same string. In
+        /// GetQueryAttr the entity branch is tested first.
+        /// </summary>
+        private static System.String ItemMatchTypeAttr = "QBEntityMatchType";
+        private static System.String ClassMatchTypeAttr = "QBEntityMatchType";
+        private static System.String ValidateQueryAttr = "QBValidateQuery";
+
+        /// <summary>
+        /// Extends the base list with every attribute this provider can answer. A new constant
+        /// needs adding both here and to the dispatch in GetQueryAttr.
+        /// </summary>
+        public override AttributeList<System.String> ListAttrs()
+        {
+            AttributeList<System.String> theList = base.ListAttrs();
+            theList.Add(StartModifiedDateAttr);
+            theList.Add(EndModifiedDateAttr);
+            theList.Add(StartTxnDateAttr);
+            theList.Add(EndTxnDateAttr);
+            theList.Add(NameMatchTypeAttr);
+            theList.Add(NameAttr);
+            theList.Add(EntityAttr);
+            theList.Add(ItemAttr);
+            theList.Add(AccountAttr);
+            theList.Add(ClassAttr);
+            theList.Add(ReferenceNumberMatchTypeAttr);
+            theList.Add(ReferenceNumberAttr);
+            theList.Add(MaxBalanceAttr);
+            theList.Add(MinBalanceAttr);
+            theList.Add(AccountMatchTypeAttr);
+            theList.Add(EntityMatchTypeAttr);
+            theList.Add(ItemMatchTypeAttr);
+            theList.Add(ClassMatchTypeAttr);
+            theList.Add(ValidateQueryAttr);
+            return theList;
+        }
+
+        /// <summary>
+        /// A non-empty value computed from the query criteria takes precedence. A null or empty
+        /// result falls back to the base provider, so an unmatched attribute still gets the
+        /// inherited value.
+        /// </summary>
+        public override System.String GetAttr(System.String attrName, QueryContext context)
+        {
+            System.String value = this.GetQueryAttr(attrName, context);
+            System.String retVal;
+            if (!(value != null && value.Length > 0))
+            {
+                value = base.GetAttr(attrName, context);
+            }
+            retVal = value;
+            return retVal;
+        }
+
+        /// <summary>
+        /// Returns the filter string for one attribute name, or an empty string when the criteria
+        /// supply nothing. Each branch uses a new builder, because the Append methods stop as soon
+        /// as the builder holds text.
+        /// </summary>
+        private System.String GetQueryAttr(System.String attrName, QueryContext context)
+        {
+            System.String result = "";
+            // The table name is read first. Any failure while reading it is rethrown as a
+            // MIRORELException with code "500", so callers see a single exception type.
+            try
+            {
+                result = context.N(true).GetAttr("tablename");
+            }
+            catch (System.Exception ex)
+            {
+                throw new MelmeTro.MIRORELException("500", StringHelper.NC(ex));
+            }
+            System.String retVal;
+            if (StringUtil.EA(attrName, QuickBooksQueryAttributes.StartModifiedDateAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                // Tables named Templates get no modified-date or name filters. For those
+                // attributes this method returns empty, which sends GetAttr to the base value.
+                if (!result.Equals("Templates"))
+                {
+                    // Criteria are read from K.b() when present. For modified dates only, K.x() is
+                    // tried as a second source when K.b() has no afr.
+                    if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                    {
+                        AppendStartModifiedDate(context.K.b().afr, builder, context.ov);
+                    }
+                    else if (context.K != null && context.K.x() != null && context.K.x().afr != null)
+                    {
+                        AppendStartModifiedDate(context.K.x().afr, builder, context.ov);
+                    }
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EndModifiedDateAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                if (!result.Equals("Templates"))
+                {
+                    if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                    {
+                        AppendEndModifiedDate(context.K.b().afr, builder, context.ov);
+                    }
+                    else if (context.K != null && context.K.x() != null && context.K.x().afr != null)
+                    {
+                        AppendEndModifiedDate(context.K.x().afr, builder, context.ov);
+                    }
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.StartTxnDateAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                // The transaction-date, balance, reference, entity, item, account and class
+                // attributes read only K.b(). They apply to Templates as well.
+                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                {
+                    AppendStartTxnDate(context.K.b().afr, builder, context.ov);
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EndTxnDateAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                {
+                    AppendEndTxnDate(context.K.b().afr, builder, context.ov);
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.NameMatchTypeAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                if (!result.Equals("Templates"))
+                {
+                    if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                    {
+                        AppendNameMatchType(context.K.b().afr, builder, context.ov);
+                    }
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ReferenceNumberMatchTypeAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                {
+                    AppendReferenceNumberMatchType(context.K.b().afr, builder, context.ov);
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.MaxBalanceAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                {
+                    AppendMaxBalance(context.K.b().afr, builder, context.ov);
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.MinBalanceAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                {
+                    AppendMinBalance(context.K.b().afr, builder, context.ov);
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.NameAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                if (!result.Equals("Templates"))
+                {
+                    if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                    {
+                        AppendName(context.K.b().afr, builder, context.ov);
+                    }
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EntityAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                {
+                    AppendEntity(context.K.b().afr, builder, context.ov);
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ItemAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                {
+                    AppendItem(context.K.b().afr, builder, context.ov);
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.AccountAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                {
+                    AppendAccount(context.K.b().afr, builder, context.ov);
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ClassAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                {
+                    AppendClass(context.K.b().afr, builder, context.ov);
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ReferenceNumberAttr))
+            {
+                System.Text.StringBuilder builder2 = new System.Text.StringBuilder();
+                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                {
+                    AppendReferenceNumber(context.K.b().afr, builder2, context.ov);
+                }
+                retVal = builder2.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.AccountMatchTypeAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                {
+                    AppendAccountMatchType(context.K.b().afr, builder, context.ov);
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EntityMatchTypeAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                {
+                    AppendEntityMatchType(context.K.b().afr, builder, context.ov);
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ItemMatchTypeAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                {
+                    AppendItemMatchType(context.K.b().afr, builder, context.ov);
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ClassMatchTypeAttr))
+            {
+                System.Text.StringBuilder builder = new System.Text.StringBuilder();
+                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                {
+                    AppendClassMatchType(context.K.b().afr, builder, context.ov);
+                }
+                retVal = builder.ToString();
+            }
+            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ValidateQueryAttr))
+            {
+                // Validation runs only for this attribute and always yields an empty string. A
+                // rejected column therefore surfaces as an exception from GetAttr.
+                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                {
+                    ValidateCriteria(context.K.b().afr, context.ov);
+                }
+                retVal = "";
+            }
+            else
+            {
+                retVal = "";
+            }
+            return retVal;
+        }
+
+        /// <summary>
+        /// Takes the lower bound of the modified-date filter from the first timemodified comparison
+        /// using &gt; or &gt;=. A strict &gt; is passed on like &gt;=. Once the builder holds text,
+        /// further calls do nothing, so only the first match in agk-then-E order counts, and a
+        /// later one cannot overwrite it.
+        /// </summary>
+        private static void AppendStartModifiedDate(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                // Compound nodes are not evaluated as a whole. Each side is searched, agk before
+                // E, and the operator joining them is not inspected.
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendStartModifiedDate(compound.agk, builder, parameters);
+                    AppendStartModifiedDate(compound.E, builder, parameters);
+                }
+                else
+                {
+                    // Any node that is not a CompoundCriterion is cast directly to
+                    // ComparisonCriterion, so another ICriterion type would throw
+                    // InvalidCastException.
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "timemodified"))
+                    {
+                        if (comparison.ago.Equals(">") || comparison.ago.Equals(">="))
+                        {
+                            QueryValue value = comparison.agp;
+                            // When the value passes J() and a parameter list exists, the value is
+                            // looked up by its agy text. If the entry is found and its abz is set,
+                            // that value replaces the literal, concatenated to a string. If the
+                            // lookup misses, the agy text itself is appended.
+                            if (comparison.agp.J() && parameters != null)
+                            {
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                if (parameter != null && parameter.abz != null)
+                                {
+                                    ValueKind kind = ValueKind.String;
+                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                }
+                            }
+                            builder.Append(value.agy);
+                        }
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Upper bound of the modified-date filter, from the first timemodified comparison using
+        /// &lt; or &lt;=. Here the builder-empty check guards only the compound branch, not the
+        /// leaf append.
+        /// </summary>
+        private static void AppendEndModifiedDate(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (criterion is CompoundCriterion)
+            {
+                if (builder.Length == 0)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendEndModifiedDate(compound.agk, builder, parameters);
+                    AppendEndModifiedDate(compound.E, builder, parameters);
+                }
+            }
+            else
+            {
+                ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                if (ColumnNameComparer.Ey(comparison.agn.agy, "timemodified"))
+                {
+                    if (comparison.ago.Equals("<") || comparison.ago.Equals("<="))
+                    {
+                        QueryValue value = comparison.agp;
+                        if (comparison.agp.J() && parameters != null)
+                        {
+                            ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                            if (parameter != null && parameter.abz != null)
+                            {
+                                ValueKind kind = ValueKind.String;
+                                value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                            }
+                        }
+                        builder.Append(value.agy);
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Lower bound of the transaction-date filter. Either a date or a txndate column qualifies,
+        /// with &gt; or &gt;=. The first match in agk-then-E order is used.
+        /// </summary>
+        private static void AppendStartTxnDate(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendStartTxnDate(compound.agk, builder, parameters);
+                    AppendStartTxnDate(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "date") || ColumnNameComparer.Ey(comparison.agn.agy, "txndate"))
+                    {
+                        if (comparison.ago.Equals(">") || comparison.ago.Equals(">="))
+                        {
+                            QueryValue value = comparison.agp;
+                            if (comparison.agp.J() && parameters != null)
+                            {
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                if (parameter != null && parameter.abz != null)
+                                {
+                                    ValueKind kind = ValueKind.String;
+                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                }
+                            }
+                            builder.Append(value.agy);
+                        }
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Upper bound of the transaction-date filter, from a date or txndate column with &lt; or
+        /// &lt;=. The first match is used.
+        /// </summary>
+        private static void AppendEndTxnDate(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendEndTxnDate(compound.agk, builder, parameters);
+                    AppendEndTxnDate(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "date") || ColumnNameComparer.Ey(comparison.agn.agy, "txndate"))
+                    {
+                        if (comparison.ago.Equals("<") || comparison.ago.Equals("<="))
+                        {
+                            QueryValue value = comparison.agp;
+                            if (comparison.agp.J() && parameters != null)
+                            {
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                if (parameter != null && parameter.abz != null)
+                                {
+                                    ValueKind kind = ValueKind.String;
+                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                }
+                            }
+                            builder.Append(value.agy);
+                        }
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Sets the match type for the Name filter from the first name, fullname or parentname
+        /// comparison. parentname always yields STARTSWITH, whatever the operator or wildcards. For
+        /// the others, "=" yields EXACT, and for LIKE the position of % decides. For example,
+        /// '%abc%' gives CONTAINS, '%abc' gives ENDSWITH, 'abc%' gives STARTSWITH, and 'abc' gives
+        /// EXACT.
+        /// </summary>
+        private static void AppendNameMatchType(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendNameMatchType(compound.agk, builder, parameters);
+                    AppendNameMatchType(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "name") || ColumnNameComparer.Ey(comparison.agn.agy, "fullname") || ColumnNameComparer.Ey(comparison.agn.agy, "parentname"))
+                    {
+                        // Any operator other than = or LIKE on these three columns throws, so this
+                        // method also validates the Name filter. AppendName, by contrast, skips
+                        // such comparisons without throwing.
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        {
+                            QueryValue value = comparison.agp;
+                            if (comparison.agp.J() && parameters != null)
+                            {
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                if (parameter != null && parameter.abz != null)
+                                {
+                                    ValueKind kind = ValueKind.String;
+                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                }
+                            }
+                            String result = value.agy;
+                            // The parentname check comes first so it wins over "=". This keeps it
+                            // consistent with AppendName, which appends a trailing ":" to
+                            // parentname values.
+                            if (ColumnNameComparer.Ey(comparison.agn.agy, "parentname"))
+                            {
+                                builder.Append("STARTSWITH");
+                            }
+                            else if (comparison.ago.Equals("="))
+                            {
+                                builder.Append("EXACT");
+                            }
+                            else if (result.StartsWith("%") && result.EndsWith("%"))
+                            {
+                                builder.Append("CONTAINS");
+                            }
+                            else if (result.StartsWith("%"))
+                            {
+                                builder.Append("ENDSWITH");
+                            }
+                            else if (result.EndsWith("%"))
+                            {
+                                builder.Append("STARTSWITH");
+                            }
+                            else
+                            {
+                                builder.Append("EXACT");
+                            }
+                        }
+                        else
+                        {
+                            throw new MelmeTro.MIRORELException("QBQueryValidation", comparison.ago + " is not supported for the Name column. Only = and LIKE may be used.");
+                        }
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Match type for the reference-number filter, from referencenumber or refnumber. It
+        /// follows the same %-position rules as the name match type, except that no column forces
+        /// STARTSWITH.
+        /// </summary>
+        private static void AppendReferenceNumberMatchType(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendReferenceNumberMatchType(compound.agk, builder, parameters);
+                    AppendReferenceNumberMatchType(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "referencenumber") || ColumnNameComparer.Ey(comparison.agn.agy, "refnumber"))
+                    {
+                        // Operators other than = and LIKE on the reference-number columns throw
+                        // here.
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        {
+                            QueryValue value = comparison.agp;
+                            if (comparison.agp.J() && parameters != null)
+                            {
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                if (parameter != null && parameter.abz != null)
+                                {
+                                    ValueKind kind = ValueKind.String;
+                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                }
+                            }
+                            String result = value.agy;
+                            if (comparison.ago.Equals("="))
+                            {
+                                builder.Append("EXACT");
+                            }
+                            else if (result.StartsWith("%") && result.EndsWith("%"))
+                            {
+                                builder.Append("CONTAINS");
+                            }
+                            else if (result.StartsWith("%"))
+                            {
+                                builder.Append("ENDSWITH");
+                            }
+                            else if (result.EndsWith("%"))
+                            {
+                                builder.Append("STARTSWITH");
+                            }
+                            else
+                            {
+                                builder.Append("EXACT");
+                            }
+                        }
+                        else
+                        {
+                            throw new MelmeTro.MIRORELException("QBQueryValidation", comparison.ago + " is not supported for the ReferenceNumber column. Only = and LIKE may be used.");
+                        }
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Minimum-balance filter, from the first balance comparison using &gt; or &gt;=. The value
+        /// is appended as text, with no numeric parsing here.
+        /// </summary>
+        private static void AppendMinBalance(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendMinBalance(compound.agk, builder, parameters);
+                    AppendMinBalance(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "balance"))
+                    {
+                        if (comparison.ago.Equals(">") || comparison.ago.Equals(">="))
+                        {
+                            QueryValue value = comparison.agp;
+                            if (comparison.agp.J() && parameters != null)
+                            {
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                if (parameter != null && parameter.abz != null)
+                                {
+                                    ValueKind kind = ValueKind.String;
+                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                }
+                            }
+                            builder.Append(value.agy);
+                        }
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Maximum-balance filter, from the first balance comparison using &lt; or &lt;=. Together
+        /// with AppendMinBalance, the clause balance &gt;= 10 AND balance &lt;= 50 gives a minimum
+        /// of 10 and a maximum of 50.
+        /// </summary>
+        private static void AppendMaxBalance(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendMaxBalance(compound.agk, builder, parameters);
+                    AppendMaxBalance(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "balance"))
+                    {
+                        if (comparison.ago.Equals("<") || comparison.ago.Equals("<="))
+                        {
+                            QueryValue value = comparison.agp;
+                            if (comparison.agp.J() && parameters != null)
+                            {
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                if (parameter != null && parameter.abz != null)
+                                {
+                                    ValueKind kind = ValueKind.String;
+                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                }
+                            }
+                            builder.Append(value.agy);
+                        }
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Supplies the Name filter value for the same columns and operators as
+        /// AppendNameMatchType, with one leading and one trailing % removed. For example, '%abc%'
+        /// becomes 'abc'. For parentname, a ":" is appended unless already present, so 'Acme%'
+        /// becomes 'Acme:'.
+        /// </summary>
+        private static void AppendName(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendName(compound.agk, builder, parameters);
+                    AppendName(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "name") || ColumnNameComparer.Ey(comparison.agn.agy, "fullname") || ColumnNameComparer.Ey(comparison.agn.agy, "parentname"))
+                    {
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        {
+                            QueryValue value = comparison.agp;
+                            if (comparison.agp.J() && parameters != null)
+                            {
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                if (parameter != null && parameter.abz != null)
+                                {
+                                    ValueKind kind = ValueKind.String;
+                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                }
+                            }
+                            String result = value.agy;
+                            // The trailing % is cut before the leading one. A value of just "%"
+                            // therefore becomes empty after the first step, and the second check
+                            // then sees no %.
+                            if (result.EndsWith("%"))
+                            {
+                                // StringUtil.h is called here with bounds 0 and Length - 1,
+                                // dropping the last character. The call below uses 1 and Length,
+                                // dropping the first.
+                                result = StringUtil.h(result, 0, result.Length - 1);
+                            }
+                            if (result.StartsWith("%"))
+                            {
+                                result = StringUtil.h(result, 1, result.Length);
+                            }
+                            // The ":" is added after the % trimming, so 'Acme%' ends as 'Acme:'
+                            // rather than 'Acme%:'.
+                            if (ColumnNameComparer.Ey(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
+                            {
+                                result += ":";
+                            }
+                            builder.Append(result);
+                        }
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Reference-number filter value: the first referencenumber or refnumber comparison using =
+        /// or LIKE, with one % trimmed from each end.
+        /// </summary>
+        private static void AppendReferenceNumber(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendReferenceNumber(compound.agk, builder, parameters);
+                    AppendReferenceNumber(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "referencenumber") || ColumnNameComparer.Ey(comparison.agn.agy, "refnumber"))
+                    {
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        {
+                            QueryValue value = comparison.agp;
+                            if (comparison.agp.J() && parameters != null)
+                            {
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                if (parameter != null && parameter.abz != null)
+                                {
+                                    ValueKind kind = ValueKind.String;
+                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                }
+                            }
+                            String result = value.agy;
+                            if (result.EndsWith("%"))
+                            {
+                                result = StringUtil.h(result, 0, result.Length - 1);
+                            }
+                            if (result.StartsWith("%"))
+                            {
+                                result = StringUtil.h(result, 1, result.Length);
+                            }
+                            builder.Append(result);
+                        }
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Entity filter value, from entity or entityid with = or LIKE, with end % trimmed. The
+        /// parentname test below never matches, because only entity columns reach it.
+        /// </summary>
+        private static void AppendEntity(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendEntity(compound.agk, builder, parameters);
+                    AppendEntity(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "entity") || ColumnNameComparer.Ey(comparison.agn.agy, "entityid"))
+                    {
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        {
+                            QueryValue value = comparison.agp;
+                            if (comparison.agp.J() && parameters != null)
+                            {
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                if (parameter != null && parameter.abz != null)
+                                {
+                                    ValueKind kind = ValueKind.String;
+                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                }
+                            }
+                            String result = value.agy;
+                            if (result.EndsWith("%"))
+                            {
+                                result = StringUtil.h(result, 0, result.Length - 1);
+                            }
+                            if (result.StartsWith("%"))
+                            {
+                                result = StringUtil.h(result, 1, result.Length);
+                            }
+                            if (ColumnNameComparer.Ey(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
+                            {
+                                result += ":";
+                            }
+                            builder.Append(result);
+                        }
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Item filter value, from itemname or itemid with = or LIKE, with end % trimmed the same
+        /// way as for entities.
+        /// </summary>
+        private static void AppendItem(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendItem(compound.agk, builder, parameters);
+                    AppendItem(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "itemname") || ColumnNameComparer.Ey(comparison.agn.agy, "itemid"))
+                    {
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        {
+                            QueryValue value = comparison.agp;
+                            if (comparison.agp.J() && parameters != null)
+                            {
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                if (parameter != null && parameter.abz != null)
+                                {
+                                    ValueKind kind = ValueKind.String;
+                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                }
+                            }
+                            String result = value.agy;
+                            if (result.EndsWith("%"))
+                            {
+                                result = StringUtil.h(result, 0, result.Length - 1);
+                            }
+                            if (result.StartsWith("%"))
+                            {
+                                result = StringUtil.h(result, 1, result.Length);
+                            }
+                            if (ColumnNameComparer.Ey(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
+                            {
+                                result += ":";
+                            }
+                            builder.Append(result);
+                        }
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Account filter value, from accountname or accountid with = or LIKE, with end % trimmed.
+        /// </summary>
+        private static void AppendAccount(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendAccount(compound.agk, builder, parameters);
+                    AppendAccount(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "accountname") || ColumnNameComparer.Ey(comparison.agn.agy, "accountid"))
+                    {
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        {
+                            QueryValue value = comparison.agp;
+                            if (comparison.agp.J() && parameters != null)
+                            {
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                if (parameter != null && parameter.abz != null)
+                                {
+                                    ValueKind kind = ValueKind.String;
+                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                }
+                            }
+                            String result = value.agy;
+                            if (result.EndsWith("%"))
+                            {
+                                result = StringUtil.h(result, 0, result.Length - 1);
+                            }
+                            if (result.StartsWith("%"))
+                            {
+                                result = StringUtil.h(result, 1, result.Length);
+                            }
+                            if (ColumnNameComparer.Ey(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
+                            {
+                                result += ":";
+                            }
+                            builder.Append(result);
+                        }
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Class filter value, from classname or classid with = or LIKE, with end % trimmed.
+        /// </summary>
+        private static void AppendClass(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendClass(compound.agk, builder, parameters);
+                    AppendClass(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "classname") || ColumnNameComparer.Ey(comparison.agn.agy, "classid"))
+                    {
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        {
+                            QueryValue value = comparison.agp;
+                            if (comparison.agp.J() && parameters != null)
+                            {
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                if (parameter != null && parameter.abz != null)
+                                {
+                                    ValueKind kind = ValueKind.String;
+                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                }
+                            }
+                            String result = value.agy;
+                            if (result.EndsWith("%"))
+                            {
+                                result = StringUtil.h(result, 0, result.Length - 1);
+                            }
+                            if (result.StartsWith("%"))
+                            {
+                                result = StringUtil.h(result, 1, result.Length);
+                            }
+                            if (ColumnNameComparer.Ey(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
+                            {
+                                result += ":";
+                            }
+                            builder.Append(result);
+                        }
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Entity match type, which pairs with AppendEntity. For entity, = gives Name and LIKE
+        /// gives NameWithChildren. For entityid, = gives ID and LIKE gives IDWithChildren. Other
+        /// operators append nothing, so the attribute stays empty and no exception is thrown.
+        /// </summary>
+        private static void AppendEntityMatchType(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendEntityMatchType(compound.agk, builder, parameters);
+                    AppendEntityMatchType(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    // LIKE selects a WithChildren form whether or not the value holds any %. The %
+                    // trimming is done separately, in AppendEntity.
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "entity") && comparison.ago.Equals("="))
+                    {
+                        builder.Append("Name");
+                    }
+                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "entity") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    {
+                        builder.Append("NameWithChildren");
+                    }
+                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "entityid") && comparison.ago.Equals("="))
+                    {
+                        builder.Append("ID");
+                    }
+                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "entityid") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    {
+                        builder.Append("IDWithChildren");
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Account match type, using the same mapping as for entities but keyed on accountname and
+        /// accountid.
+        /// </summary>
+        private static void AppendAccountMatchType(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendAccountMatchType(compound.agk, builder, parameters);
+                    AppendAccountMatchType(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "accountname") && comparison.ago.Equals("="))
+                    {
+                        builder.Append("Name");
+                    }
+                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "accountname") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    {
+                        builder.Append("NameWithChildren");
+                    }
+                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "accountid") && comparison.ago.Equals("="))
+                    {
+                        builder.Append("ID");
+                    }
+                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "accountid") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    {
+                        builder.Append("IDWithChildren");
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Item match type, using the same mapping, keyed on itemname and itemid.
+        /// </summary>
+        private static void AppendItemMatchType(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendItemMatchType(compound.agk, builder, parameters);
+                    AppendItemMatchType(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "itemname") && comparison.ago.Equals("="))
+                    {
+                        builder.Append("Name");
+                    }
+                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "itemname") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    {
+                        builder.Append("NameWithChildren");
+                    }
+                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "itemid") && comparison.ago.Equals("="))
+                    {
+                        builder.Append("ID");
+                    }
+                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "itemid") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    {
+                        builder.Append("IDWithChildren");
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Class match type, using the same mapping, keyed on classname and classid.
+        /// </summary>
+        private static void AppendClassMatchType(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
+        {
+            if (builder.Length == 0)
+            {
+                if (criterion is CompoundCriterion)
+                {
+                    CompoundCriterion compound = (CompoundCriterion)criterion;
+                    AppendClassMatchType(compound.agk, builder, parameters);
+                    AppendClassMatchType(compound.E, builder, parameters);
+                }
+                else
+                {
+                    ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                    if (ColumnNameComparer.Ey(comparison.agn.agy, "classname") && comparison.ago.Equals("="))
+                    {
+                        builder.Append("Name");
+                    }
+                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "classname") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    {
+                        builder.Append("NameWithChildren");
+                    }
+                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "classid") && comparison.ago.Equals("="))
+                    {
+                        builder.Append("ID");
+                    }
+                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "classid") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    {
+                        builder.Append("IDWithChildren");
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Walks every comparison in the criteria and throws if a column is not on the fixed list
+        /// below. It returns nothing and appends nothing, so the QBValidateQuery attribute's only
+        /// effect is the exception. Compound nodes are walked through both agk and E with no early
+        /// stop, so every leaf is checked.
+        /// </summary>
+        private static void ValidateCriteria(ICriterion criterion, AttributeList<ColumnInfo> parameters)
+        {
+            if (criterion is CompoundCriterion)
+            {
+                CompoundCriterion compound = (CompoundCriterion)criterion;
+                ValidateCriteria(compound.agk, parameters);
+                ValidateCriteria(compound.E, parameters);
+            }
+            else
+            {
+                ComparisonCriterion comparison = (ComparisonCriterion)criterion;
+                // Columns are matched through ColumnNameComparer.Ey, as in the other methods.
+                // Supporting a new filter column means adding it here as well as to the matching
+                // Append method, or the validate pass rejects it.
+                if (ColumnNameComparer.Ey(comparison.agn.agy, "account") || ColumnNameComparer.Ey(comparison.agn.agy, "accountid") || ColumnNameComparer.Ey(comparison.agn.agy, "accountname") || ColumnNameComparer.Ey(comparison.agn.agy, "accountspayable") || ColumnNameComparer.Ey(comparison.agn.agy, "accountspayableid") || ColumnNameComparer.Ey(comparison.agn.agy, "accountsreceivable") || ColumnNameComparer.Ey(comparison.agn.agy, "accountsreceivableid") || ColumnNameComparer.Ey(comparison.agn.agy, "activestatus") || ColumnNameComparer.Ey(comparison.agn.agy, "balance") || ColumnNameComparer.Ey(comparison.agn.agy, "billid") || ColumnNameComparer.Ey(comparison.agn.agy, "billpaymentid") || ColumnNameComparer.Ey(comparison.agn.agy, "buildassemblyid") || ColumnNameComparer.Ey(comparison.agn.agy, "ccchargeid") || ColumnNameComparer.Ey(comparison.agn.agy, "cccreditid") || ColumnNameComparer.Ey(comparison.agn.agy, "checkid") || ColumnNameComparer.Ey(comparison.agn.agy, "class") || ColumnNameComparer.Ey(comparison.agn.agy, "classid") || ColumnNameComparer.Ey(comparison.agn.agy, "classname") || ColumnNameComparer.Ey(comparison.agn.agy, "creditmemoid") || ColumnNameComparer.Ey(comparison.agn.agy, "customerid") || ColumnNameComparer.Ey(comparison.agn.agy, "customername") || ColumnNameComparer.Ey(comparison.agn.agy, "date") || ColumnNameComparer.Ey(comparison.agn.agy, "depositid") || ColumnNameComparer.Ey(comparison.agn.agy, "deposittoaccount") || ColumnNameComparer.Ey(comparison.agn.agy, "deposittoaccountid") || ColumnNameComparer.Ey(comparison.agn.agy, "deposittoaccountname") || ColumnNameComparer.Ey(comparison.agn.agy, "employeename") || ColumnNameComparer.Ey(comparison.agn.agy, "employeeid") || ColumnNameComparer.Ey(comparison.agn.agy, "endmodifieddate") || ColumnNameComparer.Ey(comparison.agn.agy, "endtxndate") || ColumnNameComparer.Ey(comparison.agn.agy, "entity") || ColumnNameComparer.Ey(comparison.agn.agy, "entityid") || ColumnNameComparer.Ey(comparison.agn.agy, "estimateid") || ColumnNameComparer.Ey(comparison.agn.agy, "fullname") || ColumnNameComparer.Ey(comparison.agn.agy, "id") || ColumnNameComparer.Ey(comparison.agn.agy, "includejobs") || ColumnNameComparer.Ey(comparison.agn.agy, "inventoryadjustmentid") || ColumnNameComparer.Ey(comparison.agn.agy, "invoiceid") || ColumnNameComparer.Ey(comparison.agn.agy, "isactive") || ColumnNameComparer.Ey(comparison.agn.agy, "ispaid") || ColumnNameComparer.Ey(comparison.agn.agy, "itemid") || ColumnNameComparer.Ey(comparison.agn.agy, "itemname") || ColumnNameComparer.Ey(comparison.agn.agy, "itemreceiptid") || ColumnNameComparer.Ey(comparison.agn.agy, "lineaccount") || ColumnNameComparer.Ey(comparison.agn.agy, "lineaccountid") || ColumnNameComparer.Ey(comparison.agn.agy, "lineentityname") || ColumnNameComparer.Ey(comparison.agn.agy, "lineentityid") || ColumnNameComparer.Ey(comparison.agn.agy, "journalentryid") || ColumnNameComparer.Ey(comparison.agn.agy, "maxbalance") || ColumnNameComparer.Ey(comparison.agn.agy, "minbalance") || ColumnNameComparer.Ey(comparison.agn.agy, "name") || ColumnNameComparer.Ey(comparison.agn.agy, "namematch") || ColumnNameComparer.Ey(comparison.agn.agy, "namematchtype") || ColumnNameComparer.Ey(comparison.agn.agy, "parentname") || ColumnNameComparer.Ey(comparison.agn.agy, "payee") || ColumnNameComparer.Ey(comparison.agn.agy, "payeeid") || ColumnNameComparer.Ey(comparison.agn.agy, "payeename") || ColumnNameComparer.Ey(comparison.agn.agy, "payeestatus") || ColumnNameComparer.Ey(comparison.agn.agy, "postingstatus") || ColumnNameComparer.Ey(comparison.agn.agy, "purchaseorderid") || ColumnNameComparer.Ey(comparison.agn.agy, "receivepaymentid") || ColumnNameComparer.Ey(comparison.agn.agy, "referencenumber") || ColumnNameComparer.Ey(comparison.agn.agy, "refnumber") || ColumnNameComparer.Ey(comparison.agn.agy, "salesorderid") || ColumnNameComparer.Ey(comparison.agn.agy, "salesreceiptid") || ColumnNameComparer.Ey(comparison.agn.agy, "startmodifieddate") || ColumnNameComparer.Ey(comparison.agn.agy, "starttxndate") || ColumnNameComparer.Ey(comparison.agn.agy, "timemodified") || ColumnNameComparer.Ey(comparison.agn.agy, "transferinventoryid") || ColumnNameComparer.Ey(comparison.agn.agy, "type") || ColumnNameComparer.Ey(comparison.agn.agy, "vendorcreditid") || ColumnNameComparer.Ey(comparison.agn.agy, "vendorid") || ColumnNameComparer.Ey(comparison.agn.agy, "vendorname"))
+                {
+                }
+                else
+                {
+                    // The message joins comparison.agn itself, not its agy text, so the column
+                    // appears as that object's string form.
+                    throw new MelmeTro.MIRORELException("QueryValidation", "QuickBooks only allows certain columns to be used as criteria in a SELECT statement. " + comparison.agn + " is not recognized as a valid criteria column in QuickBooks.");
+                }
+            }
+        }
+    }
+}

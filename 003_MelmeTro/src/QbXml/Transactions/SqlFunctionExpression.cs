@@ -1,0 +1,126 @@
+using System;
+
+namespace QbXml.Transactions
+{
+	public class SqlFunctionExpression
+	{
+		protected internal iv Function;
+		protected internal IdentityTracker FunctionRegistry;
+		protected internal Ev Definition;
+
+		private SqlFunctionExpression() { }
+
+		/// <summary>
+		/// Creation fails for an unknown function or a wrong argument count, so every instance has
+		/// a definition.
+		/// </summary>
+		public static SqlFunctionExpression Create(iv FUNCTION, IdentityTracker REGISTRY)
+		{
+			SqlFunctionExpression F = new SqlFunctionExpression();
+			F.FunctionRegistry = REGISTRY;
+			F.Function = FUNCTION;
+			F.Definition = REGISTRY.N(FUNCTION);
+			F.Validate();
+
+			return F;
+		}
+
+		// Challenge the function definition and the argument count
+		private void Validate()
+		{
+			Ev definition = Definition;
+			if (definition == null)
+				throw new MelmeTro.RSBException("sql:function", "Unknown function encountered. Function: '" + Function.E + "'.");
+
+			// The argument count must lie in [abq, abp]; both ends are inclusive.
+			if (Function.K.Eq() > definition.abp)
+				throw new MelmeTro.RSBException("sql:function", "Function '" + Function.E + "' accepts at most " + definition.abp + " arguments.");
+
+			if (Function.K.Eq() < definition.abq)
+				throw new MelmeTro.RSBException("sql:function", "Function '" + Function.E + "' accepts at least " + definition.abq + " arguments.");
+		}
+
+		public Ev GetDefinition()
+		{
+			Ev definition = Definition;
+			return definition;
+		}
+
+		public string ToSqlString(MelmeTro.RSBItem ITEM)
+		{
+			string z = Build(this, ITEM);
+			return z;
+		}
+
+		// Internal.. and implementation
+		private static string Build(SqlFunctionExpression EXPR, MelmeTro.RSBItem ITEM)
+		{
+			if (((EXPR == null) || (EXPR.FunctionRegistry == null)))
+				return null;
+
+			// inspect all the terms
+			iv func = EXPR.Function;
+
+			Ev definition = EXPR.Definition;
+			if (definition == null)
+				return null;
+
+			AttributeList<string> args = new AttributeList<string>();
+			for (int i = 0; i < func.K.Eq(); i++)
+			{
+				object x = func.K.Em(i);
+				if (x is iv)
+				{
+					// Nested functions are validated and built recursively with the same registry
+					// and item.
+					args.Add(Build(SqlFunctionExpression.Create((iv)x, EXPR.FunctionRegistry), ITEM));
+				}
+				else if (x is iR)
+				{
+					args.Add(ITEM.GetAttr(((iR)x).E));
+				}
+				else if (x is QueryValue)
+				{
+					// EXPR definitions drop literal values and keep only columns and nested
+					// results.
+					if (definition.K.Equals("EXPR"))
+						continue;
+
+					args.Add(((QueryValue)x).agy);
+				}
+			}
+
+			// no arguments
+			if (args.NK() == 0)
+			{
+				string[] none = null;
+				// The first array holds the first argument and the second array holds the rest,
+				// e.g. (a,b,c) gives [a] and [b,c].
+				return definition.E(ITEM, func, none, new string[] { });
+			}
+
+			// expression
+			if (definition.K.Equals("EXPR"))
+			{
+				return definition.E(ITEM, func, null, args.Eu(typeof(string)));
+			}
+
+			// single argument
+			if (args.NK() == 1)
+			{
+				return definition.E(ITEM, func, args.Eu(typeof(string)), new string[] { });
+			}
+			else
+			{
+				// first argument
+				string[] first = new string[] { args.Ef(0) };
+
+				// additional arguments
+				string[] rest = new string[args.NK() - 1];
+				ClockUtil.K(args.Eu(typeof(string)), 1, rest, 0, rest.Length);
+
+				return definition.E(ITEM, func, first, rest);
+			}
+		}
+	}
+}

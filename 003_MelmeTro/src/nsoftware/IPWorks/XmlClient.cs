@@ -1,0 +1,179 @@
+namespace nsoftware.IPWorks {
+using System;
+/// <summary>
+/// Public wrapper around an XML core; like the SSL wrapper, it swallows construction errors and
+/// forwards callbacks only when a handler exists.
+/// </summary>
+public class XmlClient : QbXml.Transactions.xv, IDisposable {
+   public XmlClient() : this(null) { }
+   private QbXml.Transactions.xx core = null;
+   private IEXMLpEvents events = null;
+public XmlClient(IEXMLpEvents handler) {
+events = handler;
+try {
+// Construction failures are swallowed, leaving core null; every later member then throws
+// NullReferenceException instead of IPWorksException.
+this.core = new QbXml.Transactions.xx(this, this);
+this.core.wR(true);
+this.core.ww(true);
+this.core.wf(true);
+this.core.wm("");
+} catch (QbXml.Transactions.QbException ) {
+}
+}
+
+/// <summary>
+/// Repeated calls are harmless because core is set to null after the first.
+/// </summary>
+public void Dispose() {
+if (core != null) {
+  core.Dispose();
+  core = null;
+}
+}
+public void SetFlag(bool value) {
+try {
+this.core.wR(value);
+} catch(QbXml.Transactions.QbException ex) {
+ throw new IPWorksException(ex);
+}
+}
+public int GetItemCount() {
+// Count and item getters carry no try/catch, so errors from the core escape unwrapped.
+int count = core.wO().Count;
+return count;
+}
+
+public string GetItemName(int index) {
+// The element cast assumes the list holds only EPf entries; anything else throws
+// InvalidCastException.
+string result = ((QbXml.Transactions.EPf) this.core.wO()[index]).Pt();
+return result;
+}
+public string GetItemValue(int index) {
+string result = ((QbXml.Transactions.EPf) this.core.wO()[index]).PO();
+return result;
+}
+public int GetAttributeCount() {
+int count = core.ws().Count;
+return count;
+}
+
+public string GetAttributeName(int index) {
+string result = ((QbXml.Transactions.EPP) this.core.ws()[index]).Pt();
+return result;
+}
+public string GetAttributeValue(int index) {
+string result = ((QbXml.Transactions.EPP) this.core.ws()[index]).PJ();
+return result;
+}
+public string GetOutput() {
+string result = core.wb();
+return result;
+}
+public string GetInput() {
+string result = core.wq();
+return result;
+}
+public void SetSource(string value) {
+try {
+this.core.wm(value);
+} catch(QbXml.Transactions.QbException ex) {
+ throw new IPWorksException(ex);
+}
+}
+public string GetStatus() {
+string result = core.wJ();
+return result;
+}
+public string GetVersion() {
+string result = core.wy();
+return result;
+}
+/// <summary>
+/// The query and navigate calls translate core failures into IPWorksException so callers see one
+/// exception type.
+/// </summary>
+public string QueryNode(string path) {
+try {
+return this.core.wE(path);
+} catch(QbXml.Transactions.QbException ex) {
+ throw new IPWorksException(ex);
+}
+}
+public string QueryValue(string path) {
+try {
+return this.core.iR(path);
+} catch(QbXml.Transactions.QbException ex) {
+ throw new IPWorksException(ex);
+}
+}
+public void Navigate(string path) {
+try {
+this.core.wN(path);
+} catch(QbXml.Transactions.QbException ex) {
+ throw new IPWorksException(ex);
+}
+}
+public virtual void RaiseData(byte[] data) {
+if (events != null) {
+  events.Ev(data);
+}
+}
+public virtual void RaiseError(string text) {
+if (events != null) {
+  events.EJ(text);
+}
+}
+public virtual void RaiseStartElement(string name , string prefix , string uri , bool flag) {
+if (events != null) {
+  events.R(name, prefix, uri, flag);
+}
+}
+public virtual void RaiseEndElement(string name) {
+if (events != null) {
+  events.EC(name);
+}
+}
+public virtual void RaiseAttribute(int index , string text) {
+if (events != null) {
+  events.EC(index, text);
+}
+}
+public virtual void RaiseChildren(string name , string[] values) {
+if (events != null) {
+  events.Eb(name, values);
+}
+}
+public virtual void RaiseText(string text) {
+if (events != null) {
+  events.Eb(text);
+}
+}
+public virtual void RaiseComment(string text) {
+if (events != null) {
+  events.ED(text);
+}
+}
+public virtual void RaiseProcessing(string text) {
+if (events != null) {
+  events.Ey(text);
+}
+}
+public virtual void RaiseNamed(string name , string text) {
+if (events != null) {
+  events.ED(name, text);
+}
+}
+public virtual void RaiseNode(string name , string prefix , string uri , bool flag) {
+if (events != null) {
+  events.f(name, prefix, uri, flag);
+}
+}
+public virtual void RaiseValue(string name , string text) {
+if (events != null) {
+  events.Ey(name, text);
+}
+}
+}
+}

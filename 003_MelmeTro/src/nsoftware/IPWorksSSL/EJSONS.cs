@@ -1,0 +1,158 @@
+namespace nsoftware.IPWorksSSL {
+using System;
+/// <summary>
+/// Wraps an inner core object and forwards its callbacks to an optional event handler; every Raise
+/// method is a no-op when no handler was given.
+/// </summary>
+internal class EJSONS : QbXml.Transactions.Etx, QbXml.Transactions.EPs, QbXml.Transactions.IChargeSettings, IDisposable {
+   public EJSONS() : this(null) { }
+   private QbXml.Transactions.Etm core = null;
+   private IEJSONSEvents events = null;
+public EJSONS(IEJSONSEvents handler) {
+events = handler;
+try {
+// Any QbException thrown while building or seeding the core is swallowed, so core can stay null
+// and later calls then throw NullReferenceException.
+this.core = new QbXml.Transactions.Etm(this, this);
+this.core.ff("");
+this.core.fw("");
+this.core.fR(0);
+this.core.PK(true);
+this.core.fA(0);
+this.core.RE("");
+this.core.fi("");
+this.core.Nv(60);
+this.core.fO(0L);
+this.core.Rq("");
+this.core.fN("");
+this.core.PN("");
+this.core.PE("");
+} catch (QbXml.Transactions.QbException ) {
+}
+}
+
+/// <summary>
+/// Safe to call more than once: core is cleared after the first dispose, but any other member used
+/// afterwards throws NullReferenceException.
+/// </summary>
+public void Dispose() {
+if (core != null) {
+  core.Dispose();
+  core = null;
+}
+}
+public void SetFlag(bool value) {
+try {
+this.core.PK(value);
+} catch(QbXml.Transactions.QbException ex) {
+ throw new IPWorksSSLException(ex);
+}
+}
+public int GetItemCount() {
+int count = core.Pu().Count;
+return count;
+}
+
+public string GetItemName(int index) {
+// Index is not range-checked here; an out-of-range index fails in the underlying list, not with a
+// provider error.
+string result = ((QbXml.Transactions.Efw) this.core.Pu()[index]).Pf();
+return result;
+}
+public string GetItemValue(int index) {
+string result = ((QbXml.Transactions.Efw) this.core.Pu()[index]).Pt();
+return result;
+}
+public void SetPattern(string value) {
+try {
+this.core.PE(value);
+} catch(QbXml.Transactions.QbException ex) {
+ throw new IPWorksSSLException(ex);
+}
+}
+public void SetFilter(string value) {
+try {
+this.core.fL(value);
+} catch(QbXml.Transactions.QbException ex) {
+ throw new IPWorksSSLException(ex);
+}
+}
+public void ResetState() {
+try {
+core.PP();
+} catch(QbXml.Transactions.QbException ex) {
+ throw new IPWorksSSLException(ex);
+}
+}
+public virtual void RaiseData(byte[] data) {
+if (events != null) {
+  events.mK(data);
+}
+}
+public virtual void RaiseHeader(int index , string text) {
+if (events != null) {
+  events.fN(index, text);
+}
+}
+public virtual void RaiseStatus(string name , int code , string text) {
+if (events != null) {
+  events.NN(name, code, text);
+}
+}
+public virtual void RaiseField(int index , string text) {
+if (events != null) {
+  events.fi(index, text);
+}
+}
+public virtual void RaiseMessage(string text) {
+if (events != null) {
+  events.mE(text);
+}
+}
+public virtual void RaiseAttribute(int index , string text) {
+if (events != null) {
+  events.fw(index, text);
+}
+}
+public virtual void RaiseTag(string name , string text) {
+if (events != null) {
+  events.fR(name, text);
+}
+}
+public virtual void RaiseName(string name) {
+if (events != null) {
+  events.mN(name);
+}
+}
+public virtual void RaiseFlags(string name , bool[] flags) {
+if (events != null) {
+  events.ff(name, flags);
+}
+}
+public virtual void RaiseElement(string name , string value , string path , string type , string text , bool flag) {
+if (events != null) {
+  events.P(name, value, path, type, text, flag);
+}
+}
+public virtual void RaiseBlock(byte[] data , string name , string path , string type , bool[] flags) {
+if (events != null) {
+  events.Et(data, name, path, type, flags);
+}
+}
+public virtual void RaiseText(string text) {
+if (events != null) {
+  events.mi(text);
+}
+}
+public virtual void RaiseNotice(string text) {
+if (events != null) {
+  events.mw(text);
+}
+}
+public virtual void RaiseProgress(string name , int value , string text) {
+if (events != null) {
+  events.Ni(name, value, text);
+}
+}
+}
+}

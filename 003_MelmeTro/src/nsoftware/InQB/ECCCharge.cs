@@ -1,0 +1,650 @@
+namespace nsoftware.InQB {
+	using System; 
+	using System.ComponentModel; 
+	using System.Linq; 
+	using QbXml.Transactions; 
+	/// <summary>
+	/// Wraps one CreditCardCharge and exposes its header values, expense lines (the Item accessors)
+	/// and item lines (the Record accessors) as flat get/set pairs; library QbException failures
+	/// leave the public setters and methods as InQBException.
+	/// </summary>
+	public class ECCCharge : ComponentBase2, IComponentHost, IChargeSettings, IDisposable {
+		/// <summary>Creates a new instance of ECCCharge.</summary>
+		public ECCCharge() : this(null) {}
+		private CreditCardCharge charge = null; 
+		private IECCChargeEvents eventSink = null; 
+		/// <summary>Creates a new instance of ECCCharge with the specified event sink.</summary>
+		/// <param name='eventSink'>
+		/// An object that implements the IECCChargeEvents 
+		/// or derived interface, and will receive events from this ECCCharge instance.</param>
+		public ECCCharge(IECCChargeEvents eventSink) {
+			this.eventSink = eventSink;
+			try {
+				// The charge receives this instance twice, so it can reach the component both as
+				// host and as settings; the event methods below are what it calls back into.
+				charge = new CreditCardCharge(this,this);
+				// Each header value is reset to an empty string through the same setter the
+				// matching property uses, so a new instance starts from a known state rather than
+				// from whatever the charge constructor left behind.
+				charge.NotifyStatusText("");
+				charge.BuildGetXml("");
+				((TransactionWithLines)charge).SetMessageSetId("");
+				charge.SetMessageSetId("");
+				charge.SetConnectionString("");
+				((QbConnection)charge).SetConnectionString("");
+				// Request mode starts at zero; no public property here changes it afterwards.
+				charge.SetRequestMode(0);
+				((TransactionWithLines)charge).BuildGetXml("");
+				((TransactionWithLines)charge).SetConnectionString("");
+			}
+			catch (QbException) {
+			}
+		}
+
+		/// <summary>Shuts down the object, releasing all resources.</summary>
+		public void Dispose() {
+			// Setting the field to null makes a second Dispose call do nothing; any other member
+			// used after Dispose will throw NullReferenceException because charge is dereferenced
+			// without a check.
+			if (charge != null) { charge.Dispose(); charge = null; };
+		}
+
+		/* property accessors */
+		public string GetBody() {string hd = charge.GetXChildCount(); return hd; }
+		/// <summary>
+		/// Forwards to the charge's status-text setter; GetBody reads a different member, so a
+		/// value set here need not come back unchanged.
+		/// </summary>
+		public void SetBody(string value) {
+			try {
+				charge.NotifyStatusText(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetHeader() {string hd = charge.GetXPathText(); return hd; }
+		/// <summary>
+		/// Header writes go to the charge's unprefixed BuildGetXml, which the constructor also
+		/// reset; SetTitleText writes the base-class form instead.
+		/// </summary>
+		public void SetHeader(string value) {
+			try {
+				charge.BuildGetXml(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		/// <summary>
+		/// Read-only; no setter is offered for this value.
+		/// </summary>
+		public string GetUrl() {string hd = charge.GetXElement(); return hd; }
+		/// <param name='expenseLineDetailIdx'>The index of the item to be removed.</param>
+		public void RemoveItemAt(int expenseLineDetailIdx) {
+			((TransactionLineBase)charge).IsIncludeLinkedTxns().RemoveAt(expenseLineDetailIdx);
+		}
+
+		/// <summary>
+		/// Removes every expense line; all previously used expense indexes become invalid.
+		/// </summary>
+		public void ClearItems() {
+			((TransactionLineBase)charge).IsIncludeLinkedTxns().Clear();
+		}
+
+		/// <summary>
+		/// Appends a new ExpenseLine at index GetItemCount() - 1; its fields keep whatever defaults
+		/// ExpenseLine gives them until set.
+		/// </summary>
+		public void AddItem() {
+			((TransactionLineBase)charge).IsIncludeLinkedTxns().Add(new ExpenseLine());
+		}
+
+		/// <summary>
+		/// Valid expense indexes run from 0 to this count minus 1; any other index makes the Item
+		/// accessors throw from the list indexer, and that exception is not wrapped as
+		/// InQBException.
+		/// </summary>
+		public int GetItemCount() {
+			int retVal = ((TransactionLineBase)charge).IsIncludeLinkedTxns().Count;
+			return retVal;
+		}
+
+		/// <summary>
+		/// Every Item accessor casts the stored line to ExpenseLine, so the list must only ever
+		/// hold ExpenseLine entries; AddItem is the only place here that adds to it.
+		/// </summary>
+		public string GetItemName(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).OwnerHasKey(); return hd; }
+		public void SetItemName(int expenseLineDetailIdx, string value) {
+			try {
+				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetTypeName(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetItemValue(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).OwnerLacksValue(); return hd; }
+		public void SetItemValue(int expenseLineDetailIdx, string value) {
+			try {
+				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetModTag(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetItemType(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).GetOrdinal(); return hd; }
+		public void SetItemType(int expenseLineDetailIdx, string value) {
+			try {
+				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetEntityTypeName(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		/// <summary>
+		/// Amount is carried as an int, not a decimal, so the caller must supply any scaling, for
+		/// example 1250 for a value of 12.50 if the charge counts cents.
+		/// </summary>
+		public int GetItemAmount(int expenseLineDetailIdx) {int retVal = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).GetFieldName(); return retVal; }
+		public void SetItemAmount(int expenseLineDetailIdx, int value) {
+			try {
+				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).BuildAt(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetItemCurrency(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).IsForced(); return hd; }
+		public void SetItemCurrency(int expenseLineDetailIdx, string value) {
+			try {
+				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetRequiredVersion(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetItemDescription(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).GetPresence(); return hd; }
+		public void SetItemDescription(int expenseLineDetailIdx, string value) {
+			try {
+				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetExtraTag(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetItemCode(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).IsModified(); return hd; }
+		public void SetItemCode(int expenseLineDetailIdx, string value) {
+			try {
+				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetOtherText(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetItemTag(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).MarkForced(); return hd; }
+		public void SetItemTag(int expenseLineDetailIdx, string value) {
+			try {
+				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetCustomerName(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		/// <summary>
+		/// Through the AddModField cast the note shares its read member with GetItemValue and its
+		/// write member with SetItemLabel, so setting one of these can change what the others
+		/// return.
+		/// </summary>
+		public string GetItemNote(int expenseLineDetailIdx) {string hd = ((AddModField)(ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).OwnerLacksValue(); return hd; }
+		public void SetItemNote(int expenseLineDetailIdx, string value) {
+			try {
+				((AddModField)(ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetValueText(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetItemLabel(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).MarkModified(); return hd; }
+		public void SetItemLabel(int expenseLineDetailIdx, string value) {
+			try {
+				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetValueText(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetItemUnit(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).GetSalesTaxCode(); return hd; }
+		public void SetItemUnit(int expenseLineDetailIdx, string value) {
+			try {
+				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetTagPath(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetItemDate(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).GetTaxCodeName(); return hd; }
+		public void SetItemDate(int expenseLineDetailIdx, string value) {
+			try {
+				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetSalesTaxCodeId(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		/// <param name='lineItemListIdx'>The index of the item to be removed.</param>
+		public void RemoveRecordAt(int lineItemListIdx) {
+			charge.GetLineItems().RemoveAt(lineItemListIdx);
+		}
+
+		/// <summary>
+		/// Removes every item line; all previously used record indexes become invalid.
+		/// </summary>
+		public void ClearRecords() {
+			charge.GetLineItems().Clear();
+		}
+
+		/// <summary>
+		/// Appends a new StandardLineItem at index GetRecordCount() - 1.
+		/// </summary>
+		public void AddRecord() {
+			charge.GetLineItems().Add(new StandardLineItem());
+		}
+
+		/// <summary>
+		/// Valid record indexes run from 0 to this count minus 1; out-of-range indexes throw from
+		/// the list indexer, and that exception is not wrapped.
+		/// </summary>
+		public int GetRecordCount() {
+			int retVal = charge.GetLineItems().Count;
+			return retVal;
+		}
+
+		/// <summary>
+		/// Record accessors cast each stored entry to StandardLineItem, so the line-item list must
+		/// only hold that type; AddRecord is the only place here that adds to it.
+		/// </summary>
+		public string GetRecordTitle(int lineItemListIdx) {string hd = ((AddModField)(StandardLineItem)charge.GetLineItems()[lineItemListIdx]).OwnerLacksValue(); return hd; }
+		public void SetRecordTitle(int lineItemListIdx, string value) {
+			try {
+				((AddModField)(StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetValueText(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		/// <summary>
+		/// Kind reaches the same StandardLineItem members as Owner, only through the OptionalField
+		/// cast, so it may read and write the same underlying value.
+		/// </summary>
+		public string GetRecordKind(int lineItemListIdx) {string hd = ((OptionalField)(StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetOwner(); return hd; }
+		public void SetRecordKind(int lineItemListIdx, string value) {
+			try {
+				((OptionalField)(StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetFieldValue(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordOwner(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetOwner(); return hd; }
+		public void SetRecordOwner(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetFieldValue(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		/// <summary>
+		/// For most record fields the getter and setter call differently named members, so writing
+		/// then reading a field is not shown to give back the written text.
+		/// </summary>
+		public string GetRecordLevel(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).OwnerHasId(); return hd; }
+		public void SetRecordLevel(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetTypeName(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordRegion(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).OwnerHasName(); return hd; }
+		public void SetRecordRegion(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetModTag(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordChannel(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).OwnerHasKey(); return hd; }
+		public void SetRecordChannel(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetEntityTypeName(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordSource(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).OwnerLacksValue(); return hd; }
+		public void SetRecordSource(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetValueText(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordTarget(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetCost(); return hd; }
+		public void SetRecordTarget(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetCost(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordStatus(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).IsModified(); return hd; }
+		public void SetRecordStatus(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetRequiredVersion(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordReason(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetCustomerName(); return hd; }
+		public void SetRecordReason(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetCustomerRef(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordCategory(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetCustomerRef(); return hd; }
+		public void SetRecordCategory(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetCustomerName(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordPriority(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetOrdinal(); return hd; }
+		public void SetRecordPriority(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetOtherText(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordDetail(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).MarkModified(); return hd; }
+		public void SetRecordDetail(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetClassName(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordComment(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).MarkForced(); return hd; }
+		public void SetRecordComment(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetExtraTag(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordSerial(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).IsForced(); return hd; }
+		public void SetRecordSerial(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetTagPath(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		/// <summary>
+		/// Weight is an int passed straight through as the billable status; the range it accepts is
+		/// decided by the charge.
+		/// </summary>
+		public int GetRecordWeight(int lineItemListIdx) {int retVal = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetBillableStatus(); return retVal; }
+		public void SetRecordWeight(int lineItemListIdx, int value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetBillableStatus(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordReference(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetPresence(); return hd; }
+		public void SetRecordReference(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetOverrideAccountRef(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordHash(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetFieldName(); return hd; }
+		public void SetRecordHash(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetOverrideAccountName(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordVersion(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetItemGroupRef(); return hd; }
+		public void SetRecordVersion(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetItemGroupName(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetRecordSuffix(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetItemGroupName(); return hd; }
+		public void SetRecordSuffix(int lineItemListIdx, string value) {
+			try {
+				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetItemGroupRef(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		/// <summary>
+		/// Primary text writes the base-class message set id, and Secondary text writes the
+		/// CreditCardCharge form, which GetExtraText also reads.
+		/// </summary>
+		public string GetPrimaryText() {string hd = ((TransactionWithLines)charge).GetXPathText(); return hd; }
+		public void SetPrimaryText(string value) {
+			try {
+				((TransactionWithLines)charge).SetMessageSetId(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetSecondaryText() {string hd = charge.QueryDataExt(); return hd; }
+		public void SetSecondaryText(string value) {
+			try {
+				charge.SetMessageSetId(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetTertiaryText() {string hd = charge.IsIncludeLinkedTxns(); return hd; }
+		public void SetTertiaryText(string value) {
+			try {
+				charge.SetConnectionString(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		/// <summary>
+		/// Write-only; this sets the QbConnection form of the connection string, separate from the
+		/// one SetTertiaryText sets.
+		/// </summary>
+		public void SetQuaternaryText(string value) {
+			try {
+				((QbConnection)charge).SetConnectionString(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetExtraText() {string hd = charge.GetMessageSetId(); return hd; }
+		public string GetTrailerText() {string hd = charge.GetConnectionMode(); return hd; }
+		public void SetTrailerText(string value) {
+			try {
+				// Despite the property name, setting this value hands the string to the charge's
+				// response processor, so it may have effects beyond storing the value.
+				charge.ProcessXmlResponse(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetFooterText() {string hd = ((QbConnection)charge).GetQbxmlVersion(); return hd; }
+		public void SetFooterText(string value) {
+			try {
+				charge.SetQbxmlVersion(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetHeaderText() {string hd = ((TransactionWithLines)charge).IsIncludeLinkedTxns(); return hd; }
+		/// <summary>
+		/// Title text uses the base-class BuildGetXml, while SetHeader uses the CreditCardCharge
+		/// form; the two are set separately.
+		/// </summary>
+		public string GetTitleText() {string hd = ((TransactionWithLines)charge).GetXChildCount(); return hd; }
+		public void SetTitleText(string value) {
+			try {
+				((TransactionWithLines)charge).BuildGetXml(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string GetNoteText() {string hd = ((TransactionWithLines)charge).QueryDataExt(); return hd; }
+		public void SetNoteText(string value) {
+			try {
+				((TransactionWithLines)charge).SetConnectionString(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		/* methods */
+		public void CommitChanges() {
+			try {
+				// Commit adds the charge as a new object; changing an existing one goes through
+				// ReleaseHold, which calls ModifyObject.
+				charge.AddObject();
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public void ValidateCharge() {
+			try {
+				// Validation closes the charge's session; ResetState opens one again through
+				// EstablishSession.
+				charge.CloseSession();
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public string ComputeCheckDigit(string propId) {
+			try {
+				// The property id is passed to the charge through its Constants base and the
+				// result is returned unchanged.
+				return ((Constants)charge).iR(propId);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public void CheckRequest() {
+			try {
+				((QbXmlRequestBase)charge).QueryDataExt();
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public void SetCurrencyCode(string value) {
+			try {
+				// Passes the value to SendGet, so this call can do more than record a currency
+				// code.
+				charge.SendGet(value);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public void ResetState() {
+			try {
+				charge.EstablishSession();
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public void SetKeyValue(string headerName, string headerValue) {
+			try {
+				// Each name and value pair is handed to the charge as one custom field.
+				charge.SetCustomField(headerName,headerValue);
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		public void ReleaseHold() {
+			try {
+				charge.ModifyObject();
+			}
+			catch (QbException ex) {
+				throw new InQBException(ex);
+			}
+		}
+		/* events */
+		public virtual void OnErrorInfo(int StatusCode, string Description) { 
+			if (eventSink != null) { 
+				eventSink.wh(StatusCode, Description); 
+			} 
+		}
+		/// <summary>
+		/// The Valid array is passed by reference, so a listener can set its elements and the
+		/// caller sees the change.
+		/// </summary>
+		public virtual void OnDataReceived(byte[] Request, string RequestType, string Version, string Id, bool[] Valid) { 
+			if (eventSink != null) { 
+				eventSink.v(Request, RequestType, Version, Id, Valid); 
+			} 
+		}
+		public virtual void OnTrace(string Response) { 
+			if (eventSink != null) { 
+				eventSink.uu(Response); 
+			} 
+		}
+		public virtual void OnMessage(string ResponseXML) { 
+			if (eventSink != null) { 
+				eventSink.uh(ResponseXML); 
+			} 
+		}
+		public virtual void OnProgress(int ErrorCode, string Message) { 
+			if (eventSink != null) { 
+				eventSink.wm(ErrorCode, Message); 
+			} 
+		}
+	}
+}

@@ -1,0 +1,808 @@
+using System;
+
+namespace nsoftware.InQB {
+  public class EEstimate : QbXml.Transactions.EstimateRecord, QbXml.Transactions.IComponentHost, QbXml.Transactions.IChargeSettings, IDisposable {
+    public EEstimate() : this(null) {}
+
+    private QbXml.Transactions.EstimateTransaction m_object = null;
+    private IEEstimateEvents eventhandler = null;
+
+    public EEstimate(IEEstimateEvents eventhandler) : base() {
+      this.eventhandler = eventhandler;
+      // Every setting is seeded with an empty string so each field starts in a known state before
+      // the caller writes to it. A QbException during seeding is swallowed, so construction never
+      // fails on it, and fields after the failing call keep whatever the transaction gave them.
+      try {
+        // The component passes itself twice, once as the host and once as the charge settings, so
+        // the transaction calls back into this instance for both roles.
+        m_object = new QbXml.Transactions.EstimateTransaction(this,this);
+        m_object.SetBillingAddress("");
+        m_object.SetMessageSetId("");
+        m_object.SetCustomerMessageName("");
+        m_object.SetCustomerMessageId("");
+        m_object.SetConnectionString("");
+        m_object.SendRequest("");
+        m_object.SetIsActive(true);
+        m_object.SetMemo("");
+        m_object.SetPoNumber("");
+        ((QbXml.Transactions.QbConnection) m_object).SetConnectionString("");
+        m_object.SetRequestMode(0);
+        m_object.BuildGetXml("");
+        m_object.SetSalesRepName("");
+        m_object.SetSalesRepId("");
+        m_object.SetTaxItemName("");
+        m_object.SetTaxItemId("");
+        m_object.SetTermsName("");
+        m_object.SetTermsId("");
+        m_object.NotifyStatusText("");
+      } catch (QbXml.Transactions.QbException) {}
+    }
+  
+
+
+    // Cleanup
+
+    public void Dispose() {
+      // Dispose can be called more than once, because m_object is set to null after the first
+      // call. After disposal, every other member dereferences null and throws
+      // NullReferenceException.
+      if (m_object != null) {
+        m_object.Dispose();
+        m_object = null;
+      }
+    }
+
+
+    // Properties
+
+    public string ReadRk() {
+      // Plain reads return the transaction's value directly and do not translate exceptions. Only
+      // the Write, Reset and action members turn QbException into InQBException.
+      string ret = m_object.GetTotalAmount();
+      return ret;
+    }
+
+    public string ReadWa() {
+      string ret = m_object.ResetMessageSetId();
+      return ret;
+    }
+
+    /// <summary>
+    /// Every writer follows the same rule: a QbException from the transaction is rethrown as
+    /// InQBException wrapping the original, so callers only need to catch the component's own
+    /// exception type.
+    /// </summary>
+    public void WriteIc(string cRef) {
+      try {
+        m_object.SetBillingAddress(cRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public string ReadWu() {
+      string ret = m_object.GetXPathText();
+      return ret;
+    }
+
+    public string ReadWy() {
+      string ret = m_object.GetCustomerMessageId();
+      return ret;
+    }
+
+    public void WriteIx(string chRef) {
+      try {
+        m_object.SetCustomerMessageName(chRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public string ReadWd() {
+      string ret = m_object.GetCustomerMessageName();
+      return ret;
+    }
+
+    public void WriteIg(string cRef) {
+      try {
+        m_object.SetCustomerMessageId(cRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public string ReadWp() {
+      string ret = m_object.QueryDataExt();
+      return ret;
+    }
+
+    public void WriteIa(string tStamp) {
+      try {
+        m_object.SetConnectionString(tStamp);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public string ReadWt() {
+      string ret = m_object.GetXText();
+      return ret;
+    }
+
+    public void WriteIj(string temRef) {
+      try {
+        m_object.SendRequest(temRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public bool ReadRn() {
+      bool ret = m_object.IsActive();
+      return ret;
+    }
+
+    public void WriteWi(bool isActive) {
+      try {
+        m_object.SetIsActive(isActive);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+
+    // Subitem interface
+  
+    public void RemoveItemAt(int idx) {
+      // Removing an item shifts every later item down by one, so an index a caller has stored for
+      // a later item points at a different line afterwards. An index outside 0 to ItemCount()-1
+      // throws from the underlying list.
+      this.m_object.GetLineItems().RemoveAt(idx);
+    }
+  
+    public void ClearItems() {
+      // This empties the line list. Every index-based item member then fails until AddItem is
+      // called again.
+      this.m_object.GetLineItems().Clear();
+    }
+  
+    public void AddItem() {
+      // A new line is always appended at the end, so its index is ItemCount()-1. For example, with
+      // 3 lines already present, the new one is at index 2.
+      this.m_object.GetLineItems().Add(new QbXml.Transactions.MarkupGroupLine());
+    }
+  
+    public int ItemCount() {
+      int ret = m_object.GetLineItems().Count;
+      return ret;
+    }
+  
+    public string ReadItemWp(int idx) {
+      // Each item accessor fetches the element at idx, casts it to MarkupGroupLine, then casts it
+      // to the view that owns the member. If the stored element is not of that type, an
+      // InvalidCastException is thrown. That exception is outside the try blocks' catch, so
+      // writers do not wrap it.
+      string ret = ((QbXml.Transactions.AddModField) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerLacksValue();
+      return ret;
+    }
+    /// <summary>
+    /// This writes through the AddModField view of the line. ReadItemWp reads the same view, so the
+    /// pair addresses the same field.
+    /// </summary>
+    public void WriteItemIv(int idx, string gexLinkTxnID) {
+      try {
+        ((QbXml.Transactions.AddModField) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).SetValueText(gexLinkTxnID);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemFlagWi(int idx) {
+      // The OptionalField view is used here. ReadItemWi on line 246 calls GetOwner on the line
+      // directly and can resolve to a different member.
+      string ret = ((QbXml.Transactions.OptionalField) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).GetOwner();
+      return ret;
+    }
+    public void WriteItemFlagIt(int idx, string gexOverrideItemAccountRef) {
+      try {
+        ((QbXml.Transactions.OptionalField) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).GetFieldValue(gexOverrideItemAccountRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemNodeWi(int idx) {
+      // The StandardLineItem view is used for this group of node accessors. The same member names
+      // called without the cast (from line 246 on) go to MarkupGroupLine's own members, so the
+      // Node and non-Node pairs are not interchangeable.
+      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).GetOwner();
+      return ret;
+    }
+    public void WriteItemNodeIt(int idx, string gexClassRef) {
+      try {
+        ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).GetFieldValue(gexClassRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemNodeWw(int idx) {
+      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerHasId();
+      return ret;
+    }
+    public void WriteItemNodeIa(int idx, string gexCustomerRef) {
+      try {
+        ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).SetTypeName(gexCustomerRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemNodeWr(int idx) {
+      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerHasName();
+      return ret;
+    }
+    public void WriteItemNodeIo(int idx, string gexDescription) {
+      try {
+        ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).SetModTag(gexDescription);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemNodeWf(int idx) {
+      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerHasKey();
+      return ret;
+    }
+    public void WriteItemNodeIs(int idx, string gexDate) {
+      try {
+        ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).SetEntityTypeName(gexDate);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemNodeWpAlt(int idx) {
+      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerLacksValue();
+      return ret;
+    }
+    public void WriteItemNodeIvAlt(int idx, string gexLinkTxnID) {
+      try {
+        ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).SetValueText(gexLinkTxnID);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemWi(int idx) {
+      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetOwner();
+      return ret;
+    }
+    public void WriteItemIp(int idx, string gexItemServiceDeliveredDate) {
+      try {
+        ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).SetRate(gexItemServiceDeliveredDate);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemWw(int idx) {
+      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).OwnerHasId();
+      return ret;
+    }
+    public void WriteItemIu(int idx, string gexCustomerTypeRef) {
+      try {
+        ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).SetRatePercent(gexCustomerTypeRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemNodeWu(int idx) {
+      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).GetOrdinal();
+      return ret;
+    }
+    public void WriteItemNodeIJ(int idx, string gexLineType) {
+      try {
+        ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).SetOtherText(gexLineType);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemNodeWh(int idx) {
+      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).MarkModified();
+      return ret;
+    }
+    public void WriteItemNodeIC(int idx, string gexTxnID) {
+      try {
+        ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).SetClassName(gexTxnID);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemNodeWm(int idx) {
+      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).IsModified();
+      return ret;
+    }
+    public void WriteItemIb(int idx, string gexCurrencyRef) {
+      try {
+        ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).SetRequiredVersion(gexCurrencyRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemWr(int idx) {
+      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).OwnerHasName();
+      return ret;
+    }
+    public void WriteItemIt(int idx, string gexTaxRateRef) {
+      try {
+        ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetFieldValue(gexTaxRateRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemNodeWt(int idx) {
+      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).MarkForced();
+      return ret;
+    }
+    public void WriteItemID(int idx, string gexItemAccountRef) {
+      try {
+        ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).SetExtraTag(gexItemAccountRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemWA(int idx) {
+      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).IsForced();
+      return ret;
+    }
+    public void WriteItemIy(int idx, string gexLOBRef) {
+      try {
+        ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).SetTagPath(gexLOBRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemWO(int idx) {
+      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetPresence();
+      return ret;
+    }
+    public void WriteItemIq(int idx, string gexCustomerMsgRef) {
+      try {
+        ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).SetOverrideAccountRef(gexCustomerMsgRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemWs(int idx) {
+      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetFieldName();
+      return ret;
+    }
+    public void WriteItemIgAlt(int idx, string gexLocationRef) {
+      try {
+        ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).SetOverrideAccountName(gexLocationRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemDWf(int idx) {
+      // The ItemLineItem view differs from the StandardLineItem and MarkupGroupLine views, even
+      // though the member names match the ones used there.
+      string ret = ((QbXml.Transactions.ItemLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerHasKey();
+      return ret;
+    }
+    public void WriteItemDIa(int idx, string gexQuantity) {
+      try {
+        ((QbXml.Transactions.ItemLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).SetTypeName(gexQuantity);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemDWp(int idx) {
+      string ret = ((QbXml.Transactions.ItemLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerLacksValue();
+      return ret;
+    }
+    public void WriteItemDIo(int idx, string gexRate) {
+      try {
+        ((QbXml.Transactions.ItemLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).SetModTag(gexRate);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemWv(int idx) {
+      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetItemGroupName();
+      return ret;
+    }
+    public void WriteItemIx(int idx, string gexClassRef) {
+      try {
+        ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).SetItemGroupRef(gexClassRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemWJ(int idx) {
+      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetItemGroupRef();
+      return ret;
+    }
+    public void WriteItemIL(int idx, string gexSalesTaxCodeRef) {
+      try {
+        ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).SetItemGroupName(gexSalesTaxCodeRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemWfAlt(int idx) {
+      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).OwnerHasKey();
+      return ret;
+    }
+    public void WriteItemIaAlt(int idx, string gexQuantity) {
+      try {
+        ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).SetTypeName(gexQuantity);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ReadItemWpAlt(int idx) {
+      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).OwnerLacksValue();
+      return ret;
+    }
+    public void WriteItemIoAlt(int idx, string gexRate) {
+      try {
+        ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).SetModTag(gexRate);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public int EntryCount() {
+      // Linked transactions are only read here, never added or removed, so the count changes only
+      // when the transaction's own list does. Valid indexes run from 0 to EntryCount()-1.
+      int ret = m_object.GetLinkedTxnList().Count;
+      return ret;
+    }
+  
+    public string ReadEntryWt(int idx) {
+      // Each entry is cast to LinkedTransaction2. An entry of any other type throws
+      // InvalidCastException.
+      string ret = ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).MarkForced();
+      return ret;
+    }
+  
+    public string ReadEntryWu(int idx) {
+      string ret = ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).GetOrdinal();
+      return ret;
+    }
+  
+    public string ReadEntryWm(int idx) {
+      string ret = ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).IsModified();
+      return ret;
+    }
+  
+    public string ReadEntryWh(int idx) {
+      string ret = ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).MarkModified();
+      return ret;
+    }
+  
+    public string ReadEntryWf(int idx) {
+      string ret = ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).OwnerHasKey();
+      return ret;
+    }
+  
+    public string ReadEntryWp(int idx) {
+      string ret = ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).OwnerLacksValue();
+      return ret;
+    }
+
+    public string ReadWb() {
+      string ret = m_object.CloseSession();
+      return ret;
+    }
+
+    public void WriteIq(string cMemo) {
+      try {
+        m_object.SetMemo(cMemo);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public string ReadWx() {
+      string ret = m_object.GetPoNumber();
+      return ret;
+    }
+
+    public void WriteWK(string expirationDate) {
+      try {
+        m_object.SetPoNumber(expirationDate);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public void WriteYIa(string aging) {
+      try {
+        ((QbXml.Transactions.QbConnection) m_object).SetConnectionString(aging);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public string ReadWE() {
+      string ret = m_object.GetMessageSetId();
+      return ret;
+    }
+
+    public string ReadWN() {
+      string ret = m_object.GetConnectionMode();
+      return ret;
+    }
+
+    public void WriteNz(string department) {
+      try {
+        // The passed string is handed straight to ProcessXmlResponse, and any QbException from
+        // processing it is rethrown wrapped.
+        m_object.ProcessXmlResponse(department);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public string ReadYWk() {
+      // This is read through the QbConnection view, while WriteNb writes through
+      // EstimateTransaction's SetQbxmlVersion. The two can be backed by different members.
+      string ret = ((QbXml.Transactions.QbConnection) m_object).GetQbxmlVersion();
+      return ret;
+    }
+
+    public void WriteNb(string emailAddress) {
+      try {
+        m_object.SetQbxmlVersion(emailAddress);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public string ReadWf() {
+      string ret = m_object.IsIncludeLinkedTxns();
+      return ret;
+    }
+
+    public string ReadWh() {
+      string ret = m_object.GetXChildCount();
+      return ret;
+    }
+
+    public void WriteIs(string fOB) {
+      try {
+        m_object.BuildGetXml(fOB);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public string ReadWg() {
+      string ret = m_object.GetSalesRepId();
+      return ret;
+    }
+
+    public void WriteIz(string isPending) {
+      try {
+        m_object.SetSalesRepName(isPending);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public string ReadWq() {
+      string ret = m_object.GetSalesRepName();
+      return ret;
+    }
+
+    public void WriteIL(string accepted) {
+      try {
+        m_object.SetSalesRepId(accepted);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public string ReadWC() {
+      string ret = m_object.EstablishSession();
+      return ret;
+    }
+
+    public string ReadWs() {
+      string ret = m_object.GetCompanyFileName();
+      return ret;
+    }
+
+    public string ReadWJ() {
+      string ret = m_object.GetSupportedVersions();
+      return ret;
+    }
+
+    public void WriteIy(string poNumber) {
+      try {
+        m_object.SetTaxItemName(poNumber);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public string ReadWv() {
+      string ret = m_object.GetDllVersion();
+      return ret;
+    }
+
+    public void WriteID(string termsRef) {
+      try {
+        m_object.SetTaxItemId(termsRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public string ReadWL() {
+      string ret = m_object.GetTermsId();
+      return ret;
+    }
+
+    public void WriteWE(string custom2) {
+      try {
+        m_object.SetTermsName(custom2);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public string ReadWz() {
+      string ret = m_object.GetTermsName();
+      return ret;
+    }
+
+    public void WriteWN(string custom4) {
+      try {
+        m_object.SetTermsId(custom4);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public string ReadWm() {
+      string ret = m_object.GetXElement();
+      return ret;
+    }
+
+    public void WriteIv(string salesRepRef) {
+      try {
+        m_object.NotifyStatusText(salesRepRef);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+  
+    // Actions
+  
+    public void Reset() {
+      try {
+        // Reset delegates to AddObject on the transaction rather than clearing local fields, so it
+        // goes through the transaction and can raise InQBException.
+        m_object.AddObject();
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public void ResetYWb() {
+      try {
+        ((QbXml.Transactions.QbConnection) m_object).CloseSession();
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public string ProcessIR(string cUrl) {
+      try {
+        // The cast to Constants selects that type's ProcessXml, and its result is returned to the
+        // caller unchanged.
+        return ((QbXml.Transactions.Constants) m_object).ProcessXml(cUrl);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public void ResetYyWp() {
+      try {
+        ((QbXml.Transactions.QbXmlRequestBase) m_object).QueryDataExt();
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public void WriteIK(string cTxnID) {
+      try {
+        m_object.SendGet(cTxnID);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+
+    public void ResetYWc() {
+      try {
+        ((QbXml.Transactions.QbConnection) m_object).EstablishSession();
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public void WriteNu(string cDid, string cData) {
+      try {
+        // Both the custom field id and its data are passed through as given. Validation, if any,
+        // happens in the transaction and surfaces as InQBException.
+        m_object.SetCustomField(cDid, cData);
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+    public void Apply() {
+      try {
+        // Apply sends the current state with ModifyObject, so pending line and field writes take
+        // effect only when it runs.
+        m_object.ModifyObject();
+      } catch (QbXml.Transactions.QbException ex) {
+        throw new InQBException(ex);
+      }
+    }
+  
+
+    // Events
+
+    public virtual void OnItemChanged(int statusCode, string description) {
+      // With no handler, every event is a no-op. The methods are virtual so a subclass can react
+      // without supplying a handler.
+      if (eventhandler != null)
+        eventhandler.wz(statusCode, description);
+    }
+    
+    /// <summary>
+    /// The handled array is passed by reference, so the handler can set an element to report the
+    /// data as handled back to the caller.
+    /// </summary>
+    public virtual void OnDataReceived(byte[] hdr, string status, string cType, string msg, bool[] handled) {
+      if (eventhandler != null)
+        eventhandler.x(hdr, status, cType, msg, handled);
+    }
+    
+    public virtual void OnStatusA(string url) {
+      if (eventhandler != null)
+        eventhandler.uL(url);
+    }
+    
+    public virtual void OnStatusB(string url) {
+      if (eventhandler != null)
+        eventhandler.uz(url);
+    }
+    
+    public virtual void OnItemNotified(int statusCode, string description) {
+      if (eventhandler != null)
+        eventhandler.RK(statusCode, description);
+    }
+  }
+
+}
