@@ -13,7 +13,7 @@ Public Class CommissionReport
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call.
-        Dim fiss As Integer = DateInterval.Month
+        Dim fiss As DateInterval = DateInterval.Month
         ' The default range is the whole previous month. On 31 March, DateAdd gives the last day
         ' of February, and only its year and month are kept, so StartDate is 1 Feb and EndDate is
         ' 28 or 29 Feb.

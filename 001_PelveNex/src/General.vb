@@ -1143,7 +1143,7 @@ Module General
 
 #Region "MsgBox "
 
-    Public Function MsgBoxDX(ByVal TextMessage As String, ByVal Caption As String, ByVal Buttons As MessageBoxButtons, ByVal Icon As MessageBoxIcon) As DialogResult
+    Public Function MsgBoxDX(ByVal TextMessage As String, Optional ByVal Caption As String = "", Optional ByVal Buttons As MessageBoxButtons = MessageBoxButtons.OK, Optional ByVal Icon As MessageBoxIcon = MessageBoxIcon.None) As DialogResult
         Return XtraMessageBox.Show(TextMessage, Caption, Buttons, Icon)
     End Function
 

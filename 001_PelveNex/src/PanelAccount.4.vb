@@ -8,51 +8,50 @@ Partial Public Class PanelAccount
 
     Public Sub BindUserDetails()
         'Bind user details
-        With General
             ' The source is set before any binding is added so every control binds through the
             ' same BindingSource and shares its current row.
-            .BSUserDetails.DataSource = .eUser.UserTable.Tables("users")
+            General.BSUserDetails.DataSource = General.eUser.UserTable.Tables("users")
 
             ' Each control's bindings are cleared before adding, because a second "EditValue"
             ' binding on the same control throws; this lets BindUserDetails be called again after
             ' the user table is reloaded.
             txtFirstName.DataBindings.Clear()
-            txtFirstName.DataBindings.Add("EditValue", .BSUserDetails, "FirstName")
+            txtFirstName.DataBindings.Add("EditValue", General.BSUserDetails, "FirstName")
             txtLastName.DataBindings.Clear()
-            txtLastName.DataBindings.Add("EditValue", .BSUserDetails, "LastName")
+            txtLastName.DataBindings.Add("EditValue", General.BSUserDetails, "LastName")
             cmbTitle.DataBindings.Clear()
-            cmbTitle.DataBindings.Add("EditValue", .BSUserDetails, "Title")
+            cmbTitle.DataBindings.Add("EditValue", General.BSUserDetails, "Title")
             txtEmailAddress.DataBindings.Clear()
-            txtEmailAddress.DataBindings.Add("EditValue", .BSUserDetails, "Email")
+            txtEmailAddress.DataBindings.Add("EditValue", General.BSUserDetails, "Email")
             txtWebsite.DataBindings.Clear()
-            txtWebsite.DataBindings.Add("EditValue", .BSUserDetails, "Website")
+            txtWebsite.DataBindings.Add("EditValue", General.BSUserDetails, "Website")
             txtNewUserName.DataBindings.Clear()
-            txtNewUserName.DataBindings.Add("EditValue", .BSUserDetails, "UserName")
+            txtNewUserName.DataBindings.Add("EditValue", General.BSUserDetails, "UserName")
 
             txtAddress1.DataBindings.Clear()
-            txtAddress1.DataBindings.Add("EditValue", .BSUserDetails, "Address1")
+            txtAddress1.DataBindings.Add("EditValue", General.BSUserDetails, "Address1")
             txtAddress2.DataBindings.Clear()
-            txtAddress2.DataBindings.Add("EditValue", .BSUserDetails, "Address2")
+            txtAddress2.DataBindings.Add("EditValue", General.BSUserDetails, "Address2")
             txtAddressCity.DataBindings.Clear()
-            txtAddressCity.DataBindings.Add("EditValue", .BSUserDetails, "City")
+            txtAddressCity.DataBindings.Add("EditValue", General.BSUserDetails, "City")
             txtAddressState.DataBindings.Clear()
-            txtAddressState.DataBindings.Add("EditValue", .BSUserDetails, "State")
+            txtAddressState.DataBindings.Add("EditValue", General.BSUserDetails, "State")
             txtAddressCountry.DataBindings.Clear()
-            txtAddressCountry.DataBindings.Add("EditValue", .BSUserDetails, "Country")
+            txtAddressCountry.DataBindings.Add("EditValue", General.BSUserDetails, "Country")
             txtAddressZip.DataBindings.Clear()
-            txtAddressZip.DataBindings.Add("EditValue", .BSUserDetails, "zipcode")
+            txtAddressZip.DataBindings.Add("EditValue", General.BSUserDetails, "zipcode")
             txtTelephone.DataBindings.Clear()
-            txtTelephone.DataBindings.Add("EditValue", .BSUserDetails, "telephone")
+            txtTelephone.DataBindings.Add("EditValue", General.BSUserDetails, "telephone")
 
             ' When eUser.MC is set, the company-name field is shown and bound, the separate tab is
             ' hidden, and IsUserManaged is forced False so the read-only prefill below is skipped
             ' and the tab fields get editable bindings instead.
-            If .eUser.MC = True Then
+            If General.eUser.MC = True Then
                 pnlMCName.Visible = True
                 MCDetails.PageVisible = False
-                .eUser.IsUserManaged = False
+                General.eUser.IsUserManaged = False
                 txtCompanyName.DataBindings.Clear()
-                txtCompanyName.DataBindings.Add("EditValue", .BSUserDetails, "mcname")
+                txtCompanyName.DataBindings.Add("EditValue", General.BSUserDetails, "mcname")
             Else
                 pnlMCName.Visible = False
                 MCDetails.PageVisible = True
@@ -60,9 +59,9 @@ Partial Public Class PanelAccount
             ' Managed users get the company details copied as plain text from the first row of the
             ' "mc" table, with no binding, so edits here never reach BSUserDetails; the fields are
             ' made read-only to match. Rows(0) throws if that table has no rows.
-            If .eUser.IsUserManaged = True Then
+            If General.eUser.IsUserManaged = True Then
                 'Get mc details and prefill!
-                With .eUser.MCAddress.Tables("mc").Rows(0)
+                With General.eUser.MCAddress.Tables("mc").Rows(0)
                     txtMCAddress1.Properties.ReadOnly = True
                     txtMCAddress1.Text = .Item("address1")
                     txtMCAddress2.Properties.ReadOnly = True
@@ -87,37 +86,36 @@ Partial Public Class PanelAccount
             Else
                 txtMCAddress1.DataBindings.Clear()
                 txtMCAddress1.Properties.ReadOnly = False
-                txtMCAddress1.DataBindings.Add("EditValue", .BSUserDetails, "mcaddress1")
+                txtMCAddress1.DataBindings.Add("EditValue", General.BSUserDetails, "mcaddress1")
                 txtMCAddress2.DataBindings.Clear()
                 txtMCAddress2.Properties.ReadOnly = False
-                txtMCAddress2.DataBindings.Add("EditValue", .BSUserDetails, "mcaddress2")
+                txtMCAddress2.DataBindings.Add("EditValue", General.BSUserDetails, "mcaddress2")
                 txtMCCity.DataBindings.Clear()
                 txtMCCity.Properties.ReadOnly = False
-                txtMCCity.DataBindings.Add("EditValue", .BSUserDetails, "MCCity")
+                txtMCCity.DataBindings.Add("EditValue", General.BSUserDetails, "MCCity")
                 txtMCState.DataBindings.Clear()
                 txtMCState.Properties.ReadOnly = False
-                txtMCState.DataBindings.Add("EditValue", .BSUserDetails, "MCState")
+                txtMCState.DataBindings.Add("EditValue", General.BSUserDetails, "MCState")
                 txtMCZip.DataBindings.Clear()
                 txtMCZip.Properties.ReadOnly = False
-                txtMCZip.DataBindings.Add("EditValue", .BSUserDetails, "MCZip")
+                txtMCZip.DataBindings.Add("EditValue", General.BSUserDetails, "MCZip")
                 txtMCName.DataBindings.Clear()
                 txtMCName.Properties.ReadOnly = False
-                txtMCName.DataBindings.Add("EditValue", .BSUserDetails, "mcname")
+                txtMCName.DataBindings.Add("EditValue", General.BSUserDetails, "mcname")
                 txtMCContactName.DataBindings.Clear()
                 txtMCContactName.Properties.ReadOnly = False
-                txtMCContactName.DataBindings.Add("EditValue", .BSUserDetails, "mccontactname")
+                txtMCContactName.DataBindings.Add("EditValue", General.BSUserDetails, "mccontactname")
                 txtMCTelephone.DataBindings.Clear()
                 txtMCTelephone.Properties.ReadOnly = False
-                txtMCTelephone.DataBindings.Add("EditValue", .BSUserDetails, "MCTelephone")
+                txtMCTelephone.DataBindings.Add("EditValue", General.BSUserDetails, "MCTelephone")
                 txtMCEmail.DataBindings.Clear()
                 txtMCEmail.Properties.ReadOnly = False
-                txtMCEmail.DataBindings.Add("EditValue", .BSUserDetails, "MCEmail")
+                txtMCEmail.DataBindings.Add("EditValue", General.BSUserDetails, "MCEmail")
                 txtMCWebsite.DataBindings.Clear()
                 txtMCWebsite.Properties.ReadOnly = False
-                txtMCWebsite.DataBindings.Add("EditValue", .BSUserDetails, "MCWebsite")
+                txtMCWebsite.DataBindings.Add("EditValue", General.BSUserDetails, "MCWebsite")
             End If
 
-        End With
     End Sub
 
     Sub SaveUser()
@@ -183,7 +181,7 @@ Partial Public Class PanelAccount
         CenterControls(pnlTop, pnlControls)
     End Sub
 
-    Private Sub txtUserName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtUserName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUserName.LostFocus
         My.Forms.frmCylavio.AcceptButton = Nothing
     End Sub
 
@@ -197,7 +195,7 @@ Partial Public Class PanelAccount
     Private Sub txtPassword_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPassword.LostFocus
     End Sub
 
-    Private Sub txtUserName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtUserName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUserName.GotFocus
         ' While the user name box has focus, Enter triggers BtnLogOn through the form's
         ' AcceptButton. LostFocus clears it, so Enter elsewhere on the form does not log on.
         My.Forms.frmCylavio.AcceptButton = BtnLogOn

@@ -10,7 +10,7 @@ Partial Public Class PanelBillPaymentsAndAssets
     Dim dsInvoices As DataSet = New DataSet     ' invoices maintained through this screen
     Dim tbInvoiceSummary As DataTable = New DataTable ' summary of batch invoices used for update of invoice
     Dim dsPropertyListBatch As DataSet = New DataSet
-    Private dsBatchInvoiceList As DataSet = New DataSet
+    Friend dsBatchInvoiceList As DataSet = New DataSet
 
 
 #Region " Windows Form Designer generated code "

@@ -177,7 +177,7 @@ Partial Public Class PanelBillPaymentsAndAssets
         If strInvoiceNumber = "" Then
             strInvoiceNumber = strAccountRef
         End If
-        Dim strDescription As String = Left("Ref # " & strInvoiceNumber, 90)
+        Dim strDescription As String = Strings.Left("Ref # " & strInvoiceNumber, 90)
         Dim curAmount As Decimal = BSInvoices.Current("Amount")
         Dim intContactID As Integer = BSInvoices.Current("ContactID")
         Dim intInvoiceMasterID As Integer = BSInvoices.Current("ID")

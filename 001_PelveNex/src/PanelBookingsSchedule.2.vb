@@ -70,7 +70,7 @@ Partial Public Class PanelBookingsSchedule
     End Sub
 
     Public dsBookingCategories As New DataSet
-    Private DSScheduledBookings As New DataSet
+    Friend DSScheduledBookings As New DataSet
     Public ViewingOtherMCBookings As Boolean = False
 
     Public Sub GetMCBookingAccess()

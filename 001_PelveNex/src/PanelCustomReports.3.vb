@@ -119,8 +119,7 @@ Partial Public Class PanelCustomReports
     Private Sub btnNewReport_Click(sender As Object, e As EventArgs) Handles btnNewReport.Click
         Dim f As New frmAddCopyRenameReport
         ' Adding needs only the folder, while copy and rename need an existing file.
-        f.Tag = ReportsFolder
-        f.FormType = frmAddCopyRenameReport.FormTypes.Add
+        f.SetFormType(ReportsFolder) = frmAddCopyRenameReport.FormTypes.Add
         f.ShowDialog()
         If f.DialogResult = Windows.Forms.DialogResult.OK Then
             GetUserReportFiles()
@@ -136,8 +135,7 @@ Partial Public Class PanelCustomReports
         Dim f As New frmAddCopyRenameReport
         ' A report must be selected here, because the full path of the existing file is handed to
         ' the dialog.
-        f.UnderlyingReportName = ReportsFolder & lstReports.SelectedItem.ToString.Trim & ".repx"
-        f.FormType = frmAddCopyRenameReport.FormTypes.Copy
+        f.SetFormType(ReportsFolder & lstReports.SelectedItem.ToString.Trim & ".repx") = frmAddCopyRenameReport.FormTypes.Copy
         f.ShowDialog()
         If f.DialogResult = Windows.Forms.DialogResult.OK Then
             GetUserReportFiles()
@@ -149,8 +147,7 @@ Partial Public Class PanelCustomReports
 
     Private Sub btnRenameReport_Click(sender As Object, e As EventArgs) Handles btnRenameReport.Click
         Dim f As New frmAddCopyRenameReport
-        f.UnderlyingReportName = ReportsFolder & lstReports.SelectedItem.ToString.Trim & ".repx"
-        f.FormType = frmAddCopyRenameReport.FormTypes.Rename
+        f.SetFormType(ReportsFolder & lstReports.SelectedItem.ToString.Trim & ".repx") = frmAddCopyRenameReport.FormTypes.Rename
         f.ShowDialog()
         If f.DialogResult = Windows.Forms.DialogResult.OK Then
             GetUserReportFiles()

@@ -330,10 +330,10 @@ Public Class PanelSavedQuotes
         Dim lbl As DevExpress.XtraEditors.LabelControl = TryCast(sender, DevExpress.XtraEditors.LabelControl)
         ' Every handled sender is a LabelControl.
         Dim strToken As String = lbl.Text.Trim
-        Dim rm As Text.RegularExpressions.Match
+        Dim rm As System.Text.RegularExpressions.Match
         ' Only the bracketed part of the label is inserted. For example, "[guestname] = Guest
         ' name" gives "[guestname]". A label with no letters-only bracket inserts nothing.
-        rm = Text.RegularExpressions.Regex.Match(strToken, "\[[a-zA-Z]+\]")
+        rm = System.Text.RegularExpressions.Regex.Match(strToken, "\[[a-zA-Z]+\]")
         If rm.Success Then
             'insert the token at the current cursor position of the HTML editor
             HTML1.WarnOnPaste = False

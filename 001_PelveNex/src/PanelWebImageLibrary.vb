@@ -39,7 +39,7 @@ Public Class PanelWebImageLibrary
             Description = node.Text
             Row = dt.NewRow
             ' Keeps the same 100-character limit that editing applies.
-            Row("Description") = Left(Description, 100)
+            Row("Description") = Strings.Left(Description, 100)
             Row("FileName") = FileName
             dt.Rows.Add(Row)
         Next
@@ -58,7 +58,7 @@ Public Class PanelWebImageLibrary
     Private Sub tvImages_AfterLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles tvImages.AfterLabelEdit
         HasEditedDescriptions = True
         If tvImages.SelectedNode.Text.Length > 100 Then
-            tvImages.SelectedNode.Text = Left(tvImages.SelectedNode.Text, 100)
+            tvImages.SelectedNode.Text = Strings.Left(tvImages.SelectedNode.Text, 100)
         End If
 
     End Sub

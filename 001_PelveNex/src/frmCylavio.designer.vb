@@ -1924,16 +1924,16 @@ Partial Class frmCylavio
     Friend WithEvents BarButtonQuote As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents pnlToolBar As DevExpress.XtraEditors.PanelControl
     Private WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
-    Private WithEvents btnAddProperty As System.Windows.Forms.Button
+    Friend WithEvents btnAddProperty As System.Windows.Forms.Button
     Private WithEvents lblCurrentPage As DevExpress.XtraEditors.LabelControl
-    Private WithEvents pnlCurrentProperty As System.Windows.Forms.Panel
+    Friend WithEvents pnlCurrentProperty As System.Windows.Forms.Panel
     Friend WithEvents btnViewDetailsWebPage As DevExpress.XtraEditors.SimpleButton
-    Private WithEvents lblAddProperty As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblAddProperty As DevExpress.XtraEditors.LabelControl
     Private WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
-    Private WithEvents btnDeleteProperty As System.Windows.Forms.Button
+    Friend WithEvents btnDeleteProperty As System.Windows.Forms.Button
     Friend WithEvents btnSaveAll As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents PL As DevExpress.XtraEditors.GridLookUpEdit
-    Private WithEvents BSPropertyList As System.Windows.Forms.BindingSource
+    Friend WithEvents BSPropertyList As System.Windows.Forms.BindingSource
     Private WithEvents RepositoryItemCheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
     Private WithEvents PLView As DevExpress.XtraGrid.Views.Grid.GridView
     Private WithEvents colOwner As DevExpress.XtraGrid.Columns.GridColumn
@@ -1953,7 +1953,7 @@ Partial Class frmCylavio
     Friend WithEvents btnConceptLabs As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnWelcomeCenter As DevExpress.XtraEditors.SimpleButton
     Private WithEvents PictureEdit3 As DevExpress.XtraEditors.PictureEdit
-    Private WithEvents picTopLogo As System.Windows.Forms.PictureBox
+    Friend WithEvents picTopLogo As System.Windows.Forms.PictureBox
     Friend WithEvents btnUserAccount As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnQuotesManager As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnBookingsManager As DevExpress.XtraEditors.SimpleButton
@@ -1961,116 +1961,116 @@ Partial Class frmCylavio
     Friend WithEvents btnPropertyDetails As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnWebsiteEditor As DevExpress.XtraEditors.SimpleButton
     Private WithEvents pnlToolBarRightSpacer As DevExpress.XtraEditors.PanelControl
-    Private WithEvents webHints As System.Windows.Forms.WebBrowser
+    Friend WithEvents webHints As System.Windows.Forms.WebBrowser
     Private WithEvents DockPanel1_Container As DevExpress.XtraBars.Docking.ControlContainer
     Private WithEvents GridSelectProperty As DevExpress.XtraGrid.GridControl
-    Private WithEvents GridViewSelectProperty As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridViewSelectProperty As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents PropertySelector_ID As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents PropertySelector_ownername As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents PropertySelector_PropertyName As DevExpress.XtraGrid.Columns.GridColumn
     Private WithEvents hideContainerRight As DevExpress.XtraBars.Docking.AutoHideContainer
     Private WithEvents DockSelectProperty As DevExpress.XtraBars.Docking.DockPanel
-    Private WithEvents dpNotifications As DevExpress.XtraBars.Docking.DockPanel
+    Friend WithEvents dpNotifications As DevExpress.XtraBars.Docking.DockPanel
     Friend WithEvents ControlContainer1 As DevExpress.XtraBars.Docking.ControlContainer
-    Private WithEvents pnlNotifications As PelveNex.PanelNotifications
+    Friend WithEvents pnlNotifications As PelveNex.PanelNotifications
     Private WithEvents Nav As DevExpress.XtraNavBar.NavBarControl
     Private WithEvents navGroupUserAccount As DevExpress.XtraNavBar.NavBarGroup
     Private WithEvents navLogOn As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navCreateUser As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navEditAccount As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navOverview As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navUpgrade As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navIP As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navCreditCardDetails As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navAnnouncements As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navCreateUser As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navEditAccount As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navOverview As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navUpgrade As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navIP As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navCreditCardDetails As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navAnnouncements As DevExpress.XtraNavBar.NavBarItem
     Private WithEvents navinfoChannel As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navPropertyMap As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navBarSecureTrack As DevExpress.XtraNavBar.NavBarGroup
-    Private WithEvents navAccessControl As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navUserChangeTracking As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navPropertyMap As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navBarSecureTrack As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents navAccessControl As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navUserChangeTracking As DevExpress.XtraNavBar.NavBarItem
     Private WithEvents navAboutSecureTrack As DevExpress.XtraNavBar.NavBarItem
     Private WithEvents navPropertyDetailsMenu As DevExpress.XtraNavBar.NavBarGroup
-    Private WithEvents navPropertyAddress As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navBedsBathsSize As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navWorksOrder As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navOwnerEscrow As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navOwnerinventory As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navPropertyAddress As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navBedsBathsSize As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navWorksOrder As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navOwnerEscrow As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navOwnerinventory As DevExpress.XtraNavBar.NavBarItem
     Private WithEvents navUploadedImages As DevExpress.XtraNavBar.NavBarItem
     Private WithEvents navWebsiteSettings As DevExpress.XtraNavBar.NavBarGroup
-    Private WithEvents navWebThemes As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navWebTopParagraph As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navWebBottomParagraph As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navWebMCServices As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navWebContactForm As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navTestimonials As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navEditWebPages As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navWebMetaTags As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navWebDomainName As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navGeneralWebSettings As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navimageLibrary As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navWebThemes As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navWebTopParagraph As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navWebBottomParagraph As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navWebMCServices As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navWebContactForm As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navTestimonials As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navEditWebPages As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navWebMetaTags As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navWebDomainName As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navGeneralWebSettings As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navimageLibrary As DevExpress.XtraNavBar.NavBarItem
     Private WithEvents navSpeakingAssistant As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navGoogle As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navViewEnquiries As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navSortProperties As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navGoogle As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navViewEnquiries As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navSortProperties As DevExpress.XtraNavBar.NavBarItem
     Private WithEvents navPropertyWebDetails As DevExpress.XtraNavBar.NavBarGroup
-    Private WithEvents navDescriptions As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navimageGallery As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navWebPropertyDisplayOptions As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navMediaPlayerSettings As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents nav360 As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navEmbedHTML As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navDescriptions As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navimageGallery As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navWebPropertyDisplayOptions As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navMediaPlayerSettings As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents nav360 As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navEmbedHTML As DevExpress.XtraNavBar.NavBarItem
     Private WithEvents navBookings As DevExpress.XtraNavBar.NavBarGroup
-    Private WithEvents navHideCancelled As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navShowCancelled As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navHideCancelled As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navShowCancelled As DevExpress.XtraNavBar.NavBarItem
     Private WithEvents navQuoteSettings As DevExpress.XtraNavBar.NavBarGroup
-    Private WithEvents navQuote As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navGeneralQuoteSettings As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navEditRates As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navQuoteAdditions As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navSavedQuotes As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navQuote As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navGeneralQuoteSettings As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navEditRates As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navQuoteAdditions As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navSavedQuotes As DevExpress.XtraNavBar.NavBarItem
     Private WithEvents navManageProperties As DevExpress.XtraNavBar.NavBarGroup
-    Private WithEvents navDashBoard As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navManageOwners As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navFutureBookings As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navBookingsList As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navCleaningSchedule As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navTaxReports As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navMCinventory As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navContacts As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navCreditCard As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navBalanceDueReminders As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navMCPropertyDetails As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navWorksOrdering As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navinvoices As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navMCSettings As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navCustomReports As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navBackup As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navTemplates As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navBookingAgents As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navCRS As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navAccountingModule As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navDashBoard As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navManageOwners As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navFutureBookings As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navBookingsList As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navCleaningSchedule As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navTaxReports As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navMCinventory As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navContacts As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navCreditCard As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navBalanceDueReminders As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navMCPropertyDetails As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navWorksOrdering As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navinvoices As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navMCSettings As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navCustomReports As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navBackup As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navTemplates As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navBookingAgents As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navCRS As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navAccountingModule As DevExpress.XtraNavBar.NavBarItem
     Private WithEvents navEscrow As DevExpress.XtraNavBar.NavBarGroup
-    Private WithEvents navEscrowAccounts As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navEscrowRecurring As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navCleansEscrow As DevExpress.XtraNavBar.NavBarItem
-    Private WithEvents navSetMonthEnd As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navEscrowAccounts As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navEscrowRecurring As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navCleansEscrow As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navSetMonthEnd As DevExpress.XtraNavBar.NavBarItem
     Private WithEvents BSProperty As System.Windows.Forms.BindingSource
     Private WithEvents navBrochureContactForm As DevExpress.XtraNavBar.NavBarItem
     Private WithEvents tt1 As System.Windows.Forms.ToolTip
-    Private WithEvents navWebLivePreview As DevExpress.XtraNavBar.NavBarItem
+    Friend WithEvents navWebLivePreview As DevExpress.XtraNavBar.NavBarItem
     Private WithEvents navLiveBrochurePreview As DevExpress.XtraNavBar.NavBarItem
     Private WithEvents btnHideTopMenu As DevExpress.XtraBars.BarButtonItem
     Private WithEvents CylavioLookAndFeel As DevExpress.LookAndFeel.DefaultLookAndFeel
-    Private WithEvents barShowGettingStarted As DevExpress.XtraBars.BarButtonItem
-    Private WithEvents BarButtonDashboard As DevExpress.XtraBars.BarButtonItem
-    Private WithEvents SkinChooser As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents barShowGettingStarted As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonDashboard As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SkinChooser As DevExpress.XtraBars.BarEditItem
     Private WithEvents btnToggleNavigationMenu As DevExpress.XtraBars.BarButtonItem
     Private WithEvents cmbSkin As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
     Private WithEvents Error1 As System.Windows.Forms.ErrorProvider
-    Private WithEvents altAlert As DevExpress.XtraBars.Alerter.AlertControl
+    Friend WithEvents altAlert As DevExpress.XtraBars.Alerter.AlertControl
     Private WithEvents DockManager1 As DevExpress.XtraBars.Docking.DockManager
     Private WithEvents lblPropertyCount As DevExpress.XtraBars.BarStaticItem
     Private WithEvents PropertyCount As DevExpress.XtraBars.BarStaticItem
-    Private WithEvents btnQuickCurrencyConvert As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnQuickCurrencyConvert As DevExpress.XtraBars.BarButtonItem
     Private WithEvents SaveTimer As System.Windows.Forms.Timer
 End Class

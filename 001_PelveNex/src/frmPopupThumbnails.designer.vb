@@ -180,7 +180,7 @@ Partial Class frmPopupThumbnails
         '
         'txtEmbedImageHeight
         '
-        Me.txtEmbedImageHeight.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", My.MySettings.Default, "EmbedImageWidth", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.txtEmbedImageHeight.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", My.MySettings.Default, "EmbedImageHeight", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.txtEmbedImageHeight.EditValue = 300
         Me.txtEmbedImageHeight.Location = New System.Drawing.Point(157, 6)
         Me.txtEmbedImageHeight.Name = "txtEmbedImageHeight"

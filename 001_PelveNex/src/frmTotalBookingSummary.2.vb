@@ -637,7 +637,6 @@ Partial Public Class frmTotalBookingSummary
     End Sub
 
     Private AlreadyBound As Boolean = False
-    Private BaseRatesUpdated As Boolean = False
 
 #End Region
 

@@ -12,7 +12,7 @@ Partial Public Class frmTotalBookingSummary
     Public Enum eBookingType
         NativeBooking = 0
         AgentBooking = 1
-        OutboundBookig = 2
+        OutboundBooking = 2
     End Enum
 
     Public Delegate Sub GrandTotalChangedEventHandler(ByVal GrandTotalIncludingTax As Decimal)

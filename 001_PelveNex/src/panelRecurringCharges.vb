@@ -106,7 +106,7 @@ Public Class panelRecurringCharges
         AddRecurringPayment()
     End Sub
 
-    Private Sub GridViewEscrowRecurringPayments_CustomColumnDisplayText(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.CustomColumnDisplayTextEventArgs)
+    Private Sub GridViewEscrowRecurringPayments_CustomColumnDisplayText(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.CustomColumnDisplayTextEventArgs) Handles GridViewEscrowRecurringPayments.CustomColumnDisplayText
         If e.Column.FieldName = "ContactID" AndAlso e.Value = 0 Then e.DisplayText = " No contact specified"
     End Sub
 
