@@ -67,7 +67,7 @@ Partial Public Class PanelBookingsSchedule
     Dim ExportingSC1 As Boolean
 
     ' Layout
-    Dim BookingSchedulerWindowLayout As String
+    Dim BookingSchedulerWindowLayout As String = ApplicationDataFolder & "BookingSchedulerWindowLayout.xml"
 
     'For Filtering On Dates
     Private _FilterPropertyDatesAvailable As DevExpress.XtraScheduler.TimeInterval
