@@ -849,6 +849,26 @@ Module General
         SWF = 6
     End Enum
 
+    Public Enum enumImageTypes
+        InvoiceUpload = 3
+        BillUpload = 4
+        LinkedBookingInvoice = 9
+        LinkedBookingBill = 11
+        CleansOwnerAccountPhoto = 12
+    End Enum
+
+    Public Enum eNewBookingType
+        Quote = 6
+    End Enum
+
+    Public Enum eEscrowTransType
+        PaidByGuestToOwner = 1
+    End Enum
+
+    Public Enum eEscrowSource
+        Owner = 4
+    End Enum
+
     Public Enum enumDefaultBookingCategories
         CRS_PacklateBooking = 152
         BlackoutDates = 43
@@ -1140,6 +1160,10 @@ Module General
 
 
 #End Region
+
+    Public Function StrToLong(ByVal Value As Object) As Long
+        Return CLng(Val(Convert.ToString(Value)))
+    End Function
 
 #Region "MsgBox "
 

@@ -146,7 +146,7 @@ Public Class frmUploadInvoice
                 If fSize <= MaxImageSize Then
                     'good we can save the image
                     Status("Uploading Image")
-                    FileUpload(strResizedFileName, FileTypes.Invoice, False, InvoiceRowID)
+                    FileUpload(strResizedFileName, enumImageTypes.InvoiceUpload, False, InvoiceRowID)
                     Status("Invoice / Receipt Uploaded")
 
                     'delete the now uploaded file and the server local version
