@@ -1,0 +1,253 @@
+' Stands in for the Cylavio web service: its data, one DataSet kept in an XML file (schema included)
+' so that what one call saves the next call returns. Tables and columns are created on first use.
+Imports System.Configuration
+Imports System.IO
+Imports System.Reflection
+
+Public Class DataStore
+
+    Private ReadOnly FileName As String
+
+    ''' <summary>
+    ''' Every operation reads and writes the tables inside SyncLock Lock.
+    ''' </summary>
+    Private ReadOnly Data As New DataSet("CylavioData")
+    Public ReadOnly Lock As New Object
+
+    Public Sub New(ByVal FileName As String)
+        Me.FileName = FileName
+        If File.Exists(FileName) Then
+            Data.ReadXml(FileName, XmlReadMode.ReadSchema)
+        End If
+        CreateTables()
+        Save()
+    End Sub
+
+    Public Sub Save()
+        Dim TempFile As String = FileName & ".tmp"
+        Data.AcceptChanges()
+        Data.WriteXml(TempFile, XmlWriteMode.WriteSchema)
+        If File.Exists(FileName) Then File.Delete(FileName)
+        File.Move(TempFile, FileName)
+    End Sub
+
+    Public Function Table(ByVal Name As String) As DataTable
+        Return Data.Tables(Name)
+    End Function
+
+    ''' <summary>
+    ''' Next free value of a table's ID column.
+    ''' </summary>
+    Public Function NewID(ByVal T As DataTable) As Integer
+        Dim MaxID As Integer = 0
+        For Each R As DataRow In T.Rows
+            If CInt(R("ID")) > MaxID Then MaxID = CInt(R("ID"))
+        Next
+        Return MaxID + 1
+    End Function
+
+#Region "Accounts"
+
+    ''' <summary>
+    ''' The account with this user name (any case) and password (exact), or Nothing.
+    ''' </summary>
+    Public Function FindUser(ByVal Username As String, ByVal Password As String) As DataRow
+        For Each R As DataRow In Table("Users").Rows
+            If String.Equals(CStr(R("UserName")), Username, StringComparison.OrdinalIgnoreCase) AndAlso CStr(R("Password")) = Password Then
+                Return R
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' The signed-in account for an operation that sends the credentials with the account's ID; anything
+    ''' else is refused with a fault.
+    ''' </summary>
+    Public Function SignedIn(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer) As DataRow
+        Dim R As DataRow = FindUser(Username, Password)
+        If R Is Nothing OrElse CInt(R("ID")) <> UserID OrElse CBool(R("Locked")) Then
+            Throw New Exception("Username or password incorrect")
+        End If
+        Return R
+    End Function
+
+    Public Function UserByID(ByVal UserID As Integer) As DataRow
+        Return Table("Users").Rows.Cast(Of DataRow).FirstOrDefault(Function(R) CInt(R("ID")) = UserID)
+    End Function
+
+    ''' <summary>
+    ''' A managed owner's management company, otherwise the account itself.
+    ''' </summary>
+    Public Function ManagingAccount(ByVal User As DataRow) As DataRow
+        Dim MC As DataRow = UserByID(CInt(User("MCUserID")))
+        Return If(MC, User)
+    End Function
+
+    ''' <summary>
+    ''' The properties an account sees: those it owns and those its management company manages.
+    ''' </summary>
+    Public Function PropertiesOf(ByVal UserID As Integer) As List(Of DataRow)
+        Return Table("Properties").Rows.Cast(Of DataRow).Where(Function(R) CInt(R("UserID")) = UserID OrElse CInt(R("MCUserID")) = UserID).OrderBy(Function(R) CInt(R("ID"))).ToList
+    End Function
+
+#End Region
+
+#Region "Tables"
+
+    Private Sub CreateTables()
+        Dim T As DataTable
+
+        T = Define("settings")
+        Column(T, "latestversion", GetType(Decimal))
+        Column(T, "ExchangeRate", GetType(String))
+        If T.Rows.Count = 0 Then
+            T.Rows.Add(T.NewRow)
+            T.Rows(0)("latestversion") = Decimal.Parse(If(ConfigurationManager.AppSettings("LatestVersion"), "0"), Globalization.CultureInfo.InvariantCulture)
+            T.Rows(0)("ExchangeRate") = If(ConfigurationManager.AppSettings("ExchangeRate"), "")
+        End If
+
+        T = Define("rates")
+        Column(T, "Currency", GetType(String))
+        Column(T, "UnitsPerUSD", GetType(Decimal))
+        If T.Rows.Count = 0 Then
+            For Each Pair As String In If(ConfigurationManager.AppSettings("Rates"), "").Split(New Char() {";"c}, StringSplitOptions.RemoveEmptyEntries)
+                Dim Parts() As String = Pair.Split("="c)
+                T.Rows.Add(Parts(0).Trim.ToUpperInvariant, Decimal.Parse(Parts(1), Globalization.CultureInfo.InvariantCulture))
+            Next
+        End If
+
+        T = Define("Users")
+        Column(T, "ID", GetType(Integer))
+        For Each Name As String In {"UserName", "Password", "Title", "FirstName", "LastName", "Email", "Telephone",
+                                    "Address1", "Address2", "City", "State", "County", "Country", "ZipCode", "Website", "ITIN"}
+            Column(T, Name, GetType(String), "")
+        Next
+        Column(T, "MCUserID", GetType(Integer), 0)
+        Column(T, "MC", GetType(Boolean), False)
+        Column(T, "DemoMode", GetType(Boolean), False)
+        Column(T, "Locked", GetType(Boolean), False)
+        Column(T, "UserType", GetType(String), "")
+        Column(T, "WebSignUp", GetType(Boolean), False)
+        Column(T, "DateAdded", GetType(Date))
+        Column(T, "LastLogonDate", GetType(Date))
+        For Each Name As String In {"mcname", "mcaddress1", "mcaddress2", "MCCity", "MCState", "MCZip", "mccontactname",
+                                    "MCTelephone", "MCEmail", "MCWebsite", "DomainName", "BrandedLogoURL"}
+            Column(T, Name, GetType(String), "")
+        Next
+        ' The owner's access levels, set by the management company that manages the owner.
+        For Each Name As String In {"AllowWebControl", "AllowPropertyDetails", "AllowBookingsManager", "AllowQuotesManager"}
+            Column(T, Name, GetType(Boolean), True)
+        Next
+        ' The account's own SecureTrack settings; its staff users are rows of AccessControl.
+        Column(T, "EnableAccessControl", GetType(Boolean), False)
+        Column(T, "GoToDashboardOnLogon", GetType(Boolean), False)
+
+        T = Define("AccessControl")
+        Column(T, "AccessControlID", GetType(Integer))
+        Column(T, "UserID", GetType(Integer))
+        Column(T, "Description", GetType(String), "")
+        Column(T, "UserPassword", GetType(String), "")
+        Column(T, "Administrator", GetType(Boolean), False)
+        Column(T, "Locked", GetType(Boolean), False)
+        For Each Flag As String In AccessFlags()
+            Column(T, Flag, GetType(Boolean), False)
+        Next
+
+        T = Define("Properties")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "UserID", GetType(Integer))
+        Column(T, "MCUserID", GetType(Integer), 0)
+        For Each Name As String In {"PropertyName", "MCPropertyName", "PropertyAddress1", "PropertyAddress2", "PropertyCity",
+                                    "PropertyState", "propertyzipcode", "PropertyCountry", "Telephone", "Comments"}
+            Column(T, Name, GetType(String), "")
+        Next
+        Column(T, "Bedrooms", GetType(Integer), 0)
+        Column(T, "Bathrooms", GetType(Decimal), 0D)
+        Column(T, "Currency", GetType(String), "USD")
+        Column(T, "BookingsOnly", GetType(Boolean), False)
+        Column(T, "video", GetType(Boolean), False)
+        Column(T, "MCAllowOwnerToEditDetails", GetType(Boolean), True)
+        Column(T, "DatePropertyAdded", GetType(Date))
+
+        T = Define("Bookings")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "PropertyID", GetType(Integer))
+        Column(T, "DateFrom", GetType(Date))
+        Column(T, "DateTo", GetType(Date))
+        Column(T, "Name", GetType(String), "")
+        Column(T, "PoolHeat", GetType(Boolean), False)
+        Column(T, "BookingRequirements", GetType(String), "")
+        Column(T, "Comments", GetType(String), "")
+
+        T = Define("Cleans")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "PropertyID", GetType(Integer))
+        Column(T, "Date", GetType(Date))
+        Column(T, "Cleaner", GetType(String), "")
+        Column(T, "GuestName", GetType(String), "")
+        Column(T, "Comments", GetType(String), "")
+
+        T = Define("WorksOrders")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "PropertyID", GetType(Integer))
+        Column(T, "Name", GetType(String), "")
+        Column(T, "DateFrom", GetType(Date))
+        Column(T, "Complete", GetType(Boolean), False)
+        Column(T, "Comments", GetType(String), "")
+
+        T = Define("Contacts")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "MCUserID", GetType(Integer))
+        For Each Name As String In {"FirstName", "LastName", "CompanyName", "FileAs", "EmailAddress", "Website", "Telephone1",
+                                    "CategoryName", "SubCategoryName"}
+            Column(T, Name, GetType(String), "")
+        Next
+
+        T = Define("Schedule")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "MCUserID", GetType(Integer))
+        Column(T, "ResourceID", GetType(Integer))
+        Column(T, "StartDate", GetType(Date))
+        Column(T, "EndDate", GetType(Date))
+        For Each Name As String In {"Subject", "Description", "Location", "RecurrenceInfo", "ReminderInfo"}
+            Column(T, Name, GetType(String), "")
+        Next
+        Column(T, "AllDay", GetType(Boolean), False)
+        Column(T, "Label", GetType(Integer), 0)
+        Column(T, "Status", GetType(Integer), 0)
+        Column(T, "Type", GetType(Integer), 0)
+    End Sub
+
+    ''' <summary>
+    ''' The section flags of sAccessControl: its Boolean members after Locked.
+    ''' </summary>
+    Public Shared Function AccessFlags() As List(Of String)
+        Dim Flags As New List(Of String)
+        For Each F As FieldInfo In GetType(sAccessControl).GetFields()
+            If F.FieldType Is GetType(Boolean) AndAlso Array.IndexOf({"EnableAccessControl", "Administrator", "Locked"}, F.Name) < 0 Then
+                Flags.Add(F.Name)
+            End If
+        Next
+        Return Flags
+    End Function
+
+    Private Function Define(ByVal Name As String) As DataTable
+        If Not Data.Tables.Contains(Name) Then Data.Tables.Add(Name)
+        Return Data.Tables(Name)
+    End Function
+
+    Private Sub Column(ByVal T As DataTable, ByVal Name As String, ByVal ColumnType As Type, Optional ByVal DefaultValue As Object = Nothing)
+        If T.Columns.Contains(Name) Then Exit Sub
+        Dim C As DataColumn = T.Columns.Add(Name, ColumnType)
+        If DefaultValue IsNot Nothing Then
+            C.DefaultValue = DefaultValue
+            For Each R As DataRow In T.Rows
+                R(C) = DefaultValue
+            Next
+        End If
+    End Sub
+
+#End Region
+
+End Class
