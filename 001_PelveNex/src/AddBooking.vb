@@ -98,7 +98,7 @@ Public Class AddBooking
             Dim TentitiveExpiryDate As Date = General.ConvertDateKindToUnspecified(.dteTentitiveBooking.EditValue)
             Cursor = Cursors.WaitCursor
             'Check availability of dates here
-            Dim objSingleAvail As CylavioWS.sDateAvailability = VS.CheckAvailability(PropID, ArrivalDate, DepartDate, 0, 0, False)
+            Dim objSingleAvail As CylavioWS.strucAvailabilityResult = VS.CheckAvailability(PropID, ArrivalDate, DepartDate, 0, 0, False)
             If objSingleAvail.ExactAvailability = False Then
                 Cursor = Cursors.Default
                 .lblAddBookingError.Text = "These dates overlap with an existing booking"

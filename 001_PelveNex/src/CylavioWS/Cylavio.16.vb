@@ -14,7 +14,7 @@ Namespace CylavioWS
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
         '''<remarks/>
-        Public Sub GetExchangeRateAsync(ByVal FromCurrency As String, ByVal ToCurrency As String, ByVal userState As Object)
+        Public Overloads Sub GetExchangeRateAsync(ByVal FromCurrency As String, ByVal ToCurrency As String, ByVal userState As Object)
             ' Every async method follows this same pattern: the callback delegate is created
             ' lazily on the first call, then reused.
             If (Me.GetExchangeRateOperationCompleted Is Nothing) Then
