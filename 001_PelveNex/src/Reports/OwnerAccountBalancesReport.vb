@@ -1,0 +1,6 @@
+''' <summary>
+''' Owner account balances today (VS.GetOwnerAccountBalance).
+''' </summary>
+Public Class OwnerAccountBalancesReport
+
+End Class

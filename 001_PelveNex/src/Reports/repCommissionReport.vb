@@ -1,0 +1,6 @@
+''' <summary>
+''' Commission per booking (VS.Report_CommissionsReport).
+''' </summary>
+Public Class repCommissionReport
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Agent payments due for arrivals in the period (VS.Report_RalletraAgentOweRalletra).
+''' </summary>
+Public Class reportRalletraAgentOweRalletra
+
+End Class
