@@ -1,0 +1,19 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraBars), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraBars
+
+    Public Class BarDockControl
+        Inherits Global.System.Windows.Forms.Panel
+        Implements Global.System.ComponentModel.ISupportInitialize
+
+        Public Sub New()
+        End Sub
+        Public Overridable Sub BeginInit() Implements Global.System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Overridable Sub EndInit() Implements Global.System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
+
+    End Class
+
+End Namespace

@@ -1,0 +1,19 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraBars.Docking2010.Views), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraBars.Docking2010.Views
+
+    Public Class BaseDocument
+        Inherits Global.System.ComponentModel.Component
+        Implements Global.System.ComponentModel.ISupportInitialize
+
+        Public Sub New()
+        End Sub
+        Public Overridable Sub BeginInit() Implements Global.System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Overridable Sub EndInit() Implements Global.System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
+
+    End Class
+
+End Namespace

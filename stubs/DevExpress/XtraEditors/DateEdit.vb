@@ -1,0 +1,25 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraEditors
+
+    Public Class DateEdit
+        Inherits Global.DevExpress.XtraEditors.PopupBaseEdit
+
+        Public Sub New()
+        End Sub
+
+        Public Property DateTime As Date
+        Protected Overrides Function CreateProperties() As Global.DevExpress.XtraEditors.Repository.RepositoryItem
+            Return New Global.DevExpress.XtraEditors.Repository.RepositoryItemDateEdit()
+        End Function
+        <Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>
+        Public Shadows ReadOnly Property Properties As Global.DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+            Get
+                Return CType(MyBase.Properties, Global.DevExpress.XtraEditors.Repository.RepositoryItemDateEdit)
+            End Get
+        End Property
+        Public Event DrawItem As Global.DevExpress.XtraEditors.Calendar.CustomDrawDayNumberCellEventHandler
+    End Class
+
+End Namespace

@@ -1,0 +1,14 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors.Repository), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraEditors.Repository
+
+    Public Class RepositoryItemMemoExEdit
+        Inherits Global.DevExpress.XtraEditors.Repository.RepositoryItemPopupBase
+
+        Public Sub New()
+        End Sub
+
+    End Class
+
+End Namespace

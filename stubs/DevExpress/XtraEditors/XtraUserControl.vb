@@ -1,0 +1,21 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraEditors
+
+    Public Class XtraUserControl
+        Inherits Global.System.Windows.Forms.UserControl
+        Implements Global.System.ComponentModel.ISupportInitialize
+
+        Public Sub New()
+        End Sub
+        Public Overridable Sub BeginInit() Implements Global.System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Overridable Sub EndInit() Implements Global.System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
+
+        Public ReadOnly Property Appearance As New Global.DevExpress.Utils.AppearanceObject()
+        Public ReadOnly Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel()
+    End Class
+
+End Namespace

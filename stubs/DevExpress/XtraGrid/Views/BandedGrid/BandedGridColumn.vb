@@ -1,0 +1,15 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraGrid.Views.BandedGrid), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraGrid.Views.BandedGrid
+
+    Public Class BandedGridColumn
+        Inherits Global.DevExpress.XtraGrid.Columns.GridColumn
+
+        Public Sub New()
+        End Sub
+
+        Public Property RowIndex As Integer
+    End Class
+
+End Namespace

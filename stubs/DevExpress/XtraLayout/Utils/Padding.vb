@@ -1,0 +1,25 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraLayout.Utils), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraLayout.Utils
+
+    Public Class Padding
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal left As Integer, ByVal right As Integer, ByVal top As Integer, ByVal bottom As Integer)
+            Me.Left = left
+            Me.Right = right
+            Me.Top = top
+            Me.Bottom = bottom
+        End Sub
+
+        Public Property Left As Integer
+        Public Property Right As Integer
+        Public Property Top As Integer
+        Public Property Bottom As Integer
+
+    End Class
+
+End Namespace

@@ -1,0 +1,14 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraPrinting), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraPrinting
+
+    Public Class XlsExportOptions
+
+        Public Sub New()
+        End Sub
+
+        Public Property TextExportMode As Global.DevExpress.XtraPrinting.TextExportMode
+    End Class
+
+End Namespace

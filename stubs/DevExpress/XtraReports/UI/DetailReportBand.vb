@@ -1,0 +1,15 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraReports.UI), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraReports.UI
+
+    Public Class DetailReportBand
+        Inherits Global.DevExpress.XtraReports.UI.XtraReportBase
+
+        Public Sub New()
+        End Sub
+
+        Public Property Level As Integer
+    End Class
+
+End Namespace

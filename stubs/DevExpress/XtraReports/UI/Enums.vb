@@ -1,0 +1,39 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraReports.UI), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraReports.UI
+
+    Public Enum ColumnDirection
+        [AcrossThenDown]
+    End Enum
+
+    Public Enum FieldType
+        [Decimal]
+        [String]
+    End Enum
+
+    Public Enum MultiColumnMode
+        [UseColumnCount]
+    End Enum
+
+    Public Enum PageBreak
+        [BeforeBand]
+    End Enum
+
+    Public Enum ReportUnit
+        [TenthsOfAMillimeter]
+    End Enum
+
+    Public Enum SummaryRunning
+        [Group]
+    End Enum
+
+    Public Enum VerticalAnchorStyles
+        [Top]
+    End Enum
+
+    Public Enum XRColumnSortOrder
+        [Ascending]
+    End Enum
+
+End Namespace

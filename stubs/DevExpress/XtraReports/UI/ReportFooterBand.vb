@@ -1,0 +1,16 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraReports.UI), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraReports.UI
+
+    Public Class ReportFooterBand
+        Inherits Global.DevExpress.XtraReports.UI.Band
+
+        Public Sub New()
+        End Sub
+
+        Public Property PageBreak As Global.DevExpress.XtraReports.UI.PageBreak
+        Public Property PrintAtBottom As Boolean
+    End Class
+
+End Namespace

@@ -1,0 +1,15 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraReports.UI), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraReports.UI
+
+    Public Class XRPanel
+        Inherits Global.DevExpress.XtraReports.UI.XRControl
+
+        Public Sub New()
+        End Sub
+
+        Public Property BackColor As Global.System.Drawing.Color
+    End Class
+
+End Namespace

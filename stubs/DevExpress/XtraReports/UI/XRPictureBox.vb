@@ -1,0 +1,17 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraReports.UI), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraReports.UI
+
+    Public Class XRPictureBox
+        Inherits Global.DevExpress.XtraReports.UI.XRControl
+
+        Public Sub New()
+        End Sub
+
+        Public Property AnchorVertical As Global.DevExpress.XtraReports.UI.VerticalAnchorStyles
+        Public Property ImageUrl As String = ""
+        Public Property Sizing As Global.DevExpress.XtraPrinting.ImageSizeMode
+    End Class
+
+End Namespace

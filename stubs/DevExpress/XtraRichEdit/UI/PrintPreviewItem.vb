@@ -1,0 +1,14 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraRichEdit.UI), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraRichEdit.UI
+
+    Public Class PrintPreviewItem
+        Inherits Global.DevExpress.XtraBars.BarButtonItem
+
+        Public Sub New()
+        End Sub
+
+    End Class
+
+End Namespace

@@ -1,0 +1,14 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraScheduler.Drawing), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraScheduler.Drawing
+
+    Public Class AppointmentImageInfo
+
+        Public Sub New()
+        End Sub
+
+        Public Property Image As Global.System.Drawing.Image
+    End Class
+
+End Namespace

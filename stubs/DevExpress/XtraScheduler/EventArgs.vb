@@ -1,0 +1,125 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraScheduler), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraScheduler
+
+    Public Class AppointmentConflictEventArgs
+        Inherits Global.System.EventArgs
+
+        Public Sub New()
+        End Sub
+
+        Public Property Conflicts As Global.DevExpress.XtraScheduler.AppointmentBaseCollection = New Global.DevExpress.XtraScheduler.AppointmentBaseCollection()
+    End Class
+
+    Public Class AppointmentDisplayTextEventArgs
+        Inherits Global.System.EventArgs
+
+        Public Sub New()
+        End Sub
+
+    End Class
+
+    Public Class AppointmentDragEventArgs
+        Inherits Global.System.EventArgs
+
+        Public Sub New()
+        End Sub
+
+        Public Property EditedAppointment As Global.DevExpress.XtraScheduler.Appointment
+        Public Property Handled As Boolean
+        Public Property SourceAppointment As Global.DevExpress.XtraScheduler.Appointment
+    End Class
+
+    Public Class AppointmentImagesEventArgs
+        Inherits Global.System.EventArgs
+
+        Public Sub New()
+        End Sub
+
+        Public Property Appointment As Global.DevExpress.XtraScheduler.Appointment
+        Public ReadOnly Property ImageInfoList As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraScheduler.Drawing.AppointmentImageInfo)
+    End Class
+
+    Public Class AppointmentOperationEventArgs
+        Inherits Global.System.EventArgs
+
+        Public Sub New()
+        End Sub
+
+        Public Property Allow As Boolean = True
+    End Class
+
+    Public Class AppointmentViewInfoCustomizingEventArgs
+        Inherits Global.System.EventArgs
+
+        Public Sub New()
+        End Sub
+
+        Public Property ViewInfo As Global.DevExpress.XtraScheduler.Drawing.AppointmentViewInfo
+    End Class
+
+    Public Class CustomDrawObjectEventArgs
+        Inherits Global.System.EventArgs
+
+        Public Sub New()
+        End Sub
+
+        Public Property Bounds As Global.System.Drawing.Rectangle
+        Public ReadOnly Property Cache As New Global.DevExpress.XtraScheduler.CustomDrawObjectEventArgsCache()
+        Public Function DrawDefault(ParamArray args As Object()) As Object
+            Return Nothing
+        End Function
+        Public Property Handled As Boolean
+        Public Property ObjectInfo As Object
+    End Class
+
+    Public Class CustomDrawObjectEventArgsCache
+        Public Property Graphics As Global.System.Drawing.Graphics
+    End Class
+
+    Public Class PersistentObjectCancelEventArgs
+        Inherits Global.System.ComponentModel.CancelEventArgs
+
+        Public Sub New()
+        End Sub
+
+        Public Property [Object] As Object
+    End Class
+
+    Public Class PopupMenuShowingEventArgs
+        Inherits Global.System.EventArgs
+
+        Public Sub New()
+        End Sub
+
+        Public ReadOnly Property Menu As New Global.DevExpress.XtraScheduler.PopupMenuShowingEventArgsMenu()
+    End Class
+
+    Public Class PopupMenuShowingEventArgsMenu
+        Public Property Id As Integer
+        Public ReadOnly Property Items As New Global.DevExpress.Utils.DXCollection(Of Object)
+        Public Function RemoveMenuItem(ParamArray args As Object()) As Object
+            Return Nothing
+        End Function
+    End Class
+
+    Public Delegate Sub AppointmentConflictEventHandler(ByVal sender As Object, ByVal e As AppointmentConflictEventArgs)
+
+    Public Delegate Sub AppointmentDisplayTextEventHandler(ByVal sender As Object, ByVal e As AppointmentDisplayTextEventArgs)
+
+    Public Delegate Sub AppointmentDragEventHandler(ByVal sender As Object, ByVal e As AppointmentDragEventArgs)
+
+    Public Delegate Sub AppointmentImagesEventHandler(ByVal sender As Object, ByVal e As AppointmentImagesEventArgs)
+
+    Public Delegate Sub AppointmentOperationEventHandler(ByVal sender As Object, ByVal e As AppointmentOperationEventArgs)
+
+    Public Delegate Sub AppointmentViewInfoCustomizingEventHandler(ByVal sender As Object, ByVal e As AppointmentViewInfoCustomizingEventArgs)
+
+    Public Delegate Sub CustomDrawObjectEventHandler(ByVal sender As Object, ByVal e As CustomDrawObjectEventArgs)
+
+    Public Delegate Sub PersistentObjectCancelEventHandler(ByVal sender As Object, ByVal e As PersistentObjectCancelEventArgs)
+
+    Public Delegate Sub PopupMenuShowingEventHandler(ByVal sender As Object, ByVal e As PopupMenuShowingEventArgs)
+
+End Namespace

@@ -1,0 +1,15 @@
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraWizard), built on System.Windows.Forms.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+
+Namespace DevExpress.XtraWizard
+
+    Public Class WelcomeWizardPage
+        Inherits Global.DevExpress.XtraWizard.BaseWizardPage
+
+        Public Sub New()
+        End Sub
+
+        Public Property IntroductionText As String = ""
+    End Class
+
+End Namespace
