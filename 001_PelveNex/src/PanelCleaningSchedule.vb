@@ -115,6 +115,36 @@ Public Class PanelCleaningSchedule
         My.Settings.CustomCleaningReport = f
         Return
     End Sub
+    ''' <summary>
+    ''' Prints the cleaning report for the dates and cleaner chosen on the panel. Custom uses the
+    ''' .repx layout stored in the CustomCleaningReport setting; with no file chosen, or the file
+    ''' gone, the standard cleaning report is shown instead.
+    ''' </summary>
+    Public Sub PrintCleaningReport(ByVal Custom As Boolean)
+        Try
+            Cursor = Cursors.WaitCursor
+            Dim CleanerID As Integer = If(IsNumeric(cmbCleaner.EditValue), CInt(cmbCleaner.EditValue), 0)
+            Dim ds As DataSet = VS.Report_CleaningReport2(Username, Password, UserID, General.ConvertDateKindToUnspecified(CDate(dteStart.EditValue)), _
+                                                         General.ConvertDateKindToUnspecified(CDate(dteEnd.EditValue)), CleanerID)
+            Cursor = Cursors.Default
+
+            Dim LayoutFile As String = My.Settings.CustomCleaningReport
+            If Custom AndAlso LayoutFile <> "" AndAlso System.IO.File.Exists(LayoutFile) Then
+                Dim report As New DevExpress.XtraReports.UI.XtraReport
+                report.LoadLayout(LayoutFile)
+                report.DataSource = ds
+                DevExpress.XtraReports.UI.XtraReportExtensions.ShowRibbonPreviewDialog(report)
+            Else
+                Dim report As New repCleaningReport2
+                report.DataSource = ds
+                report.lblTitle.Text = "Cleaning Report. Departures Between " & Format(dteStart.EditValue, "d") & " and " & Format(dteEnd.EditValue, "d")
+                report.ShowRibbonPreviewDialog()
+            End If
+        Catch ex As Exception
+            Cursor = Cursors.Default
+            MsgBoxDX("Error getting report: " + ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+        End Try
+    End Sub
     Private Sub btnCustomReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCustomReport.Click
         PrintCleaningReport(True)
     End Sub

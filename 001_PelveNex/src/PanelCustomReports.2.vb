@@ -313,6 +313,10 @@ Partial Public Class PanelCustomReports
 
     End Sub
 
+    Private Sub cs(ByVal sender As Object, ByVal e As EventArgs)
+        ReportDesignerLoaded()
+    End Sub
+
     Public Sub ViewReport()
 
         If File.Exists(DataFile) = False Then

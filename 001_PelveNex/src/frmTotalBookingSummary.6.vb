@@ -144,7 +144,7 @@ Partial Public Class frmTotalBookingSummary
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            Dim ds As DataSet = General.VS.GetEmailTemplates(General.Username, General.Password, General.UserID, 0, True, ACMEScript.Events.eDocType.BookingConfirmation)
+            Dim ds As DataSet = General.VS.GetEmailTemplates(General.Username, General.Password, General.UserID, 0, True, 10)
 
             Dim bs As New BindingSource()
             bs.DataSource = ds.Tables(0)
