@@ -23,13 +23,13 @@ namespace MelmeTro {
         // A non-empty id turns the lookup into a get of that one record; without an id the search
         // variant runs instead.
         if (objectType.Equals("KnownList") || objectType.Equals("KnownTransaction")) {//These types are simple to work with. Only use qbGet if an id exists
-          if (!StringHelper.EL(ctx.GetInput("id"))) {
+          if (StringHelper.EL(ctx.GetInput("id"))) {
             cb = "qbSearch" + objectName;
           } else {
             cb = "qbGet" + objectName;
           }
         } else if (objectType.Equals("List") || objectType.Equals("Transaction")) {//These types require a little handling.
-          if (!StringHelper.EL(ctx.GetInput("id"))) {
+          if (StringHelper.EL(ctx.GetInput("id"))) {
             cb = "qbSearchEntities";
           } else {
             cb = "qbGet";

@@ -14,7 +14,7 @@ namespace MelmeTro.QbOps
 	/// <summary>
 	/// The base class for all QuickBooks Operations.
 	/// </summary>
-	public class QBBase
+	public partial class QBBase
 	{
 		public bool responselogged = false;
 

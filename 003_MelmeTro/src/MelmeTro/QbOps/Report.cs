@@ -66,7 +66,7 @@ namespace MelmeTro.QbOps
 		  if (asOfFilter != null) asOfFilter.Write(sb);
 		  if (reportBasis != null) reportBasis.Write(sb);	
 		  sb.Ef("</" + GetReportName() + "Rq>");
-		  sb.Ef("");
+		  sb.Ef("</QBXMLMsgsRq>");
 		  sb.Ef("</QBXML>");
 		  string str = sb.Ez();
 		  

@@ -6,7 +6,7 @@ namespace QbXml.Transactions
     ///<summary>
     ///Stores an authentication option
     ///</summary>
-    internal sealed class AuthOption : System.ICloneable
+    internal class AuthOption : System.ICloneable
     {
         #region Fields
         private string name;

@@ -13,6 +13,7 @@ internal CacheDatabase CacheStore;
 internal CacheDatabase MetadataStore;
 internal CacheDatabase DesignTimeStore;
 internal CacheDatabase TempDatabase;
+internal CacheDatabase ps;
 internal QueryCacheManager QueryCache;
 private string cacheFileName = "cache.db";
 internal PendingQuery pendingQuery;
@@ -889,7 +890,7 @@ public void LoadSchemaCaches(SqlCommand command) {
                 if (definition is iv) {
                     functions.Em((definition.N).ToUpper(),SqlFunctionExpression.Create((iv)definition,IdentityTracker));
                 }
-                else if (definition.K == iP.agd) {
+                else if (definition.K == QbXml.Transactions.iP.agd) {
                     tableSchemas.Em((definition.N).ToUpper(),definition.agf);
                 }
             }

@@ -5,7 +5,7 @@ namespace QbXml.Transactions
     /// <summary>
     /// Holds card details for a payment. All six fields need request version 3.0 or later.
     /// </summary>
-    internal sealed class CreditCardInfo : OptionalField, System.ICloneable
+    internal sealed partial class CreditCardInfo : OptionalField, System.ICloneable
     {
         // Properties
         private TextField creditCardNumber;

@@ -82,6 +82,11 @@ namespace QbXml.Transactions
         public static readonly IncludeColumn ValueOnHand = new IncludeColumn("ValueOnHand");
         public static readonly IncludeColumn WageBase = new IncludeColumn("WageBase");
         public static readonly IncludeColumn WageBaseTips = new IncludeColumn("WageBaseTips");
+        // The defaults that Info shows: no column asked for, so QuickBooks returns its own set.
+        // They are not in header or Parse and never reach the request.
+        public static readonly IncludeColumn All = new IncludeColumn("All");
+        public static readonly IncludeColumn None = new IncludeColumn("None");
+        public static readonly IncludeColumn DEFAULT = None;
 
         /// <summary>
         /// This initializer reads the static instances above, so it must stay below them. C# runs
@@ -152,6 +157,13 @@ namespace QbXml.Transactions
             string a = header;
             return a;
         }
+
+        // The names the report operations call: GetAllNames for GetHeader, GetName and GetValue
+        // for GetText, Eg for Parse.
+        public static string GetAllNames() { return GetHeader(); }
+        public string GetName() { return GetText(); }
+        public string GetValue() { return GetText(); }
+        public static IncludeColumn Eg(string value) { return Parse(value); }
     }
 
     internal sealed class IncludeAccounts : XmlSection
@@ -159,6 +171,7 @@ namespace QbXml.Transactions
 
         public static readonly IncludeAccounts All = new IncludeAccounts("All");
         public static readonly IncludeAccounts InUse = new IncludeAccounts("InUse");
+        public static readonly IncludeAccounts DEFAULT = All;
 
         /// <summary>
         /// This must stay below All and InUse, or they would still be null when read. It yields
@@ -214,6 +227,12 @@ namespace QbXml.Transactions
             string a = header;
             return a;
         }
+
+        // The names the report operations call, as in IncludeColumn.
+        public static string GetAllNames() { return GetHeader(); }
+        public string GetName() { return GetText(); }
+        public string GetValue() { return GetText(); }
+        public static IncludeAccounts Eg(string value) { return Parse(value); }
     }
 
     /// <summary>
@@ -225,6 +244,9 @@ namespace QbXml.Transactions
 
         public static readonly AsOfDate ReportEndDate = new AsOfDate("ReportEndDate");
         public static readonly AsOfDate Today = new AsOfDate("Today");
+        // The end of the report period: the same instance as ReportEndDate.
+        public static readonly AsOfDate ReportPeriod = ReportEndDate;
+        public static readonly AsOfDate DEFAULT = ReportEndDate;
 
         /// <summary>
         /// This must stay below ReportEndDate and Today for the same ordering reason. It yields
@@ -280,6 +302,12 @@ namespace QbXml.Transactions
             string a = header;
             return a;
         }
+
+        // The names the report operations call, as in IncludeColumn.
+        public static string GetAllNames() { return GetHeader(); }
+        public string GetName() { return GetText(); }
+        public string GetValue() { return GetText(); }
+        public static AsOfDate Eg(string value) { return Parse(value); }
     }
 
     internal sealed class AsOfFilter : XmlSection
@@ -310,6 +338,8 @@ namespace QbXml.Transactions
             AsOfDate a = this.value;
             return a;
         }
+
+        public void Eg(AsOfDate value) { SetValue(value); }
 
         protected override void WriteContent(InfoBuilder builder)
         {
@@ -392,6 +422,12 @@ namespace QbXml.Transactions
             string a = header;
             return a;
         }
+
+        // The names the report operations call, as in IncludeColumn.
+        public static string GetAllNames() { return GetHeader(); }
+        public string GetName() { return GetText(); }
+        public string GetValue() { return GetText(); }
+        public static ReportBasis Eg(string value) { return Parse(value); }
 
         public override bool IsEnabled()
         {

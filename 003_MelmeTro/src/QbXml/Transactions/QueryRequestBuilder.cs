@@ -66,8 +66,8 @@ namespace QbXml.Transactions
         #region "Constructors"
         public QueryRequestBuilder(object listener, object owner) : base(owner)
         {
-            if (listener is global::QbConnection)
-                this.Listener = (global::QbConnection)listener;
+            if (listener is SearchHostBase)
+                this.Listener = (SearchHostBase)listener;
             ResetState();
         }
         /// <summary>

@@ -161,7 +161,7 @@ namespace QbXml.Transactions
 		    return o;
 	    }
 
-        public void SetPriority(int value)
+        public void SetAuthFlags(int value)
 	    {
 	    }
 	

@@ -11,7 +11,7 @@ namespace QbXml.Transactions
     ///<summary>
     ///Class that provides functionality for performing a primitiveI/O job
     ///</summary>
-    internal sealed class SyncSession : IChargeSettings   
+    internal sealed partial class SyncSession : IChargeSettings   
     {
         #region Fields
         //Data Members        
@@ -843,12 +843,12 @@ namespace QbXml.Transactions
         /// <returns>the response on success else error message</returns>
         private string ProcessRemoteRequest()
         {
-            HttpClient processor = null;
+            HttpDownloader processor = null;
             string resp;
             try
             {
                 //EqbxmlOp object call the request processor methods
-                processor = new HttpClient(this, new System.Object());
+                processor = new HttpDownloader(this, new System.Object());
 
                 try
                 {

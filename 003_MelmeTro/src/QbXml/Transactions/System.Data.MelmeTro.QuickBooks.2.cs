@@ -646,7 +646,7 @@ namespace QbXml.Transactions
           return itemSalesTax.ToXml();
         }
     }
-    internal sealed class AccountRecord : ICloneable
+    internal sealed partial class AccountRecord : ICloneable
     {
         private string createdTime;
         private string modifiedTime;

@@ -49,7 +49,7 @@ namespace QbXml.Transactions
             this.Fields[4] = this.txnNumber;
             this.Fields[5] = this.vendorRef;
             this.Fields[6] = this.apAccountRef;
-            this.Fields[7] = this.dir;
+            this.Fields[7] = this.txnDate;
             this.Fields[8] = this.amountDue;
             this.Fields[9] = this.currencyRef;
             this.Fields[10] = this.refNumber;

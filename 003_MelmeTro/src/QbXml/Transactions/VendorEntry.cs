@@ -6,7 +6,7 @@ namespace QbXml.Transactions
     /// A vendor record with thirty-four fields; each field's slot in Fields is its index, and those
     /// indexes are the ones used by ThrowSpecialFieldUsage.
     /// </summary>
-    internal sealed class VendorEntry : QueryRequestBase
+    internal sealed partial class VendorEntry : QueryRequestBase
     {
         internal NameComposite CustomerNameField;
         internal TextField ListId;
@@ -411,7 +411,7 @@ namespace QbXml.Transactions
         /// </summary>
         protected internal override void PrepareField(int field)
         {
-            if (this.EligibleFor1099.OwnerLacksValue() && !this.VendorAddress.IsCompleteAddress() && this.IsVersionAtLeast("7.9"))
+            if (this.EligibleFor1099.OwnerLacksValue() && !this.VendorAddress.IsCompleteAddress() && ((QbConnection)this).IsVersionAtLeast("7.9"))
             {
                 throw new QbStatusException(109);
             }

@@ -1131,7 +1131,7 @@ namespace QbXml.Transactions
         }
     }
 
-    internal sealed class HoursAccrual : OptionalField, System.ICloneable
+    internal sealed partial class HoursAccrual : OptionalField, System.ICloneable
     {
         private DurationField HoursAvailable;
         private EnumField AccrualPeriod;

@@ -1,0 +1,499 @@
+using System;
+using System.IO;
+using System.Net.Security;
+using System.Net.Sockets;
+using System.Text;
+using System.Threading;
+
+namespace QbXml.Transactions
+{
+    /// <summary>
+    /// Counter of one transfer direction: v the total expected, RP the percentage of a count.
+    /// </summary>
+    internal sealed class TransferCounter
+    {
+        public long v;
+
+        public int RP(long done)
+        {
+            if (v <= 0)
+                return 0;
+            return (int)Math.Min(100, done * 100 / v);
+        }
+    }
+
+    /// <summary>
+    /// Client socket engine under HttpClient. F connects to RA/RO (through an HTTP CONNECT
+    /// tunnel when the firewall type is 1, over SSL when the type RN is 1); iK, WriteBody and v
+    /// send; RO reads one line; while receiving is on (RJ) every wz call reads what has arrived
+    /// and hands it to ProcessResponseData, as lines (line mode, wC) or as raw blocks of at most
+    /// dyo.RC bytes. The body can go to a local file (N, RE/Y, Rw, v with a byte[] tag).
+    /// </summary>
+    internal class HttpBase : ServerBase
+    {
+        /// <summary>Local file the response body is written to.</summary>
+        protected internal string N = "";
+        /// <summary>Authentication scheme: 0 basic, 1 digest, 2 raw, 3 none, 4 NTLM, 5 negotiate, 6 OAuth, 7 any.</summary>
+        protected internal int authScheme;
+        /// <summary>System proxy list (http_proxy).</summary>
+        protected internal string eag = Environment.GetEnvironmentVariable("http_proxy") ?? "";
+        /// <summary>Domain for NTLM credentials.</summary>
+        protected internal string dyp = "";
+        /// <summary>Last line read.</summary>
+        protected internal string eae = "";
+        /// <summary>Upload stream and attached file; dzf closes the stream after use.</summary>
+        protected internal Ewy eeh;
+        protected internal string eei = "";
+        protected internal bool dzf;
+        /// <summary>Bytes sent of the body.</summary>
+        protected internal long een;
+        /// <summary>Counters of the upload (0) and download (1).</summary>
+        protected internal TransferCounter[] eeo = { new TransferCounter(), new TransferCounter() };
+        /// <summary>Default port.</summary>
+        protected internal int eep = 80;
+
+        private string remoteHost = "";
+        private int remotePort = 80;
+        private TcpClient client;
+        private Stream stream;
+        private bool receiving;
+        private bool lineMode = true;
+        private readonly MemoryStream pending = new MemoryStream();
+        private FileStream outputFile;
+
+        public HttpBase(object owner, object config) : base(owner, config)
+        {
+        }
+
+        /// <summary>Host to connect to.</summary>
+        public void RA(string host) { remoteHost = host ?? ""; }
+        /// <summary>Port to connect to.</summary>
+        public void RO(int port) { remotePort = port; }
+        /// <summary>Host the request is for (used as the SPN target).</summary>
+        public string RN() { return remoteHost; }
+
+        /// <summary>Whether the socket is connected.</summary>
+        public bool Ry()
+        {
+            return client != null && stream != null && (client.Connected || pending.Length > 0);
+        }
+
+        /// <summary>Largest raw read.</summary>
+        public long RL()
+        {
+            return Math.Max(ff(), 4096);
+        }
+
+        public void RJ(bool on) { receiving = on; }
+        public bool Rq() { return receiving; }
+        public new void wC(bool line) { lineMode = line; }
+
+        /// <summary>Bytes to be sent for the chunked body; nothing to prepare.</summary>
+        public void Rv(bool chunked)
+        {
+        }
+
+        /// <summary>Connects.</summary>
+        public void F()
+        {
+            Nb(false, false);
+            string host = remoteHost;
+            int port = remotePort;
+            bool tunnel = dyu != null && dyu.Rg() == 1 && dyu.RD().Length > 0;
+            if (dyu != null && dyu.Rg() > 1)
+                throw new QbException(118, "Only HTTP firewall tunnels are supported.");
+            try
+            {
+                client = new TcpClient();
+                int seconds = GetTimeout();
+                if (seconds > 0)
+                {
+                    client.ReceiveTimeout = seconds * 1000;
+                    client.SendTimeout = seconds * 1000;
+                }
+                if (tunnel)
+                    client.Connect(dyu.RD(), dyu.Rq() == 0 ? 80 : dyu.Rq());
+                else
+                    client.Connect(host, port);
+                stream = client.GetStream();
+                if (tunnel)
+                    OpenTunnel(host, port);
+                if (RR() == 1)
+                {
+                    SslStream ssl = new SslStream(stream, false);
+                    ssl.AuthenticateAsClient(dyo.ServerName.Length > 0 ? dyo.ServerName : host);
+                    stream = ssl;
+                }
+                pending.SetLength(0);
+                SetActive(true);
+            }
+            catch (Exception ex)
+            {
+                Nb(false, false);
+                if (ex is QbException)
+                    throw;
+                throw new QbException(ex, 151, "Cannot connect to " + host + ":" + port + ": " + QbException.GetMessageOf(ex));
+            }
+        }
+
+        private void OpenTunnel(string host, int port)
+        {
+            dyu.Busy = true;
+            try
+            {
+                string request = "CONNECT " + host + ":" + port + " HTTP/1.1" + Constants.i + "Host: " + host + ":" + port + Constants.i;
+                if (dyu.Rx().Length > 0)
+                    request += "Proxy-Authorization: Basic " + HttpText.iA(1, dyu.Rx() + Constants.w + dyu.Ry()) + Constants.i;
+                request += Constants.i;
+                byte[] bytes = HttpText.Ps(request);
+                stream.Write(bytes, 0, bytes.Length);
+                string status = RO();
+                if (status.Split(' ').Length < 2 || !status.Split(' ')[1].StartsWith("2"))
+                    throw new QbException(118, "Firewall tunnel refused: " + status);
+                while (RO().Length > 0)
+                {
+                }
+            }
+            finally
+            {
+                dyu.Busy = false;
+            }
+        }
+
+        /// <summary>Closes the connection.</summary>
+        public override void Nb(bool graceful, bool notify)
+        {
+            try
+            {
+                if (stream != null)
+                    stream.Close();
+                if (client != null)
+                    client.Close();
+            }
+            catch (Exception)
+            {
+            }
+            stream = null;
+            client = null;
+            pending.SetLength(0);
+            SetActive(false);
+        }
+
+        public void iw()
+        {
+            Nb(false, false);
+        }
+
+        /// <summary>Sends text.</summary>
+        public void iK(string text, int mode)
+        {
+            WriteBody(deb.PK(text), mode);
+        }
+
+        /// <summary>Sends bytes.</summary>
+        public void WriteBody(byte[] data, int mode)
+        {
+            v(data, 0, data.Length, mode);
+        }
+
+        /// <summary>Sends count bytes of buffer from offset.</summary>
+        public void v(byte[] buffer, int offset, int count, int mode)
+        {
+            if (stream == null)
+                throw new QbException(151, "Not connected.");
+            stream.Write(buffer, offset, count);
+            NJ(0, HttpText.EA(buffer, offset, count));
+        }
+
+        public override void RD(byte[] data)
+        {
+            WriteBody(data, 1);
+        }
+
+        /// <summary>Reads one line from the connection (without its line end).</summary>
+        public string RO()
+        {
+            MemoryStream line = new MemoryStream();
+            while (true)
+            {
+                int value = ReadByte();
+                if (value < 0)
+                {
+                    Nb(false, false);
+                    break;
+                }
+                if (value == '\n')
+                    break;
+                line.WriteByte((byte)value);
+            }
+            byte[] bytes = line.ToArray();
+            int length = bytes.Length;
+            if (length > 0 && bytes[length - 1] == '\r')
+                length--;
+            eae = Encoding.UTF8.GetString(bytes, 0, length);
+            return eae;
+        }
+
+        private int ReadByte()
+        {
+            if (pending.Length > 0)
+            {
+                byte[] rest = pending.ToArray();
+                pending.SetLength(0);
+                pending.Write(rest, 1, rest.Length - 1);
+                return rest[0];
+            }
+            if (stream == null)
+                return -1;
+            try
+            {
+                return stream.ReadByte();
+            }
+            catch (IOException)
+            {
+                return -1;
+            }
+        }
+
+        /// <summary>
+        /// Lets the transfer go on: while receiving is on, reads what has arrived and hands it to
+        /// ProcessResponseData; otherwise waits a moment.
+        /// </summary>
+        public new void wz()
+        {
+            if (!receiving || !Ry())
+            {
+                Thread.Sleep(1);
+                return;
+            }
+            if (lineMode)
+            {
+                string text = RO();
+                if (!Ry() && text.Length == 0)
+                    return;
+                ProcessResponseData(HttpText.Ps(text), true);
+                return;
+            }
+            int max = dyo.MaxRead > 0 ? dyo.MaxRead : (int)RL();
+            byte[] buffer = new byte[max];
+            int read;
+            if (pending.Length > 0)
+            {
+                byte[] rest = pending.ToArray();
+                read = Math.Min(max, rest.Length);
+                Array.Copy(rest, buffer, read);
+                pending.SetLength(0);
+                pending.Write(rest, read, rest.Length - read);
+            }
+            else
+            {
+                try
+                {
+                    read = stream.Read(buffer, 0, max);
+                }
+                catch (IOException)
+                {
+                    read = 0;
+                }
+            }
+            if (read <= 0)
+            {
+                Nb(false, false);
+                return;
+            }
+            byte[] data = new byte[read];
+            Array.Copy(buffer, data, read);
+            ProcessResponseData(data, false);
+        }
+
+        /// <summary>Receives what the connection delivers (a line or a raw block).</summary>
+        public virtual void ProcessResponseData(byte[] data, bool isLine)
+        {
+        }
+
+        /// <summary>Interrupts the current action.</summary>
+        public virtual void ii()
+        {
+            NO(new QbException(154, "Interrupted."));
+            Nb(false, false);
+        }
+
+        /// <summary>Raises the pending error, if any.</summary>
+        public void ig()
+        {
+            if (dec != null)
+            {
+                QbException error = dec;
+                dec = null;
+                throw error;
+            }
+        }
+
+        /// <summary>Reports an error as the error event.</summary>
+        public void @if(QbException error)
+        {
+            NK(error.ReadErrorCode(), QbException.GetMessageOf(error));
+        }
+
+        /// <summary>Clears the counters of a new transfer.</summary>
+        public void e()
+        {
+            een = 0;
+            eeo[0].v = 0;
+            eeo[1].v = 0;
+        }
+
+        /// <summary>Length of the upload stream or attached file.</summary>
+        public long W()
+        {
+            if (eeh is Etf)
+                return 0;
+            if (eei != null && eei.Length > 0 && File.Exists(eei))
+                return new FileInfo(eei).Length;
+            return 0;
+        }
+
+        /// <summary>Local file name of the response body.</summary>
+        public string Y() { return N; }
+        public void RE(string path) { N = path ?? ""; }
+        /// <summary>Whether the body goes to the local file.</summary>
+        public bool M() { return N != null && N.Length > 0; }
+
+        /// <summary>Opens the local file at the given offset.</summary>
+        public void Rw(long offset)
+        {
+            H();
+            try
+            {
+                outputFile = new FileStream(N, offset == 0 ? FileMode.Create : FileMode.OpenOrCreate, FileAccess.Write);
+                outputFile.Seek(offset, SeekOrigin.Begin);
+            }
+            catch (IOException ex)
+            {
+                throw new QbException(ex, 151, "Cannot open LocalFile " + N + ": " + QbException.GetMessageOf(ex));
+            }
+        }
+
+        /// <summary>Writes received body bytes to the local file.</summary>
+        public void v(byte[] buffer, int offset, int count, byte[] unused)
+        {
+            if (outputFile == null)
+                return;
+            outputFile.Write(buffer, offset, count);
+        }
+
+        /// <summary>Closes the local file.</summary>
+        public void H()
+        {
+            if (outputFile != null)
+            {
+                outputFile.Close();
+                outputFile = null;
+            }
+        }
+
+        /// <summary>Ends the action: closes the local file.</summary>
+        public new void wL()
+        {
+            H();
+        }
+
+        /// <summary>Reports count bytes of buffer as transferred.</summary>
+        public void m(int direction, long total, byte[] buffer, int offset, int count)
+        {
+            Ew(direction, total, HttpText.EA(buffer, offset, count));
+        }
+
+        /// <summary>
+        /// NTLM and Negotiate tokens need the platform client (UsePlatformHTTPClient=True).
+        /// </summary>
+        public string m(string mechanism, string user, string password, string host, string token)
+        {
+            throw new QbException(160, mechanism + " authentication needs UsePlatformHTTPClient=True.");
+        }
+
+        /// <summary>Other header lines, each ended by CR LF.</summary>
+        public static string Ri(string headers)
+        {
+            if (headers == null || headers.Length == 0)
+                return "";
+            headers = headers.Replace("\r\n", "\n").Replace("\n", "\r\n");
+            if (!headers.EndsWith("\r\n"))
+                headers += "\r\n";
+            return headers;
+        }
+
+        public virtual void Ns(int code, string description) { }
+        public virtual void O(string name, int code, string description, string detail) { }
+        public virtual void NC(int code, string description) { }
+        public virtual void wq(int direction) { }
+        public virtual void Ew(int direction, long bytes, byte[] data) { }
+        public virtual void NJ(int direction, byte[] data) { }
+        public virtual void wg(int direction) { }
+        public virtual void NK(int code, string description) { }
+
+        /// <summary>HTTP settings by name; what no subclass knows is a socket setting.</summary>
+        protected internal virtual string Ns(ConfigSource option)
+        {
+            return base.ReadSetting(option);
+        }
+
+        protected internal override string ReadSetting(ConfigSource setting)
+        {
+            return Ns(setting);
+        }
+
+        public override void Dispose2(bool disposing)
+        {
+            H();
+            base.Dispose2(disposing);
+        }
+    }
+
+    /// <summary>
+    /// The HTTP client as the connector session, QuickBooks Online login and EHTTPS drive it.
+    /// </summary>
+    internal sealed class HttpDownloader : HttpClient
+    {
+        public HttpDownloader(object owner, object config) : base(owner, config)
+        {
+            if (owner is Etq)
+                ((Etq)owner).Downloader = this;
+        }
+
+        public void iz(string accept) { SetAccept(accept); }
+        public void fN(string user) { SetUser(user); }
+        public void fi(string password) { SetPassword(password); }
+        public void fh(string headers) { SetOtherHeaders(headers); }
+        public ProxySettings Rq() { return GetProxy(); }
+        public void Rg(ProxySettings proxy) { SetProxy(proxy); }
+        public void Rx(byte[] data) { SetPostData(data); }
+        public byte[] Rg() { return GetPostData(); }
+        public void fO(long limit) { SetTransferredDataLimit(limit); }
+        public void wL(string url) { Post(url); }
+        public void wx(string url) { Get(url); }
+        public byte[] fm() { return GetTransferredData(); }
+        public string ft() { return HttpText.PA(GetTransferredData()); }
+        public string Rx() { return GetTransferredHeaders(); }
+        public void RL(string contentType) { SetContentType(contentType); }
+        public void ff(string accept) { SetAccept(accept); }
+        public void fK(bool keepAlive) { SetKeepAlive(keepAlive); }
+        public void fw(string contentType) { SetContentType(contentType); }
+        public void fR(int followRedirects) { SetFollowRedirects(followRedirects); }
+        public void fA(int authScheme) { SetAuthScheme(authScheme); }
+        public void RN(string range) { SetRange(range); }
+        public void Rq(string authorization) { if (authorization.Length > 0) SetAuthorization(authorization); }
+        public void Rm() { ResetRequest(); }
+
+        /// <summary>
+        /// A "Name=Value" setting is configuration; a bare name reads that response header.
+        /// </summary>
+        public new string iR(string text)
+        {
+            if (text.IndexOf('=') >= 0)
+                return base.iR(text);
+            HttpHeader header = HttpHeaderParser.im(requestHeaders, text);
+            return header == null ? "" : header.RD();
+        }
+    }
+}

@@ -1,0 +1,549 @@
+using System;
+using System.Collections;
+using System.IO;
+using System.IO.Compression;
+using System.Text;
+
+namespace QbXml.Transactions
+{
+    /// <summary>
+    /// Growable byte buffer: Pt clears, Pf/Pu/Pw append bytes, Pm one byte, EC a slice; PA gives
+    /// the bytes and Pv the text.
+    /// </summary>
+    internal sealed class DataBuffer
+    {
+        private readonly MemoryStream data = new MemoryStream();
+
+        public void Pt()
+        {
+            data.SetLength(0);
+        }
+
+        public DataBuffer Pf(byte[] bytes)
+        {
+            data.Write(bytes, 0, bytes.Length);
+            return this;
+        }
+
+        public DataBuffer Pu(byte[] bytes)
+        {
+            return Pf(bytes);
+        }
+
+        public void Pw(byte[] bytes)
+        {
+            Pf(bytes);
+        }
+
+        public void Pm(byte value)
+        {
+            data.WriteByte(value);
+        }
+
+        public void EC(byte[] bytes, int offset, int count)
+        {
+            data.Write(bytes, offset, count);
+        }
+
+        public byte[] PA()
+        {
+            return data.ToArray();
+        }
+
+        public string Pv()
+        {
+            return HttpText.PA(data.ToArray());
+        }
+    }
+
+    /// <summary>
+    /// Output of the decompressor: EP appends, Ps gives the bytes, Pv clears.
+    /// </summary>
+    internal sealed class OutputBuffer
+    {
+        private readonly MemoryStream data = new MemoryStream();
+
+        public void EP(byte[] bytes, int offset, int count)
+        {
+            data.Write(bytes, offset, count);
+        }
+
+        public byte[] Ps()
+        {
+            return data.ToArray();
+        }
+
+        public void Pv()
+        {
+            data.SetLength(0);
+        }
+    }
+
+    /// <summary>
+    /// Inflates a raw deflate stream fed in pieces: NN adds compressed bytes, Ni takes inflated
+    /// bytes out, Pq tells how many inflated bytes are still waiting.
+    /// </summary>
+    internal sealed class Decompressor
+    {
+        private readonly MemoryStream input = new MemoryStream();
+        private byte[] output = new byte[0];
+        private int taken;
+        private bool pending;
+
+        public void NN(byte[] bytes, int offset, int count)
+        {
+            input.Write(bytes, offset, count);
+            pending = true;
+        }
+
+        public int Ni(byte[] buffer, int offset, int count)
+        {
+            if (pending)
+                Inflate();
+            int n = Math.Min(count, output.Length - taken);
+            Array.Copy(output, taken, buffer, offset, n);
+            taken += n;
+            return n;
+        }
+
+        public int Pq()
+        {
+            if (pending)
+                Inflate();
+            return output.Length - taken;
+        }
+
+        /// <summary>
+        /// Inflates everything received so far; a stream cut short yields what it holds.
+        /// </summary>
+        private void Inflate()
+        {
+            pending = false;
+            MemoryStream result = new MemoryStream();
+            try
+            {
+                using (DeflateStream deflate = new DeflateStream(new MemoryStream(input.ToArray()), CompressionMode.Decompress))
+                {
+                    byte[] chunk = new byte[8192];
+                    int read;
+                    while ((read = deflate.Read(chunk, 0, chunk.Length)) > 0)
+                        result.Write(chunk, 0, read);
+                }
+            }
+            catch (InvalidDataException)
+            {
+            }
+            byte[] all = result.ToArray();
+            if (all.Length > output.Length)
+            {
+                byte[] grown = new byte[all.Length];
+                Array.Copy(all, grown, all.Length);
+                output = grown;
+            }
+        }
+    }
+
+    /// <summary>
+    /// Content-Encoding kinds of a response.
+    /// </summary>
+    internal static class CompressionKind
+    {
+        public const int Gzip = 1;
+        public const int Deflate = 2;
+    }
+
+    /// <summary>
+    /// Set by an asynchronous callback when the operation has completed.
+    /// </summary>
+    internal sealed class AsyncFlag
+    {
+        public volatile bool K;
+    }
+
+    /// <summary>
+    /// Client nonce material for digest authentication.
+    /// </summary>
+    internal static class EmD
+    {
+        private static readonly Random random = new Random();
+
+        public static string Pt()
+        {
+            lock (random)
+                return DateTime.UtcNow.Ticks.ToString("x") + random.Next().ToString("x");
+        }
+    }
+
+    /// <summary>
+    /// A source of upload bytes: Ef reads like Stream.Read, RA closes.
+    /// </summary>
+    internal interface Ewy
+    {
+        int Ef(byte[] buffer, int offset, int count);
+        void RA();
+    }
+
+    /// <summary>
+    /// Upload source over a byte array.
+    /// </summary>
+    internal sealed class Etf : Ewy
+    {
+        private readonly byte[] data;
+        private int position;
+
+        public Etf(byte[] data)
+        {
+            this.data = data ?? new byte[0];
+        }
+
+        public int Ef(byte[] buffer, int offset, int count)
+        {
+            int n = Math.Min(count, data.Length - position);
+            Array.Copy(data, position, buffer, offset, n);
+            position += n;
+            return n;
+        }
+
+        public void RA()
+        {
+        }
+    }
+
+    /// <summary>
+    /// Upload source over a file.
+    /// </summary>
+    internal sealed class EtK : Ewy
+    {
+        private readonly CertificateFile file;
+
+        public EtK(CertificateFile file)
+        {
+            this.file = file;
+        }
+
+        public int Ef(byte[] buffer, int offset, int count)
+        {
+            return file.Ef(buffer, offset, count);
+        }
+
+        public void RA()
+        {
+            file.RA();
+        }
+    }
+
+    /// <summary>
+    /// A local file opened for reading: Rm is its length, Ef reads, RA closes.
+    /// </summary>
+    internal sealed class CertificateFile
+    {
+        private readonly FileStream stream;
+
+        public CertificateFile(string path)
+        {
+            stream = new FileStream(path, FileMode.Open, FileAccess.Read);
+        }
+
+        public int Rm()
+        {
+            return (int)stream.Length;
+        }
+
+        public int Ef(byte[] buffer, int offset, int count)
+        {
+            return stream.Read(buffer, offset, count);
+        }
+
+        public void RA()
+        {
+            stream.Close();
+        }
+    }
+
+    /// <summary>
+    /// One cookie: Rb name, RD value, Ry expires, Rq domain, Rg path, Rx secure; RL tells a
+    /// persistent cookie (one with an expiry). RP parses a Set-Cookie value.
+    /// </summary>
+    internal sealed class Cookie
+    {
+        private string name = "";
+        private string value = "";
+        private string expires = "";
+        private string domain = "";
+        private string path = "";
+        private bool secure;
+
+        public static Cookie RP(string setCookie)
+        {
+            if (setCookie == null)
+                return null;
+            string[] parts = setCookie.Split(';');
+            int eq = parts[0].IndexOf('=');
+            if (eq <= 0)
+                return null;
+            Cookie cookie = new Cookie();
+            cookie.name = parts[0].Substring(0, eq).Trim();
+            cookie.value = parts[0].Substring(eq + 1).Trim();
+            for (int i = 1; i < parts.Length; i++)
+            {
+                string part = parts[i].Trim();
+                int sep = part.IndexOf('=');
+                string key = (sep < 0 ? part : part.Substring(0, sep)).Trim().ToLower();
+                string val = sep < 0 ? "" : part.Substring(sep + 1).Trim();
+                if (key.Equals("expires"))
+                    cookie.expires = val;
+                else if (key.Equals("domain"))
+                    cookie.domain = val;
+                else if (key.Equals("path"))
+                    cookie.path = val;
+                else if (key.Equals("secure"))
+                    cookie.secure = true;
+            }
+            return cookie;
+        }
+
+        public string Rb() { return name; }
+        public string RD() { return value; }
+        public string Ry() { return expires; }
+        public string Rq() { return domain; }
+        public string Rg() { return path; }
+        public bool Rx() { return secure; }
+        public bool RL() { return expires.Length > 0; }
+
+        public override string ToString()
+        {
+            return name + "=" + value;
+        }
+
+        public override bool Equals(object obj)
+        {
+            Cookie other = obj as Cookie;
+            return other != null && other.name.Equals(name) && other.domain.Equals(domain) && other.path.Equals(path);
+        }
+
+        public override int GetHashCode()
+        {
+            return name.GetHashCode();
+        }
+    }
+
+    /// <summary>
+    /// One header: Rb the name, RD the value; RP appends a folded continuation line.
+    /// </summary>
+    internal sealed class HttpHeader
+    {
+        private readonly string name;
+        private string value;
+
+        public HttpHeader(string name, string value)
+        {
+            this.name = name;
+            this.value = value;
+        }
+
+        public string Rb() { return name; }
+        public string RD() { return value; }
+
+        public void RP(string more)
+        {
+            value = value + " " + more.Trim();
+        }
+    }
+
+    /// <summary>
+    /// Header line helpers: fL the name, fz the value of "Name: value"; ih parses a header
+    /// block into HttpHeader entries; im finds a header by name.
+    /// </summary>
+    internal static class HttpHeaderParser
+    {
+        public static string fL(string line)
+        {
+            if (line == null)
+                return "";
+            if (line.Length > 0 && (line[0] == ' ' || line[0] == '\t'))
+                return "";
+            int colon = line.IndexOf(':');
+            return colon < 0 ? line.Trim() : line.Substring(0, colon).Trim();
+        }
+
+        public static string fz(string line)
+        {
+            if (line == null)
+                return "";
+            if (line.Length > 0 && (line[0] == ' ' || line[0] == '\t'))
+                return line.Trim();
+            int colon = line.IndexOf(':');
+            return colon < 0 ? "" : line.Substring(colon + 1).Trim();
+        }
+
+        public static void ih(ConnectionList list, string headers)
+        {
+            foreach (string raw in headers.Split('\n'))
+            {
+                string line = raw.TrimEnd('\r');
+                if (line.Length == 0)
+                    continue;
+                string name = fL(line);
+                if (name.Length == 0 && list.Count > 0)
+                    ((HttpHeader)list[list.Count - 1]).RP(fz(line));
+                else
+                    list.Add(new HttpHeader(name, fz(line)));
+            }
+        }
+
+        public static HttpHeader im(ConnectionList list, string name)
+        {
+            foreach (object item in list)
+            {
+                HttpHeader header = (HttpHeader)item;
+                if (String.Compare(header.Rb(), name, StringComparison.OrdinalIgnoreCase) == 0)
+                    return header;
+            }
+            return null;
+        }
+    }
+
+    /// <summary>
+    /// URL encoder: it(c, keep) lists characters kept as they are; fL takes the bytes, PP
+    /// encodes them and Ph gives the result. Letters, digits and "-_.~" are always kept.
+    /// </summary>
+    internal sealed class UrlBuilder
+    {
+        private readonly Hashtable kept = new Hashtable();
+        private byte[] input = new byte[0];
+        private byte[] output = new byte[0];
+        private int mode;
+
+        public UrlBuilder(object owner, object config)
+        {
+        }
+
+        /// <summary>Encoding mode; spaces are always written as %20.</summary>
+        public void fz(int value)
+        {
+            mode = value;
+        }
+
+        public void it(char c, bool keep)
+        {
+            kept[c] = keep;
+        }
+
+        public void fL(byte[] bytes)
+        {
+            input = bytes;
+        }
+
+        public void PP()
+        {
+            StringBuilder sb = new StringBuilder();
+            foreach (byte b in input)
+            {
+                char c = (char)b;
+                bool keep = (c >= 'a' && c <= 'z') || (c >= 'A' && c <= 'Z') || (c >= '0' && c <= '9') || c == '-' || c == '_' || c == '.' || c == '~';
+                if (!keep && b < 128 && kept.ContainsKey(c))
+                    keep = (bool)kept[c];
+                if (keep)
+                    sb.Append(c);
+                else
+                    sb.Append('%').Append(b.ToString("X2"));
+            }
+            output = Encoding.ASCII.GetBytes(sb.ToString());
+        }
+
+        public byte[] Ph()
+        {
+            return output;
+        }
+
+        public void Dispose()
+        {
+        }
+    }
+
+    /// <summary>
+    /// Proxy settings: server (Pm/PN), port (Ph/PE), user (PA/Pw), password (Pu/PK), auth
+    /// scheme (Pf/fL: 0 basic, 1 digest, 3 none, 4 NTLM, 5 negotiate), explicit
+    /// Proxy-Authorization (PP/fz), SSL mode (Pt/Pi: 0 automatic, 1 always, 2 never,
+    /// 3 tunnel) and PO, whether to take the proxy from the system. K holds the computed
+    /// Proxy-Authorization value.
+    /// </summary>
+    internal sealed class ProxySettings
+    {
+        public string K = "";
+        private string server = "";
+        private int port = 80;
+        private string user = "";
+        private string password = "";
+        private int authScheme;
+        private string authorization = "";
+        private int ssl;
+        private bool autoDetect;
+
+        public string Pm() { return server; }
+        public void PN(string value) { server = value ?? ""; }
+        public int Ph() { return port; }
+        public void PE(int value) { port = value; }
+        public string PA() { return user; }
+        public void Pw(string value) { user = value ?? ""; }
+        public string Pu() { return password; }
+        public void PK(string value) { password = value ?? ""; }
+        public int Pf() { return authScheme; }
+        public void fL(int value) { authScheme = value; }
+        public string PP() { return authorization; }
+        public void fz(string value) { authorization = value ?? ""; }
+        public int Pt() { return ssl; }
+        public void Pi(int value) { ssl = value; }
+        public bool PO() { return autoDetect; }
+
+        /// <summary>
+        /// How to reach the proxy for an http or https target: 1 over SSL, 2 plain, 3 tunnel.
+        /// </summary>
+        public int fx(bool httpsTarget)
+        {
+            if (ssl == 0)
+                return httpsTarget ? 3 : 2;
+            return ssl;
+        }
+
+        /// <summary>True when a system proxy list is present.</summary>
+        public static bool PR(string proxyList)
+        {
+            return proxyList != null && proxyList.Length > 0;
+        }
+
+        /// <summary>The system proxy list, entries separated by ';'.</summary>
+        public static string Pf(string proxyList)
+        {
+            return proxyList ?? "";
+        }
+    }
+
+    /// <summary>
+    /// Firewall (tunnel) settings: host (RD/Ru), port (Rq/Rm), type (Rg/Rt: 0 none,
+    /// 1 HTTP CONNECT tunnel), user (Rx/RA) and password (Ry/Rh). Rz tells whether the system
+    /// proxy is used; RL whether a tunnel is being set up.
+    /// </summary>
+    internal sealed class FirewallTunnel
+    {
+        private string host = "";
+        private int port;
+        private int type;
+        private string user = "";
+        private string password = "";
+        internal bool Busy;
+
+        public string RD() { return host; }
+        public void Ru(string value) { host = value ?? ""; }
+        public int Rq() { return port; }
+        public void Rm(int value) { port = value; }
+        public int Rg() { return type; }
+        public void Rt(int value) { type = value; }
+        public string Rx() { return user; }
+        public void RA(string value) { user = value ?? ""; }
+        public string Ry() { return password; }
+        public void Rh(string value) { password = value ?? ""; }
+        public bool Rz() { return false; }
+        public bool RL() { return Busy; }
+    }
+}

@@ -1,0 +1,146 @@
+namespace QbXml.Transactions
+{
+    /// <summary>
+    /// An expense line (ExpenseLineAdd/Mod/Ret): the standard line with its item reference used
+    /// as the expense account and its description as the memo.
+    /// </summary>
+    internal sealed class ExpenseLine : StandardLineItem
+    {
+        public ExpenseLine()
+        {
+            Initialize("ExpenseLine", 1, 1, 2);
+        }
+
+        public ExpenseLine(string value)
+        {
+            Initialize("ExpenseLine", 1, 1, 2);
+            SetValue(value);
+            FallbackValue = value;
+        }
+
+        protected internal override void OnInitialized()
+        {
+            base.OnInitialized();
+            Item.FieldName = "Account";
+            Item.Tag = "AccountRef";
+            Description.FieldName = "Memo";
+            Description.Tag = "Memo";
+            Fields = new DataField[] { ListIdField, Item, Amount, Description, Customer, Class, SalesTaxCode, BillableStatus };
+            FieldCount = Fields.Length;
+        }
+
+        public override string GetTypeName()
+        {
+            return "ExpenseLineRet";
+        }
+
+        /// <summary>Billable status, 0 to 3.</summary>
+        public new int GetFieldName()
+        {
+            return BillableStatus.OwnerLacksValue();
+        }
+
+        public new void BuildAt(int value)
+        {
+            SetBillableStatus(value);
+        }
+
+        public string GetSalesTaxCode()
+        {
+            return SalesTaxCode.OwnerLacksValue();
+        }
+
+        public string GetTaxCodeName()
+        {
+            return SalesTaxCode.GetOrdinal();
+        }
+
+        public void SetSalesTaxCodeId(string value)
+        {
+            EnsureEditableLine();
+            SalesTaxCode.SetXmlTag(value);
+        }
+    }
+
+    /// <summary>
+    /// An invoice line (InvoiceLineAdd/Mod/Ret), with rate, rate percent and price level.
+    /// </summary>
+    internal sealed class InvoiceLine : ItemLineItem
+    {
+        public InvoiceLine()
+        {
+            Initialize("InvoiceLine", 1, 1, 2);
+        }
+
+        public InvoiceLine(string value)
+        {
+            Initialize("InvoiceLine", 1, 1, 2);
+            SetValue(value);
+            FallbackValue = value;
+        }
+
+        public override string GetTypeName()
+        {
+            return "InvoiceLineRet";
+        }
+
+        public void SetRate(string value)
+        {
+            EnsureEditableLine();
+            Rate.ParseAmount(value);
+        }
+
+        public void SetRatePercent(string value)
+        {
+            EnsureEditableLine();
+            RatePercent.SetXmlTag(value);
+        }
+
+        public void SetPriceLevelName(string value)
+        {
+            EnsureEditableLine();
+            PriceLevel.SetFullName(value);
+        }
+
+        public void SetPriceLevelRef(string value)
+        {
+            EnsureEditableLine();
+            PriceLevel.SetXmlTag(value);
+        }
+    }
+
+    /// <summary>
+    /// An estimate line (EstimateLineAdd/Mod/Ret), with rate and rate percent (the markup).
+    /// </summary>
+    internal sealed class MarkupGroupLine : ItemLineItem
+    {
+        public MarkupGroupLine()
+        {
+            Initialize("EstimateLine", 1, 1, 2);
+        }
+
+        public MarkupGroupLine(string value)
+        {
+            Initialize("EstimateLine", 1, 1, 2);
+            SetValue(value);
+            FallbackValue = value;
+        }
+
+        public override string GetTypeName()
+        {
+            return "EstimateLineRet";
+        }
+
+        public void SetRate(string value)
+        {
+            EnsureEditableLine();
+            Rate.ParseAmount(value);
+        }
+
+        public void SetRatePercent(string value)
+        {
+            EnsureEditableLine();
+            RatePercent.SetXmlTag(value);
+        }
+    }
+}

@@ -1,0 +1,713 @@
+using System;
+using System.IO;
+using System.Text;
+using System.Xml;
+
+namespace QbXml.Transactions
+{
+    /// <summary>
+    /// A node with a name and a text (XmlClient reads child elements through this view).
+    /// </summary>
+    internal abstract class EPP
+    {
+        public abstract string Pt();
+        public abstract string PJ();
+    }
+
+    /// <summary>
+    /// A name/value pair (XmlClient reads attributes through this view).
+    /// </summary>
+    internal abstract class EPf
+    {
+        public abstract string Pt();
+        public abstract string PO();
+    }
+
+    /// <summary>
+    /// An attribute: Pt() is its name, PO() its (unescaped) value.
+    /// </summary>
+    internal sealed class XmlChild : EPf
+    {
+        private readonly string name;
+        private readonly string value;
+
+        public XmlChild(string name, string value)
+        {
+            this.name = name;
+            this.value = value;
+        }
+
+        public override string Pt()
+        {
+            return this.name;
+        }
+
+        public override string PO()
+        {
+            return this.value;
+        }
+    }
+
+    /// <summary>
+    /// One parsed element. epb holds its attributes; epd/epe name the value holding its whole
+    /// XML and epf/epg the one holding its content XML (see XmlTextCodec.GetValue/GetAltValue).
+    /// </summary>
+    internal sealed class XmlElement : EPP
+    {
+        private readonly string name;
+        private readonly string prefix;
+        internal XmlElement Parent;
+        internal readonly ConnectionList Children = new ConnectionList();
+        internal readonly StringBuilder Text = new StringBuilder();
+        /// <summary>Content in document order: XmlElement children and string text parts.</summary>
+        internal readonly ConnectionList Content = new ConnectionList();
+        public ConnectionList epb = new ConnectionList();
+        public readonly string epe = "outer";
+        public readonly string epg = "inner";
+
+        public XmlElement(string name, string prefix)
+        {
+            this.name = name;
+            this.prefix = prefix == null ? "" : prefix;
+        }
+
+        public XmlElement epd
+        {
+            get { return this.ValueHolder(); }
+        }
+
+        public XmlElement epf
+        {
+            get { return this.ValueHolder(); }
+        }
+
+        private XmlElement ValueHolder()
+        {
+            XmlElement holder = new XmlElement("#values", "");
+            holder.epb.Add(new XmlChild("outer", this.GetOuterXml()));
+            holder.epb.Add(new XmlChild("inner", this.GetInnerXml()));
+            return holder;
+        }
+
+        public string GetPrefix()
+        {
+            return this.prefix;
+        }
+
+        public override string Pt()
+        {
+            return this.name;
+        }
+
+        public string GetName()
+        {
+            return this.name;
+        }
+
+        /// <summary>
+        /// First child element with the given name, or null.
+        /// </summary>
+        public XmlElement Pt(string childName)
+        {
+            for (int i = 0; i < this.Children.Count; i++)
+            {
+                XmlElement child = (XmlElement)this.Children[i];
+                if (child.name.Equals(childName))
+                    return child;
+            }
+            return null;
+        }
+
+        public override string PJ()
+        {
+            return this.Text.ToString();
+        }
+
+        public string GetText()
+        {
+            return this.Text.ToString();
+        }
+
+        public string GetContent()
+        {
+            return this.Text.ToString();
+        }
+
+        public int Ps()
+        {
+            return this.Children.Count;
+        }
+
+        public int GetSize()
+        {
+            return this.Children.Count;
+        }
+
+        public ConnectionList GetChildren()
+        {
+            ConnectionList list = new ConnectionList();
+            list.AddRange(this.Children);
+            return list;
+        }
+
+        public string GetAttribute(string attributeName)
+        {
+            for (int i = 0; i < this.epb.Count; i++)
+            {
+                XmlChild a = (XmlChild)this.epb[i];
+                if (a.Pt().Equals(attributeName))
+                    return a.PO();
+            }
+            return null;
+        }
+
+        public string GetOuterXml()
+        {
+            StringBuilder sb = new StringBuilder();
+            this.WriteTo(sb);
+            return sb.ToString();
+        }
+
+        public string GetInnerXml()
+        {
+            StringBuilder sb = new StringBuilder();
+            for (int i = 0; i < this.Content.Count; i++)
+            {
+                object part = this.Content[i];
+                if (part is XmlElement)
+                    ((XmlElement)part).WriteTo(sb);
+                else
+                    sb.Append(XmlTextCodec.Escape((string)part));
+            }
+            return sb.ToString();
+        }
+
+        private void WriteTo(StringBuilder sb)
+        {
+            string qualified = this.prefix.Length > 0 ? this.prefix + ":" + this.name : this.name;
+            sb.Append('<').Append(qualified);
+            for (int i = 0; i < this.epb.Count; i++)
+            {
+                XmlChild a = (XmlChild)this.epb[i];
+                sb.Append(' ').Append(a.Pt()).Append("=\"").Append(XmlTextCodec.Escape(a.PO())).Append('"');
+            }
+            if (this.Content.Count == 0)
+            {
+                sb.Append("/>");
+                return;
+            }
+            sb.Append('>').Append(this.GetInnerXml()).Append("</").Append(qualified).Append('>');
+        }
+    }
+
+    /// <summary>
+    /// Receives the parse events of a QbResponseDocument, in document order.
+    /// </summary>
+    internal interface XmlHandlerBase
+    {
+        void OnStartElement(string prefix, string name, string qualifiedName, bool empty);
+        void OnTextData(byte[] data);
+        void OnIgnoredText(string text);
+        void OnEndElement(string prefix, string name, string qualifiedName, bool empty);
+        void OnDocumentStart(string value);
+        void OnLineNumber(int line, string value);
+        void OnAttributeList(string name, string[] values);
+        void OnNamespaceDeclaration(string value);
+        void OnEntityReference(string value);
+        void OnCdata(string value);
+        void OnAttributeStart(string name, string value);
+        void OnAttributeValue(string name, string value);
+    }
+
+    /// <summary>
+    /// XML parser with an XPath-like cursor. Paths are "/" (the top element), "/A/B", "/[1]"
+    /// (first top element), "A[2]" (second child named A), "[3]" (third child), ".." (parent);
+    /// a path not starting with "/" is taken from the current element. Several top-level
+    /// elements are allowed, as in a qbXML fragment. A listener that is an XmlHandlerBase gets
+    /// the parse events; during OnStartElement the cursor is on the element being opened.
+    /// </summary>
+    internal class QbResponseDocument : Constants
+    {
+        protected internal XmlElement w;
+        protected internal XmlElement CurrentElement;
+        private string currentPath = "";
+        private readonly XmlHandlerBase handler;
+        private readonly object owner;
+        private bool buildTree = true;
+        private bool validate;
+        private bool qbxmlMode;
+        private bool fragmentMode;
+
+        public QbResponseDocument(object listener, object owner)
+        {
+            this.handler = listener as XmlHandlerBase;
+            this.owner = owner;
+        }
+
+        public void Dispose()
+        {
+            this.wf();
+        }
+
+        /// <summary>Drops the parsed document.</summary>
+        public void wf()
+        {
+            this.w = null;
+            this.CurrentElement = null;
+            this.currentPath = "";
+        }
+
+        /// <summary>Whether the text must be well formed (one top element).</summary>
+        public void wf(bool value)
+        {
+            this.validate = value;
+        }
+
+        /// <summary>Whether a tree is kept for the cursor methods after parsing.</summary>
+        public void wR(bool value)
+        {
+            this.buildTree = value;
+        }
+
+        public void ww(bool value)
+        {
+            this.fragmentMode = value;
+        }
+
+        public void Clear()
+        {
+            this.wf();
+        }
+
+        public void SetLazyParsing(bool value)
+        {
+            this.wR(true);
+        }
+
+        public void SetLenient(bool value)
+        {
+            this.validate = !value;
+        }
+
+        public void SetQbxmlMode(bool value)
+        {
+            this.qbxmlMode = value;
+        }
+
+        public void SetFragmentMode(bool value)
+        {
+            this.fragmentMode = value;
+        }
+
+        public void LoadXml(string xml)
+        {
+            this.wP(xml);
+        }
+
+        public void Load(string xml)
+        {
+            this.wP(xml);
+        }
+
+        public void Parse(string xml)
+        {
+            this.wP(xml);
+        }
+
+        /// <summary>Parses the text given as input of the XmlClient.</summary>
+        public void wN(string xml)
+        {
+            this.wP(xml);
+        }
+
+        /// <summary>
+        /// Parses the text; the cursor is then on the first top-level element.
+        /// </summary>
+        public void wP(string xml)
+        {
+            XmlElement document = new XmlElement("#document", "");
+            XmlReaderSettings settings = new XmlReaderSettings();
+            settings.ConformanceLevel = this.validate ? ConformanceLevel.Document : ConformanceLevel.Fragment;
+            settings.DtdProcessing = DtdProcessing.Ignore;
+            settings.IgnoreComments = true;
+            settings.IgnoreProcessingInstructions = true;
+            settings.XmlResolver = null;
+            XmlElement current = document;
+            this.w = document;
+            try
+            {
+                using (XmlReader reader = XmlReader.Create(new StringReader(xml == null ? "" : xml), settings))
+                {
+                    if (this.handler != null)
+                        this.handler.OnDocumentStart("");
+                    while (reader.Read())
+                    {
+                        switch (reader.NodeType)
+                        {
+                            case XmlNodeType.Element:
+                            {
+                                XmlElement element = new XmlElement(reader.LocalName, reader.Prefix);
+                                element.Parent = current;
+                                bool empty = reader.IsEmptyElement;
+                                if (reader.HasAttributes)
+                                {
+                                    for (int i = 0; i < reader.AttributeCount; i++)
+                                    {
+                                        reader.MoveToAttribute(i);
+                                        element.epb.Add(new XmlChild(reader.Name, reader.Value));
+                                    }
+                                    reader.MoveToElement();
+                                }
+                                current.Children.Add(element);
+                                current.Content.Add(element);
+                                this.CurrentElement = element;
+                                if (this.handler != null)
+                                    this.handler.OnStartElement(element.GetPrefix(), element.GetName(), reader.Name, empty);
+                                if (empty)
+                                {
+                                    if (this.handler != null)
+                                        this.handler.OnEndElement(element.GetPrefix(), element.GetName(), reader.Name, true);
+                                }
+                                else
+                                {
+                                    current = element;
+                                }
+                                break;
+                            }
+                            case XmlNodeType.EndElement:
+                                if (this.handler != null)
+                                    this.handler.OnEndElement(reader.Prefix, reader.LocalName, reader.Name, false);
+                                if (current.Parent != null)
+                                    current = current.Parent;
+                                break;
+                            case XmlNodeType.Text:
+                            case XmlNodeType.CDATA:
+                            case XmlNodeType.SignificantWhitespace:
+                                current.Text.Append(reader.Value);
+                                current.Content.Add(reader.Value);
+                                if (this.handler != null)
+                                    this.handler.OnTextData(Encoding.UTF8.GetBytes(XmlTextCodec.Escape(reader.Value)));
+                                break;
+                            case XmlNodeType.Whitespace:
+                                if (this.handler != null)
+                                    this.handler.OnIgnoredText(reader.Value);
+                                break;
+                        }
+                    }
+                }
+            }
+            catch (XmlException ex)
+            {
+                throw new QbStatusException(901, "XML parse error: " + ex.Message);
+            }
+            this.CurrentElement = document.Children.Count > 0 ? (XmlElement)document.Children[0] : null;
+            this.currentPath = this.CurrentElement == null ? "" : "/" + this.CurrentElement.GetName();
+        }
+
+        /// <summary>
+        /// Finds the element a path names, or null.
+        /// </summary>
+        private XmlElement Resolve(string path, out string resolvedPath)
+        {
+            resolvedPath = this.currentPath;
+            if (this.w == null)
+                return null;
+            if (path == null)
+                path = "";
+            XmlElement node;
+            string nodePath;
+            if (path.StartsWith("/"))
+            {
+                node = this.w;
+                nodePath = "";
+                if (path.Trim('/').Length == 0)
+                {
+                    if (this.w.Children.Count == 0)
+                        return null;
+                    XmlElement top = (XmlElement)this.w.Children[0];
+                    resolvedPath = "/" + top.GetName();
+                    return top;
+                }
+            }
+            else
+            {
+                node = this.CurrentElement;
+                nodePath = this.currentPath;
+                if (node == null)
+                    return null;
+            }
+            string[] parts = path.Split('/');
+            foreach (string raw in parts)
+            {
+                string part = raw.Trim();
+                if (part.Length == 0 || part.Equals("."))
+                    continue;
+                if (part.Equals(".."))
+                {
+                    if (node.Parent != null && node.Parent != this.w)
+                    {
+                        node = node.Parent;
+                        int cut = nodePath.LastIndexOf('/');
+                        nodePath = cut > 0 ? nodePath.Substring(0, cut) : nodePath;
+                    }
+                    continue;
+                }
+                string childName = part;
+                int index = 1;
+                int open = part.IndexOf('[');
+                if (open >= 0 && part.EndsWith("]"))
+                {
+                    childName = part.Substring(0, open);
+                    string number = part.Substring(open + 1, part.Length - open - 2);
+                    if (number.Equals("last()"))
+                        index = -1;
+                    else if (!int.TryParse(number, out index))
+                        return null;
+                }
+                XmlElement found = null;
+                int seen = 0;
+                XmlElement last = null;
+                for (int i = 0; i < node.Children.Count; i++)
+                {
+                    XmlElement child = (XmlElement)node.Children[i];
+                    if (childName.Length == 0 || childName.Equals("*") || child.GetName().Equals(childName))
+                    {
+                        seen++;
+                        last = child;
+                        if (seen == index)
+                        {
+                            found = child;
+                            break;
+                        }
+                    }
+                }
+                if (index == -1)
+                    found = last;
+                if (found == null)
+                    return null;
+                node = found;
+                nodePath = nodePath + "/" + part;
+            }
+            if (node == this.w)
+                return null;
+            resolvedPath = nodePath;
+            return node;
+        }
+
+        /// <summary>Moves the cursor; an unknown path raises status 902.</summary>
+        public void wm(string path)
+        {
+            if (this.w == null && (path == null || path.Length == 0))
+                return;
+            string resolved;
+            XmlElement node = this.Resolve(path, out resolved);
+            if (node == null)
+                throw new QbStatusException(902, "XPath not found: " + path);
+            this.CurrentElement = node;
+            this.currentPath = resolved;
+        }
+
+        public void SetXPath(string path)
+        {
+            this.wm(path);
+        }
+
+        public void SelectPath(string path)
+        {
+            this.wm(path);
+        }
+
+        /// <summary>Moves the cursor when the path exists and tells whether it did.</summary>
+        public bool wt(string path)
+        {
+            string resolved;
+            XmlElement node = this.Resolve(path, out resolved);
+            if (node == null)
+                return false;
+            this.CurrentElement = node;
+            this.currentPath = resolved;
+            return true;
+        }
+
+        public bool HasXPath(string path)
+        {
+            string resolved;
+            return this.Resolve(path, out resolved) != null;
+        }
+
+        public bool HasPath(string path)
+        {
+            return this.HasXPath(path);
+        }
+
+        /// <summary>The element at path, without moving the cursor; null when there is none.</summary>
+        public XmlElement wh(string path)
+        {
+            string resolved;
+            return this.Resolve(path, out resolved);
+        }
+
+        public XmlElement Current
+        {
+            get { return this.CurrentElement; }
+        }
+
+        /// <summary>The cursor's path.</summary>
+        public string wq()
+        {
+            return this.currentPath;
+        }
+
+        public string GetXPath()
+        {
+            return this.currentPath;
+        }
+
+        private XmlElement Cursor()
+        {
+            if (this.CurrentElement == null)
+                throw new QbStatusException(901, "Error in XML Parser: No elements available.");
+            return this.CurrentElement;
+        }
+
+        /// <summary>Name of the current element.</summary>
+        public string wb()
+        {
+            return this.Cursor().GetName();
+        }
+
+        /// <summary>XML of the current element.</summary>
+        public string wJ()
+        {
+            return this.Cursor().GetOuterXml();
+        }
+
+        public string GetElementXml()
+        {
+            return this.wJ();
+        }
+
+        /// <summary>Content XML of the current element.</summary>
+        public string ToXmlContent()
+        {
+            return this.Cursor().GetInnerXml();
+        }
+
+        /// <summary>Text of the current element.</summary>
+        public string wy()
+        {
+            return this.Cursor().GetText();
+        }
+
+        public string GetText()
+        {
+            return this.wy();
+        }
+
+        public string GetCurrentText()
+        {
+            return this.wy();
+        }
+
+        /// <summary>Child elements of the current element.</summary>
+        public ConnectionList ws()
+        {
+            if (this.CurrentElement == null)
+                return new ConnectionList();
+            return this.CurrentElement.GetChildren();
+        }
+
+        public ConnectionList GetChildElements()
+        {
+            return this.ws();
+        }
+
+        public DepositLineCollection GetChildren()
+        {
+            DepositLineCollection list = new DepositLineCollection();
+            list.AddRange(this.ws());
+            return list;
+        }
+
+        public int GetChildCount()
+        {
+            return this.ws().Count;
+        }
+
+        /// <summary>Attributes of the current element.</summary>
+        public ConnectionList wO()
+        {
+            if (this.CurrentElement == null)
+                return new ConnectionList();
+            return this.CurrentElement.epb;
+        }
+
+        /// <summary>Number of attributes of the current element.</summary>
+        public int wt()
+        {
+            return this.wO().Count;
+        }
+
+        public int GetAttributeCount()
+        {
+            return this.wt();
+        }
+
+        public string iL(int index)
+        {
+            return ((XmlChild)this.wO()[index]).Pt();
+        }
+
+        public string GetAttributeName(int index)
+        {
+            return this.iL(index);
+        }
+
+        public string iz(int index)
+        {
+            return ((XmlChild)this.wO()[index]).PO();
+        }
+
+        public string GetAttributeValue(int index)
+        {
+            return this.iz(index);
+        }
+
+        /// <summary>Value of the named attribute of the current element; status 902 when absent.</summary>
+        public string wE(string name)
+        {
+            string value = this.Cursor().GetAttribute(name);
+            if (value == null)
+                throw new QbStatusException(902, "Attribute not found: " + name);
+            return value;
+        }
+
+        public string GetAttribute(string name)
+        {
+            return this.wE(name);
+        }
+
+        /// <summary>Parser options by name (such as CacheContent); all are accepted.</summary>
+        protected internal override string ReadSetting(ConfigSource setting)
+        {
+            return Constants.dds;
+        }
+    }
+
+    /// <summary>
+    /// The parser behind XmlClient.
+    /// </summary>
+    internal sealed class xx : QbResponseDocument
+    {
+        public xx(object listener, object owner) : base(listener, owner)
+        {
+        }
+    }
+
+    /// <summary>
+    /// Base of XmlClient.
+    /// </summary>
+    public abstract class xv
+    {
+    }
+}

@@ -1,0 +1,29 @@
+using System.Text;
+
+namespace QbXml.Transactions
+{
+	/// <summary>
+	/// Builds text piece by piece (operation descriptions, requests, log lines). The appending and
+	/// reading members come under several names; each appending one adds the text as it is.
+	/// </summary>
+	public class InfoBuilder
+	{
+		private readonly StringBuilder text = new StringBuilder();
+
+		public InfoBuilder Append(object value) { text.Append(value); return this; }
+		public InfoBuilder Ef(object value) { return Append(value); }
+		public InfoBuilder Write(object value) { return Append(value); }
+		public InfoBuilder append(object value) { return Append(value); }
+		public InfoBuilder AddRow(object value) { return Append(value); }
+
+		/// <summary>The number of characters built so far.</summary>
+		public int Ex() { return text.Length; }
+
+		public override string ToString() { return text.ToString(); }
+		public string Ez() { return text.ToString(); }
+		public string Build() { return text.ToString(); }
+		public string GetResult() { return text.ToString(); }
+		public string toString() { return text.ToString(); }
+		public string GetText() { return text.ToString(); }
+	}
+}

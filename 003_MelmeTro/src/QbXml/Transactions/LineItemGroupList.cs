@@ -1,0 +1,40 @@
+using System.Collections;
+
+namespace QbXml.Transactions
+{
+	/// <summary>
+	/// An ordered list of objects (line item groups, rows, keys, parameters). Reading by position
+	/// comes under several names; positions count from 0.
+	/// </summary>
+	public class LineItemGroupList : ArrayList
+	{
+		/// <summary>The number of entries.</summary>
+		public int Eq() { return Count; }
+		public int GetCount() { return Count; }
+		public int Size() { return Count; }
+
+		/// <summary>The entry at the position.</summary>
+		public object Em(int index) { return this[index]; }
+		public object Eh(int index) { return this[index]; }
+		public object Get(int index) { return this[index]; }
+		public object GetItem(int index) { return this[index]; }
+		public object GetAt(int index) { return this[index]; }
+		public object GetValue(int index) { return this[index]; }
+		public object Index(int index) { return this[index]; }
+
+		/// <summary>The last entry.</summary>
+		public object Eg() { return this[Count - 1]; }
+
+		/// <summary>Replaces the entry at the position.</summary>
+		public void EO(object value, int index) { this[index] = value; }
+
+		/// <summary>Removes the entry at the position.</summary>
+		public void EA(int index) { RemoveAt(index); }
+	}
+
+	/// <summary>Count() as a call, as some callers write it, next to the Count property.</summary>
+	public static class LineItemGroupListCount
+	{
+		public static int Count(this LineItemGroupList list) { return list.Count; }
+	}
+}

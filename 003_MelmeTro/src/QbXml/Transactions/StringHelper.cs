@@ -1,0 +1,324 @@
+using System;
+using System.Globalization;
+using System.IO;
+using System.Security;
+using System.Text;
+using System.Text.RegularExpressions;
+using System.Web;
+
+namespace QbXml.Transactions
+{
+	/// <summary>
+	/// Shared string, date, file and log helpers. Many helpers do the same thing under several
+	/// (partly scrambled) names; each name does what its callers use it for, and the pairing is by
+	/// call, not by name (e.g. ParseBoolean tells whether a value is empty).
+	/// </summary>
+	public static class StringHelper
+	{
+		#region Empty checks
+
+		public static bool IsEmpty(string s) { return string.IsNullOrEmpty(s); }
+		public static bool isEmpty(string s) { return string.IsNullOrEmpty(s); }
+		public static bool IsNullOrEmpty(string s) { return string.IsNullOrEmpty(s); }
+		public static bool isNullOrEmpty(string s) { return string.IsNullOrEmpty(s); }
+		public static bool IsEmptyString(string s) { return string.IsNullOrEmpty(s); }
+		public static bool IsEmptyOrNull(string s) { return string.IsNullOrEmpty(s); }
+		public static bool IsNull(string s) { return string.IsNullOrEmpty(s); }
+		public static bool EL(string s) { return string.IsNullOrEmpty(s); }
+		/// <summary>True when the value is empty; AddCheck sends the check when no writetofile path is given.</summary>
+		public static bool ParseBoolean(string s) { return string.IsNullOrEmpty(s); }
+		public static bool IsNullOrWhiteSpace(string s) { return string.IsNullOrWhiteSpace(s); }
+		public static bool isNullOrWhiteSpace(string s) { return string.IsNullOrWhiteSpace(s); }
+
+		#endregion
+
+		#region Conversions
+
+		/// <summary>
+		/// The value as a boolean: true for "true", "yes", "on" or "1" in any case, false for any
+		/// other text, and the default when the value is null or empty.
+		/// </summary>
+		public static bool GetAsBool(string s, bool defaultValue)
+		{
+			if (string.IsNullOrEmpty(s) || s.Trim().Length == 0) return defaultValue;
+			string v = s.Trim().ToLowerInvariant();
+			return v == "true" || v == "yes" || v == "on" || v == "1";
+		}
+
+		public static bool Eb(string s, bool defaultValue) { return GetAsBool(s, defaultValue); }
+		public static bool ToBool(string s, bool defaultValue) { return GetAsBool(s, defaultValue); }
+		public static bool ParseBool(string s, bool defaultValue) { return GetAsBool(s, defaultValue); }
+		public static bool IsNull(string s, bool defaultValue) { return GetAsBool(s, defaultValue); }
+		public static bool GetAsBoolean(string s, bool defaultValue) { return GetAsBool(s, defaultValue); }
+		public static bool CheckBoolNorm(string s, bool defaultValue) { return GetAsBool(s, defaultValue); }
+		public static bool GetBoolean(string s, bool defaultValue) { return GetAsBool(s, defaultValue); }
+		public static bool TestForTrue(string s, bool defaultValue) { return GetAsBool(s, defaultValue); }
+
+		/// <summary>"true" or "false".</summary>
+		public static string BoolToString(bool b) { return b ? "true" : "false"; }
+		public static string Format(bool b) { return BoolToString(b); }
+
+		/// <summary>The number as text (invariant culture).</summary>
+		public static string Eq(int i) { return i.ToString(CultureInfo.InvariantCulture); }
+
+		/// <summary>The whole number in the text, or the default when there is none.</summary>
+		public static int ToInt(string s, int defaultValue)
+		{
+			int i;
+			return s != null && int.TryParse(s.Trim(), NumberStyles.Integer, CultureInfo.InvariantCulture, out i) ? i : defaultValue;
+		}
+
+		public static int EJ(string s, int defaultValue) { return ToInt(s, defaultValue); }
+		/// <summary>The whole number in the text; 0 when there is none (e.g. an unset count).</summary>
+		public static int ParseInt(string s) { return ToInt(s, 0); }
+		public static int ConvertToInt(string s) { return ToInt(s, 0); }
+
+		public static long EvaluateAsLong(string s)
+		{
+			long l;
+			return s != null && long.TryParse(s.Trim(), NumberStyles.Integer, CultureInfo.InvariantCulture, out l) ? l : 0;
+		}
+
+		public static double ParseDouble(string s, double defaultValue)
+		{
+			double d;
+			return s != null && double.TryParse(s.Trim(), NumberStyles.Float, CultureInfo.InvariantCulture, out d) ? d : defaultValue;
+		}
+
+		#endregion
+
+		#region Text
+
+		/// <summary>The text without leading and trailing white space; null stays null.</summary>
+		public static string Trim(string s) { return s == null ? null : s.Trim(); }
+
+		public static string Replace(string s, string oldValue, string newValue) { return s == null ? null : s.Replace(oldValue, newValue); }
+		public static string s(string s, string oldValue, string newValue) { return Replace(s, oldValue, newValue); }
+
+		/// <summary>Replaces every match of the regular expression.</summary>
+		public static string A(string s, string pattern, string replacement) { return s == null ? null : Regex.Replace(s, pattern, replacement); }
+
+		/// <summary>string.Format with the invariant culture.</summary>
+		public static string Ez(string format, params object[] args) { return string.Format(CultureInfo.InvariantCulture, format, args); }
+
+		/// <summary>Escapes &amp;, &lt;, &gt;, quotes and apostrophes for XML text; null gives "".</summary>
+		public static string EscapeXml(string s) { return s == null ? "" : SecurityElement.Escape(s); }
+		public static string Ni(string s) { return EscapeXml(s); }
+
+		public static string UnescapeXml(string s)
+		{
+			if (s == null) return null;
+			return s.Replace("&lt;", "<").Replace("&gt;", ">").Replace("&quot;", "\"").Replace("&apos;", "'").Replace("&amp;", "&");
+		}
+
+		/// <summary>Splits on the delimiter string; null or "" gives an empty array.</summary>
+		public static string[] Split(string s, string delimiter)
+		{
+			if (string.IsNullOrEmpty(s)) return new string[0];
+			return s.Split(new string[] { delimiter }, StringSplitOptions.None);
+		}
+
+		public static string[] Eg(string s, string delimiter) { return Split(s, delimiter); }
+
+		/// <summary>
+		/// Splits on any of the delimiter characters; with trim set, parts are trimmed and empty
+		/// ones dropped. Null or "" gives null (nothing to split).
+		/// </summary>
+		public static string[] O(string s, bool trim, string delimiters)
+		{
+			if (string.IsNullOrEmpty(s)) return null;
+			string[] parts = s.Split(delimiters.ToCharArray());
+			if (!trim) return parts;
+			System.Collections.Generic.List<string> kept = new System.Collections.Generic.List<string>();
+			foreach (string p in parts)
+			{
+				if (p.Trim().Length > 0) kept.Add(p.Trim());
+			}
+			return kept.ToArray();
+		}
+
+		/// <summary>As O, but null or "" gives an empty array.</summary>
+		public static string[] Split(string s, bool trim, string delimiters)
+		{
+			string[] parts = O(s, trim, delimiters);
+			return parts == null ? new string[0] : parts;
+		}
+
+		/// <summary>The UTF-8 bytes of the text.</summary>
+		public static byte[] Nv(string s) { return Encoding.UTF8.GetBytes(s ?? ""); }
+		/// <summary>The bytes as Base64 text.</summary>
+		public static string Nh(byte[] bytes) { return Convert.ToBase64String(bytes); }
+		/// <summary>The bytes read as UTF-8 text; null gives "".</summary>
+		public static string NJ(byte[] bytes) { return bytes == null ? "" : Encoding.UTF8.GetString(bytes); }
+		/// <summary>The bytes read in the named encoding; null gives "".</summary>
+		public static string NE(byte[] bytes, string encoding) { return bytes == null ? "" : Encoding.GetEncoding(encoding).GetString(bytes); }
+		/// <summary>Decodes a form-encoded (URL-encoded) body.</summary>
+		public static string NK(string s) { return s == null ? null : HttpUtility.UrlDecode(s); }
+
+		#endregion
+
+		#region Names and errors
+
+		/// <summary>The class name of the object, used as an error code and in log lines ("X request sent").</summary>
+		public static string Ng(object o) { return o.GetType().Name; }
+		public static string GetTypeName(object o) { return Ng(o); }
+		public static string GetClassName(object o) { return Ng(o); }
+		public static string GetObjectName(object o) { return Ng(o); }
+		public static string getOpName(object o) { return Ng(o); }
+		public static string GetName(object o) { return Ng(o); }
+		public static string JobToString(object o) { return Ng(o); }
+		public static string DisplayJobName(object o) { return Ng(o); }
+		public static string GetJobTypeString(object o) { return Ng(o); }
+		public static string GetSourceTypeName(object o) { return Ng(o); }
+		public static string GetJobInfo(object o) { return Ng(o); }
+		public static string GetBaseName(object o) { return Ng(o); }
+		public static string GetMethodName(object o) { return Ng(o); }
+		public static string UpperCaseFirstChar(object o) { return Ng(o); }
+
+		/// <summary>The exception's message, the text a wrapping ProviderException carries on.</summary>
+		public static string NC(Exception e) { return e.Message; }
+		public static string GetMessage(Exception e) { return e.Message; }
+		public static string ToString(Exception e) { return e.Message; }
+		public static string ThrowableToString(Exception e) { return e.Message; }
+		public static string ex2text(Exception e) { return e.Message; }
+		public static string ExceptionMsg(Exception e) { return e.Message; }
+		public static string Collect(Exception e) { return e.Message; }
+		public static string GetExceptMsg(Exception e) { return e.Message; }
+
+		#endregion
+
+		#region Dates
+
+		/// <summary>The time stamp format of log lines.</summary>
+		public const string LogTimeFormat = "yyyy-MM-ddTHH:mm:ss.fff";
+		public const string TimestampFormat = LogTimeFormat;
+		public const string TimeStampFormat = LogTimeFormat;
+		public const string LogDateFormat = LogTimeFormat;
+		public const string LogDateTimeFormat = LogTimeFormat;
+		public const string DateTimeFormat = LogTimeFormat;
+		public const string DATETIME_FORMAT = LogTimeFormat;
+		public const string CTIME = LogTimeFormat;
+		public const string log_date_format = LogTimeFormat;
+		public const string standardTimeFormat24 = LogTimeFormat;
+		public const string STD_FULL_DATE_FORMAT_2 = LogTimeFormat;
+		public const string SFP_ISO = LogTimeFormat;
+		public const string csa = LogTimeFormat;
+		public const string TabText = LogTimeFormat;
+
+		public static DateTime GetNow() { return DateTime.Now; }
+		public static DateTime Now() { return DateTime.Now; }
+		public static DateTime GetCurrentTime() { return DateTime.Now; }
+		public static DateTime LocalNow() { return DateTime.Now; }
+		public static DateTime CurrDateTime() { return DateTime.Now; }
+		public static DateTime GetCurrentDateTime() { return DateTime.Now; }
+		public static DateTime Ez() { return DateTime.Now; }
+		public static DateTime GetTabs() { return DateTime.Now; }
+		public static DateTime GetUtcDateTime() { return DateTime.UtcNow; }
+		/// <summary>Now, in milliseconds since 1970-01-01 UTC.</summary>
+		public static long GetTimeAsLong() { return (DateTime.UtcNow.Ticks - new DateTime(1970, 1, 1).Ticks) / TimeSpan.TicksPerMillisecond; }
+
+		/// <summary>The time in the format; an empty format gives the log time stamp format.</summary>
+		public static string FormatDate(DateTime t, string format)
+		{
+			return t.ToString(string.IsNullOrEmpty(format) ? LogTimeFormat : format, CultureInfo.InvariantCulture);
+		}
+
+		public static string FormatDateTime(DateTime t, string format) { return FormatDate(t, format); }
+		public static string FormatTime(DateTime t, string format) { return FormatDate(t, format); }
+		public static string FormatTimestamp(DateTime t, string format) { return FormatDate(t, format); }
+		public static string GetAsTimeStampTZ(DateTime t, string format) { return FormatDate(t, format); }
+		public static string Ni(DateTime t, string format) { return FormatDate(t, format); }
+		public static string CurrDateTimeStr(DateTime t, string format) { return FormatDate(t, format); }
+		public static string GetAsUserTimeFormat(DateTime t, string format) { return FormatDate(t, format); }
+		public static string GetFormattedDateTime(DateTime t, string format) { return FormatDate(t, format); }
+		public static string FormatString(DateTime t, string format) { return FormatDate(t, format); }
+		public static string Tab(DateTime t, string format) { return FormatDate(t, format); }
+		public static string DateToString(DateTime t, string format) { return FormatDate(t, format); }
+		/// <summary>The time converted to UTC, in the format.</summary>
+		public static string FormatTimeInstantUTC(DateTime t, string format) { return FormatDate(t.ToUniversalTime(), format); }
+		/// <summary>A time in milliseconds since 1970-01-01 UTC, as local time in the format.</summary>
+		public static string FormatLogDate(long millis, string format)
+		{
+			return FormatDate(new DateTime(1970, 1, 1, 0, 0, 0, DateTimeKind.Utc).AddMilliseconds(millis).ToLocalTime(), format);
+		}
+
+		/// <summary>
+		/// A date or time given as text, rewritten in the format (e.g. "yyyy-MM-dd"); empty text stays
+		/// as it is and text that is no date throws.
+		/// </summary>
+		public static string FormatDate(string value, string format)
+		{
+			if (string.IsNullOrEmpty(value)) return value;
+			return MelmeTro.QbOps.LenientDateTime.Parse(value).ToFormattedString(format);
+		}
+
+		public static string FormatInputDate(string value, string format) { return FormatDate(value, format); }
+
+		/// <summary>As FormatDate(value, outputFormat); the input format is not needed (any usual form is read).</summary>
+		public static string AlterDate(string value, string inputFormat, string outputFormat) { return FormatDate(value, outputFormat); }
+
+		#endregion
+
+		#region Files
+
+		/// <summary>Writes the text to the file, appending or replacing its content.</summary>
+		public static void WriteStringToFile(RSBContext ctx, string data, string path, bool append)
+		{
+			using (StreamWriter w = new StreamWriter(path, append, Encoding.UTF8))
+			{
+				w.Write(data);
+			}
+		}
+
+		/// <summary>Appends the text to the log file.</summary>
+		public static void LogToFile(RSBContext ctx, string text, string path) { WriteStringToFile(ctx, text, path, true); }
+		public static void WriteLog(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
+		public static void FileWriteLine(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
+		public static void WriteToFile(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
+		public static void Log(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
+		public static void m(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
+		public static void LogString(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
+		public static void PrintLog(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
+		public static void WriteLogInfo(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
+		public static void LogStr(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
+		public static void AppendToLog(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
+		public static void Create_Log_Request(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
+		public static void AppendLog(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
+		public static void StreamToFile(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
+		public static void WriteDataToFile(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
+
+		/// <summary>The whole content of the file.</summary>
+		public static string Em(string path) { return File.ReadAllText(path); }
+
+		/// <summary>True when the path names an existing file or folder.</summary>
+		public static bool Et(string path) { return !string.IsNullOrEmpty(path) && (File.Exists(path) || Directory.Exists(path)); }
+
+		/// <summary>True when the folder exists.</summary>
+		public static bool EO(string path) { return !string.IsNullOrEmpty(path) && Directory.Exists(path); }
+
+		/// <summary>The two path parts joined.</summary>
+		public static string EO(string directory, string name) { return Path.Combine(directory ?? "", name); }
+
+		/// <summary>True when the path is absolute.</summary>
+		public static bool EJ(string path) { return Path.IsPathRooted(path); }
+
+		/// <summary>The folder a location names: the location itself when it is a folder, else the folder of the file.</summary>
+		public static string Es(string location)
+		{
+			if (string.IsNullOrEmpty(location) || Directory.Exists(location)) return location;
+			return Path.GetDirectoryName(location);
+		}
+
+		/// <summary>The files in the folder matching the pattern (e.g. "*.dll").</summary>
+		public static string[] Es(string directory, string pattern) { return Directory.GetFiles(directory, pattern); }
+
+		/// <summary>The file name of a table script: the name given, with ".rsd" added when it has no extension.</summary>
+		public static string Et(RSBContext ctx, string script)
+		{
+			string name = Path.GetFileName(script);
+			return Path.HasExtension(name) ? name : name + ".rsd";
+		}
+
+		#endregion
+	}
+}

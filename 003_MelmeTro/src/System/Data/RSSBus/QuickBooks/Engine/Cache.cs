@@ -1,0 +1,462 @@
+using System;
+using System.Collections.Generic;
+using System.Data;
+using System.IO;
+using MelmeTro;
+
+namespace QbXml.Transactions
+{
+	/// <summary>
+	/// The provider's cache database. The QuickBooks provider keeps no cache in this build: the store is
+	/// named and configured when the connection opens and released when it closes, and any use of its
+	/// contents fails with a clear message.
+	/// </summary>
+	internal class CacheDatabase
+	{
+		private readonly string provider;
+		private readonly string connectionString;
+		private RE options = new RE();
+		internal CacheConnection aiq;
+		internal bool aip = true;
+
+		public CacheDatabase(string provider, string connectionString) : this(provider, connectionString, wu.adl) { }
+
+		public CacheDatabase(string provider, string connectionString, wu kind)
+		{
+			this.provider = provider;
+			this.connectionString = connectionString;
+		}
+
+		public void t(RE options) { this.options = options; }
+		public void t(CacheConnection connection) { aiq = connection; }
+		public RE Eu() { return options; }
+
+		/// <summary>Opens, flushes and closes; with nothing held these have nothing to do.</summary>
+		public void Em() { }
+		public void Et() { }
+		public void EA() { }
+		public void A(bool commit) { }
+		public bool EC() { return false; }
+		public void Eb() { }
+		public void Ev() { }
+
+		public IDataReader K(string sql, CommandBehavior behavior, AttributeList<ColumnInfo> parameters) { throw NotAvailable(); }
+		public IDataReader N(string sql, CommandBehavior behavior, AttributeList<ColumnInfo> parameters) { throw NotAvailable(); }
+		public object K(SqlCommand command, IDataReader reader, AttributeList<ColumnInfo> parameters) { throw NotAvailable(); }
+		public int h(string sql, AttributeList<ColumnInfo> parameters) { throw NotAvailable(); }
+		public void h(string table, bool isProcedure, AttributeList<RSBItem> columns) { throw NotAvailable(); }
+		public string q(SqlCommand command) { throw NotAvailable(); }
+		public bool v(string table) { return false; }
+		public void J(string table) { throw NotAvailable(); }
+		public void w(string table, Nv schema, bool alterSchema, bool autoCommit) { throw NotAvailable(); }
+		public void g(CacheRow row) { throw NotAvailable(); }
+		public void C(CacheRow row) { throw NotAvailable(); }
+		public void b(CacheRow row) { throw NotAvailable(); }
+		public void b(string table, AttributeList<RSBItem> inputs) { throw NotAvailable(); }
+		public int Es() { return 0; }
+		public void s(string table, string newName) { throw NotAvailable(); }
+
+		private Exception NotAvailable()
+		{
+			return new NotSupportedException("The cache database (" + provider + ", " + connectionString + ") is not available: this build of the provider keeps no cache.");
+		}
+	}
+
+	/// <summary>Cache options: set with A, O, D, v, s, J, C, b; read with EA (index first), EO (truncate), Em (alter schema), Et (auto commit).</summary>
+	internal class RE
+	{
+		private bool upper, lower, primaryKeys, autoCommit, alterSchema, truncate, dropExisting, replaceDates;
+
+		public void A(bool v) { upper = v; }
+		public void O(bool v) { lower = v; }
+		public void D(bool v) { primaryKeys = v; }
+		public void v(bool v) { autoCommit = v; }
+		public void s(bool v) { alterSchema = v; }
+		public void J(bool v) { truncate = v; }
+		public void C(bool v) { dropExisting = v; }
+		public void b(bool v) { replaceDates = v; }
+
+		public bool EA() { return dropExisting; }
+		public bool EO() { return truncate; }
+		public bool Em() { return alterSchema; }
+		public bool Et() { return autoCommit; }
+	}
+
+	/// <summary>Runs the cache log scripts (cache_begin.rsb ...) with an item describing the change.</summary>
+	public class CacheWriter
+	{
+		private readonly EngineConnection engine;
+		private RSBItem item;
+
+		public CacheWriter(string writer, string assemblyDirectory) { }
+		public CacheWriter(EngineConnection engine) { this.engine = engine; }
+
+		public RSBItem m() { return ItemFactory.m(); }
+		public void N(RSBItem item) { this.item = item; }
+		public void E(string script) { throw new NotSupportedException("Cache log scripts are not run by this build of the provider: " + script); }
+		public object t() { return item; }
+	}
+
+	/// <summary>Names and helpers of the schema items the engine passes around.</summary>
+	internal static class CacheKeyUtil
+	{
+		public static string iD = "rsd";
+		public static string iA = "sys_connection";
+		public static string iJ = "sys_procedures";
+		public static string @is = "sys_tables";
+		public static string it = "sys_tablecolumns";
+		public static string iO = "sys_disconnect";
+		public static string iC = "sys_generic";
+		public static string ib = "sys_";
+		public static string Ny = "TableName";
+		public static string Nb = "Description";
+		public static string acg = "2000";
+		public static string adi = "ColumnName";
+		public static string ED = "DataType";
+		public static string acp = "NumericScale";
+		public static string NR = "Scale";
+		public static string Ev = "ColumnSize";
+		public static string Eq = "IsNullable";
+		public static string ada = "AllowDBNull";
+		public static string EC = "IsKey";
+		public static string EL = "IsReadOnly";
+		public static string Ez = "Description";
+		public static string NP = "Properties";
+		public static string iN = "FullName";
+		public static string ii = "TableName";
+		public static string iw = "ColumnName";
+		public static string @if = "TypeName";
+		public static string iu = "Description";
+		public static string ih = "ColumnKind";
+		public static string iy = "Input";
+		public static string iR = "Ordinal";
+		public static string im = "Key";
+
+		/// <summary>Whether a script of that name is shipped with the provider.</summary>
+		public static bool t(string scriptName) { return PairHolder.mR(scriptName.ToUpperInvariant()) != null && scriptName.EndsWith("." + iD, StringComparison.OrdinalIgnoreCase); }
+
+		/// <summary>A table name as the engine keys it.</summary>
+		public static string f(string table) { return table; }
+
+		/// <summary>Whether the statement reads every column.</summary>
+		public static bool u(Nv schema) { return schema.AllColumns; }
+
+		public static bool N(string table) { return table != null && table.StartsWith("cache_", StringComparison.OrdinalIgnoreCase); }
+		public static bool i(string table) { return table != null && table.StartsWith("#"); }
+		public static string R(string table) { return "cache_" + table; }
+
+		/// <summary>Tables are defined by the provider's table file, so every table is of the script kind.</summary>
+		public static Nh i(string location, string table) { return Nh.anq; }
+
+		public static bool m(string location) { return false; }
+
+		/// <summary>The pseudo columns a pattern such as "Table.Col=Value,*=*" allows.</summary>
+		public static AttributeList<QbXml.Transactions.NP> N(string pattern, string table)
+		{
+			AttributeList<QbXml.Transactions.NP> list = new AttributeList<QbXml.Transactions.NP>();
+			foreach (string part in (pattern ?? "").Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries))
+			{
+				string p = part.Trim();
+				int eq = p.IndexOf('=');
+				string name = eq < 0 ? p : p.Substring(0, eq);
+				int dot = name.IndexOf('.');
+				string forTable = dot < 0 ? "*" : name.Substring(0, dot);
+				if (dot >= 0) name = name.Substring(dot + 1);
+				if (forTable == "*" || string.Equals(forTable, table, StringComparison.OrdinalIgnoreCase)) list.Add(new QbXml.Transactions.NP(name));
+			}
+			return list;
+		}
+
+		public static bool w(AttributeList<QbXml.Transactions.NP> properties, RSBItem item)
+		{
+			string name = item.GetAttr("info:name");
+			foreach (QbXml.Transactions.NP p in properties)
+			{
+				if (p.Name == "*" || string.Equals(p.Name, name, StringComparison.OrdinalIgnoreCase)) return true;
+			}
+			return false;
+		}
+
+		public static AttributeList<RSBItem> Eu(AttributeList<RSBItem> items)
+		{
+			AttributeList<RSBItem> copy = new AttributeList<RSBItem>();
+			foreach (RSBItem item in items)
+			{
+				RSBItem c = ItemFactory.m();
+				c.CopyFrom(item);
+				copy.Add(c);
+			}
+			return copy;
+		}
+
+		/// <summary>A column item.</summary>
+		public static RSBItem K(string table, string name, string columnSize, int ordinal, string dataType, bool isKey, bool isReadOnly, string isNullable, string description, string properties, string scale)
+		{
+			RSBItem item = ItemFactory.m();
+			item.SetAttr(Ny, table);
+			item.SetAttr(adi, name);
+			item.SetAttr(Ev, columnSize ?? "");
+			item.SetAttr("Ordinal", "" + ordinal);
+			item.SetAttr(ED, dataType);
+			item.SetAttr(EC, isKey ? "true" : "false");
+			item.SetAttr(EL, isReadOnly ? "true" : "false");
+			item.SetAttr(Eq, string.IsNullOrEmpty(isNullable) ? "true" : isNullable);
+			item.SetAttr(Ez, description ?? name);
+			item.SetAttr(NP, properties ?? "");
+			item.SetAttr(acp, scale ?? "");
+			return item;
+		}
+
+		public static RSBItem K(string table, string name, int ordinal, string dataType, bool isKey, bool isReadOnly)
+		{
+			return K(table, name, "", ordinal, dataType, isKey, isReadOnly, "true", name, "", null);
+		}
+
+		/// <summary>A table item.</summary>
+		public static RSBItem K(string table, b kind, string description)
+		{
+			RSBItem item = ItemFactory.m();
+			item.SetAttr(Ny, table);
+			item.SetAttr(Nb, description ?? "");
+			item.SetAttr("TableType", kind == b.aet ? "TABLE" : "VIEW");
+			return item;
+		}
+
+		public static RSBItem E(string table) { return K(table, b.aet, ""); }
+
+		public static string O(RSBItem table) { return table.GetAttr(Ny); }
+
+		public static string EP(RSBItem column) { return column.GetAttr(ii) + "." + column.GetAttr(iw); }
+	}
+
+	/// <summary>A pseudo column a pattern allows.</summary>
+	internal class NP
+	{
+		public string Name;
+		public NP(string name) { Name = name; }
+	}
+
+	/// <summary>Table kinds: defined by a script (anq) or by the generic script's column list (anr).</summary>
+	internal enum Nh { anq, anr }
+
+	/// <summary>Cache database kinds.</summary>
+	internal enum wu { adl, adf, ade, adh, adi }
+
+	/// <summary>The default cache provider.</summary>
+	internal static class ws
+	{
+		public static string K = "System.Data.SQLite";
+	}
+
+	/// <summary>Provider names of the cache kinds.</summary>
+	internal class wh
+	{
+		public static wh ahh = new wh("System.Data.SQLite");
+		private readonly string name;
+		private wh(string name) { this.name = name; }
+		public string Eu() { return name; }
+	}
+
+	/// <summary>A connection to a cache database; see CacheDatabase.</summary>
+	public class DbConnection2
+	{
+		public string q(string name) { return "[" + name + "]"; }
+		public string NK() { return "@"; }
+		public string A(string type, int size) { return "VARCHAR(" + size + ")"; }
+		public void Ev() { }
+		public void h(string sql, bool update) { throw new NotSupportedException("The cache database is not available."); }
+		public void ED() { }
+		public bool Ex() { return false; }
+		public int Eq() { return 0; }
+		public object y(int index) { return null; }
+		public string D(int index) { return null; }
+	}
+
+	/// <summary>Statements on a cache connection; no cache connection is ever opened by this build.</summary>
+	internal static class DbOperations
+	{
+		public static DbConnection2 h(string provider, string connectionString) { throw new NotSupportedException("The cache database " + provider + " is not available."); }
+		public static bool m(DbConnection2 connection, string table) { return false; }
+		public static void A(DbConnection2 connection, string sql) { connection.h(sql, true); }
+		public static void t(DbConnection2 connection, string table) { }
+		public static void E(DbConnection2 connection, string sql, LineItemGroupList values) { connection.h(sql, true); }
+		public static string K(DbConnection2 connection, string table, string where) { return "SELECT * FROM " + connection.q(table) + (string.IsNullOrEmpty(where) ? "" : " WHERE " + where); }
+	}
+
+	/// <summary>Query results kept per connection string for QueryCache; a statement is always read from the source here.</summary>
+	internal class QueryCacheManager
+	{
+		private static readonly KeyedStore<string, QueryCacheManager> managers = new KeyedStore<string, QueryCacheManager>();
+
+		public static QueryCacheManager E(string key) { lock (managers) return managers.Ef(key); }
+		public static QueryCacheManager N(string key) { lock (managers) { QueryCacheManager m = new QueryCacheManager(); managers.Em(key, m); return m; } }
+		public DataResult R(QueryExecutor executor) { return null; }
+	}
+
+	/// <summary>The open connections by key (u), and the limit on them (i).</summary>
+	internal class Eu
+	{
+		private static readonly Eu registry = new Eu();
+		private static int maxConnections;
+		private readonly KeyedStore<string, CacheConnection> open = new KeyedStore<string, CacheConnection>();
+
+		public static Eu u() { return registry; }
+		public static void i(int max) { maxConnections = max; }
+
+		public void E(string key, CacheConnection connection)
+		{
+			lock (open) open.Em(key, connection);
+		}
+
+		public void N(string key)
+		{
+			lock (open) open.EP(key);
+		}
+	}
+
+	/// <summary>New connection keys.</summary>
+	internal static class Ei
+	{
+		public static string u() { return Guid.NewGuid().ToString("N"); }
+	}
+
+	/// <summary>Query processors by name; this build has none (QueryProcessor is never set).</summary>
+	internal class RK
+	{
+		public static RK Eu() { return new RK(); }
+		public CacheDatabase t(KeyedStore<string, string> settings) { throw new NotSupportedException("No query processor is available."); }
+	}
+
+	/// <summary>Checks made before a command reaches the source; QuickBooks needs none.</summary>
+	internal class AuthorizationGuard
+	{
+		private readonly CacheConnection connection;
+		public AuthorizationGuard(CacheConnection connection) { this.connection = connection; }
+		public bool h() { return false; }
+		public void m() { }
+	}
+
+	/// <summary>The SQL functions a select list may use (SCOPE_IDENTITY).</summary>
+	public class IdentityTracker
+	{
+		private readonly KeyedStore<string, Ev> functions = new KeyedStore<string, Ev>();
+		private readonly bool allowCustom;
+
+		public IdentityTracker(bool allowCustom) { this.allowCustom = allowCustom; }
+		public void E(string name, Ev definition) { functions.Em(name.ToUpperInvariant(), definition); }
+		public Ev N(iv function) { return functions.Ef((function.E ?? "").ToUpperInvariant()); }
+	}
+
+	/// <summary>A SQL function: its kind (K), argument bounds (abq..abp) and its value (E).</summary>
+	public abstract class Ev
+	{
+		public string K = "FUNCTION";
+		public int abp;
+		public int abq;
+		public abstract string E(RSBItem item, iv function, string[] first, string[] rest);
+	}
+
+	/// <summary>SCOPE_IDENTITY(): the id of the last record the connection wrote.</summary>
+	public class ED : Ev
+	{
+		private readonly CacheConnection connection;
+		public ED(CacheConnection connection) { this.connection = connection; abp = 0; abq = 0; }
+		public override string E(RSBItem item, iv function, string[] first, string[] rest)
+		{
+			ProviderSession session = connection as ProviderSession;
+			return session == null || session.LastResult == null ? null : (string)session.LastResult["id"];
+		}
+	}
+
+	/// <summary>How empty and null values are sent: as given (vo), as empty (vn).</summary>
+	internal class ValueMode
+	{
+		public static readonly ValueMode vo = new ValueMode("asempty");
+		public static readonly ValueMode vn = new ValueMode("asnull");
+		private readonly string name;
+		private ValueMode(string name) { this.name = name; }
+		public static ValueMode E(string text) { return Parse(text); }
+		public static ValueMode N(string text) { return Parse(text); }
+		private static ValueMode Parse(string text)
+		{
+			if (string.Equals(text, vn.name, StringComparison.OrdinalIgnoreCase)) return vn;
+			if (string.Equals(text, vo.name, StringComparison.OrdinalIgnoreCase)) return vo;
+			throw new Exception("Unrecognized value mode [" + text + "]; use AsEmpty or AsNull.");
+		}
+	}
+
+	/// <summary>The column list of a statement for the cache: aeq holds its columns.</summary>
+	internal class Nv
+	{
+		public AttributeList<NJ> aeq = new AttributeList<NJ>();
+		public bool AllColumns;
+
+		public Nv(SqlCommand command, CacheConnection session)
+		{
+			wE select = command.b();
+			AllColumns = select != null && select.AllColumns;
+			if (select != null)
+			{
+				foreach (iR column in select.afp) aeq.Add(new NJ(column.N, "string"));
+			}
+		}
+	}
+
+	/// <summary>A column for the cache: name t(), type O().</summary>
+	internal class NJ
+	{
+		private readonly string name, type;
+		public NJ(string name, string type) { this.name = name; this.type = type; }
+		public string t() { return name; }
+		public string O() { return type; }
+	}
+
+	/// <summary>The index files of AutoIndex (IndexLocation); not kept by this build.</summary>
+	internal class i
+	{
+		public i(string indexLocation, string location) { throw new NotSupportedException("AutoIndex is not available in this build of the provider."); }
+		public void K(string table, Nv schema) { }
+		public void K(bool success) { }
+		public void E(CacheRow row, object writer) { }
+	}
+
+	/// <summary>The header of a script file: its methods (m) and properties (t).</summary>
+	public class uL
+	{
+		public string m;
+		public string t;
+	}
+
+	/// <summary>A table's definition as given by the statement (CREATE or a table-valued definition).</summary>
+	public class TableSchema
+	{
+	}
+
+	/// <summary>Columns and tables of the schema, kept for SchemaCacheDuration seconds.</summary>
+	internal class SchemaCache
+	{
+		private readonly DateTime created = DateTime.Now;
+		public KeyedStore<string, AttributeList<RSBItem>> pj = new KeyedStore<string, AttributeList<RSBItem>>();
+		public KeyedStore<string, AttributeList<RSBItem>> K = new KeyedStore<string, AttributeList<RSBItem>>();
+		public KeyedStore<string, RSBItem> pk = new KeyedStore<string, RSBItem>();
+		public KeyedStore<string, RSBItem> pl = new KeyedStore<string, RSBItem>();
+		public KeyedStore<string, RSBItem> N = new KeyedStore<string, RSBItem>();
+		public KeyedStore<string, RSBItem> i = new KeyedStore<string, RSBItem>();
+
+		/// <summary>Whether the entries are older than the duration in seconds.</summary>
+		public bool E(int duration) { return (DateTime.Now - created).TotalSeconds > duration; }
+	}
+
+	/// <summary>New items and item lists.</summary>
+	internal static class ItemFactory
+	{
+		public static RSBItem m() { return new QbItemWrapper(new DataRecord()); }
+
+		public static AttributeList<RSBItem> E(LineItemGroupList rows)
+		{
+			AttributeList<RSBItem> list = new AttributeList<RSBItem>();
+			for (int index = 0; index < rows.Eq(); index++) list.Add((RSBItem)rows.Em(index));
+			return list;
+		}
+	}
+}

@@ -1,0 +1,277 @@
+using System;
+using System.Collections.Generic;
+using System.Data;
+using MelmeTro;
+
+namespace QbXml.Transactions
+{
+	/// <summary>The current row of a result: N (schema table), K (value at ordinal).</summary>
+	public abstract class CacheRow
+	{
+		public abstract DataTable N();
+		public abstract object K(int ordinal);
+	}
+
+	/// <summary>
+	/// A result of one statement: w reads the next row, R releases it. ni holds the next page when the source
+	/// pages.
+	/// </summary>
+	public abstract class DataResult : CacheRow
+	{
+		internal PendingQuery ni;
+		public abstract bool w();
+		public virtual void R() { }
+		public virtual int RecordsAffected { get { return -1; } }
+	}
+
+	/// <summary>A result without rows, carrying the affected count.</summary>
+	public class EmptyResult : DataResult
+	{
+		private readonly int affected;
+
+		public EmptyResult() : this(-1) { }
+		public EmptyResult(int affected) { this.affected = affected; }
+
+		public override DataTable N() { return SchemaBuilder.Create(); }
+		public override object K(int ordinal) { throw new IndexOutOfRangeException(); }
+		public override bool w() { return false; }
+		public override int RecordsAffected { get { return affected; } }
+	}
+
+	/// <summary>Rows held in a DataTable, read one after the other.</summary>
+	public class TableResult : DataResult
+	{
+		private readonly DataTable table;
+		private readonly DataTable schema;
+		private int index = -1;
+
+		public TableResult(DataTable table)
+		{
+			this.table = table;
+			schema = SchemaBuilder.Create();
+			foreach (DataColumn column in table.Columns)
+			{
+				SchemaBuilder.Add(schema, column.ColumnName, column.DataType, table.TableName, column.ExtendedProperties["iskey"] is bool && (bool)column.ExtendedProperties["iskey"], column.ReadOnly);
+			}
+		}
+
+		public override DataTable N() { return schema; }
+
+		public override object K(int ordinal)
+		{
+			object value = table.Rows[index][ordinal];
+			return value == DBNull.Value ? null : value;
+		}
+
+		public override bool w() { return ++index < table.Rows.Count; }
+	}
+
+	/// <summary>Rows of a cache database reader.</summary>
+	public class u : DataResult
+	{
+		private readonly CacheDatabase database;
+		private readonly IDataReader reader;
+		private bool closeDatabase = true;
+
+		internal u(CacheDatabase database, IDataReader reader) { this.database = database; this.reader = reader; }
+		internal u(CacheDatabase database, IDataReader reader, object writer) : this(database, reader) { }
+
+		public void i(bool close) { closeDatabase = close; }
+		public override DataTable N() { return reader.GetSchemaTable(); }
+		public override object K(int ordinal) { object v = reader.GetValue(ordinal); return v == DBNull.Value ? null : v; }
+		public override bool w() { return reader.Read(); }
+		public override void R()
+		{
+			reader.Close();
+			if (closeDatabase && database != null) database.Et();
+		}
+	}
+
+	/// <summary>Passes rows of another result through, calling back for each row and at the end.</summary>
+	public class h : DataResult
+	{
+		private readonly DataResult inner;
+		private readonly Action<CacheRow> onRow;
+		private readonly Action<bool> onComplete;
+		private bool completed;
+
+		public h(DataResult inner, Action<CacheRow> onRow, Action<bool> onComplete)
+		{
+			this.inner = inner;
+			this.onRow = onRow;
+			this.onComplete = onComplete;
+			ni = inner.ni;
+		}
+
+		public override DataTable N() { return inner.N(); }
+		public override object K(int ordinal) { return inner.K(ordinal); }
+
+		public override bool w()
+		{
+			bool more;
+			try { more = inner.w(); }
+			catch { Complete(false); throw; }
+			if (more) onRow(inner);
+			else Complete(true);
+			return more;
+		}
+
+		public override void R() { Complete(false); inner.R(); }
+
+		private void Complete(bool success)
+		{
+			if (completed) return;
+			completed = true;
+			onComplete(success);
+		}
+	}
+
+	/// <summary>Builds the schema table a reader reports.</summary>
+	internal static class SchemaBuilder
+	{
+		public static DataTable Create()
+		{
+			DataTable schema = new DataTable("SchemaTable");
+			schema.Columns.Add("ColumnName", typeof(string));
+			schema.Columns.Add("ColumnOrdinal", typeof(int));
+			schema.Columns.Add("ColumnSize", typeof(int));
+			schema.Columns.Add("NumericPrecision", typeof(short));
+			schema.Columns.Add("NumericScale", typeof(short));
+			schema.Columns.Add("DataType", typeof(Type));
+			schema.Columns.Add("AllowDBNull", typeof(bool));
+			schema.Columns.Add("IsKey", typeof(bool));
+			schema.Columns.Add("IsUnique", typeof(bool));
+			schema.Columns.Add("IsReadOnly", typeof(bool));
+			schema.Columns.Add("IsLong", typeof(bool));
+			schema.Columns.Add("IsAutoIncrement", typeof(bool));
+			schema.Columns.Add("BaseTableName", typeof(string));
+			schema.Columns.Add("BaseColumnName", typeof(string));
+			return schema;
+		}
+
+		public static void Add(DataTable schema, string name, Type type, string table, bool isKey, bool isReadOnly)
+		{
+			DataRow row = schema.NewRow();
+			row["ColumnName"] = name;
+			row["ColumnOrdinal"] = schema.Rows.Count;
+			row["ColumnSize"] = type == typeof(string) ? 2000 : 0;
+			row["DataType"] = type;
+			row["AllowDBNull"] = !isKey;
+			row["IsKey"] = isKey;
+			row["IsUnique"] = isKey;
+			row["IsReadOnly"] = isReadOnly;
+			row["IsLong"] = false;
+			row["IsAutoIncrement"] = false;
+			row["BaseTableName"] = table;
+			row["BaseColumnName"] = name;
+			schema.Rows.Add(row);
+		}
+	}
+
+	/// <summary>
+	/// Reads a statement from its source: E sets the statement, K runs it against QuickBooks through the bridge
+	/// operations.
+	/// </summary>
+	public class ResultCache
+	{
+		protected SqlCommand command;
+		protected CacheConnection session;
+
+		public void E(SqlCommand command) { this.command = command; }
+
+		internal DataResult K(int mode, AttributeList<ColumnInfo> parameters, int[] affected)
+		{
+			if (session == null) throw new Exception("The command has no open connection.");
+			C core = this as C;
+			return new TableRouter(session, command, parameters, core == null ? 1 : core.u()).Run(mode, affected);
+		}
+	}
+
+	/// <summary>
+	/// A command's core: its timeout (h/i), command type (u/N: 1 text, 4 procedure, 512 table) and the
+	/// connection engine it runs on (w).
+	/// </summary>
+	public class C : ResultCache
+	{
+		/// <summary>The output attribute naming the next page of a paged read.</summary>
+		public static string ph = "rows@next";
+
+		private int timeout = 30;
+		private int commandType = 1;
+
+		public int h() { return timeout; }
+		public void i(int value) { timeout = value; }
+		public int u() { return commandType; }
+		public void N(int value) { commandType = value; }
+		public void w(CacheConnection connection) { session = connection; }
+	}
+
+	/// <summary>The statement being run, handed to the engine as the "_query" context.</summary>
+	public class ResultCache2 : RSBBasicItem
+	{
+		private readonly SqlCommand command;
+		internal readonly AttributeList<ColumnInfo> Parameters;
+		internal readonly CacheConnection Session;
+		public KeyedStore<string, AttributeList<RSBItem>> ue = new KeyedStore<string, AttributeList<RSBItem>>();
+		public KeyedStore<string, AttributeList<RSBItem>> E = new KeyedStore<string, AttributeList<RSBItem>>();
+
+		internal ResultCache2(SqlCommand command, AttributeList<ColumnInfo> parameters, CacheConnection session)
+		{
+			this.command = command;
+			Parameters = parameters;
+			Session = session;
+		}
+
+		internal SqlCommand u() { return command; }
+	}
+
+	/// <summary>The request of the statement being run (its parameters), handed to the engine as a context.</summary>
+	public class RequestContext : RSBBasicItem
+	{
+		internal readonly SqlCommand Command;
+		internal readonly AttributeList<ColumnInfo> Parameters;
+
+		internal RequestContext(SqlCommand command, AttributeList<ColumnInfo> parameters) { Command = command; Parameters = parameters; }
+	}
+
+	/// <summary>The transaction the statement runs in, handed to the engine as a context; QuickBooks has none.</summary>
+	public class TransactionContext : RSBBasicItem
+	{
+		internal readonly SqlCommand Command;
+
+		internal TransactionContext(SqlCommand command, AttributeList<ColumnInfo> parameters) { Command = command; }
+	}
+
+	/// <summary>The next page of a paged read: its token (E), parameters (tc), statement (td) and script (K).</summary>
+	internal class PendingQuery
+	{
+		public string E;
+		public ParameterMap tc;
+		public ResultCache2 td;
+		public string K;
+	}
+
+	/// <summary>What a query attribute is computed from: the statement (K), its parameters (ov) and the table item.</summary>
+	public class QueryContext
+	{
+		internal SqlCommand K;
+		internal AttributeList<ColumnInfo> ov;
+		private readonly RSBItem table;
+
+		internal QueryContext(SqlCommand command, AttributeList<ColumnInfo> parameters, RSBItem table)
+		{
+			K = command;
+			ov = parameters;
+			this.table = table;
+		}
+
+		/// <summary>The item describing the table ("tablename").</summary>
+		internal RSBItem N(bool required) { return table; }
+	}
+
+	/// <summary>How a script is run: offline info (ria), schema (ril), data (rij), test (rii), given path (rig), disconnect (rif).</summary>
+	public enum D { ria, ril, rij, rii, rig, rif }
+
+	/// <summary>Kinds of schema entries: tables (aet), read-only tables and procedures (aen), table metadata (aeo).</summary>
+	public enum b { aet, aen, aeo }
+}
