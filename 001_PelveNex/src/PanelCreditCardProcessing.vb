@@ -38,8 +38,8 @@ Partial Public Class PanelCreditCardProcessing
     ''' Starts at the value 0 of enumButtonPressed until assigned.
     ''' </summary>
     Dim ButtonPressed As enumButtonPressed
-    Dim dsCC_EmailTemplates As DataSet
-    Dim dsCCFormSettings As DataSet
+    Dim dsCC_EmailTemplates As New DataSet
+    Dim dsCCFormSettings As New DataSet
     ''' <summary>
     ''' TransactionID, PropertyTransactionID and BookingID start at 0 until assigned. A read before
     ''' any assignment yields 0, not an error.

@@ -151,6 +151,8 @@ Public Class CylavioSService
                 U.MCAddress.Tables.Add(Company)
             End If
 
+            U.MCCreditCards = Store.CreditCardTypesOf(ID)
+
             R("LastLogonDate") = Date.Now
             Store.Save()
             Return U
@@ -220,5 +222,75 @@ Public Class CylavioSService
         Next
         Return Result
     End Function
+
+#Region "Credit card payments"
+
+    ''' <summary>
+    ''' The card details of one payment (CreditCardPayments) when it is on this property of the
+    ''' company's.
+    ''' </summary>
+    Public Function GetCD(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal PropertyID As Integer, ByVal CCPID As Integer) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            Dim Payments As DataTable = Store.Table("CCPayments").Clone
+            Payments.TableName = "CreditCardPayments"
+            Dim Payment As DataRow = Store.CCPaymentOf(MCUserID, CCPID)
+            If Payment IsNot Nothing AndAlso CInt(Payment("PropertyID")) = PropertyID Then Payments.Rows.Add(Payment.ItemArray)
+            Dim Ds As New DataSet
+            Ds.Tables.Add(Payments)
+            Ds.AcceptChanges()
+            Return Ds
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Whether the company has a merchant account (its certificate file) to charge cards through.
+    ''' </summary>
+    Public Function HasPEMFile(ByVal UserName As String, ByVal Password As String, ByVal UserID As Integer) As Boolean
+        SyncLock Store.Lock
+            Store.SignedIn(UserName, Password, UserID)
+            Return Store.MerchantAccountOf(UserID) IsNot Nothing
+        End SyncLock
+    End Function
+
+    Public Function LiveMCTakeCCPayment(ByVal PropertyID As Integer, ByVal UserName As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal SecurityDeposit As Boolean, ByVal CCPaymentID As Integer, ByVal BookingID As Integer, ByVal Amount As Decimal, ByVal NotifyOwner As Boolean, ByVal NotifyGuest As Boolean, ByVal InvoiceNumber As String) As String
+        Return ChargeCard(UserName, Password, MCUserID, CCPaymentID, 1, Amount, NotifyOwner, NotifyGuest)
+    End Function
+
+    Public Function LiveMCAuthCCPayment(ByVal PropertyID As Integer, ByVal UserName As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal CCPaymentID As Integer, ByVal BookingID As Integer, ByVal Amount As Decimal, ByVal NotifyOwner As Boolean, ByVal NotifyGuest As Boolean) As String
+        Return ChargeCard(UserName, Password, MCUserID, CCPaymentID, 2, Amount, NotifyOwner, NotifyGuest)
+    End Function
+
+    ''' <summary>
+    ''' Charges (NewStatus 1) or authorises (2) a pending or declined payment's card through the
+    ''' company's merchant account. The card processor stand-in declines unless the merchant account's
+    ''' GatewayApproves is set; a declined payment is marked declined and the reason comes back. ""
+    ''' when approved, with the approval code stored in AuthCode.
+    ''' </summary>
+    Private Function ChargeCard(ByVal UserName As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal CCPaymentID As Integer, ByVal NewStatus As Integer, ByVal Amount As Decimal, ByVal NotifyOwner As Boolean, ByVal NotifyGuest As Boolean) As String
+        SyncLock Store.Lock
+            Store.SignedIn(UserName, Password, MCUserID)
+            Dim Payment As DataRow = Store.CCPaymentOf(MCUserID, CCPaymentID)
+            If Payment Is Nothing Then Return "There is no card payment with ID " & CCPaymentID
+            If CInt(Payment("Status")) <> 0 AndAlso CInt(Payment("Status")) <> 3 Then Return "Only pending or declined payments can be charged."
+            Dim Merchant As DataRow = Store.MerchantAccountOf(MCUserID)
+            If Merchant Is Nothing Then Return "There is no merchant account set up."
+
+            Dim Result As String = ""
+            If CBool(Merchant("GatewayApproves")) Then
+                Dim Code As String = New Random().Next(100000, 1000000).ToString
+                Payment("AuthCode") = Code
+                Store.SetCCStatus(Payment, NewStatus, If(NewStatus = 1, "Approved ", "Authorized ") & Format(Amount, "0.00") & ", approval code " & Code)
+            Else
+                Result = "Declined by the card processor."
+                Store.SetCCStatus(Payment, 3, Result)
+            End If
+            Store.NotifyCCStatus(MCUserID, Payment, Amount, NotifyOwner, NotifyGuest)
+            Store.Save()
+            Return Result
+        End SyncLock
+    End Function
+
+#End Region
 
 End Class

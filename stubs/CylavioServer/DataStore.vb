@@ -217,6 +217,8 @@ Public Class DataStore
         Column(T, "Label", GetType(Integer), 0)
         Column(T, "Status", GetType(Integer), 0)
         Column(T, "Type", GetType(Integer), 0)
+
+        CreateCreditCardTables()
     End Sub
 
     ''' <summary>
@@ -246,6 +248,233 @@ Public Class DataStore
                 R(C) = DefaultValue
             Next
         End If
+    End Sub
+
+#End Region
+
+#Region "Credit card payments"
+
+    ''' <summary>
+    ''' The guests' card payments (sent in from the payment page), the payment page options and email
+    ''' templates of each management company, its accepted cards with their fee percentages, its
+    ''' merchant account, and what a payment is entered as: guest payments on bookings and owner
+    ''' account (escrow) entries. Emails holds the notifications the service sends.
+    ''' </summary>
+    Private Sub CreateCreditCardTables()
+        Dim T As DataTable
+
+        T = Define("CCPayments")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "PropertyID", GetType(Integer))
+        Column(T, "BookingID", GetType(Integer), 0)
+        Column(T, "PaymentType", GetType(Integer), 0)
+        Column(T, "Status", GetType(Integer), 0)
+        Column(T, "DateAdded", GetType(Date))
+        Column(T, "StatusDate", GetType(Date))
+        Column(T, "ArrivalDate", GetType(Date))
+        Column(T, "Amount", GetType(Decimal), 0D)
+        Column(T, "RefundAmount", GetType(Decimal), 0D)
+        For Each Name As String In {"GuestName", "Email", "CardType", "CardNumber", "ExpiryDate", "SecurityCode", "NameOnCard",
+                                    "BAddress", "Comments", "AuthCode", "Code"}
+            Column(T, Name, GetType(String), "")
+        Next
+        Column(T, "EnteredIntoEscrow", GetType(Boolean), False)
+        Column(T, "EnteredIntoGuestPayment", GetType(Boolean), False)
+
+        T = Define("CCFormSettings")
+        Column(T, "MCUserID", GetType(Integer))
+        Column(T, "TextAboveCCForm", GetType(String), "")
+        Column(T, "TextBelowCCForm", GetType(String), "")
+        Column(T, "CCScreenEnabled", GetType(Boolean), True)
+        Column(T, "CCFormBehaviour", GetType(Integer), 0)
+
+        T = Define("CCEmailTemplates")
+        Column(T, "MCUserID", GetType(Integer))
+        For Each Name As String In CCTemplateNames
+            Column(T, Name, GetType(String), "")
+            Column(T, Name & "Subject", GetType(String), "")
+            Column(T, Name & "TemplateEnabled", GetType(Boolean), False)
+            If Name.EndsWith("Submitted") Then
+                Column(T, Name & "NotifyOwner", GetType(Boolean), False)
+            Else
+                Column(T, Name & "Owner", GetType(String), "")
+            End If
+        Next
+
+        T = Define("MCCreditCards")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "MCUserID", GetType(Integer))
+        Column(T, "CardType", GetType(String), "")
+        Column(T, "Percentage", GetType(Decimal), 0D)
+
+        ' A company whose PEMFile is set has a merchant account: its card payments are charged
+        ' through the card processor. The processor stand-in declines every charge unless
+        ' GatewayApproves is set, which no operation and no setting does (tests set it in the data).
+        T = Define("MerchantAccounts")
+        Column(T, "MCUserID", GetType(Integer))
+        Column(T, "PEMFile", GetType(String), "")
+        Column(T, "GatewayApproves", GetType(Boolean), False)
+
+        T = Define("GuestPayments")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "PropertyID", GetType(Integer))
+        Column(T, "BookingID", GetType(Integer))
+        Column(T, "PaymentReceivedDate", GetType(Date))
+        Column(T, "Description", GetType(String), "")
+        Column(T, "C1Amount", GetType(Decimal), 0D)
+        Column(T, "PaymentType", GetType(Integer), 0)
+        Column(T, "CCPaymentID", GetType(Integer), 0)
+
+        T = Define("EscrowTransactions")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "PropertyID", GetType(Integer))
+        Column(T, "StaffID", GetType(Integer), 0)
+        Column(T, "StatementDate", GetType(Date))
+        Column(T, "Category", GetType(Integer), 0)
+        Column(T, "Description", GetType(String), "")
+        Column(T, "Credit", GetType(Decimal), 0D)
+        Column(T, "Debit", GetType(Decimal), 0D)
+        Column(T, "ContactID", GetType(Integer), 0)
+        Column(T, "BookingID", GetType(Integer), 0)
+        Column(T, "GuestPaymentID", GetType(Integer), 0)
+        Column(T, "CCPaymentID", GetType(Integer), 0)
+
+        T = Define("Emails")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "MCUserID", GetType(Integer))
+        Column(T, "ToAddress", GetType(String), "")
+        Column(T, "Subject", GetType(String), "")
+        Column(T, "Body", GetType(String), "")
+        Column(T, "DateSent", GetType(Date))
+    End Sub
+
+    ''' <summary>
+    ''' The email templates, one set of columns each (the panel's template tabs).
+    ''' </summary>
+    Public Shared ReadOnly CCTemplateNames() As String = {"RentalPaymentSubmitted", "SecurityDepositSubmitted", "PaymentApproved",
+        "PaymentDeclined", "RentalPaymentRefunded", "SecurityDepositAuthorized", "SecurityDepositDeclined"}
+
+    ''' <summary>
+    ''' A card payment on one of the properties the company sees, or Nothing.
+    ''' </summary>
+    Public Function CCPaymentOf(ByVal MCUserID As Integer, ByVal CCPaymentID As Integer) As DataRow
+        Dim R As DataRow = Table("CCPayments").Rows.Cast(Of DataRow).FirstOrDefault(Function(P) CInt(P("ID")) = CCPaymentID)
+        If R Is Nothing Then Return Nothing
+        If Not PropertiesOf(MCUserID).Any(Function(P) CInt(P("ID")) = CInt(R("PropertyID"))) Then Return Nothing
+        Return R
+    End Function
+
+    ''' <summary>
+    ''' The company's row of a settings table (CCFormSettings, CCEmailTemplates); a new row holding
+    ''' the defaults, not yet added, when it has none.
+    ''' </summary>
+    Public Function SettingsRowOf(ByVal TableName As String, ByVal MCUserID As Integer) As DataRow
+        Dim T As DataTable = Table(TableName)
+        Dim R As DataRow = T.Rows.Cast(Of DataRow).FirstOrDefault(Function(S) CInt(S("MCUserID")) = MCUserID)
+        If R Is Nothing Then
+            R = T.NewRow
+            R("MCUserID") = MCUserID
+        End If
+        Return R
+    End Function
+
+    ''' <summary>
+    ''' The merchant account row of a company with a certificate file, or Nothing.
+    ''' </summary>
+    Public Function MerchantAccountOf(ByVal MCUserID As Integer) As DataRow
+        Return Table("MerchantAccounts").Rows.Cast(Of DataRow).FirstOrDefault(Function(M) CInt(M("MCUserID")) = MCUserID AndAlso CStr(M("PEMFile")) <> "")
+    End Function
+
+    ''' <summary>
+    ''' Sets a payment's status, dates it and adds the note to its comments.
+    ''' </summary>
+    Public Sub SetCCStatus(ByVal Payment As DataRow, ByVal Status As Integer, ByVal Note As String)
+        Payment("Status") = Status
+        Payment("StatusDate") = Date.Now
+        Payment("Comments") = CStr(Payment("Comments")) & Format(Date.Now, "dd MMM yy") & " - " & Note & vbNewLine
+    End Sub
+
+    ''' <summary>
+    ''' Sends (into Emails) the guest's and the owner's notification of a payment's new status, from
+    ''' the company's template for it when that template is enabled. Tags such as [GuestName] take the
+    ''' payment's values.
+    ''' </summary>
+    Public Sub NotifyCCStatus(ByVal MCUserID As Integer, ByVal Payment As DataRow, ByVal Amount As Decimal, ByVal NotifyOwner As Boolean, ByVal NotifyGuest As Boolean)
+        If Not NotifyOwner And Not NotifyGuest Then Exit Sub
+        Dim Deposit As Boolean = CInt(Payment("PaymentType")) = 1
+        Dim Name As String
+        Select Case CInt(Payment("Status"))
+            Case 1
+                Name = "PaymentApproved"
+            Case 2
+                Name = "SecurityDepositAuthorized"
+            Case 3
+                Name = If(Deposit, "SecurityDepositDeclined", "PaymentDeclined")
+            Case 4
+                Name = "RentalPaymentRefunded"
+            Case Else
+                Exit Sub
+        End Select
+        Dim Templates As DataRow = SettingsRowOf("CCEmailTemplates", MCUserID)
+        If Not CBool(Templates(Name & "TemplateEnabled")) Then Exit Sub
+
+        Dim Prop As DataRow = Table("Properties").Rows.Cast(Of DataRow).First(Function(P) CInt(P("ID")) = CInt(Payment("PropertyID")))
+        Dim MC As DataRow = UserByID(MCUserID)
+        Dim Number As String = CStr(Payment("CardNumber"))
+        Dim Tags As New Dictionary(Of String, String) From {
+            {"[GuestName]", CStr(Payment("GuestName"))},
+            {"[AmountPaid]", Format(Amount, "0.00")},
+            {"[TodaysDate]", Format(Date.Today, "dd MMM yyyy")},
+            {"[Last4Digits]", If(Number.Length > 4, Number.Substring(Number.Length - 4), Number)},
+            {"[PropertyID]", CStr(Prop("ID"))},
+            {"[PropertyName]", If(CStr(Prop("MCPropertyName")) <> "", CStr(Prop("MCPropertyName")), CStr(Prop("PropertyName")))},
+            {"[ArrivalDate]", If(IsDBNull(Payment("ArrivalDate")), "", Format(Payment("ArrivalDate"), "dd MMM yyyy"))},
+            {"[MCCompanyName]", If(MC Is Nothing, "", CStr(MC("mcname")))},
+            {"[CurrencySymbol]", CStr(Prop("Currency"))},
+            {"[CurrencyName]", CStr(Prop("Currency"))}}
+        Dim Fill = Function(Text As String) As String
+                       For Each Tag As KeyValuePair(Of String, String) In Tags
+                           Text = Text.Replace(Tag.Key, Tag.Value)
+                       Next
+                       Return Text
+                   End Function
+
+        Dim Subject As String = Fill(CStr(Templates(Name & "Subject")))
+        If NotifyGuest AndAlso CStr(Payment("Email")) <> "" Then
+            AddEmail(MCUserID, CStr(Payment("Email")), Subject, Fill(CStr(Templates(Name))))
+        End If
+        Dim Owner As DataRow = UserByID(CInt(Prop("UserID")))
+        If NotifyOwner AndAlso Owner IsNot Nothing AndAlso CStr(Owner("Email")) <> "" Then
+            AddEmail(MCUserID, CStr(Owner("Email")), Subject, Fill(CStr(Templates(Name & "Owner"))))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The company's accepted cards with their fee percentages (CreditCardTypes: ID, MCUserID,
+    ''' CardType, Percentage).
+    ''' </summary>
+    Public Function CreditCardTypesOf(ByVal MCUserID As Integer) As DataSet
+        Dim Cards As DataTable = Table("MCCreditCards").Clone
+        Cards.TableName = "CreditCardTypes"
+        For Each R As DataRow In Table("MCCreditCards").Rows
+            If CInt(R("MCUserID")) = MCUserID Then Cards.Rows.Add(R.ItemArray)
+        Next
+        Dim Ds As New DataSet
+        Ds.Tables.Add(Cards)
+        Ds.AcceptChanges()
+        Return Ds
+    End Function
+
+    Private Sub AddEmail(ByVal MCUserID As Integer, ByVal ToAddress As String, ByVal Subject As String, ByVal Body As String)
+        Dim Emails As DataTable = Table("Emails")
+        Dim R As DataRow = Emails.NewRow
+        R("ID") = NewID(Emails)
+        R("MCUserID") = MCUserID
+        R("ToAddress") = ToAddress
+        R("Subject") = Subject
+        R("Body") = Body
+        R("DateSent") = Date.Now
+        Emails.Rows.Add(R)
     End Sub
 
 #End Region

@@ -161,6 +161,7 @@ Public Class SecureUsers
     Public DemoMode As Boolean
     Public OwnerAccessLevel As sOwnerAccessLevel
     Public AccessControl As sAccessControl
+    Public MCCreditCards As DataSet
 End Class
 
 Public Enum BackupProcess

@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraBars), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' Holds the bar items of a form; a click on any of its items raises its ItemClick too.
 
 Namespace DevExpress.XtraBars
 
@@ -20,10 +20,14 @@ Namespace DevExpress.XtraBars
 
         Public ReadOnly Property DockControls As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraBars.BarDockControl)
         Public Property Form As Object
-        Public ReadOnly Property Items As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraBars.BarItem)
+        Public ReadOnly Property Items As New Global.DevExpress.XtraBars.BarItemCollection(Me)
         Public Property MaxItemId As Integer
         Public ReadOnly Property RepositoryItems As New Global.DevExpress.XtraEditors.Repository.RepositoryItemCollection()
         Public Event ItemClick As Global.DevExpress.XtraBars.ItemClickEventHandler
+
+        Friend Sub RaiseItemClick(ByVal e As Global.DevExpress.XtraBars.ItemClickEventArgs)
+            RaiseEvent ItemClick(Me, e)
+        End Sub
     End Class
 
 End Namespace

@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraBars), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A static text item, shown as a label.
 
 Namespace DevExpress.XtraBars
 
@@ -10,6 +10,12 @@ Namespace DevExpress.XtraBars
         End Sub
 
         Public Property TextAlignment As Object
+
+        Friend Overrides Function CreateViews(ByVal inMenu As Boolean) As Global.System.Collections.Generic.IEnumerable(Of ToolStripItem)
+            Dim view As New ToolStripLabel()
+            AddHandler view.Click, Sub(sender, e) PerformClick()
+            Return New ToolStripItem() {Track(view)}
+        End Function
     End Class
 
 End Namespace

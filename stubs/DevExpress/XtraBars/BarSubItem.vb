@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraBars), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A sub menu: its links (LinksPersistInfo, ItemLinks) drop down when it is opened.
 
 Namespace DevExpress.XtraBars
 
@@ -9,6 +9,26 @@ Namespace DevExpress.XtraBars
         Public Sub New()
         End Sub
 
+        Public ReadOnly Property ItemLinks As New Global.DevExpress.XtraBars.BarItemLinkCollection()
+        Public ReadOnly Property LinksPersistInfo As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraBars.LinkPersistInfo)
+
+        Friend Overrides Function CreateViews(ByVal inMenu As Boolean) As Global.System.Collections.Generic.IEnumerable(Of ToolStripItem)
+            Dim view As ToolStripDropDownItem
+            If inMenu Then
+                view = New ToolStripMenuItem()
+            Else
+                view = New ToolStripDropDownButton() With {.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText}
+            End If
+            ' The links are read each time it opens, so links added later show too.
+            view.DropDownItems.Add(New ToolStripMenuItem(" "))
+            AddHandler view.DropDownOpening,
+                Sub(sender, e)
+                    BarViews.ClearItems(view.DropDownItems)
+                    BarViews.AddLinks(view.DropDownItems, LinksPersistInfo, ItemLinks, True)
+                    PerformClick()
+                End Sub
+            Return New ToolStripItem() {Track(view)}
+        End Function
     End Class
 
 End Namespace

@@ -4,10 +4,14 @@
 Namespace DevExpress.XtraBars
 
     Public Enum BarButtonStyle
+        [Default]
+        [Check]
         [DropDown]
     End Enum
 
     Public Enum BarItemLinkAlignment
+        [Default]
+        [Left]
         [Right]
     End Enum
 

@@ -9,6 +9,10 @@ Namespace DevExpress.XtraBars
         Public Sub New()
         End Sub
 
+        Public Sub New(ByVal item As Global.DevExpress.XtraBars.BarItem)
+            Me.Item = item
+        End Sub
+
         Public Property Item As Global.DevExpress.XtraBars.BarItem
     End Class
 

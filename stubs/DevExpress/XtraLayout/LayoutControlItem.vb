@@ -1,10 +1,12 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraLayout), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' An item of a layout: the control it places; Visibility Never hides the control.
 
 Namespace DevExpress.XtraLayout
 
     Public Class LayoutControlItem
         Inherits Global.DevExpress.XtraLayout.BaseLayoutItem
+
+        Private _visibility As Global.DevExpress.XtraLayout.Utils.LayoutVisibility
 
         Public Sub New()
         End Sub
@@ -16,7 +18,19 @@ Namespace DevExpress.XtraLayout
         Public Property MinSize As Global.System.Drawing.Size
         Public Property SizeConstraintsType As Global.DevExpress.XtraLayout.SizeConstraintsType
         Public Property TextToControlDistance As Integer
+
         Public Property Visibility As Global.DevExpress.XtraLayout.Utils.LayoutVisibility
+            Get
+                Return _visibility
+            End Get
+            Set(ByVal value As Global.DevExpress.XtraLayout.Utils.LayoutVisibility)
+                _visibility = value
+                Dim shown = TryCast(Control, Global.System.Windows.Forms.Control)
+                If shown Is Nothing Then Return
+                shown.Visible = value = Utils.LayoutVisibility.Always
+                If shown.Parent IsNot Nothing Then shown.Parent.PerformLayout()
+            End Set
+        End Property
     End Class
 
 End Namespace

@@ -1,29 +1,56 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraNavBar), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A group of the nav bar: a header that expands to its links (or to its ControlContainer).
 
 Namespace DevExpress.XtraNavBar
 
     Public Class NavBarGroup
-        Inherits Global.System.ComponentModel.Component
-        Implements Global.System.ComponentModel.ISupportInitialize
+        Inherits Global.DevExpress.XtraNavBar.NavBarElement
+
+        Private _caption As String = ""
+        Private _expanded As Boolean
+        Private _visible As Boolean = True
 
         Public Sub New()
-        End Sub
-        Public Overridable Sub BeginInit() Implements Global.System.ComponentModel.ISupportInitialize.BeginInit
-        End Sub
-        Public Overridable Sub EndInit() Implements Global.System.ComponentModel.ISupportInitialize.EndInit
+            ItemLinks = New NavBarItemLinkCollection(Me)
         End Sub
 
-        Public Property Caption As String = ""
         Public Property ControlContainer As Global.DevExpress.XtraNavBar.NavBarGroupControlContainer
-        Public Property Expanded As Boolean
         Public Property GroupClientHeight As Integer
         Public Property GroupStyle As Global.DevExpress.XtraNavBar.NavBarGroupStyle
-        Public ReadOnly Property ItemLinks As New Global.DevExpress.XtraNavBar.NavBarItemLinkCollection()
+        Public ReadOnly Property ItemLinks As Global.DevExpress.XtraNavBar.NavBarItemLinkCollection
         Public Property LargeImage As Global.System.Drawing.Image
         Public Property Name As String = ""
         Public Property SmallImage As Global.System.Drawing.Image
-        Public Property Visible As Boolean = True
+
+        Public Property Caption As String
+            Get
+                Return _caption
+            End Get
+            Set(ByVal value As String)
+                _caption = If(value, "")
+                OnChanged()
+            End Set
+        End Property
+
+        Public Property Expanded As Boolean
+            Get
+                Return _expanded
+            End Get
+            Set(ByVal value As Boolean)
+                _expanded = value
+                OnChanged()
+            End Set
+        End Property
+
+        Public Property Visible As Boolean
+            Get
+                Return _visible
+            End Get
+            Set(ByVal value As Boolean)
+                _visible = value
+                OnChanged()
+            End Set
+        End Property
     End Class
 
 End Namespace

@@ -1,30 +1,61 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraNavBar), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' An item of the nav bar, shown as a link in each group that links it.
 
 Namespace DevExpress.XtraNavBar
 
     Public Class NavBarItem
-        Inherits Global.System.ComponentModel.Component
-        Implements Global.System.ComponentModel.ISupportInitialize
+        Inherits Global.DevExpress.XtraNavBar.NavBarElement
+
+        Private _caption As String = ""
+        Private _enabled As Boolean = True
+        Private _visible As Boolean = True
 
         Public Sub New()
         End Sub
-        Public Sub New(ByVal arg1 As Object)
+        Public Sub New(ByVal caption As Object)
             Me.New()
-        End Sub
-        Public Overridable Sub BeginInit() Implements Global.System.ComponentModel.ISupportInitialize.BeginInit
-        End Sub
-        Public Overridable Sub EndInit() Implements Global.System.ComponentModel.ISupportInitialize.EndInit
+            Me.Caption = If(caption Is Nothing, "", caption.ToString())
         End Sub
 
-        Public Property Caption As String = ""
-        Public Property Enabled As Boolean = True
         Public Property Hint As String = ""
         Public Property LargeImage As Global.System.Drawing.Image
         Public Property Name As String = ""
         Public Property SmallImage As Global.System.Drawing.Image
-        Public Property Visible As Boolean = True
         Public Event LinkClicked As Global.DevExpress.XtraNavBar.NavBarLinkEventHandler
+
+        Public Property Caption As String
+            Get
+                Return _caption
+            End Get
+            Set(ByVal value As String)
+                _caption = If(value, "")
+                OnChanged()
+            End Set
+        End Property
+
+        Public Property Enabled As Boolean
+            Get
+                Return _enabled
+            End Get
+            Set(ByVal value As Boolean)
+                _enabled = value
+                OnChanged()
+            End Set
+        End Property
+
+        Public Property Visible As Boolean
+            Get
+                Return _visible
+            End Get
+            Set(ByVal value As Boolean)
+                _visible = value
+                OnChanged()
+            End Set
+        End Property
+
+        Friend Sub RaiseLinkClicked(ByVal e As NavBarLinkEventArgs)
+            RaiseEvent LinkClicked(Me, e)
+        End Sub
     End Class
 
 End Namespace

@@ -1,11 +1,14 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraTab), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A tab page: PageVisible shows or hides its tab, PageEnabled enables its content and its selection.
 
 Namespace DevExpress.XtraTab
 
     Public Class XtraTabPage
         Inherits Global.System.Windows.Forms.TabPage
         Implements Global.System.ComponentModel.ISupportInitialize
+
+        Private _pageVisible As Boolean = True
+        Private _pageEnabled As Boolean = True
 
         Public Sub New()
         End Sub
@@ -15,8 +18,30 @@ Namespace DevExpress.XtraTab
         End Sub
 
         Public Property Image As Global.System.Drawing.Image
-        Public Property PageEnabled As Boolean = True
-        Public Property PageVisible As Boolean = True
+
+        ' The XtraTabControl whose TabPages hold this page, shown or not.
+        Friend Property TabControl As XtraTabControl
+
+        Public Property PageVisible As Boolean
+            Get
+                Return _pageVisible
+            End Get
+            Set(ByVal value As Boolean)
+                If _pageVisible = value Then Return
+                _pageVisible = value
+                If TabControl IsNot Nothing Then TabControl.PageVisibleChanged(Me)
+            End Set
+        End Property
+
+        Public Property PageEnabled As Boolean
+            Get
+                Return _pageEnabled
+            End Get
+            Set(ByVal value As Boolean)
+                _pageEnabled = value
+                Enabled = value
+            End Set
+        End Property
     End Class
 
 End Namespace

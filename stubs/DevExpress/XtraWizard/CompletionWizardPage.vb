@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraWizard), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' The last page of a wizard: its Next button reads Finish.
 
 Namespace DevExpress.XtraWizard
 
@@ -9,9 +9,6 @@ Namespace DevExpress.XtraWizard
         Public Sub New()
         End Sub
 
-        Public Property AllowBack As Boolean = True
-        Public Property AllowCancel As Boolean = True
-        Public Property AllowNext As Boolean = True
     End Class
 
 End Namespace

@@ -264,7 +264,7 @@ namespace QbXml.Transactions
 		/// <summary>Writes the text to the file, appending or replacing its content.</summary>
 		public static void WriteStringToFile(RSBContext ctx, string data, string path, bool append)
 		{
-			using (StreamWriter w = new StreamWriter(path, append, Encoding.UTF8))
+			using (StreamWriter w = new StreamWriter(path, append, new UTF8Encoding(false)))
 			{
 				w.Write(data);
 			}

@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraBars.Docking), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' The client area of a dock panel: it fills the panel below its caption.
 
 Namespace DevExpress.XtraBars.Docking
 
@@ -8,6 +8,7 @@ Namespace DevExpress.XtraBars.Docking
         Implements Global.System.ComponentModel.ISupportInitialize
 
         Public Sub New()
+            Dock = DockStyle.Fill
         End Sub
         Public Overridable Sub BeginInit() Implements Global.System.ComponentModel.ISupportInitialize.BeginInit
         End Sub

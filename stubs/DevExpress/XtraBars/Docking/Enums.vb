@@ -4,14 +4,18 @@
 Namespace DevExpress.XtraBars.Docking
 
     Public Enum DockVisibility
-        [AutoHide]
-        [Hidden]
         [Visible]
+        [Hidden]
+        [AutoHide]
     End Enum
 
     Public Enum DockingStyle
+        [Float]
+        [Top]
+        [Bottom]
         [Left]
         [Right]
+        [Fill]
     End Enum
 
 End Namespace

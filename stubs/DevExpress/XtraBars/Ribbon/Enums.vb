@@ -18,6 +18,9 @@ Namespace DevExpress.XtraBars.Ribbon
     End Enum
 
     Public Enum RibbonQuickAccessToolbarLocation
+        [Default]
+        [Above]
+        [Below]
         [Hidden]
     End Enum
 

@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraBars.Ribbon), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A ribbon page, shown as a menu of the ribbon's strip holding its groups' links.
 
 Namespace DevExpress.XtraBars.Ribbon
 
@@ -17,6 +17,19 @@ Namespace DevExpress.XtraBars.Ribbon
         Public ReadOnly Property Groups As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraBars.Ribbon.RibbonPageGroup)
         Public Property Name As String = ""
         Public Property [Text] As String = ""
+        Public Property Visible As Boolean = True
+
+        ' Adds the links of each visible group, groups parted by a separator headed by the group's text.
+        Friend Sub AddMenuItems(ByVal target As ToolStripItemCollection)
+            For Each group As RibbonPageGroup In Groups
+                If group Is Nothing OrElse Not group.Visible Then Continue For
+                If target.Count > 0 Then target.Add(New ToolStripSeparator())
+                If group.Text <> "" Then
+                    target.Add(New ToolStripMenuItem(group.Text) With {.Enabled = False, .Font = New Font(SystemFonts.MenuFont, FontStyle.Bold)})
+                End If
+                Global.DevExpress.XtraBars.BarViews.AddLinks(target, Nothing, group.ItemLinks, True)
+            Next
+        End Sub
     End Class
 
 End Namespace

@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraBars.Ribbon), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A group of item links on a ribbon page.
 
 Namespace DevExpress.XtraBars.Ribbon
 
@@ -14,8 +14,10 @@ Namespace DevExpress.XtraBars.Ribbon
         Public Overridable Sub EndInit() Implements Global.System.ComponentModel.ISupportInitialize.EndInit
         End Sub
 
+        Public ReadOnly Property ItemLinks As New Global.DevExpress.XtraBars.BarItemLinkCollection()
         Public Property Name As String = ""
         Public Property [Text] As String = ""
+        Public Property Visible As Boolean = True
     End Class
 
 End Namespace

@@ -34,6 +34,7 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Enum ExceptionMode
         [NoAction]
+        [DisplayError]
     End Enum
 
     Public Enum FilterButtonShowMode

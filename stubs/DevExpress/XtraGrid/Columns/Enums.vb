@@ -17,6 +17,7 @@ Namespace DevExpress.XtraGrid.Columns
     End Enum
 
     Public Enum FixedStyle
+        [None]
         [Left]
     End Enum
 

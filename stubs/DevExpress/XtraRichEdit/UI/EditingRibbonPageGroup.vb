@@ -9,7 +9,6 @@ Namespace DevExpress.XtraRichEdit.UI
         Public Sub New()
         End Sub
 
-        Public ReadOnly Property ItemLinks As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraBars.BarButtonItem)
     End Class
 
 End Namespace

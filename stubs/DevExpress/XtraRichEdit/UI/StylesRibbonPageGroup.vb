@@ -9,7 +9,6 @@ Namespace DevExpress.XtraRichEdit.UI
         Public Sub New()
         End Sub
 
-        Public ReadOnly Property ItemLinks As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraRichEdit.UI.ChangeStyleItem)
     End Class
 
 End Namespace

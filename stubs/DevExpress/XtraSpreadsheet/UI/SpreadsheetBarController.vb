@@ -4,8 +4,14 @@
 Namespace DevExpress.XtraSpreadsheet.UI
 
     Public Class SpreadsheetBarController
+        Inherits Global.System.ComponentModel.Component
+        Implements Global.System.ComponentModel.ISupportInitialize
 
         Public Sub New()
+        End Sub
+        Public Overridable Sub BeginInit() Implements Global.System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Overridable Sub EndInit() Implements Global.System.ComponentModel.ISupportInitialize.EndInit
         End Sub
 
         Public ReadOnly Property BarItems As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraBars.BarItem)

@@ -9,7 +9,6 @@ Namespace DevExpress.XtraSpreadsheet.UI
         Public Sub New()
         End Sub
 
-        Public ReadOnly Property LinksPersistInfo As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraBars.LinkPersistInfo)
     End Class
 
 End Namespace

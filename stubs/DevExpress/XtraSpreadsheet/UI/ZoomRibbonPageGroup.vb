@@ -9,7 +9,6 @@ Namespace DevExpress.XtraSpreadsheet.UI
         Public Sub New()
         End Sub
 
-        Public ReadOnly Property ItemLinks As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraSpreadsheet.UI.SpreadsheetCommandBarButtonItem)
     End Class
 
 End Namespace

@@ -10,7 +10,6 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
         End Sub
 
         Public Property RowSeparatorHeight As Integer
-        Public Event RowCellStyle As Global.DevExpress.XtraGrid.Views.Grid.RowCellStyleEventHandler
     End Class
 
 End Namespace

@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraGrid.Views.BandedGrid), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A band of a banded grid view: a caption over the columns it groups.
 
 Namespace DevExpress.XtraGrid.Views.BandedGrid
 
@@ -21,7 +21,18 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
         Public Property MinWidth As Integer
         Public Property Name As String = ""
         Public ReadOnly Property OptionsBand As New Global.DevExpress.XtraGrid.Views.BandedGrid.GridBandOptionsBand()
-        Public Property Visible As Boolean = True
+        ' Showing or hiding a band shows or hides its columns on the grid.
+        Private _visible As Boolean = True
+        Public Property Visible As Boolean
+            Get
+                Return _visible
+            End Get
+            Set(ByVal value As Boolean)
+                _visible = value
+                Dim c = Columns.FirstOrDefault(Function(x) x IsNot Nothing AndAlso x.View IsNot Nothing)
+                If c IsNot Nothing Then c.View.OnColumnChanged(c, False)
+            End Set
+        End Property
         Public Property VisibleIndex As Integer
         Public Property Width As Integer
     End Class

@@ -20,6 +20,8 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Sub New()
         End Sub
 
+        Public Property Column As Global.DevExpress.XtraGrid.Columns.GridColumn
+
     End Class
 
     Public Class CustomColumnDataEventArgs
@@ -59,6 +61,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Sub New()
         End Sub
 
+        Public Property ErrorText As String = ""
         Public Property ExceptionMode As Global.DevExpress.XtraEditors.Controls.ExceptionMode
     End Class
 

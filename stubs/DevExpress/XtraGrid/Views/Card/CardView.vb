@@ -10,27 +10,22 @@ Namespace DevExpress.XtraGrid.Views.Card
         End Sub
 
         Public Property CardCaptionFormat As String = ""
-        Public Function ClearColumnErrors(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function CollapseAll(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function ExpandAll(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function ExpandCard(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function Focus(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
         Public Property FocusedCardTopFieldIndex As Integer
-        Public Function SelectRow(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
         Public Property VertScrollVisibility As Global.DevExpress.XtraGrid.Views.Base.ScrollVisibility
-        Public Event HiddenEditor As Global.System.EventHandler
+
+        ' Cards show as grid rows here, always open; collapsing and expanding change nothing.
+        Public Sub CollapseAll()
+        End Sub
+
+        Public Sub ExpandAll()
+        End Sub
+
+        Public Sub ExpandCard(ByVal rowHandle As Integer)
+        End Sub
+
+        Public Sub Focus()
+            If GridControl IsNot Nothing Then GridControl.Focus()
+        End Sub
     End Class
 
 End Namespace

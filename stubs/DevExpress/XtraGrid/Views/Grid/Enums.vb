@@ -23,6 +23,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
     End Enum
 
     Public Enum NewItemRowPosition
+        [None]
         [Bottom]
         [Top]
     End Enum

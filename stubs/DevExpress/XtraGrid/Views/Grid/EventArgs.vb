@@ -28,6 +28,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub New()
         End Sub
 
+        Public Property Column As Global.DevExpress.XtraGrid.Columns.GridColumn
+
         Public Property RowHandle As Integer
     End Class
 

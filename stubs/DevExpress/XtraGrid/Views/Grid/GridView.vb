@@ -9,64 +9,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub New()
         End Sub
 
-        Public Property ActiveFilterString As String = ""
-        Public Function BeginUpdate(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
         Public Property BorderStyle As Global.DevExpress.XtraEditors.Controls.BorderStyles
-        Public Function CalcHitInfo(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function ClearSelection(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function CollapseGroupRow(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
         Public Property ColumnPanelRowHeight As Integer
         Public Property CustomizationFormBounds As Global.System.Drawing.Rectangle
-        Public Function EndUpdate(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function ExpandAllGroups(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function Export(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function ExportToCsv(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function ExportToXls(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
         Public Property FixedLineWidth As Integer
         Public Property FocusRectStyle As Global.DevExpress.XtraGrid.Views.Grid.DrawFocusRectStyle
-        Public ReadOnly Property FormatConditions As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraGrid.StyleFormatCondition)
-        Public Function GetFocusedRowCellValue(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function GetGroupRowValue(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function GetRowCellDisplayText(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function GetRowExpanded(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function GetSelectedRows(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Property GroupCount As Integer
-        Public Property GroupFormat As String = ""
-        Public ReadOnly Property GroupSummary As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraGrid.GridSummaryItem)
-        Public Function IsRowSelected(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function IsValidRowHandle(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
         Public Property NewItemRowText As String = ""
         Public ReadOnly Property OptionsCustomization As New Global.DevExpress.XtraGrid.Views.Grid.GridViewOptionsCustomization()
         Public ReadOnly Property OptionsDetail As New Global.DevExpress.XtraGrid.Views.Grid.GridViewOptionsDetail()
@@ -75,50 +22,47 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property OptionsMenu As New Global.DevExpress.XtraGrid.Views.Grid.GridViewOptionsMenu()
         Public ReadOnly Property OptionsNavigation As New Global.DevExpress.XtraGrid.Views.Grid.GridViewOptionsNavigation()
         Public ReadOnly Property OptionsPrint As New Global.DevExpress.XtraGrid.Views.Grid.GridViewOptionsPrint()
-        Public ReadOnly Property OptionsSelection As New Global.DevExpress.XtraGrid.Views.Grid.GridViewOptionsSelection()
         Public Property PreviewFieldName As String = ""
         Public Property PreviewIndent As Integer
-        Public Function RestoreLayoutFromXml(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Property RowCount As Integer
         Public Property RowHeight As Integer
-        Public Function SaveLayoutToXml(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
         Public Property ScrollStyle As Global.DevExpress.XtraGrid.Views.Grid.ScrollStyleFlags
-        Public Property SelectedRowsCount As Integer
-        Public Function SetRowExpanded(ParamArray args As Object()) As Object
-            Return Nothing
+
+        Public Function CalcHitInfo(ByVal pt As Global.System.Drawing.Point) As Global.DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitInfo
+            Return CalcHitInfoCore(pt)
         End Function
-        Public Function ShowPrintPreview(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function ShowRibbonPrintPreview(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Property TopRowIndex As Integer
-        Public Event BeforeLoadLayout As Global.DevExpress.Utils.LayoutAllowEventHandler
-        Public Event CellValueChanging As Global.DevExpress.XtraGrid.Views.Base.CellValueChangedEventHandler
-        Public Event Click As Global.System.EventHandler
-        Public Event ColumnPositionChanged As Global.System.EventHandler
-        Public Event ColumnWidthChanged As Global.DevExpress.XtraGrid.Views.Base.ColumnEventHandler
-        Public Event CustomColumnDisplayText As Global.DevExpress.XtraGrid.Views.Base.CustomColumnDisplayTextEventHandler
-        Public Event CustomDrawCell As Global.DevExpress.XtraGrid.Views.Base.RowCellCustomDrawEventHandler
-        Public Event CustomUnboundColumnData As Global.DevExpress.XtraGrid.Views.Base.CustomColumnDataEventHandler
-        Public Event DataSourceChanged As Global.System.EventHandler
-        Public Event DoubleClick As Global.System.EventHandler
-        Public Event FocusedRowChanged As Global.DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventHandler
-        Public Event InitNewRow As Global.DevExpress.XtraGrid.Views.Grid.InitNewRowEventHandler
-        Public Event MouseDown As Global.System.Windows.Forms.MouseEventHandler
-        Public Event MouseMove As Global.System.Windows.Forms.MouseEventHandler
-        Public Event PopupMenuShowing As Global.DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventHandler
-        Public Event RowCellClick As Global.DevExpress.XtraGrid.Views.Grid.RowCellClickEventHandler
-        Public Event RowClick As Global.DevExpress.XtraGrid.Views.Grid.RowClickEventHandler
-        Public Event RowCountChanged As Global.System.EventHandler
-        Public Event RowStyle As Global.DevExpress.XtraGrid.Views.Grid.RowStyleEventHandler
-        Public Event SelectionChanged As Global.DevExpress.Data.SelectionChangedEventHandler
-        Public Event ShowingEditor As Global.System.ComponentModel.CancelEventHandler
+
+        Public Sub Export(ByVal target As Global.DevExpress.XtraPrinting.ExportTarget, ByVal filePath As String)
+            Select Case target.ToString()
+                Case "Xlsx" : Global.DevExpress.XtraGrid.GridExport.ExportXlsx(Me, filePath)
+                Case "Csv", "Text" : Global.DevExpress.XtraGrid.GridExport.ExportCsv(Me, filePath)
+                Case Else : Global.DevExpress.XtraGrid.GridExport.ExportHtml(Me, filePath)
+            End Select
+        End Sub
+
+        Public Sub ExportToCsv(ByVal filePath As String, Optional ByVal options As Object = Nothing)
+            Global.DevExpress.XtraGrid.GridExport.ExportCsv(Me, filePath)
+        End Sub
+
+        Public Sub ExportToXls(ByVal filePath As String, Optional ByVal options As Object = Nothing)
+            Global.DevExpress.XtraGrid.GridExport.ExportHtml(Me, filePath)
+        End Sub
+
+        Public Sub ShowPrintPreview()
+            Global.DevExpress.XtraGrid.GridExport.ShowPreview(Me, If(GridControl Is Nothing, Nothing, GridControl.FindForm()))
+        End Sub
+
+        Public Sub ShowRibbonPrintPreview()
+            ShowPrintPreview()
+        End Sub
+
+        ' Column order, width, visibility, sort, grouping and filter, as XML.
+        Public Sub SaveLayoutToXml(ByVal xmlFile As String, Optional ByVal options As Global.DevExpress.Utils.OptionsLayoutBase = Nothing)
+            Global.DevExpress.XtraGrid.GridExport.SaveLayout(Me, xmlFile, OptionsLayout.LayoutVersion)
+        End Sub
+
+        Public Sub RestoreLayoutFromXml(ByVal xmlFile As String, Optional ByVal options As Global.DevExpress.Utils.OptionsLayoutBase = Nothing)
+            Global.DevExpress.XtraGrid.GridExport.RestoreLayout(Me, xmlFile, OptionsLayout.LayoutVersion)
+        End Sub
     End Class
 
     Public Class GridViewOptionsCustomization

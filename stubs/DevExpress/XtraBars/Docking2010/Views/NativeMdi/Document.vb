@@ -16,6 +16,9 @@ Namespace DevExpress.XtraBars.Docking2010.Views.NativeMdi
         Public Property Bounds As Global.System.Drawing.Rectangle
         Public Property Caption As String = ""
         Public Property ControlName As String = ""
+
+        ' The MDI child window that shows the document.
+        Friend Property Form As Form
     End Class
 
 End Namespace

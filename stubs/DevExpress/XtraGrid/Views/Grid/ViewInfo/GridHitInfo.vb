@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraGrid.Views.Grid.ViewInfo), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' What lies under a point of a grid (GridView.CalcHitInfo): the row handle, the column and the point.
 
 Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
 
@@ -8,13 +8,10 @@ Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
         Public Sub New()
         End Sub
 
-        Public ReadOnly Property HitPoint As New Global.DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitInfoHitPoint()
+        Public Property Column As Global.DevExpress.XtraGrid.Columns.GridColumn
+        Public Property HitPoint As Global.System.Drawing.Point
+        Public Property InRow As Boolean
         Public Property RowHandle As Integer
-    End Class
-
-    Public Class GridHitInfoHitPoint
-        Public Property X As Object
-        Public Property Y As Object
     End Class
 
 End Namespace
