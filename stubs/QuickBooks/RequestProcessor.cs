@@ -565,10 +565,16 @@ namespace QbDesktop
                 }
             }
             if (active == "ActiveOnly")
-                tests.Add(e => Entity.Text(e, "IsActive") != "false");
+                tests.Add(e => !Inactive(e));
             else if (active == "InactiveOnly")
-                tests.Add(e => Entity.Text(e, "IsActive") == "false");
+                tests.Add(Inactive);
             return all.Where(e => tests.All(t => t(e))).ToList();
+        }
+
+        private static bool Inactive(XElement e)
+        {
+            string active = Entity.Text(e, "IsActive");
+            return active == "false" || active == "0";
         }
 
         internal static Func<XElement, bool> DateTest(string field, string from, string to, string macro)

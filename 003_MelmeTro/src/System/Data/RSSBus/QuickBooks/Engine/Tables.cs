@@ -49,6 +49,8 @@ namespace QbXml.Transactions
 		public string ChildLineKeys;
 		public string Description;
 		public List<ColumnDef> Columns = new List<ColumnDef>();
+		/// <summary>Inputs the table's operations always get.</summary>
+		public List<KeyValuePair<string, string>> Inputs = new List<KeyValuePair<string, string>>();
 
 		public bool IsLineItem { get { return ObjectType == "LineItem" || ObjectType == "OtherCollection"; } }
 
@@ -113,6 +115,10 @@ namespace QbXml.Transactions
 				table.ChildTables = t.GetAttribute("childtables");
 				table.ChildLineKeys = t.GetAttribute("childlinekeys");
 				table.Description = t.GetAttribute("description");
+				foreach (System.Xml.XmlElement i in t.SelectNodes("input"))
+				{
+					table.Inputs.Add(new KeyValuePair<string, string>(i.GetAttribute("name"), i.GetAttribute("value")));
+				}
 				foreach (System.Xml.XmlElement c in t.SelectNodes("column"))
 				{
 					ColumnDef column = new ColumnDef();
@@ -398,6 +404,7 @@ namespace QbXml.Transactions
 			input.SetAttr("objecttype", table.ObjectType);
 			input.SetAttr("tablename", table.Name);
 			if (!string.IsNullOrEmpty(table.LineKey)) input.SetAttr("linekey", table.LineKey);
+			foreach (KeyValuePair<string, string> fixedInput in table.Inputs) input.SetAttr(fixedInput.Key, fixedInput.Value);
 			string pseudo = session.GetPseudoColumns();
 			if (!string.IsNullOrEmpty(pseudo)) input.SetAttr("pseudocolumns", pseudo);
 			return input;
