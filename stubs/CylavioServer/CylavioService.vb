@@ -458,4 +458,57 @@ Public Class CylavioService
 
 #End Region
 
+#Region "Account details"
+
+    ''' <summary>
+    ''' The account panel's changes to the signed-in account (the changed rows of its users table):
+    ''' 1 when the email address belongs to another account, 2 when the user name does, otherwise
+    ''' the details are stored and 0 comes back.
+    ''' </summary>
+    Public Function SaveUserDetails(ByVal Username As String, ByVal OriginalPassword As String, ByVal LoggedOnUserID As String, ByVal dsUser As DataSet) As Integer
+        Dim Fields() As String = {"Title", "FirstName", "LastName", "Email", "Website", "UserName", "Address1", "Address2", "City",
+                                  "State", "Country", "ZipCode", "Telephone", "mcname", "mcaddress1", "mcaddress2", "MCCity",
+                                  "MCState", "MCZip", "mccontactname", "MCTelephone", "MCEmail", "MCWebsite"}
+        SyncLock Store.Lock
+            Dim User As DataRow = Store.SignedIn(Username, OriginalPassword, CInt(LoggedOnUserID))
+            Dim Others As List(Of DataRow) = Store.Table("Users").Rows.Cast(Of DataRow).Where(Function(R) R IsNot User).ToList
+            For Each R As DataRow In dsUser.Tables("users").Rows
+                If R.RowState = DataRowState.Deleted OrElse CInt(R("ID")) <> CInt(User("ID")) Then Continue For
+                If Others.Any(Function(O) String.Equals(CStr(O("Email")), Trim(CStr(R("Email"))), StringComparison.OrdinalIgnoreCase)) Then Return 1
+                If Others.Any(Function(O) String.Equals(CStr(O("UserName")), Trim(CStr(R("UserName"))), StringComparison.OrdinalIgnoreCase)) Then Return 2
+                For Each Field As String In Fields
+                    If R.Table.Columns.Contains(Field) Then User(Field) = If(IsDBNull(R(Field)), "", Trim(CStr(R(Field))))
+                Next
+            Next
+            Store.Save()
+            Return 0
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' The changed row of the chosen property (the properties table GetPropertyDetails gave), when
+    ''' the signed-in account sees it. Columns the service doesn't hold yet are added; the property's
+    ''' ID and owners stay as they are.
+    ''' </summary>
+    Public Function SavePropertyDetailsDS(ByVal DS As DataSet, ByVal PropertyID As Integer, ByVal MCUserID As Integer, ByVal OwnerUserID As Integer, ByVal Username As String, ByVal Password As String) As Boolean
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            Dim Prop As DataRow = Store.PropertiesOf(MCUserID).FirstOrDefault(Function(P) CInt(P("ID")) = PropertyID)
+            If Prop Is Nothing Then Return False
+            Dim Properties As DataTable = Store.Table("Properties")
+            For Each R As DataRow In DS.Tables("properties").Rows
+                If R.RowState = DataRowState.Deleted OrElse CInt(R("ID")) <> PropertyID Then Continue For
+                For Each C As DataColumn In R.Table.Columns
+                    If {"ID", "UserID", "MCUserID"}.Contains(C.ColumnName, StringComparer.OrdinalIgnoreCase) Then Continue For
+                    If Not Properties.Columns.Contains(C.ColumnName) Then Properties.Columns.Add(C.ColumnName, C.DataType)
+                    Prop(C.ColumnName) = R(C)
+                Next
+            Next
+            Store.Save()
+            Return True
+        End SyncLock
+    End Function
+
+#End Region
+
 End Class

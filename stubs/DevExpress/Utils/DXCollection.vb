@@ -6,6 +6,9 @@ Namespace DevExpress.Utils
     Public Class DXCollection(Of T)
         Inherits Global.System.Collections.ObjectModel.Collection(Of T)
 
+        ' Raised after an element is added, replaced or removed, so that an owner control can show the change.
+        Friend Event Changed As Global.System.EventHandler
+
         Public Sub AddRange(ByVal items As Global.System.Collections.Generic.IEnumerable(Of T))
             If items Is Nothing Then Return
             For Each item As T In items
@@ -28,6 +31,26 @@ Namespace DevExpress.Utils
                 Return Nothing
             End Get
         End Property
+
+        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As T)
+            MyBase.InsertItem(index, item)
+            RaiseEvent Changed(Me, Global.System.EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub SetItem(ByVal index As Integer, ByVal item As T)
+            MyBase.SetItem(index, item)
+            RaiseEvent Changed(Me, Global.System.EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub RemoveItem(ByVal index As Integer)
+            MyBase.RemoveItem(index)
+            RaiseEvent Changed(Me, Global.System.EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            RaiseEvent Changed(Me, Global.System.EventArgs.Empty)
+        End Sub
 
     End Class
 

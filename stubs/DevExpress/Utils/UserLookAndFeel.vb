@@ -1,5 +1,6 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.LookAndFeel), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' The skin and style a control (or, as Default, the whole program) is drawn with. The stand-in keeps the
+' values; drawing stays plain WinForms.
 
 Namespace DevExpress.LookAndFeel
 
@@ -8,9 +9,23 @@ Namespace DevExpress.LookAndFeel
         Public Sub New()
         End Sub
 
-        Public Property SkinName As String = ""
+        ' The look-and-feel of controls that use the default one (DefaultLookAndFeel sets this one).
+        Public Shared ReadOnly Property [Default] As New UserLookAndFeel() With {.SkinName = "DevExpress Style"}
+
+        Private _skinName As String = ""
+        Public Property SkinName As String
+            Get
+                Return _skinName
+            End Get
+            Set(ByVal value As String)
+                If _skinName = value Then Return
+                _skinName = value
+                RaiseEvent StyleChanged(Me, Global.System.EventArgs.Empty)
+            End Set
+        End Property
         Public Property Style As Global.DevExpress.LookAndFeel.LookAndFeelStyle
-        Public Property UseDefaultLookAndFeel As Boolean
+        Public Property UseDefaultLookAndFeel As Boolean = True
+        Public Event StyleChanged As Global.System.EventHandler
     End Class
 
 End Namespace

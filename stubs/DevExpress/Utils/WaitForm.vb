@@ -1,5 +1,6 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraWaitForm), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' The base of a "please wait" form that SplashScreenManager shows; the derived form declares
+' SetCaption/SetDescription, which the manager calls by name.
 
 Namespace DevExpress.XtraWaitForm
 

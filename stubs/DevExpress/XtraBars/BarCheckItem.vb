@@ -11,8 +11,6 @@ Namespace DevExpress.XtraBars
         Public Sub New()
         End Sub
 
-        Public Event CheckedChanged As Global.DevExpress.XtraBars.ItemClickEventHandler
-
         Public Property Checked As Boolean
             Get
                 Return _checked
@@ -21,7 +19,6 @@ Namespace DevExpress.XtraBars
                 If _checked = value Then Return
                 _checked = value
                 UpdateViews()
-                RaiseEvent CheckedChanged(Me, New Global.DevExpress.XtraBars.ItemClickEventArgs() With {.Item = Me})
             End Set
         End Property
 

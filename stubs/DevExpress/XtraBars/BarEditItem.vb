@@ -66,7 +66,7 @@ Namespace DevExpress.XtraBars
                     bar.Value = CInt(Math.Max(bar.Minimum, Math.Min(bar.Maximum, value)))
                 ElseIf TypeOf view Is ToolStripComboBox Then
                     Dim combo = DirectCast(view, ToolStripComboBox)
-                    combo.SelectedIndex = combo.Items.IndexOf(_editValue)
+                    combo.SelectedIndex = If(_editValue Is Nothing, -1, combo.Items.IndexOf(_editValue))
                 ElseIf TypeOf view Is ToolStripTextBox Then
                     view.Text = If(_editValue Is Nothing, "", _editValue.ToString())
                 End If

@@ -129,7 +129,7 @@ Namespace DevExpress.XtraBars
 
         ' Copies the item's state to one of its tool strip items.
         Protected Overridable Sub ApplyTo(ByVal view As ToolStripItem)
-            If Not TypeOf view Is ToolStripControlHost Then view.Text = _caption
+            If Not TypeOf view Is ToolStripControlHost Then view.Text = If(_caption <> "", _caption, BarViews.CommandCaption(Me, CommandName))
             view.Enabled = _enabled
             view.Available = IsShown
             If _glyph IsNot Nothing AndAlso Not TypeOf view Is ToolStripControlHost Then view.Image = _glyph

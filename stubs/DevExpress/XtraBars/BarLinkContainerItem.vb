@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraBars), built on System.Windows.Forms.
-' A container of links, shown in place as its links.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
 
 Namespace DevExpress.XtraBars
 
@@ -9,15 +9,6 @@ Namespace DevExpress.XtraBars
         Public Sub New()
         End Sub
 
-        Public ReadOnly Property ItemLinks As New Global.DevExpress.XtraBars.BarItemLinkCollection()
-
-        Friend Overrides Function CreateViews(ByVal inMenu As Boolean) As Global.System.Collections.Generic.IEnumerable(Of ToolStripItem)
-            Dim views As New Global.System.Collections.Generic.List(Of ToolStripItem)
-            For Each item As BarItem In ItemLinks
-                If item IsNot Nothing Then views.AddRange(item.CreateViews(inMenu))
-            Next
-            Return views
-        End Function
     End Class
 
 End Namespace

@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraBars), built on System.Windows.Forms.
-' A sub menu: its links (LinksPersistInfo, ItemLinks) drop down when it is opened.
+' A sub menu: its links (LinksPersistInfo) drop down when it is opened.
 
 Namespace DevExpress.XtraBars
 
@@ -9,7 +9,6 @@ Namespace DevExpress.XtraBars
         Public Sub New()
         End Sub
 
-        Public ReadOnly Property ItemLinks As New Global.DevExpress.XtraBars.BarItemLinkCollection()
         Public ReadOnly Property LinksPersistInfo As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraBars.LinkPersistInfo)
 
         Friend Overrides Function CreateViews(ByVal inMenu As Boolean) As Global.System.Collections.Generic.IEnumerable(Of ToolStripItem)
@@ -24,7 +23,7 @@ Namespace DevExpress.XtraBars
             AddHandler view.DropDownOpening,
                 Sub(sender, e)
                     BarViews.ClearItems(view.DropDownItems)
-                    BarViews.AddLinks(view.DropDownItems, LinksPersistInfo, ItemLinks, True)
+                    BarViews.AddLinks(view.DropDownItems, LinksPersistInfo, Nothing, True)
                     PerformClick()
                 End Sub
             Return New ToolStripItem() {Track(view)}

@@ -42,6 +42,18 @@ Namespace DevExpress.XtraBars
             Next
         End Sub
 
+        ' The caption a ready-made command item, page or group of the spreadsheet or rich edit bars shows when
+        ' none is set: its command name, else its type name, in words ("FileNew" -> "File New").
+        Friend Function CommandCaption(ByVal element As Object, ByVal commandName As String) As String
+            Dim ns As String = element.GetType().Namespace
+            If ns Is Nothing OrElse Not (ns.StartsWith("DevExpress.XtraSpreadsheet") OrElse ns.StartsWith("DevExpress.XtraRichEdit")) Then Return ""
+            Dim name As String = If(commandName <> "", commandName, element.GetType().Name)
+            For Each suffix As String In New String() {"RibbonPageGroup", "RibbonPage", "Item"}
+                If name.EndsWith(suffix) AndAlso name.Length > suffix.Length Then name = name.Substring(0, name.Length - suffix.Length) : Exit For
+            Next
+            Return Global.System.Text.RegularExpressions.Regex.Replace(name, "(?<=[a-z])(?=[A-Z])", " ")
+        End Function
+
         ' Reads a property by name from an object whose type another part of the stand-in owns.
         Friend Function GetValue(ByVal target As Object, ByVal name As String) As Object
             If target Is Nothing Then Return Nothing

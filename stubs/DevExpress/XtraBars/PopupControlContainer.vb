@@ -32,7 +32,7 @@ Namespace DevExpress.XtraBars
         Public Property ShowSizeGrip As Boolean
         Public Event Popup As Global.System.EventHandler
 
-        Public ReadOnly Property IsPopupShown As Boolean
+        Friend ReadOnly Property IsPopupShown As Boolean
             Get
                 Return _window IsNot Nothing AndAlso _window.Visible
             End Get

@@ -4,6 +4,7 @@
 Namespace DevExpress.XtraEditors
 
     Public Enum DropDownArrowStyle
+        [Default]
         [Hide]
         [Show]
     End Enum
@@ -23,12 +24,14 @@ Namespace DevExpress.XtraEditors
     End Enum
 
     Public Enum ImageLocation
+        [Default]
         [MiddleCenter]
         [MiddleLeft]
         [TopCenter]
     End Enum
 
     Public Enum LabelAutoSizeMode
+        [Default]
         [None]
         [Horizontal]
         [Vertical]
@@ -43,7 +46,9 @@ Namespace DevExpress.XtraEditors
     End Enum
 
     Public Enum SplitFixedPanel
+        [Panel1]
         [Panel2]
+        [None]
     End Enum
 
     Public Enum TileControlScrollMode

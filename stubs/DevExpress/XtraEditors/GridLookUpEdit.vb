@@ -1,5 +1,6 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A look-up editor whose drop-down shows the visible columns of Properties.View (in their order) at
+' Properties.PopupFormSize.
 
 Namespace DevExpress.XtraEditors
 
@@ -22,7 +23,20 @@ Namespace DevExpress.XtraEditors
         End Property
         Public Property ToolTipIconType As Global.DevExpress.Utils.ToolTipIconType
         Public Property ToolTipTitle As String = ""
-        Public Event Popup As Global.System.EventHandler
+
+        Protected Overrides Function PopupColumns() As Global.System.Collections.Generic.List(Of Global.System.Collections.Generic.KeyValuePair(Of String, String))
+            Dim view = Properties.View
+            If view Is Nothing Then Return MyBase.PopupColumns()
+            Dim shown = view.Columns.Where(Function(c) c IsNot Nothing AndAlso c.Visible AndAlso Not String.IsNullOrEmpty(c.FieldName)).OrderBy(Function(c) c.VisibleIndex).ToList()
+            If shown.Count = 0 Then Return MyBase.PopupColumns()
+            Return shown.Select(Function(c) New Global.System.Collections.Generic.KeyValuePair(Of String, String)(c.FieldName, If(String.IsNullOrEmpty(c.Caption), c.FieldName, c.Caption))).ToList()
+        End Function
+
+        Protected Overrides Function PopupSize() As Global.System.Drawing.Size
+            Dim size = Properties.PopupFormSize
+            If size.Width <= 0 OrElse size.Height <= 0 Then Return Global.System.Drawing.Size.Empty
+            Return size
+        End Function
     End Class
 
 End Namespace

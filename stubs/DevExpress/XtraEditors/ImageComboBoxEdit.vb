@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A combo box whose entries are ImageComboBoxItems: the Description is shown, the Value is EditValue.
 
 Namespace DevExpress.XtraEditors
 
@@ -18,6 +18,19 @@ Namespace DevExpress.XtraEditors
                 Return CType(MyBase.Properties, Global.DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox)
             End Get
         End Property
+
+        Protected Overrides Function ListItems() As Global.System.Collections.IList
+            Return Properties.Items
+        End Function
+        Protected Overrides Function ItemValue(ByVal item As Object) As Object
+            Dim entry = TryCast(item, Global.DevExpress.XtraEditors.Controls.ImageComboBoxItem)
+            Return If(entry Is Nothing, item, entry.Value)
+        End Function
+        Protected Overrides Function ItemText(ByVal item As Object) As String
+            Dim entry = TryCast(item, Global.DevExpress.XtraEditors.Controls.ImageComboBoxItem)
+            If entry Is Nothing Then Return MyBase.ItemText(item)
+            Return If(entry.Description, If(entry.Value Is Nothing, "", entry.Value.ToString()))
+        End Function
     End Class
 
 End Namespace

@@ -1,5 +1,6 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A list box (items, or rows of DataSource shown by DisplayMember). Without a DataSource, SelectedValue is
+' the selected item itself.
 
 Namespace DevExpress.XtraEditors
 
@@ -8,6 +9,7 @@ Namespace DevExpress.XtraEditors
         Implements Global.System.ComponentModel.ISupportInitialize
 
         Public Sub New()
+            IntegralHeight = False
         End Sub
         Public Overridable Sub BeginInit() Implements Global.System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
@@ -17,6 +19,20 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New Global.DevExpress.Utils.AppearanceObject()
         Public Property HotTrackSelectMode As Global.DevExpress.XtraEditors.HotTrackSelectMode
         Public Property SortOrder As Global.System.Windows.Forms.SortOrder
+
+        Public Shadows Property SelectedValue As Object
+            Get
+                If DataSource Is Nothing Then Return SelectedItem
+                Return MyBase.SelectedValue
+            End Get
+            Set(ByVal value As Object)
+                If DataSource Is Nothing Then
+                    SelectedItem = value
+                Else
+                    MyBase.SelectedValue = value
+                End If
+            End Set
+        End Property
     End Class
 
 End Namespace

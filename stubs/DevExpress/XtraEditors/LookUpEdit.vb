@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A look-up editor whose drop-down shows Properties.Columns (or the DisplayMember field).
 
 Namespace DevExpress.XtraEditors
 
@@ -18,6 +18,12 @@ Namespace DevExpress.XtraEditors
                 Return CType(MyBase.Properties, Global.DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
             End Get
         End Property
+
+        Protected Overrides Function PopupColumns() As Global.System.Collections.Generic.List(Of Global.System.Collections.Generic.KeyValuePair(Of String, String))
+            Dim shown = Properties.Columns.Where(Function(c) c IsNot Nothing AndAlso c.Visible AndAlso Not String.IsNullOrEmpty(c.FieldName)).ToList()
+            If shown.Count = 0 Then Return MyBase.PopupColumns()
+            Return shown.Select(Function(c) New Global.System.Collections.Generic.KeyValuePair(Of String, String)(c.FieldName, If(String.IsNullOrEmpty(c.Caption), c.FieldName, c.Caption))).ToList()
+        End Function
     End Class
 
 End Namespace

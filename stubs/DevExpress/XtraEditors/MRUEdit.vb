@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A combo box that puts each newly entered text at the top of its list (keeping Properties.MaxItemCount).
 
 Namespace DevExpress.XtraEditors
 
@@ -18,6 +18,22 @@ Namespace DevExpress.XtraEditors
                 Return CType(MyBase.Properties, Global.DevExpress.XtraEditors.Repository.RepositoryItemMRUEdit)
             End Get
         End Property
+
+        Protected Overrides Sub OnValidated(ByVal e As Global.System.EventArgs)
+            Dim text = Me.Text
+            If text <> "" Then
+                Dim items = Properties.Items
+                Dim existing = items.IndexOf(text)
+                If existing <> 0 Then
+                    If existing > 0 Then items.RemoveAt(existing)
+                    items.Insert(0, text)
+                    While Properties.MaxItemCount > 0 AndAlso items.Count > Properties.MaxItemCount
+                        items.RemoveAt(items.Count - 1)
+                    End While
+                End If
+            End If
+            MyBase.OnValidated(e)
+        End Sub
     End Class
 
 End Namespace

@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A multi-line text editor.
 
 Namespace DevExpress.XtraEditors
 
@@ -7,6 +7,9 @@ Namespace DevExpress.XtraEditors
         Inherits Global.DevExpress.XtraEditors.TextEdit
 
         Public Sub New()
+            InnerTextBox.Multiline = True
+            InnerTextBox.AcceptsReturn = True
+            InnerTextBox.ScrollBars = Global.System.Windows.Forms.ScrollBars.Vertical
         End Sub
 
         Protected Overrides Function CreateProperties() As Global.DevExpress.XtraEditors.Repository.RepositoryItem
@@ -19,6 +22,13 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
         Public Property UseOptimizedRendering As Boolean
+
+        Protected Overrides Sub ApplyProperties()
+            MyBase.ApplyProperties()
+            InnerTextBox.WordWrap = Properties.WordWrap
+            InnerTextBox.ScrollBars = Properties.ScrollBars
+            If Properties.ReadOnly AndAlso Properties.AppearanceReadOnly.Options.UseBackColor Then InnerTextBox.BackColor = Properties.AppearanceReadOnly.BackColor
+        End Sub
     End Class
 
 End Namespace

@@ -1,10 +1,14 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' An editor whose drop-down is the PopupContainerControl set in Properties.PopupControl: the container is
+' moved into the drop-down while it is open and put back afterwards.
 
 Namespace DevExpress.XtraEditors
 
     Public Class PopupContainerEdit
         Inherits Global.DevExpress.XtraEditors.PopupBaseEdit
+
+        Private _home As Global.System.Windows.Forms.Control
+        Private _homeBounds As Global.System.Drawing.Rectangle
 
         Public Sub New()
         End Sub
@@ -18,6 +22,26 @@ Namespace DevExpress.XtraEditors
                 Return CType(MyBase.Properties, Global.DevExpress.XtraEditors.Repository.RepositoryItemPopupContainerEdit)
             End Get
         End Property
+
+        Protected Overrides Function CreatePopupControl() As Global.System.Windows.Forms.Control
+            Dim container = Properties.PopupControl
+            If container Is Nothing Then Return Nothing
+            _home = container.Parent
+            _homeBounds = container.Bounds
+            If _home IsNot Nothing Then _home.Controls.Remove(container)
+            container.Visible = True
+            Return container
+        End Function
+
+        Protected Overrides Sub OnPopupClosed()
+            Dim container = Properties.PopupControl
+            If container Is Nothing Then Return
+            If container.Parent IsNot Nothing Then container.Parent.Controls.Remove(container)
+            container.Dock = Global.System.Windows.Forms.DockStyle.None
+            container.Visible = False
+            container.Bounds = _homeBounds
+            If _home IsNot Nothing Then _home.Controls.Add(container)
+        End Sub
     End Class
 
 End Namespace

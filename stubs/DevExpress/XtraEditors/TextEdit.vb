@@ -1,5 +1,6 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A text editor on a WinForms TextBox. What the user types becomes EditValue (as a number or date when the
+' editor holds one or its mask asks for one); EditValue is shown with Properties.DisplayFormat.
 
 Namespace DevExpress.XtraEditors
 
@@ -10,15 +11,12 @@ Namespace DevExpress.XtraEditors
         Private _syncing As Boolean
 
         Public Sub New()
-            InnerTextBox.Dock = Global.System.Windows.Forms.DockStyle.Fill
-            Controls.Add(InnerTextBox)
+            InnerTextBox.BorderStyle = Global.System.Windows.Forms.BorderStyle.FixedSingle
+            InnerControl = InnerTextBox
             AddHandler InnerTextBox.TextChanged, AddressOf InnerTextChanged
+            AddHandler InnerTextBox.Leave, Sub(s, e) If Not InnerTextBox.ReadOnly Then UpdateDisplay()
         End Sub
 
-        Public Function DoValidate(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Property ErrorText As String = ""
         Protected Overrides Function CreateProperties() As Global.DevExpress.XtraEditors.Repository.RepositoryItem
             Return New Global.DevExpress.XtraEditors.Repository.RepositoryItemTextEdit()
         End Function
@@ -29,37 +27,126 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
         Public Event CustomDisplayText As Global.DevExpress.XtraEditors.Controls.CustomDisplayTextEventHandler
-        Public Event EditValueChanging As Global.DevExpress.XtraEditors.Controls.ChangingEventHandler
         Public Event InvalidValue As Global.DevExpress.XtraEditors.Controls.InvalidValueExceptionEventHandler
 
         Public Overrides Property Text As String
             Get
+                If InnerTextBox Is Nothing Then Return MyBase.Text
                 Return InnerTextBox.Text
             End Get
             Set(ByVal value As String)
-                InnerTextBox.Text = value
+                If InnerTextBox Is Nothing Then
+                    MyBase.Text = value
+                Else
+                    InnerTextBox.Text = value
+                End If
             End Set
         End Property
 
-        Public Overrides Property EditValue As Object
-            Get
-                Return MyBase.EditValue
-            End Get
-            Set(ByVal value As Object)
-                _syncing = True
-                Try
-                    InnerTextBox.Text = If(value Is Nothing OrElse TypeOf value Is Global.System.DBNull, "", value.ToString())
-                Finally
-                    _syncing = False
-                End Try
-                MyBase.EditValue = value
-            End Set
-        End Property
+        ' The text EditValue is shown as (DisplayFormat, then CustomDisplayText handlers).
+        Protected Overridable Function DisplayText(ByVal value As Object) As String
+            Dim text = If(IsNullValue(value), "", FormatForDisplay(value))
+            Dim e As New Global.DevExpress.XtraEditors.Controls.CustomDisplayTextEventArgs() With {.Value = value, .DisplayText = text}
+            RaiseEvent CustomDisplayText(Me, e)
+            Properties.RaiseCustomDisplayText(Me, e)
+            Return e.DisplayText
+        End Function
+
+        ' The text for a value (not Nothing/DBNull) before CustomDisplayText handlers see it.
+        Protected Overridable Function FormatForDisplay(ByVal value As Object) As String
+            Return FormatValue(value, Properties.DisplayFormat)
+        End Function
+
+        Friend Shared Function FormatValue(ByVal value As Object, ByVal format As Global.DevExpress.Utils.FormatInfo) As String
+            If IsNullValue(value) Then Return ""
+            Dim fmt = If(format Is Nothing, "", format.FormatString)
+            Try
+                If fmt <> "" AndAlso fmt.Contains("{0") Then Return String.Format(fmt, value)
+                Dim f = TryCast(value, Global.System.IFormattable)
+                If fmt <> "" AndAlso f IsNot Nothing Then Return f.ToString(fmt, Nothing)
+            Catch ex As Global.System.FormatException
+            End Try
+            If TypeOf value Is Date AndAlso DirectCast(value, Date).TimeOfDay = Global.System.TimeSpan.Zero Then Return DirectCast(value, Date).ToShortDateString()
+            Return value.ToString()
+        End Function
+
+        ' Shows EditValue in the text box (without turning the shown text back into a value).
+        Protected Overrides Sub UpdateDisplay()
+            _syncing = True
+            Try
+                Dim shown = If(InnerTextBox.Focused AndAlso Not InnerTextBox.ReadOnly, EditText(EditValue), DisplayText(EditValue))
+                If InnerTextBox.Text <> shown Then InnerTextBox.Text = shown
+            Finally
+                _syncing = False
+            End Try
+        End Sub
+
+        ' The text shown while the user edits the value.
+        Protected Overridable Function EditText(ByVal value As Object) As String
+            If IsNullValue(value) Then Return ""
+            If Properties.EditFormat.FormatString <> "" Then Return FormatValue(value, Properties.EditFormat)
+            Return FormatValue(value, Nothing)
+        End Function
+
+        Protected Overrides Sub ApplyProperties()
+            MyBase.ApplyProperties()
+            Dim p = Properties
+            InnerTextBox.ReadOnly = p.ReadOnly OrElse TextEditorDisabled()
+            InnerTextBox.MaxLength = If(p.MaxLength > 0, p.MaxLength, 32767)
+            Dim pc As Char = Nothing
+            If p.PasswordChar IsNot Nothing AndAlso p.PasswordChar.ToString() <> "" Then pc = p.PasswordChar.ToString()(0)
+            InnerTextBox.PasswordChar = pc
+            If p.Appearance.Options.UseTextOptions Then
+                Select Case p.Appearance.TextOptions.HAlignment
+                    Case Global.DevExpress.Utils.HorzAlignment.Center : InnerTextBox.TextAlign = Global.System.Windows.Forms.HorizontalAlignment.Center
+                    Case Global.DevExpress.Utils.HorzAlignment.Far : InnerTextBox.TextAlign = Global.System.Windows.Forms.HorizontalAlignment.Right
+                    Case Global.DevExpress.Utils.HorzAlignment.Near : InnerTextBox.TextAlign = Global.System.Windows.Forms.HorizontalAlignment.Left
+                End Select
+            End If
+            If p.Appearance.Options.UseBackColor Then InnerTextBox.BackColor = p.Appearance.BackColor
+            If p.Appearance.Options.UseForeColor Then InnerTextBox.ForeColor = p.Appearance.ForeColor
+        End Sub
+
+        ' Whether the text cannot be typed (a list editor whose text editor is disabled or hidden).
+        Protected Overridable Function TextEditorDisabled() As Boolean
+            Return False
+        End Function
 
         Private Sub InnerTextChanged(ByVal sender As Object, ByVal e As Global.System.EventArgs)
-            If Not _syncing Then MyBase.EditValue = InnerTextBox.Text
+            If Not _syncing Then
+                If Not SetEditValue(ParseText(InnerTextBox.Text), False) Then Return
+            End If
             OnTextChanged(e)
         End Sub
+
+        ' The value the typed text stands for: a number or date when the editor holds one (or its mask is numeric
+        ' or a date), otherwise the text itself.
+        Protected Overridable Function ParseText(ByVal text As String) As Object
+            Dim current = EditValue
+            Dim mask = Properties.Mask.MaskType
+            Dim target As Global.System.Type = Nothing
+            If mask = Global.DevExpress.XtraEditors.Mask.MaskType.Numeric Then
+                target = If(current IsNot Nothing AndAlso IsNumber(current), current.GetType(), GetType(Decimal))
+            ElseIf mask = Global.DevExpress.XtraEditors.Mask.MaskType.DateTime Then
+                target = GetType(Date)
+            ElseIf current IsNot Nothing AndAlso (IsNumber(current) OrElse TypeOf current Is Date) Then
+                target = current.GetType()
+            End If
+            If target Is Nothing Then Return text
+            If text.Trim() = "" Then Return Nothing
+            Try
+                If target Is GetType(Date) Then Return Date.Parse(text)
+                Dim d = Decimal.Parse(text, Global.System.Globalization.NumberStyles.Any)
+                Return Global.System.Convert.ChangeType(d, target)
+            Catch ex As Global.System.Exception
+                Return text
+            End Try
+        End Function
+
+        Friend Shared Function IsNumber(ByVal value As Object) As Boolean
+            Return TypeOf value Is Decimal OrElse TypeOf value Is Double OrElse TypeOf value Is Single OrElse TypeOf value Is Integer OrElse
+                TypeOf value Is Long OrElse TypeOf value Is Short OrElse TypeOf value Is Byte
+        End Function
 
         Public Sub SelectAll()
             InnerTextBox.SelectAll()

@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A form whose Appearance sets its colours and font.
 
 Namespace DevExpress.XtraEditors
 
@@ -7,6 +7,7 @@ Namespace DevExpress.XtraEditors
         Inherits Global.System.Windows.Forms.Form
 
         Public Sub New()
+            AddHandler Appearance.Changed, Sub(s, e) ApplyAppearance(Me, Appearance)
         End Sub
 
         Public ReadOnly Property Appearance As New Global.DevExpress.Utils.AppearanceObject()
@@ -14,6 +15,12 @@ Namespace DevExpress.XtraEditors
         Public Property BackgroundImageStore As Global.System.Drawing.Image
         Public Property FormBorderEffect As Global.DevExpress.XtraEditors.FormBorderEffect
         Public ReadOnly Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel()
+
+        Friend Shared Sub ApplyAppearance(ByVal control As Global.System.Windows.Forms.Control, ByVal a As Global.DevExpress.Utils.AppearanceObject)
+            If a.Options.UseBackColor AndAlso a.BackColor.A > 0 Then control.BackColor = a.BackColor
+            If a.Options.UseForeColor Then control.ForeColor = a.ForeColor
+            If a.Options.UseFont AndAlso a.Font IsNot Nothing Then control.Font = a.Font
+        End Sub
     End Class
 
 End Namespace

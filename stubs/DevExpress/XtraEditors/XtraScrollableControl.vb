@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A panel that scrolls its children when they do not fit.
 
 Namespace DevExpress.XtraEditors
 
@@ -8,6 +8,7 @@ Namespace DevExpress.XtraEditors
         Implements Global.System.ComponentModel.ISupportInitialize
 
         Public Sub New()
+            AutoScroll = True
         End Sub
         Public Overridable Sub BeginInit() Implements Global.System.ComponentModel.ISupportInitialize.BeginInit
         End Sub

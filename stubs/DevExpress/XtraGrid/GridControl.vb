@@ -67,8 +67,14 @@ Namespace DevExpress.XtraGrid
             AddHandler _grid.CurrentCellDirtyStateChanged, AddressOf OnDirtyStateChanged
             AddHandler _grid.ColumnWidthChanged, AddressOf OnColumnWidthChanged
             AddHandler _grid.ColumnDisplayIndexChanged, AddressOf OnColumnDisplayIndexChanged
-            AddHandler _grid.Scroll, Sub(s, e) RepaintPanels()
+            AddHandler _grid.Scroll, Sub(s, e)
+                                         CloseInPlaceEditor(True)
+                                         RepaintPanels()
+                                     End Sub
             AddHandler _grid.DataError, Sub(s, e) e.ThrowException = False
+            AddHandler _grid.Paint, AddressOf OnGridPaint
+            AddHandler _grid.CellErrorTextNeeded, AddressOf OnCellErrorTextNeeded
+            AddHandler _grid.RowErrorTextNeeded, AddressOf OnRowErrorTextNeeded
             AddHandler _grid.MouseDown, AddressOf OnGridMouseDown
             AddHandler _grid.MouseMove, AddressOf OnGridMouseMove
             AddHandler _grid.MouseUp, Sub(s, e) OnMouseUp(ToControl(e))
@@ -124,8 +130,7 @@ Namespace DevExpress.XtraGrid
                 _columnSignature = ""
                 Dim cv = TryCast(value, Global.DevExpress.XtraGrid.Views.Base.ColumnView)
                 If cv IsNot Nothing Then
-                    If cv.GridControl Is Nothing Then cv.GridControl = Me
-                    cv.InvalidateData()
+                    If cv.GridControl IsNot Me Then cv.GridControl = Me Else cv.InvalidateData()
                 End If
             End Set
         End Property
@@ -182,6 +187,11 @@ Namespace DevExpress.XtraGrid
             BeginInvoke(New MethodInvoker(AddressOf RefreshNow))
         End Sub
 
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing AndAlso View IsNot Nothing Then View.ReleaseSource()
+            MyBase.Dispose(disposing)
+        End Sub
+
         Protected Overrides Sub OnParentChanged(ByVal e As EventArgs)
             MyBase.OnParentChanged(e)
             ' The CurrencyManager comes from the form's BindingContext, known once the grid is placed.
@@ -192,6 +202,7 @@ Namespace DevExpress.XtraGrid
             _refreshPosted = False
             Dim v = View
             If IsDisposed Then Return
+            CloseInPlaceEditor(True)
             _syncing = True
             Try
                 If v Is Nothing Then
@@ -202,10 +213,16 @@ Namespace DevExpress.XtraGrid
                     Return
                 End If
                 v.EnsureData()
+                If OptionsSignature(v) <> _optionsSignature Then
+                    _optionsSignature = OptionsSignature(v)
+                    _columnSignature = ""
+                    v.BuildDisplayRows()
+                End If
                 Dim cols = v.VisibleColumnsInOrder()
                 Dim sig = String.Join("|", cols.Select(Function(c) c.GetHashCode() & ":" & c.Caption & ":" & c.Width & ":" & If(c.ColumnEdit Is Nothing, "", c.ColumnEdit.GetType().Name) & ":" & v.CanEditColumn(c))) &
                     "#" & v.OptionsView.ColumnAutoWidth
                 If _grid.IsCurrentCellInEditMode Then _grid.CancelEdit()
+                Dim top = If(_grid.RowCount > 0, _grid.FirstDisplayedScrollingRowIndex, -1)
                 _grid.Rows.Clear()
                 If sig <> _columnSignature Then
                     _columnSignature = sig
@@ -228,6 +245,13 @@ Namespace DevExpress.XtraGrid
                         If(si.SortOrder = Global.DevExpress.Data.ColumnSortOrder.Descending, SortOrder.Descending, SortOrder.Ascending))
                 Next
                 If _grid.Columns.Count > 0 Then _grid.RowCount = v.DisplayRows.Count
+                ' The rows scrolled to stay in view.
+                If top > 0 AndAlso top < _grid.RowCount Then
+                    Try
+                        _grid.FirstDisplayedScrollingRowIndex = top
+                    Catch ex As Exception
+                    End Try
+                End If
                 ' Panels around the rows.
                 _caption.Text = v.ViewCaption
                 _caption.Visible = v.OptionsView.ShowViewCaption
@@ -243,6 +267,23 @@ Namespace DevExpress.XtraGrid
             SyncFocus(v)
             SyncSelection(v)
             RepaintPanels()
+        End Sub
+
+        ' View options the grid was last laid out with; options set later are picked up at the next paint.
+        Private _optionsSignature As String = ""
+
+        Private Function OptionsSignature(ByVal v As Global.DevExpress.XtraGrid.Views.Base.ColumnView) As String
+            Dim o = v.OptionsView
+            Return String.Join("|", o.ShowViewCaption, v.ViewCaption, o.ShowColumnHeaders, o.ShowIndicator, o.ShowAutoFilterRow, o.ShowFooter, o.ShowGroupPanel,
+                               o.ColumnAutoWidth, o.ShowGroupedColumns, o.NewItemRowPosition, o.GroupFooterShowMode, v.OptionsSelection.MultiSelect, v.OptionsBehavior.Editable, v.OptionsBehavior.ReadOnly)
+        End Function
+
+        Private Sub OnGridPaint(ByVal sender As Object, ByVal e As PaintEventArgs)
+            Dim v = View
+            If v IsNot Nothing AndAlso Not _refreshPosted AndAlso OptionsSignature(v) <> _optionsSignature Then
+                v.BuildDisplayRows()
+                ScheduleRefresh(v)
+            End If
         End Sub
 
         Private Function MakeColumn(ByVal v As Global.DevExpress.XtraGrid.Views.Base.ColumnView, ByVal c As Global.DevExpress.XtraGrid.Columns.GridColumn) As DataGridViewColumn
@@ -361,6 +402,7 @@ Namespace DevExpress.XtraGrid
         End Property
 
         Friend Function PostEditor(ByVal v As Global.DevExpress.XtraGrid.Views.Base.ColumnView) As Boolean
+            If v Is View AndAlso _editor IsNot Nothing Then Return CloseInPlaceEditor(True)
             If v Is View AndAlso _grid.IsCurrentCellInEditMode Then Return _grid.EndEdit()
             Return True
         End Function
@@ -374,6 +416,12 @@ Namespace DevExpress.XtraGrid
         Friend Shared Function EditorDisplayText(ByVal item As Object, ByVal value As Object) As String
             If item Is Nothing Then Return Nothing
             Dim t = item.GetType()
+            If t.Name.Contains("CheckEdit") Then
+                Dim p = t.GetProperty("ValueChecked")
+                Dim checkedValue = If(p Is Nothing, Nothing, p.GetValue(item, Nothing))
+                Dim isOn = If(checkedValue IsNot Nothing, CriteriaEvaluator.CompareValues(checkedValue, value) = 0, CriteriaEvaluator.ToBool(value))
+                Return If(isOn, "Checked", "Unchecked")
+            End If
             Dim m = t.GetMethod("GetDisplayText", New Type() {GetType(Object)})
             If m IsNot Nothing Then Return Convert.ToString(m.Invoke(item, New Object() {value}))
             Dim dsProp = t.GetProperty("DataSource")
@@ -462,6 +510,23 @@ Namespace DevExpress.XtraGrid
                         e.Value = v.GetDisplayTextCore(r.Handle, col, value)
                     End If
             End Select
+        End Sub
+
+        ' SetColumnError texts show on the focused row.
+        Private Sub OnCellErrorTextNeeded(ByVal sender As Object, ByVal e As DataGridViewCellErrorTextNeededEventArgs)
+            Dim v = View
+            Dim r = RowAt(e.RowIndex)
+            Dim col = ColAt(e.ColumnIndex)
+            If v Is Nothing OrElse r Is Nothing OrElse col Is Nothing OrElse r.Handle <> v.FocusedRowHandle Then Return
+            Dim text As String = Nothing
+            If v.ColumnErrors.TryGetValue(col, text) Then e.ErrorText = text
+        End Sub
+
+        Private Sub OnRowErrorTextNeeded(ByVal sender As Object, ByVal e As DataGridViewRowErrorTextNeededEventArgs)
+            Dim v = View
+            Dim r = RowAt(e.RowIndex)
+            If v Is Nothing OrElse r Is Nothing OrElse r.Handle <> v.FocusedRowHandle OrElse v.ColumnErrors.Count = 0 Then Return
+            e.ErrorText = String.Join(Environment.NewLine, v.ColumnErrors.Values)
         End Sub
 
         Private Sub OnCellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
@@ -666,6 +731,151 @@ Namespace DevExpress.XtraGrid
 
 #End Region
 
+#Region "In-place editors"
+
+        Private _editor As Global.DevExpress.XtraEditors.BaseEdit
+        Private _editorRow As Integer
+        Private _editorCol As Integer
+        Private _editorValue As Object
+        Private _closingEditor As Boolean
+
+        ' The editor control of a repository item (RepositoryItemGridLookUpEdit -> GridLookUpEdit ...);
+        ' Nothing for the items the grid's own cells edit (text, memo, check box, picture).
+        Private Shared Function EditorTypeFor(ByVal item As Global.DevExpress.XtraEditors.Repository.RepositoryItem) As Type
+            If item Is Nothing Then Return Nothing
+            Dim n = item.GetType().Name
+            If Not n.StartsWith("RepositoryItem") Then Return Nothing
+            Dim rest = n.Substring("RepositoryItem".Length)
+            If rest = "TextEdit" OrElse rest = "MemoEdit" OrElse rest = "CheckEdit" OrElse rest = "PictureEdit" OrElse rest = "ProgressBar" Then Return Nothing
+            For Each candidate In New String() {rest, rest & "Edit"}
+                Dim t = GetType(Global.DevExpress.XtraEditors.BaseEdit).Assembly.GetType("DevExpress.XtraEditors." & candidate)
+                If t IsNot Nothing AndAlso GetType(Global.DevExpress.XtraEditors.BaseEdit).IsAssignableFrom(t) AndAlso Not t.IsAbstract Then Return t
+            Next
+            Return Nothing
+        End Function
+
+        ' The editor takes the repository item's settings, item lists and event handlers.
+        Private Shared Sub CopyRepositoryItem(ByVal source As Object, ByVal target As Object)
+            If source Is Nothing OrElse target Is Nothing Then Return
+            For Each p In source.GetType().GetProperties(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                If p.GetIndexParameters().Length > 0 OrElse Not p.CanRead OrElse p.DeclaringType Is GetType(Global.System.ComponentModel.Component) Then Continue For
+                Dim tp = target.GetType().GetProperties(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).
+                    Where(Function(x) x.Name = p.Name AndAlso x.GetIndexParameters().Length = 0).
+                    OrderByDescending(Function(x) Depth(x.DeclaringType)).FirstOrDefault()
+                If tp Is Nothing Then Continue For
+                Try
+                    Dim value = p.GetValue(source, Nothing)
+                    If tp.CanWrite AndAlso (value Is Nothing OrElse tp.PropertyType.IsInstanceOfType(value)) Then
+                        tp.SetValue(target, value, Nothing)
+                    ElseIf Not tp.CanWrite AndAlso TypeOf value Is IList Then
+                        Dim dst = TryCast(tp.GetValue(target, Nothing), IList)
+                        If dst IsNot Nothing AndAlso dst IsNot value AndAlso dst.Count = 0 Then
+                            For Each o In DirectCast(value, IList)
+                                dst.Add(o)
+                            Next
+                        End If
+                    End If
+                Catch ex As Exception
+                End Try
+            Next
+            Dim t = source.GetType()
+            While t IsNot Nothing AndAlso t IsNot GetType(Global.System.ComponentModel.Component)
+                For Each f In t.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly)
+                    If Not GetType([Delegate]).IsAssignableFrom(f.FieldType) OrElse Not f.DeclaringType.IsInstanceOfType(target) Then Continue For
+                    Dim d = TryCast(f.GetValue(source), [Delegate])
+                    If d IsNot Nothing Then f.SetValue(target, [Delegate].Combine(TryCast(f.GetValue(target), [Delegate]), d))
+                Next
+                t = t.BaseType
+            End While
+        End Sub
+
+        Private Shared Function Depth(ByVal t As Type) As Integer
+            Dim n = 0
+            While t IsNot Nothing
+                n += 1
+                t = t.BaseType
+            End While
+            Return n
+        End Function
+
+        Private Sub ShowInPlaceEditor(ByVal rowIndex As Integer, ByVal colIndex As Integer)
+            Dim v = View
+            Dim r = RowAt(rowIndex)
+            Dim col = ColAt(colIndex)
+            If v Is Nothing OrElse r Is Nothing OrElse col Is Nothing OrElse _editor IsNot Nothing Then Return
+            Dim ed As Global.DevExpress.XtraEditors.BaseEdit
+            Try
+                ed = DirectCast(Activator.CreateInstance(EditorTypeFor(col.ColumnEdit)), Global.DevExpress.XtraEditors.BaseEdit)
+                CopyRepositoryItem(col.ColumnEdit, ed.Properties)
+            Catch ex As Exception
+                Return
+            End Try
+            Dim value = If(r.Kind = Global.DevExpress.XtraGrid.Views.Base.ColumnView.RowKind.NewItem AndAlso Not v.IsValidRowHandle(r.Handle), Nothing, v.GetRowCellValue(r.Handle, col))
+            _editor = ed
+            _editorRow = rowIndex
+            _editorCol = colIndex
+            _editorValue = value
+            ed.Bounds = _grid.GetCellDisplayRectangle(colIndex, rowIndex, False)
+            Try
+                ed.EditValue = value
+            Catch ex As Exception
+            End Try
+            _grid.Controls.Add(ed)
+            ed.BringToFront()
+            AddHandler ed.KeyDown, AddressOf OnEditorKeyDown
+            AddHandler ed.Validating, Sub(s, e) CloseInPlaceEditor(True)
+            v.ActiveEditor = ed
+            ed.Focus()
+            v.RaiseShownEditor()
+        End Sub
+
+        Private Sub OnEditorKeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+            If e.KeyCode = Keys.Enter Then
+                CloseInPlaceEditor(True)
+                _grid.Focus()
+            ElseIf e.KeyCode = Keys.Escape Then
+                CloseInPlaceEditor(False)
+                _grid.Focus()
+            End If
+        End Sub
+
+        ' Stores the editor's value (after ValidatingEditor) and removes the editor; False when the
+        ' value is invalid and the editor stays open.
+        Private Function CloseInPlaceEditor(ByVal post As Boolean) As Boolean
+            Dim ed = _editor
+            Dim v = View
+            If ed Is Nothing OrElse _closingEditor Then Return True
+            _closingEditor = True
+            Try
+                Dim r = RowAt(_editorRow)
+                Dim col = ColAt(_editorCol)
+                If post AndAlso v IsNot Nothing AndAlso r IsNot Nothing AndAlso col IsNot Nothing Then
+                    Dim value = ed.EditValue
+                    If CriteriaEvaluator.CompareValues(value, _editorValue) <> 0 Then
+                        Dim errorText As String = Nothing
+                        value = v.ValidateEditorValue(value, errorText)
+                        If errorText IsNot Nothing Then
+                            _grid.Rows(_editorRow).ErrorText = errorText
+                            Return False
+                        End If
+                        _grid.Rows(_editorRow).ErrorText = ""
+                        v.PushEditedValue(r.Handle, col, value)
+                    End If
+                End If
+                _editor = Nothing
+                If v IsNot Nothing Then v.ActiveEditor = Nothing
+                RemoveHandler ed.KeyDown, AddressOf OnEditorKeyDown
+                _grid.Controls.Remove(ed)
+                BeginInvoke(New MethodInvoker(AddressOf ed.Dispose))
+                If v IsNot Nothing Then v.RaiseHiddenEditor()
+            Finally
+                _closingEditor = False
+            End Try
+            Return True
+        End Function
+
+#End Region
+
 #Region "User actions"
 
         ' Set while the message that moved the current cell is handled (Mono moves it before CellMouseDown).
@@ -677,6 +887,7 @@ Namespace DevExpress.XtraGrid
                 BeginInvoke(New MethodInvoker(Sub() _cellJustChanged = False))
             End If
             If _syncing OrElse _grid.CurrentCell Is Nothing Then Return
+            If _editor IsNot Nothing AndAlso (_grid.CurrentCell.RowIndex <> _editorRow OrElse _grid.CurrentCell.ColumnIndex <> _editorCol) Then CloseInPlaceEditor(True)
             Dim v = View
             Dim r = RowAt(_grid.CurrentCell.RowIndex)
             If v Is Nothing OrElse r Is Nothing Then Return
@@ -686,7 +897,7 @@ Namespace DevExpress.XtraGrid
             If r.Kind = Global.DevExpress.XtraGrid.Views.Base.ColumnView.RowKind.NewItem AndAlso Not v.IsValidRowHandle(r.Handle) Then Return
             _syncing = True
             Try
-                v.SetFocus(r.Handle, True)
+                v.SetFocus(r.Handle, True, True)
             Finally
                 _syncing = False
             End Try
@@ -722,7 +933,7 @@ Namespace DevExpress.XtraGrid
                 If x < 20 + r.Group.Level * 16 Then v.SetRowExpanded(r.Handle, Not r.Group.Expanded)
             End If
             If r.Kind = Global.DevExpress.XtraGrid.Views.Base.ColumnView.RowKind.Filter OrElse r.Kind = Global.DevExpress.XtraGrid.Views.Base.ColumnView.RowKind.NewItem Then
-                If e.Button = MouseButtons.Left AndAlso e.ColumnIndex >= 0 AndAlso Not _grid.IsCurrentCellInEditMode Then _grid.BeginEdit(True)
+                If e.Button = MouseButtons.Left AndAlso e.ColumnIndex >= 0 AndAlso _editor Is Nothing AndAlso Not _grid.IsCurrentCellInEditMode Then _grid.BeginEdit(True)
                 Return
             End If
             If r.Kind <> Global.DevExpress.XtraGrid.Views.Base.ColumnView.RowKind.Data AndAlso r.Kind <> Global.DevExpress.XtraGrid.Views.Base.ColumnView.RowKind.Group Then Return
@@ -742,7 +953,7 @@ Namespace DevExpress.XtraGrid
             If r.Kind = Global.DevExpress.XtraGrid.Views.Base.ColumnView.RowKind.Data AndAlso col IsNot Nothing Then
                 v.RaiseRowCellClick(New Global.DevExpress.XtraGrid.Views.Grid.RowCellClickEventArgs() With {.RowHandle = r.Handle, .Column = col})
                 ' A click on the focused cell opens its editor.
-                If e.Button = MouseButtons.Left AndAlso _pressedCurrent AndAlso Not _grid.IsCurrentCellInEditMode AndAlso Not _grid.Columns(e.ColumnIndex).ReadOnly Then
+                If e.Button = MouseButtons.Left AndAlso _pressedCurrent AndAlso _editor Is Nothing AndAlso Not _grid.IsCurrentCellInEditMode AndAlso Not _grid.Columns(e.ColumnIndex).ReadOnly Then
                     _grid.BeginEdit(True)
                 End If
             End If
@@ -773,7 +984,7 @@ Namespace DevExpress.XtraGrid
             Dim v = View
             Dim r = RowAt(e.RowIndex)
             Dim col = ColAt(e.ColumnIndex)
-            If v Is Nothing OrElse r Is Nothing OrElse col Is Nothing Then
+            If v Is Nothing OrElse r Is Nothing OrElse col Is Nothing OrElse _editor IsNot Nothing Then
                 e.Cancel = True
                 Return
             End If
@@ -782,6 +993,12 @@ Namespace DevExpress.XtraGrid
                     e.Cancel = Not (col.OptionsFilter.AllowFilter AndAlso col.OptionsFilter.AllowAutoFilter) OrElse TypeOf _grid.Columns(e.ColumnIndex) Is DataGridViewImageColumn
                 Case Global.DevExpress.XtraGrid.Views.Base.ColumnView.RowKind.Data, Global.DevExpress.XtraGrid.Views.Base.ColumnView.RowKind.NewItem
                     e.Cancel = Not v.CanEditColumn(col) OrElse Not v.RaiseShowingEditor()
+                    ' Columns with a popup or button editor are edited in that editor, placed over the cell.
+                    If Not e.Cancel AndAlso EditorTypeFor(col.ColumnEdit) IsNot Nothing Then
+                        e.Cancel = True
+                        Dim rowIndex = e.RowIndex, colIndex = e.ColumnIndex
+                        BeginInvoke(New MethodInvoker(Sub() ShowInPlaceEditor(rowIndex, colIndex)))
+                    End If
                 Case Else
                     e.Cancel = True
             End Select
@@ -915,6 +1132,7 @@ Namespace DevExpress.XtraGrid
         End Function
 
         Private Sub OnGridMouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+            CloseInPlaceEditor(True)
             Dim args = ToControl(e)
             If View IsNot Nothing Then View.RaiseMouseDown(args)
             OnMouseDown(args)

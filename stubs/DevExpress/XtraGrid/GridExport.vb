@@ -1,7 +1,7 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraGrid), built on System.Windows.Forms.
 ' Print, export and layout files of a grid view: the rows as shown (group rows, visible columns, display
 ' text, summaries) go to CSV, to an HTML table (xls/html/pdf exports), to a plain .xlsx workbook, to a
-' PrintDocument shown in a PrintPreviewDialog; layouts keep column order, width, visibility, sort,
+' PrintDocument (its pages also shown as images in a preview window); layouts keep column order, width, visibility, sort,
 ' grouping and filter in an XtraSerializer-style XML file.
 
 Namespace DevExpress.XtraGrid
@@ -147,6 +147,37 @@ Namespace DevExpress.XtraGrid
             Return Not crc
         End Function
 
+        ' Draws the lines from nextLine on that fit in area; returns the next line to draw.
+        Private Function DrawPage(ByVal g As Graphics, ByVal area As Rectangle, ByVal lines As List(Of String()), ByVal cols As List(Of Global.DevExpress.XtraGrid.Columns.GridColumn), ByVal nextLine As Integer) As Integer
+            Dim widths = cols.Select(Function(c) CSng(Math.Max(30, If(c.Width > 0, c.Width, 75)))).ToArray()
+            Dim scale = CSng(area.Width) / Math.Max(1.0F, widths.Sum())
+            Using f As New Font("Arial", 8.0F), hf As New Font("Arial", 8.0F, FontStyle.Bold), fmt As New StringFormat() With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap, .LineAlignment = StringAlignment.Center}
+                Dim lineHeight = f.GetHeight(g) + 4
+                Dim y As Single = area.Top
+                Dim drawLine = Sub(cells As String(), font As Font, header As Boolean)
+                                   Dim x As Single = area.Left
+                                   ' Group rows run across the page.
+                                   Dim groupLine = Not header AndAlso cells.Length > 1 AndAlso cells.Skip(1).All(Function(t) String.IsNullOrEmpty(t))
+                                   For i = 0 To cells.Length - 1
+                                       Dim w = widths(i) * scale
+                                       Dim rect As New RectangleF(x, y, w, lineHeight)
+                                       If header Then g.FillRectangle(Brushes.Gainsboro, rect)
+                                       If Not groupLine Then g.DrawRectangle(Pens.Gray, rect.X, rect.Y, rect.Width, rect.Height)
+                                       If groupLine AndAlso i = 0 Then rect.Width = area.Width
+                                       g.DrawString(If(cells(i), ""), If(groupLine, hf, font), Brushes.Black, rect, fmt)
+                                       x += w
+                                   Next
+                                   y += lineHeight
+                               End Sub
+                If lines.Count > 0 Then drawLine(lines(0), hf, True)
+                While nextLine < lines.Count AndAlso y + lineHeight <= area.Bottom
+                    drawLine(lines(nextLine), f, False)
+                    nextLine += 1
+                End While
+            End Using
+            Return nextLine
+        End Function
+
         ' A PrintDocument that draws the rows as shown, page after page.
         Private Function MakeDocument(ByVal view As Global.DevExpress.XtraGrid.Views.Base.ColumnView) As Global.System.Drawing.Printing.PrintDocument
             Dim cols As List(Of Global.DevExpress.XtraGrid.Columns.GridColumn) = Nothing
@@ -157,47 +188,37 @@ Namespace DevExpress.XtraGrid
             AddHandler doc.BeginPrint, Sub(s, e) nextLine = 1
             AddHandler doc.PrintPage,
                 Sub(s, e)
-                    Dim area = e.MarginBounds
-                    Dim widths = cols.Select(Function(c) CSng(Math.Max(30, If(c.Width > 0, c.Width, 75)))).ToArray()
-                    Dim total = Math.Max(1.0F, widths.Sum())
-                    Dim scale = CSng(area.Width) / total
-                    Using f As New Font("Arial", 8.0F), hf As New Font("Arial", 8.0F, FontStyle.Bold)
-                        Dim lineHeight = f.GetHeight(e.Graphics) + 4
-                        Dim y As Single = area.Top
-                        Dim drawLine = Sub(cells As String(), font As Font, header As Boolean)
-                                           Dim x As Single = area.Left
-                                           For i = 0 To cells.Length - 1
-                                               Dim w = widths(i) * scale
-                                               Dim rect As New RectangleF(x, y, w, lineHeight)
-                                               If header Then e.Graphics.FillRectangle(Brushes.Gainsboro, rect)
-                                               e.Graphics.DrawRectangle(Pens.Gray, rect.X, rect.Y, rect.Width, rect.Height)
-                                               Dim text = If(cells(i), "")
-                                               Dim fmt As New StringFormat() With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap, .LineAlignment = StringAlignment.Center}
-                                               ' Group rows run across the page.
-                                               If i = 0 AndAlso cells.Skip(1).All(Function(t) String.IsNullOrEmpty(t)) AndAlso Not header Then rect.Width = area.Width
-                                               e.Graphics.DrawString(text, font, Brushes.Black, rect, fmt)
-                                               x += w
-                                           Next
-                                           y += lineHeight
-                                       End Sub
-                        If lines.Count > 0 Then drawLine(lines(0), hf, True)
-                        While nextLine < lines.Count AndAlso y + lineHeight <= area.Bottom
-                            drawLine(lines(nextLine), f, False)
-                            nextLine += 1
-                        End While
-                    End Using
+                    nextLine = DrawPage(e.Graphics, e.MarginBounds, lines, cols, nextLine)
                     e.HasMorePages = nextLine < lines.Count
                 End Sub
             Return doc
         End Function
 
+        ' A preview window with the pages drawn as images (A4-sized at 100 dpi), and a Print button.
         Public Sub ShowPreview(ByVal view As Global.DevExpress.XtraGrid.Views.Base.ColumnView, ByVal owner As Form)
-            Using doc = MakeDocument(view), dlg As New PrintPreviewDialog()
-                dlg.Document = doc
-                dlg.Text = "Print Preview - " & doc.DocumentName
-                dlg.Width = 900
-                dlg.Height = 700
+            Dim cols As List(Of Global.DevExpress.XtraGrid.Columns.GridColumn) = Nothing
+            Dim lines = Table(view, cols)
+            Dim title = If(view Is Nothing OrElse String.IsNullOrEmpty(view.ViewCaption), "Grid", view.ViewCaption)
+            Using dlg As New Form() With {.Text = "Print Preview - " & title, .Width = 900, .Height = 700, .StartPosition = FormStartPosition.CenterParent, .ShowInTaskbar = False}
+                Dim pages As New FlowLayoutPanel() With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False, .BackColor = SystemColors.AppWorkspace}
+                Dim bar As New ToolStrip()
+                bar.Items.Add(New ToolStripButton("Print", Nothing, Sub(s, e) Print(view)))
+                bar.Items.Add(New ToolStripButton("Close", Nothing, Sub(s, e) dlg.Close()))
+                Dim nextLine = 1
+                Do
+                    Dim bmp As New Bitmap(827, 1169)
+                    Using g = Graphics.FromImage(bmp)
+                        g.Clear(Color.White)
+                        nextLine = DrawPage(g, New Rectangle(50, 50, 727, 1069), lines, cols, nextLine)
+                    End Using
+                    pages.Controls.Add(New PictureBox() With {.Image = bmp, .Size = bmp.Size, .Margin = New Padding(10)})
+                Loop While nextLine < lines.Count
+                dlg.Controls.Add(pages)
+                dlg.Controls.Add(bar)
                 If owner IsNot Nothing Then dlg.ShowDialog(owner) Else dlg.ShowDialog()
+                For Each pb In pages.Controls.OfType(Of PictureBox)()
+                    pb.Image.Dispose()
+                Next
             End Using
         End Sub
 
@@ -217,7 +238,7 @@ Namespace DevExpress.XtraGrid
             root.Add(New Xml.Linq.XElement("property", New Xml.Linq.XAttribute("name", "ActiveFilterString"), view.ActiveFilterString))
             root.Add(New Xml.Linq.XElement("property", New Xml.Linq.XAttribute("name", "GroupCount"), view.GroupCount))
             Dim columns As New Xml.Linq.XElement("property", New Xml.Linq.XAttribute("name", "Columns"))
-            Dim shown = view.VisibleColumnsInOrder()
+            Dim shown = view.OrderedVisibleColumns()
             For Each c In view.Columns
                 If c Is Nothing Then Continue For
                 columns.Add(New Xml.Linq.XElement("column",

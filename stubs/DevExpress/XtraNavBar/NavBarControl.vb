@@ -38,8 +38,6 @@ Namespace DevExpress.XtraNavBar
         Public Property StoreDefaultPaintStyleName As Boolean
         Public Event BeforeLoadLayout As Global.DevExpress.Utils.LayoutAllowEventHandler
         Public Event GroupCollapsed As Global.DevExpress.XtraNavBar.NavBarGroupEventHandler
-        Public Event GroupExpanded As Global.DevExpress.XtraNavBar.NavBarGroupEventHandler
-        Public Event ActiveGroupChanged As Global.DevExpress.XtraNavBar.NavBarGroupEventHandler
         Public Event LinkClicked As Global.DevExpress.XtraNavBar.NavBarLinkEventHandler
         Public Event NavDragOver As Global.DevExpress.XtraNavBar.ViewInfo.NavBarDragDropEventHandler
 
@@ -51,7 +49,6 @@ Namespace DevExpress.XtraNavBar
                 If _activeGroup Is value Then Return
                 _activeGroup = value
                 RequestRebuild()
-                RaiseEvent ActiveGroupChanged(Me, New NavBarGroupEventArgs() With {.Group = value})
             End Set
         End Property
 
@@ -154,15 +151,11 @@ Namespace DevExpress.XtraNavBar
         Private Sub HeaderClicked(ByVal group As NavBarGroup)
             ActiveGroup = group
             group.Expanded = Not group.Expanded
-            If group.Expanded Then
-                RaiseEvent GroupExpanded(Me, New NavBarGroupEventArgs() With {.Group = group})
-            Else
-                RaiseEvent GroupCollapsed(Me, New NavBarGroupEventArgs() With {.Group = group})
-            End If
+            If Not group.Expanded Then RaiseEvent GroupCollapsed(Me, New NavBarGroupEventArgs() With {.Group = group})
         End Sub
 
         ' Raises LinkClicked on the control, then on the link's item.
-        Public Sub PerformLinkClick(ByVal link As NavBarItemLink)
+        Friend Sub PerformLinkClick(ByVal link As NavBarItemLink)
             If link Is Nothing OrElse link.Item Is Nothing OrElse Not link.Item.Enabled Then Return
             Dim e As New NavBarLinkEventArgs() With {.Link = link}
             RaiseEvent LinkClicked(Me, e)

@@ -4,9 +4,10 @@
 Namespace DevExpress.XtraPivotGrid
 
     Public Enum PivotArea
-        [ColumnArea]
-        [DataArea]
         [RowArea]
+        [ColumnArea]
+        [FilterArea]
+        [DataArea]
     End Enum
 
     <Global.System.Flags()>
@@ -18,6 +19,7 @@ Namespace DevExpress.XtraPivotGrid
     End Enum
 
     Public Enum PivotGroupInterval
+        [Default]
         [DateMonth]
         [DateYear]
     End Enum

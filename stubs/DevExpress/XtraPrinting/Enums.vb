@@ -31,15 +31,16 @@ Namespace DevExpress.XtraPrinting
     End Enum
 
     Public Enum PageInfo
+        [NumberOfTotal]
         [DateTime]
     End Enum
 
     Public Enum TextAlignment
-        [MiddleCenter]
-        [MiddleLeft]
-        [TopCenter]
         [TopLeft]
+        [TopCenter]
         [TopRight]
+        [MiddleLeft]
+        [MiddleCenter]
     End Enum
 
     Public Enum TextExportMode

@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraPrinting), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' The base of printing links: the printing system they print through and the page orientation.
 
 Namespace DevExpress.XtraPrinting
 

@@ -1,5 +1,7 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraRichEdit), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A rich text editor on a RichTextBox: HtmlText shows HTML as formatted text (paragraphs, line breaks,
+' bold, italic, underline) and gives the edited text back as HTML; Modified tells of unsaved edits; pasting
+' can be switched off through Options.Behavior.Paste.
 
 Namespace DevExpress.XtraRichEdit
 
@@ -14,7 +16,113 @@ Namespace DevExpress.XtraRichEdit
         Public Overridable Sub EndInit() Implements Global.System.ComponentModel.ISupportInitialize.EndInit
         End Sub
 
-        Public Property HtmlText As String = ""
+        ' The HTML last set, handed back unchanged until the text is edited.
+        Private _html As String = ""
+        Private _htmlCurrent As Boolean
+        Private _loading As Boolean
+
+        Public Event HtmlTextChanged As Global.System.EventHandler
+
+        Public Property HtmlText As String
+            Get
+                If _htmlCurrent Then Return _html
+                Return ToHtml()
+            End Get
+            Set(ByVal value As String)
+                _loading = True
+                Try
+                    LoadHtml(If(value, ""))
+                Finally
+                    _loading = False
+                End Try
+                _html = If(value, "")
+                _htmlCurrent = True
+                RaiseEvent HtmlTextChanged(Me, Global.System.EventArgs.Empty)
+            End Set
+        End Property
+
+        Protected Overrides Sub OnTextChanged(ByVal e As Global.System.EventArgs)
+            MyBase.OnTextChanged(e)
+            If _loading Then Return
+            _htmlCurrent = False
+            RaiseEvent HtmlTextChanged(Me, Global.System.EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Global.System.Windows.Forms.Message, ByVal keyData As Global.System.Windows.Forms.Keys) As Boolean
+            If Options.Behavior.Paste = DocumentCapability.Disabled AndAlso (keyData = (Keys.Control Or Keys.V) OrElse keyData = (Keys.Shift Or Keys.Insert)) Then Return True
+            Return MyBase.ProcessCmdKey(msg, keyData)
+        End Function
+
+        ' Reads the HTML's text and simple formatting; block tags start new lines, head, style and
+        ' script content is skipped.
+        Private Sub LoadHtml(ByVal html As String)
+            Clear()
+            Dim baseFont = Me.Font
+            Dim bold = 0, italic = 0, underline = 0, skip = 0
+            Dim pos = 0
+            Dim tagPattern As New Global.System.Text.RegularExpressions.Regex("<(/?)([a-zA-Z0-9]+)[^>]*?(/?)>|<!--.*?-->", Global.System.Text.RegularExpressions.RegexOptions.Singleline)
+            Dim append = Sub(text As String)
+                             If text.Length = 0 OrElse skip > 0 Then Return
+                             SelectionStart = TextLength
+                             SelectionLength = 0
+                             Dim style = FontStyle.Regular
+                             If bold > 0 Then style = style Or FontStyle.Bold
+                             If italic > 0 Then style = style Or FontStyle.Italic
+                             If underline > 0 Then style = style Or FontStyle.Underline
+                             SelectionFont = New Font(baseFont, style)
+                             SelectedText = text
+                         End Sub
+            For Each m As Global.System.Text.RegularExpressions.Match In tagPattern.Matches(html)
+                Dim between = html.Substring(pos, m.Index - pos)
+                append(Net.WebUtility.HtmlDecode(Global.System.Text.RegularExpressions.Regex.Replace(between, "\s+", " ")))
+                pos = m.Index + m.Length
+                If m.Value.StartsWith("<!--") Then Continue For
+                Dim closing = m.Groups(1).Value = "/"
+                Dim delta = If(closing, -1, 1)
+                Select Case m.Groups(2).Value.ToLowerInvariant()
+                    Case "b", "strong" : bold = Math.Max(0, bold + delta)
+                    Case "i", "em" : italic = Math.Max(0, italic + delta)
+                    Case "u" : underline = Math.Max(0, underline + delta)
+                    Case "head", "style", "script", "title" : skip = Math.Max(0, skip + delta)
+                    Case "br" : append(vbLf)
+                    Case "p", "div", "li", "tr", "h1", "h2", "h3", "h4", "h5", "h6"
+                        If closing AndAlso TextLength > 0 AndAlso Not Text.EndsWith(vbLf) Then append(vbLf)
+                End Select
+            Next
+            append(Net.WebUtility.HtmlDecode(Global.System.Text.RegularExpressions.Regex.Replace(html.Substring(pos), "\s+", " ")))
+            SelectionStart = 0
+        End Sub
+
+        ' The text as HTML: a paragraph per line, runs in bold, italic or underline tagged.
+        Private Function ToHtml() As String
+            Dim sb As New Global.System.Text.StringBuilder("<html><body>")
+            Dim keepStart = SelectionStart, keepLength = SelectionLength
+            Dim lineStart = 0
+            For Each line In Text.Split(ControlChars.Lf)
+                sb.Append("<p>")
+                Dim i = 0
+                While i < line.Length
+                    Me.Select(lineStart + i, 1)
+                    Dim f = SelectionFont
+                    Dim j = i + 1
+                    While j < line.Length
+                        Me.Select(lineStart + j, 1)
+                        If Not Object.Equals(SelectionFont, f) Then Exit While
+                        j += 1
+                    End While
+                    Dim run = Net.WebUtility.HtmlEncode(line.Substring(i, j - i))
+                    If f IsNot Nothing AndAlso f.Underline Then run = "<u>" & run & "</u>"
+                    If f IsNot Nothing AndAlso f.Italic Then run = "<i>" & run & "</i>"
+                    If f IsNot Nothing AndAlso f.Bold Then run = "<b>" & run & "</b>"
+                    sb.Append(run)
+                    i = j
+                End While
+                sb.Append("</p>")
+                lineStart += line.Length + 1
+            Next
+            Me.Select(keepStart, keepLength)
+            Return sb.Append("</body></html>").ToString()
+        End Function
         Public Property MenuManager As Object
         Public ReadOnly Property Options As New Global.DevExpress.XtraRichEdit.RichEditControlOptions()
     End Class

@@ -19,6 +19,9 @@ Namespace DevExpress.XtraScheduler
         Public Property ResourceId As Integer
         Public Property Start As Date
         Public Property Subject As Object
+        ' Read from the storage's AllDay and Label mappings for drawing.
+        Friend Property AllDay As Boolean
+        Friend Property LabelId As Integer
     End Class
 
 End Namespace

@@ -12,6 +12,7 @@ Namespace DevExpress.XtraScheduler
             Return Nothing
         End Function
         Public Property Id As Integer
+        Public Property Caption As String = ""
     End Class
 
 End Namespace

@@ -1,13 +1,22 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraScheduler), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' Declares only the types and members that 001_PelveNex and 002_DalraRex use. The control draws its storage's
+' appointments by resource in the Timeline, Month, Week and Day views (SchedulerControlDrawing.vb).
 
 Namespace DevExpress.XtraScheduler
 
-    Public Class SchedulerControl
+    Partial Public Class SchedulerControl
         Inherits Global.System.Windows.Forms.UserControl
         Implements Global.System.ComponentModel.ISupportInitialize
 
         Public Sub New()
+            DoubleBuffered = True
+            ResizeRedraw = True
+            BackColor = Global.System.Drawing.Color.White
+            ResourceScroll.Dock = Global.System.Windows.Forms.DockStyle.Right
+            ResourceScroll.Visible = False
+            Controls.Add(ResourceScroll)
+            AddHandler ResourceScroll.ValueChanged, AddressOf ResourceScrollChanged
+            AddHandler Views.Changed, AddressOf ViewChanged
         End Sub
         Public Overridable Sub BeginInit() Implements Global.System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
@@ -15,7 +24,17 @@ Namespace DevExpress.XtraScheduler
         End Sub
 
         Public ReadOnly Property ActiveView As New Global.DevExpress.XtraScheduler.SchedulerControlActiveView()
+        Private _activeViewType As Global.DevExpress.XtraScheduler.SchedulerViewType
         Public Property ActiveViewType As Global.DevExpress.XtraScheduler.SchedulerViewType
+            Get
+                Return _activeViewType
+            End Get
+            Set(ByVal value As Global.DevExpress.XtraScheduler.SchedulerViewType)
+                _activeViewType = value
+                ActiveView.FirstVisibleResourceIndex = 0
+                Invalidate()
+            End Set
+        End Property
         Public ReadOnly Property Appearance As New Global.DevExpress.XtraScheduler.SchedulerControlAppearance()
         Public Function BeginUpdate(ParamArray args As Object()) As Object
             Return Nothing
@@ -41,8 +60,29 @@ Namespace DevExpress.XtraScheduler
         Public Property SelectedAppointments As Global.DevExpress.XtraScheduler.AppointmentBaseCollection = New Global.DevExpress.XtraScheduler.AppointmentBaseCollection()
         Public ReadOnly Property SelectedInterval As New Global.DevExpress.XtraScheduler.SchedulerControlSelectedInterval()
         Public Property SelectedResource As Global.DevExpress.XtraScheduler.Resource
+        Private _start As Date
+        ' The first date shown.
         Public Property Start As Date
+            Get
+                Return _start
+            End Get
+            Set(ByVal value As Date)
+                _start = value
+                Invalidate()
+            End Set
+        End Property
+        Private _storage As Global.DevExpress.XtraScheduler.SchedulerStorage
         Public Property Storage As Global.DevExpress.XtraScheduler.SchedulerStorage
+            Get
+                Return _storage
+            End Get
+            Set(ByVal value As Global.DevExpress.XtraScheduler.SchedulerStorage)
+                If _storage IsNot Nothing Then RemoveHandler _storage.Changed, AddressOf ViewChanged
+                _storage = value
+                If _storage IsNot Nothing Then AddHandler _storage.Changed, AddressOf ViewChanged
+                Invalidate()
+            End Set
+        End Property
         Public Property ToolTipController As Global.DevExpress.Utils.ToolTipController
         Public ReadOnly Property Views As New Global.DevExpress.XtraScheduler.SchedulerControlViews()
         Public Event AllowAppointmentConflicts As Global.DevExpress.XtraScheduler.AppointmentConflictEventHandler
@@ -135,6 +175,17 @@ Namespace DevExpress.XtraScheduler
     End Class
 
     Public Class SchedulerControlViews
+        Public Sub New()
+            AddHandler DayView.Changed, AddressOf ViewChanged
+            AddHandler MonthView.Changed, AddressOf ViewChanged
+            AddHandler TimelineView.Changed, AddressOf ViewChanged
+            AddHandler WeekView.Changed, AddressOf ViewChanged
+        End Sub
+        ' Raised when a view's resources per page changes.
+        Friend Event Changed As Global.System.EventHandler
+        Private Sub ViewChanged(ByVal sender As Object, ByVal e As Global.System.EventArgs)
+            RaiseEvent Changed(sender, e)
+        End Sub
         Public ReadOnly Property DayView As New Global.DevExpress.XtraScheduler.SchedulerControlViewsDayView()
         Public ReadOnly Property GanttView As New Global.DevExpress.XtraScheduler.SchedulerControlViewsGanttView()
         Public ReadOnly Property MonthView As New Global.DevExpress.XtraScheduler.SchedulerControlViewsMonthView()
@@ -168,7 +219,17 @@ Namespace DevExpress.XtraScheduler
         Public ReadOnly Property AppointmentDisplayOptions As New Global.DevExpress.XtraScheduler.SchedulerControlViewsDayViewAppointmentDisplayOptions()
         Public Property DayCount As Integer
         Public Property Enabled As Boolean = True
+        Private _resourcesPerPage As Integer
+        Friend Event Changed As Global.System.EventHandler
         Public Property ResourcesPerPage As Integer
+            Get
+                Return _resourcesPerPage
+            End Get
+            Set(ByVal value As Integer)
+                _resourcesPerPage = value
+                RaiseEvent Changed(Me, Global.System.EventArgs.Empty)
+            End Set
+        End Property
         Public ReadOnly Property TimeRulers As New Global.DevExpress.Utils.DXCollection(Of Object)
         Public Property TimeScale As Global.System.TimeSpan
         Public ReadOnly Property TimeSlots As New Global.DevExpress.Utils.DXCollection(Of Object)
@@ -181,7 +242,17 @@ Namespace DevExpress.XtraScheduler
     Public Class SchedulerControlViewsMonthView
         Public Property CompressWeekend As Boolean
         Public Property Enabled As Boolean = True
+        Private _resourcesPerPage As Integer
+        Friend Event Changed As Global.System.EventHandler
         Public Property ResourcesPerPage As Integer
+            Get
+                Return _resourcesPerPage
+            End Get
+            Set(ByVal value As Integer)
+                _resourcesPerPage = value
+                RaiseEvent Changed(Me, Global.System.EventArgs.Empty)
+            End Set
+        End Property
     End Class
 
     Public Class SchedulerControlViewsTimelineView
@@ -190,7 +261,17 @@ Namespace DevExpress.XtraScheduler
         Public ReadOnly Property CellsAutoHeightOptions As New Global.DevExpress.XtraScheduler.SchedulerControlViewsTimelineViewCellsAutoHeightOptions()
         Public Property GroupSeparatorWidth As Integer
         Public Property NavigationButtonVisibility As Global.DevExpress.XtraScheduler.NavigationButtonVisibility
+        Private _resourcesPerPage As Integer
+        Friend Event Changed As Global.System.EventHandler
         Public Property ResourcesPerPage As Integer
+            Get
+                Return _resourcesPerPage
+            End Get
+            Set(ByVal value As Integer)
+                _resourcesPerPage = value
+                RaiseEvent Changed(Me, Global.System.EventArgs.Empty)
+            End Set
+        End Property
         Public ReadOnly Property Scales As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraScheduler.TimeScale)
         Public ReadOnly Property SelectionBar As New Global.DevExpress.XtraScheduler.SchedulerControlViewsTimelineViewSelectionBar()
         Public Property ShowMoreButtons As Boolean
@@ -201,7 +282,17 @@ Namespace DevExpress.XtraScheduler
 
     Public Class SchedulerControlViewsWeekView
         Public Property Enabled As Boolean = True
+        Private _resourcesPerPage As Integer
+        Friend Event Changed As Global.System.EventHandler
         Public Property ResourcesPerPage As Integer
+            Get
+                Return _resourcesPerPage
+            End Get
+            Set(ByVal value As Integer)
+                _resourcesPerPage = value
+                RaiseEvent Changed(Me, Global.System.EventArgs.Empty)
+            End Set
+        End Property
     End Class
 
     Public Class SchedulerControlViewsWorkWeekView

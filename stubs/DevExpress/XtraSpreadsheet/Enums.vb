@@ -4,6 +4,7 @@
 Namespace DevExpress.Spreadsheet
 
     Public Enum SpreadsheetFontStyle
+        [Regular]
         [Bold]
     End Enum
 

@@ -11,6 +11,7 @@ Namespace DevExpress.XtraTab
         Implements Global.System.ComponentModel.ISupportInitialize
 
         Private _selected As XtraTabPage
+        Private _pending As XtraTabPage
         Private _suppress As Integer
 
         Public Sub New()
@@ -47,7 +48,9 @@ Namespace DevExpress.XtraTab
             End Get
             Set(ByVal value As Global.DevExpress.XtraTab.XtraTabPage)
                 If value Is _selected Then Return
-                If value IsNot Nothing AndAlso (Not TabPages.Contains(value) OrElse Not value.PageVisible) Then Return
+                ' A page set before it joins TabPages (as the designer does) is selected when it joins.
+                If value IsNot Nothing AndAlso Not TabPages.Contains(value) Then _pending = value : Return
+                If value IsNot Nothing AndAlso Not value.PageVisible Then Return
                 Dim args As New Global.DevExpress.XtraTab.TabPageChangingEventArgs() With {.PrevPage = _selected, .Page = value}
                 RaiseEvent SelectedPageChanging(Me, args)
                 If args.Cancel Then Return
@@ -85,7 +88,8 @@ Namespace DevExpress.XtraTab
 
         Friend Sub PageAdded(ByVal page As XtraTabPage)
             If page.PageVisible Then ShowTab(page)
-            If _selected Is Nothing AndAlso page.PageVisible Then
+            If (_selected Is Nothing OrElse page Is _pending) AndAlso page.PageVisible Then
+                If page Is _pending Then _pending = Nothing
                 _selected = page
                 SyncSelection()
             End If

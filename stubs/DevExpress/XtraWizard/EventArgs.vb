@@ -28,7 +28,6 @@ Namespace DevExpress.XtraWizard
         Public Sub New()
         End Sub
 
-        Public Property Cancel As Boolean
         Public Property Direction As Global.DevExpress.XtraWizard.Direction
         Public Property Page As Global.DevExpress.XtraWizard.BaseWizardPage
         Public Property PrevPage As Global.DevExpress.XtraWizard.BaseWizardPage

@@ -81,11 +81,11 @@ Namespace DevExpress.XtraWizard
         Private Sub MoveTo(ByVal target As BaseWizardPage, ByVal direction As Direction)
             Dim e As New WizardPageChangingEventArgs() With {.PrevPage = _selectedPage, .Page = target, .Direction = direction}
             RaiseEvent SelectedPageChanging(Me, e)
-            If e.Cancel OrElse e.Page Is Nothing Then Return
+            If e.Page Is Nothing Then Return
             SelectedPage = e.Page
         End Sub
 
-        Public Sub GoNext()
+        Friend Sub GoNext()
             If _selectedPage IsNot Nothing AndAlso Not _selectedPage.AllowNext AndAlso Not TypeOf _selectedPage Is CompletionWizardPage Then Return
             If TypeOf _selectedPage Is CompletionWizardPage OrElse PageToward(Direction.Forward) Is Nothing Then
                 If RaiseButton(Sub(e) RaiseEvent FinishClick(Me, e)) Then Return
@@ -101,7 +101,7 @@ Namespace DevExpress.XtraWizard
             If target IsNot Nothing Then MoveTo(target, Direction.Forward)
         End Sub
 
-        Public Sub GoBack()
+        Friend Sub GoBack()
             If _selectedPage IsNot Nothing AndAlso Not _selectedPage.AllowBack Then Return
             If RaiseButton(Sub(e) RaiseEvent PrevClick(Me, e)) Then Return
             Dim target = PageToward(Direction.Backward)

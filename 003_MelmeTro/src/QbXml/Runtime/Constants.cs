@@ -97,7 +97,7 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// One parsed configuration setting (name, optional [index], optional value).
+    /// One parsed configuration setting (name, optional [index] at its end or before a dot, optional value).
     /// </summary>
     public class ConfigProperty
     {
@@ -125,6 +125,18 @@ namespace QbXml.Transactions
                 {
                     this.Index = index;
                     name = name.Substring(0, open);
+                }
+            }
+            else
+            {
+                // "LineItems[2].InventorySiteId": the index of the line, the name without it.
+                int dot = name.IndexOf('.');
+                open = dot > 0 ? name.LastIndexOf('[', dot) : -1;
+                int index;
+                if (open > 0 && name[dot - 1] == ']' && int.TryParse(name.Substring(open + 1, dot - open - 2), out index))
+                {
+                    this.Index = index;
+                    name = name.Substring(0, open) + name.Substring(dot);
                 }
             }
             this.Name = name;

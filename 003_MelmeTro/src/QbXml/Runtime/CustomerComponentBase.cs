@@ -42,7 +42,8 @@ namespace QbXml.Transactions
         public void SetCustomerId(string id) { Set("Id", id); }
         public void mR(string id) { Component.SendGet(id); }
         public void Refresh(string id) { Component.SendGet(id); }
-        public void SetRsp(string id) { Component.SendGet(id); }
+        /// <summary>Loads a search's result record (its CustomerRet XML).</summary>
+        public void SetRsp(string xml) { Component.ProcessXmlResponse(xml); }
         public void SetID(string id) { Component.SendGet(id); }
         public void SetCustomerFilterId(string id) { Component.SendGet(id); }
         public void mf(string name) { Component.SendByName(name); }

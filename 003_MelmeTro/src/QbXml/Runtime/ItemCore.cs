@@ -36,6 +36,10 @@ namespace QbXml.Transactions
         internal ListReferenceField PreferredVendor;
         internal ListReferenceField CogsAccount;
         internal ListReferenceField AssetAccount;
+        internal ListReferenceField PurchaseTaxCode;
+        internal BooleanField TaxIncluded;
+        internal DollarAmount AverageCost;
+        private DataField[] typeFields;
         internal NumericTextField ReorderPoint;
         internal NumericTextField QuantityOnHand;
         internal DollarAmount TotalValue;
@@ -87,6 +91,36 @@ namespace QbXml.Transactions
             PreferredVendor = new ListReferenceField(this, "", "PreferredVendor", "PrefVendorRef", 1, 1, 2);
             CogsAccount = new ListReferenceField(this, "", "COGSAccount", "COGSAccountRef", 1, 1, 2);
             AssetAccount = new ListReferenceField(this, "", "AssetAccount", "AssetAccountRef", 1, 1, 2);
+            PurchaseTaxCode = new ListReferenceField(this, "", "PurchaseTaxCode", "PurchaseTaxCodeRef", 1, 1, 2);
+            TaxIncluded = new BooleanField(this, false, "TaxIncluded", "IsTaxIncluded", 1, 1, 2);
+            AverageCost = new DollarAmount(this, "", "InventoryAverageCost", "AverageCost", 2, 2, 0);
+            // The settings of single item types (inventory, payment, sales tax, other charge, fixed
+            // asset, units of measure) the operations read and write for every item.
+            typeFields = new DataField[]
+            {
+                new DateField(this, "", "InventoryDate", "InventoryDate", 1, 1, 2),
+                new NumericTextField(this, "", "InventoryQuantityOnOrder", "QuantityOnOrder", 2, 2, 0),
+                new NumericTextField(this, "", "InventoryQuantityOnSalesOrder", "QuantityOnSalesOrder", 2, 2, 0),
+                new TextField(this, "", "PartNumber", "ManufacturerPartNumber", 1, 1, 2, 31),
+                new ListReferenceField(this, "", "PaymentMethod", "PaymentMethodRef", 1, 1, 2),
+                new NumericTextField(this, "", "TaxRate", "TaxRate", 1, 1, 2),
+                new ListReferenceField(this, "", "TaxVendor", "TaxVendorRef", 1, 1, 2),
+                new TextField(this, "", "SpecialItemType", "SpecialItemType", 1, 1, 2),
+                new TextField(this, "", "AssetAcquiredAs", "AcquiredAs", 1, 1, 2),
+                new TextField(this, "", "VendorOrPayeeName", "VendorOrPayeeName", 1, 1, 2, 50),
+                new DollarAmount(this, "", "SalesExpense", "SalesExpense", 1, 1, 2),
+                new TextField(this, "", "AssetDescription", "AssetDesc", 1, 1, 2, 50),
+                new TextField(this, "", "AssetLocation", "Location", 1, 1, 2, 50),
+                new TextField(this, "", "AssetPONumber", "PONumber", 1, 1, 2, 30),
+                new TextField(this, "", "AssetSerialNumber", "SerialNumber", 1, 1, 2, 30),
+                new DateField(this, "", "AssetWarrantyExpires", "WarrantyExpDate", 1, 1, 2),
+                new TextField(this, "", "AssetNotes", "Notes", 1, 1, 2, 4095),
+                new TextField(this, "", "AssetNumber", "AssetNumber", 1, 1, 2, 10),
+                new DollarAmount(this, "", "AssetCostBasis", "CostBasis", 1, 1, 2),
+                new DollarAmount(this, "", "AssetDepreciation", "YearEndAccumulatedDepreciation", 1, 1, 2),
+                new DollarAmount(this, "", "AssetBookValue", "YearEndBookValue", 1, 1, 2),
+                new ListReferenceField(this, "", "UnitOfMeasure", "UnitOfMeasureSetRef", 1, 1, 2)
+            };
             ReorderPoint = new NumericTextField(this, "", "ReorderPoint", "ReorderPoint", 1, 1, 2);
             QuantityOnHand = new NumericTextField(this, "", "QuantityOnHand", "QuantityOnHand", 1, 2, 2);
             TotalValue = new DollarAmount(this, "", "TotalValue", "TotalValue", 1, 2, 2);
@@ -165,9 +199,16 @@ namespace QbXml.Transactions
                     body = new DataField[] { Parent, Sublevel, Description };
                     break;
             }
-            Fields = new DataField[head.Length + body.Length];
+            // The type settings, the tax-included flag and the purchase tax code (international
+            // editions) and the read-only average cost are kept for every type, last; they are
+            // written only when set.
+            Fields = new DataField[head.Length + body.Length + typeFields.Length + 3];
             head.CopyTo(Fields, 0);
             body.CopyTo(Fields, head.Length);
+            typeFields.CopyTo(Fields, head.Length + body.Length);
+            Fields[Fields.Length - 3] = AverageCost;
+            Fields[Fields.Length - 2] = TaxIncluded;
+            Fields[Fields.Length - 1] = PurchaseTaxCode;
             FieldCount = Fields.Length;
         }
 
@@ -219,15 +260,22 @@ namespace QbXml.Transactions
             return itemType;
         }
 
-        /// <summary>Name.</summary>
+        /// <summary>Name (EItem reads it back through GetTaxCategory).</summary>
         public void SetCategory(string value)
         {
             Name.SetValueAndMark(value);
         }
 
+        /// <summary>The parent's full name (the operations' parentname).</summary>
         public string GetCategory()
         {
-            return Name.OwnerLacksValue();
+            return Parent.GetOrdinal();
+        }
+
+        /// <summary>The item's ListID (EItem.GetRemarks, the operations' id).</summary>
+        public new string GetSupportedVersions()
+        {
+            return ListId.OwnerLacksValue();
         }
 
         /// <summary>Description (sales description for the types that have one).</summary>
@@ -371,9 +419,10 @@ namespace QbXml.Transactions
                 TotalValue.ParseAmount(value);
         }
 
+        /// <summary>The name (the operations' name).</summary>
         public string GetTaxCategory()
         {
-            return TotalValue.OwnerLacksValue();
+            return Name.OwnerLacksValue();
         }
 
         /// <summary>Component lines of a group or assembly.</summary>
@@ -433,7 +482,7 @@ namespace QbXml.Transactions
             {
                 ItemCore item = (ItemCore)Owner;
                 DataField[] saved = Fields;
-                Fields = new DataField[] { item.Description, item.Price, item.PricePercent, item.Account, item.PurchaseDescription, item.PurchaseCost, item.ExpenseAccount, item.PreferredVendor };
+                Fields = new DataField[] { item.Description, item.Price, item.PricePercent, item.Account, item.PurchaseDescription, item.PurchaseCost, item.PurchaseTaxCode, item.ExpenseAccount, item.PreferredVendor };
                 FieldCount = Fields.Length;
                 item.Description.Tag = GetTag().Equals("SalesOrPurchase") ? "Desc" : "SalesDesc";
                 item.Price.Tag = GetTag().Equals("SalesOrPurchase") ? "Price" : "SalesPrice";

@@ -10,7 +10,10 @@ namespace QbXml.Transactions
         internal DollarAmount AppliedAmount;
         internal DollarAmount BalanceRemaining;
         internal BooleanField IsPaid;
-        internal TextListItemField InvoiceLines;
+        internal InvoiceLineList InvoiceLines;
+        internal DollarAmount SuggestedDiscountAmount;
+        internal DateField SuggestedDiscountDate;
+        internal DollarAmount BalanceInHomeCurrency;
 
         public InvoiceTransaction(object component, object owner) : base(owner)
         {
@@ -47,7 +50,10 @@ namespace QbXml.Transactions
             IsPaid = new BooleanField(this, false, "IsPaid", "IsPaid", 2, 2, 0);
             ItemRef = new ListReferenceField(this, "", "Template", "TemplateRef", 1, 1, 2);
             ChildQuery = new TextListField(this, "LinkedTxn", "", "LinkedTxn", "", 2, 2, 0);
-            InvoiceLines = new TextListItemField(this, "InvoiceLine", "InvoiceLineGroup", "InvoiceLineRet", "InvoiceLineGroupRet", 1, 1, 2);
+            InvoiceLines = new InvoiceLineList(this, "InvoiceLine", "InvoiceLineGroup", "InvoiceLineRet", "InvoiceLineGroupRet", 1, 1, 2);
+            SuggestedDiscountAmount = new DollarAmount(this, "", "SuggestedDiscountAmount", "SuggestedDiscountAmount", 2, 2, 0);
+            SuggestedDiscountDate = new DateField(this, "", "SuggestedDiscountDate", "SuggestedDiscountDate", 2, 2, 0);
+            BalanceInHomeCurrency = new DollarAmount(this, "", "BalanceInHomeCurrency", "BalanceRemainingInHomeCurrency", 2, 2, 0);
             IsFinanceCharge.SetRequiredVersion("2.0");
             ItemRef.SetRequiredVersion("3.0");
             Fields = new DataField[]
@@ -58,7 +64,8 @@ namespace QbXml.Transactions
                 Subtotal2, TaxItem, SalesTaxPercentage, SalesTaxTotal, AppliedAmount, BalanceRemaining,
                 Memo, IsPaid, CustomerMessage, IsToBePrinted, IsToBeEmailed, IsTaxIncluded,
                 CustomerSalesTax, Other, ExchangeRate, InvoiceLines, ChildQuery,
-                Subtotal, Balance, CurrencyCode, Currency, BillAddressBlock, ShipAddressBlock
+                Subtotal, Balance, CurrencyCode, Currency, BillAddressBlock, ShipAddressBlock,
+                SuggestedDiscountAmount, SuggestedDiscountDate, BalanceInHomeCurrency
             };
             FieldCount = Fields.Length;
         }
@@ -104,6 +111,24 @@ namespace QbXml.Transactions
         public new bool GetXChildCount()
         {
             return IsPaid.OwnerLacksValue();
+        }
+    }
+
+    /// <summary>
+    /// The invoice's lines: a reply's lines are read as InvoiceLine, the type EInvoice adds and reads.
+    /// </summary>
+    internal sealed class InvoiceLineList : TextListField2
+    {
+        internal InvoiceLineList(object passedParent, string addParentName, string addLocalName, string outParentName, string outLocalName, int ieReq, int ieOut, int modeRequestDetail) :
+            base(passedParent, addParentName, addLocalName, outParentName, outLocalName, ieReq, ieOut, modeRequestDetail)
+        {
+        }
+
+        public override void AddLine(string passedLine)
+        {
+            if (Lines == null)
+                Lines = new ConnectionList();
+            Lines.Add(new InvoiceLine(passedLine));
         }
     }
 

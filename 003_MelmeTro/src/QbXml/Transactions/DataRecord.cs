@@ -12,7 +12,8 @@ namespace QbXml.Transactions
 	/// An item's attributes in the order they were first set, each with one or more values.
 	/// Names are compared without regard to case, and a name without a namespace prefix also finds
 	/// the attribute under an operation's prefix (e.g. "listid" finds "qb:listid"). Value
-	/// positions count from 1 here (the item interface counts from 0).
+	/// positions count from 1 here (the item interface counts from 0), and so does "name#i",
+	/// which stands for the i-th value of name alone (e.g. "includecolumn#2").
 	/// </summary>
 	public class DataRecord
 	{
@@ -45,10 +46,26 @@ namespace QbXml.Transactions
 			return null;
 		}
 
-		/// <summary>The values of the attribute (empty when it is not set).</summary>
+		/// <summary>Splits "name#i" into name and i (from 1); false for a name of another form.</summary>
+		internal static bool SplitIndex(string name, out string baseName, out int index)
+		{
+			Match m = Regex.Match(name ?? "", "^(.+)#([0-9]+)$");
+			baseName = m.Success ? m.Groups[1].Value : null;
+			index = m.Success ? int.Parse(m.Groups[2].Value) : 0;
+			return m.Success && index >= 1;
+		}
+
+		/// <summary>The values of the attribute (empty when it is not set); for "name#i" the i-th value alone.</summary>
 		internal List<string> Values(string name)
 		{
 			string n = Resolve(name);
+			string baseName;
+			int index;
+			if (n == null && SplitIndex(name, out baseName, out index))
+			{
+				string v = GetValue(baseName, index);
+				return v == null ? new List<string>() : new List<string> { v };
+			}
 			return n == null ? new List<string>() : values[n];
 		}
 
@@ -107,12 +124,21 @@ namespace QbXml.Transactions
 			return GetCount(name);
 		}
 
-		/// <summary>The first value; setting replaces all values with this one.</summary>
+		/// <summary>The first value; setting replaces all values with this one ("name#i" sets the i-th value alone).</summary>
 		public string this[string name]
 		{
 			get { return GetValue(name); }
 			set
 			{
+				string baseName;
+				int index;
+				if (SplitIndex(name, out baseName, out index))
+				{
+					List<string> at = ValuesForWrite(baseName);
+					while (at.Count < index) at.Add("");
+					at[index - 1] = value;
+					return;
+				}
 				List<string> v = ValuesForWrite(name);
 				v.Clear();
 				v.Add(value);

@@ -9,8 +9,8 @@ using MelmeTro;
 namespace QbXml.Transactions
 {
 	/// <summary>
-	/// The engine's item: named attributes kept in a DataRecord. A name ending in '#' adds a value;
-	/// positions count from 0.
+	/// The engine's item: named attributes kept in a DataRecord. A name ending in '#' adds a value,
+	/// and "name#i" stands for the i-th value of name (from 1); positions passed apart count from 0.
 	/// </summary>
 	public class QbItemWrapper : RSBItem
 	{
@@ -42,6 +42,13 @@ namespace QbXml.Transactions
 
 		public void SetAttr(string name, string value)
 		{
+			string baseName;
+			int index;
+			if (DataRecord.SplitIndex(name, out baseName, out index))
+			{
+				SetAttr(baseName, value, index - 1);
+				return;
+			}
 			List<string> v = record.ValuesForWrite(name);
 			if (!name.EndsWith("#")) v.Clear();
 			v.Add(value);

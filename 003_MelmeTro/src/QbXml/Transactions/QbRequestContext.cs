@@ -23,6 +23,10 @@ namespace QbXml.Transactions
 	/// An operation whose Info() declares a namespace (&lt;ns prefix=qb .../&gt;) hands its items
 	/// over with that prefix on each attribute name that has none (name becomes qb:name).
 	/// </para>
+	/// <para>
+	/// An input that the operation's Info() declares with a default (def='6.0' or default='entity')
+	/// and that the caller leaves out gets that default, as the engine hands it over.
+	/// </para>
 	/// </summary>
 	public class QbRequestContext : MIRORELContext
 	{
@@ -87,7 +91,28 @@ namespace QbXml.Transactions
 				throw new RSBException("unknown_operation", "The operation '" + name + "' does not exist.");
 			}
 			MIRORELOperation op = (MIRORELOperation)Activator.CreateInstance(t);
-			op.Exec(new QbRequestContext(input, callback, session, GetNamespacePrefix(op)));
+			QbRequestContext ctx = new QbRequestContext(input, callback, session, GetNamespacePrefix(op));
+			ctx.ApplyDefaults(op.Info());
+			op.Exec(ctx);
+		}
+
+		/// <summary>Gives each input the info declares with a default, and the caller left out, that default.</summary>
+		private void ApplyDefaults(string info)
+		{
+			MatchCollection inputs = Regex.Matches(info ?? "", "<input\\s+name\\s*=\\s*['\"]?([^'\"\\s/>]+)");
+			for (int i = 0; i < inputs.Count; i++)
+			{
+				int end = i + 1 < inputs.Count ? inputs[i + 1].Index : info.Length;
+				string rest = info.Substring(inputs[i].Index, end - inputs[i].Index);
+				int close = rest.IndexOf("<output", StringComparison.Ordinal);
+				if (close > 0) rest = rest.Substring(0, close);
+				Match def = Regex.Match(rest, "\\s(?:def|default)\\s*=\\s*(?:'([^']*)'|\"([^\"]*)\")", RegexOptions.IgnoreCase);
+				string name = inputs[i].Groups[1].Value;
+				if (def.Success && input.GetAttrCount(name) == 0)
+				{
+					input.SetAttr(name, def.Groups[1].Success ? def.Groups[1].Value : def.Groups[2].Value, 0);
+				}
+			}
 		}
 
 		/// <summary>Engine side: sets the callback that receives the pushed items.</summary>

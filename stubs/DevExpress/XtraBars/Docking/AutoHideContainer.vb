@@ -12,6 +12,7 @@ Namespace DevExpress.XtraBars.Docking
         Private Const StripWidth As Integer = 24
         Private ReadOnly _strip As New FlowLayoutPanel() With {.FlowDirection = FlowDirection.TopDown, .WrapContents = False, .Width = StripWidth, .Padding = New Padding(1)}
         Private _slid As DockPanel
+        Private ReadOnly _order As New Global.System.Collections.Generic.List(Of DockPanel)
 
         Public Sub New()
             Controls.Add(_strip)
@@ -22,8 +23,9 @@ Namespace DevExpress.XtraBars.Docking
         End Sub
 
         Private Iterator Function Panels() As Global.System.Collections.Generic.IEnumerable(Of DockPanel)
-            For Each child As Control In Controls
-                If TypeOf child Is DockPanel Then Yield DirectCast(child, DockPanel)
+            ' In the order they were added; the z-order changes as panels slide out.
+            For Each panel As DockPanel In _order.ToArray()
+                If panel.Parent Is Me Then Yield panel
             Next
         End Function
 
@@ -84,7 +86,11 @@ Namespace DevExpress.XtraBars.Docking
 
         Protected Overrides Sub OnControlAdded(ByVal e As ControlEventArgs)
             MyBase.OnControlAdded(e)
-            If TypeOf e.Control Is DockPanel Then UpdateTabs()
+            Dim panel = TryCast(e.Control, DockPanel)
+            If panel IsNot Nothing Then
+                If Not _order.Contains(panel) Then _order.Add(panel)
+                UpdateTabs()
+            End If
         End Sub
 
         Protected Overrides Sub OnDockChanged(ByVal e As Global.System.EventArgs)

@@ -35,7 +35,7 @@ Namespace DevExpress.XtraBars.Docking
         Public Event RegisterDockPanel As Global.DevExpress.XtraBars.Docking.DockPanelEventHandler
 
         ' Every dock panel of the form, the root panels and those in the auto-hide containers.
-        Public Function Panels() As Global.System.Collections.Generic.List(Of DockPanel)
+        Friend Function Panels() As Global.System.Collections.Generic.List(Of DockPanel)
             Dim found As New Global.System.Collections.Generic.List(Of DockPanel)
             For Each panel As DockPanel In RootPanels
                 If panel IsNot Nothing AndAlso Not found.Contains(panel) Then found.Add(panel)

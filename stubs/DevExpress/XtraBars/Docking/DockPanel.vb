@@ -154,7 +154,7 @@ Namespace DevExpress.XtraBars.Docking
         End Sub
 
         ' Hides the panel unless the manager's ClosingPanel cancels.
-        Public Sub Close()
+        Friend Sub Close()
             If Manager IsNot Nothing AndAlso Manager.RaiseClosingPanel(Me) Then Return
             Visibility = DockVisibility.Hidden
         End Sub

@@ -62,9 +62,6 @@ Namespace DevExpress.XtraBars.Ribbon
             End Set
         End Property
 
-        ' The page whose menu was opened last.
-        Public Property SelectedPage As Global.DevExpress.XtraBars.Ribbon.RibbonPage
-
         Private Sub Links_Changed(ByVal sender As Object, ByVal e As Global.System.EventArgs)
             If _initCount > 0 OrElse _rebuildQueued Then Return
             If IsHandleCreated Then
@@ -100,13 +97,12 @@ Namespace DevExpress.XtraBars.Ribbon
             End If
 
             For Each page As RibbonPage In Pages
-                If page Is Nothing OrElse Not page.Visible Then Continue For
-                Dim menu As New ToolStripMenuItem(page.Text)
+                If page Is Nothing Then Continue For
+                Dim menu As New ToolStripMenuItem(If(page.Text <> "", page.Text, Global.DevExpress.XtraBars.BarViews.CommandCaption(page, "")))
                 menu.DropDownItems.Add(New ToolStripMenuItem(" "))
                 Dim shownPage = page
                 AddHandler menu.DropDownOpening,
                     Sub(sender, e)
-                        SelectedPage = shownPage
                         Global.DevExpress.XtraBars.BarViews.ClearItems(menu.DropDownItems)
                         shownPage.AddMenuItems(menu.DropDownItems)
                     End Sub

@@ -17,15 +17,15 @@ Namespace DevExpress.XtraBars.Ribbon
         Public ReadOnly Property Groups As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraBars.Ribbon.RibbonPageGroup)
         Public Property Name As String = ""
         Public Property [Text] As String = ""
-        Public Property Visible As Boolean = True
 
-        ' Adds the links of each visible group, groups parted by a separator headed by the group's text.
+        ' Adds the links of each group, groups parted by a separator headed by the group's text.
         Friend Sub AddMenuItems(ByVal target As ToolStripItemCollection)
             For Each group As RibbonPageGroup In Groups
-                If group Is Nothing OrElse Not group.Visible Then Continue For
+                If group Is Nothing Then Continue For
                 If target.Count > 0 Then target.Add(New ToolStripSeparator())
-                If group.Text <> "" Then
-                    target.Add(New ToolStripMenuItem(group.Text) With {.Enabled = False, .Font = New Font(SystemFonts.MenuFont, FontStyle.Bold)})
+                Dim caption As String = If(group.Text <> "", group.Text, Global.DevExpress.XtraBars.BarViews.CommandCaption(group, ""))
+                If caption <> "" Then
+                    target.Add(New ToolStripMenuItem(caption) With {.Enabled = False, .Font = New Font(SystemFonts.MenuFont, FontStyle.Bold)})
                 End If
                 Global.DevExpress.XtraBars.BarViews.AddLinks(target, Nothing, group.ItemLinks, True)
             Next

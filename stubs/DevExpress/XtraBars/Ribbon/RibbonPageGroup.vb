@@ -17,7 +17,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Public ReadOnly Property ItemLinks As New Global.DevExpress.XtraBars.BarItemLinkCollection()
         Public Property Name As String = ""
         Public Property [Text] As String = ""
-        Public Property Visible As Boolean = True
     End Class
 
 End Namespace

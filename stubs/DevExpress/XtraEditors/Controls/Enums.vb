@@ -8,6 +8,7 @@ Namespace DevExpress.XtraEditors.Controls
     End Enum
 
     Public Enum BorderStyles
+        [Default]
         [NoBorder]
         [Simple]
         [UltraFlat]
@@ -42,6 +43,7 @@ Namespace DevExpress.XtraEditors.Controls
     End Enum
 
     Public Enum PictureSizeMode
+        [Clip]
         [Stretch]
         [Zoom]
     End Enum

@@ -20,6 +20,10 @@ Namespace DevExpress.XtraEditors.Controls
         Public Sub New()
         End Sub
 
+        Public Sub New(ByVal button As Global.DevExpress.XtraEditors.Controls.EditorButton)
+            Me.Button = button
+        End Sub
+
         Public Property Button As Global.DevExpress.XtraEditors.Controls.EditorButton
     End Class
 
@@ -27,6 +31,11 @@ Namespace DevExpress.XtraEditors.Controls
         Inherits Global.System.ComponentModel.CancelEventArgs
 
         Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal oldValue As Object, ByVal newValue As Object)
+            Me.OldValue = oldValue
+            Me.NewValue = newValue
         End Sub
 
         Public Property NewValue As Object
@@ -58,6 +67,15 @@ Namespace DevExpress.XtraEditors.Controls
         Public Sub New()
         End Sub
 
+        Public Sub New(ByVal index As Integer, ByVal state As Global.System.Windows.Forms.CheckState)
+            Me.Index = index
+            Me.State = state
+        End Sub
+
+        Public Property Index As Integer
+        ' The state the item now has.
+        Public Property State As Global.System.Windows.Forms.CheckState
+
     End Class
 
     Public Class OpenLinkEventArgs
@@ -65,6 +83,13 @@ Namespace DevExpress.XtraEditors.Controls
 
         Public Sub New()
         End Sub
+
+        Public Sub New(ByVal editValue As Object)
+            Me.EditValue = editValue
+        End Sub
+
+        ' Set by a handler that has opened the link itself.
+        Public Property Handled As Boolean
 
         Public Property EditValue As Object
     End Class

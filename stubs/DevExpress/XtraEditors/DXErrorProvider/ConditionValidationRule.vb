@@ -1,17 +1,31 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors.DXErrorProvider), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A rule comparing the editor's value with Value1 (or requiring it to be blank / not blank).
 
 Namespace DevExpress.XtraEditors.DXErrorProvider
 
     Public Class ConditionValidationRule
+        Inherits ValidationRuleBase
 
         Public Sub New()
         End Sub
 
         Public Property ConditionOperator As Global.DevExpress.XtraEditors.DXErrorProvider.ConditionOperator
-        Public Property ErrorText As String = ""
-        Public Property ErrorType As Global.DevExpress.XtraEditors.DXErrorProvider.ErrorType
-        Public Property Value1 As Integer
+        Public Property Value1 As Object
+
+        Public Overrides Function Validate(ByVal control As Global.System.Windows.Forms.Control, ByVal value As Object) As Boolean
+            Select Case ConditionOperator
+                Case ConditionOperator.None : Return True
+                Case ConditionOperator.IsBlank : Return IsBlank(value)
+                Case ConditionOperator.IsNotBlank : Return Not IsBlank(value)
+            End Select
+            If IsBlank(value) OrElse Value1 Is Nothing Then Return False
+            Dim c = Compare(value, Value1)
+            Select Case ConditionOperator
+                Case ConditionOperator.GreaterOrEqual : Return c >= 0
+                Case ConditionOperator.LessOrEqual : Return c <= 0
+            End Select
+            Return Holds(c, ConditionOperator)
+        End Function
     End Class
 
 End Namespace

@@ -1,11 +1,14 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors.DXErrorProvider), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' Shows error texts next to controls through a WinForms ErrorProvider (an empty text clears the error).
 
 Namespace DevExpress.XtraEditors.DXErrorProvider
 
     Public Class DXErrorProvider
         Inherits Global.System.ComponentModel.Component
         Implements Global.System.ComponentModel.ISupportInitialize
+
+        Private ReadOnly _provider As New Global.System.Windows.Forms.ErrorProvider() With {.BlinkStyle = Global.System.Windows.Forms.ErrorBlinkStyle.NeverBlink}
+        Private _container As Object
 
         Public Sub New()
         End Sub
@@ -19,12 +22,29 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
         End Sub
 
         Public Property ContainerControl As Object
-        Public Function SetError(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function SetIconAlignment(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
+            Get
+                Return _container
+            End Get
+            Set(ByVal value As Object)
+                _container = value
+                Dim cc = TryCast(value, Global.System.Windows.Forms.ContainerControl)
+                If cc IsNot Nothing Then _provider.ContainerControl = cc
+            End Set
+        End Property
+
+        Public Sub SetError(ByVal control As Global.System.Windows.Forms.Control, ByVal errorText As String)
+            If control Is Nothing Then Return
+            _provider.SetError(control, If(errorText, ""))
+        End Sub
+
+        Public Sub SetIconAlignment(ByVal control As Global.System.Windows.Forms.Control, ByVal alignment As Global.System.Windows.Forms.ErrorIconAlignment)
+            _provider.SetIconAlignment(control, alignment)
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then _provider.Dispose()
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
 End Namespace

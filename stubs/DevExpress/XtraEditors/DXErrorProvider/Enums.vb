@@ -1,23 +1,37 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors.DXErrorProvider), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' The comparisons validation rules make. The designer code sets some of them by number: CompareControlOperator 6
+' on a "to" date checked against its "from" date (GreaterOrEqual) and ConditionOperator 5 with Value1 = 1 for
+' "Value must be > 0" (GreaterOrEqual).
 
 Namespace DevExpress.XtraEditors.DXErrorProvider
 
     Public Enum CompareControlOperator
-        [Equals]
-        [NotEquals]
-        [Greater]
-        [GreaterOrEqual]
-        [Less]
-        [LessOrEqual]
+        [None] = 0
+        [Equals] = 1
+        [NotEquals] = 2
+        [Less] = 3
+        [Greater] = 4
+        [LessOrEqual] = 5
+        [GreaterOrEqual] = 6
     End Enum
 
     Public Enum ConditionOperator
-        [IsNotBlank]
+        [None] = 0
+        [Equals] = 1
+        [NotEquals] = 2
+        [Less] = 3
+        [Greater] = 4
+        [GreaterOrEqual] = 5
+        [LessOrEqual] = 6
+        [IsBlank] = 7
+        [IsNotBlank] = 8
     End Enum
 
     Public Enum ErrorType
+        [Default]
         [Critical]
+        [Warning]
+        [Information]
     End Enum
 
 End Namespace

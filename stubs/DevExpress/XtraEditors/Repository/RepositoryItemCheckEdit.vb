@@ -1,16 +1,26 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors.Repository), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' The settings of a check editor: caption, the values standing for checked/unchecked, radio grouping.
 
 Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemCheckEdit
         Inherits Global.DevExpress.XtraEditors.Repository.RepositoryItem
 
+        Private _caption As String = ""
+
         Public Sub New()
         End Sub
 
-        Public Property AllowGrayed As Boolean = True
-        Public Property Caption As String = ""
+        Public Property AllowGrayed As Boolean
+        Public Property Caption As String
+            Get
+                Return _caption
+            End Get
+            Set(ByVal value As String)
+                _caption = If(value, "")
+                OnPropertiesChanged()
+            End Set
+        End Property
         Public Property CheckStyle As Global.DevExpress.XtraEditors.Controls.CheckStyles
         Public Property DisplayValueChecked As String = ""
         Public Property DisplayValueUnchecked As String = ""
@@ -18,7 +28,8 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property NullStyle As Global.DevExpress.XtraEditors.Controls.StyleIndeterminate
         Public Property PictureChecked As Global.System.Drawing.Image
         Public Property PictureUnchecked As Global.System.Drawing.Image
-        Public Property RadioGroupIndex As Integer
+        ' -1: not part of a radio group.
+        Public Property RadioGroupIndex As Integer = -1
         Public Property ValueChecked As Object
         Public Property ValueGrayed As Object
         Public Property ValueUnchecked As Object

@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors.Repository), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' The settings of a combo box: its list entries.
 
 Namespace DevExpress.XtraEditors.Repository
 
@@ -7,6 +7,7 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits Global.DevExpress.XtraEditors.Repository.RepositoryItemPopupBase
 
         Public Sub New()
+            AddHandler Items.Changed, Sub(s, e) OnPropertiesChanged()
         End Sub
 
         Public ReadOnly Property Items As New Global.DevExpress.Utils.DXCollection(Of Object)

@@ -14,7 +14,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property PopupSizeable As Boolean
         Public ReadOnly Property RepositoryItems As New Global.DevExpress.XtraEditors.Repository.RepositoryItemCollection()
         Public Property View As Global.DevExpress.XtraGrid.Views.Grid.GridView
-        Public Event EditValueChanging As Global.DevExpress.XtraEditors.Controls.ChangingEventHandler
     End Class
 
 End Namespace

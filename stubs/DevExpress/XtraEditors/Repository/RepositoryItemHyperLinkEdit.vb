@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors.Repository), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' The settings of a hyperlink editor; OpenLink is raised before its link is opened.
 
 Namespace DevExpress.XtraEditors.Repository
 
@@ -10,6 +10,10 @@ Namespace DevExpress.XtraEditors.Repository
         End Sub
 
         Public Event OpenLink As Global.DevExpress.XtraEditors.Controls.OpenLinkEventHandler
+
+        Friend Sub RaiseOpenLink(ByVal editor As Object, ByVal e As Global.DevExpress.XtraEditors.Controls.OpenLinkEventArgs)
+            RaiseEvent OpenLink(editor, e)
+        End Sub
     End Class
 
 End Namespace

@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors.Repository), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' The settings of an image combo box: entries pairing a value with the description shown (and an image index).
 
 Namespace DevExpress.XtraEditors.Repository
 
@@ -7,6 +7,7 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits Global.DevExpress.XtraEditors.Repository.RepositoryItemComboBox
 
         Public Sub New()
+            AddHandler Items.Changed, Sub(s, e) OnPropertiesChanged()
         End Sub
 
         Public Shadows ReadOnly Property Items As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraEditors.Controls.ImageComboBoxItem)

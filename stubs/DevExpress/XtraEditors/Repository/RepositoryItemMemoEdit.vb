@@ -10,8 +10,8 @@ Namespace DevExpress.XtraEditors.Repository
         End Sub
 
         Public ReadOnly Property AppearanceReadOnly As New Global.DevExpress.Utils.AppearanceObject()
-        Public Property ScrollBars As Global.System.Windows.Forms.ScrollBars
-        Public Property WordWrap As Boolean
+        Public Property ScrollBars As Global.System.Windows.Forms.ScrollBars = Global.System.Windows.Forms.ScrollBars.Vertical
+        Public Property WordWrap As Boolean = True
     End Class
 
 End Namespace

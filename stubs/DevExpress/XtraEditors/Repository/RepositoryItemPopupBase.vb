@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors.Repository), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' The settings of an editor with a drop-down.
 
 Namespace DevExpress.XtraEditors.Repository
 
@@ -9,8 +9,7 @@ Namespace DevExpress.XtraEditors.Repository
         Public Sub New()
         End Sub
 
-        Public Property DropDownRows As Integer
-        Public Event CustomDisplayText As Global.DevExpress.XtraEditors.Controls.CustomDisplayTextEventHandler
+        Public Property DropDownRows As Integer = 7
     End Class
 
 End Namespace

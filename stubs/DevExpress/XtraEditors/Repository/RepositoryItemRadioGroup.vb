@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors.Repository), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' The settings of a radio group: its items and the number of columns they are laid out in.
 
 Namespace DevExpress.XtraEditors.Repository
 
@@ -7,6 +7,12 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits Global.DevExpress.XtraEditors.Repository.RepositoryItem
 
         Public Sub New()
+            AddHandler Items.Changed, Sub(s, e)
+                                          For Each item In Items
+                                              If item IsNot Nothing Then item.Owner = Me
+                                          Next
+                                          OnPropertiesChanged()
+                                      End Sub
         End Sub
 
         Public Property Columns As Integer

@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors.Repository), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' The settings of a track bar: its range, ticks and labels.
 
 Namespace DevExpress.XtraEditors.Repository
 
@@ -7,6 +7,7 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits Global.DevExpress.XtraEditors.Repository.RepositoryItem
 
         Public Sub New()
+            Maximum = 10
         End Sub
 
         Public Property AutoSize As Boolean
@@ -15,8 +16,8 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property Minimum As Integer
         Public Property ShowLabels As Boolean
         Public Property ShowValueToolTip As Boolean
-        Public Property TickFrequency As Integer
-        Public Property TickStyle As Global.System.Windows.Forms.TickStyle
+        Public Property TickFrequency As Integer = 1
+        Public Property TickStyle As Global.System.Windows.Forms.TickStyle = Global.System.Windows.Forms.TickStyle.BottomRight
     End Class
 
 End Namespace

@@ -17,15 +17,24 @@ Namespace DevExpress.XtraReports.UI
     End Enum
 
     Public Enum PageBreak
+        [None]
         [BeforeBand]
     End Enum
 
     Public Enum ReportUnit
+        [HundredthsOfAnInch]
         [TenthsOfAMillimeter]
     End Enum
 
     Public Enum SummaryRunning
+        [None]
         [Group]
+        [Report]
+    End Enum
+
+    Public Enum SummaryFunc
+        [Sum]
+        [Count]
     End Enum
 
     Public Enum VerticalAnchorStyles
@@ -34,6 +43,7 @@ Namespace DevExpress.XtraReports.UI
 
     Public Enum XRColumnSortOrder
         [Ascending]
+        [Descending]
     End Enum
 
 End Namespace

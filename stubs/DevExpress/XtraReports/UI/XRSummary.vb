@@ -15,6 +15,7 @@ Namespace DevExpress.XtraReports.UI
         End Sub
 
         Public Property FormatString As String = ""
+        Public Property Func As Global.DevExpress.XtraReports.UI.SummaryFunc
         Public Property Running As Global.DevExpress.XtraReports.UI.SummaryRunning
     End Class
 

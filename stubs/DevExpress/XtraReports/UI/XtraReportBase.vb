@@ -15,8 +15,9 @@ Namespace DevExpress.XtraReports.UI
 
     Public Class XtraReportBaseBandsCollection
         Inherits Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraReports.UI.Band)
-        Public Function GetBandByType(ParamArray args As Object()) As Object
-            Return Nothing
+        ' The first band of the given type or of a type derived from it.
+        Public Function GetBandByType(ByVal bandType As Global.System.Type) As Global.DevExpress.XtraReports.UI.Band
+            Return Me.FirstOrDefault(Function(b) b IsNot Nothing AndAlso bandType.IsInstanceOfType(b))
         End Function
     End Class
 

@@ -1,5 +1,6 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraGrid.Views.BandedGrid), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A grid view whose columns sit in bands: it shows as a GridView with the band captions above the columns,
+' the columns ordered band by band.
 
 Namespace DevExpress.XtraGrid.Views.BandedGrid
 

@@ -84,7 +84,16 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public ReadOnly Property FormatConditions As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraGrid.StyleFormatCondition)
         Public ReadOnly Property GroupSummary As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraGrid.GridSummaryItem)
         Public Property GroupFormat As String = ""
-        Public Property ViewCaption As String = ""
+        Private _viewCaption As String = ""
+        Public Property ViewCaption As String
+            Get
+                Return _viewCaption
+            End Get
+            Set(ByVal value As String)
+                _viewCaption = value
+                OnColumnChanged(Nothing, False)
+            End Set
+        End Property
 
         Public Event BeforeLoadLayout As Global.DevExpress.Utils.LayoutAllowEventHandler
         Public Event CellValueChanged As Global.DevExpress.XtraGrid.Views.Base.CellValueChangedEventHandler
@@ -180,12 +189,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
         End Sub
 
-        Friend ReadOnly Property IsUpdating As Boolean
-            Get
-                Return _initCount > 0 OrElse _updateCount > 0
-            End Get
-        End Property
-
         Friend ReadOnly Property IsBound As Boolean
             Get
                 Return _gridControl IsNot Nothing AndAlso _gridControl.MainView Is Me
@@ -253,6 +256,15 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
         End Sub
 
+        ' Stops listening to the source (the grid showing this view is being disposed).
+        Friend Sub ReleaseSource()
+            If _boundList IsNot Nothing Then RemoveHandler _boundList.ListChanged, AddressOf OnListChanged
+            If _cm IsNot Nothing Then RemoveHandler _cm.PositionChanged, AddressOf OnPositionChanged
+            _boundList = Nothing
+            _cm = Nothing
+            _dirty = True
+        End Sub
+
         Private Sub OnListChanged(ByVal sender As Object, ByVal e As Global.System.ComponentModel.ListChangedEventArgs)
             If e.ListChangedType = Global.System.ComponentModel.ListChangedType.ItemChanged Then
                 If _gridControl IsNot Nothing Then _gridControl.RepaintView(Me)
@@ -305,7 +317,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 If _list IsNot Nothing AndAlso Columns.Count = 0 AndAlso _props IsNot Nothing AndAlso _props.Count > 0 Then PopulateColumns()
                 _dirty = False
                 Dim n = If(_list Is Nothing, 0, _list.Count)
-                ' While filtering and sorting, rowHandles stand for list indexes (as in
+                ' While filtering and sorting, row handles stand for list indexes (as in
                 ' CustomUnboundColumnData handlers that read GetRowCellValue(e.ListSourceRowIndex, ...)).
                 _rows = Enumerable.Range(0, n).ToList()
                 _handleOfList = New Dictionary(Of Integer, Integer)
@@ -353,6 +365,8 @@ Namespace DevExpress.XtraGrid.Views.Base
                     _building = False
                     FollowPosition()
                     If _focused <> NewItemRowHandle AndAlso Not IsValidRowHandle(_focused) Then SetFocus(If(_rows.Count > 0, 0, InvalidRowHandle), False)
+                    ' The current row of the source is filtered out here: the first row shown becomes current.
+                    If _rows.Count > 0 AndAlso _cm.Position >= 0 AndAlso _cm.Position <> _newItemIndex AndAlso Not _handleOfList.ContainsKey(_cm.Position) Then SetFocus(0, True)
                 ElseIf _focused <> NewItemRowHandle Then
                     Dim f = _focused
                     If _rows.Count = 0 Then
@@ -437,8 +451,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                     g.LastHandle = h
                 Next
             Next
-            ' Group rowHandles count down from -1 in display order.
-            Dim stack As New List(Of GroupRow)
+            ' Group row handles count down from -1 in display order.
             Dim add As Action(Of GroupRow) = Nothing
             add = Sub(g)
                       _groups.Add(g)
@@ -519,12 +532,17 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
-        ' Columns in the order they show.
+        ' Columns in the order they show (grouped columns only when ShowGroupedColumns is set).
         Friend Overridable Function VisibleColumnsInOrder() As List(Of Global.DevExpress.XtraGrid.Columns.GridColumn)
-            Dim groupCols = SortInfo.Take(_groupCount).Where(Function(s) s IsNot Nothing).Select(Function(s) s.Column).ToList()
+            Dim groupCols = GroupColumns()
             Dim hideGrouped = Not OptionsView.ShowGroupedColumns
+            Return OrderedVisibleColumns().Where(Function(c) Not (hideGrouped AndAlso groupCols.Contains(c))).ToList()
+        End Function
+
+        ' Every visible column by VisibleIndex (the last one placed first among equals), then collection order.
+        Friend Function OrderedVisibleColumns() As List(Of Global.DevExpress.XtraGrid.Columns.GridColumn)
             Return Columns.Select(Function(c, i) New With {.Col = c, .Pos = i}).
-                Where(Function(x) x.Col IsNot Nothing AndAlso x.Col.Visible AndAlso Not (hideGrouped AndAlso groupCols.Contains(x.Col))).
+                Where(Function(x) x.Col IsNot Nothing AndAlso x.Col.Visible).
                 OrderBy(Function(x) x.Col.VisibleIndex).ThenByDescending(Function(x) x.Col.VisibleStamp).ThenBy(Function(x) x.Pos).
                 Select(Function(x) x.Col).ToList()
         End Function
@@ -729,8 +747,9 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return Convert.ToString(v, Global.System.Globalization.CultureInfo.CurrentCulture)
         End Function
 
+        ' Errors shown on the focused row: per column, or for the whole row (column Nothing).
         Public Sub SetColumnError(ByVal column As Global.DevExpress.XtraGrid.Columns.GridColumn, ByVal errorText As String)
-            ColumnErrors(If(column, New Global.DevExpress.XtraGrid.Columns.GridColumn())) = errorText
+            ColumnErrors(If(column, RowErrorKey)) = errorText
             If _gridControl IsNot Nothing Then _gridControl.RepaintView(Me)
         End Sub
 
@@ -740,10 +759,11 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
 
         Friend ReadOnly ColumnErrors As New Dictionary(Of Global.DevExpress.XtraGrid.Columns.GridColumn, String)
+        Friend ReadOnly RowErrorKey As New Global.DevExpress.XtraGrid.Columns.GridColumn()
 
 #End Region
 
-#Region "Row rowHandles, focus and selection"
+#Region "Row handles, focus and selection"
 
         Public ReadOnly Property RowCount As Integer
             Get
@@ -783,7 +803,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Property
 
         ' Moves the focus; pushes it to the CurrencyManager unless the move came from there.
-        Friend Sub SetFocus(ByVal rowHandle As Integer, ByVal push As Boolean)
+        Friend Sub SetFocus(ByVal rowHandle As Integer, ByVal push As Boolean, Optional ByVal fromGrid As Boolean = False)
             ' Leaving an edited row validates it first; an invalid row keeps the focus.
             If _editedRow <> InvalidRowHandle AndAlso rowHandle <> _editedRow AndAlso Not _validatingRow Then
                 _validatingRow = True
@@ -817,15 +837,17 @@ Namespace DevExpress.XtraGrid.Views.Base
                 If _gridControl IsNot Nothing Then _gridControl.SyncFocus(Me)
                 Return
             End If
-            Dim g = GetGroup(rowHandle)
             If rowHandle >= 0 Then ExpandParents(rowHandle)
-            Dim prev = _focused
             _focused = rowHandle
-            If Not OptionsSelection.MultiSelect Then
+            ' The focused row is the selection, except where the user extends it on the grid.
+            If Not OptionsSelection.MultiSelect OrElse Not fromGrid Then
                 _selected.Clear()
                 If rowHandle <> InvalidRowHandle Then _selected.Add(rowHandle)
             End If
-            If _gridControl IsNot Nothing Then _gridControl.SyncFocus(Me)
+            If _gridControl IsNot Nothing Then
+                _gridControl.SyncFocus(Me)
+                If Not fromGrid Then _gridControl.SyncSelection(Me)
+            End If
             RaiseEvent FocusedRowChanged(Me, New Global.DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs())
         End Sub
 
@@ -895,7 +917,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             OnSelectionChangedInternal(True)
         End Sub
 
-        ' Called by the grid when the user changes the selection; rowHandles = the selected rows.
+        ' Called by the grid when the user changes the selection (the handles of the selected rows).
         Friend Sub SetSelectionFromGrid(ByVal rowHandles As IEnumerable(Of Integer))
             Dim current As New HashSet(Of Integer)(rowHandles)
             If current.SetEquals(_selected) Then Return
@@ -921,14 +943,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             EnsureData()
             For Each g In _groups
                 g.Expanded = True
-            Next
-            RefreshGroups()
-        End Sub
-
-        Public Sub CollapseAllGroups()
-            EnsureData()
-            For Each g In _groups
-                g.Expanded = False
             Next
             RefreshGroups()
         End Sub
@@ -968,7 +982,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             If _gridControl IsNot Nothing Then _gridControl.ScheduleRefresh(Me)
         End Sub
 
-        ' "Column: value" plus the group summaries not shown in a group footer.
+        ' The group row text: GroupFormat ({0} caption, {1} value, {2} summaries), by default
+        ' "Caption: value (summaries)"; summaries shown in a group footer are left out.
         Friend Function GroupRowText(ByVal g As GroupRow) As String
             Dim valueText = FormatValue(g.Column, g.Value)
             If TypeOf g.Value Is Date Then
@@ -977,24 +992,26 @@ Namespace DevExpress.XtraGrid.Views.Base
                     Case Global.DevExpress.XtraGrid.ColumnGroupInterval.DateMonth : valueText = CDate(g.Value).ToString("MMMM yyyy")
                 End Select
             End If
-            Dim caption = If(String.IsNullOrEmpty(g.Column.Caption), g.Column.FieldName, g.Column.Caption)
-            Dim text As String
-            If Not String.IsNullOrEmpty(GroupFormat) Then
+            If Not String.IsNullOrEmpty(g.Column.GroupFormat.FormatString) AndAlso TypeOf g.Value Is IFormattable Then
                 Try
-                    text = String.Format(GroupFormat, caption, valueText, "")
+                    valueText = DirectCast(g.Value, IFormattable).ToString(g.Column.GroupFormat.FormatString, Global.System.Globalization.CultureInfo.CurrentCulture)
                 Catch ex As FormatException
-                    text = caption & ": " & valueText
                 End Try
-            Else
-                text = caption & ": " & valueText
             End If
+            Dim caption = If(String.IsNullOrEmpty(g.Column.Caption), g.Column.FieldName, g.Column.Caption)
             Dim parts As New List(Of String)
             For Each s In GroupSummary.OfType(Of Global.DevExpress.XtraGrid.GridGroupSummaryItem)()
                 If s.ShowInGroupColumnFooter IsNot Nothing AndAlso ShowGroupFooter(g) Then Continue For
                 parts.Add(SummaryText(s.SummaryType, s.FieldName, s.DisplayFormat, g.FirstHandle, g.LastHandle))
             Next
-            If parts.Count > 0 Then text &= " (" & String.Join(", ", parts) & ")"
-            Return text.Trim()
+            Dim summaries = If(parts.Count > 0, "(" & String.Join(", ", parts) & ")", "")
+            If Not String.IsNullOrEmpty(GroupFormat) Then
+                Try
+                    Return String.Format(GroupFormat.Replace("[#image]", ""), caption, valueText, summaries).Trim()
+                Catch ex As FormatException
+                End Try
+            End If
+            Return (caption & ": " & valueText & " " & summaries).Trim()
         End Function
 
 #End Region

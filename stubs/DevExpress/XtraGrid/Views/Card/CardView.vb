@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraGrid.Views.Card), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' A card view, shown and worked as a GridView (one row per card).
 
 Namespace DevExpress.XtraGrid.Views.Card
 

@@ -1,5 +1,6 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraGrid.Views.Grid), built on System.Windows.Forms.
-' Declares only the types and members that 001_PelveNex and 002_DalraRex use.
+' The grid view: rows, focus, editing, filter, groups and summaries come from ColumnView; here the hit test,
+' print/export and layout XML, and the grid-only options.
 
 Namespace DevExpress.XtraGrid.Views.Grid
 

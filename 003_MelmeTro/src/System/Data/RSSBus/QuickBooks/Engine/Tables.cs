@@ -17,6 +17,8 @@ namespace QbXml.Transactions
 		public bool IsKey;
 		public bool IsReadOnly;
 		public bool IsList;
+		/// <summary>A line table's column holding the id of the line's parent.</summary>
+		public bool IsParentId;
 		public string Description;
 
 		public Type ClrType
@@ -128,6 +130,7 @@ namespace QbXml.Transactions
 					column.IsKey = c.GetAttribute("key") == "true";
 					column.IsReadOnly = c.GetAttribute("readonly") == "true";
 					column.IsList = c.GetAttribute("list") == "true";
+					column.IsParentId = c.GetAttribute("parent") == "true";
 					column.Description = c.HasAttribute("description") ? c.GetAttribute("description") : column.Name;
 					table.Columns.Add(column);
 				}
@@ -342,11 +345,21 @@ namespace QbXml.Transactions
 					string parentId = values.TryGetValue("id", out parent) ? parent[0] : null;
 					string lineId = table.LineKey != null && values.TryGetValue(table.LineKey, out lineIds) && line < lineIds.Length ? lineIds[line] : null;
 					if (parentId != null && parentId.IndexOf('|') >= 0) parentId = parentId.Substring(0, parentId.IndexOf('|'));
-					row["ID"] = parentId + (lineId == null ? "" : "|" + lineId);
+					row["ID"] = parentId + (string.IsNullOrEmpty(lineId) ? "" : "|" + lineId);
+					foreach (ColumnDef c in table.Columns)
+					{
+						if (c.IsParentId && string.IsNullOrEmpty(Value(row, c.Name))) row[c.Name] = parentId;
+					}
 				}
 				rows.Add(row);
 			}
 			return rows;
+		}
+
+		private static string Value(Dictionary<string, string> row, string column)
+		{
+			string value;
+			return row.TryGetValue(column, out value) ? value : null;
 		}
 
 		private static int NonEmptyCount(string[] values)
@@ -444,12 +457,13 @@ namespace QbXml.Transactions
 			if (aggregate) SetAggregateInputs(table, input);
 		}
 
-		/// <summary>Names a header's aggregate columns and the line tables and line keys they stand for.</summary>
+		/// <summary>Names a header's aggregate columns and the line tables and line keys they stand for; the lines are read too.</summary>
 		private static void SetAggregateInputs(TableDef table, RSBItem input)
 		{
 			input.SetAttr("aggregatecolumns", table.AggregateColumns);
 			input.SetAttr("childtables", table.ChildTables);
 			input.SetAttr("childlinekeys", table.ChildLineKeys);
+			input.SetAttr("includelineitems", "true");
 		}
 
 		private static bool IsAggregate(TableDef table, string column)
