@@ -183,9 +183,11 @@ Public Class CylavioSService
                         End If
                     Next
                 Case BackupProcess.Properties
+                    ' The viewer's schedule finds each property by PropertyID.
                     Result = Store.Table("Properties").Clone
+                    Result.Columns.Add("PropertyID", GetType(Integer))
                     For Each R As DataRow In Properties
-                        Result.Rows.Add(R.ItemArray)
+                        Result.Rows.Add(R.ItemArray)("PropertyID") = R("ID")
                     Next
                 Case BackupProcess.Bookings, BackupProcess.WorksOrders
                     Result = OfProperties(Properties, If(BUProcess = BackupProcess.Bookings, "Bookings", "WorksOrders"), "MCPropertyName")
