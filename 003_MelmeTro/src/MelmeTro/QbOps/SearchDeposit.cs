@@ -70,7 +70,7 @@ namespace MelmeTro.QbOps
                     if(!(StringHelper.IsEmptyString(SNextLoc)))
                         throw new RSBException("500", "Unable to retrieve next page of results from a closed connection.");
                     if(!(StringHelper.IsEmptyString(SConnectionGuid)) &&
-                       !QBBase.connectionTable.ContainsKey(SConnectionGuid))
+                       QBBase.connectionTable.ContainsKey(SConnectionGuid))
                         throw new RSBException("500", "Attempted to retrieve next page of results without a starting point.");
                 }
 
