@@ -120,7 +120,7 @@ Namespace DevExpress.XtraPrinting
                                 sb.AppendLine("<div style=""" & style & "border:1px solid #ddd""></div>")
                             End If
                         Case Else
-                            If i.Font IsNot Nothing Then style &= String.Format(inv, "font-family:'{0}';font-size:{1:0.#}pt;{2}", i.Font.FontFamily.Name, i.Font.SizeInPoints, If(i.Font.Bold, "font-weight:bold;", ""))
+                            If i.Font IsNot Nothing Then style &= String.Format(inv, "font-family:'{0}';font-size:{1:0.#}pt;{2}", If(String.IsNullOrEmpty(i.Font.OriginalFontName), i.Font.Name, i.Font.OriginalFontName), i.Font.SizeInPoints, If(i.Font.Bold, "font-weight:bold;", ""))
                             If i.ForeColor <> Color.Black Then style &= "color:" & ColorTranslator.ToHtml(i.ForeColor) & ";"
                             If i.BackColor.A > 0 Then style &= "background:" & ColorTranslator.ToHtml(i.BackColor) & ";"
                             If i.Kind = PageItemKind.Box Then style &= "border:1px solid #000;"

@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraRichEdit), built on System.Windows.Forms.
-' A rich text editor on a RichTextBox: HtmlText shows HTML as formatted text (paragraphs, line breaks,
+' A rich text editor on a RichTextBox: HtmlText shows HTML as formatted text (through RTF) (paragraphs, line breaks,
 ' bold, italic, underline) and gives the edited text back as HTML; Modified tells of unsaved edits; pasting
 ' can be switched off through Options.Behavior.Paste.
 
@@ -56,22 +56,28 @@ Namespace DevExpress.XtraRichEdit
         ' Reads the HTML's text and simple formatting; block tags start new lines, head, style and
         ' script content is skipped.
         Private Sub LoadHtml(ByVal html As String)
-            Clear()
-            Dim baseFont = Me.Font
+            Dim doc As New Global.System.Text.StringBuilder()
+            doc.Append("{\rtf1\ansi\deff0{\fonttbl{\f0 ").Append(Font.FontFamily.Name).Append(";}}\f0\fs").Append(CInt(Font.SizeInPoints * 2)).Append(" ")
             Dim bold = 0, italic = 0, underline = 0, skip = 0
             Dim pos = 0
+            Dim atLineStart = True
             Dim tagPattern As New Global.System.Text.RegularExpressions.Regex("<(/?)([a-zA-Z0-9]+)[^>]*?(/?)>|<!--.*?-->", Global.System.Text.RegularExpressions.RegexOptions.Singleline)
             Dim append = Sub(text As String)
                              If text.Length = 0 OrElse skip > 0 Then Return
-                             SelectionStart = TextLength
-                             SelectionLength = 0
-                             Dim style = FontStyle.Regular
-                             If bold > 0 Then style = style Or FontStyle.Bold
-                             If italic > 0 Then style = style Or FontStyle.Italic
-                             If underline > 0 Then style = style Or FontStyle.Underline
-                             SelectionFont = New Font(baseFont, style)
-                             SelectedText = text
+                             doc.Append(If(bold > 0, "\b ", "\b0 ")).Append(If(italic > 0, "\i ", "\i0 ")).Append(If(underline > 0, "\ul ", "\ulnone "))
+                             For Each ch In text
+                                 Select Case ch
+                                     Case "\"c, "{"c, "}"c : doc.Append("\"c).Append(ch)
+                                     Case ControlChars.Lf : doc.Append("\par ")
+                                     Case Else
+                                         If AscW(ch) > 127 Then doc.Append("\u").Append(AscW(ch)).Append("?") Else doc.Append(ch)
+                                 End Select
+                             Next
+                             atLineStart = text.EndsWith(vbLf)
                          End Sub
+            Dim paragraphEnd = Sub()
+                                   If Not atLineStart Then append(vbLf)
+                               End Sub
             For Each m As Global.System.Text.RegularExpressions.Match In tagPattern.Matches(html)
                 Dim between = html.Substring(pos, m.Index - pos)
                 append(Net.WebUtility.HtmlDecode(Global.System.Text.RegularExpressions.Regex.Replace(between, "\s+", " ")))
@@ -86,11 +92,13 @@ Namespace DevExpress.XtraRichEdit
                     Case "head", "style", "script", "title" : skip = Math.Max(0, skip + delta)
                     Case "br" : append(vbLf)
                     Case "p", "div", "li", "tr", "h1", "h2", "h3", "h4", "h5", "h6"
-                        If closing AndAlso TextLength > 0 AndAlso Not Text.EndsWith(vbLf) Then append(vbLf)
+                        If closing Then paragraphEnd()
                 End Select
             Next
             append(Net.WebUtility.HtmlDecode(Global.System.Text.RegularExpressions.Regex.Replace(html.Substring(pos), "\s+", " ")))
-            SelectionStart = 0
+            Dim body = doc.ToString()
+            If body.EndsWith("\par ") Then body = body.Substring(0, body.Length - 5)
+            Me.Rtf = body & "}"
         End Sub
 
         ' The text as HTML: a paragraph per line, runs in bold, italic or underline tagged.

@@ -30,15 +30,20 @@ Namespace DevExpress.XtraReports.UI
         Private ReadOnly _report As XtraReport
         Private ReadOnly _scale As Single
         Private ReadOnly _flow As New List(Of BandInstance)
+        Private ReadOnly _measureBitmap As New Bitmap(1, 1)
         Private ReadOnly _measure As Graphics
         Private _calcDepth As Integer
 
         Private Sub New(ByVal report As XtraReport)
             _report = report
             _scale = If(report.ReportUnit = ReportUnit.TenthsOfAMillimeter, 100.0! / 254.0!, 1.0!)
-            Dim bmp As New Bitmap(1, 1)
-            _measure = Graphics.FromImage(bmp)
+            _measure = Graphics.FromImage(_measureBitmap)
             _measure.PageUnit = GraphicsUnit.Pixel
+        End Sub
+
+        Private Sub Release()
+            _measure.Dispose()
+            _measureBitmap.Dispose()
         End Sub
 
         Public Shared Function CreatePages(ByVal report As XtraReport) As List(Of Global.DevExpress.XtraPrinting.Page)
@@ -51,7 +56,7 @@ Namespace DevExpress.XtraReports.UI
                 engine.RenderSection(report, rows, True)
                 Return engine.Paginate()
             Finally
-                engine._measure.Dispose()
+                engine.Release()
             End Try
         End Function
 
@@ -285,7 +290,7 @@ Namespace DevExpress.XtraReports.UI
                 Dim engine As New ReportEngine(source)
                 Dim rows = engine.ReadRows(If(source.DataSource, _report.DataSource), source.DataMember)
                 engine.RenderSection(source, rows, False)
-                engine._measure.Dispose()
+                engine.Release()
                 For Each bi In engine._flow
                     Dim moved As New BandInstance With {.Band = bi.Band, .Height = bi.Height, .Context = bi.Context}
                     For Each item In bi.Items
@@ -379,7 +384,7 @@ Namespace DevExpress.XtraReports.UI
                     End If
                 ElseIf TypeOf c Is XRPageInfo Then
                     Dim info = DirectCast(c, XRPageInfo)
-                    items.Add(New Global.DevExpress.XtraPrinting.PageItem With {.Kind = Global.DevExpress.XtraPrinting.PageItemKind.Text, .Bounds = bounds, .Font = font, .Alignment = info.TextAlignment, .PageInfoKind = info.PageInfo, .PageInfoFormat = If(String.IsNullOrEmpty(info.Format), If(info.PageInfo = Global.DevExpress.XtraPrinting.PageInfo.DateTime, "{0}", "{0} / {1}"), info.Format), .Text = "", .WordWrap = info.WordWrap OrElse info.Multiline})
+                    items.Add(New Global.DevExpress.XtraPrinting.PageItem With {.Kind = Global.DevExpress.XtraPrinting.PageItemKind.Text, .Bounds = bounds, .Font = font, .Alignment = info.TextAlignment, .PageInfoKind = info.PageInfo, .PageInfoFormat = If(String.IsNullOrEmpty(info.Format), If(info.PageInfo = Global.DevExpress.XtraPrinting.PageInfo.NumberOfTotal, "{0} / {1}", "{0}"), info.Format), .Text = "", .WordWrap = info.WordWrap OrElse info.Multiline})
                 ElseIf label IsNot Nothing Then
                     Dim text = LabelText(label, ctx)
                     Dim wrap = label.WordWrap OrElse label.Multiline
@@ -560,10 +565,11 @@ Namespace DevExpress.XtraReports.UI
                 For Each item In pages(n).Items
                     If item.PageInfoFormat Is Nothing Then Continue For
                     Try
-                        If item.PageInfoKind = Global.DevExpress.XtraPrinting.PageInfo.DateTime Then
-                            item.Text = String.Format(item.PageInfoFormat, Date.Now)
-                        Else
+                        ' Page numbers for NumberOfTotal; every other kind shows the date and time.
+                        If item.PageInfoKind = Global.DevExpress.XtraPrinting.PageInfo.NumberOfTotal Then
                             item.Text = String.Format(item.PageInfoFormat, n + 1, pages.Count)
+                        Else
+                            item.Text = String.Format(item.PageInfoFormat, Date.Now)
                         End If
                     Catch ex As FormatException
                         item.Text = item.PageInfoFormat

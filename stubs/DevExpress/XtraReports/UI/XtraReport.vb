@@ -57,11 +57,6 @@ Namespace DevExpress.XtraReports.UI
             If Not _documentCreated Then CreateDocument()
         End Sub
 
-        Public Sub ShowPreview()
-            EnsureDocument()
-            Global.DevExpress.XtraPrinting.DocumentOutput.ShowPreview(Pages, Title(), False)
-        End Sub
-
         Public Sub ShowPreviewDialog()
             EnsureDocument()
             Global.DevExpress.XtraPrinting.DocumentOutput.ShowPreview(Pages, Title(), True)
