@@ -474,10 +474,10 @@ Public Class CylavioService
             Dim Others As List(Of DataRow) = Store.Table("Users").Rows.Cast(Of DataRow).Where(Function(R) R IsNot User).ToList
             For Each R As DataRow In dsUser.Tables("users").Rows
                 If R.RowState = DataRowState.Deleted OrElse CInt(R("ID")) <> CInt(User("ID")) Then Continue For
-                If Others.Any(Function(O) String.Equals(CStr(O("Email")), Trim(CStr(R("Email"))), StringComparison.OrdinalIgnoreCase)) Then Return 1
-                If Others.Any(Function(O) String.Equals(CStr(O("UserName")), Trim(CStr(R("UserName"))), StringComparison.OrdinalIgnoreCase)) Then Return 2
+                If Others.Any(Function(O) String.Equals(CStr(O("Email")), Trim(R("Email").ToString), StringComparison.OrdinalIgnoreCase)) Then Return 1
+                If Others.Any(Function(O) String.Equals(CStr(O("UserName")), Trim(R("UserName").ToString), StringComparison.OrdinalIgnoreCase)) Then Return 2
                 For Each Field As String In Fields
-                    If R.Table.Columns.Contains(Field) Then User(Field) = If(IsDBNull(R(Field)), "", Trim(CStr(R(Field))))
+                    If R.Table.Columns.Contains(Field) Then User(Field) = Trim(R(Field).ToString)
                 Next
             Next
             Store.Save()
@@ -506,6 +506,756 @@ Public Class CylavioService
             Next
             Store.Save()
             Return True
+        End SyncLock
+    End Function
+
+#End Region
+
+#Region "Reports"
+
+    ''' <summary>
+    ''' The date a commissions report picks its bookings by (the proxy's eCommissionsReport_DateRule).
+    ''' </summary>
+    Public Enum eCommissionsReport_DateRule
+        DateBooked
+        ArrivalDate
+        DepartureDate
+    End Enum
+
+    ''' <summary>
+    ''' Report columns that no stored column holds, with their types.
+    ''' </summary>
+    Private Shared ReadOnly ComputedColumns As New Dictionary(Of String, Type) From {
+        {"BookingID", GetType(Integer)}, {"MCPropertyName", GetType(String)}, {"OwnerName", GetType(String)},
+        {"AmountPaid", GetType(Decimal)}, {"AmountDue", GetType(Decimal)}, {"MCCommission", GetType(Decimal)}}
+
+    ''' <summary>
+    ''' An empty report table of the columns named in Spec (separated by spaces). "Name:Type" gives a
+    ''' column's type; otherwise it is the type of the computed, booking or property column of that
+    ''' name.
+    ''' </summary>
+    Private Function NewTable(ByVal TableName As String, ByVal Spec As String) As DataTable
+        Dim T As New DataTable(TableName)
+        For Each Item As String In Spec.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+            Dim Parts() As String = Item.Split(":"c)
+            Dim ColumnType As Type = Nothing
+            If Parts.Length > 1 Then
+                ColumnType = Type.GetType("System." & Parts(1))
+            ElseIf Not ComputedColumns.TryGetValue(Parts(0), ColumnType) Then
+                If Store.Table("Bookings").Columns.Contains(Parts(0)) Then
+                    ColumnType = Store.Table("Bookings").Columns(Parts(0)).DataType
+                ElseIf Store.Table("Properties").Columns.Contains(Parts(0)) Then
+                    ColumnType = Store.Table("Properties").Columns(Parts(0)).DataType
+                Else
+                    ColumnType = GetType(String)
+                End If
+            End If
+            T.Columns.Add(Parts(0), ColumnType)
+        Next
+        Return T
+    End Function
+
+    Private Shared Function Pack(ByVal ParamArray Tables() As DataTable) As DataSet
+        Dim Ds As New DataSet
+        Ds.Tables.AddRange(Tables)
+        Ds.AcceptChanges()
+        Return Ds
+    End Function
+
+    ''' <summary>
+    ''' Whether a date value lies from StartDate to EndDate, both days included.
+    ''' </summary>
+    Private Shared Function InRange(ByVal Value As Object, ByVal StartDate As Date, ByVal EndDate As Date) As Boolean
+        If IsDBNull(Value) OrElse Value Is Nothing Then Return False
+        Return CDate(Value).Date >= StartDate.Date AndAlso CDate(Value).Date <= EndDate.Date
+    End Function
+
+    Private Shared Function DateOf(ByVal Value As Object) As Date
+        Return If(IsDBNull(Value), Date.MinValue, CDate(Value))
+    End Function
+
+    ''' <summary>
+    ''' A report column's value for a booking (B) of a property (P): the computed ones, else the
+    ''' booking's column of that name, else the property's.
+    ''' </summary>
+    Private Function BookingValue(ByVal B As DataRow, ByVal P As DataRow, ByVal Name As String) As Object
+        Select Case Name
+            Case "BookingID"
+                Return B("ID")
+            Case "MCPropertyName"
+                Return Store.NameOfProperty(P)
+            Case "OwnerName"
+                Return Store.OwnerNameOf(P)
+            Case "AmountPaid"
+                Return Store.AmountPaid(CInt(B("ID")))
+            Case "AmountDue"
+                Return CDec(B("TotalCharge")) - Store.AmountPaid(CInt(B("ID")))
+            Case "MCCommission"
+                Return Math.Round(CDec(B("BaseRentalAmount")) * CDec(P("CommissionPercent")) / 100D, 2)
+        End Select
+        If B.Table.Columns.Contains(Name) Then Return B(Name)
+        Return P(Name)
+    End Function
+
+    Private Sub AddBookingRow(ByVal T As DataTable, ByVal B As DataRow, ByVal P As DataRow)
+        Dim Row As DataRow = T.NewRow
+        For Each C As DataColumn In T.Columns
+            Row(C) = BookingValue(B, P, C.ColumnName)
+        Next
+        T.Rows.Add(Row)
+    End Sub
+
+    ''' <summary>
+    ''' The signed-in company's bookings that Include accepts, in arrival date and property order.
+    ''' </summary>
+    Private Function SelectBookings(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal Include As Func(Of DataRow, DataRow, Boolean)) As List(Of KeyValuePair(Of DataRow, DataRow))
+        Store.SignedIn(Username, Password, MCUserID)
+        Return Store.BookingsOf(MCUserID).Where(Function(X) Include(X.Key, X.Value)).OrderBy(Function(X) DateOf(X.Key("DateFrom"))).ThenBy(Function(X) Store.NameOfProperty(X.Value)).ToList
+    End Function
+
+    ''' <summary>
+    ''' One table (Spec as NewTable) of the bookings Include accepts, ordered by Order when given.
+    ''' </summary>
+    Private Function BookingReport(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal Spec As String, ByVal Include As Func(Of DataRow, DataRow, Boolean), Optional ByVal Order As Func(Of DataRow, String) = Nothing) As DataSet
+        SyncLock Store.Lock
+            Dim Bookings As List(Of KeyValuePair(Of DataRow, DataRow)) = SelectBookings(Username, Password, MCUserID, Include)
+            Dim Result As DataTable = NewTable("Report", Spec)
+            For Each X As KeyValuePair(Of DataRow, DataRow) In Bookings
+                AddBookingRow(Result, X.Key, X.Value)
+            Next
+            If Order IsNot Nothing Then
+                Dim Sorted As DataTable = Result.Clone
+                For Each R As DataRow In Result.Rows.Cast(Of DataRow).OrderBy(Order)
+                    Sorted.ImportRow(R)
+                Next
+                Result = Sorted
+            End If
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' The booked extras (BookingID, ItemDescription, Qty) of the given bookings, as table Extras.
+    ''' </summary>
+    Private Function ExtrasOf(ByVal Bookings As List(Of KeyValuePair(Of DataRow, DataRow))) As DataTable
+        Dim Extras As DataTable = NewTable("Extras", "BookingID ItemDescription:String Qty:Int32")
+        Dim IDs As New HashSet(Of Integer)(Bookings.Select(Function(X) CInt(X.Key("ID"))))
+        For Each E As DataRow In Store.Table("BookingExtras").Rows
+            If IDs.Contains(CInt(E("BookingID"))) Then Extras.Rows.Add(E("BookingID"), E("ItemDescription"), E("Qty"))
+        Next
+        Return Extras
+    End Function
+
+    Public Function Report_OccupiedProperties(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date) As DataSet
+        Return BookingReport(Username, Password, MCUserID, "MCPropertyName Name DateFrom DateTo NumAdults NumChildren",
+                             Function(B, P) InRange(StartDate, DateOf(B("DateFrom")), DateOf(B("DateTo"))),
+                             Function(R) CStr(R("MCPropertyName")))
+    End Function
+
+    ''' <summary>
+    ''' Bookings departing in the period whose security deposit is held and not yet refunded.
+    ''' </summary>
+    Public Function Report_RefundsDue(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
+        Return BookingReport(Username, Password, MCUserID, "MCPropertyName Name DateFrom DateTo SecurityDeposit Telephone",
+                             Function(B, P) InRange(B("DateTo"), StartDate, EndDate) AndAlso CDec(B("SecurityDeposit")) > 0 AndAlso Not CBool(B("DepositRefunded")))
+    End Function
+
+    Public Function Report_Departures(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
+        Return BookingReport(Username, Password, MCUserID, "MCPropertyName Name DateFrom DateTo DepartureTime Telephone",
+                             Function(B, P) InRange(B("DateTo"), StartDate, EndDate),
+                             Function(R) Format(R("DateTo"), "yyyyMMdd") & CStr(R("MCPropertyName")))
+    End Function
+
+    Public Function Report_ArrivalsProperty(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
+        Return BookingReport(Username, Password, MCUserID, "MCPropertyName DateFrom DateTo Name NumAdults NumChildren ArrivalTime",
+                             Function(B, P) InRange(B("DateFrom"), StartDate, EndDate),
+                             Function(R) CStr(R("MCPropertyName")) & Format(R("DateFrom"), "yyyyMMdd"))
+    End Function
+
+    Public Function Report_BookingReport1(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
+        Return BookingReport(Username, Password, MCUserID, "MCPropertyName Name DateFrom DateTo NumAdults NumChildren Telephone",
+                             Function(B, P) InRange(B("DateFrom"), StartDate, EndDate))
+    End Function
+
+    Public Function Report_ArrivalReport2(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
+        Return BookingReport(Username, Password, MCUserID, "MCPropertyName Name DateFrom DateTo NumAdults NumChildren ArrivalTime Comments",
+                             Function(B, P) InRange(B("DateFrom"), StartDate, EndDate))
+    End Function
+
+    ''' <summary>
+    ''' Bookings with pool heat that overlap the period.
+    ''' </summary>
+    Public Function Report_PoolHeatOnOff(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
+        Return BookingReport(Username, Password, MCUserID, "MCPropertyName Name DateFrom DateTo",
+                             Function(B, P) CBool(B("PoolHeat")) AndAlso DateOf(B("DateFrom")).Date <= EndDate.Date AndAlso DateOf(B("DateTo")).Date >= StartDate.Date)
+    End Function
+
+    ''' <summary>
+    ''' Charge, paid and due of the bookings arriving (FilterOnBookedDates: booked) in the period.
+    ''' </summary>
+    Public Function Report_BookingsPaymentsSummary(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date, ByVal FilterOnBookedDates As Boolean) As DataSet
+        Return BookingReport(Username, Password, MCUserID, "MCPropertyName Name DateAdded DateFrom DateTo TotalCharge AmountPaid AmountDue",
+                             Function(B, P) InRange(If(FilterOnBookedDates, B("DateAdded"), B("DateFrom")), StartDate, EndDate),
+                             Function(R) CStr(R("MCPropertyName")) & Format(R("DateFrom"), "yyyyMMdd"))
+    End Function
+
+    ''' <summary>
+    ''' Bookings whose balance falls due in the period and is not paid in full; without
+    ''' IncludeBookingsWithNoPayment only those with some payment made.
+    ''' </summary>
+    Public Function Report_PaymentsDue(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date, ByVal IncludeBookingsWithNoPayment As Boolean) As DataSet
+        Return BookingReport(Username, Password, MCUserID, "MCPropertyName Name DateFrom BalanceDueDate TotalCharge AmountPaid AmountDue",
+                             Function(B, P)
+                                 Dim Paid As Decimal = Store.AmountPaid(CInt(B("ID")))
+                                 Return InRange(B("BalanceDueDate"), StartDate, EndDate) AndAlso Paid < CDec(B("TotalCharge")) AndAlso (IncludeBookingsWithNoPayment OrElse Paid > 0)
+                             End Function,
+                             Function(R) Format(R("BalanceDueDate"), "yyyyMMdd") & CStr(R("MCPropertyName")))
+    End Function
+
+    ''' <summary>
+    ''' Bookings picked by their booked, arrival or departure date (DateRangeRule), with the company's
+    ''' commission on the base rent (the property's commission percentage); with
+    ''' OnlyReportIfFullPaymentReceivedFromAgent only those paid in full.
+    ''' </summary>
+    Public Function Report_CommissionsReport(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date, ByVal DateRangeRule As eCommissionsReport_DateRule, ByVal OnlyReportIfFullPaymentReceivedFromAgent As Boolean) As DataSet
+        Dim DateColumn As String = {"DateAdded", "DateFrom", "DateTo"}(DateRangeRule)
+        Return BookingReport(Username, Password, MCUserID, "BookingID MCPropertyName Name DateAdded DateFrom DateTo BaseRentalAmount MCCommission",
+                             Function(B, P) InRange(B(DateColumn), StartDate, EndDate) AndAlso
+                                 (Not OnlyReportIfFullPaymentReceivedFromAgent OrElse Store.AmountPaid(CInt(B("ID"))) >= CDec(B("TotalCharge"))))
+    End Function
+
+    ''' <summary>
+    ''' Bookings placed by agents in the period (booked date), by agent.
+    ''' </summary>
+    Public Function Report_AgentBookingSummary(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
+        Return BookingReport(Username, Password, MCUserID, "AgentName BookingID DateAdded MCPropertyName Name DateFrom DateTo",
+                             Function(B, P) CStr(B("AgentName")) <> "" AndAlso InRange(B("DateAdded"), StartDate, EndDate),
+                             Function(R) CStr(R("AgentName")) & Format(R("DateAdded"), "yyyyMMddHHmmss"))
+    End Function
+
+    Public Function Report_RalletraNetRate(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
+        Return BookingReport(Username, Password, MCUserID, "BookingID MCPropertyName Name DateFrom DateTo NetRentalRate AgentRentalRate",
+                             Function(B, P) CStr(B("AgentName")) <> "" AndAlso InRange(B("DateFrom"), StartDate, EndDate))
+    End Function
+
+    ''' <summary>
+    ''' Agent bookings arriving in the period with an amount still due, by agent.
+    ''' </summary>
+    Public Function Report_RalletraAgentOweRalletra(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
+        Return BookingReport(Username, Password, MCUserID, "AgentName BookingID MCPropertyName Name DateFrom DateTo AmountDue",
+                             Function(B, P) CStr(B("AgentName")) <> "" AndAlso InRange(B("DateFrom"), StartDate, EndDate) AndAlso
+                                 Store.AmountPaid(CInt(B("ID"))) < CDec(B("TotalCharge")),
+                             Function(R) CStr(R("AgentName")) & Format(R("DateFrom"), "yyyyMMdd"))
+    End Function
+
+    ''' <summary>
+    ''' Agent bookings arriving in the period (table Bookings, by agent) and their extras (Extras).
+    ''' </summary>
+    Public Function Report_BookingReportByAgent(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
+        SyncLock Store.Lock
+            Dim Bookings As List(Of KeyValuePair(Of DataRow, DataRow)) = SelectBookings(Username, Password, MCUserID,
+                Function(B, P) CStr(B("AgentName")) <> "" AndAlso InRange(B("DateFrom"), StartDate, EndDate))
+            Dim Result As DataTable = NewTable("Bookings", "BookingID AgentName MCPropertyName Name DateFrom DateTo")
+            For Each X As KeyValuePair(Of DataRow, DataRow) In Bookings.OrderBy(Function(Y) CStr(Y.Key("AgentName")))
+                AddBookingRow(Result, X.Key, X.Value)
+            Next
+            Return Pack(Result, ExtrasOf(Bookings))
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Bookings arriving in the period with their charges (table ExpectedArrivals, keyed by ID) and
+    ''' their extras (Extras).
+    ''' </summary>
+    Public Function Report_ExpectedArrivals(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
+        SyncLock Store.Lock
+            Dim Bookings As List(Of KeyValuePair(Of DataRow, DataRow)) = SelectBookings(Username, Password, MCUserID,
+                Function(B, P) InRange(B("DateFrom"), StartDate, EndDate))
+            Dim Result As DataTable = NewTable("ExpectedArrivals", "ID MCPropertyName Name DateFrom DateTo NumAdults NumChildren TotalCharge AmountPaid AmountDue")
+            For Each X As KeyValuePair(Of DataRow, DataRow) In Bookings
+                AddBookingRow(Result, X.Key, X.Value)
+            Next
+            Return Pack(Result, ExtrasOf(Bookings))
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' The extras booked on bookings arriving in the period; with SpecificCartItemsOnly only the
+    ''' cart items CartItemIDs names.
+    ''' </summary>
+    Public Function Report_BookedAdditions(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date, ByVal CartItemIDs() As Integer, ByVal SpecificCartItemsOnly As Boolean) As DataSet
+        SyncLock Store.Lock
+            Dim Bookings As List(Of KeyValuePair(Of DataRow, DataRow)) = SelectBookings(Username, Password, MCUserID,
+                Function(B, P) InRange(B("DateFrom"), StartDate, EndDate))
+            Dim Wanted As New HashSet(Of Integer)(If(CartItemIDs, New Integer() {}))
+            Dim Result As DataTable = NewTable("Report", "DateFrom MCPropertyName Name ItemDescription:String Qty:Int32 TotalPrice:Decimal")
+            For Each X As KeyValuePair(Of DataRow, DataRow) In Bookings
+                For Each E As DataRow In Store.Table("BookingExtras").Rows
+                    If CInt(E("BookingID")) <> CInt(X.Key("ID")) Then Continue For
+                    If SpecificCartItemsOnly AndAlso Not Wanted.Contains(CInt(E("CartItemID"))) Then Continue For
+                    Result.Rows.Add(X.Key("DateFrom"), Store.NameOfProperty(X.Value), X.Key("Name"), E("ItemDescription"), E("Qty"), E("TotalPrice"))
+                Next
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Departures in the period to clean, with the cleaner of the property's clean on the departure
+    ''' date (CleanerID > 0: only that cleaner's) and the property's next arrival; by cleaner, date
+    ''' and property.
+    ''' </summary>
+    Public Function Report_CleaningReport2(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date, ByVal CleanerID As Integer) As DataSet
+        SyncLock Store.Lock
+            Dim All As List(Of KeyValuePair(Of DataRow, DataRow)) = SelectBookings(Username, Password, MCUserID, Function(B, P) True)
+            Dim Result As DataTable = NewTable("Report", "DepartureDate:DateTime MCPropertyName Address Cleaner NextBookingArrive:DateTime")
+            Dim Rows As New List(Of Object())
+            For Each X As KeyValuePair(Of DataRow, DataRow) In All
+                If Not InRange(X.Key("DateTo"), StartDate, EndDate) Then Continue For
+                Dim Departure As Date = CDate(X.Key("DateTo")).Date
+                Dim PropertyID As Integer = CInt(X.Value("ID"))
+                Dim Clean As DataRow = Store.Table("Cleans").Rows.Cast(Of DataRow).FirstOrDefault(
+                    Function(C) CInt(C("PropertyID")) = PropertyID AndAlso Not IsDBNull(C("Date")) AndAlso CDate(C("Date")).Date = Departure)
+                If CleanerID > 0 AndAlso (Clean Is Nothing OrElse CInt(Clean("CleanerID")) <> CleanerID) Then Continue For
+                Dim NextArrival As Object = DBNull.Value
+                Dim NextBooking = All.Where(Function(Y) CInt(Y.Value("ID")) = PropertyID AndAlso Y.Key IsNot X.Key AndAlso DateOf(Y.Key("DateFrom")).Date >= Departure).
+                                      OrderBy(Function(Y) DateOf(Y.Key("DateFrom"))).FirstOrDefault
+                If NextBooking.Key IsNot Nothing Then NextArrival = NextBooking.Key("DateFrom")
+                Dim Address As String = String.Join(", ", {CStr(X.Value("PropertyAddress1")), CStr(X.Value("PropertyAddress2")), CStr(X.Value("PropertyCity"))}.Where(Function(S) S.Trim <> ""))
+                Rows.Add(New Object() {Departure, Store.NameOfProperty(X.Value), Address, If(Clean Is Nothing, "", CStr(Clean("Cleaner"))), NextArrival})
+            Next
+            For Each Values As Object() In Rows.OrderBy(Function(V) CStr(V(3))).ThenBy(Function(V) CDate(V(0))).ThenBy(Function(V) CStr(V(1)))
+                Result.Rows.Add(Values)
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Per property (PropertyID > 0: that one) the bookings and nights occupied from StartDate up to
+    ''' EndDate (the night of EndDate not counted).
+    ''' </summary>
+    Public Function Report_OccupancyReport(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date, ByVal PropertyID As Integer) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            Dim Result As DataTable = NewTable("Report", "MCPropertyName Bookings:Int32 NightsOccupied:Int32")
+            Dim Bookings As List(Of KeyValuePair(Of DataRow, DataRow)) = Store.BookingsOf(MCUserID)
+            For Each P As DataRow In Store.PropertiesOf(MCUserID).OrderBy(Function(R) Store.NameOfProperty(R))
+                If PropertyID > 0 AndAlso CInt(P("ID")) <> PropertyID Then Continue For
+                Dim Count As Integer = 0
+                Dim Nights As Integer = 0
+                For Each X As KeyValuePair(Of DataRow, DataRow) In Bookings
+                    If X.Value IsNot P OrElse IsDBNull(X.Key("DateFrom")) OrElse IsDBNull(X.Key("DateTo")) Then Continue For
+                    Dim FirstNight As Date = If(CDate(X.Key("DateFrom")).Date > StartDate.Date, CDate(X.Key("DateFrom")).Date, StartDate.Date)
+                    Dim LastMorning As Date = If(CDate(X.Key("DateTo")).Date < EndDate.Date, CDate(X.Key("DateTo")).Date, EndDate.Date)
+                    If LastMorning > FirstNight Then
+                        Count += 1
+                        Nights += (LastMorning - FirstNight).Days
+                    End If
+                Next
+                Result.Rows.Add(Store.NameOfProperty(P), Count, Nights)
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Properties with no guest staying the night of StartDate (a booking departing that day leaves
+    ''' it free), with the last departure before and the next arrival after.
+    ''' </summary>
+    Public Function Report_EmptyProperties(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            Dim Result As DataTable = NewTable("Report", "MCPropertyName Location LastDeparture:DateTime NextArrival:DateTime")
+            Dim Day As Date = StartDate.Date
+            Dim Bookings As List(Of KeyValuePair(Of DataRow, DataRow)) = Store.BookingsOf(MCUserID).Where(
+                Function(X) Not IsDBNull(X.Key("DateFrom")) AndAlso Not IsDBNull(X.Key("DateTo"))).ToList
+            For Each P As DataRow In Store.PropertiesOf(MCUserID).OrderBy(Function(R) Store.NameOfProperty(R))
+                Dim Own As List(Of DataRow) = Bookings.Where(Function(X) X.Value Is P).Select(Function(X) X.Key).ToList
+                If Own.Any(Function(B) CDate(B("DateFrom")).Date <= Day AndAlso CDate(B("DateTo")).Date > Day) Then Continue For
+                Dim Before As List(Of Date) = Own.Select(Function(B) CDate(B("DateTo")).Date).Where(Function(D) D <= Day).ToList
+                Dim After As List(Of Date) = Own.Select(Function(B) CDate(B("DateFrom")).Date).Where(Function(D) D > Day).ToList
+                Result.Rows.Add(Store.NameOfProperty(P), P("Location"),
+                                If(Before.Count = 0, CObj(DBNull.Value), Before.Max), If(After.Count = 0, CObj(DBNull.Value), After.Min))
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Properties whose hotel licence expires in the period.
+    ''' </summary>
+    Public Function Report_HotelLicenses(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            Dim Result As DataTable = NewTable("Report", "MCPropertyName PropertyAddress1 OwnerName HotelLicense HotelLicenseExpiry")
+            For Each P As DataRow In Store.PropertiesOf(MCUserID).Where(Function(R) InRange(R("HotelLicenseExpiry"), StartDate, EndDate)).OrderBy(Function(R) CDate(R("HotelLicenseExpiry")))
+                Result.Rows.Add(Store.NameOfProperty(P), P("PropertyAddress1"), Store.OwnerNameOf(P), P("HotelLicense"), P("HotelLicenseExpiry"))
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' The rate bands of the company's properties (FutureRateBandsOnly: those not yet ended).
+    ''' </summary>
+    Public Function Report_MCRates(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal FutureRateBandsOnly As Boolean) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            Dim Result As DataTable = NewTable("Report", "MCPropertyName PropertyManager DateFrom:DateTime DateTo:DateTime NightlyRate:Decimal WeeklyRate:Decimal MinNights:Int32")
+            Dim Properties As Dictionary(Of Integer, DataRow) = Store.PropertiesOf(MCUserID).ToDictionary(Function(P) CInt(P("ID")))
+            Dim Rows As New List(Of Object())
+            For Each R As DataRow In Store.Table("PropertyRates").Rows
+                Dim P As DataRow = Nothing
+                If Not Properties.TryGetValue(CInt(R("PropertyID")), P) Then Continue For
+                If FutureRateBandsOnly AndAlso DateOf(R("DateTo")).Date < Date.Today Then Continue For
+                Rows.Add(New Object() {Store.NameOfProperty(P), P("PropertyManager"), R("DateFrom"), R("DateTo"), R("NightlyRate"), R("WeeklyRate"), R("MinNights")})
+            Next
+            For Each Values As Object() In Rows.OrderBy(Function(V) CStr(V(0))).ThenBy(Function(V) DateOf(V(2)))
+                Result.Rows.Add(Values)
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' The guest payments received in the period on the company's bookings, by payment date.
+    ''' </summary>
+    Public Function Report_FullPaymentDetails(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
+        SyncLock Store.Lock
+            Dim Bookings As Dictionary(Of Integer, KeyValuePair(Of DataRow, DataRow)) = SelectBookings(Username, Password, MCUserID, Function(B, P) True).ToDictionary(Function(X) CInt(X.Key("ID")))
+            Dim Result As DataTable = NewTable("Report", "PaymentDate:DateTime BookingID MCPropertyName Name Description PaymentMethod Amount:Decimal")
+            Dim Payments = Store.Table("GuestPayments").Rows.Cast(Of DataRow).Where(Function(G) Bookings.ContainsKey(CInt(G("BookingID"))) AndAlso InRange(G("PaymentReceivedDate"), StartDate, EndDate))
+            For Each G As DataRow In Payments.OrderBy(Function(R) CDate(R("PaymentReceivedDate")))
+                Dim X As KeyValuePair(Of DataRow, DataRow) = Bookings(CInt(G("BookingID")))
+                Result.Rows.Add(G("PaymentReceivedDate"), G("BookingID"), Store.NameOfProperty(X.Value), X.Key("Name"), G("Description"), G("PaymentMethod"), G("C1Amount"))
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' The owner-account entries of the company's properties, each with its property.
+    ''' </summary>
+    Private Function EscrowOf(ByVal MCUserID As Integer) As List(Of KeyValuePair(Of DataRow, DataRow))
+        Dim Properties As Dictionary(Of Integer, DataRow) = Store.PropertiesOf(MCUserID).ToDictionary(Function(P) CInt(P("ID")))
+        Dim Result As New List(Of KeyValuePair(Of DataRow, DataRow))
+        For Each E As DataRow In Store.Table("EscrowTransactions").Rows
+            Dim P As DataRow = Nothing
+            If Properties.TryGetValue(CInt(E("PropertyID")), P) Then Result.Add(New KeyValuePair(Of DataRow, DataRow)(E, P))
+        Next
+        Return Result
+    End Function
+
+    ''' <summary>
+    ''' Owner-account entries dated in the period: each one (detail), or the credit and debit totals
+    ''' per property and category (Summary).
+    ''' </summary>
+    Public Function Report_OwnerAccountGlobal(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date, ByVal Summary As Boolean) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            Dim Entries = EscrowOf(MCUserID).Where(Function(X) InRange(X.Key("StatementDate"), StartDate, EndDate)).
+                              Select(Function(X) New With {.Entry = X.Key, .Name = Store.NameOfProperty(X.Value), .Category = Store.EscrowCategoryName(CInt(X.Key("Category")))}).ToList
+            Dim Result As DataTable
+            If Summary Then
+                Result = NewTable("Report", "MCPropertyName Category Credit:Decimal Debit:Decimal")
+                For Each G In Entries.GroupBy(Function(X) New With {Key X.Name, Key X.Category}).OrderBy(Function(X) X.Key.Name).ThenBy(Function(X) X.Key.Category)
+                    Result.Rows.Add(G.Key.Name, G.Key.Category, G.Sum(Function(X) CDec(X.Entry("Credit"))), G.Sum(Function(X) CDec(X.Entry("Debit"))))
+                Next
+            Else
+                Result = NewTable("Report", "MCPropertyName StatementDate:DateTime Category Description Credit:Decimal Debit:Decimal")
+                For Each X In Entries.OrderBy(Function(Y) Y.Name).ThenBy(Function(Y) CDate(Y.Entry("StatementDate")))
+                    Result.Rows.Add(X.Name, X.Entry("StatementDate"), X.Category, X.Entry("Description"), X.Entry("Credit"), X.Entry("Debit"))
+                Next
+            End If
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Owner-account entries dated in the period in the category of payments to owners (the debit)
+    ''' or from owners (the credit).
+    ''' </summary>
+    Public Function Report_OwnerPayments(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date, ByVal ToOwnerEscrowID As Integer, ByVal FromOwnerEscrowID As Integer) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            Dim Result As DataTable = NewTable("Report", "StatementDate:DateTime MCPropertyName OwnerName Category Description Amount:Decimal")
+            Dim Entries = EscrowOf(MCUserID).Where(Function(X) InRange(X.Key("StatementDate"), StartDate, EndDate) AndAlso
+                                                       (CInt(X.Key("Category")) = ToOwnerEscrowID OrElse CInt(X.Key("Category")) = FromOwnerEscrowID))
+            For Each X As KeyValuePair(Of DataRow, DataRow) In Entries.OrderBy(Function(Y) CDate(Y.Key("StatementDate")))
+                Dim E As DataRow = X.Key
+                Dim Amount As Decimal = If(CInt(E("Category")) = ToOwnerEscrowID, CDec(E("Debit")) - CDec(E("Credit")), CDec(E("Credit")) - CDec(E("Debit")))
+                Result.Rows.Add(E("StatementDate"), Store.NameOfProperty(X.Value), Store.OwnerNameOf(X.Value), Store.EscrowCategoryName(CInt(E("Category"))), E("Description"), Amount)
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Each property's owner-account balance today (all credits less debits; PropertyID > 0: that
+    ''' property only) with the minimum balance the owner keeps.
+    ''' </summary>
+    Public Function GetOwnerAccountBalance(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal PropertyID As Integer) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            Dim Result As DataTable = NewTable("Report", "MCPropertyName OwnerName Balance:Decimal MinOwnerAccountBalance")
+            Dim Entries As List(Of KeyValuePair(Of DataRow, DataRow)) = EscrowOf(MCUserID)
+            For Each P As DataRow In Store.PropertiesOf(MCUserID).OrderBy(Function(R) Store.NameOfProperty(R))
+                If PropertyID > 0 AndAlso CInt(P("ID")) <> PropertyID Then Continue For
+                Dim Balance As Decimal = Entries.Where(Function(X) X.Value Is P).Sum(Function(X) CDec(X.Key("Credit")) - CDec(X.Key("Debit")))
+                Result.Rows.Add(Store.NameOfProperty(P), Store.OwnerNameOf(P), Balance, P("MinOwnerAccountBalance"))
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Each property's owner-account balance (credits less debits to date) at every month end from
+    ''' StartDate to EndDate.
+    ''' </summary>
+    Public Function Report_MonthEndSummary(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            Dim Result As DataTable = NewTable("Report", "MCPropertyName OwnerName MonthEndDate:DateTime Balance:Decimal")
+            Dim Entries As List(Of KeyValuePair(Of DataRow, DataRow)) = EscrowOf(MCUserID).Where(Function(X) Not IsDBNull(X.Key("StatementDate"))).ToList
+            For Each P As DataRow In Store.PropertiesOf(MCUserID).OrderBy(Function(R) Store.NameOfProperty(R))
+                Dim MonthEnd As Date = New Date(StartDate.Year, StartDate.Month, 1).AddMonths(1).AddDays(-1)
+                Do While MonthEnd <= EndDate.Date
+                    Dim AtMonthEnd As Date = MonthEnd
+                    Dim Balance As Decimal = Entries.Where(Function(X) X.Value Is P AndAlso CDate(X.Key("StatementDate")).Date <= AtMonthEnd).
+                                                 Sum(Function(X) CDec(X.Key("Credit")) - CDec(X.Key("Debit")))
+                    Result.Rows.Add(Store.NameOfProperty(P), Store.OwnerNameOf(P), MonthEnd, Balance)
+                    MonthEnd = MonthEnd.AddDays(1).AddMonths(1).AddDays(-1)
+                Loop
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+#End Region
+
+#Region "Schedule"
+
+    ''' <summary>
+    ''' The company's schedule entries (table Schedule: ID, DateFrom, DateTo, Subject, Description,
+    ''' AllDay, VillaID the property, Type, RecurrenceInfo, ReminderInfo).
+    ''' </summary>
+    Public Function GetSchedule(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            Dim Result As New DataTable("Schedule")
+            Result.Columns.Add("ID", GetType(Integer))
+            Result.Columns.Add("DateFrom", GetType(Date))
+            Result.Columns.Add("DateTo", GetType(Date))
+            Result.Columns.Add("Subject", GetType(String))
+            Result.Columns.Add("Description", GetType(String))
+            Result.Columns.Add("AllDay", GetType(Boolean))
+            Result.Columns.Add("VillaID", GetType(Integer))
+            Result.Columns.Add("Type", GetType(Integer))
+            Result.Columns.Add("RecurrenceInfo", GetType(String))
+            Result.Columns.Add("ReminderInfo", GetType(String))
+            For Each R As DataRow In Store.Table("Schedule").Rows.Cast(Of DataRow).Where(Function(S) CInt(S("MCUserID")) = MCUserID).OrderBy(Function(S) CInt(S("ID")))
+                Result.Rows.Add(R("ID"), R("StartDate"), R("EndDate"), R("Subject"), R("Description"), R("AllDay"), R("ResourceID"), R("Type"), R("RecurrenceInfo"), R("ReminderInfo"))
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Applies the added, changed and deleted rows of the schedule table GetSchedule gave. "" when
+    ''' saved, else what is wrong (and nothing is saved).
+    ''' </summary>
+    Public Function SaveSchedule(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal dsSchedule As DataSet) As String
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            If dsSchedule Is Nothing OrElse dsSchedule.Tables.Count = 0 Then Return ""
+            Dim Schedule As DataTable = Store.Table("Schedule")
+            Dim PropertyIDs As New HashSet(Of Integer)(Store.PropertiesOf(MCUserID).Select(Function(P) CInt(P("ID"))))
+            Dim Stored = Function(ID As Integer) Schedule.Rows.Cast(Of DataRow).FirstOrDefault(Function(S) S.RowState <> DataRowState.Deleted AndAlso CInt(S("ID")) = ID AndAlso CInt(S("MCUserID")) = MCUserID)
+            Dim Value = Function(R As DataRow, Name As String, DefaultValue As Object) If(R.Table.Columns.Contains(Name) AndAlso Not IsDBNull(R(Name)), R(Name), DefaultValue)
+
+            For Each R As DataRow In dsSchedule.Tables(0).Rows
+                If R.RowState = DataRowState.Deleted Then Continue For
+                If IsDBNull(Value(R, "DateFrom", DBNull.Value)) OrElse IsDBNull(Value(R, "DateTo", DBNull.Value)) Then Return "An entry has no start or end date."
+                Dim VillaID As Integer = CInt(Value(R, "VillaID", 0))
+                If VillaID <> 0 AndAlso Not PropertyIDs.Contains(VillaID) Then Return "There is no property with ID " & VillaID
+                If R.RowState = DataRowState.Modified AndAlso Stored(CInt(R("ID", DataRowVersion.Original))) Is Nothing Then Return "There is no schedule entry with ID " & CInt(R("ID", DataRowVersion.Original))
+            Next
+
+            For Each R As DataRow In dsSchedule.Tables(0).Rows
+                Dim Entry As DataRow
+                Select Case R.RowState
+                    Case DataRowState.Deleted
+                        Entry = Stored(CInt(R("ID", DataRowVersion.Original)))
+                        If Entry IsNot Nothing Then Entry.Delete()
+                        Continue For
+                    Case DataRowState.Added
+                        Entry = Schedule.NewRow
+                        Entry("ID") = Store.NewID(Schedule)
+                        Entry("MCUserID") = MCUserID
+                        Schedule.Rows.Add(Entry)
+                    Case DataRowState.Modified
+                        Entry = Stored(CInt(R("ID", DataRowVersion.Original)))
+                    Case Else
+                        Continue For
+                End Select
+                Entry("StartDate") = R("DateFrom")
+                Entry("EndDate") = R("DateTo")
+                Entry("ResourceID") = CInt(Value(R, "VillaID", 0))
+                Entry("Subject") = Value(R, "Subject", "")
+                Entry("Description") = Value(R, "Description", "")
+                Entry("AllDay") = Value(R, "AllDay", False)
+                Entry("Type") = Value(R, "Type", 0)
+                Entry("RecurrenceInfo") = Value(R, "RecurrenceInfo", "")
+                Entry("ReminderInfo") = Value(R, "ReminderInfo", "")
+            Next
+            Store.Save()
+            Return ""
+        End SyncLock
+    End Function
+
+#End Region
+
+#Region "Managed owners"
+
+    ''' <summary>
+    ''' The owners the signed-in management company manages (table Users, without passwords).
+    ''' </summary>
+    Public Function GetApprovedUsers(ByVal UserName As String, ByVal Password As String, ByVal LoggedOnUserID As Integer) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(UserName, Password, LoggedOnUserID)
+            Dim Users As DataTable = Store.Table("Users").Clone
+            Users.TableName = "Users"
+            For Each R As DataRow In Store.Table("Users").Rows.Cast(Of DataRow).Where(Function(U) CInt(U("MCUserID")) = LoggedOnUserID).OrderBy(Function(U) CInt(U("ID")))
+                Users.Rows.Add(R.ItemArray)
+            Next
+            Users.Columns.Remove("Password")
+            Return Pack(Users)
+        End SyncLock
+    End Function
+
+#End Region
+
+#Region "CRS property search"
+
+    ''' <summary>
+    ''' The property types, classes and communities the search picks from (ID, Type / Class /
+    ''' Community).
+    ''' </summary>
+    Public Function GetPropertyTypes() As DataSet
+        SyncLock Store.Lock
+            Return Pack(Store.Table("PropertyTypes").Copy)
+        End SyncLock
+    End Function
+
+    Public Function GetPropertyClasses() As DataSet
+        SyncLock Store.Lock
+            Return Pack(Store.Table("PropertyClasses").Copy)
+        End SyncLock
+    End Function
+
+    Public Function GetCommunityList(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, UserID)
+            Return Pack(Store.Table("Communities").Copy)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Properties of every company with no booking overlapping the stay (CRSOnly: only CRS-enabled
+    ''' ones) that have at least the bedrooms and sleeping places asked for, the type, community and
+    ''' class asked for (0: any) and each feature asked for (1), with their company's contact details.
+    ''' </summary>
+    Public Function GetCRSGlobalAvailability(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal ArrivalDate As Date, ByVal DepartureDate As Date, ByVal Bedrooms As Integer, ByVal Sleeps As Integer, ByVal PropertyType As Integer, ByVal Community As Integer, ByVal PropertyClass As Integer, ByVal HasPool As Integer, ByVal HasSpa As Integer, ByVal GasFree As Integer, ByVal HasGamesRoom As Integer, ByVal CRSOnly As Boolean) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, UserID)
+            Dim Result As DataTable = NewTable("Properties", "ID:Int32 OwnerUserID:Int32 MCPropertyName PropertyAddress1 Bedrooms Bathrooms Sleeps Type:String Community:String Class:String " &
+                                                             "Pool Spa GasFree GamesRoom Internet CRSEnabled Image MCName:String MCContactName:String MCTelephone:String MCEmail:String")
+            Dim Booked As New HashSet(Of Integer)
+            For Each B As DataRow In Store.Table("Bookings").Rows
+                If Not IsDBNull(B("DateFrom")) AndAlso Not IsDBNull(B("DateTo")) AndAlso CDate(B("DateFrom")).Date < DepartureDate.Date AndAlso CDate(B("DateTo")).Date > ArrivalDate.Date Then
+                    Booked.Add(CInt(B("PropertyID")))
+                End If
+            Next
+            For Each P As DataRow In Store.Table("Properties").Rows.Cast(Of DataRow).OrderBy(Function(R) Store.NameOfProperty(R))
+                If Booked.Contains(CInt(P("ID"))) OrElse (CRSOnly AndAlso Not CBool(P("CRSEnabled"))) Then Continue For
+                If CInt(P("Bedrooms")) < Bedrooms OrElse CInt(P("Sleeps")) < Sleeps Then Continue For
+                If (PropertyType > 0 AndAlso CInt(P("PropertyTypeID")) <> PropertyType) OrElse (Community > 0 AndAlso CInt(P("CommunityID")) <> Community) OrElse
+                   (PropertyClass > 0 AndAlso CInt(P("PropertyClassID")) <> PropertyClass) Then Continue For
+                If (HasPool = 1 AndAlso Not CBool(P("Pool"))) OrElse (HasSpa = 1 AndAlso Not CBool(P("Spa"))) OrElse
+                   (GasFree = 1 AndAlso Not CBool(P("GasFree"))) OrElse (HasGamesRoom = 1 AndAlso Not CBool(P("GamesRoom"))) Then Continue For
+                Dim MC As DataRow = If(Store.UserByID(CInt(P("MCUserID"))), Store.UserByID(CInt(P("UserID"))))
+                Result.Rows.Add(P("ID"), P("UserID"), Store.NameOfProperty(P), P("PropertyAddress1"), P("Bedrooms"), P("Bathrooms"), P("Sleeps"),
+                                Store.LookupName("PropertyTypes", "Type", CInt(P("PropertyTypeID"))), Store.LookupName("Communities", "Community", CInt(P("CommunityID"))),
+                                Store.LookupName("PropertyClasses", "Class", CInt(P("PropertyClassID"))), P("Pool"), P("Spa"), P("GasFree"), P("GamesRoom"), P("Internet"),
+                                P("CRSEnabled"), P("Image"), If(MC Is Nothing, "", MC("mcname")), If(MC Is Nothing, "", MC("mccontactname")),
+                                If(MC Is Nothing, "", MC("MCTelephone")), If(MC Is Nothing, "", MC("MCEmail")))
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+#End Region
+
+#Region "Exchange rates"
+
+    ''' <summary>
+    ''' Adds a conversion rate between two currencies to the account's list; the new row's ID.
+    ''' </summary>
+    Public Function AddCurrencyConversion(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal FromCurrency As String, ByVal ToCurrency As String, ByVal Rate As Decimal) As Integer
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, UserID)
+            If Trim(FromCurrency) = "" OrElse Trim(ToCurrency) = "" Then Throw New Exception("Both currencies are needed.")
+            If Rate <= 0 Then Throw New Exception("The rate must be greater than zero.")
+            Dim Conversions As DataTable = Store.Table("CurrencyConversions")
+            Dim R As DataRow = Conversions.NewRow
+            R("ID") = Store.NewID(Conversions)
+            R("UserID") = UserID
+            R("FromCurrency") = Trim(FromCurrency).ToUpperInvariant
+            R("ToCurrency") = Trim(ToCurrency).ToUpperInvariant
+            R("Rate") = Rate
+            Conversions.Rows.Add(R)
+            Store.Save()
+            Return CInt(R("ID"))
+        End SyncLock
+    End Function
+
+#End Region
+
+#Region "Descriptions"
+
+    ''' <summary>
+    ''' The descriptions (ID, title) of one set of a property the account sees, in their order.
+    ''' Apostrophes in titles go as "/SQ".
+    ''' </summary>
+    Public Function GetDescriptions(ByVal PropertyID As Integer, ByVal UserName As String, ByVal Password As String, ByVal UserID As Integer, ByVal DescriptionSetID As Integer) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(UserName, Password, UserID)
+            Dim Result As New DataTable("Descriptions")
+            Result.Columns.Add("ID", GetType(Integer))
+            Result.Columns.Add("title", GetType(String))
+            If Store.PropertiesOf(UserID).Any(Function(P) CInt(P("ID")) = PropertyID) Then
+                For Each R As DataRow In Store.Table("Descriptions").Rows.Cast(Of DataRow).Where(Function(D) CInt(D("PropertyID")) = PropertyID AndAlso CInt(D("DescriptionSetID")) = DescriptionSetID).
+                                             OrderBy(Function(D) CInt(D("SortOrder"))).ThenBy(Function(D) CInt(D("ID")))
+                    Result.Rows.Add(R("ID"), CStr(R("Title")).Replace("'", "/SQ"))
+                Next
+            End If
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' One description's HTML, with its markup escaped as the client expects ("&lt;" as "/[",
+    ''' "&gt;" as "/]", quotes as "/#", apostrophes as "/SQ"); "" when the account doesn't see it.
+    ''' </summary>
+    Public Function GetDescription(ByVal PropertyID As Integer, ByVal UserName As String, ByVal Password As String, ByVal DescriptionID As Integer) As String
+        SyncLock Store.Lock
+            Dim User As DataRow = Store.FindUser(UserName, Password)
+            If User Is Nothing OrElse CBool(User("Locked")) Then Throw New Exception("Username or password incorrect")
+            If Not Store.PropertiesOf(CInt(User("ID"))).Any(Function(P) CInt(P("ID")) = PropertyID) Then Return ""
+            Dim R As DataRow = Store.Table("Descriptions").Rows.Cast(Of DataRow).FirstOrDefault(Function(D) CInt(D("ID")) = DescriptionID AndAlso CInt(D("PropertyID")) = PropertyID)
+            If R Is Nothing Then Return ""
+            Return CStr(R("Description")).Replace("<", "/[").Replace(">", "/]").Replace("""", "/#").Replace("'", "/SQ")
         End SyncLock
     End Function
 

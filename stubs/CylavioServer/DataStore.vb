@@ -219,6 +219,7 @@ Public Class DataStore
         Column(T, "Type", GetType(Integer), 0)
 
         CreateCreditCardTables()
+        CreateReportTables()
     End Sub
 
     ''' <summary>
@@ -476,6 +477,159 @@ Public Class DataStore
         R("DateSent") = Date.Now
         Emails.Rows.Add(R)
     End Sub
+
+#End Region
+
+#Region "Reports, schedule, CRS search, exchange rates and descriptions"
+
+    ''' <summary>
+    ''' What the report operations read beyond the columns above: each booking's party, times,
+    ''' contact details, charges, agent and deposit; the booked extras; the properties' location,
+    ''' licence, rates, manager, commission and search features; the owner-account categories; and
+    ''' the lookups of the property search, the exchange rates and the property descriptions.
+    ''' </summary>
+    Private Sub CreateReportTables()
+        Dim T As DataTable
+
+        T = Define("Properties")
+        For Each Name As String In {"Location", "Image", "HotelLicense", "PropertyManager"}
+            Column(T, Name, GetType(String), "")
+        Next
+        Column(T, "HotelLicenseExpiry", GetType(Date))
+        Column(T, "MinOwnerAccountBalance", GetType(Decimal), 0D)
+        Column(T, "CommissionPercent", GetType(Decimal), 0D)
+        Column(T, "Sleeps", GetType(Integer), 0)
+        For Each Name As String In {"PropertyTypeID", "CommunityID", "PropertyClassID"}
+            Column(T, Name, GetType(Integer), 0)
+        Next
+        For Each Name As String In {"Pool", "Spa", "GasFree", "GamesRoom", "Internet", "CRSEnabled"}
+            Column(T, Name, GetType(Boolean), False)
+        Next
+
+        T = Define("Bookings")
+        Column(T, "NumAdults", GetType(Integer), 0)
+        Column(T, "NumChildren", GetType(Integer), 0)
+        For Each Name As String In {"ArrivalTime", "DepartureTime", "Telephone", "Email", "Address", "AgentName"}
+            Column(T, Name, GetType(String), "")
+        Next
+        Column(T, "DateAdded", GetType(Date))
+        Column(T, "BalanceDueDate", GetType(Date))
+        For Each Name As String In {"TotalCharge", "BaseRentalAmount", "SecurityDeposit", "NetRentalRate", "AgentRentalRate"}
+            Column(T, Name, GetType(Decimal), 0D)
+        Next
+        Column(T, "DepositRefunded", GetType(Boolean), False)
+
+        T = Define("BookingExtras")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "BookingID", GetType(Integer))
+        Column(T, "CartItemID", GetType(Integer), 0)
+        Column(T, "ItemDescription", GetType(String), "")
+        Column(T, "Qty", GetType(Integer), 0)
+        Column(T, "TotalPrice", GetType(Decimal), 0D)
+
+        T = Define("PropertyRates")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "PropertyID", GetType(Integer))
+        Column(T, "DateFrom", GetType(Date))
+        Column(T, "DateTo", GetType(Date))
+        Column(T, "NightlyRate", GetType(Decimal), 0D)
+        Column(T, "WeeklyRate", GetType(Decimal), 0D)
+        Column(T, "MinNights", GetType(Integer), 0)
+
+        T = Define("Cleans")
+        Column(T, "CleanerID", GetType(Integer), 0)
+
+        T = Define("GuestPayments")
+        Column(T, "PaymentMethod", GetType(String), "")
+
+        T = Define("EscrowCategories")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "MCUserID", GetType(Integer))
+        Column(T, "Category", GetType(String), "")
+
+        ' The property search lists, shared by all accounts.
+        T = Define("PropertyTypes")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "Type", GetType(String), "")
+        If T.Rows.Count = 0 Then
+            For Each Name As String In {"Villa", "House", "Townhouse", "Condo", "Apartment"}
+                T.Rows.Add(T.Rows.Count + 1, Name)
+            Next
+        End If
+        T = Define("PropertyClasses")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "Class", GetType(String), "")
+        If T.Rows.Count = 0 Then
+            For Each Name As String In {"Standard", "Executive", "Luxury"}
+                T.Rows.Add(T.Rows.Count + 1, Name)
+            Next
+        End If
+        T = Define("Communities")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "Community", GetType(String), "")
+
+        T = Define("CurrencyConversions")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "UserID", GetType(Integer))
+        Column(T, "FromCurrency", GetType(String), "")
+        Column(T, "ToCurrency", GetType(String), "")
+        Column(T, "Rate", GetType(Decimal), 0D)
+
+        ' A property's descriptions, in sets; Description holds the HTML.
+        T = Define("Descriptions")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "PropertyID", GetType(Integer))
+        Column(T, "DescriptionSetID", GetType(Integer), 0)
+        Column(T, "Title", GetType(String), "")
+        Column(T, "Description", GetType(String), "")
+        Column(T, "SortOrder", GetType(Integer), 0)
+    End Sub
+
+    ''' <summary>
+    ''' The management company's name for a property, else the owner's.
+    ''' </summary>
+    Public Function NameOfProperty(ByVal P As DataRow) As String
+        Return If(CStr(P("MCPropertyName")) <> "", CStr(P("MCPropertyName")), CStr(P("PropertyName")))
+    End Function
+
+    Public Function OwnerNameOf(ByVal P As DataRow) As String
+        Dim Owner As DataRow = UserByID(CInt(P("UserID")))
+        Return If(Owner Is Nothing, "", (CStr(Owner("FirstName")) & " " & CStr(Owner("LastName"))).Trim)
+    End Function
+
+    ''' <summary>
+    ''' The bookings of the properties an account sees, each with its property.
+    ''' </summary>
+    Public Function BookingsOf(ByVal UserID As Integer) As List(Of KeyValuePair(Of DataRow, DataRow))
+        Dim Properties As Dictionary(Of Integer, DataRow) = PropertiesOf(UserID).ToDictionary(Function(P) CInt(P("ID")))
+        Dim Result As New List(Of KeyValuePair(Of DataRow, DataRow))
+        For Each B As DataRow In Table("Bookings").Rows
+            Dim P As DataRow = Nothing
+            If Properties.TryGetValue(CInt(B("PropertyID")), P) Then Result.Add(New KeyValuePair(Of DataRow, DataRow)(B, P))
+        Next
+        Return Result
+    End Function
+
+    ''' <summary>
+    ''' What the guest has paid towards a booking's charge (its guest payments of type Payment;
+    ''' security deposits don't count).
+    ''' </summary>
+    Public Function AmountPaid(ByVal BookingID As Integer) As Decimal
+        Return Table("GuestPayments").Rows.Cast(Of DataRow).Where(Function(G) CInt(G("BookingID")) = BookingID AndAlso CInt(G("PaymentType")) = 0).Sum(Function(G) CDec(G("C1Amount")))
+    End Function
+
+    Public Function EscrowCategoryName(ByVal CategoryID As Integer) As String
+        Dim C As DataRow = Table("EscrowCategories").Rows.Cast(Of DataRow).FirstOrDefault(Function(R) CInt(R("ID")) = CategoryID)
+        Return If(C Is Nothing, "", CStr(C("Category")))
+    End Function
+
+    ''' <summary>
+    ''' The name in a lookup table (PropertyTypes, PropertyClasses, Communities) of an ID; "" for none.
+    ''' </summary>
+    Public Function LookupName(ByVal TableName As String, ByVal NameColumn As String, ByVal ID As Integer) As String
+        Dim R As DataRow = Table(TableName).Rows.Cast(Of DataRow).FirstOrDefault(Function(L) CInt(L("ID")) = ID)
+        Return If(R Is Nothing, "", CStr(R(NameColumn)))
+    End Function
 
 #End Region
 
