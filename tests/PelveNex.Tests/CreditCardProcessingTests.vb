@@ -137,86 +137,10 @@ Public Class CreditCardProcessingTests
         End SyncLock
     End Sub
 
-    Private Shared Function NewRow(ByVal Store As CylavioServer.DataStore, ByVal TableName As String, ByVal Values As Dictionary(Of String, Object)) As DataRow
-        Dim R As DataRow = Store.Table(TableName).NewRow
-        For Each V As KeyValuePair(Of String, Object) In Values
-            R(V.Key) = V.Value
-        Next
-        Return R
-    End Function
-
     Private Shared Function StoredPayment(ByVal Store As CylavioServer.DataStore) As DataRow
         SyncLock Store.Lock
             Return Store.Table("CCPayments").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 1)
         End SyncLock
     End Function
-
-    ''' <summary>
-    ''' A field of 001's module General (Friend in its assembly): the proxies and the logged-on state.
-    ''' </summary>
-    Private Shared Function GeneralValue(ByVal Name As String) As Object
-        Return GeneralField(Name).GetValue(Nothing)
-    End Function
-
-    Private Shared Sub SetGeneral(ByVal Name As String, ByVal Value As Object)
-        GeneralField(Name).SetValue(Nothing, Value)
-    End Sub
-
-    Private Shared Function GeneralField(ByVal Name As String) As FieldInfo
-        Dim General As Type = GetType(PanelCreditCardProcessing).Assembly.GetType("PelveNex.General")
-        Return General.GetField(Name, BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
-    End Function
-
-    Private Shared Function FreePort() As Integer
-        Dim L As New TcpListener(IPAddress.Loopback, 0)
-        L.Start()
-        Dim Port As Integer = CType(L.LocalEndpoint, IPEndPoint).Port
-        L.Stop()
-        Return Port
-    End Function
-
-    ''' <summary>
-    ''' One of the panel's designer controls (Friend in 001's assembly).
-    ''' </summary>
-    Private Shared Function Member(Of T)(ByVal Panel As Object, ByVal Name As String) As T
-        Return CType(Panel.GetType().GetProperty(Name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(Panel), T)
-    End Function
-
-    ''' <summary>
-    ''' Clicks a button of the panel, also one that sits in a drop-down popup.
-    ''' </summary>
-    Private Shared Sub Click(ByVal Panel As Object, ByVal Name As String)
-        Dim Button As Control = Member(Of Control)(Panel, Name)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Button, New Object() {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>
-    ''' Closes the message boxes the program shows (they would wait for a user) and keeps their
-    ''' captions.
-    ''' </summary>
-    Private Class MessageBoxCloser
-        Implements IDisposable
-
-        Public ReadOnly Captions As New List(Of String)
-        Private ReadOnly Ticker As New Timer With {.Interval = 200}
-
-        Public Sub New()
-            AddHandler Ticker.Tick, AddressOf CloseMessageBoxes
-            Ticker.Start()
-        End Sub
-
-        Private Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
-            For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-                If F.GetType().Name = "MessageBoxForm" Then
-                    Captions.Add(F.Text)
-                    F.Close()
-                End If
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Ticker.Dispose()
-        End Sub
-    End Class
 
 End Class

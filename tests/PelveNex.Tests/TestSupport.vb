@@ -57,10 +57,14 @@ Friend Module TestSupport
     End Function
 
     ''' <summary>
-    ''' The program's main form: the default instance (My.Forms.frmCylavio) its code works on.
+    ''' The program's main form: the default instance (My.Forms.frmCylavio) its code works on, in
+    ''' the program started as its users start it, with no command line (not the test host's).
     ''' </summary>
     Public Function MainForm() As frmCylavio
         Dim MyProject As Type = GetType(PanelAccount).Assembly.GetType("PelveNex.My.MyProject")
+        Dim App As Object = MyProject.GetProperty("Application", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        GetType(ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", BindingFlags.Instance Or BindingFlags.NonPublic).
+            SetValue(App, New ObjectModel.ReadOnlyCollection(Of String)(New List(Of String)))
         Dim Forms As Object = MyProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         Return CType(Forms.GetType().GetProperty("frmCylavio").GetValue(Forms), frmCylavio)
     End Function

@@ -26,10 +26,11 @@ Namespace DevExpress.XtraBars.Ribbon
             End Set
         End Property
 
-        ' The form's own text; the window shows the ribbon's ApplicationCaption instead when it is set.
+        ' Sets the form's own text; the window shows the ribbon's ApplicationCaption instead when it is
+        ' set. Reads what the window shows, since Mono titles the window with this getter's value.
         Public Overrides Property Text As String
             Get
-                Return _text
+                Return MyBase.Text
             End Get
             Set(ByVal value As String)
                 _text = If(value, "")
