@@ -461,7 +461,8 @@ Public Class CylavioService
 #Region "Account details"
 
     ''' <summary>
-    ''' The account panel's changes to the signed-in account (the changed rows of its users table):
+    ''' The account panel's changes to the signed-in account, or Manage Owners' to the owners it
+    ''' manages (the changed rows of the users table):
     ''' 1 when the email address belongs to another account, 2 when the user name does, otherwise
     ''' the details are stored and 0 comes back.
     ''' </summary>
@@ -471,13 +472,16 @@ Public Class CylavioService
                                   "MCState", "MCZip", "mccontactname", "MCTelephone", "MCEmail", "MCWebsite"}
         SyncLock Store.Lock
             Dim User As DataRow = Store.SignedIn(Username, OriginalPassword, CInt(LoggedOnUserID))
-            Dim Others As List(Of DataRow) = Store.Table("Users").Rows.Cast(Of DataRow).Where(Function(R) R IsNot User).ToList
             For Each R As DataRow In dsUser.Tables("users").Rows
-                If R.RowState = DataRowState.Deleted OrElse CInt(R("ID")) <> CInt(User("ID")) Then Continue For
+                If R.RowState = DataRowState.Deleted Then Continue For
+                ' The signed-in account's own row, or one of the owners it manages (Manage Owners).
+                Dim Target As DataRow = Store.Table("Users").Rows.Cast(Of DataRow).FirstOrDefault(Function(U) CInt(U("ID")) = CInt(R("ID")) AndAlso (U Is User OrElse CInt(U("MCUserID")) = CInt(User("ID"))))
+                If Target Is Nothing Then Continue For
+                Dim Others As List(Of DataRow) = Store.Table("Users").Rows.Cast(Of DataRow).Where(Function(O) O IsNot Target).ToList
                 If Others.Any(Function(O) String.Equals(CStr(O("Email")), Trim(R("Email").ToString), StringComparison.OrdinalIgnoreCase)) Then Return 1
                 If Others.Any(Function(O) String.Equals(CStr(O("UserName")), Trim(R("UserName").ToString), StringComparison.OrdinalIgnoreCase)) Then Return 2
                 For Each Field As String In Fields
-                    If R.Table.Columns.Contains(Field) Then User(Field) = Trim(R(Field).ToString)
+                    If R.Table.Columns.Contains(Field) Then Target(Field) = Trim(R(Field).ToString)
                 Next
             Next
             Store.Save()
@@ -1256,6 +1260,263 @@ Public Class CylavioService
             Dim R As DataRow = Store.Table("Descriptions").Rows.Cast(Of DataRow).FirstOrDefault(Function(D) CInt(D("ID")) = DescriptionID AndAlso CInt(D("PropertyID")) = PropertyID)
             If R Is Nothing Then Return ""
             Return CStr(R("Description")).Replace("<", "/[").Replace(">", "/]").Replace("""", "/#").Replace("'", "/SQ")
+        End SyncLock
+    End Function
+
+#End Region
+
+#Region "Report sources"
+
+    ''' <summary>
+    ''' A property's owner account for a year (table Escrow: ID, StatementDate, Category, Description,
+    ''' Credit, Debit, by date) with the balances before and after it. In OwnerMode the owner sees the
+    ''' year only up to the property's last finalized month end; ErrorMessage says why there is
+    ''' nothing to see.
+    ''' </summary>
+    Public Function GetEscrowAnnualAccount(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal PropertyID As Integer, ByVal GetYear As Integer, ByVal OwnerMode As Boolean) As strucEscrowAccount
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            Dim Result As New strucEscrowAccount With {.ErrorMessage = ""}
+            Dim P As DataRow = Store.PropertiesOf(MCUserID).FirstOrDefault(Function(R) CInt(R("ID")) = PropertyID)
+            If P Is Nothing Then
+                Result.ErrorMessage = "There is no property with ID " & PropertyID
+                Return Result
+            End If
+            Dim StartDate As New Date(GetYear, 1, 1)
+            Dim EndDate As New Date(GetYear, 12, 31)
+            If Not IsDBNull(P("LastMonthEnd")) Then Result.MonthEndDate = CDate(P("LastMonthEnd")).Date
+            If OwnerMode Then
+                If IsDBNull(P("LastMonthEnd")) OrElse Result.MonthEndDate < StartDate Then
+                    Result.ErrorMessage = "No month of " & GetYear & " has been finalized yet."
+                    Return Result
+                End If
+                If Result.MonthEndDate < EndDate Then EndDate = Result.MonthEndDate
+            End If
+
+            Dim Account As DataTable = NewTable("Escrow", "ID:Int32 StatementDate:DateTime Category:String Description:String Credit:Decimal Debit:Decimal")
+            Dim Entries = Store.Table("EscrowTransactions").Rows.Cast(Of DataRow).Where(Function(E) CInt(E("PropertyID")) = PropertyID AndAlso InRange(E("StatementDate"), StartDate, EndDate))
+            For Each E As DataRow In Entries.OrderBy(Function(R) CDate(R("StatementDate"))).ThenBy(Function(R) CInt(R("ID")))
+                Account.Rows.Add(E("ID"), E("StatementDate"), Store.EscrowCategoryName(CInt(E("Category"))), E("Description"), E("Credit"), E("Debit"))
+            Next
+            Result.EscrowAccount = Pack(Account)
+            Result.OpeningBalance = Store.EscrowBalance(PropertyID, StartDate.AddDays(-1))
+            Result.EndingBalance = Store.EscrowBalance(PropertyID, EndDate)
+            Result.Balance = Result.EndingBalance
+            Result.AnnualReportStartDate = StartDate
+            Result.AnnualReportEndDate = EndDate
+            Result.ShowAmountToOwnerOnStatement = CBool(P("ShowAmountToOwnerOnStatement"))
+            Return Result
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' The tax (GetTaxType) due for a month on the bookings arriving in it at the properties of one of
+    ''' the company's tax regions (those whose Location is the region's): per property the nights and
+    ''' base rent of the owner's own bookings and of the company's (MCBookingsOnly: the company's
+    ''' only) and the tax at the region's rate; then the total, the collection allowance the region
+    ''' grants (a percentage of it) and what is left to pay, with the company's contact details.
+    ''' </summary>
+    Public Function GetScheduleAReport(ByVal Username As String, ByVal password As String, ByVal MCUserID As Integer, ByVal SelectMonth As Integer, ByVal SelectYear As Integer, ByVal SelectTaxRegion As Integer, ByVal MCBookingsOnly As Boolean, ByVal GetTaxType As enumTaxType) As strucScheduleA
+        SyncLock Store.Lock
+            Dim MC As DataRow = Store.SignedIn(Username, password, MCUserID)
+            Dim Region As DataRow = Store.Table("TaxRegions").Rows.Cast(Of DataRow).FirstOrDefault(Function(R) CInt(R("ID")) = SelectTaxRegion AndAlso CInt(R("MCUserID")) = MCUserID)
+            If Region Is Nothing Then Throw New Exception("There is no tax region with ID " & SelectTaxRegion)
+            Dim Rate As Decimal = CDec(Region({"SalesTaxRate", "TouristTaxRate", "OtherTaxRate"}(GetTaxType)))
+            Dim StartDate As New Date(SelectYear, SelectMonth, 1)
+            Dim EndDate As Date = StartDate.AddMonths(1).AddDays(-1)
+
+            Dim Result As DataTable = NewTable("ScheduleA", "PropertyID:Int32 Location:String PropertyAddress1:String OwnerName:String TouristTaxAccount:String OwnerNights:Int32 MCNights:Int32 " &
+                                                            "OwnerAmount:Decimal MCAmount:Decimal TotalBaseRate:Decimal TotalTouristTax:Decimal")
+            Dim Bookings As List(Of KeyValuePair(Of DataRow, DataRow)) = Store.BookingsOf(MCUserID).Where(Function(X) InRange(X.Key("DateFrom"), StartDate, EndDate) AndAlso Not IsDBNull(X.Key("DateTo"))).ToList
+            Dim InRegion = Store.PropertiesOf(MCUserID).Where(Function(P) String.Equals(CStr(P("Location")).Trim, CStr(Region("Location")).Trim, StringComparison.OrdinalIgnoreCase))
+            For Each P As DataRow In InRegion.OrderBy(Function(R) Store.NameOfProperty(R))
+                Dim OwnerNights As Integer = 0
+                Dim MCNights As Integer = 0
+                Dim OwnerAmount As Decimal = 0D
+                Dim MCAmount As Decimal = 0D
+                For Each X As KeyValuePair(Of DataRow, DataRow) In Bookings.Where(Function(Y) Y.Value Is P)
+                    Dim Nights As Integer = (CDate(X.Key("DateTo")).Date - CDate(X.Key("DateFrom")).Date).Days
+                    If CBool(X.Key("OwnerBooking")) Then
+                        If MCBookingsOnly Then Continue For
+                        OwnerNights += Nights
+                        OwnerAmount += CDec(X.Key("BaseRentalAmount"))
+                    Else
+                        MCNights += Nights
+                        MCAmount += CDec(X.Key("BaseRentalAmount"))
+                    End If
+                Next
+                Dim Total As Decimal = OwnerAmount + MCAmount
+                Result.Rows.Add(P("ID"), P("Location"), P("PropertyAddress1"), Store.OwnerNameOf(P), P("TouristTaxAccount"), OwnerNights, MCNights,
+                                OwnerAmount, MCAmount, Total, Math.Round(Total * Rate / 100D, 2))
+            Next
+
+            Dim Report As New strucScheduleA With {.ds = Pack(Result), .TouristTaxRate = Rate}
+            Report.TotalTaxCollected = Result.Rows.Cast(Of DataRow).Sum(Function(R) CDec(R("TotalTouristTax")))
+            Report.CollectionAllowance = Math.Round(Report.TotalTaxCollected * CDec(Region("CollectionAllowance")) / 100D, 2)
+            Report.TotalTaxDue = Report.TotalTaxCollected - Report.CollectionAllowance
+            Report.MCDetails = New strucMCContactDetails With {
+                .CompanyName = CStr(MC("mcname")), .FirstName = CStr(MC("FirstName")), .LastName = CStr(MC("LastName")),
+                .FullName = (CStr(MC("FirstName")) & " " & CStr(MC("LastName"))).Trim, .Telephone = CStr(MC("MCTelephone")),
+                .EmailAddress = CStr(MC("MCEmail")), .DefaultDomainName = CStr(MC("DomainName")),
+                .Address = String.Join(", ", {CStr(MC("mcaddress1")), CStr(MC("mcaddress2")), CStr(MC("MCCity")), (CStr(MC("MCState")) & " " & CStr(MC("MCZip"))).Trim}.Where(Function(S) S.Trim <> ""))}
+            Return Report
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Per property the company manages for an owner, the owner's tax details and the rent the owner
+    ''' received in ReportYear (credits less debits of the owner-account category
+    ''' RentalPaymentCategory), with the amount the company set instead (OverrideAmount, null for
+    ''' none). FormType is 1099 for an owner in the US, else 1042; Selected is for the caller.
+    ''' </summary>
+    Public Function Get1099And1042Report(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal ReportYear As Integer, ByVal RentalPaymentCategory As Integer) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, UserID)
+            Dim Result As DataTable = NewTable("Properties", "Selected:Boolean PropertyID:Int32 MCPropertyName:String OwnerUserID:Int32 FirstName:String LastName:String Address1:String Address2:String " &
+                                                             "City:String State:String ZipCode:String Country:String TINType:Int32 ITIN:String TINType1042:Int32 CountryCode1042:String " &
+                                                             "FormType:String RentalIncome:Decimal OverrideAmount:Decimal")
+            Dim StartDate As New Date(ReportYear, 1, 1)
+            Dim EndDate As New Date(ReportYear, 12, 31)
+            Dim Entries As List(Of KeyValuePair(Of DataRow, DataRow)) = EscrowOf(UserID).Where(Function(X) CInt(X.Key("Category")) = RentalPaymentCategory AndAlso InRange(X.Key("StatementDate"), StartDate, EndDate)).ToList
+            For Each P As DataRow In Store.PropertiesOf(UserID).Where(Function(R) CInt(R("UserID")) <> UserID).OrderBy(Function(R) Store.NameOfProperty(R))
+                Dim Owner As DataRow = Store.UserByID(CInt(P("UserID")))
+                If Owner Is Nothing Then Continue For
+                Dim Income As Decimal = Entries.Where(Function(X) X.Value Is P).Sum(Function(X) CDec(X.Key("Credit")) - CDec(X.Key("Debit")))
+                Dim Override As DataRow = Store.Table("Overrides1099").Rows.Cast(Of DataRow).FirstOrDefault(Function(O) CInt(O("PropertyID")) = CInt(P("ID")) AndAlso CInt(O("ReportYear")) = ReportYear)
+                Dim CountryCode As String = CStr(Owner("CountryCode1042")).Trim.ToUpperInvariant
+                Result.Rows.Add(False, P("ID"), Store.NameOfProperty(P), Owner("ID"), Owner("FirstName"), Owner("LastName"), Owner("Address1"), Owner("Address2"),
+                                Owner("City"), Owner("State"), Owner("ZipCode"), Owner("Country"), Owner("TINType"), Owner("ITIN"), Owner("TINType1042"), CountryCode,
+                                If(CountryCode = "US", "1099", "1042"), Income, If(Override Is Nothing, DBNull.Value, Override("OverrideAmount")))
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Per property the company manages for an owner, the owner-account balance at the last
+    ''' finalized month end (DefaultBalance LastClosedMonth; none finalized: no balance) or today,
+    ''' today's balance, the minimum the owner keeps in the account and what is owed to the owner
+    ''' above it, proposed as the check amount (CheckPayableTo the owner). Selected, CheckNumber and
+    ''' AmountInWords are for the caller.
+    ''' </summary>
+    Public Function GetPaymentsDueToOwnerReport(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal DefaultBalance As eBalanceToGet) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, UserID)
+            Dim Result As DataTable = NewTable("Properties", "Selected:Boolean PropertyID:Int32 MCPropertyName:String MonthEndDate:DateTime Balance:Decimal TodaysBalance:Decimal CheckPayableTo:String " &
+                                                             "MinOwnerAccountBalance:Decimal OwedToOwner:Decimal AmountToPayOwner:Decimal CheckNumber:Int32 AmountInWords:String")
+            For Each P As DataRow In Store.PropertiesOf(UserID).Where(Function(R) CInt(R("UserID")) <> UserID).OrderBy(Function(R) Store.NameOfProperty(R))
+                Dim MonthEnd As Object = If(DefaultBalance = eBalanceToGet.Today, CObj(Date.Today), P("LastMonthEnd"))
+                Dim Balance As Decimal = If(IsDBNull(MonthEnd), 0D, Store.EscrowBalance(CInt(P("ID")), CDate(MonthEnd)))
+                Dim Owed As Decimal = If(IsDBNull(MonthEnd), 0D, Math.Max(0D, Balance - CDec(P("MinOwnerAccountBalance"))))
+                Result.Rows.Add(False, P("ID"), Store.NameOfProperty(P), MonthEnd, Balance, Store.EscrowBalance(CInt(P("ID")), Date.Today), Store.OwnerNameOf(P),
+                                P("MinOwnerAccountBalance"), Owed, Owed, DBNull.Value, "")
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' The works orders (table WorksOrders) of the properties the account sees (PropertyID > 0: that
+    ''' one) starting from dteStart to dteEnd, open ones only unless ReturnComplete, only those
+    ''' shown to the owner in OwnerMode; WOID > 0 gives that order alone. Subject is the stored
+    ''' Name; Category names the owner-account category; Markup is the owner's charge less the cost.
+    ''' </summary>
+    Public Function GetWorksOrders(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal PropertyID As Integer, ByVal ReturnComplete As Boolean, ByVal WOID As Integer, ByVal OwnerMode As Boolean, ByVal dteStart As Date, ByVal dteEnd As Date) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            Dim Properties As Dictionary(Of Integer, DataRow) = Store.PropertiesOf(MCUserID).ToDictionary(Function(P) CInt(P("ID")))
+            Dim Result As DataTable = Store.Table("WorksOrders").Clone
+            Result.Columns("Name").ColumnName = "Subject"
+            Result.Columns.Add("MCPropertyName", GetType(String))
+            Result.Columns.Add("Category", GetType(String))
+            Result.Columns.Add("Markup", GetType(Decimal))
+            Result.Columns.Add("IsComplete", GetType(Boolean))
+            Dim Orders = Store.Table("WorksOrders").Rows.Cast(Of DataRow).Where(
+                Function(W) Properties.ContainsKey(CInt(W("PropertyID"))) AndAlso (PropertyID <= 0 OrElse CInt(W("PropertyID")) = PropertyID) AndAlso
+                            (Not OwnerMode OrElse CBool(W("WOVisibleToOwner"))) AndAlso
+                            If(WOID > 0, CInt(W("ID")) = WOID, (ReturnComplete OrElse Not CBool(W("Complete"))) AndAlso InRange(W("DateFrom"), dteStart, dteEnd)))
+            For Each W As DataRow In Orders.OrderBy(Function(R) DateOf(R("DateFrom"))).ThenBy(Function(R) CInt(R("ID")))
+                Dim Row As DataRow = Result.Rows.Add(W.ItemArray)
+                Row("MCPropertyName") = Store.NameOfProperty(Properties(CInt(W("PropertyID"))))
+                Row("Category") = Store.EscrowCategoryName(CInt(W("WOEscrowCategory")))
+                Row("Markup") = CDec(W("WOEscrowCharge")) - CDec(W("WOCostPrice"))
+                Row("IsComplete") = W("Complete")
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' One booking of a property the account sees (table Booking: ArrivalDate and DepartureDate are
+    ''' its dates); no row when there is none.
+    ''' </summary>
+    Public Function GetBooking(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal PropertyID As Integer, ByVal BookingID As Integer) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, UserID)
+            Dim Result As DataTable = NewTable("Booking", "ID:Int32 PropertyID:Int32 MCPropertyName ArrivalDate:DateTime DepartureDate:DateTime Name ArrivalTime DepartureTime NumAdults NumChildren " &
+                                                          "Telephone Email Address Comments BookingCategory")
+            For Each X As KeyValuePair(Of DataRow, DataRow) In Store.BookingsOf(UserID)
+                Dim B As DataRow = X.Key
+                If CInt(B("ID")) <> BookingID OrElse CInt(B("PropertyID")) <> PropertyID Then Continue For
+                Result.Rows.Add(B("ID"), B("PropertyID"), Store.NameOfProperty(X.Value), B("DateFrom"), B("DateTo"), B("Name"), B("ArrivalTime"), B("DepartureTime"),
+                                B("NumAdults"), B("NumChildren"), B("Telephone"), B("Email"), B("Address"), B("Comments"), B("BookingCategory"))
+            Next
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' The photos uploaded for a property the account sees (BookingID > 0: for that booking), each
+    ''' with its booking's guest and arrival date, oldest first. An owner whose property a company
+    ''' manages sees only those shown to owners.
+    ''' </summary>
+    Public Function GetUploadedImages(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal PropertyID As Integer, ByVal BookingID As Integer) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, UserID)
+            Dim Result As DataTable = NewTable("UploadedImages", "ID:Int32 PropertyID:Int32 BookingID:Int32 Name:String DateFrom:DateTime FileName:String DateUploaded:DateTime Comments:String VisibleToOwner:Boolean")
+            Dim P As DataRow = Store.PropertiesOf(UserID).FirstOrDefault(Function(R) CInt(R("ID")) = PropertyID)
+            If P IsNot Nothing Then
+                Dim OwnerOnly As Boolean = CInt(P("MCUserID")) > 0 AndAlso CInt(P("MCUserID")) <> UserID
+                Dim Images = Store.Table("UploadedImages").Rows.Cast(Of DataRow).Where(
+                    Function(I) CInt(I("PropertyID")) = PropertyID AndAlso (BookingID <= 0 OrElse CInt(I("BookingID")) = BookingID) AndAlso (Not OwnerOnly OrElse CBool(I("VisibleToOwner"))))
+                For Each I As DataRow In Images.OrderBy(Function(R) DateOf(R("DateUploaded"))).ThenBy(Function(R) CInt(R("ID")))
+                    Dim B As DataRow = Store.Table("Bookings").Rows.Cast(Of DataRow).FirstOrDefault(Function(R) CInt(R("ID")) = CInt(I("BookingID")) AndAlso CInt(R("PropertyID")) = PropertyID)
+                    Result.Rows.Add(I("ID"), I("PropertyID"), I("BookingID"), If(B Is Nothing, "", B("Name")), If(B Is Nothing, DBNull.Value, B("DateFrom")),
+                                    I("FileName"), I("DateUploaded"), I("Comments"), I("VisibleToOwner"))
+                Next
+            End If
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Bookings departing in the period (table DeparturesAndCleans) with the cleaner of the
+    ''' property's clean on the departure day (CleanerID > 0: only that cleaner's), the property's
+    ''' next arrival and whether it arrives the same day (B2B); by cleaner, date and property.
+    ''' </summary>
+    Public Function Report_DeparturesAndCleans(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date, ByVal CleanerID As Integer) As DataSet
+        SyncLock Store.Lock
+            Dim All As List(Of KeyValuePair(Of DataRow, DataRow)) = SelectBookings(Username, Password, MCUserID, Function(B, P) True)
+            Dim Result As DataTable = NewTable("DeparturesAndCleans", "DepartureDate:DateTime MCPropertyName Name Address Cleaner:String NextBookingArrive:DateTime B2B:Boolean")
+            Dim Rows As New List(Of Object())
+            For Each X As KeyValuePair(Of DataRow, DataRow) In All
+                If Not InRange(X.Key("DateTo"), StartDate, EndDate) Then Continue For
+                Dim Departure As Date = CDate(X.Key("DateTo")).Date
+                Dim PropertyID As Integer = CInt(X.Value("ID"))
+                Dim Clean As DataRow = Store.Table("Cleans").Rows.Cast(Of DataRow).FirstOrDefault(
+                    Function(C) CInt(C("PropertyID")) = PropertyID AndAlso Not IsDBNull(C("Date")) AndAlso CDate(C("Date")).Date = Departure)
+                If CleanerID > 0 AndAlso (Clean Is Nothing OrElse CInt(Clean("CleanerID")) <> CleanerID) Then Continue For
+                Dim NextBooking = All.Where(Function(Y) CInt(Y.Value("ID")) = PropertyID AndAlso Y.Key IsNot X.Key AndAlso DateOf(Y.Key("DateFrom")).Date >= Departure).
+                                      OrderBy(Function(Y) DateOf(Y.Key("DateFrom"))).FirstOrDefault
+                Dim NextArrival As Object = If(NextBooking.Key Is Nothing, DBNull.Value, NextBooking.Key("DateFrom"))
+                Dim Address As String = String.Join(", ", {CStr(X.Value("PropertyAddress1")), CStr(X.Value("PropertyAddress2")), CStr(X.Value("PropertyCity"))}.Where(Function(S) S.Trim <> ""))
+                Rows.Add(New Object() {Departure, Store.NameOfProperty(X.Value), X.Key("Name"), Address, If(Clean Is Nothing, "", CStr(Clean("Cleaner"))), NextArrival,
+                                       Not IsDBNull(NextArrival) AndAlso CDate(NextArrival).Date = Departure})
+            Next
+            For Each Values As Object() In Rows.OrderBy(Function(V) CStr(V(4))).ThenBy(Function(V) CDate(V(0))).ThenBy(Function(V) CStr(V(1)))
+                Result.Rows.Add(Values)
+            Next
+            Return Pack(Result)
         End SyncLock
     End Function
 
