@@ -295,4 +295,41 @@ Public Class CylavioSService
 
 #End Region
 
+#Region "Secure property details"
+
+    ''' <summary>
+    ''' The secure details of a property the company sees (table PropertyDetails: ID, PropertyID,
+    ''' CategoryID, Item, AccountReference, ContactID); FullReport adds the category's name
+    ''' (Category) and the supplier's (FileAs), by category and item.
+    ''' </summary>
+    Public Function GetPropertyDetails(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal PropertyID As Integer, ByVal FullReport As Boolean) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            Dim Details As DataTable = Store.Table("SecurePropertyDetails").Clone
+            Details.TableName = "PropertyDetails"
+            If FullReport Then
+                Details.Columns.Add("Category", GetType(String))
+                Details.Columns.Add("FileAs", GetType(String))
+            End If
+            If Store.PropertiesOf(MCUserID).Any(Function(P) CInt(P("ID")) = PropertyID) Then
+                Dim Rows = Store.Table("SecurePropertyDetails").Rows.Cast(Of DataRow).Where(Function(D) CInt(D("PropertyID")) = PropertyID).
+                               Select(Function(D) New With {.Detail = D, .Category = Store.EscrowCategoryName(CInt(D("CategoryID")))})
+                For Each X In Rows.OrderBy(Function(D) D.Category).ThenBy(Function(D) CStr(D.Detail("Item")))
+                    Dim Row As DataRow = Details.Rows.Add(X.Detail.ItemArray)
+                    If FullReport Then
+                        Dim Contact As DataRow = Store.Table("Contacts").Rows.Cast(Of DataRow).FirstOrDefault(Function(C) CInt(C("ID")) = CInt(X.Detail("ContactID")) AndAlso CInt(C("MCUserID")) = MCUserID)
+                        Row("Category") = X.Category
+                        Row("FileAs") = If(Contact Is Nothing, "", Contact("FileAs"))
+                    End If
+                Next
+            End If
+            Dim Ds As New DataSet
+            Ds.Tables.Add(Details)
+            Ds.AcceptChanges()
+            Return Ds
+        End SyncLock
+    End Function
+
+#End Region
+
 End Class

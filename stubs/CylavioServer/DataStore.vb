@@ -220,6 +220,7 @@ Public Class DataStore
 
         CreateCreditCardTables()
         CreateReportTables()
+        CreateReportSourceTables()
     End Sub
 
     ''' <summary>
@@ -629,6 +630,93 @@ Public Class DataStore
     Public Function LookupName(ByVal TableName As String, ByVal NameColumn As String, ByVal ID As Integer) As String
         Dim R As DataRow = Table(TableName).Rows.Cast(Of DataRow).FirstOrDefault(Function(L) CInt(L("ID")) = ID)
         Return If(R Is Nothing, "", CStr(R(NameColumn)))
+    End Function
+
+#End Region
+
+#Region "Report sources: tax, 1099, owner checks, works orders, images and secure details"
+
+    ''' <summary>
+    ''' What the report source operations read beyond the columns above: each company's tax regions
+    ''' (properties belong to the region of their Location) with their tax rates and collection
+    ''' allowance, which bookings the owner made himself, the owners' tax identification, the 1099
+    ''' amounts a company overrides, the last month a property's owner account is finalized to, the
+    ''' works orders' details, the uploaded photos and the secure property details.
+    ''' </summary>
+    Private Sub CreateReportSourceTables()
+        Dim T As DataTable
+
+        T = Define("Properties")
+        Column(T, "TouristTaxAccount", GetType(String), "")
+        Column(T, "LastMonthEnd", GetType(Date))
+        Column(T, "ShowAmountToOwnerOnStatement", GetType(Boolean), True)
+
+        T = Define("Bookings")
+        Column(T, "OwnerBooking", GetType(Boolean), False)
+        Column(T, "BookingCategory", GetType(Integer), 0)
+
+        T = Define("Users")
+        Column(T, "TINType", GetType(Integer), 0)
+        Column(T, "TINType1042", GetType(Integer), 0)
+        Column(T, "CountryCode1042", GetType(String), "US")
+
+        ' Rates and CollectionAllowance are percentages.
+        T = Define("TaxRegions")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "MCUserID", GetType(Integer))
+        Column(T, "Location", GetType(String), "")
+        For Each Name As String In {"SalesTaxRate", "TouristTaxRate", "OtherTaxRate", "CollectionAllowance"}
+            Column(T, Name, GetType(Decimal), 0D)
+        Next
+
+        T = Define("Overrides1099")
+        Column(T, "PropertyID", GetType(Integer))
+        Column(T, "ReportYear", GetType(Integer))
+        Column(T, "OverrideAmount", GetType(Decimal))
+
+        T = Define("WorksOrders")
+        Column(T, "DateTo", GetType(Date))
+        Column(T, "DateAdded", GetType(Date))
+        Column(T, "MCComments", GetType(String), "")
+        For Each Name As String In {"WOEscrowCategory", "AssignedTo", "CleanerContactID"}
+            Column(T, Name, GetType(Integer), 0)
+        Next
+        For Each Name As String In {"WOCostPrice", "WOEscrowCharge", "WOSalesTaxAmount", "WOMileage", "WOTimeTaken"}
+            Column(T, Name, GetType(Decimal), 0D)
+        Next
+        Column(T, "WOSalesTaxDate", GetType(Date))
+        For Each Name As String In {"WOVisibleToOwner", "InEscrow", "WONoCharge"}
+            Column(T, Name, GetType(Boolean), False)
+        Next
+
+        ' FileName is the photo's URL; BookingID 0 for a photo of the property itself.
+        T = Define("UploadedImages")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "PropertyID", GetType(Integer))
+        Column(T, "BookingID", GetType(Integer), 0)
+        Column(T, "FileName", GetType(String), "")
+        Column(T, "DateUploaded", GetType(Date))
+        Column(T, "Comments", GetType(String), "")
+        Column(T, "VisibleToOwner", GetType(Boolean), False)
+
+        ' A property's accounts with its suppliers: the item, its owner-account category, the
+        ' supplier (a contact) and the reference the supplier knows it by.
+        T = Define("SecurePropertyDetails")
+        Column(T, "ID", GetType(Integer))
+        Column(T, "PropertyID", GetType(Integer))
+        Column(T, "CategoryID", GetType(Integer), 0)
+        Column(T, "Item", GetType(String), "")
+        Column(T, "AccountReference", GetType(String), "")
+        Column(T, "ContactID", GetType(Integer), 0)
+    End Sub
+
+    ''' <summary>
+    ''' The owner-account balance of a property at the end of a day: all its credits less debits
+    ''' dated up to then.
+    ''' </summary>
+    Public Function EscrowBalance(ByVal PropertyID As Integer, ByVal AtDate As Date) As Decimal
+        Return Table("EscrowTransactions").Rows.Cast(Of DataRow).Where(Function(E) CInt(E("PropertyID")) = PropertyID AndAlso Not IsDBNull(E("StatementDate")) AndAlso CDate(E("StatementDate")).Date <= AtDate.Date).
+                   Sum(Function(E) CDec(E("Credit")) - CDec(E("Debit")))
     End Function
 
 #End Region

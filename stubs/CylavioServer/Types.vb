@@ -188,3 +188,61 @@ Public Class strucCurrency
     Public C1Name As String
     Public C1Code As String
 End Class
+
+#Region "Report sources"
+
+''' <summary>
+''' The tax a Schedule A report adds up.
+''' </summary>
+<XmlType([Namespace]:="http://cylavio.net/")>
+Public Enum enumTaxType
+    SalesTax
+    TouristTax
+    OtherTax
+End Enum
+
+''' <summary>
+''' The balance the owner payments are worked out from: at the last finalized month end, or today.
+''' </summary>
+<XmlType([Namespace]:="http://cylavio.net/")>
+Public Enum eBalanceToGet
+    LastClosedMonth
+    Today
+End Enum
+
+<XmlType([Namespace]:="http://cylavio.net/")>
+Public Class strucMCContactDetails
+    Public EmailAddress As String
+    Public Telephone As String
+    Public FullName As String
+    Public FirstName As String
+    Public LastName As String
+    Public CompanyName As String
+    Public Address As String
+    Public DefaultDomainName As String
+End Class
+
+<XmlType([Namespace]:="http://cylavio.net/")>
+Public Class strucScheduleA
+    Public ds As DataSet
+    Public TotalTaxCollected As Decimal
+    Public CollectionAllowance As Decimal
+    Public TotalTaxDue As Decimal
+    Public TouristTaxRate As Decimal
+    Public MCDetails As strucMCContactDetails
+End Class
+
+<XmlType([Namespace]:="http://cylavio.net/")>
+Public Class strucEscrowAccount
+    Public Balance As Decimal
+    Public OpeningBalance As Decimal
+    Public EndingBalance As Decimal
+    Public MonthEndDate As Date
+    Public EscrowAccount As DataSet
+    Public ErrorMessage As String
+    Public AnnualReportStartDate As Date
+    Public AnnualReportEndDate As Date
+    Public ShowAmountToOwnerOnStatement As Boolean
+End Class
+
+#End Region
