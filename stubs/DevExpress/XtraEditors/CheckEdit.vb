@@ -78,7 +78,7 @@ Namespace DevExpress.XtraEditors
                 InnerCheckBox.Checked = IsCheckedValue(EditValue)
                 If wasChecked <> InnerCheckBox.Checked Then
                     UncheckGroup()
-                    RaiseEvent CheckedChanged(Me, Global.System.EventArgs.Empty)
+                    If Not MyBase.Properties.IsInitializing Then RaiseEvent CheckedChanged(Me, Global.System.EventArgs.Empty)
                 End If
             Finally
                 _syncing = False

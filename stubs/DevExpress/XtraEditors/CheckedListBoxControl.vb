@@ -9,6 +9,8 @@ Namespace DevExpress.XtraEditors
         Implements Global.System.ComponentModel.ISupportInitialize
 
         Private _rebuilding As Boolean
+        Private _pendingIndex As Integer = -1
+        Private _pendingState As Global.System.Windows.Forms.CheckState
 
         Public Sub New()
             IntegralHeight = False
@@ -53,20 +55,37 @@ Namespace DevExpress.XtraEditors
             Return FilterItemOnProperty(item, ValueMember)
         End Function
 
-        ' WinForms tells of a check before it happens; the item state (and Items) is updated first and then
-        ' ItemCheck is raised.
+        ' WinForms tells of a check before it stores it; ItemCheck handlers here see the new state already
+        ' (GetItemCheckState and CheckedItems report it while they run).
         Protected Overrides Sub OnItemCheck(ByVal ice As Global.System.Windows.Forms.ItemCheckEventArgs)
             MyBase.OnItemCheck(ice)
             If _rebuilding Then Return
             Dim entry = TryCast(MyBase.Items(ice.Index), Global.DevExpress.XtraEditors.Controls.CheckedListBoxItem)
             If entry IsNot Nothing Then entry.CheckState = ice.NewValue
-            Dim args As New Global.DevExpress.XtraEditors.Controls.ItemCheckEventArgs(ice.Index, ice.NewValue)
-            If IsHandleCreated Then
-                BeginInvoke(New Global.System.Action(Sub() RaiseEvent ItemCheck(Me, args)))
-            Else
-                RaiseEvent ItemCheck(Me, args)
-            End If
+            _pendingIndex = ice.Index
+            _pendingState = ice.NewValue
+            Try
+                RaiseEvent ItemCheck(Me, New Global.DevExpress.XtraEditors.Controls.ItemCheckEventArgs(ice.Index, ice.NewValue))
+            Finally
+                _pendingIndex = -1
+            End Try
         End Sub
+
+        Public Shadows Function GetItemCheckState(ByVal index As Integer) As Global.System.Windows.Forms.CheckState
+            If index = _pendingIndex Then Return _pendingState
+            Return MyBase.GetItemCheckState(index)
+        End Function
+
+        ' The checked items (rows when bound).
+        Public Shadows ReadOnly Property CheckedItems As Global.System.Collections.IList
+            Get
+                Dim list As New Global.System.Collections.ArrayList()
+                For i As Integer = 0 To MyBase.Items.Count - 1
+                    If GetItemCheckState(i) = Global.System.Windows.Forms.CheckState.Checked Then list.Add(MyBase.Items(i))
+                Next
+                Return list
+            End Get
+        End Property
     End Class
 
 End Namespace

@@ -60,23 +60,87 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Protected Overrides Function CreatePopupControl() As Global.System.Windows.Forms.Control
-            Dim calendar As New Global.System.Windows.Forms.MonthCalendar() With {.MaxSelectionCount = 1, .ShowToday = Properties.ShowToday}
-            Try
-                If Properties.MinValue > calendar.MinDate Then calendar.MinDate = Properties.MinValue
-                If TypeOf Properties.MaxValue Is Date AndAlso DirectCast(Properties.MaxValue, Date) > calendar.MinDate Then calendar.MaxDate = DirectCast(Properties.MaxValue, Date)
-                Dim current = If(TypeOf EditValue Is Date, DirectCast(EditValue, Date), Date.Today)
-                If current >= calendar.MinDate AndAlso current <= calendar.MaxDate Then calendar.SetDate(current)
-            Catch ex As Global.System.ArgumentException
-            End Try
-            calendar.Size = calendar.GetPreferredSize(Global.System.Drawing.Size.Empty)
-            AddHandler calendar.DateSelected, Sub(s, e)
-                                                  Dim picked = e.Start.Date
-                                                  If TypeOf EditValue Is Date Then picked = picked.Add(DirectCast(EditValue, Date).TimeOfDay)
-                                                  EditValue = picked
-                                                  ClosePopup()
-                                              End Sub
+            Dim minDate = Properties.MinValue.Date
+            Dim maxDate = If(TypeOf Properties.MaxValue Is Date, DirectCast(Properties.MaxValue, Date).Date, Date.MaxValue.Date)
+            Dim current = If(TypeOf EditValue Is Date, DirectCast(EditValue, Date), Date.Today)
+            Dim calendar As New MonthGrid(current.Date, minDate, maxDate, Sub(e) RaiseEvent DrawItem(Me, e))
+            AddHandler calendar.DatePicked, Sub(picked As Date)
+                                                If TypeOf EditValue Is Date Then picked = picked.Add(DirectCast(EditValue, Date).TimeOfDay)
+                                                EditValue = picked
+                                                ClosePopup()
+                                            End Sub
             Return calendar
         End Function
+
+        ' A month of day buttons with previous/next month buttons; days outside the allowed range are disabled.
+        ' Each day is drawn through the editor's DrawItem handlers (which may draw the cell themselves or change
+        ' the colour and font of its number).
+        Private NotInheritable Class MonthGrid
+            Inherits Global.System.Windows.Forms.Panel
+
+            Private ReadOnly _selected, _min, _max As Date
+            Private _month As Date
+            Private ReadOnly _title As New Global.System.Windows.Forms.Label() With {.TextAlign = Global.System.Drawing.ContentAlignment.MiddleCenter}
+            Private ReadOnly _days As New Global.System.Collections.Generic.List(Of Global.System.Windows.Forms.Button)
+            Private ReadOnly _drawDay As Global.System.Action(Of Global.DevExpress.XtraEditors.Calendar.CustomDrawDayNumberCellEventArgs)
+            Public Event DatePicked(ByVal day As Date)
+
+            Public Sub New(ByVal selected As Date, ByVal minDate As Date, ByVal maxDate As Date, ByVal drawDay As Global.System.Action(Of Global.DevExpress.XtraEditors.Calendar.CustomDrawDayNumberCellEventArgs))
+                _drawDay = drawDay
+                _selected = selected
+                _min = minDate
+                _max = maxDate
+                _month = New Date(selected.Year, selected.Month, 1)
+                Const cell As Integer = 28
+                Size = New Global.System.Drawing.Size(cell * 7 + 4, cell * 8 + 4)
+                Dim prev As New Global.System.Windows.Forms.Button() With {.Text = "<", .Bounds = New Global.System.Drawing.Rectangle(2, 2, cell, cell - 4), .FlatStyle = Global.System.Windows.Forms.FlatStyle.Flat}
+                Dim [next] As New Global.System.Windows.Forms.Button() With {.Text = ">", .Bounds = New Global.System.Drawing.Rectangle(2 + cell * 6, 2, cell, cell - 4), .FlatStyle = Global.System.Windows.Forms.FlatStyle.Flat}
+                _title.Bounds = New Global.System.Drawing.Rectangle(2 + cell, 2, cell * 5, cell - 4)
+                AddHandler prev.Click, Sub(s, e) ShowMonth(_month.AddMonths(-1))
+                AddHandler [next].Click, Sub(s, e) ShowMonth(_month.AddMonths(1))
+                Controls.AddRange(New Global.System.Windows.Forms.Control() {prev, [next], _title})
+                Dim names = Global.System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.AbbreviatedDayNames
+                For i As Integer = 0 To 6
+                    Controls.Add(New Global.System.Windows.Forms.Label() With {.Text = names(i).Substring(0, Math.Min(2, names(i).Length)), .Bounds = New Global.System.Drawing.Rectangle(2 + i * cell, 2 + cell, cell, cell - 6), .TextAlign = Global.System.Drawing.ContentAlignment.MiddleCenter})
+                Next
+                For i As Integer = 0 To 41
+                    Dim b As New Global.System.Windows.Forms.Button() With {.Bounds = New Global.System.Drawing.Rectangle(2 + (i Mod 7) * cell, 2 + (i \ 7 + 2) * cell - 4, cell, cell), .FlatStyle = Global.System.Windows.Forms.FlatStyle.Flat}
+                    b.FlatAppearance.BorderSize = 0
+                    AddHandler b.Click, Sub(s, e) RaiseEvent DatePicked(CDate(DirectCast(s, Global.System.Windows.Forms.Control).Tag))
+                    AddHandler b.Paint, AddressOf PaintDay
+                    _days.Add(b)
+                    Controls.Add(b)
+                Next
+                ShowMonth(_month)
+            End Sub
+
+            Private Sub ShowMonth(ByVal month As Date)
+                _month = month
+                _title.Text = month.ToString("MMMM yyyy")
+                Dim first = month.AddDays(-CInt(month.DayOfWeek))
+                For i As Integer = 0 To 41
+                    Dim day = first.AddDays(i)
+                    Dim b = _days(i)
+                    b.Tag = day
+                    b.Enabled = day >= _min AndAlso day <= _max
+                    b.ForeColor = If(day.Month = month.Month, Global.System.Drawing.SystemColors.ControlText, Global.System.Drawing.SystemColors.GrayText)
+                    b.BackColor = If(day = _selected, Global.System.Drawing.SystemColors.Highlight, If(day = Date.Today, Global.System.Drawing.SystemColors.ControlLight, Global.System.Drawing.SystemColors.Window))
+                    If day = _selected Then b.ForeColor = Global.System.Drawing.SystemColors.HighlightText
+                    b.Invalidate()
+                Next
+            End Sub
+
+            Private Sub PaintDay(ByVal sender As Object, ByVal e As Global.System.Windows.Forms.PaintEventArgs)
+                Dim b = DirectCast(sender, Global.System.Windows.Forms.Button)
+                Dim args As New Global.DevExpress.XtraEditors.Calendar.CustomDrawDayNumberCellEventArgs() With {.Bounds = b.ClientRectangle, .[Date] = CDate(b.Tag), .Graphics = e.Graphics}
+                args.Style.Font = b.Font
+                args.Style.ForeColor = If(b.Enabled, b.ForeColor, Global.System.Drawing.SystemColors.GrayText)
+                _drawDay(args)
+                If args.Handled Then Return
+                Global.System.Windows.Forms.TextRenderer.DrawText(e.Graphics, CDate(b.Tag).Day.ToString(), If(args.Style.Font, b.Font), b.ClientRectangle, args.Style.ForeColor,
+                    Global.System.Windows.Forms.TextFormatFlags.HorizontalCenter Or Global.System.Windows.Forms.TextFormatFlags.VerticalCenter)
+            End Sub
+        End Class
     End Class
 
 End Namespace

@@ -66,6 +66,7 @@ Namespace DevExpress.XtraEditors
     End Enum
 
     Public Enum TileItemSize
+        [Medium]
         [Small]
         [Wide]
     End Enum

@@ -27,7 +27,7 @@ Namespace DevExpress.XtraEditors
             MyBase.ApplyProperties()
             InnerTextBox.WordWrap = Properties.WordWrap
             InnerTextBox.ScrollBars = Properties.ScrollBars
-            If Properties.ReadOnly AndAlso Properties.AppearanceReadOnly.Options.UseBackColor Then InnerTextBox.BackColor = Properties.AppearanceReadOnly.BackColor
+            If Properties.ReadOnly AndAlso Properties.AppearanceReadOnly.Options.UseBackColor AndAlso Properties.AppearanceReadOnly.BackColor.A = 255 Then InnerTextBox.BackColor = Properties.AppearanceReadOnly.BackColor
         End Sub
     End Class
 

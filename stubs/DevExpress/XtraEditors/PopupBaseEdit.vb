@@ -10,6 +10,7 @@ Namespace DevExpress.XtraEditors
         Inherits Global.DevExpress.XtraEditors.ButtonEdit
 
         Private _popup As Global.System.Windows.Forms.Form
+        Private _outsideClicks As OutsideClickFilter
 
         Public Sub New()
             AddHandler InnerTextBox.KeyDown, AddressOf InnerKeyDown
@@ -73,10 +74,10 @@ Namespace DevExpress.XtraEditors
                 .FormBorderStyle = Global.System.Windows.Forms.FormBorderStyle.None, .ShowInTaskbar = False,
                 .StartPosition = Global.System.Windows.Forms.FormStartPosition.Manual, .KeyPreview = True}
             Dim frame As New Global.System.Windows.Forms.Panel() With {.Dock = Global.System.Windows.Forms.DockStyle.Fill, .BorderStyle = Global.System.Windows.Forms.BorderStyle.FixedSingle}
+            Dim size = content.Size
             content.Dock = Global.System.Windows.Forms.DockStyle.Fill
             frame.Controls.Add(content)
             form.Controls.Add(frame)
-            Dim size = content.Size
             form.ClientSize = New Global.System.Drawing.Size(Math.Max(Width, size.Width + 2), size.Height + 2)
             Dim below = PointToScreen(New Global.System.Drawing.Point(0, Height))
             Dim screen = Global.System.Windows.Forms.Screen.FromControl(Me).WorkingArea
@@ -88,7 +89,10 @@ Namespace DevExpress.XtraEditors
                                          If a.KeyCode = Global.System.Windows.Forms.Keys.Escape Then ClosePopup()
                                      End Sub
             _popup = form
+            _outsideClicks = New OutsideClickFilter(Me, form)
+            Global.System.Windows.Forms.Application.AddMessageFilter(_outsideClicks)
             form.Show(FindForm())
+            form.Activate()
             content.Focus()
             RaiseEvent Popup(Me, Global.System.EventArgs.Empty)
         End Sub
@@ -98,15 +102,44 @@ Namespace DevExpress.XtraEditors
             Dim form = _popup
             If form Is Nothing Then Return
             _popup = Nothing
+            Global.System.Windows.Forms.Application.RemoveMessageFilter(_outsideClicks)
+            _outsideClicks = Nothing
+            Dim hadFocus = form.ContainsFocus
             OnPopupClosed()
             form.Close()
             form.Dispose()
-            If InnerTextBox.CanFocus Then InnerTextBox.Focus()
+            If hadFocus AndAlso InnerTextBox.CanFocus Then InnerTextBox.Focus()
         End Sub
 
         ' Called when the drop-down closes, before its control goes.
         Protected Overridable Sub OnPopupClosed()
         End Sub
+
+        ' Closes the drop-down when a mouse button goes down outside it and outside the editor (the window
+        ' manager may not deactivate it).
+        Private NotInheritable Class OutsideClickFilter
+            Implements Global.System.Windows.Forms.IMessageFilter
+
+            Private ReadOnly _edit As PopupBaseEdit
+            Private ReadOnly _form As Global.System.Windows.Forms.Form
+
+            Public Sub New(ByVal edit As PopupBaseEdit, ByVal form As Global.System.Windows.Forms.Form)
+                _edit = edit
+                _form = form
+            End Sub
+
+            Public Function PreFilterMessage(ByRef m As Global.System.Windows.Forms.Message) As Boolean Implements Global.System.Windows.Forms.IMessageFilter.PreFilterMessage
+                If m.Msg <> &H201 AndAlso m.Msg <> &H204 AndAlso m.Msg <> &H207 Then Return False
+                Dim target = Global.System.Windows.Forms.Control.FromHandle(m.HWnd)
+                Dim c = target
+                While c IsNot Nothing
+                    If c Is _form OrElse c Is _edit Then Return False
+                    c = c.Parent
+                End While
+                _edit.BeginInvoke(New Global.System.Action(AddressOf _edit.ClosePopup))
+                Return False
+            End Function
+        End Class
 
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)
             If disposing Then ClosePopup()

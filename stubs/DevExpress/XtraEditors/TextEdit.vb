@@ -9,12 +9,14 @@ Namespace DevExpress.XtraEditors
 
         Protected ReadOnly InnerTextBox As New Global.System.Windows.Forms.TextBox()
         Private _syncing As Boolean
+        Private _editing As Boolean
 
         Public Sub New()
             InnerTextBox.BorderStyle = Global.System.Windows.Forms.BorderStyle.FixedSingle
             InnerControl = InnerTextBox
             AddHandler InnerTextBox.TextChanged, AddressOf InnerTextChanged
-            AddHandler InnerTextBox.Leave, Sub(s, e) If Not InnerTextBox.ReadOnly Then UpdateDisplay()
+            AddHandler InnerTextBox.Enter, Sub(s, e) SetEditing(True)
+            AddHandler InnerTextBox.Leave, Sub(s, e) SetEditing(False)
         End Sub
 
         Protected Overrides Function CreateProperties() As Global.DevExpress.XtraEditors.Repository.RepositoryItem
@@ -74,11 +76,17 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub UpdateDisplay()
             _syncing = True
             Try
-                Dim shown = If(InnerTextBox.Focused AndAlso Not InnerTextBox.ReadOnly, EditText(EditValue), DisplayText(EditValue))
+                Dim shown = If(_editing AndAlso Not InnerTextBox.ReadOnly, EditText(EditValue), DisplayText(EditValue))
                 If InnerTextBox.Text <> shown Then InnerTextBox.Text = shown
             Finally
                 _syncing = False
             End Try
+        End Sub
+
+        ' While the text box has the focus the value is shown for editing (EditFormat), otherwise for display.
+        Private Sub SetEditing(ByVal editing As Boolean)
+            _editing = editing
+            If Not InnerTextBox.ReadOnly Then UpdateDisplay()
         End Sub
 
         ' The text shown while the user edits the value.
@@ -92,7 +100,9 @@ Namespace DevExpress.XtraEditors
             MyBase.ApplyProperties()
             Dim p = Properties
             InnerTextBox.ReadOnly = p.ReadOnly OrElse TextEditorDisabled()
+            If TextEditorDisabled() AndAlso Not p.ReadOnly Then InnerTextBox.BackColor = Global.System.Drawing.SystemColors.Window
             InnerTextBox.MaxLength = If(p.MaxLength > 0, p.MaxLength, 32767)
+            InnerTextBox.BorderStyle = If(p.BorderStyle = Global.DevExpress.XtraEditors.Controls.BorderStyles.NoBorder, Global.System.Windows.Forms.BorderStyle.None, Global.System.Windows.Forms.BorderStyle.FixedSingle)
             Dim pc As Char = Nothing
             If p.PasswordChar IsNot Nothing AndAlso p.PasswordChar.ToString() <> "" Then pc = p.PasswordChar.ToString()(0)
             InnerTextBox.PasswordChar = pc
@@ -103,7 +113,7 @@ Namespace DevExpress.XtraEditors
                     Case Global.DevExpress.Utils.HorzAlignment.Near : InnerTextBox.TextAlign = Global.System.Windows.Forms.HorizontalAlignment.Left
                 End Select
             End If
-            If p.Appearance.Options.UseBackColor Then InnerTextBox.BackColor = p.Appearance.BackColor
+            If p.Appearance.Options.UseBackColor AndAlso p.Appearance.BackColor.A = 255 Then InnerTextBox.BackColor = p.Appearance.BackColor
             If p.Appearance.Options.UseForeColor Then InnerTextBox.ForeColor = p.Appearance.ForeColor
         End Sub
 

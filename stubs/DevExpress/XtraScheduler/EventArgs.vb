@@ -18,6 +18,14 @@ Namespace DevExpress.XtraScheduler
         Public Sub New()
         End Sub
 
+        Friend Sub New(ByVal appointment As Global.DevExpress.XtraScheduler.Appointment, ByVal text As String)
+            Me.Appointment = appointment
+            Me.Text = text
+        End Sub
+
+        ' The appointment and the text its bar shows (its subject unless the handler sets another).
+        Public Property Appointment As Global.DevExpress.XtraScheduler.Appointment
+        Public Property Text As String
     End Class
 
     Public Class AppointmentDragEventArgs
@@ -67,9 +75,11 @@ Namespace DevExpress.XtraScheduler
 
         Public Property Bounds As Global.System.Drawing.Rectangle
         Public ReadOnly Property Cache As New Global.DevExpress.XtraScheduler.CustomDrawObjectEventArgsCache()
-        Public Function DrawDefault(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
+        ' Draws the object the way the control does when no handler draws it.
+        Public Sub DrawDefault()
+            If DefaultDraw IsNot Nothing Then DefaultDraw.Invoke()
+        End Sub
+        Friend Property DefaultDraw As Global.System.Action
         Public Property Handled As Boolean
         Public Property ObjectInfo As Object
     End Class
@@ -96,12 +106,15 @@ Namespace DevExpress.XtraScheduler
         Public ReadOnly Property Menu As New Global.DevExpress.XtraScheduler.PopupMenuShowingEventArgsMenu()
     End Class
 
+    ' The menu about to show: the appointment menu (Id 20) or the cell menu (Id 0), with its items.
     Public Class PopupMenuShowingEventArgsMenu
         Public Property Id As Integer
         Public ReadOnly Property Items As New Global.DevExpress.Utils.DXCollection(Of Object)
-        Public Function RemoveMenuItem(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
+        Public Sub RemoveMenuItem(ByVal id As Global.DevExpress.XtraScheduler.SchedulerMenuItemId)
+            For Each Item As Global.DevExpress.XtraScheduler.SchedulerMenuItem In Items.OfType(Of Global.DevExpress.XtraScheduler.SchedulerMenuItem)().ToList()
+                If Item.Id.HasValue AndAlso Item.Id.Value = id Then Items.Remove(Item)
+            Next
+        End Sub
     End Class
 
     Public Delegate Sub AppointmentConflictEventHandler(ByVal sender As Object, ByVal e As AppointmentConflictEventArgs)

@@ -1,6 +1,7 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraScheduler), built on System.Windows.Forms.
 ' Declares only the types and members that 001_PelveNex and 002_DalraRex use. The control draws its storage's
-' appointments by resource in the Timeline, Month, Week and Day views (SchedulerControlDrawing.vb).
+' appointments by resource in the Timeline, Month, Week and Day views (SchedulerControlDrawing.vb); the mouse selects,
+' drags and opens them (SchedulerControlMouse.vb).
 
 Namespace DevExpress.XtraScheduler
 
@@ -9,6 +10,7 @@ Namespace DevExpress.XtraScheduler
         Implements Global.System.ComponentModel.ISupportInitialize
 
         Public Sub New()
+            ActiveView = New Global.DevExpress.XtraScheduler.SchedulerControlActiveView(Me)
             DoubleBuffered = True
             ResizeRedraw = True
             BackColor = Global.System.Drawing.Color.White
@@ -23,7 +25,7 @@ Namespace DevExpress.XtraScheduler
         Public Overridable Sub EndInit() Implements Global.System.ComponentModel.ISupportInitialize.EndInit
         End Sub
 
-        Public ReadOnly Property ActiveView As New Global.DevExpress.XtraScheduler.SchedulerControlActiveView()
+        Public ReadOnly Property ActiveView As Global.DevExpress.XtraScheduler.SchedulerControlActiveView
         Private _activeViewType As Global.DevExpress.XtraScheduler.SchedulerViewType
         Public Property ActiveViewType As Global.DevExpress.XtraScheduler.SchedulerViewType
             Get
@@ -31,20 +33,24 @@ Namespace DevExpress.XtraScheduler
             End Get
             Set(ByVal value As Global.DevExpress.XtraScheduler.SchedulerViewType)
                 _activeViewType = value
-                ActiveView.FirstVisibleResourceIndex = 0
+                ActiveView.SetFirstVisibleResourceIndex(0)
                 Invalidate()
             End Set
         End Property
         Public ReadOnly Property Appearance As New Global.DevExpress.XtraScheduler.SchedulerControlAppearance()
-        Public Function BeginUpdate(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function EndUpdate(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
-        Public Function GoToDate(ParamArray args As Object()) As Object
-            Return Nothing
-        End Function
+        Private _updateCount As Integer
+        ' Holds the painting back until the matching EndUpdate.
+        Public Sub BeginUpdate()
+            _updateCount += 1
+        End Sub
+        Public Sub EndUpdate()
+            If _updateCount > 0 Then _updateCount -= 1
+            If _updateCount = 0 Then Invalidate()
+        End Sub
+        ' Shows the given date first.
+        Public Sub GoToDate(ByVal [date] As Date)
+            Start = [date]
+        End Sub
         Public Property GroupType As Global.DevExpress.XtraScheduler.SchedulerGroupType
         Public ReadOnly Property LimitInterval As New Global.DevExpress.XtraScheduler.SchedulerControlLimitInterval()
         Public ReadOnly Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel()
@@ -69,6 +75,7 @@ Namespace DevExpress.XtraScheduler
             Set(ByVal value As Date)
                 _start = value
                 Invalidate()
+                RaiseEvent VisibleIntervalChanged(Me, EventArgs.Empty)
             End Set
         End Property
         Private _storage As Global.DevExpress.XtraScheduler.SchedulerStorage
@@ -96,16 +103,56 @@ Namespace DevExpress.XtraScheduler
         Public Event InitAppointmentImages As Global.DevExpress.XtraScheduler.AppointmentImagesEventHandler
         Public Event PopupMenuShowing As Global.DevExpress.XtraScheduler.PopupMenuShowingEventHandler
         Public Event SelectionChanged As Global.System.EventHandler
+        ' Raised when Start changes (the date navigator follows it).
+        Friend Event VisibleIntervalChanged As Global.System.EventHandler
     End Class
 
     Public Class SchedulerControlActiveView
+        Private ReadOnly Owner As Global.DevExpress.XtraScheduler.SchedulerControl
+        Private _firstVisibleResourceIndex As Integer
+        Friend Sub New(ByVal owner As Global.DevExpress.XtraScheduler.SchedulerControl)
+            Me.Owner = owner
+            ViewInfo = New Global.DevExpress.XtraScheduler.SchedulerControlActiveViewViewInfo(owner)
+        End Sub
+        ' The index of the first resource shown; setting it scrolls the resources.
         Public Property FirstVisibleResourceIndex As Integer
-        Public Function GetVisibleIntervals(ParamArray args As Object()) As Object
-            Return Nothing
+            Get
+                Return _firstVisibleResourceIndex
+            End Get
+            Set(ByVal value As Integer)
+                If value = _firstVisibleResourceIndex Then Return
+                _firstVisibleResourceIndex = value
+                Owner.Invalidate()
+            End Set
+        End Property
+        Friend Sub SetFirstVisibleResourceIndex(ByVal value As Integer)
+            _firstVisibleResourceIndex = value
+        End Sub
+        ' The dates the view shows.
+        Public Function GetVisibleIntervals() As Global.DevExpress.XtraScheduler.TimeInterval
+            Return Owner.VisibleInterval()
         End Function
         Public Property NavigationButtonVisibility As Global.DevExpress.XtraScheduler.NavigationButtonVisibility
+        ' The resources per page of the active view.
         Public Property ResourcesPerPage As Integer
-        Public ReadOnly Property ViewInfo As New Global.DevExpress.XtraScheduler.SchedulerControlActiveViewViewInfo()
+            Get
+                Select Case Owner.ActiveViewType
+                    Case Global.DevExpress.XtraScheduler.SchedulerViewType.Timeline : Return Owner.Views.TimelineView.ResourcesPerPage
+                    Case Global.DevExpress.XtraScheduler.SchedulerViewType.Month : Return Owner.Views.MonthView.ResourcesPerPage
+                    Case Global.DevExpress.XtraScheduler.SchedulerViewType.Week : Return Owner.Views.WeekView.ResourcesPerPage
+                    Case Else : Return Owner.Views.DayView.ResourcesPerPage
+                End Select
+            End Get
+            Set(ByVal value As Integer)
+                Select Case Owner.ActiveViewType
+                    Case Global.DevExpress.XtraScheduler.SchedulerViewType.Timeline : Owner.Views.TimelineView.ResourcesPerPage = value
+                    Case Global.DevExpress.XtraScheduler.SchedulerViewType.Month : Owner.Views.MonthView.ResourcesPerPage = value
+                    Case Global.DevExpress.XtraScheduler.SchedulerViewType.Week : Owner.Views.WeekView.ResourcesPerPage = value
+                    Case Else : Owner.Views.DayView.ResourcesPerPage = value
+                End Select
+            End Set
+        End Property
+        Public ReadOnly Property ViewInfo As Global.DevExpress.XtraScheduler.SchedulerControlActiveViewViewInfo
     End Class
 
     Public Class SchedulerControlAppearance
@@ -126,17 +173,17 @@ Namespace DevExpress.XtraScheduler
 
     Public Class SchedulerControlOptionsCustomization
         Public Property AllowAppointmentConflicts As Global.DevExpress.XtraScheduler.AppointmentConflictsMode
-        Public Property AllowAppointmentCopy As Global.DevExpress.XtraScheduler.UsedAppointmentType
-        Public Property AllowAppointmentCreate As Global.DevExpress.XtraScheduler.UsedAppointmentType
-        Public Property AllowAppointmentDelete As Global.DevExpress.XtraScheduler.UsedAppointmentType
-        Public Property AllowAppointmentDrag As Global.DevExpress.XtraScheduler.UsedAppointmentType
-        Public Property AllowAppointmentDragBetweenResources As Global.DevExpress.XtraScheduler.UsedAppointmentType
-        Public Property AllowAppointmentEdit As Global.DevExpress.XtraScheduler.UsedAppointmentType
+        Public Property AllowAppointmentCopy As Global.DevExpress.XtraScheduler.UsedAppointmentType = Global.DevExpress.XtraScheduler.UsedAppointmentType.All
+        Public Property AllowAppointmentCreate As Global.DevExpress.XtraScheduler.UsedAppointmentType = Global.DevExpress.XtraScheduler.UsedAppointmentType.All
+        Public Property AllowAppointmentDelete As Global.DevExpress.XtraScheduler.UsedAppointmentType = Global.DevExpress.XtraScheduler.UsedAppointmentType.All
+        Public Property AllowAppointmentDrag As Global.DevExpress.XtraScheduler.UsedAppointmentType = Global.DevExpress.XtraScheduler.UsedAppointmentType.All
+        Public Property AllowAppointmentDragBetweenResources As Global.DevExpress.XtraScheduler.UsedAppointmentType = Global.DevExpress.XtraScheduler.UsedAppointmentType.All
+        Public Property AllowAppointmentEdit As Global.DevExpress.XtraScheduler.UsedAppointmentType = Global.DevExpress.XtraScheduler.UsedAppointmentType.All
         Public Property AllowAppointmentMultiSelect As Boolean = True
-        Public Property AllowAppointmentResize As Global.DevExpress.XtraScheduler.UsedAppointmentType
+        Public Property AllowAppointmentResize As Global.DevExpress.XtraScheduler.UsedAppointmentType = Global.DevExpress.XtraScheduler.UsedAppointmentType.All
         Public Property AllowDisplayAppointmentDependencyForm As Global.DevExpress.XtraScheduler.AllowDisplayAppointmentDependencyForm
         Public Property AllowDisplayAppointmentForm As Global.DevExpress.XtraScheduler.AllowDisplayAppointmentForm
-        Public Property AllowInplaceEditor As Global.DevExpress.XtraScheduler.UsedAppointmentType
+        Public Property AllowInplaceEditor As Global.DevExpress.XtraScheduler.UsedAppointmentType = Global.DevExpress.XtraScheduler.UsedAppointmentType.All
     End Class
 
     Public Class SchedulerControlOptionsPrint
@@ -170,6 +217,13 @@ Namespace DevExpress.XtraScheduler
 
     Public Class SchedulerControlSelectedInterval
         Public Property Duration As Global.System.TimeSpan
+            Get
+                Return [End] - Start
+            End Get
+            Set(ByVal value As Global.System.TimeSpan)
+                [End] = Start + value
+            End Set
+        End Property
         Public Property [End] As Date
         Public Property Start As Date
     End Class
@@ -195,8 +249,15 @@ Namespace DevExpress.XtraScheduler
     End Class
 
     Public Class SchedulerControlActiveViewViewInfo
-        Public Function CalcHitInfo(ParamArray args As Object()) As Object
-            Return Nothing
+        Private ReadOnly Owner As Global.DevExpress.XtraScheduler.SchedulerControl
+        Friend Sub New(ByVal owner As Global.DevExpress.XtraScheduler.SchedulerControl)
+            Me.Owner = owner
+        End Sub
+        ' What lies under a point of the control (client coordinates): the resource of the bar or cell there.
+        Public Function CalcHitInfo(ByVal pt As Global.System.Drawing.Point, ByVal layoutOnly As Boolean) As Global.DevExpress.XtraScheduler.Drawing.SchedulerHitInfo
+            Dim Hit As New Global.DevExpress.XtraScheduler.Drawing.SchedulerHitInfo()
+            Hit.ViewInfo.Resource = Owner.ResourceAt(pt)
+            Return Hit
         End Function
     End Class
 
@@ -275,7 +336,7 @@ Namespace DevExpress.XtraScheduler
         Public ReadOnly Property Scales As New Global.DevExpress.Utils.DXCollection(Of Global.DevExpress.XtraScheduler.TimeScale)
         Public ReadOnly Property SelectionBar As New Global.DevExpress.XtraScheduler.SchedulerControlViewsTimelineViewSelectionBar()
         Public Property ShowMoreButtons As Boolean
-        Public Property ShowResourceHeaders As Boolean
+        Public Property ShowResourceHeaders As Boolean = True
         Public Property TimelineScrollBarVisible As Boolean
         Public ReadOnly Property WorkTime As New Global.DevExpress.XtraScheduler.SchedulerControlViewsTimelineViewWorkTime()
     End Class

@@ -19,6 +19,13 @@ Namespace DevExpress.XtraScheduler
         Public Event Click As Global.System.EventHandler
 
         Public Property BeginGroup As Boolean
+
+        ' The id of one of the control's own items (RemoveMenuItem finds it by this); none for the program's items.
+        Friend Property Id As Global.System.Nullable(Of Global.DevExpress.XtraScheduler.SchedulerMenuItemId)
+
+        Friend Sub PerformClick()
+            RaiseEvent Click(Me, Global.System.EventArgs.Empty)
+        End Sub
     End Class
 
 End Namespace

@@ -19,7 +19,7 @@ Namespace DevExpress.XtraScheduler.Native
         Public ReadOnly Property OptionsColumn As New Global.DevExpress.XtraScheduler.Native.ResourceTreeColumnOptionsColumn()
         Public ReadOnly Property OptionsFilter As New Global.DevExpress.XtraScheduler.Native.ResourceTreeColumnOptionsFilter()
         Public Property SortOrder As Global.System.Windows.Forms.SortOrder
-        Public Property Visible As Boolean = True
+        Public Property Visible As Boolean
         Public Property VisibleIndex As Integer
         Public Property Width As Integer
     End Class
