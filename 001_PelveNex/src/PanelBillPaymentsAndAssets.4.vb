@@ -491,6 +491,7 @@ Partial Public Class PanelBillPaymentsAndAssets
         ' source is pointed at the new table.
         dsPropertyListBatch = General.VS.GetPropertyListForBatchInvoices(General.Username, General.Password, General.UserID, VendorID)
         BSPropertyListBatch.DataSource = dsPropertyListBatch.Tables(0)
+        BSPropertyListBatch.Sort = "MCPropertyName"
         ' Cleared first because WinForms refuses a second binding on the same property. The
         ' default account number then follows the current property's AccountReference.
         txtDefaultAccountNumber.DataBindings.Clear()

@@ -1910,7 +1910,6 @@ Partial Class PanelBillPaymentsAndAssets
         'BSPropertyListBatch
         '
         Me.BSPropertyListBatch.Filter = "Added=0"
-        Me.BSPropertyListBatch.Sort = "MCPropertyName"
         '
         'gridviewPropertyInvoiceBatchList
         '

@@ -137,6 +137,7 @@ Partial Public Class PanelBookingsSchedule
 
         'The navigation tree
         BSResources.DataSource = DS.Tables(0)
+        BSResources.Sort = "AOAProperty,MCPropertyName"
 
         'Do not show more buttons
         sc1.Views.TimelineView.ShowMoreButtons = False

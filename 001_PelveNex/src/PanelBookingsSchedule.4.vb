@@ -439,7 +439,7 @@ Partial Public Class PanelBookingsSchedule
     ''' </summary>
     Private Sub SS1_FilterResource(sender As Object, e As PersistentObjectCancelEventArgs) Handles SS1.FilterResource
         ' filter resource if booked on scheduler
-        If FilterPropertiesByDate AndAlso FilterPropertyDatesAvailable.Start <> Nothing And FilterPropertyDatesAvailable.End <> Nothing Then
+        If FilterPropertiesByDate AndAlso FilterPropertyDatesAvailable.Start <> Nothing AndAlso FilterPropertyDatesAvailable.End <> Nothing Then
             Dim apts As List(Of Appointment)
             Dim storage As SchedulerStorage = CType(sender, SchedulerStorage)
             Dim res As Resource = CType(e.Object, Resource)

@@ -420,7 +420,6 @@ Partial Class PanelBookingsSchedule
         '
         'BSResources
         '
-        Me.BSResources.Sort = "AOAProperty,MCPropertyName"
         '
         'ToolTipController1
         '

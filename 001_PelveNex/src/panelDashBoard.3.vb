@@ -202,6 +202,7 @@ Partial Public Class panelDashBoard
         sc1.BeginUpdate()
         BSAllBookings.DataSource = ds.Tables("Bookings")
         BSResources.DataSource = ds.Tables("Properties")
+        BSResources.Sort = "MCPropertyName"
 
         ' Starting three days back keeps recent departures on screen as well as upcoming stays.
         sc1.Start = DateTime.Now.AddDays(-3)

@@ -1312,7 +1312,6 @@ Partial Class panelDashBoard
         '
         'BSResources
         '
-        Me.BSResources.Sort = "MCPropertyName"
         '
         'WebDashbord
         '
