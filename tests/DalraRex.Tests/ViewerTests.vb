@@ -28,19 +28,24 @@ Public Class ViewerTests
         Using Viewer As New OpenViewer(WriteBackup())
             Dim BSContacts As BindingSource = Viewer.Member(Of BindingSource)("BSContacts")
             Dim Filter As Control = Viewer.Member(Of Control)("txtFilter")
+            Viewer.Member(Of DevExpress.XtraTab.XtraTabControl)("XtraTabControl1").SelectedTabPage = Viewer.Member(Of DevExpress.XtraTab.XtraTabPage)("Contacts")
             Filter.Text = "green"
             Assert.Equal({"Tom"}, Names(BSContacts, "FirstName"))
             Filter.Text = "BRIGHT"
             Assert.Equal({"Sue"}, Names(BSContacts, "FirstName"))
             Filter.Text = "plumb, p"
             Assert.Equal({"Pete"}, Names(BSContacts, "FirstName"))
+            Assert.Equal({"Pete"}, Shown(Viewer.Member(Of Control)("GridMCContacts")))
             ' The category is not searched, and a % is no wildcard.
             Filter.Text = "trades"
             Assert.Equal(0, BSContacts.Count)
+            Assert.Empty(Shown(Viewer.Member(Of Control)("GridMCContacts")))
             Filter.Text = "%"
             Assert.Equal(0, BSContacts.Count)
             Filter.Text = ""
             Assert.Equal(3, BSContacts.Count)
+            Filter.Text = "green"
+            Assert.Equal({"Tom"}, Shown(Viewer.Member(Of Control)("GridMCContacts")))
         End Using
     End Sub
 
@@ -112,6 +117,17 @@ Public Class ViewerTests
 
     Private Shared Function Names(ByVal Source As BindingSource, ByVal Column As String) As IEnumerable(Of String)
         Return Source.Cast(Of DataRowView).Select(Function(R) CStr(R(Column))).ToList
+    End Function
+
+    ''' <summary>
+    ''' The first column's text on each row the grid draws, once it has caught up with its source.
+    ''' </summary>
+    Private Shared Function Shown(ByVal Grid As Control) As IEnumerable(Of String)
+        For Pass As Integer = 1 To 5
+            Application.DoEvents()
+        Next
+        Dim Drawn As DataGridView = Grid.Controls.OfType(Of DataGridView).Single
+        Return Drawn.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells(0).FormattedValue)).ToList
     End Function
 
     Private Shared Function NewFolder() As String

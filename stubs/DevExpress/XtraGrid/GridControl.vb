@@ -189,6 +189,7 @@ Namespace DevExpress.XtraGrid
 
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)
             If disposing AndAlso View IsNot Nothing Then View.ReleaseSource()
+            If disposing AndAlso _filterTimer IsNot Nothing Then _filterTimer.Dispose()
             MyBase.Dispose(disposing)
         End Sub
 
@@ -203,6 +204,8 @@ Namespace DevExpress.XtraGrid
             Dim v = View
             If IsDisposed Then Return
             CloseInPlaceEditor(True)
+            ' Text being typed in the auto-filter row stays in its editor while the rows change.
+            Dim keepFilterEdit = EditingFilterRow()
             _syncing = True
             Try
                 If v Is Nothing Then
@@ -221,9 +224,10 @@ Namespace DevExpress.XtraGrid
                 Dim cols = v.VisibleColumnsInOrder()
                 Dim sig = String.Join("|", cols.Select(Function(c) c.GetHashCode() & ":" & c.Caption & ":" & c.Width & ":" & If(c.ColumnEdit Is Nothing, "", c.ColumnEdit.GetType().Name) & ":" & v.CanEditColumn(c))) &
                     "#" & v.OptionsView.ColumnAutoWidth
-                If _grid.IsCurrentCellInEditMode Then _grid.CancelEdit()
+                If sig <> _columnSignature Then keepFilterEdit = False
+                If _grid.IsCurrentCellInEditMode AndAlso Not keepFilterEdit Then _grid.CancelEdit()
                 Dim top = If(_grid.RowCount > 0, _grid.FirstDisplayedScrollingRowIndex, -1)
-                _grid.Rows.Clear()
+                If keepFilterEdit Then _grid.Invalidate() Else _grid.Rows.Clear()
                 If sig <> _columnSignature Then
                     _columnSignature = sig
                     _grid.Columns.Clear()
@@ -348,7 +352,7 @@ Namespace DevExpress.XtraGrid
         End Function
 
         Friend Sub SyncFocus(ByVal v As Global.DevExpress.XtraGrid.Views.Base.ColumnView)
-            If v IsNot View OrElse Not IsHandleCreated OrElse _refreshPosted OrElse _syncing Then Return
+            If v IsNot View OrElse Not IsHandleCreated OrElse _refreshPosted OrElse _syncing OrElse EditingFilterRow() Then Return
             If _grid.RowCount <> v.DisplayRows.Count OrElse _grid.Columns.Count = 0 Then Return
             Dim idx = DisplayIndexOf(v, v.FocusedRowHandle)
             If idx < 0 Then Return
@@ -417,16 +421,16 @@ Namespace DevExpress.XtraGrid
             If item Is Nothing Then Return Nothing
             Dim t = item.GetType()
             If t.Name.Contains("CheckEdit") Then
-                Dim p = t.GetProperty("ValueChecked")
+                Dim p = FindProperty(t, "ValueChecked")
                 Dim checkedValue = If(p Is Nothing, Nothing, p.GetValue(item, Nothing))
                 Dim isOn = If(checkedValue IsNot Nothing, CriteriaEvaluator.CompareValues(checkedValue, value) = 0, CriteriaEvaluator.ToBool(value))
                 Return If(isOn, "Checked", "Unchecked")
             End If
             Dim m = t.GetMethod("GetDisplayText", New Type() {GetType(Object)})
             If m IsNot Nothing Then Return Convert.ToString(m.Invoke(item, New Object() {value}))
-            Dim dsProp = t.GetProperty("DataSource")
-            Dim dmProp = t.GetProperty("DisplayMember")
-            Dim vmProp = t.GetProperty("ValueMember")
+            Dim dsProp = FindProperty(t, "DataSource")
+            Dim dmProp = FindProperty(t, "DisplayMember")
+            Dim vmProp = FindProperty(t, "ValueMember")
             If dsProp IsNot Nothing AndAlso dmProp IsNot Nothing AndAlso vmProp IsNot Nothing Then
                 Dim ds = dsProp.GetValue(item, Nothing)
                 Dim dm = Convert.ToString(dmProp.GetValue(item, Nothing))
@@ -444,20 +448,28 @@ Namespace DevExpress.XtraGrid
                 Next
                 Return ""
             End If
-            Dim itemsProp = t.GetProperty("Items")
+            Dim itemsProp = FindProperty(t, "Items")
             If itemsProp IsNot Nothing Then
                 Dim items = TryCast(itemsProp.GetValue(item, Nothing), IEnumerable)
                 If items IsNot Nothing Then
                     For Each it In items
                         If it Is Nothing Then Continue For
-                        Dim vp = it.GetType().GetProperty("Value")
-                        Dim dp = it.GetType().GetProperty("Description")
+                        Dim vp = FindProperty(it.GetType(), "Value")
+                        Dim dp = FindProperty(it.GetType(), "Description")
                         If vp Is Nothing OrElse dp Is Nothing Then Return Nothing
                         If CriteriaEvaluator.CompareValues(vp.GetValue(it, Nothing), value) = 0 Then Return Convert.ToString(dp.GetValue(it, Nothing))
                     Next
                 End If
             End If
             Return Nothing
+        End Function
+
+        ' A public property by name; where a derived item shadows it (Items of an image combo box),
+        ' the most derived one.
+        Private Shared Function FindProperty(ByVal t As Type, ByVal name As String) As Reflection.PropertyInfo
+            Return t.GetProperties(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).
+                Where(Function(x) x.Name = name AndAlso x.GetIndexParameters().Length = 0).
+                OrderByDescending(Function(x) Depth(x.DeclaringType)).FirstOrDefault()
         End Function
 
         Private Shared Function IsChecked(ByVal col As Global.DevExpress.XtraGrid.Columns.GridColumn, ByVal value As Object) As Boolean
@@ -469,7 +481,7 @@ Namespace DevExpress.XtraGrid
 
         Private Shared Function ItemValue(ByVal col As Global.DevExpress.XtraGrid.Columns.GridColumn, ByVal name As String) As Object
             If col.ColumnEdit Is Nothing Then Return Nothing
-            Dim p = col.ColumnEdit.GetType().GetProperty(name)
+            Dim p = FindProperty(col.ColumnEdit.GetType(), name)
             Return If(p Is Nothing, Nothing, p.GetValue(col.ColumnEdit, Nothing))
         End Function
 
@@ -1008,6 +1020,56 @@ Namespace DevExpress.XtraGrid
             Dim v = View
             Dim r = If(_grid.CurrentCell Is Nothing, Nothing, RowAt(_grid.CurrentCell.RowIndex))
             If v IsNot Nothing AndAlso r IsNot Nothing AndAlso r.Kind <> Global.DevExpress.XtraGrid.Views.Base.ColumnView.RowKind.Filter Then v.RaiseShownEditor()
+            RemoveHandler e.Control.KeyDown, AddressOf OnCellEditorKeyDown
+            AddHandler e.Control.KeyDown, AddressOf OnCellEditorKeyDown
+            If _filterEditor IsNot Nothing Then RemoveHandler _filterEditor.TextChanged, AddressOf OnFilterTextChanged
+            _filterEditor = Nothing
+            If r IsNot Nothing AndAlso r.Kind = Global.DevExpress.XtraGrid.Views.Base.ColumnView.RowKind.Filter Then
+                _filterEditor = e.Control
+                AddHandler _filterEditor.TextChanged, AddressOf OnFilterTextChanged
+            End If
+        End Sub
+
+        ' Enter ends the cell's edit and keeps its value, Escape drops it (Mono's grid leaves both
+        ' keys to the cell's editor).
+        Private Sub OnCellEditorKeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+            If Not _grid.IsCurrentCellInEditMode OrElse (e.KeyCode <> Keys.Enter AndAlso e.KeyCode <> Keys.Escape) OrElse e.Modifiers <> Keys.None Then Return
+            e.Handled = True
+            e.SuppressKeyPress = True
+            If e.KeyCode = Keys.Escape Then _grid.CancelEdit()
+            _grid.EndEdit()
+            _grid.Focus()
+        End Sub
+
+        ' The auto-filter row filters as the user types, after a short pause.
+        Private _filterEditor As Control
+        Private _filterTimer As Timer
+
+        Private Function EditingFilterRow() As Boolean
+            If Not _grid.IsCurrentCellInEditMode OrElse _grid.CurrentCell Is Nothing Then Return False
+            Dim r = RowAt(_grid.CurrentCell.RowIndex)
+            Return r IsNot Nothing AndAlso r.Kind = Global.DevExpress.XtraGrid.Views.Base.ColumnView.RowKind.Filter
+        End Function
+
+        Private Sub OnFilterTextChanged(ByVal sender As Object, ByVal e As EventArgs)
+            If _filterTimer Is Nothing Then
+                _filterTimer = New Timer() With {.Interval = 300}
+                AddHandler _filterTimer.Tick, AddressOf OnFilterTimerTick
+            End If
+            _filterTimer.Stop()
+            _filterTimer.Start()
+        End Sub
+
+        Private Sub OnFilterTimerTick(ByVal sender As Object, ByVal e As EventArgs)
+            _filterTimer.Stop()
+            Dim v = View
+            If v Is Nothing OrElse IsDisposed OrElse Not EditingFilterRow() OrElse _grid.EditingControl Is Nothing Then Return
+            Dim col = ColAt(_grid.CurrentCell.ColumnIndex)
+            If col Is Nothing Then Return
+            Dim text = _grid.EditingControl.Text
+            Dim current As String = Nothing
+            v.AutoFilterText.TryGetValue(col, current)
+            If If(current, "") <> text Then v.SetAutoFilter(col, text)
         End Sub
 
         Private Sub OnCellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)

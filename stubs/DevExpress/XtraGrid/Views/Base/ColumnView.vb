@@ -552,8 +552,10 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Function
 
         Friend Function GetGroup(ByVal rowHandle As Integer) As GroupRow
+            ' The invalid handle (Integer.MinValue) has no negation.
+            If rowHandle >= 0 OrElse rowHandle = InvalidRowHandle Then Return Nothing
             Dim i = -rowHandle - 1
-            If rowHandle < 0 AndAlso i >= 0 AndAlso i < _groups.Count Then Return _groups(i)
+            If i < _groups.Count Then Return _groups(i)
             Return Nothing
         End Function
 
@@ -982,8 +984,9 @@ Namespace DevExpress.XtraGrid.Views.Base
             If _gridControl IsNot Nothing Then _gridControl.ScheduleRefresh(Me)
         End Sub
 
-        ' The group row text: GroupFormat ({0} caption, {1} value, {2} summaries), by default
-        ' "Caption: value (summaries)"; summaries shown in a group footer are left out.
+        ' The group row text: GroupFormat ({0} caption, {1} value, {2} summaries, which a format
+        ' such as "{1}  ({2})" puts in brackets itself), by default "Caption: value (summaries)";
+        ' summaries shown in a group footer are left out.
         Friend Function GroupRowText(ByVal g As GroupRow) As String
             Dim valueText = FormatValue(g.Column, g.Value)
             If TypeOf g.Value Is Date Then
@@ -1007,7 +1010,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim summaries = If(parts.Count > 0, "(" & String.Join(", ", parts) & ")", "")
             If Not String.IsNullOrEmpty(GroupFormat) Then
                 Try
-                    Return String.Format(GroupFormat.Replace("[#image]", ""), caption, valueText, summaries).Trim()
+                    Return String.Format(GroupFormat.Replace("[#image]", ""), caption, valueText, String.Join(", ", parts)).Trim()
                 Catch ex As FormatException
                 End Try
             End If
