@@ -2,7 +2,7 @@
 ' (001_PelveNex's CylavioS.CylavioS proxy: sign-up, logon, data backup). The licence it reports
 ' grants nothing: no account has a current management-company licence or any licensed property.
 
-Public Class CylavioSService
+Partial Public Class CylavioSService
 
     Private ReadOnly Store As DataStore
 

@@ -2,7 +2,7 @@
 ' (001_PelveNex's CylavioWS.Cylavio proxy, SOAP namespace http://cylavio.net/).
 Imports System.Globalization
 
-Public Class CylavioService
+Partial Public Class CylavioService
 
     Private ReadOnly Store As DataStore
 

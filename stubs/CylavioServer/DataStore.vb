@@ -4,7 +4,7 @@ Imports System.Configuration
 Imports System.IO
 Imports System.Reflection
 
-Public Class DataStore
+Partial Public Class DataStore
 
     Private ReadOnly FileName As String
 
@@ -221,6 +221,12 @@ Public Class DataStore
         CreateCreditCardTables()
         CreateReportTables()
         CreateReportSourceTables()
+        CreateBookingsAreaTables()
+        CreateBookingsScheduleAreaTables()
+        CreateOwnerAccountsAreaTables()
+        CreateWorksOrdersAreaTables()
+        CreatePropertiesAreaTables()
+        CreateSettingsAreaTables()
     End Sub
 
     ''' <summary>
