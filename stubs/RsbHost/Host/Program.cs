@@ -20,6 +20,15 @@ namespace RsbHost
     {
         public static int Main(string[] args)
         {
+            int rc = Execute(args);
+            // A search left open for its next page keeps its QuickBooks session thread until the engine's
+            // CloseConnections; this one-shot host ends the process instead.
+            Environment.Exit(rc);
+            return rc;
+        }
+
+        private static int Execute(string[] args)
+        {
             if (args.Length == 0)
             {
                 Console.Error.WriteLine("usage: RsbHost <operation|formatter> [-info] [name=value ...]");

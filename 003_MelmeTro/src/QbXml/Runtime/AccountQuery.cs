@@ -29,6 +29,7 @@ namespace QbXml.Transactions
         internal DollarAmount TotalBalance;
         internal TextField CashFlowClassification;
         internal ListReferenceField Currency;
+        internal TaxLineInfoField TaxLineInfo;
 
         public AccountQuery(object component, object owner) : base(owner)
         {
@@ -78,7 +79,8 @@ namespace QbXml.Transactions
             CashFlowClassification.SetRequiredVersion("7.0");
             TaxLineId.MarkModified();
             Currency.MarkModified();
-            Fields = new DataField[] { ListId, TimeCreated, TimeModified, EditSequence, Name, FullName, IsActive, Parent, Sublevel, AccountType, SpecialAccountType, AccountNumber, BankNumber, Desc, Balance, TotalBalance, OpenBalance, OpenBalanceDate, TaxLineId, CashFlowClassification, Currency };
+            TaxLineInfo = new TaxLineInfoField(this);
+            Fields = new DataField[] { ListId, TimeCreated, TimeModified, EditSequence, Name, FullName, IsActive, Parent, Sublevel, AccountType, SpecialAccountType, AccountNumber, BankNumber, Desc, Balance, TotalBalance, OpenBalance, OpenBalanceDate, TaxLineId, CashFlowClassification, Currency, TaxLineInfo };
             FieldCount = Fields.Length;
         }
 
@@ -193,6 +195,34 @@ namespace QbXml.Transactions
         public new string BuildAddOpenTag()
         {
             return ListId.OwnerLacksValue();
+        }
+
+        /// <summary>
+        /// The reply's TaxLineInfoRet (read-only): its XML as it came, with the TaxLineID and
+        /// TaxLineName elements the operations pick out.
+        /// </summary>
+        internal sealed class TaxLineInfoField : DataField
+        {
+            private string xml = "";
+
+            internal TaxLineInfoField(object owner) : base(owner, "TaxLineInfo", "TaxLineInfoRet", 2, 2, 0)
+            {
+            }
+
+            internal override void SetValue(string value)
+            {
+                xml = value ?? "";
+            }
+
+            internal override string ToXmlValue()
+            {
+                return xml;
+            }
+
+            internal override string ToXml()
+            {
+                return "";
+            }
         }
     }
 }

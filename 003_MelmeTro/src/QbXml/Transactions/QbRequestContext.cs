@@ -25,7 +25,8 @@ namespace QbXml.Transactions
 	/// </para>
 	/// <para>
 	/// An input that the operation's Info() declares with a default (def='6.0' or default='entity')
-	/// and that the caller leaves out gets that default, as the engine hands it over.
+	/// and that the caller leaves out gets that default, as the engine hands it over; a repeated
+	/// input (name#) left out stays without values.
 	/// </para>
 	/// </summary>
 	public class QbRequestContext : MIRORELContext
@@ -96,7 +97,7 @@ namespace QbXml.Transactions
 			op.Exec(ctx);
 		}
 
-		/// <summary>Gives each input the info declares with a default, and the caller left out, that default.</summary>
+		/// <summary>Gives each single input the info declares with a default, and the caller left out, that default.</summary>
 		private void ApplyDefaults(string info)
 		{
 			MatchCollection inputs = Regex.Matches(info ?? "", "<input\\s+name\\s*=\\s*['\"]?([^'\"\\s/>]+)");
@@ -108,7 +109,7 @@ namespace QbXml.Transactions
 				if (close > 0) rest = rest.Substring(0, close);
 				Match def = Regex.Match(rest, "\\s(?:def|default)\\s*=\\s*(?:'([^']*)'|\"([^\"]*)\")", RegexOptions.IgnoreCase);
 				string name = inputs[i].Groups[1].Value;
-				if (def.Success && input.GetAttrCount(name) == 0)
+				if (def.Success && !name.EndsWith("#") && input.GetAttrCount(name) == 0)
 				{
 					input.SetAttr(name, def.Groups[1].Success ? def.Groups[1].Value : def.Groups[2].Value, 0);
 				}

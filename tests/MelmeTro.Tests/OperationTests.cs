@@ -1,0 +1,164 @@
+// Tests of 003_MelmeTro's jobs: each runs 003's own operations the way the integration engine runs them
+// (QbRequestContext.Run: create the operation, hand it the inputs with the declared defaults, Exec, collect the
+// pushed items) against the QuickBooks stand-in, with a company file in a temporary folder.
+
+using System;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.IO;
+using System.Reflection;
+using MelmeTro;
+using QbXml.Transactions;
+using Xunit;
+
+namespace MelmeTro.Tests
+{
+    public class OperationTests : IDisposable
+    {
+        private readonly string dir = Path.Combine(Path.GetTempPath(), "melmetro-tests-" + Guid.NewGuid().ToString("N"));
+        private readonly QbSessionScope session = new QbSessionScope();
+
+        public OperationTests()
+        {
+            Directory.CreateDirectory(dir);
+        }
+
+        public void Dispose()
+        {
+            Directory.Delete(dir, true);
+        }
+
+        private string CompanyFile
+        {
+            get { return Path.Combine(dir, "Company.xml"); }
+        }
+
+        private class Collector : RSBCallback
+        {
+            public readonly List<RSBItem> Items = new List<RSBItem>();
+
+            public void FireItem(RSBItem item)
+            {
+                Items.Add(item);
+            }
+        }
+
+        /// <summary>Runs the operation on the temporary company file with name=value inputs (a repeated name adds a value).</summary>
+        private List<RSBItem> Run(string operation, params string[] inputs)
+        {
+            QbItemWrapper input = new QbItemWrapper();
+            input.SetAttr("conn", "CompanyFile=\"" + CompanyFile + "\"");
+            foreach (string pair in inputs)
+            {
+                int eq = pair.IndexOf('=');
+                input.SetAttr(pair.Substring(0, eq) + "#", pair.Substring(eq + 1));
+            }
+            Collector collector = new Collector();
+            QbRequestContext.Run(operation, input, collector, session);
+            return collector.Items;
+        }
+
+        [Fact]
+        public void CustomerIsAddedReadUpdatedAndDeleted()
+        {
+            string id = Run("qbAddCustomer", "name=Alice Brown", "phone=555-0100")[0].GetAttr("id");
+
+            RSBItem got = Assert.Single(Run("qbGetCustomer", "id=" + id));
+            Assert.Equal("Alice Brown", got.GetAttr("name"));
+            Assert.Equal("555-0100", got.GetAttr("phone"));
+
+            Run("qbUpdateCustomer", "id=" + id, "phone=555-0199");
+            Assert.Equal("555-0199", Run("qbGetCustomer", "id=" + id)[0].GetAttr("phone"));
+
+            RSBItem deleted = Assert.Single(Run("qbDeleteCustomer", "id=" + id));
+            Assert.Equal("true", deleted.GetAttr("success"));
+            Assert.Empty(Run("qbGetCustomer", "id=" + id));
+        }
+
+        [Fact]
+        public void InvoiceWithLinesIsAddedAndReadBack()
+        {
+            Run("qbAddCustomer", "name=Acme");
+            Run("qbAddItem", "name=Widget", "type=Service", "price=10");
+            string id = Run("qbAddInvoice", "customername=Acme",
+                "itemname=Widget", "itemquantity=2", "itemrate=10",
+                "itemname=Widget", "itemquantity=5", "itemrate=3")[0].GetAttr("id");
+
+            RSBItem invoice = Assert.Single(Run("qbGetInvoice", "id=" + id));
+            Assert.Equal("Acme", invoice.GetAttr("customername"));
+            Assert.Equal(2, invoice.GetAttrCount("itemname"));
+            Assert.Equal("Widget", invoice.GetAttr("itemname", 1));
+            Assert.Equal("2", invoice.GetAttr("itemquantity", 0));
+            Assert.Equal("5", invoice.GetAttr("itemquantity", 1));
+            Assert.Equal("35.00", invoice.GetAttr("subtotal"));
+        }
+
+        [Fact]
+        public void SearchReturnsTheStoredRecordsUpToMaxResultsThroughAnIterator()
+        {
+            foreach (string name in new[] { "Ann", "Ben", "Cat" })
+            {
+                Run("qbAddCustomer", "name=" + name);
+            }
+            string log = Path.Combine(dir, "search.log");
+
+            List<RSBItem> found = Run("qbSearchCustomer", "maxresults=2", "logfile=" + log);
+
+            Assert.Equal(new[] { "Ann", "Ben" }, found.ConvertAll(i => i.GetAttr("name")));
+            Assert.False(string.IsNullOrEmpty(found[0].GetAttr("id")));
+            string request = File.ReadAllText(log);
+            Assert.Contains("<CustomerQueryRq iterator=\"Start\">", request);
+            Assert.Contains("<MaxReturned>2</MaxReturned>", request);
+        }
+
+        [Fact]
+        public void ReportRowsAreComputedFromTheTransactionsOfTheChosenTypes()
+        {
+            Run("qbAddCustomer", "name=Acme");
+            Run("qbAddItem", "name=Widget", "type=Service");
+            Run("qbAddInvoice", "customername=Acme", "itemname=Widget", "itemquantity=4", "itemrate=2.5");
+            Run("qbAddEstimate", "customername=Acme", "itemname=Widget", "itemquantity=1", "itemrate=7");
+
+            List<RSBItem> rows = Run("qbReportGeneralSummary", "reporttype=SALESBYCUSTOMERSUMMARY", "summarizerowsby=Customer",
+                "transactiontypes=Invoice");
+
+            RSBItem acme = rows.Find(r => r.GetAttr("rowtype") == "DataRow");
+            Assert.Equal("Acme", acme.GetAttr("column_value", 0));
+            Assert.Equal("10.00", acme.GetAttr("column_value", 1));
+        }
+
+        [Fact]
+        public void ItemCountFormatterCountsPackedLineItems()
+        {
+            Assert.Equal("3", new MelmeTro.Formatters.getitemcount().Format(new[] { "Widget+Gadget+Gizmo" }, new string[0]));
+        }
+
+        [Fact]
+        public void DeletingAnUnknownIdReportsItCouldNotBeFound()
+        {
+            RSBException e = Assert.ThrowsAny<RSBException>(() => Run("qbDeleteCustomer", "id=80000099-1"));
+            Assert.EndsWith("could not be found in QuickBooks.", e.Message);
+        }
+
+        [Fact]
+        public void WriteToFileSavesTheRequestInsteadOfSendingIt()
+        {
+            string file = Path.Combine(dir, "request.xml");
+
+            RSBItem item = Assert.Single(Run("qbAddCustomer", "name=Zed", "writetofile=" + file));
+
+            Assert.Contains(file, item.GetAttr("writetofile"));
+            Assert.Contains("<CustomerAddRq><CustomerAdd><Name>Zed</Name>", File.ReadAllText(file));
+            Assert.False(File.Exists(CompanyFile) && File.ReadAllText(CompanyFile).Contains("Zed"));
+        }
+
+        [Fact]
+        public void RemoteConnectorLicenceCheckRefuses()
+        {
+            // The Remote Connector component is internal to 003; it is created as the connector service creates it.
+            Type connector = typeof(QbRequestContext).Assembly.GetType("nsoftware.InQB.Qbconnector", true);
+            TargetInvocationException e = Assert.Throws<TargetInvocationException>(() => Activator.CreateInstance(connector, true));
+            Assert.IsAssignableFrom<LicenseException>(e.InnerException);
+        }
+    }
+}
