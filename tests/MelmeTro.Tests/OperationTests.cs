@@ -94,6 +94,48 @@ namespace MelmeTro.Tests
         }
 
         [Fact]
+        public void InvoiceLineIsUpdatedThroughItsLineId()
+        {
+            Run("qbAddCustomer", "name=Acme");
+            Run("qbAddItem", "name=Widget", "type=Service", "price=10");
+            string id = Run("qbAddInvoice", "customername=Acme",
+                "itemname=Widget", "itemquantity=2", "itemrate=10",
+                "itemname=Widget", "itemquantity=1", "itemrate=3")[0].GetAttr("id");
+            string lineId = Run("qbGetInvoice", "id=" + id)[0].GetAttr("itemlineid", 0);
+
+            Run("qbUpdateInvoice", "id=" + id, "item_behavior=UPDATE", "itemlineid=" + lineId, "itemquantity=7");
+
+            RSBItem invoice = Assert.Single(Run("qbGetInvoice", "id=" + id));
+            Assert.Equal(lineId, invoice.GetAttr("itemlineid", 0));
+            Assert.Equal("7", invoice.GetAttr("itemquantity", 0));
+            Assert.Equal("1", invoice.GetAttr("itemquantity", 1));
+            Assert.Equal("73.00", invoice.GetAttr("subtotal"));
+        }
+
+        [Fact]
+        public void SalesReceiptIsAddedWithItsBillingAddress()
+        {
+            Run("qbAddCustomer", "name=Acme");
+            Run("qbAddItem", "name=Widget", "type=Service", "price=10");
+            string id = Run("qbAddSalesReceipt", "customername=Acme", "billingline1=1 Main St", "billingcity=Springfield",
+                "itemname=Widget", "itemquantity=2", "itemrate=10")[0].GetAttr("id");
+
+            RSBItem receipt = Assert.Single(Run("qbGetSalesReceipt", "id=" + id));
+            Assert.Equal("1 Main St", receipt.GetAttr("billingline1"));
+            Assert.Equal("Springfield", receipt.GetAttr("billingcity"));
+        }
+
+        [Fact]
+        public void EmployeeIsAddedAndReadBack()
+        {
+            string id = Run("qbAddEmployee", "name=Ann Lee")[0].GetAttr("id");
+
+            RSBItem employee = Assert.Single(Run("qbGetEmployee", "id=" + id));
+            Assert.Equal(id, employee.GetAttr("id"));
+            Assert.Equal("", employee.GetAttr("sicktimeaccrualperiod"));
+        }
+
+        [Fact]
         public void SearchReturnsTheStoredRecordsUpToMaxResultsThroughAnIterator()
         {
             foreach (string name in new[] { "Ann", "Ben", "Cat" })

@@ -174,8 +174,8 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// A composite whose child fields are built by OnInitialized, and which keeps the text it was
-    /// created from.
+    /// A composite whose child fields are built by OnInitialized (by either constructor), and which
+    /// keeps the text it was created from.
     /// </summary>
     internal class OptionalField : CompositeField
     {
@@ -189,6 +189,7 @@ namespace QbXml.Transactions
         internal OptionalField(object owner, string name, string tag, int addMode, int modMode, int access) : base(owner, name, tag, addMode, modMode, access)
         {
             this.ElementName = tag;
+            this.OnInitialized();
         }
 
         /// <summary>
@@ -237,6 +238,7 @@ namespace QbXml.Transactions
     /// </summary>
     internal class AddModField : OptionalField
     {
+        /// <summary>XML written for this line as it is, instead of its fields (see LineContainer).</summary>
         public string ExplicitValue = "";
         protected internal TextField ListIdField;
         protected internal ListReferenceField ReferenceField;
@@ -270,16 +272,17 @@ namespace QbXml.Transactions
         }
 
         /// <summary>
-        /// XML written for this line as it is, instead of its fields.
+        /// The line's id (TxnLineID); -1 set on a line of a modify adds it as a new line.
         /// </summary>
         internal new string OwnerLacksValue()
         {
-            return this.ExplicitValue;
+            return this.ListIdField == null ? "" : this.ListIdField.OwnerLacksValue();
         }
 
-        internal new void SetValueText(string xml)
+        internal new void SetValueText(string lineId)
         {
-            this.ExplicitValue = xml == null ? "" : xml;
+            if (this.ListIdField != null)
+                this.ListIdField.SetValueAndMark(lineId == null ? "" : lineId);
         }
 
         internal void SetTypeName(string name)

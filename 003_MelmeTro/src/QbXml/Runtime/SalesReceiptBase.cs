@@ -100,8 +100,9 @@ namespace QbXml.Transactions
         public string GetShipMethodID() { return Get("ShipMethodId"); }
         public string GetSubtotal() { return Get("Subtotal"); }
         public string GetSalesReceiptTotal() { return Get("TotalAmount"); }
-        public string GetBillAddressBlock() { return Get("BillingAddressBlock"); }
-        public string GetShipAddressBlock() { return Get("ShippingAddressBlock"); }
+        /// <summary>The addresses as XML (Addr1...); a sales receipt's fields hold no address blocks, so these read the addresses.</summary>
+        public string GetBillAddressBlock() { return Get("BillingAddress"); }
+        public string GetShipAddressBlock() { return Get("ShippingAddress"); }
         public string getBillingAddress() { return Get("BillingAddress"); }
         public string getShippingAddress() { return Get("ShippingAddress"); }
         public string getMessage() { return Get("CustomerMessageName"); }
