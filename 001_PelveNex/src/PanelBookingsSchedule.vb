@@ -74,10 +74,10 @@ Partial Public Class PanelBookingsSchedule
     'Local variable(s) to hold property value(s)
     Private _FilterPropertiesByDate As Boolean
     ''' <summary>
-    ''' These DataSet fields start as Nothing, and so does the date interval filter above. The
+    ''' The properties DataSet starts empty (no tables); the date interval filter above starts as Nothing. The
     ''' Boolean filter flag starts as False, so date filtering is off until it is set.
     ''' </summary>
-    Private _dsProperties As DataSet
+    Private _dsProperties As New DataSet
     ''' <summary>
     ''' Both dates start at DateTime.MinValue until assigned. Code that compares them should not
     ''' take that value as a real booking date.

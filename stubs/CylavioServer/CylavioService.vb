@@ -657,11 +657,12 @@ Partial Public Class CylavioService
     End Function
 
     ''' <summary>
-    ''' Bookings departing in the period whose security deposit is held and not yet refunded.
+    ''' Bookings departed before StartDate (the report's "Departed Before"; its end date stays
+    ''' empty) whose security deposit is held and not yet refunded.
     ''' </summary>
     Public Function Report_RefundsDue(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
         Return BookingReport(Username, Password, MCUserID, "MCPropertyName Name DateFrom DateTo SecurityDeposit Telephone",
-                             Function(B, P) InRange(B("DateTo"), StartDate, EndDate) AndAlso CDec(B("SecurityDeposit")) > 0 AndAlso Not CBool(B("DepositRefunded")))
+                             Function(B, P) Not IsDBNull(B("DateTo")) AndAlso CDate(B("DateTo")).Date < StartDate.Date AndAlso CDec(B("SecurityDeposit")) > 0 AndAlso Not CBool(B("DepositRefunded")))
     End Function
 
     Public Function Report_Departures(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
@@ -704,14 +705,15 @@ Partial Public Class CylavioService
     End Function
 
     ''' <summary>
-    ''' Bookings whose balance falls due in the period and is not paid in full; without
+    ''' Bookings departing on or after EndDate (the report's "Departure Date >="; StartDate is
+    ''' today) whose balance has fallen due by StartDate and is not paid in full; without
     ''' IncludeBookingsWithNoPayment only those with some payment made.
     ''' </summary>
     Public Function Report_PaymentsDue(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date, ByVal IncludeBookingsWithNoPayment As Boolean) As DataSet
         Return BookingReport(Username, Password, MCUserID, "MCPropertyName Name DateFrom BalanceDueDate TotalCharge AmountPaid AmountDue",
                              Function(B, P)
                                  Dim Paid As Decimal = Store.AmountPaid(CInt(B("ID")))
-                                 Return InRange(B("BalanceDueDate"), StartDate, EndDate) AndAlso Paid < CDec(B("TotalCharge")) AndAlso (IncludeBookingsWithNoPayment OrElse Paid > 0)
+                                 Return Not IsDBNull(B("DateTo")) AndAlso CDate(B("DateTo")).Date >= EndDate.Date AndAlso DateOf(B("BalanceDueDate")).Date <= StartDate.Date AndAlso Paid < CDec(B("TotalCharge")) AndAlso (IncludeBookingsWithNoPayment OrElse Paid > 0)
                              End Function,
                              Function(R) Format(R("BalanceDueDate"), "yyyyMMdd") & CStr(R("MCPropertyName")))
     End Function
@@ -1185,13 +1187,13 @@ Partial Public Class CylavioService
                 If Booked.Contains(CInt(P("ID"))) OrElse (CRSOnly AndAlso Not CBool(P("CRSEnabled"))) Then Continue For
                 If CInt(P("Bedrooms")) < Bedrooms OrElse CInt(P("Sleeps")) < Sleeps Then Continue For
                 If (PropertyType > 0 AndAlso CInt(P("PropertyTypeID")) <> PropertyType) OrElse (Community > 0 AndAlso CInt(P("CommunityID")) <> Community) OrElse
-                   (PropertyClass > 0 AndAlso CInt(P("PropertyClassID")) <> PropertyClass) Then Continue For
+                   (PropertyClass > 0 AndAlso CInt(P("PropertyClass")) <> PropertyClass) Then Continue For
                 If (HasPool = 1 AndAlso Not CBool(P("Pool"))) OrElse (HasSpa = 1 AndAlso Not CBool(P("Spa"))) OrElse
                    (GasFree = 1 AndAlso Not CBool(P("GasFree"))) OrElse (HasGamesRoom = 1 AndAlso Not CBool(P("GamesRoom"))) Then Continue For
                 Dim MC As DataRow = If(Store.UserByID(CInt(P("MCUserID"))), Store.UserByID(CInt(P("UserID"))))
                 Result.Rows.Add(P("ID"), P("UserID"), Store.NameOfProperty(P), P("PropertyAddress1"), P("Bedrooms"), P("Bathrooms"), P("Sleeps"),
                                 Store.LookupName("PropertyTypes", "Type", CInt(P("PropertyTypeID"))), Store.LookupName("Communities", "Community", CInt(P("CommunityID"))),
-                                Store.LookupName("PropertyClasses", "Class", CInt(P("PropertyClassID"))), P("Pool"), P("Spa"), P("GasFree"), P("GamesRoom"), P("Internet"),
+                                Store.LookupName("PropertyClasses", "Class", CInt(P("PropertyClass"))), P("Pool"), P("Spa"), P("GasFree"), P("GamesRoom"), P("Internet"),
                                 P("CRSEnabled"), P("Image"), If(MC Is Nothing, "", MC("mcname")), If(MC Is Nothing, "", MC("mccontactname")),
                                 If(MC Is Nothing, "", MC("MCTelephone")), If(MC Is Nothing, "", MC("MCEmail")))
             Next
@@ -1434,7 +1436,7 @@ Partial Public Class CylavioService
             Dim Orders = Store.Table("WorksOrders").Rows.Cast(Of DataRow).Where(
                 Function(W) Properties.ContainsKey(CInt(W("PropertyID"))) AndAlso (PropertyID <= 0 OrElse CInt(W("PropertyID")) = PropertyID) AndAlso
                             (Not OwnerMode OrElse CBool(W("WOVisibleToOwner"))) AndAlso
-                            If(WOID > 0, CInt(W("ID")) = WOID, (ReturnComplete OrElse Not CBool(W("Complete"))) AndAlso InRange(W("DateFrom"), dteStart, dteEnd)))
+                            If(WOID > 0, CInt(W("ID")) = WOID, (ReturnComplete OrElse Not True.Equals(W("Complete"))) AndAlso InRange(W("DateFrom"), dteStart, dteEnd)))
             For Each W As DataRow In Orders.OrderBy(Function(R) DateOf(R("DateFrom"))).ThenBy(Function(R) CInt(R("ID")))
                 Dim Row As DataRow = Result.Rows.Add(W.ItemArray)
                 Row("MCPropertyName") = Store.NameOfProperty(Properties(CInt(W("PropertyID"))))
@@ -1518,6 +1520,93 @@ Partial Public Class CylavioService
             Next
             Return Pack(Result)
         End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' One table of the company's data for the custom reports' local copy, BUProcess naming the
+    ''' proxy's BackupProcess (Users gives Owners, SecurePropertyDetails PropertyDetails,
+    ''' EscrowLastMonthEnd EscrowLastFinalizedMonth). The tables carry the keys the report writer
+    ''' relates them by: PropertyID, OwnerID of Owners and Properties, CleanerID of Cleaners and
+    ''' CleanerContactID of Cleans. PropertyDetails' Item and AccountReference come encrypted with
+    ''' the user's password, as the program keeps them. Inventory, invoices/assets and property
+    ''' comments, which the data holds none of, give empty tables.
+    ''' </summary>
+    Public Function getCustomReportData(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal BUProcess As String) As DataSet
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, MCUserID)
+            Dim Properties As Dictionary(Of Integer, DataRow) = Store.PropertiesOf(MCUserID).ToDictionary(Function(P) CInt(P("ID")))
+            Dim OfTheProperties As Func(Of String, IEnumerable(Of DataRow)) = Function(TableName) Store.Table(TableName).Rows.Cast(Of DataRow).Where(Function(R) Properties.ContainsKey(CInt(R("PropertyID"))))
+            Dim Result As DataTable
+            Select Case BUProcess
+                Case "Properties"
+                    Result = CopyOf("Properties", Properties.Values, "PropertyID:ID OwnerID:UserID")
+                Case "Users"
+                    Dim Owners As New HashSet(Of Integer)(Properties.Values.Select(Function(P) CInt(P("UserID"))))
+                    Result = CopyOf("Users", Store.Table("Users").Rows.Cast(Of DataRow).Where(Function(U) CInt(U("ID")) = MCUserID OrElse Owners.Contains(CInt(U("ID")))), "OwnerID:ID")
+                    Result.Columns.Remove("Password")
+                Case "Bookings", "WorksOrders"
+                    Result = CopyOf(BUProcess, OfTheProperties(BUProcess), "")
+                Case "Cleans"
+                    Result = CopyOf("Cleans", OfTheProperties("Cleans"), "CleanerContactID:CleanerID")
+                Case "Contacts"
+                    Result = CopyOf("Contacts", Store.Table("Contacts").Rows.Cast(Of DataRow).Where(Function(C) CInt(C("MCUserID")) = MCUserID), "")
+                Case "Cleaners"
+                    Result = CopyOf("Contacts", Store.Table("Contacts").Rows.Cast(Of DataRow).Where(Function(C) CInt(C("MCUserID")) = MCUserID AndAlso CInt(C("Category")) = DataStore.CleanerCategory), "CleanerID:ID")
+                Case "CreditCardPayments"
+                    Result = CopyOf("CCPayments", OfTheProperties("CCPayments"), "")
+                Case "Escrow"
+                    Result = CopyOf("EscrowTransactions", OfTheProperties("EscrowTransactions"), "")
+                Case "EscrowLastMonthEnd"
+                    Result = NewTable("EscrowLastFinalizedMonth", "PropertyID:Int32 LastMonthEnd:DateTime")
+                    For Each P As DataRow In Properties.Values
+                        Result.Rows.Add(P("ID"), P("LastMonthEnd"))
+                    Next
+                Case "SecurePropertyDetails"
+                    Result = CopyOf("SecurePropertyDetails", OfTheProperties("SecurePropertyDetails"), "")
+                    For Each R As DataRow In Result.Rows
+                        R("Item") = EncryptedWith(CStr(R("Item")), Password)
+                        R("AccountReference") = EncryptedWith(CStr(R("AccountReference")), Password)
+                    Next
+                Case "Inventory", "InvoicesAssetsAndWarranties", "PropertyComments"
+                    Result = NewTable(BUProcess, "ID:Int32 PropertyID:Int32")
+                Case Else
+                    Throw New Exception("Custom report data of " & BUProcess & " is not provided.")
+            End Select
+            Result.TableName = If(BUProcess = "Users", "Owners", If(BUProcess = "SecurePropertyDetails", "PropertyDetails", If(BUProcess = "EscrowLastMonthEnd", "EscrowLastFinalizedMonth", BUProcess)))
+            Return Pack(Result)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' The rows of a stored table as a new table, with key columns added ("Key:Column" takes the
+    ''' key's values from that column).
+    ''' </summary>
+    Private Function CopyOf(ByVal TableName As String, ByVal Rows As IEnumerable(Of DataRow), ByVal Keys As String) As DataTable
+        Dim Result As DataTable = Store.Table(TableName).Clone
+        Dim Pairs = Keys.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(K) K.Split(":"c)).ToList
+        For Each Pair As String() In Pairs
+            If Not Result.Columns.Contains(Pair(0)) Then Result.Columns.Add(Pair(0), Store.Table(TableName).Columns(Pair(1)).DataType)
+        Next
+        For Each R As DataRow In Rows
+            Dim Row As DataRow = Result.Rows.Add(R.ItemArray)
+            For Each Pair As String() In Pairs
+                Row(Pair(0)) = R(Pair(1))
+            Next
+        Next
+        Return Result
+    End Function
+
+    ''' <summary>
+    ''' Text encrypted as the program encrypts what it keeps secret: triple DES (ECB) keyed with the
+    ''' MD5 hash of the key, in Base64.
+    ''' </summary>
+    Private Shared Function EncryptedWith(ByVal Text As String, ByVal Key As String) As String
+        Using Des As New System.Security.Cryptography.TripleDESCryptoServiceProvider, Md5 As New System.Security.Cryptography.MD5CryptoServiceProvider
+            Des.Key = Md5.ComputeHash(System.Text.Encoding.ASCII.GetBytes(Key))
+            Des.Mode = System.Security.Cryptography.CipherMode.ECB
+            Dim Bytes As Byte() = System.Text.Encoding.ASCII.GetBytes(Text)
+            Return Convert.ToBase64String(Des.CreateEncryptor.TransformFinalBlock(Bytes, 0, Bytes.Length))
+        End Using
     End Function
 
 #End Region

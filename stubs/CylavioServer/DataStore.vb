@@ -506,7 +506,7 @@ Partial Public Class DataStore
         Column(T, "MinOwnerAccountBalance", GetType(Decimal), 0D)
         Column(T, "CommissionPercent", GetType(Decimal), 0D)
         Column(T, "Sleeps", GetType(Integer), 0)
-        For Each Name As String In {"PropertyTypeID", "CommunityID", "PropertyClassID"}
+        For Each Name As String In {"PropertyTypeID", "CommunityID", "PropertyClass"}
             Column(T, Name, GetType(Integer), 0)
         Next
         For Each Name As String In {"Pool", "Spa", "GasFree", "GamesRoom", "Internet", "CRSEnabled"}

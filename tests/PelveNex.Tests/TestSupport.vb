@@ -134,3 +134,43 @@ Friend Class MessageBoxCloser
         Ticker.Dispose()
     End Sub
 End Class
+
+''' <summary>
+''' Answers the forms the program shows modally (they would wait for a user): each open form that
+''' Picks accepts is handed once to Answer, which fills it in, clicks its buttons or closes it.
+''' </summary>
+Friend Class FormAnswerer
+    Implements IDisposable
+
+    Private ReadOnly Picks As Func(Of Form, Boolean)
+    Private ReadOnly Answer As Action(Of Form)
+    Private ReadOnly Answered As New HashSet(Of Form)
+    Private ReadOnly Ticker As New Timer With {.Interval = 200}
+    Private Busy As Boolean
+
+    Public Sub New(ByVal Picks As Func(Of Form, Boolean), ByVal Answer As Action(Of Form))
+        Me.Picks = Picks
+        Me.Answer = Answer
+        AddHandler Ticker.Tick, AddressOf AnswerForms
+        Ticker.Start()
+    End Sub
+
+    Private Sub AnswerForms(ByVal sender As Object, ByVal e As EventArgs)
+        If Busy Then Exit Sub
+        Busy = True
+        Try
+            For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                If Not Answered.Contains(F) AndAlso Picks(F) Then
+                    Answered.Add(F)
+                    Answer(F)
+                End If
+            Next
+        Finally
+            Busy = False
+        End Try
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ticker.Dispose()
+    End Sub
+End Class

@@ -4,8 +4,13 @@
 Namespace DevExpress.XtraCharts
 
     Public Class SideBySideBarSeriesLabel
+        Implements Global.System.ComponentModel.ISupportInitialize
 
         Public Sub New()
+        End Sub
+        Public Overridable Sub BeginInit() Implements Global.System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Overridable Sub EndInit() Implements Global.System.ComponentModel.ISupportInitialize.EndInit
         End Sub
 
         Public Property LineVisible As Boolean

@@ -4,8 +4,13 @@
 Namespace DevExpress.XtraCharts
 
     Public Class XYDiagram
+        Implements Global.System.ComponentModel.ISupportInitialize
 
         Public Sub New()
+        End Sub
+        Public Overridable Sub BeginInit() Implements Global.System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Overridable Sub EndInit() Implements Global.System.ComponentModel.ISupportInitialize.EndInit
         End Sub
 
         Public ReadOnly Property AxisX As New Global.DevExpress.XtraCharts.XYDiagramAxisX()

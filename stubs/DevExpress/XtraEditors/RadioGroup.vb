@@ -1,6 +1,7 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors), built on System.Windows.Forms.
-' A group of radio buttons, one per Properties.Items entry (laid out in Properties.Columns columns, or in one
-' column when the control is tall enough and one row otherwise). EditValue is the Value of the selected item.
+' A group of radio buttons, one per Properties.Items entry (laid out in Properties.Columns columns, or else in as
+' few columns as the control's height allows). EditValue is the Value of the selected item; SelectedIndexChanged
+' follows changes of EditValue, not the designer's setup.
 
 Namespace DevExpress.XtraEditors
 
@@ -11,6 +12,7 @@ Namespace DevExpress.XtraEditors
         Private ReadOnly _buttons As New Global.System.Collections.Generic.List(Of Global.System.Windows.Forms.RadioButton)
         Private _selectedIndex As Integer = -1
         Private _syncing As Boolean
+        Private _laying As Boolean
 
         Public Sub New()
             InnerControl = _panel
@@ -65,7 +67,7 @@ Namespace DevExpress.XtraEditors
             End Try
             If index <> _selectedIndex Then
                 _selectedIndex = index
-                OnSelectedIndexChanged(Global.System.EventArgs.Empty)
+                If Not _laying AndAlso Not Properties.IsInitializing Then OnSelectedIndexChanged(Global.System.EventArgs.Empty)
             End If
         End Sub
 
@@ -101,14 +103,19 @@ Namespace DevExpress.XtraEditors
             Dim n = _buttons.Count
             Dim rowHeight = Math.Max(18, Font.Height + 6)
             Dim columns = Properties.Columns
-            If columns <= 0 Then columns = If(ClientSize.Height >= n * rowHeight, 1, n)
+            If columns <= 0 Then columns = CInt(Math.Ceiling(n / Math.Max(1, Math.Min(n, (ClientSize.Height - 4) \ rowHeight))))
             Dim rows = CInt(Math.Ceiling(n / columns))
             Dim cellWidth = Math.Max(20, (ClientSize.Width - 4) \ columns)
             Dim cellHeight = Math.Max(rowHeight, (ClientSize.Height - 4) \ Math.Max(1, rows))
             For i As Integer = 0 To n - 1
                 _buttons(i).SetBounds(2 + (i Mod columns) * cellWidth, 2 + (i \ columns) * cellHeight + (cellHeight - rowHeight) \ 2, cellWidth, rowHeight)
             Next
-            UpdateDisplay()
+            _laying = True
+            Try
+                UpdateDisplay()
+            Finally
+                _laying = False
+            End Try
         End Sub
     End Class
 

@@ -1,0 +1,176 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports PelveNex
+
+''' <summary>
+''' The management company's views of all its bookings: the bookings schedule (its properties and
+''' bookings; dragging a booking to another property moves it), the bookings list with its search,
+''' and the dashboard's arrivals and departures.
+''' </summary>
+Public Class BookingsScheduleTests
+
+    <Fact>
+    Public Sub TheScheduleShowsTheCompanysPropertiesAndBookingsAndSavesADragToAnotherProperty()
+        Dim DataFile As String = NewDataFile("schedule-test")
+        Dim Store As CylavioServer.DataStore = SignedOnCompany(DataFile)
+        Dim Answers As New List(Of String)
+        Dim Yes As Timer = AnswerYes(Answers)
+        Try
+            MainForm().ShowBookingSchedule()
+            Dim Panel As PanelBookingsSchedule = GeneralValue("pnlMCBookingsSchedule")
+            Dim Resources As BindingSource = Member(Of BindingSource)(Panel, "BSResources")
+            Assert.Equal({"Villa Mar", "Villa Sol"}, Resources.Cast(Of DataRowView).Select(Function(R) CStr(R("MCPropertyName"))).ToArray)
+            Dim Bookings As BindingSource = Member(Of BindingSource)(Panel, "BSAllBookings")
+            Assert.Equal({"Ann Guest", "Dora Depart", "Eve Arrive"}, Bookings.Cast(Of DataRowView).Select(Function(R) CStr(R("Name"))).OrderBy(Function(N) N).ToArray)
+
+            ' Drag Ann's booking from Villa Sol onto Villa Mar and confirm.
+            Dim Storage As DevExpress.XtraScheduler.SchedulerStorage = Member(Of DevExpress.XtraScheduler.SchedulerStorage)(Panel, "SS1")
+            Dim Source As DevExpress.XtraScheduler.Appointment = Storage.GetAppointments(Date.Today.AddDays(-10), Date.Today.AddDays(30)).Cast(Of DevExpress.XtraScheduler.Appointment).
+                Single(Function(A) CInt(A.GetValue(Storage, "ID")) = 100)
+            Dim Edited As New DevExpress.XtraScheduler.Appointment With {.Start = Source.Start, .End = Source.End, .ResourceId = 11}
+            Dim Drop As New DevExpress.XtraScheduler.AppointmentDragEventArgs With {.SourceAppointment = Source, .EditedAppointment = Edited}
+            GetType(PanelBookingsSchedule).GetMethod("sc1_AppointmentDrop", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Panel, New Object() {Member(Of Object)(Panel, "sc1"), Drop})
+
+            Assert.Single(Answers)
+            Assert.Contains("Move from property Villa Sol to Villa Mar", Answers(0))
+            Assert.Equal(11, Edited.ResourceId)
+            SyncLock Store.Lock
+                Dim Moved As DataRow = Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 100)
+                Assert.Equal(11, CInt(Moved("PropertyID")))
+                Assert.Equal(Date.Today.AddDays(5), CDate(Moved("DateFrom")))
+                Assert.Equal(Date.Today.AddDays(12), CDate(Moved("DateTo")))
+            End SyncLock
+        Finally
+            Yes.Dispose()
+            SignedOut()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheBookingsListShowsAllBookingsAndSearchesThem()
+        Dim DataFile As String = NewDataFile("bookingslist-test")
+        SignedOnCompany(DataFile)
+        Dim Closer As New MessageBoxCloser
+        Try
+            ' As the program's MC module and its "Bookings List" link make and show it.
+            Dim Panel As New panelBookingsList
+            MainForm().AddPanel(Panel)
+            MainForm().ShowPanel(Panel)
+            Panel.GetBookings(True)
+            Dim Bookings As BindingSource = Member(Of BindingSource)(Panel, "bsBookings")
+            Dim Names = Function() Bookings.Cast(Of DataRowView).Select(Function(R) CStr(R("Name"))).OrderBy(Function(N) N).ToArray
+            Assert.Equal({"Ann Guest", "Dora Depart", "Eve Arrive"}, Names())
+            Dim Ann As DataRowView = Bookings.Cast(Of DataRowView).Single(Function(R) CStr(R("Name")) = "Ann Guest")
+            Assert.Equal("Villa Sol", CStr(Ann("MCPropertyName")))
+            Assert.Equal(7, CInt(Ann("NumNights")))
+
+            ' Search, with cancelled bookings included.
+            Member(Of DevExpress.XtraEditors.CheckEdit)(Panel, "ckIncludeCancelled").Checked = True
+            Member(Of Control)(Panel, "txtSearchString").Text = "carl"
+            Click(Panel, "btnSearch")
+            Assert.Equal({"Carl Cancel"}, Names())
+            Assert.True(CBool(Bookings.Cast(Of DataRowView).Single()("Cancelled")))
+            Assert.Empty(Closer.Captions)
+        Finally
+            Closer.Dispose()
+            SignedOut()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheDashboardShowsTodaysArrivalsAndDepartures()
+        Dim DataFile As String = NewDataFile("dashboard-test")
+        SignedOnCompany(DataFile)
+        Dim Closer As New MessageBoxCloser
+        Try
+            MainForm().ShowDashboard()
+            Dim Panel As panelDashBoard = GeneralValue("pnlDashboard")
+            Dim Tabs As DevExpress.XtraTab.XtraTabControl = Member(Of DevExpress.XtraTab.XtraTabControl)(Panel, "tabDashboard")
+
+            Tabs.SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(Panel, "tbArrivals")
+            Dim Arrivals As DataRowView = Panel.BSArrivingBookings.Cast(Of DataRowView).Single()
+            Assert.Equal("Eve Arrive", CStr(Arrivals("Name")))
+            Assert.Equal("Villa Mar", CStr(Arrivals("MCPropertyName")))
+            Assert.Equal(103, CInt(Arrivals("BookingID")))
+
+            Tabs.SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(Panel, "tbDepartures")
+            ' Departures from today to three days on, the soonest first.
+            Assert.Equal({"Dora Depart", "Eve Arrive"}, Panel.BSDepartingBookings.Cast(Of DataRowView).Select(Function(R) CStr(R("Name"))).ToArray)
+            Assert.Equal("Villa Sol", CStr(Panel.BSDepartingBookings.Cast(Of DataRowView).First()("MCPropertyName")))
+            Assert.Empty(Closer.Captions)
+        Finally
+            Closer.Dispose()
+            SignedOut()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The service with a management company's data, the company logged on through the program
+    ''' and, in this process only, past its (expired) licence check.
+    ''' </summary>
+    Private Shared Function SignedOnCompany(ByVal DataFile As String) As CylavioServer.DataStore
+        SignedOut()
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        Seed(Store)
+        StartService(Store)
+        Dim Account As PanelAccount = GeneralValue("PnlAccount")
+        ' The logon's notice of the expired licence is closed.
+        Using New MessageBoxCloser
+            Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
+        End Using
+        Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
+        User.MC = True
+        User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
+        SetGeneral("DemoMode", False)
+        Return Store
+    End Function
+
+    ''' <summary>
+    ''' Answers Yes to the program's message boxes and keeps their texts.
+    ''' </summary>
+    Private Shared Function AnswerYes(ByVal Texts As List(Of String)) As Timer
+        Dim Ticker As New Timer With {.Interval = 200}
+        AddHandler Ticker.Tick, Sub()
+                                    For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(M) M.GetType().Name = "MessageBoxForm").ToList
+                                        Dim Text As FieldInfo = F.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                        Texts.Add(If(Text Is Nothing, "", CStr(Text.GetValue(F))))
+                                        F.DialogResult = DialogResult.Yes
+                                    Next
+                                End Sub
+        Ticker.Start()
+        Return Ticker
+    End Function
+
+    ''' <summary>
+    ''' A company with two properties of its owner and one of another company's; bookings that
+    ''' depart today (Dora), arrive today (Eve, for three nights) and come later (Ann), a cancelled one (Carl), a quote
+    ''' and the other company's guest.
+    ''' </summary>
+    Private Shared Sub Seed(ByVal Store As CylavioServer.DataStore)
+        SyncLock Store.Lock
+            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
+            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"Email", "owner@example.com"}, {"FirstName", "Olga"}, {"LastName", "Owner"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                {"ID", 5}, {"UserName", "othermc"}, {"Password", "pw-other"}, {"Email", "other@example.com"}, {"MC", True}, {"mcname", "Other Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
+            For Each P As Object() In {New Object() {10, 2, 1, "Villa Sol"}, New Object() {11, 2, 1, "Villa Mar"}, New Object() {12, 5, 5, "Villa Otra"}}
+                Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
+                    {"ID", P(0)}, {"UserID", P(1)}, {"MCUserID", P(2)}, {"PropertyName", P(3)}, {"Bedrooms", 3}, {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
+            Next
+            For Each B As Object() In {New Object() {100, 10, 5, 12, "Ann Guest", False, False}, New Object() {101, 11, 5, 9, "Carl Cancel", True, False},
+                                       New Object() {102, 10, -4, 0, "Dora Depart", False, False}, New Object() {103, 11, 0, 3, "Eve Arrive", False, False},
+                                       New Object() {104, 12, 0, 2, "Other Guest", False, False}, New Object() {105, 11, 20, 25, "Quote Guest", False, True}}
+                Store.Table("Bookings").Rows.Add(NewRow(Store, "Bookings", New Dictionary(Of String, Object) From {
+                    {"ID", B(0)}, {"PropertyID", B(1)}, {"DateFrom", Date.Today.AddDays(CInt(B(2)))}, {"DateTo", Date.Today.AddDays(CInt(B(3)))}, {"Name", B(4)},
+                    {"Cancelled", B(5)}, {"IsQuote", B(6)}, {"DateAdded", Date.Today.AddDays(-10)}}))
+            Next
+            Store.Save()
+        End SyncLock
+    End Sub
+
+End Class

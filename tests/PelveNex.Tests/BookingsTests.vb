@@ -1,0 +1,214 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports PelveNex
+
+''' <summary>
+''' The Bookings Manager jobs of a management company on one property: its bookings listed, a
+''' booking added through Add Booking, and a booking's Total Booking Summary with a changed rent
+''' and a recorded guest payment.
+''' </summary>
+Public Class BookingsTests
+
+    <Fact>
+    Public Sub ListsThePropertysBookingsFromTheFirstUpcomingOne()
+        Using Job As New BookingsJob
+            Dim Panel As PanelBookings = Job.ShowBookings()
+            Dim BSBookings As BindingSource = Member(Of BindingSource)(Panel, "BSBookings")
+            ' All three, the first upcoming one chosen with its party of two adults and a child.
+            Assert.Equal(3, BSBookings.Count)
+            Assert.Equal(101, CInt(BSBookings.Current("ID")))
+            Assert.Equal("Ben Upcoming", Member(Of Control)(Panel, "txtName").Text)
+            Assert.Equal("Guests (2/1)", Member(Of Control)(Panel, "tabGuestList").Text)
+            ' Show Cancelled? unticked hides the cancelled booking.
+            Dim ShowCancelled As DevExpress.XtraEditors.CheckEdit = Member(Of DevExpress.XtraEditors.CheckEdit)(Panel, "ckShowCancelled")
+            ShowCancelled.Checked = False
+            Try
+                Assert.Equal(2, BSBookings.Count)
+                Assert.DoesNotContain(BSBookings.Cast(Of DataRowView), Function(R) CInt(R("ID")) = 102)
+            Finally
+                ShowCancelled.Checked = True
+            End Try
+            ' No message beyond the logon's licence notice.
+            Assert.All(Job.Closer.Captions, Sub(Caption) Assert.Equal("MC Version Expired", Caption))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnAddedBookingIsListedAndItsSummaryOpens()
+        Using Job As New BookingsJob
+            Dim Panel As PanelBookings = Job.ShowBookings()
+            Panel.AddBooking()
+            Dim Form As AddBooking = Member(Of AddBooking)(Panel, "AddBooking1")
+            Dim Arrive As DevExpress.XtraEditors.DateEdit = Member(Of DevExpress.XtraEditors.DateEdit)(Form, "dtArrive")
+            Dim Depart As DevExpress.XtraEditors.DateEdit = Member(Of DevExpress.XtraEditors.DateEdit)(Form, "dtDepart")
+            ' Dates in the upcoming booking's stay are refused.
+            Arrive.EditValue = Date.Today.AddDays(10)
+            Depart.EditValue = Date.Today.AddDays(16)
+            Member(Of Control)(Form, "txtAddGuestName").Text = "Cara New"
+            Click(Form, "btnAddNewBooking")
+            Assert.Equal("These dates overlap with an existing booking", Member(Of Control)(Form, "lblAddBookingError").Text)
+
+            Arrive.EditValue = Date.Today.AddDays(17)
+            Depart.EditValue = Date.Today.AddDays(24)
+            Dim Summary As String = Nothing
+            Using Closer As New DialogCloser(Sub(F As frmTotalBookingSummary) Summary = F.Text)
+                Click(Form, "btnAddNewBooking")
+            End Using
+            Dim Booking As DataRow
+            SyncLock Job.Store.Lock
+                Booking = Job.Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CStr(R("Name")) = "Cara New")
+            End SyncLock
+            Assert.Equal(Date.Today.AddDays(17), CDate(Booking("DateFrom")))
+            ' Seven nights at the property's nightly rate of 100.
+            Assert.Equal(700D, CDec(Booking("BaseRentalAmount")))
+            Dim BSBookings As BindingSource = Member(Of BindingSource)(Panel, "BSBookings")
+            Assert.Equal(4, BSBookings.Count)
+            Assert.Equal(CInt(Booking("ID")), CInt(BSBookings.Current("ID")))
+            Assert.StartsWith("Booking ID " & CInt(Booking("ID")) & ", Cara New", Summary)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheSummarySavesAChangedRentAndARecordedPayment()
+        Using Job As New BookingsJob
+            Job.ShowBookings()
+            Dim F As New frmTotalBookingSummary
+            Try
+                F.BookingID = 101
+                F.Show()
+                ' 700 rent with 10% tax, nothing paid yet.
+                Assert.Equal("770.00", Member(Of Control)(F, "lblGrandTotalIncludingTax").Text)
+                Member(Of DevExpress.XtraEditors.BaseEdit)(F, "txtBaseRentalAmount").EditValue = 800D
+                Assert.Equal("880.00", Member(Of Control)(F, "lblGrandTotalIncludingTax").Text)
+
+                Dim Tabs As DevExpress.XtraTab.XtraTabControl = Member(Of DevExpress.XtraTab.XtraTabControl)(F, "tabRates")
+                Tabs.SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(F, "tbGuestPayments")
+                Member(Of Control)(F, "txtCurrency1Amount").Text = "300"
+                Member(Of Control)(F, "txtPaymentDescription").Text = "Deposit"
+                Click(F, "btnAddPayment")
+                Assert.Equal("300.00", Member(Of Control)(F, "lblPaidToDate").Text)
+                Assert.Equal("580.00", Member(Of Control)(F, "lblBalanceDue").Text)
+            Finally
+                F.Close()
+                F.Dispose()
+            End Try
+            Assert.True(F.BaseRatesUpdated)
+            SyncLock Job.Store.Lock
+                Dim Booking As DataRow = Job.Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 101)
+                Assert.Equal(800D, CDec(Booking("BaseRentalAmount")))
+                Dim Payment As DataRow = Job.Store.Table("GuestPayments").Rows.Cast(Of DataRow).Single()
+                Assert.Equal(101, CInt(Payment("BookingID")))
+                Assert.Equal(300D, CDec(Payment("C1Amount")))
+                Assert.Equal("Deposit", CStr(Payment("Description")))
+            End SyncLock
+            ' No message beyond the logon's licence notice.
+            Assert.All(Job.Closer.Captions, Sub(Caption) Assert.Equal("MC Version Expired", Caption))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Closes the Total Booking Summary the program opens as a dialog, once it has loaded, and hands
+    ''' it to a check first.
+    ''' </summary>
+    Private Class DialogCloser
+        Implements IDisposable
+
+        Private ReadOnly Ticker As New Timer With {.Interval = 200}
+
+        Public Sub New(ByVal Check As Action(Of frmTotalBookingSummary))
+            AddHandler Ticker.Tick, Sub()
+                                        For Each F As frmTotalBookingSummary In Application.OpenForms.OfType(Of frmTotalBookingSummary).ToList
+                                            Check(F)
+                                            F.Close()
+                                        Next
+                                    End Sub
+            Ticker.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Ticker.Dispose()
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' A management company signed in (past the licence check in this process) with its owner's
+    ''' property chosen: a past, an upcoming (with a party of three) and a cancelled booking, a
+    ''' nightly rate of 100 and a 10% sales tax.
+    ''' </summary>
+    Private Class BookingsJob
+        Implements IDisposable
+
+        Public ReadOnly Store As CylavioServer.DataStore
+        Public ReadOnly Closer As New MessageBoxCloser
+        Private ReadOnly DataFile As String = NewDataFile("bookings-test")
+        Private Window As Form
+
+        Public Sub New()
+            SignedOut()
+            Store = New CylavioServer.DataStore(DataFile)
+            Seed()
+            StartService(Store)
+            Dim Account As PanelAccount = GeneralValue("PnlAccount")
+            Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
+            Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
+            User.MC = True
+            User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
+            SetGeneral("DemoMode", False)
+            SetGeneral("PropertyID", 10)
+        End Sub
+
+        ''' <summary>
+        ''' The Bookings Manager panel as the program makes it and as its button opens it.
+        ''' </summary>
+        Public Function ShowBookings() As PanelBookings
+            Dim Panel As New PanelBookings
+            SetGeneral("pnlBookings", Panel)
+            Window = New Form With {.Width = 1200, .Height = 800}
+            Panel.Dock = DockStyle.Fill
+            Window.Controls.Add(Panel)
+            Window.Show()
+            Application.DoEvents()
+            Panel.GetBookings(True)
+            Panel.BindBookings()
+            Return Panel
+        End Function
+
+        Private Sub Seed()
+            SyncLock Store.Lock
+                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                    {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
+                    {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
+                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                    {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
+                    {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+                Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
+                    {"ID", 10}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Sol"}, {"Location", "Kissimmee"},
+                    {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
+                Store.Table("TaxRegions").Rows.Add(NewRow(Store, "TaxRegions", New Dictionary(Of String, Object) From {
+                    {"ID", 1}, {"MCUserID", 1}, {"Location", "Kissimmee"}, {"SalesTaxRate", 10D}}))
+                Store.Table("PropertyRates").Rows.Add(NewRow(Store, "PropertyRates", New Dictionary(Of String, Object) From {
+                    {"ID", 1}, {"PropertyID", 10}, {"DateFrom", Date.Today.AddYears(-1)}, {"DateTo", Date.Today.AddYears(1)}, {"NightlyRate", 100D}}))
+                For Each B As Object() In {New Object() {100, "Ann Past", -30, -23, False}, New Object() {101, "Ben Upcoming", 10, 17, False},
+                                           New Object() {102, "Dan Cancelled", 5, 9, True}}
+                    Store.Table("Bookings").Rows.Add(NewRow(Store, "Bookings", New Dictionary(Of String, Object) From {
+                        {"ID", B(0)}, {"PropertyID", 10}, {"Name", B(1)}, {"DateFrom", Date.Today.AddDays(CInt(B(2)))}, {"DateTo", Date.Today.AddDays(CInt(B(3)))},
+                        {"Cancelled", B(4)}, {"BookingCategory", 14}, {"BaseRentalAmount", 700D}, {"TotalCharge", 700D}, {"DateAdded", Date.Today.AddDays(-40)}}))
+                Next
+                For Each G As String() In {New String() {"Ben Upcoming", ""}, New String() {"Bea Upcoming", ""}, New String() {"Bo Upcoming", "7"}}
+                    Store.Table("PartyMembers").Rows.Add(NewRow(Store, "PartyMembers", New Dictionary(Of String, Object) From {
+                        {"ID", Store.NewID(Store.Table("PartyMembers"))}, {"PropertyID", 10}, {"BookingID", 101}, {"GuestName", G(0)}, {"GuestAge", G(1)}}))
+                Next
+                Store.Save()
+            End SyncLock
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            If Window IsNot Nothing Then Window.Dispose()
+            SetGeneral("pnlBookings", Nothing)
+            SignedOut()
+            Closer.Dispose()
+            File.Delete(DataFile)
+        End Sub
+    End Class
+
+End Class

@@ -1,0 +1,210 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports PelveNex
+
+''' <summary>
+''' The owner-account jobs of a management company: the statement of a property's month with its
+''' balance, adding a payment through Add Payment, finalizing a month, and the recurring charges
+''' list with a charge processed to the owner accounts.
+''' </summary>
+Public Class OwnerAccountsTests
+
+    <Fact>
+    Public Sub TheStatementListsTheMonthsEntriesWithItsBalance()
+        Using Job As New OwnerAccountJob
+            Dim Panel As PanelOwnerAccount = Job.ShowStatement()
+            Dim BSEscrow As BindingSource = Member(Of BindingSource)(Panel, "BSEscrow")
+            Assert.Equal(2, BSEscrow.Count)
+            Assert.Equal("Rent June guest", CStr(CType(BSEscrow(0), DataRowView)("Description")))
+            Assert.Equal("Pool service", CStr(CType(BSEscrow(1), DataRowView)("CategoryName")))
+            Assert.Equal(1150D, CDec(CType(BSEscrow(1), DataRowView)("RunningTotal")))
+            Assert.Equal("Balance brought forward: 1000 ", Member(Of DevExpress.XtraGrid.Views.Grid.GridView)(Panel, "ViewMonthly").ViewCaption)
+            Assert.Equal("Ending Balance:   1150 ", Member(Of Control)(Panel, "lblEndingBalance").Text)
+            Assert.Equal("Minimum Account Balance:  500" & vbCrLf & "Payment due to owner:  650", Member(Of Control)(Panel, "lblEscrowSummary").Text)
+            Assert.Empty(Job.Closer.Captions)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnAddedPaymentShowsOnTheStatement()
+        Using Job As New OwnerAccountJob
+            Dim Panel As PanelOwnerAccount = Job.ShowStatement()
+            Dim Dialog As New frmAddEscrowPayment
+            Dialog.Show()
+            Try
+                Assert.Equal(10, CInt(Member(Of DevExpress.XtraEditors.LookUpEdit)(Dialog, "grdProperty").EditValue))
+                ' A blank description is refused.
+                Member(Of DevExpress.XtraEditors.TextEdit)(Dialog, "txtAmount").EditValue = "-80"
+                Click(Dialog, "btnOK")
+                Assert.Contains("You must enter a description", Job.Closer.Texts)
+                Member(Of DevExpress.XtraEditors.MRUEdit)(Dialog, "txtDescription").EditValue = "Gardener"
+                Member(Of DevExpress.XtraEditors.GridLookUpEdit)(Dialog, "grdCategory").EditValue = 2
+                Click(Dialog, "btnOK")
+            Finally
+                Dialog.Dispose()
+            End Try
+            SyncLock Job.Store.Lock
+                Dim Entry As DataRow = Job.Store.Table("EscrowTransactions").Rows.Cast(Of DataRow).Single(Function(R) CStr(R("Description")) = "Gardener")
+                Assert.Equal(80D, CDec(Entry("Debit")))
+                Assert.Equal(2, CInt(Entry("Category")))
+            End SyncLock
+            Dim BSEscrow As BindingSource = Member(Of BindingSource)(Panel, "BSEscrow")
+            Assert.Equal(3, BSEscrow.Count)
+            Assert.Equal("Ending Balance:   1070 ", Member(Of Control)(Panel, "lblEndingBalance").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AFinalizedMonthCanNoLongerBeChanged()
+        Using Job As New OwnerAccountJob
+            Dim Panel As PanelOwnerAccount = Job.ShowStatement()
+            Dim LastMonth As Date = Date.Today.AddMonths(-1)
+            Dim Dialog As New frmSetMonthEnd
+            Dialog.Show()
+            Try
+                Member(Of DevExpress.XtraEditors.ComboBoxEdit)(Dialog, "cmbYear").Text = CStr(LastMonth.Year)
+                Member(Of DevExpress.XtraEditors.BaseEdit)(Dialog, "cmbMonth").EditValue = LastMonth.Month
+                Click(Dialog, "btnOK")
+            Finally
+                Dialog.Dispose()
+            End Try
+            Assert.Contains("Please confirm", Job.Closer.Captions)
+            Dim MonthEnd As New Date(LastMonth.Year, LastMonth.Month, Date.DaysInMonth(LastMonth.Year, LastMonth.Month))
+            SyncLock Job.Store.Lock
+                Assert.Equal(MonthEnd, CDate(Job.Store.Table("Properties").Rows(0)("LastMonthEnd")))
+            End SyncLock
+
+            ' Last month's statement: its entry now lies in a finalized month and can't be deleted.
+            Member(Of DevExpress.XtraEditors.ComboBoxEdit)(Panel, "cmbYear").Text = CStr(LastMonth.Year)
+            Member(Of DevExpress.XtraEditors.ComboBoxEdit)(Panel, "cmbMonth").SelectedIndex = LastMonth.Month
+            Click(Panel, "btnRefresh")
+            Assert.Equal("Last month finalized: " & Format(MonthEnd, "MMMM yyyy"), Member(Of Control)(Panel, "lblShowMonthEnd").Text)
+            Dim BSEscrow As BindingSource = Member(Of BindingSource)(Panel, "BSEscrow")
+            Assert.Equal("Owner deposit", CStr(CType(BSEscrow.Current, DataRowView)("Description")))
+            Click(Panel, "btnDeleteTransaction")
+            Assert.Contains("You can not delete this transaction because that month has been finalized", Job.Closer.Texts)
+            SyncLock Job.Store.Lock
+                Assert.Equal(3, Job.Store.Table("EscrowTransactions").Rows.Count)
+            End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ARecurringChargeIsAddedAndChargedToTheOwnerAccounts()
+        Using Job As New OwnerAccountJob
+            Dim Panel As New panelRecurringCharges
+            Job.Host(Panel)
+            Dim Charges As BindingSource = Member(Of BindingSource)(Panel, "bsEscrowRecurringPayments")
+            Assert.Equal(0, Charges.Count)
+
+            Click(Panel, "btnAddRecurringPayment")
+            Assert.Equal(1, Charges.Count)
+            CType(Charges.Current, DataRowView)("Description") = "Management fee"
+            CType(Charges.Current, DataRowView)("DefaultAmount") = -120D
+            CType(Charges.Current, DataRowView)("EscrowCategory") = 2
+            Charges.EndEdit()
+            Member(Of DevExpress.XtraEditors.ComboBoxEdit)(Panel, "cmbMonth").SelectedIndex = Date.Today.Month
+            Member(Of DevExpress.XtraEditors.ComboBoxEdit)(Panel, "cmbYear").Text = CStr(Date.Today.Year)
+            Click(Panel, "btnProcessRecurringPayment")
+            Assert.Contains("Charges all added to Owner Accounts", Job.Closer.Texts)
+
+            SyncLock Job.Store.Lock
+                Dim Charge As DataRow = Job.Store.Table("EscrowRecurringPayments").Rows.Cast(Of DataRow).Single()
+                Assert.Equal("Management fee", CStr(Charge("Description")))
+                Dim Entry As DataRow = Job.Store.Table("EscrowTransactions").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("RecurringPaymentID")) = CInt(Charge("ID")))
+                Assert.Equal(10, CInt(Entry("PropertyID")))
+                Assert.Equal(120D, CDec(Entry("Debit")))
+                Assert.Equal("Management fee", CStr(Entry("Description")))
+            End SyncLock
+
+            ' Charging the same month again is refused for the property.
+            Click(Panel, "btnProcessRecurringPayment")
+            Assert.Contains("Finished but with errors", Job.Closer.Captions)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A company signed in past its licence check, with its owner's property, owner-account
+    ''' categories and entries (last month 1000 in; this month 200 rent in, 50 pool service out;
+    ''' the owner keeps 500 in the account).
+    ''' </summary>
+    Private Class OwnerAccountJob
+        Implements IDisposable
+
+        Public ReadOnly Store As CylavioServer.DataStore
+        Public ReadOnly Closer As New MessageBoxCloser
+        Private ReadOnly DataFile As String = NewDataFile("owner-accounts-test")
+        Private Window As Form
+
+        Public Sub New()
+            SignedOut()
+            Store = New CylavioServer.DataStore(DataFile)
+            Seed()
+            StartService(Store)
+            Dim Account As PanelAccount = GeneralValue("PnlAccount")
+            Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
+            Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
+            ' Past the licence check, in this process only.
+            User.MC = True
+            User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
+            SetGeneral("DemoMode", False)
+            SetGeneral("PropertyID", 10)
+            ' The expired licence's notice at logon.
+            Closer.Captions.Clear()
+            Closer.Texts.Clear()
+        End Sub
+
+        Public Sub Host(ByVal Panel As Control)
+            Window = New Form With {.Width = 1200, .Height = 800}
+            Panel.Dock = DockStyle.Fill
+            Window.Controls.Add(Panel)
+            Window.Show()
+            Application.DoEvents()
+        End Sub
+
+        ''' <summary>
+        ''' The Owner Account panel as the program makes it and as its nav link opens it.
+        ''' </summary>
+        Public Function ShowStatement() As PanelOwnerAccount
+            Dim Panel As New PanelOwnerAccount
+            SetGeneral("pnlMCEscrow", Panel)
+            Host(Panel)
+            Panel.EscrowOwnerMode = False
+            Panel.GetEscrowAccount(0)
+            Return Panel
+        End Function
+
+        Private Sub Seed()
+            Dim ThisMonth As New Date(Date.Today.Year, Date.Today.Month, 1)
+            SyncLock Store.Lock
+                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                    {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
+                    {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
+                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                    {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
+                    {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+                Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
+                    {"ID", 10}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Sol"}, {"MinOwnerAccountBalance", 500D},
+                    {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
+                Store.Table("EscrowCategories").Rows.Add(1, 1, "Rental income")
+                Store.Table("EscrowCategories").Rows.Add(2, 1, "Pool service")
+                For Each E As Object() In {New Object() {1, ThisMonth.AddMonths(-1).AddDays(2), 1, "Owner deposit", 1000D, 0D},
+                                           New Object() {2, ThisMonth, 1, "Rent June guest", 200D, 0D},
+                                           New Object() {3, ThisMonth, 2, "Pool clean", 0D, 50D}}
+                    Store.Table("EscrowTransactions").Rows.Add(NewRow(Store, "EscrowTransactions", New Dictionary(Of String, Object) From {
+                        {"ID", E(0)}, {"PropertyID", 10}, {"StatementDate", E(1)}, {"Category", E(2)}, {"Description", E(3)}, {"Credit", E(4)}, {"Debit", E(5)}}))
+                Next
+                Store.Save()
+            End SyncLock
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Closer.Dispose()
+            If Window IsNot Nothing Then Window.Dispose()
+            SetGeneral("pnlMCEscrow", Nothing)
+            SignedOut()
+            File.Delete(DataFile)
+        End Sub
+    End Class
+
+End Class

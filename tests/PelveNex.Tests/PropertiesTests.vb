@@ -1,0 +1,325 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports PelveNex
+
+''' <summary>
+''' The property jobs: a property's features and the company's own details of it are shown and
+''' saved; a property is added through the wizard once past the licence's property limit; a
+''' description is edited and saved; an owner's rate bands are read, changed and saved.
+''' </summary>
+Public Class PropertiesTests
+
+    <Fact>
+    Public Sub ShowsAndSavesAPropertysFeaturesAndTheCompanysDetails()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("property-details-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        SeedCompany(Store)
+        StartService(Store)
+        Dim Closer As New MessageBoxCloser
+        Try
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer)
+            Click(Main, "btnPropertyDetails")
+            ClickNav(Main, "navbedsbathssize")
+            Dim Features As PanelPropertyDetails = GeneralValue("grpPropertyDetails")
+            Assert.True(Features.Visible)
+            Assert.Equal(3, CInt(Edit(Features, "cmbBeds").EditValue))
+            ' The pool sits in a group of the panel's own menu, opened first.
+            Dim PoolGroup As Control = Edit(Features, "ckPool").Parent
+            CType(PoolGroup.Parent, DevExpress.XtraNavBar.NavBarControl).Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).
+                First(Function(G) G.ControlContainer Is PoolGroup).Expanded = True
+            Application.DoEvents()
+            Enter(Features, "cmbBeds", 4)
+            Enter(Features, "ckPool", True)
+
+            ' Leaving the page saves it; the company's own details of the property are shown.
+            ' (The module's other panels load their own jobs' data; their messages are not this job's.)
+            Click(Main, "btnManagementCompany")
+            Closer.Captions.Clear()
+            ClickNav(Main, "navmcpropertydetails")
+            SyncLock Store.Lock
+                Dim P As DataRow = StoredProperty(Store, 10)
+                Assert.Equal(4, CInt(P("Bedrooms")))
+                Assert.True(CBool(P("Pool")))
+            End SyncLock
+            Dim Details As panelMCSpecificPropertyDetails = GeneralValue("pnlMCPropertyDetails")
+            Assert.True(Details.Visible)
+            Assert.Equal(2, CInt(Edit(Details, "glePropertyClass").EditValue))
+            Assert.Equal("Villa Sol", Member(Of Control)(Details, "lblCurrentProperty").Text)
+            Assert.Equal("1234", Edit(Details, "txtLBC").Text)
+            Assert.Empty(Closer.Captions)
+            Enter(Details, "txtWiFiCode", "sunny-wifi")
+
+            ' On the General tab: the class and the cleaning fee.
+            Member(Of DevExpress.XtraTab.XtraTabControl)(Details, "TabMCPropertyDetails").SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(Details, "tabGeneral")
+            Application.DoEvents()
+            Enter(Details, "glePropertyClass", 3)
+            Enter(Details, "txtMC_CleaningFee", 85D)
+            Main.SaveAllSettings()
+            SyncLock Store.Lock
+                Dim P As DataRow = StoredProperty(Store, 10)
+                Assert.Equal(3, CInt(P("PropertyClass")))
+                Assert.Equal(85D, CDec(P("mc_cleaningfee")))
+                Assert.Equal("sunny-wifi", CStr(P("WiFiCode")))
+                Assert.Equal(4, CInt(P("Bedrooms")))
+            End SyncLock
+            Assert.Empty(Closer.Captions)
+        Finally
+            SignedOut()
+            Closer.Dispose()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AddsAPropertyThroughTheWizardOncePastTheLicencesPropertyLimit()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("add-property-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        SeedCompany(Store)
+        StartService(Store)
+        Dim Closer As New MessageBoxCloser
+        Dim Driver As New Timer With {.Interval = 100}
+        Try
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer)
+
+            ' The licence grants no property: the program refuses.
+            Main.AddNewProperty()
+            Assert.Contains("Can not add property", Closer.Captions)
+            SyncLock Store.Lock
+                Assert.Equal(1, Store.Table("Properties").Rows.Count)
+            End SyncLock
+
+            ' Past the limit, in this process only: the wizard adds the property for the owner.
+            Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
+            User.VersionDetails.MaxProperties = 5
+            Closer.Captions.Clear()
+            AddHandler Driver.Tick, Sub(sender, e)
+                                        Dim Wizard As frmAddPropertyWizard = Application.OpenForms.OfType(Of frmAddPropertyWizard).FirstOrDefault
+                                        If Wizard Is Nothing Then Exit Sub
+                                        Driver.Stop()
+                                        WizardNext(Wizard)
+                                        Assert.Same(Member(Of Object)(Wizard, "wizSelectOwner"), Member(Of DevExpress.XtraWizard.WizardControl)(Wizard, "WizardControl1").SelectedPage)
+                                        Edit(Wizard, "gleOwner").EditValue = 2
+                                        WizardNext(Wizard)
+                                        Assert.Same(Member(Of Object)(Wizard, "wizCreateProperty"), Member(Of DevExpress.XtraWizard.WizardControl)(Wizard, "WizardControl1").SelectedPage)
+                                        Edit(Wizard, "txtPropertyName").EditValue = "Casa Nueva"
+                                        Edit(Wizard, "cmbBedrooms").EditValue = 4
+                                        WizardNext(Wizard)
+                                        WizardNext(Wizard)
+                                    End Sub
+            Driver.Start()
+            Main.AddNewProperty()
+            Assert.Empty(Closer.Captions)
+
+            Dim NewID As Integer
+            SyncLock Store.Lock
+                Dim P As DataRow = Store.Table("Properties").Rows.Cast(Of DataRow).Single(Function(R) CStr(R("PropertyName")) = "Casa Nueva")
+                NewID = CInt(P("ID"))
+                Assert.Equal(2, CInt(P("UserID")))
+                Assert.Equal(1, CInt(P("MCUserID")))
+                Assert.Equal(4, CInt(P("Bedrooms")))
+                Assert.Equal(6, CInt(P("Sleeps")))
+            End SyncLock
+            Assert.Equal(2, Member(Of BindingSource)(Main, "BSPropertyList").Count)
+            Assert.Equal(NewID, CInt(GeneralValue("PropertyID")))
+        Finally
+            Driver.Dispose()
+            SignedOut()
+            Closer.Dispose()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EditsAndSavesADescription()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("description-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        SeedCompany(Store)
+        SyncLock Store.Lock
+            Store.Table("DescriptionSets").Rows.Add(1, 10, "Default", True)
+            Store.Table("Descriptions").Rows.Add(NewRow(Store, "Descriptions", New Dictionary(Of String, Object) From {
+                {"ID", 1}, {"PropertyID", 10}, {"DescriptionSetID", 1}, {"Title", "Overview"}, {"Description", "<p>A villa by the sea</p>"}, {"SortOrder", 0}}))
+            Store.Table("Descriptions").Rows.Add(NewRow(Store, "Descriptions", New Dictionary(Of String, Object) From {
+                {"ID", 2}, {"PropertyID", 10}, {"DescriptionSetID", 1}, {"Title", "Pool"}, {"Description", "<p>Heated pool</p>"}, {"SortOrder", 1}}))
+            Store.Save()
+        End SyncLock
+        StartService(Store)
+        Dim Closer As New MessageBoxCloser
+        Try
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer)
+            Click(Main, "btnPropertyDetails")
+            ClickNav(Main, "navdescriptions")
+            Dim Panel As PanelDescriptions = GeneralValue("pnlText")
+            Dim Tree As TreeView = Member(Of TreeView)(Panel, "tvDescriptions")
+            Assert.Equal({"Overview", "Pool"}, Tree.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text).ToArray)
+            Assert.Equal("<p>A villa by the sea</p>", Html(Panel).BodyHtml)
+
+            Html(Panel).BodyHtml = "<p>A villa by the sea, with a view</p>"
+            Main.SaveAllSettings()
+            Assert.Empty(Closer.Captions)
+            SyncLock Store.Lock
+                Dim Overview As DataRow = Store.Table("Descriptions").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 1)
+                Assert.Equal("<p>A villa by the sea, with a view</p>", CStr(Overview("Description")))
+            End SyncLock
+
+            ' Choosing the next description shows its own text.
+            Tree.SelectedNode = Tree.Nodes(1)
+            Assert.Equal("<p>Heated pool</p>", Html(Panel).BodyHtml)
+        Finally
+            SignedOut()
+            Closer.Dispose()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ReadsChangesAndSavesAnOwnersRateBands()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("owner-rates-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        Dim Start As Date = Date.Today.AddDays(30)
+        SyncLock Store.Lock
+            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                {"ID", 5}, {"UserName", "selfowner"}, {"Password", "pw-self"}, {"FirstName", "Sia"}, {"LastName", "Self"},
+                {"Email", "sia@example.com"}, {"DateAdded", Date.Today.AddYears(-1)}}))
+            Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
+                {"ID", 20}, {"UserID", 5}, {"PropertyName", "Casa Sia"}, {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
+            Store.Table("OwnerRates").Rows.Add(NewRow(Store, "OwnerRates", New Dictionary(Of String, Object) From {
+                {"ID", 1}, {"PropertyID", 20}, {"DateFrom", Start}, {"DateTo", Start.AddDays(7)}, {"USRate", 700D}}))
+            Store.Save()
+        End SyncLock
+        StartService(Store)
+        Dim Closer As New MessageBoxCloser
+        Try
+            Dim Account As PanelAccount = GeneralValue("PnlAccount")
+            Dim Main As frmCylavio = MainForm()
+            Main.Show()
+            Assert.Equal("5", Account.LogOn("selfowner", "pw-self", "", False))
+            Assert.False(CBool(GeneralValue("DemoMode")))
+            Click(Main, "btnQuotesManager")
+            Closer.Captions.Clear()
+            ClickNav(Main, "naveditrates")
+            Dim Rates As RatesPanel = GeneralValue("grpRates")
+            Dim BSRates As BindingSource = Member(Of BindingSource)(Rates, "BSRates")
+            Assert.Equal(1, BSRates.Count)
+            Assert.Equal(700D, CDec(BSRates.Current("USRate")))
+
+            ' Change the band and add the next week at 800.
+            Dim Table As DataTable = CType(BSRates.DataSource, DataTable)
+            Table.Rows(0)("USRate") = 750D
+            Click(Rates, "btnAddRateBand")
+            Dim Added As DataRow = Table.Rows(1)
+            Assert.Equal(Start.AddDays(8), CDate(Added("DateFrom")).Date)
+            Added("USRate") = 800D
+            Main.SaveAllSettings()
+            Assert.Empty(Closer.Captions)
+            SyncLock Store.Lock
+                Dim Bands = Store.Table("OwnerRates").Rows.Cast(Of DataRow).Where(Function(R) CInt(R("PropertyID")) = 20).OrderBy(Function(R) CDate(R("DateFrom"))).ToList
+                Assert.Equal(2, Bands.Count)
+                Assert.Equal(750D, CDec(Bands(0)("USRate")))
+                Assert.Equal(Start.AddDays(8), CDate(Bands(1)("DateFrom")))
+                Assert.Equal(Start.AddDays(15), CDate(Bands(1)("DateTo")))
+                Assert.Equal(800D, CDec(Bands(1)("USRate")))
+            End SyncLock
+
+            ' Read back: both bands, as stored.
+            Rates.LoadRates()
+            Assert.Equal(2, BSRates.Count)
+        Finally
+            SignedOut()
+            Closer.Dispose()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A management company (its licence long expired, as the stand-in reports for everyone), its
+    ''' owner and the owner's property, with its features, class and lock-box code.
+    ''' </summary>
+    Private Shared Sub SeedCompany(ByVal Store As CylavioServer.DataStore)
+        SyncLock Store.Lock
+            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
+                {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
+            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
+                {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+            Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
+                {"ID", 10}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Sol"}, {"MCPropertyName", "Villa Sol"},
+                {"Bedrooms", 3}, {"Bathrooms", 2D}, {"Sleeps", 6}, {"PropertyClass", 2}, {"LBC", "1234"},
+                {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
+            Store.Save()
+        End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' The company logs on (the program leaves MC mode: the licence has expired) and is then set
+    ''' past the licence check, in this process only.
+    ''' </summary>
+    Private Shared Function CompanyPastTheLicenceCheck(ByVal Closer As MessageBoxCloser) As frmCylavio
+        Dim Main As frmCylavio = MainForm()
+        Main.Show()
+        Dim Account As PanelAccount = GeneralValue("PnlAccount")
+        Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
+        Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
+        Assert.False(User.MC)
+        Assert.True(CBool(GeneralValue("DemoMode")))
+        Assert.Contains("MC Version Expired", Closer.Captions)
+        Closer.Captions.Clear()
+        Closer.Texts.Clear()
+        User.MC = True
+        User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
+        SetGeneral("DemoMode", False)
+        Assert.Equal(10, CInt(GeneralValue("PropertyID")))
+        Return Main
+    End Function
+
+    Private Shared Function StoredProperty(ByVal Store As CylavioServer.DataStore, ByVal ID As Integer) As DataRow
+        Return Store.Table("Properties").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = ID)
+    End Function
+
+    Private Shared Function Edit(ByVal Panel As Object, ByVal Name As String) As DevExpress.XtraEditors.BaseEdit
+        Return Member(Of DevExpress.XtraEditors.BaseEdit)(Panel, Name)
+    End Function
+
+    ''' <summary>
+    ''' Enters a value in an editor of the panel and leaves it, which hands the value to its binding.
+    ''' </summary>
+    Private Shared Sub Enter(ByVal Panel As Object, ByVal Name As String, ByVal Value As Object)
+        Dim Editor As DevExpress.XtraEditors.BaseEdit = Edit(Panel, Name)
+        Editor.EditValue = Value
+        For Each Handler As String In {"OnValidating", "OnValidated"}
+            Dim E As EventArgs = If(Handler = "OnValidating", New System.ComponentModel.CancelEventArgs, EventArgs.Empty)
+            GetType(Control).GetMethod(Handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Editor, New Object() {E})
+        Next
+    End Sub
+
+    Private Shared Function Html(ByVal Panel As PanelDescriptions) As SpiceLogic.WinHTMLEditor.WinForm.WinFormHtmlEditor
+        Return Member(Of SpiceLogic.WinHTMLEditor.WinForm.WinFormHtmlEditor)(Member(Of Object)(Panel, "NewHTMLEditor"), "HtmlEditor")
+    End Function
+
+    ''' <summary>
+    ''' Clicks a link of the main window's side menu, as the user does.
+    ''' </summary>
+    Private Shared Sub ClickNav(ByVal Main As frmCylavio, ByVal ItemName As String)
+        Dim Nav As DevExpress.XtraNavBar.NavBarControl = Member(Of DevExpress.XtraNavBar.NavBarControl)(Main, "Nav")
+        Dim Link As DevExpress.XtraNavBar.NavBarItemLink = Nav.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).
+            SelectMany(Function(G) G.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)).First(Function(L) String.Equals(L.Item.Name, ItemName, StringComparison.OrdinalIgnoreCase))
+        GetType(DevExpress.XtraNavBar.NavBarControl).GetMethod("PerformLinkClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Nav, New Object() {Link})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Clicks the wizard's Next (or Finish) button.
+    ''' </summary>
+    Private Shared Sub WizardNext(ByVal Wizard As frmAddPropertyWizard)
+        Dim NextButton As Button = Member(Of DevExpress.XtraWizard.WizardControl)(Wizard, "WizardControl1").Controls.Cast(Of Control).SelectMany(Function(C) C.Controls.Cast(Of Control)).
+            OfType(Of Button).First(Function(B) B.Text = "Next >" OrElse B.Text = "Finish")
+        NextButton.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+End Class

@@ -1,0 +1,279 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports PelveNex
+
+''' <summary>
+''' The settings jobs of a management company: its own password, its general settings, its
+''' SecureTrack staff users and the offline copy of its data.
+''' </summary>
+Public Class SettingsTests
+
+    <Fact>
+    Public Sub ChangesThePasswordAndSignsOnWithTheNewOne()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("password-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        Seed(Store, False)
+        StartService(Store)
+        Dim Closer As New MessageBoxCloser
+        Dim Answer As New Timer With {.Interval = 200}
+        AddHandler Answer.Tick, Sub()
+                                    Dim Dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) TypeOf F Is ChangePassword)
+                                    If Dialog Is Nothing Then Exit Sub
+                                    Answer.Stop()
+                                    Member(Of Control)(Dialog, "txtPW1").Text = "pw-new"
+                                    Member(Of Control)(Dialog, "txtPW2").Text = "pw-new"
+                                    Assert.True(Member(Of Control)(Dialog, "btnChange").Enabled)
+                                    Click(Dialog, "btnChange")
+                                End Sub
+        Try
+            Dim Account As PanelAccount = SignOnPastLicence("pw-test", "")
+            Assert.True(Member(Of Control)(Account, "btnResetPassword").Enabled)
+            Answer.Start()
+            Click(Account, "btnResetPassword")
+            Assert.Equal("pw-new", CStr(GeneralValue("Password")))
+            SyncLock Store.Lock
+                Assert.Equal("pw-new", CStr(Store.UserByID(1)("Password")))
+            End SyncLock
+
+            Account.LogOff()
+            Assert.Equal("0", Account.LogOn("sunnymc", "pw-test", "", False))
+            Assert.Contains("Username or password incorrect", Closer.Texts)
+            Assert.Equal("1", Account.LogOn("sunnymc", "pw-new", "", False))
+            Assert.Equal(1, CInt(GeneralValue("UserID")))
+        Finally
+            Answer.Dispose()
+            Closer.Dispose()
+            SignedOut()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SavesTheGeneralSettingsAndLoadsThemAgain()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("mcsettings-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        Seed(Store, False)
+        StartService(Store)
+        Dim Closer As New MessageBoxCloser
+        Dim Window As Form = Nothing
+        Try
+            SignOnPastLicence("pw-test", "")
+            Closer.Texts.Clear()
+            Dim Panel As New PanelGeneralSettings
+            Window = New Form With {.Width = 1200, .Height = 800}
+            Panel.Dock = DockStyle.Fill
+            Window.Controls.Add(Panel)
+            Window.Show()
+            Panel.GetMCSettings()
+            Assert.Equal("16:00", Member(Of Control)(Panel, "cmbDefaultCheckinTime").Text)
+            ' The quick property setup tab lists the company's property.
+            ShowPageOf(Member(Of Control)(Panel, "GridProperties"))
+            Assert.Equal(1, Member(Of BindingSource)(Panel, "BSProperties").Count)
+
+            ' The user goes to the tabs of these settings and types or ticks them.
+            For Each Name As String In {"txtOwnerStatementHeader", "txtMCCommissionPercent", "ckAllowOwnersToSeeOwnerBookingAmount"}
+                ShowPageOf(Member(Of Control)(Panel, Name))
+            Next
+            Member(Of Control)(Panel, "txtOwnerStatementHeader").Text = "Sunny Rentals statement"
+            Member(Of Control)(Panel, "txtMCCommissionPercent").Text = "12.5"
+            Member(Of DevExpress.XtraEditors.CheckEdit)(Panel, "ckAllowOwnersToSeeOwnerBookingAmount").Checked = True
+            For Each Name As String In {"txtOwnerStatementHeader", "txtMCCommissionPercent", "ckAllowOwnersToSeeOwnerBookingAmount"}
+                ShowPageOf(Member(Of Control)(Panel, Name))
+                ' What leaving the box does.
+                Member(Of Control)(Panel, Name).DataBindings(0).WriteValue()
+            Next
+            Panel.SaveMCSettings()
+            Assert.Empty(Closer.Texts)
+            SyncLock Store.Lock
+                Dim Settings As DataRow = Store.Table("MCSettings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("MCUserID")) = 1)
+                Assert.Equal("Sunny Rentals statement", CStr(Settings("OwnerStatementHeader")))
+                Assert.Equal(12.5D, CDec(Settings("DefaultMCCommission")))
+                Assert.True(CBool(Settings("AllowOwnersToSeeOwnerBookingAmount")))
+            End SyncLock
+
+            Dim Again As New PanelGeneralSettings
+            Window.Controls.Add(Again)
+            Again.GetMCSettings()
+            Assert.Equal("Sunny Rentals statement", Member(Of Control)(Again, "txtOwnerStatementHeader").Text)
+            Assert.True(Member(Of DevExpress.XtraEditors.CheckEdit)(Again, "ckAllowOwnersToSeeOwnerBookingAmount").Checked)
+        Finally
+            Closer.Dispose()
+            If Window IsNot Nothing Then Window.Dispose()
+            SignedOut()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AddsAStaffUserWithPermissionsWhoThenSignsOn()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("access-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        Seed(Store, True)
+        StartService(Store)
+        Dim Closer As New MessageBoxCloser
+        Dim Window As Form = Nothing
+        Try
+            Dim Account As PanelAccount = SignOnPastLicence("pw-test", "admin-pw")
+            Assert.True(Member(Of DevExpress.XtraNavBar.NavBarItem)(MainForm(), "navAccessControl").Enabled, "navAccessControl")
+            Dim Panel As New panelAccessControl
+            Window = New Form With {.Width = 1200, .Height = 800}
+            Panel.Dock = DockStyle.Fill
+            Window.Controls.Add(Panel)
+            Window.Show()
+            Panel.GetUsers()
+            Dim BSAccessControl As BindingSource = Member(Of BindingSource)(Panel, "BSAccessControl")
+            Assert.Equal(1, BSAccessControl.Count)
+            ' A name that is only spaces is refused.
+            Member(Of Control)(Panel, "txtNewUsername").Text = "  "
+            Member(Of Control)(Panel, "txtNewUserPassword").Text = "x"
+            Click(Panel, "btnAdd")
+            Assert.Contains("Username or Password cannot be blank", Closer.Texts)
+
+            Member(Of Control)(Panel, "txtNewUsername").Text = "Cleaning desk"
+            Member(Of Control)(Panel, "txtNewUserPassword").Text = "desk-pw"
+            Click(Panel, "btnAdd")
+            Assert.Equal(2, BSAccessControl.Count)
+            BSAccessControl.Position = BSAccessControl.Find("Description", "Cleaning desk")
+            Assert.False(CBool(BSAccessControl.Current("Administrator")))
+            ' The user opens the Management Company group and ticks its boxes.
+            Member(Of DevExpress.XtraNavBar.NavBarGroup)(Panel, "NavBarGroup3").Expanded = True
+            Application.DoEvents()
+            For Each Name As String In {"MC_TMA", "MC_Dashboard", "MC_CleaningSchedule"}
+                Dim Tick As DevExpress.XtraEditors.CheckEdit = Member(Of DevExpress.XtraEditors.CheckEdit)(Panel, Name)
+                Tick.Checked = True
+                ' What leaving the box does.
+                Tick.DataBindings(0).WriteValue()
+            Next
+            Panel.SaveACL()
+
+            SyncLock Store.Lock
+                Dim Staff As DataRow = Store.Table("AccessControl").Rows.Cast(Of DataRow).Single(Function(R) CStr(R("Description")) = "Cleaning desk")
+                Assert.Equal(1, CInt(Staff("UserID")))
+                Assert.Equal("desk-pw", CStr(Staff("UserPassword")))
+                Assert.True(CBool(Staff("MC_Dashboard")), "MC_Dashboard")
+                Assert.True(CBool(Staff("MC_CleaningSchedule")))
+                Assert.False(CBool(Staff("MC_CopyDataLocally")))
+            End SyncLock
+
+            ' The new user signs on with the account's password and the staff password.
+            Account.LogOff()
+            Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "desk-pw", False))
+            Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
+            Assert.Equal("Cleaning desk", User.AccessControl.Description)
+            Assert.False(User.AccessControl.Administrator)
+            Assert.True(User.AccessControl.MC_Dashboard)
+            Assert.False(User.AccessControl.MC_CopyDataLocally)
+            Assert.False(Member(Of DevExpress.XtraNavBar.NavBarItem)(MainForm(), "navAccessControl").Enabled)
+            Assert.False(Member(Of DevExpress.XtraNavBar.NavBarItem)(MainForm(), "navBackup").Enabled)
+        Finally
+            Closer.Dispose()
+            If Window IsNot Nothing Then Window.Dispose()
+            SignedOut()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CopiesTheDataLocallyIntoBackupXml()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("backup-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        Seed(Store, False)
+        StartService(Store)
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "backup-test-" & Guid.NewGuid().ToString("N")) & "/"
+        Directory.CreateDirectory(Folder)
+        Dim OldFolder As String = CStr(GeneralValue("ApplicationDataFolder"))
+        Dim Closer As New MessageBoxCloser
+        Try
+            SignOnPastLicence("pw-test", "")
+            SetGeneral("ApplicationDataFolder", Folder)
+            ' The menu's "Copy Data Locally".
+            Dim Nav As DevExpress.XtraNavBar.NavBarControl = Member(Of DevExpress.XtraNavBar.NavBarControl)(MainForm(), "Nav")
+            Dim Link As DevExpress.XtraNavBar.NavBarItemLink = Nav.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).
+                SelectMany(Function(G) G.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)).First(Function(L) L.Item.Name = "navBackup")
+            GetType(DevExpress.XtraNavBar.NavBarControl).GetMethod("PerformLinkClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Nav, New Object() {Link})
+            Assert.Contains("Backup complete", Closer.Captions)
+
+            ' As the data viewer reads it.
+            Dim Backup As New DataSet
+            Backup.ReadXml(Folder & "Backup.xml")
+            Assert.Equal({"Users", "Properties", "Bookings", "Cleans", "WorksOrders", "Contacts", "Schedule"},
+                         Backup.Tables.Cast(Of DataTable).Select(Function(T) T.TableName).ToArray)
+            Assert.Equal(2, Backup.Tables("Users").Rows.Count)
+            Assert.Equal("Villa Sol", CStr(Backup.Tables("Properties").Rows(0)("PropertyName")))
+            Assert.Equal("Ann Guest", CStr(Backup.Tables("Bookings").Rows(0)("Name")))
+            Assert.Equal("Villa Sol", CStr(Backup.Tables("Bookings").Rows(0)("MCPropertyName")))
+        Finally
+            SetGeneral("ApplicationDataFolder", OldFolder)
+            Closer.Dispose()
+            SignedOut()
+            Directory.Delete(Folder, True)
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Selects the tab pages a control sits on, as the user clicks them.
+    ''' </summary>
+    Private Shared Sub ShowPageOf(ByVal C As Control)
+        Dim Pages As New List(Of TabPage)
+        Dim P As Control = C.Parent
+        While P IsNot Nothing
+            If TypeOf P Is TabPage Then Pages.Insert(0, CType(P, TabPage))
+            P = P.Parent
+        End While
+        For Each Page As TabPage In Pages
+            CType(Page.Parent, TabControl).SelectedTab = Page
+        Next
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' A real logon of the company (its licence has expired, so 001 turns demo mode on), then past
+    ''' the licence check in this process only.
+    ''' </summary>
+    Private Shared Function SignOnPastLicence(ByVal Password As String, ByVal StaffPassword As String) As PanelAccount
+        Dim Account As PanelAccount = GeneralValue("PnlAccount")
+        Assert.Equal("1", Account.LogOn("sunnymc", Password, StaffPassword, False))
+        Assert.True(CBool(GeneralValue("DemoMode")))
+        Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
+        User.MC = True
+        User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
+        SetGeneral("DemoMode", False)
+        Return Account
+    End Function
+
+    ''' <summary>
+    ''' A management company with its owner's property and a booking; with SecureTrack on, its
+    ''' administrator staff user.
+    ''' </summary>
+    Private Shared Sub Seed(ByVal Store As CylavioServer.DataStore, ByVal AccessControl As Boolean)
+        SyncLock Store.Lock
+            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
+                {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)},
+                {"EnableAccessControl", AccessControl}}))
+            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
+                {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+            Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
+                {"ID", 10}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Sol"}, {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
+            Store.Table("Bookings").Rows.Add(NewRow(Store, "Bookings", New Dictionary(Of String, Object) From {
+                {"ID", 100}, {"PropertyID", 10}, {"DateFrom", Date.Today.AddDays(20)}, {"DateTo", Date.Today.AddDays(27)}, {"Name", "Ann Guest"}}))
+            If AccessControl Then
+                Dim Admin As New Dictionary(Of String, Object) From {
+                    {"AccessControlID", 1}, {"UserID", 1}, {"Description", "Administrator"}, {"UserPassword", "admin-pw"}, {"Administrator", True}}
+                For Each Flag As String In CylavioServer.DataStore.AccessFlags()
+                    Admin(Flag) = True
+                Next
+                Store.Table("AccessControl").Rows.Add(NewRow(Store, "AccessControl", Admin))
+            End If
+            Store.Save()
+        End SyncLock
+    End Sub
+
+End Class
