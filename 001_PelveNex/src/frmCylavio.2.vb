@@ -111,6 +111,13 @@ Partial Public Class frmCylavio
         Return False
     End Function
 
+    ' Mono's close validates every field of the window, the hidden panels' fields too (the account
+    ' panel's blank name boxes cancel the close), where Windows validates only the focused one.
+    Public Overrides Function ValidateChildren() As Boolean
+        If Type.GetType("Mono.Runtime") Is Nothing Then Return MyBase.ValidateChildren()
+        Return Validate()
+    End Function
+
     Private Sub frmCylavio2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) _
       Handles Me.FormClosing
         If pnlInvoices IsNot Nothing Then
