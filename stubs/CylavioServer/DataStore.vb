@@ -227,6 +227,13 @@ Partial Public Class DataStore
         CreateWorksOrdersAreaTables()
         CreatePropertiesAreaTables()
         CreateSettingsAreaTables()
+        CreateQuotesAreaTables()
+        CreateWebsiteAreaTables()
+        CreateAccountingAreaTables()
+        CreateExchangeAreaTables()
+        CreateDashboardAreaTables()
+        CreateWebPagesAreaTables()
+        CreateQuoteSummaryAreaTables()
     End Sub
 
     ''' <summary>
