@@ -114,6 +114,7 @@ Partial Public Class CylavioSService
             U.NumProps = PropertyCount
             U.TwilioSettings = New sTwilioSettings
             U.AccessControl = Access
+            U.AllowCylavioBookings = CBool(R("CylavioBookingsAllowed"))
             U.OwnerAccessLevel = New sOwnerAccessLevel With {
                 .AllowWebControl = CBool(R("AllowWebControl")),
                 .AllowPropertyDetails = CBool(R("AllowPropertyDetails")),
@@ -154,6 +155,7 @@ Partial Public Class CylavioSService
             U.MCCreditCards = Store.CreditCardTypesOf(ID)
 
             R("LastLogonDate") = Date.Now
+            Store.AuditLogon(R, UserPassword, WebApp, PhoneApp, Version, WebIPAddress)
             Store.Save()
             Return U
         End SyncLock

@@ -8,11 +8,12 @@ Partial Public Class CylavioService
     ''' <summary>
     ''' The company's email templates of a category (TemplateRowID > 0: only that one), by name;
     ''' NameListOnly leaves out the subject and text (EmailTemplates: ID, TemplateName, Subject,
-    ''' Template).
+    ''' Template); category 0 gives all of them (AllEmailTemplates).
     ''' </summary>
     Public Function GetEmailTemplates(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal TemplateRowID As Integer, ByVal NameListOnly As Boolean, ByVal TemplateCategory As Integer) As DataSet
         SyncLock Store.Lock
             Store.SignedIn(Username, Password, UserID)
+            If TemplateCategory = 0 Then Return AllEmailTemplates(UserID)
             Dim Result As DataTable = NewTable("EmailTemplates", If(NameListOnly, "ID:Int32 TemplateName", "ID:Int32 TemplateName Subject Template"))
             For Each R As DataRow In Store.Table("EmailTemplates").Rows.Cast(Of DataRow).OrderBy(Function(T) CStr(T("TemplateName")))
                 If CInt(R("MCUserID")) <> UserID OrElse CInt(R("TemplateCategory")) <> TemplateCategory OrElse (TemplateRowID > 0 AndAlso CInt(R("ID")) <> TemplateRowID) Then Continue For
@@ -44,13 +45,13 @@ Partial Public Class CylavioService
 
     ''' <summary>
     ''' The booking agents (accounts) that book the company's properties: the agents of its bookings
-    ''' (ID: the agent's account, Company, FileAs).
+    ''' and its SuperSite agents (ID: the agent's account, Company, FileAs).
     ''' </summary>
     Public Function GetBookingAgentList(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer) As DataSet
         SyncLock Store.Lock
             Store.SignedIn(Username, Password, MCUserID)
             Dim Result As DataTable = NewTable("BookingAgents", "ID:Int32 Company FileAs")
-            For Each AgentID As Integer In Store.BookingsOf(MCUserID).Select(Function(X) CInt(X.Key("BookingAgentUserID"))).Where(Function(ID) ID > 0).Distinct
+            For Each AgentID As Integer In Store.BookingsOf(MCUserID).Select(Function(X) CInt(X.Key("BookingAgentUserID"))).Where(Function(ID) ID > 0).Union(Store.Table("SuperSiteAgents").Rows.Cast(Of DataRow).Where(Function(A) CInt(A("MCUserID")) = MCUserID).Select(Function(A) CInt(A("AgentUserID"))))
                 Dim Agent As DataRow = Store.UserByID(AgentID)
                 If Agent IsNot Nothing Then Result.Rows.Add(AgentID, Agent("mcname"), (CStr(Agent("FirstName")) & " " & CStr(Agent("LastName"))).Trim)
             Next
@@ -370,6 +371,7 @@ Partial Public Class CylavioService
             For Each Guest As strucGuestList In If(GuestList, New strucGuestList() {})
                 Members.Rows.Add(Store.NewID(Members), PropertyID, B("ID"), If(Guest.GuestName, ""), If(Guest.GuestAge, ""))
             Next
+            SetUpNewBooking(B, AddMandatoryExtras)
             Store.Save()
             Return CInt(B("ID"))
         End SyncLock
@@ -464,6 +466,7 @@ Partial Public Class CylavioService
                 .ChargeTax1OnCleanFee = True : .ChargeTax2OnCleanFee = True : .ChargeTax3OnCleanFee = True
                 .ChargeTax1OnBookingFee = True : .ChargeTax2OnBookingFee = True : .ChargeTax3OnBookingFee = True
                 .ChargeTax1OnPoolHeat = True : .ChargeTax2OnPoolHeat = True : .ChargeTax3OnPoolHeat = True
+                ApplyTaxSettings(Result, B, Prop)
 
                 Dim Rates As DataTable = NewTable("BookingRateDetails", "ID:Int32 PropertyID:Int32 DateFrom:DateTime DateTo:DateTime BaseRentalAmount:Decimal BaseCleaningFeeAmount:Decimal " &
                                                                     "BaseBookingFeeAmount:Decimal BasePoolHeatAmount:Decimal PoolHeat:Boolean AOACategory:Int32 UseCalculatedMCCommission:Boolean " &
@@ -481,7 +484,7 @@ Partial Public Class CylavioService
                     .ExtrasTotalExcludingTax += Price
                     .ExtrasTotalIncludingTax += Price + T1 + T2 + T3
                 Next
-                .dsExtras = Pack(Extras)
+                .dsExtras = Pack(WithBookedExtraColumns(Extras, Result))
 
                 Dim Charges As Decimal = .BaseRentalAmount + .BaseCleaningFeeAmount + .BaseBookingFeeAmount + .BasePoolHeatAmount
                 .GrandTotalTax1Amount = TaxOf(.Tax1Percent, .BaseRentalAmount) + TaxOf(.Tax1Percent, .BaseCleaningFeeAmount) + TaxOf(.Tax1Percent, .BaseBookingFeeAmount) + TaxOf(.Tax1Percent, .BasePoolHeatAmount)

@@ -84,15 +84,15 @@ Partial Public Class CylavioService
 
     ''' <summary>
     ''' The company's contacts (VendorsOnly: its suppliers) with ID, FileAs, names, company, email,
-    ''' telephone and category, by FileAs.
+    ''' telephone, category, check payee and address, by FileAs.
     ''' </summary>
     Public Function GetContactSummary(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal VendorsOnly As Boolean) As DataSet
         SyncLock Store.Lock
             Store.SignedIn(Username, Password, MCUserID)
-            Dim Result As DataTable = NewTable("Contacts", "ID:Int32 FileAs:String FirstName:String LastName:String CompanyName:String EmailAddress:String Telephone1:String CategoryName:String")
+            Dim Result As DataTable = NewTable("Contacts", "ID:Int32 FileAs:String FirstName:String LastName:String CompanyName:String EmailAddress:String Telephone1:String CategoryName:String CheckPayableTo:String Address:String")
             For Each C As DataRow In Store.Table("Contacts").Rows.Cast(Of DataRow).Where(Function(R) CInt(R("MCUserID")) = MCUserID AndAlso (CBool(R("Vendor")) OrElse Not VendorsOnly)).
                                          OrderBy(Function(R) CStr(R("FileAs")))
-                Result.Rows.Add(C("ID"), C("FileAs"), C("FirstName"), C("LastName"), C("CompanyName"), C("EmailAddress"), C("Telephone1"), C("CategoryName"))
+                Result.Rows.Add(C("ID"), C("FileAs"), C("FirstName"), C("LastName"), C("CompanyName"), C("EmailAddress"), C("Telephone1"), C("CategoryName"), C("CheckPayableTo"), C("Address"))
             Next
             Return Pack(Result)
         End SyncLock

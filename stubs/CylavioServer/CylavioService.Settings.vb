@@ -51,7 +51,8 @@ Partial Public Class CylavioService
     End Function
 
     ''' <summary>
-    ''' The names of the company's three taxes (SalesTaxName, TouristTaxName, OtherTaxName).
+    ''' The names of the company's three taxes (SalesTaxName, TouristTaxName, OtherTaxName; ID the
+    ''' company's).
     ''' </summary>
     Public Function GetTaxLabels(ByVal Username As String, ByVal password As String, ByVal MCUserID As Integer) As DataSet
         SyncLock Store.Lock
@@ -61,7 +62,8 @@ Partial Public Class CylavioService
             For Each Name As String In {"SalesTaxName", "TouristTaxName", "OtherTaxName"}
                 Labels.Columns.Add(Name, GetType(String))
             Next
-            Labels.Rows.Add(Settings("SalesTaxName"), Settings("TouristTaxName"), Settings("OtherTaxName"))
+            Labels.Columns.Add("ID", GetType(Integer))
+            Labels.Rows.Add(Settings("SalesTaxName"), Settings("TouristTaxName"), Settings("OtherTaxName"), MCUserID)
             Return Pack(Labels)
         End SyncLock
     End Function

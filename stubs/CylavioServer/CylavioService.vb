@@ -1369,14 +1369,14 @@ Partial Public Class CylavioService
     ''' Per property the company manages for an owner, the owner's tax details and the rent the owner
     ''' received in ReportYear (credits less debits of the owner-account category
     ''' RentalPaymentCategory), with the amount the company set instead (OverrideAmount, null for
-    ''' none). FormType is 1099 for an owner in the US, else 1042; Selected is for the caller.
+    ''' none) for ReportYear. FormType is 1099 for an owner in the US, else 1042; Selected is for the caller.
     ''' </summary>
     Public Function Get1099And1042Report(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal ReportYear As Integer, ByVal RentalPaymentCategory As Integer) As DataSet
         SyncLock Store.Lock
             Store.SignedIn(Username, Password, UserID)
             Dim Result As DataTable = NewTable("Properties", "Selected:Boolean PropertyID:Int32 MCPropertyName:String OwnerUserID:Int32 FirstName:String LastName:String Address1:String Address2:String " &
                                                              "City:String State:String ZipCode:String Country:String TINType:Int32 ITIN:String TINType1042:Int32 CountryCode1042:String " &
-                                                             "FormType:String RentalIncome:Decimal OverrideAmount:Decimal")
+                                                             "FormType:String RentalIncome:Decimal OverrideAmount:Decimal ReportYear:Int32")
             Dim StartDate As New Date(ReportYear, 1, 1)
             Dim EndDate As New Date(ReportYear, 12, 31)
             Dim Entries As List(Of KeyValuePair(Of DataRow, DataRow)) = EscrowOf(UserID).Where(Function(X) CInt(X.Key("Category")) = RentalPaymentCategory AndAlso InRange(X.Key("StatementDate"), StartDate, EndDate)).ToList
@@ -1388,7 +1388,7 @@ Partial Public Class CylavioService
                 Dim CountryCode As String = CStr(Owner("CountryCode1042")).Trim.ToUpperInvariant
                 Result.Rows.Add(False, P("ID"), Store.NameOfProperty(P), Owner("ID"), Owner("FirstName"), Owner("LastName"), Owner("Address1"), Owner("Address2"),
                                 Owner("City"), Owner("State"), Owner("ZipCode"), Owner("Country"), Owner("TINType"), Owner("ITIN"), Owner("TINType1042"), CountryCode,
-                                If(CountryCode = "US", "1099", "1042"), Income, If(Override Is Nothing, DBNull.Value, Override("OverrideAmount")))
+                                If(CountryCode = "US", "1099", "1042"), Income, If(Override Is Nothing, DBNull.Value, Override("OverrideAmount")), ReportYear)
             Next
             Return Pack(Result)
         End SyncLock

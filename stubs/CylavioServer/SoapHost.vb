@@ -131,7 +131,7 @@ Public Class SoapHost
             End If
             Dim Mappings() As XmlMapping = {Importer.ImportMembersMapping(Method.Name, Ns, Inputs.ToArray, True),
                                             Importer.ImportMembersMapping(Method.Name & "Response", Ns, Outputs.ToArray, True)}
-            Pair = XmlSerializer.FromMappings(Mappings)
+            Pair = {XmlSerializer.FromMappings({Mappings(0)})(0), XmlSerializer.FromMappings({Mappings(1)})(0)}
             Serializers(Key) = Pair
             Return Pair
         End SyncLock

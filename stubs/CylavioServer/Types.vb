@@ -162,6 +162,7 @@ Public Class SecureUsers
     Public OwnerAccessLevel As sOwnerAccessLevel
     Public AccessControl As sAccessControl
     Public MCCreditCards As DataSet
+    Public AllowCylavioBookings As Boolean
 End Class
 
 Public Enum BackupProcess

@@ -16,11 +16,18 @@ Namespace DevExpress.XtraScheduler
         Public Property Start As Date
         Public Property [End] As Date
 
-        Public Function IntersectsWith(ParamArray args As Object()) As Object
-            Return Nothing
+        ''' <summary>
+        ''' Whether the two intervals share a moment, their bounds included.
+        ''' </summary>
+        Public Function IntersectsWith(ByVal interval As TimeInterval) As Boolean
+            Return Start <= interval.End AndAlso interval.Start <= [End]
         End Function
-        Public Function IntersectsWithExcludingBounds(ParamArray args As Object()) As Object
-            Return Nothing
+
+        ''' <summary>
+        ''' Whether the two intervals overlap beyond their bounds (touching ones don't).
+        ''' </summary>
+        Public Function IntersectsWithExcludingBounds(ByVal interval As TimeInterval) As Boolean
+            Return Start < interval.End AndAlso interval.Start < [End]
         End Function
     End Class
 
