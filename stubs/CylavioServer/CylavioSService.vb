@@ -115,6 +115,7 @@ Partial Public Class CylavioSService
             U.TwilioSettings = New sTwilioSettings
             U.AccessControl = Access
             U.AllowCylavioBookings = CBool(R("CylavioBookingsAllowed"))
+            Store.SetAccountSettings(U, R)
             U.OwnerAccessLevel = New sOwnerAccessLevel With {
                 .AllowWebControl = CBool(R("AllowWebControl")),
                 .AllowPropertyDetails = CBool(R("AllowPropertyDetails")),

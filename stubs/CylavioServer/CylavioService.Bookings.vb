@@ -138,6 +138,7 @@ Partial Public Class CylavioService
                         B(Target) = R(C)
                     End If
                 Next
+                Store.AuditBooking(MCUserID, StaffID, "Update", B)
             Next
             Store.Save()
             Return ""
@@ -147,7 +148,7 @@ Partial Public Class CylavioService
     ''' <summary>
     ''' Cancels a booking of the property the company sees (dated now; a CRS booking stays); its
     ''' pending security-deposit card payments are deleted. "" when done, else the reason.
-    ''' OwnerUserID and StaffID are not used.
+    ''' OwnerUserID is not used.
     ''' </summary>
     Public Function CancelBooking(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal OwnerUserID As Integer, ByVal StaffID As Integer, ByVal PropertyID As Integer, ByVal BookingID As Integer) As String
         SyncLock Store.Lock
@@ -157,6 +158,7 @@ Partial Public Class CylavioService
             If CInt(B("BookingCategory")) = 56 Then Return "A CRS booking can not be cancelled"
             B("Cancelled") = True
             B("DateCancelled") = Date.Now
+            Store.AuditBooking(MCUserID, StaffID, "Update", B)
             For Each P As DataRow In Store.Table("CCPayments").Rows.Cast(Of DataRow).Where(Function(C) CInt(C("BookingID")) = BookingID AndAlso CInt(C("PaymentType")) = 1 AndAlso CInt(C("Status")) = 0).ToList
                 P.Delete()
             Next
@@ -178,6 +180,7 @@ Partial Public Class CylavioService
             For Each M As DataRow In Store.Table("PartyMembers").Rows.Cast(Of DataRow).Where(Function(P) CInt(P("BookingID")) = BookingID).ToList
                 M.Delete()
             Next
+            Store.AuditBooking(UserID, 0, "Delete", B)
             B.Delete()
             Store.Save()
             Return ""
@@ -372,6 +375,7 @@ Partial Public Class CylavioService
                 Members.Rows.Add(Store.NewID(Members), PropertyID, B("ID"), If(Guest.GuestName, ""), If(Guest.GuestAge, ""))
             Next
             SetUpNewBooking(B, AddMandatoryExtras)
+            If CreateAsBooking Then Store.AuditBooking(UserID, LastModifiedByStaffUserID, "Insert", B)
             Store.Save()
             Return CInt(B("ID"))
         End SyncLock
@@ -524,6 +528,7 @@ Partial Public Class CylavioService
                 Next
             Next
             B("TotalCharge") = CDec(B("BaseRentalAmount")) + CDec(B("BaseCleaningFeeAmount")) + CDec(B("BaseBookingFeeAmount")) + CDec(B("BasePoolHeatAmount"))
+            Store.AuditBooking(UserID, StaffID, "Update", B)
             Store.Save()
             Return ""
         End SyncLock

@@ -150,6 +150,7 @@ Partial Public Class CylavioService
             E("BookingID") = BookingID
             E("WorkOrderID") = WorkOrderID
             E("GuestPaymentID") = GuestPaymentID
+            Store.AuditOwnerAccount(MCUserID, StaffID, "Insert", E)
             Store.Save()
             Return ""
         End SyncLock
@@ -170,7 +171,7 @@ Partial Public Class CylavioService
                     Errors.Add(Store.NameOfProperty(P) & ": " & Finalized)
                     Continue For
                 End If
-                Store.AddEscrowTransaction(CInt(P("ID")), StaffID, StatementDate, Category, Description, Amount, ContactID, PaymentMethod)("RecurringPaymentID") = RecurringPaymentID
+                Store.AuditOwnerAccount(MCUserID, StaffID, "Insert", Store.AddEscrowTransaction(CInt(P("ID")), StaffID, StatementDate, Category, Description, Amount, ContactID, PaymentMethod))("RecurringPaymentID") = RecurringPaymentID
             Next
             Store.Save()
             Return String.Join(vbNewLine, Errors)
@@ -205,6 +206,7 @@ Partial Public Class CylavioService
                     Continue For
                 End If
                 If R.RowState = DataRowState.Deleted Then
+                    Store.AuditOwnerAccount(UserID, StaffID, "Delete", E)
                     E.Delete()
                     Continue For
                 End If
@@ -220,6 +222,7 @@ Partial Public Class CylavioService
                 E("ContactID") = R("ContactID")
                 E("PaymentMethod") = R("PaymentMethod")
                 E("StaffID") = StaffID
+                Store.AuditOwnerAccount(UserID, StaffID, "Update", E)
             Next
             Store.Save()
             Return String.Join(vbNewLine, Errors)
@@ -236,6 +239,7 @@ Partial Public Class CylavioService
             Dim E As DataRow = Store.Table("EscrowTransactions").Rows.Cast(Of DataRow).FirstOrDefault(Function(X) CInt(X("ID")) = TransactionID AndAlso CInt(X("PropertyID")) = PropertyID)
             If E Is Nothing Then Return "There is no transaction with ID " & TransactionID
             If Store.FinalizedError(P, CDate(E("StatementDate"))) <> "" Then Return "You can not delete this transaction because that month has been finalized"
+            Store.AuditOwnerAccount(UserID, StaffID, "Delete", E)
             E.Delete()
             Store.Save()
             Return ""
@@ -429,7 +433,7 @@ Partial Public Class CylavioService
                     Errors.Add(Store.NameOfProperty(P) & ": already charged for " & Format(StatementDate, "MMMM yyyy"))
                     Continue For
                 End If
-                Store.AddEscrowTransaction(CInt(P("ID")), StaffID, StatementDate, CInt(Payment("EscrowCategory")), CStr(Payment("Description")), Charge.Value, CInt(Payment("ContactID")), 5)("RecurringPaymentID") = RecurringPaymentID
+                Store.AuditOwnerAccount(MCUserID, StaffID, "Insert", Store.AddEscrowTransaction(CInt(P("ID")), StaffID, StatementDate, CInt(Payment("EscrowCategory")), CStr(Payment("Description")), Charge.Value, CInt(Payment("ContactID")), 5))("RecurringPaymentID") = RecurringPaymentID
             Next
             Payment("DateLastProcessed") = Date.Now
             Store.Save()

@@ -347,6 +347,7 @@ Partial Public Class CylavioService
             B("IsQuote") = False
             If IsDBNull(B("BalanceDueDate")) Then B("BalanceDueDate") = CDate(B("DateFrom")).Date.AddDays(-7 * CInt(Store.QuoteOptionsOf(PropertyID)("BalanceDueWeeks")))
             B("TotalCharge") = CDec(B("BaseRentalAmount")) + CDec(B("BaseCleaningFeeAmount")) + CDec(B("BaseBookingFeeAmount")) + CDec(B("BasePoolHeatAmount"))
+            Store.AuditBooking(UserID, 0, "Insert", B)
             Store.Save()
             Return ""
         End SyncLock
@@ -1086,6 +1087,7 @@ Partial Public Class CylavioService
             B("OwnerBooking") = OwnerBooking <> 0
             B("BookingCategory") = 43
             Bookings.Rows.Add(B)
+            Store.AuditBooking(MCUserID, StaffID, "Insert", B)
             Store.Save()
             Return CInt(B("ID"))
         End SyncLock

@@ -234,6 +234,7 @@ Partial Public Class DataStore
         CreateDashboardAreaTables()
         CreateWebPagesAreaTables()
         CreateQuoteSummaryAreaTables()
+        CreateChangeTrackingAreaTables()
     End Sub
 
     ''' <summary>

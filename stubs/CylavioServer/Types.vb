@@ -163,6 +163,10 @@ Public Class SecureUsers
     Public AccessControl As sAccessControl
     Public MCCreditCards As DataSet
     Public AllowCylavioBookings As Boolean
+    Public EnableAuditing As Boolean
+    Public ShowOldAgentModule As Boolean
+    Public IsCylavioAdmin As Boolean
+    Public RentalExchangeEnabled As Boolean
 End Class
 
 Public Enum BackupProcess

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports DevExpress.XtraEditors
 Imports PelveNex
@@ -251,33 +250,18 @@ Public Class AccountingTests
         Public ReadOnly Store As CylavioServer.DataStore
         Public ReadOnly Texts As New List(Of String)
         Private ReadOnly DataFile As String = NewDataFile("accounting-test")
-        Private ReadOnly Answerer As New Timer With {.Interval = 200}
+        Private ReadOnly Answerer As Timer
 
         Public Sub New()
             SignedOut()
             Store = New CylavioServer.DataStore(DataFile)
             Seed()
             StartService(Store)
-            AddHandler Answerer.Tick, AddressOf AnswerYes
-            Answerer.Start()
-            Dim Account As PanelAccount = GeneralValue("PnlAccount")
-            Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
-            Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
-            ' Past the licence check, in this process only.
-            User.MC = True
-            User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
-            SetGeneral("DemoMode", False)
+            Answerer = AnswerYes(Texts)
+            SignOnPastLicence("pw-test", "")
             SetGeneral("PropertyID", 10)
             ' The expired licence's notice at logon.
             Texts.Clear()
-        End Sub
-
-        Private Sub AnswerYes(ByVal sender As Object, ByVal e As EventArgs)
-            For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(M) M.GetType().Name = "MessageBoxForm").ToList
-                Dim Text As FieldInfo = F.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                Texts.Add(If(Text Is Nothing, "", CStr(Text.GetValue(F))))
-                F.DialogResult = DialogResult.Yes
-            Next
         End Sub
 
         ''' <summary>
@@ -305,12 +289,7 @@ Public Class AccountingTests
 
         Private Sub Seed()
             SyncLock Store.Lock
-                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                    {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
-                    {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
-                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                    {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
-                    {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+                SeedCompanyAndOwner(Store)
                 For Each P As Object() In {New Object() {10, "Villa Sol", 100D}, New Object() {11, "Villa Mar", 0D}}
                     Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
                         {"ID", P(0)}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", P(1)}, {"Location", "Orlando"}, {"MinOwnerAccountBalance", P(2)},

@@ -122,27 +122,8 @@ Public Class BookingsScheduleTests
         Using New MessageBoxCloser
             Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
         End Using
-        Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
-        User.MC = True
-        User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
-        SetGeneral("DemoMode", False)
+        PastTheLicenceCheck()
         Return Store
-    End Function
-
-    ''' <summary>
-    ''' Answers Yes to the program's message boxes and keeps their texts.
-    ''' </summary>
-    Private Shared Function AnswerYes(ByVal Texts As List(Of String)) As Timer
-        Dim Ticker As New Timer With {.Interval = 200}
-        AddHandler Ticker.Tick, Sub()
-                                    For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(M) M.GetType().Name = "MessageBoxForm").ToList
-                                        Dim Text As FieldInfo = F.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                                        Texts.Add(If(Text Is Nothing, "", CStr(Text.GetValue(F))))
-                                        F.DialogResult = DialogResult.Yes
-                                    Next
-                                End Sub
-        Ticker.Start()
-        Return Ticker
     End Function
 
     ''' <summary>

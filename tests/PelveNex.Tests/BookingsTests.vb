@@ -51,7 +51,11 @@ Public Class BookingsTests
             Arrive.EditValue = Date.Today.AddDays(17)
             Depart.EditValue = Date.Today.AddDays(24)
             Dim Summary As String = Nothing
-            Using Closer As New DialogCloser(Sub(F As frmTotalBookingSummary) Summary = F.Text)
+            Using Closer As New FormAnswerer(Function(F) TypeOf F Is frmTotalBookingSummary,
+                                             Sub(F)
+                                                 Summary = F.Text
+                                                 F.Close()
+                                             End Sub)
                 Click(Form, "btnAddNewBooking")
             End Using
             Dim Booking As DataRow
@@ -107,30 +111,6 @@ Public Class BookingsTests
     End Sub
 
     ''' <summary>
-    ''' Closes the Total Booking Summary the program opens as a dialog, once it has loaded, and hands
-    ''' it to a check first.
-    ''' </summary>
-    Private Class DialogCloser
-        Implements IDisposable
-
-        Private ReadOnly Ticker As New Timer With {.Interval = 200}
-
-        Public Sub New(ByVal Check As Action(Of frmTotalBookingSummary))
-            AddHandler Ticker.Tick, Sub()
-                                        For Each F As frmTotalBookingSummary In Application.OpenForms.OfType(Of frmTotalBookingSummary).ToList
-                                            Check(F)
-                                            F.Close()
-                                        Next
-                                    End Sub
-            Ticker.Start()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Ticker.Dispose()
-        End Sub
-    End Class
-
-    ''' <summary>
     ''' A management company signed in (past the licence check in this process) with its owner's
     ''' property chosen: a past, an upcoming (with a party of three) and a cancelled booking, a
     ''' nightly rate of 100 and a 10% sales tax.
@@ -148,12 +128,7 @@ Public Class BookingsTests
             Store = New CylavioServer.DataStore(DataFile)
             Seed()
             StartService(Store)
-            Dim Account As PanelAccount = GeneralValue("PnlAccount")
-            Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
-            Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
-            User.MC = True
-            User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
-            SetGeneral("DemoMode", False)
+            SignOnPastLicence("pw-test", "")
             SetGeneral("PropertyID", 10)
         End Sub
 
@@ -163,11 +138,7 @@ Public Class BookingsTests
         Public Function ShowBookings() As PanelBookings
             Dim Panel As New PanelBookings
             SetGeneral("pnlBookings", Panel)
-            Window = New Form With {.Width = 1200, .Height = 800}
-            Panel.Dock = DockStyle.Fill
-            Window.Controls.Add(Panel)
-            Window.Show()
-            Application.DoEvents()
+            Window = Host(Panel)
             Panel.GetBookings(True)
             Panel.BindBookings()
             Return Panel
@@ -175,12 +146,7 @@ Public Class BookingsTests
 
         Private Sub Seed()
             SyncLock Store.Lock
-                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                    {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
-                    {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
-                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                    {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
-                    {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+                SeedCompanyAndOwner(Store)
                 Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
                     {"ID", 10}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Sol"}, {"Location", "Kissimmee"},
                     {"DatePropertyAdded", Date.Today.AddYears(-1)}}))

@@ -14,16 +14,10 @@ Public Class CreditCardProcessingTests
 
     <Fact>
     Public Sub TakesAPendingPaymentThroughTheMerchantAccountAndEntersItInTheOwnerAccount()
-        Dim DataFile As String = Path.Combine(Path.GetTempPath(), "cc-test-" & Guid.NewGuid().ToString("N") & ".xml")
+        Dim DataFile As String = NewDataFile("cc-test")
         Dim Store As New CylavioServer.DataStore(DataFile)
         Seed(Store)
-        Dim Port As Integer = FreePort()
-        Dim Host As New CylavioServer.SoapHost(Port)
-        Host.AddService("/Cylavio.asmx", New CylavioServer.CylavioService(Store))
-        Host.AddService("/CylavioS.asmx", New CylavioServer.CylavioSService(Store))
-        Host.Start()
-        GeneralValue("VS").Url = "http://127.0.0.1:" & Port & "/Cylavio.asmx"
-        GeneralValue("Cylavio").Url = "http://127.0.0.1:" & Port & "/CylavioS.asmx"
+        StartService(Store)
 
         Dim Closer As New MessageBoxCloser
         Dim Window As Form = Nothing
@@ -35,16 +29,10 @@ Public Class CreditCardProcessingTests
             Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
             Assert.False(User.MC)
             Assert.True(CBool(GeneralValue("DemoMode")))
-            ' Past the licence check, in this process only.
-            User.MC = True
-            User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
-            SetGeneral("DemoMode", False)
+            PastTheLicenceCheck()
 
             Dim Panel As New PanelCreditCardProcessing
-            Window = New Form With {.Width = 1200, .Height = 800}
-            Panel.Dock = DockStyle.Fill
-            Window.Controls.Add(Panel)
-            Window.Show()
+            Window = Host(Panel)
             Panel.BindCardGrid()
 
             Dim BSCC As BindingSource = Member(Of BindingSource)(Panel, "BSCC")
@@ -111,12 +99,7 @@ Public Class CreditCardProcessingTests
     ''' </summary>
     Private Shared Sub Seed(ByVal Store As CylavioServer.DataStore)
         SyncLock Store.Lock
-            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
-                {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
-            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
-                {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+            SeedCompanyAndOwner(Store)
             Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
                 {"ID", 10}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Sol"}, {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
             Store.Table("Bookings").Rows.Add(NewRow(Store, "Bookings", New Dictionary(Of String, Object) From {

@@ -1,6 +1,5 @@
 Imports System.Drawing
 Imports System.IO
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports PelveNex
 
@@ -232,7 +231,7 @@ Public Class ExchangeTests
         Implements IDisposable
 
         Public ReadOnly Store As CylavioServer.DataStore
-        Public ReadOnly Answers As New YesAnswerer
+        Public ReadOnly Answers As New MessageBoxAnswerer
         Private ReadOnly DataFile As String = NewDataFile("exchange-test")
 
         Public Sub New(ByVal UserName As String, ByVal Password As String)
@@ -246,10 +245,7 @@ Public Class ExchangeTests
             Main.Show()
             Dim Account As PanelAccount = GeneralValue("PnlAccount")
             Assert.NotEqual("0", Account.LogOn(UserName, Password, "", False))
-            Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
-            User.MC = True
-            User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
-            SetGeneral("DemoMode", False)
+            PastTheLicenceCheck()
             Answers.Texts.Clear()
         End Sub
 
@@ -258,25 +254,14 @@ Public Class ExchangeTests
         ''' </summary>
         Public Function ShowExchange() As panelCRS
             Assert.True(Member(Of DevExpress.XtraNavBar.NavBarItem)(MainForm(), "navCRS").Visible)
-            ClickNav("navCRS")
+            ClickNav(MainForm(), "navCRS")
             Return GeneralValue("pnlGetBookings")
         End Function
 
         Public Function ShowSuperSites() As panelSuperSites
-            ClickNav("navBookingAgents")
+            ClickNav(MainForm(), "navBookingAgents")
             Return GeneralValue("pnlBookingAgents")
         End Function
-
-        ''' <summary>
-        ''' Clicks a link of the main window's side menu, as the user does.
-        ''' </summary>
-        Private Sub ClickNav(ByVal ItemName As String)
-            Dim Nav As DevExpress.XtraNavBar.NavBarControl = Member(Of DevExpress.XtraNavBar.NavBarControl)(MainForm(), "Nav")
-            Dim Link As DevExpress.XtraNavBar.NavBarItemLink = Nav.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).
-                SelectMany(Function(G) G.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)).First(Function(L) L.Item.Name = ItemName)
-            GetType(DevExpress.XtraNavBar.NavBarControl).GetMethod("PerformLinkClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Nav, New Object() {Link})
-            Application.DoEvents()
-        End Sub
 
         ''' <summary>
         ''' The Reservation Exchange's Admin tab, chosen by the administrator.
@@ -353,34 +338,6 @@ Public Class ExchangeTests
             SetGeneral("pnlBookingAgents", Nothing)
             Answers.Dispose()
             File.Delete(DataFile)
-        End Sub
-    End Class
-
-    ''' <summary>
-    ''' Answers the program's message boxes as a user who agrees (Yes, else OK) and keeps their texts.
-    ''' </summary>
-    Private NotInheritable Class YesAnswerer
-        Implements IDisposable
-
-        Public ReadOnly Texts As New List(Of String)
-        Private ReadOnly Ticker As New Timer With {.Interval = 200}
-
-        Public Sub New()
-            AddHandler Ticker.Tick, AddressOf Answer
-            Ticker.Start()
-        End Sub
-
-        Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
-            For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(M) M.GetType().Name = "MessageBoxForm").ToList
-                Dim Text As FieldInfo = F.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                Texts.Add(If(Text Is Nothing, "", CStr(Text.GetValue(F))))
-                Dim Buttons As List(Of Button) = F.Controls.OfType(Of Button).ToList
-                F.DialogResult = If(Buttons.Any(Function(B) B.Text.Replace("&", "") = "Yes"), DialogResult.Yes, DialogResult.OK)
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Ticker.Dispose()
         End Sub
     End Class
 

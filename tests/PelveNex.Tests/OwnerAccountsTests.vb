@@ -141,13 +141,7 @@ Public Class OwnerAccountsTests
             Store = New CylavioServer.DataStore(DataFile)
             Seed()
             StartService(Store)
-            Dim Account As PanelAccount = GeneralValue("PnlAccount")
-            Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
-            Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
-            ' Past the licence check, in this process only.
-            User.MC = True
-            User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
-            SetGeneral("DemoMode", False)
+            SignOnPastLicence("pw-test", "")
             SetGeneral("PropertyID", 10)
             ' The expired licence's notice at logon.
             Closer.Captions.Clear()
@@ -155,11 +149,7 @@ Public Class OwnerAccountsTests
         End Sub
 
         Public Sub Host(ByVal Panel As Control)
-            Window = New Form With {.Width = 1200, .Height = 800}
-            Panel.Dock = DockStyle.Fill
-            Window.Controls.Add(Panel)
-            Window.Show()
-            Application.DoEvents()
+            Window = TestSupport.Host(Panel)
         End Sub
 
         ''' <summary>
@@ -177,12 +167,7 @@ Public Class OwnerAccountsTests
         Private Sub Seed()
             Dim ThisMonth As New Date(Date.Today.Year, Date.Today.Month, 1)
             SyncLock Store.Lock
-                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                    {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
-                    {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
-                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                    {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
-                    {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+                SeedCompanyAndOwner(Store)
                 Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
                     {"ID", 10}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Sol"}, {"MinOwnerAccountBalance", 500D},
                     {"DatePropertyAdded", Date.Today.AddYears(-1)}}))

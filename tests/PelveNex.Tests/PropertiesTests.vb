@@ -19,7 +19,7 @@ Public Class PropertiesTests
         StartService(Store)
         Dim Closer As New MessageBoxCloser
         Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer)
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
             Click(Main, "btnPropertyDetails")
             ClickNav(Main, "navbedsbathssize")
             Dim Features As PanelPropertyDetails = GeneralValue("grpPropertyDetails")
@@ -82,7 +82,7 @@ Public Class PropertiesTests
         Dim Closer As New MessageBoxCloser
         Dim Driver As New Timer With {.Interval = 100}
         Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer)
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
 
             ' The licence grants no property: the program refuses.
             Main.AddNewProperty()
@@ -149,7 +149,7 @@ Public Class PropertiesTests
         StartService(Store)
         Dim Closer As New MessageBoxCloser
         Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer)
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
             Click(Main, "btnPropertyDetails")
             ClickNav(Main, "navdescriptions")
             Dim Panel As PanelDescriptions = GeneralValue("pnlText")
@@ -241,12 +241,7 @@ Public Class PropertiesTests
     ''' </summary>
     Private Shared Sub SeedCompany(ByVal Store As CylavioServer.DataStore)
         SyncLock Store.Lock
-            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
-                {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
-            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
-                {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+            SeedCompanyAndOwner(Store)
             Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
                 {"ID", 10}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Sol"}, {"MCPropertyName", "Villa Sol"},
                 {"Bedrooms", 3}, {"Bathrooms", 2D}, {"Sleeps", 6}, {"PropertyClass", 2}, {"LBC", "1234"},
@@ -255,34 +250,8 @@ Public Class PropertiesTests
         End SyncLock
     End Sub
 
-    ''' <summary>
-    ''' The company logs on (the program leaves MC mode: the licence has expired) and is then set
-    ''' past the licence check, in this process only.
-    ''' </summary>
-    Private Shared Function CompanyPastTheLicenceCheck(ByVal Closer As MessageBoxCloser) As frmCylavio
-        Dim Main As frmCylavio = MainForm()
-        Main.Show()
-        Dim Account As PanelAccount = GeneralValue("PnlAccount")
-        Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
-        Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
-        Assert.False(User.MC)
-        Assert.True(CBool(GeneralValue("DemoMode")))
-        Assert.Contains("MC Version Expired", Closer.Captions)
-        Closer.Captions.Clear()
-        Closer.Texts.Clear()
-        User.MC = True
-        User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
-        SetGeneral("DemoMode", False)
-        Assert.Equal(10, CInt(GeneralValue("PropertyID")))
-        Return Main
-    End Function
-
     Private Shared Function StoredProperty(ByVal Store As CylavioServer.DataStore, ByVal ID As Integer) As DataRow
         Return Store.Table("Properties").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = ID)
-    End Function
-
-    Private Shared Function Edit(ByVal Panel As Object, ByVal Name As String) As DevExpress.XtraEditors.BaseEdit
-        Return Member(Of DevExpress.XtraEditors.BaseEdit)(Panel, Name)
     End Function
 
     ''' <summary>
@@ -300,17 +269,6 @@ Public Class PropertiesTests
     Private Shared Function Html(ByVal Panel As PanelDescriptions) As SpiceLogic.WinHTMLEditor.WinForm.WinFormHtmlEditor
         Return Member(Of SpiceLogic.WinHTMLEditor.WinForm.WinFormHtmlEditor)(Member(Of Object)(Panel, "NewHTMLEditor"), "HtmlEditor")
     End Function
-
-    ''' <summary>
-    ''' Clicks a link of the main window's side menu, as the user does.
-    ''' </summary>
-    Private Shared Sub ClickNav(ByVal Main As frmCylavio, ByVal ItemName As String)
-        Dim Nav As DevExpress.XtraNavBar.NavBarControl = Member(Of DevExpress.XtraNavBar.NavBarControl)(Main, "Nav")
-        Dim Link As DevExpress.XtraNavBar.NavBarItemLink = Nav.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).
-            SelectMany(Function(G) G.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)).First(Function(L) String.Equals(L.Item.Name, ItemName, StringComparison.OrdinalIgnoreCase))
-        GetType(DevExpress.XtraNavBar.NavBarControl).GetMethod("PerformLinkClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Nav, New Object() {Link})
-        Application.DoEvents()
-    End Sub
 
     ''' <summary>
     ''' Clicks the wizard's Next (or Finish) button.

@@ -148,11 +148,7 @@ Public Class QuoteSummaryTests
         Using Job As New QuoteJob
             Dim Panel As New PanelBookings
             SetGeneral("pnlBookings", Panel)
-            Using Window As New Form With {.Width = 1200, .Height = 800}
-                Panel.Dock = DockStyle.Fill
-                Window.Controls.Add(Panel)
-                Window.Show()
-                Application.DoEvents()
+            Using Window As Form = Host(Panel)
                 Panel.GetBookings(True)
                 Panel.BindBookings()
                 Dim Choices As String() = Nothing
@@ -226,12 +222,7 @@ Public Class QuoteSummaryTests
             Store = New CylavioServer.DataStore(DataFile)
             Seed()
             StartService(Store)
-            Dim Account As PanelAccount = GeneralValue("PnlAccount")
-            Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
-            Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
-            User.MC = True
-            User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
-            SetGeneral("DemoMode", False)
+            SignOnPastLicence("pw-test", "")
             SetGeneral("PropertyID", 10)
         End Sub
 
@@ -241,12 +232,7 @@ Public Class QuoteSummaryTests
 
         Private Sub Seed()
             SyncLock Store.Lock
-                Add("Users", New Dictionary(Of String, Object) From {
-                    {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
-                    {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}})
-                Add("Users", New Dictionary(Of String, Object) From {
-                    {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
-                    {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}})
+                SeedCompanyAndOwner(Store)
                 For Each P As Object() In {New Object() {10, "Villa Sol", 1}, New Object() {11, "Villa Mar", 0}}
                     Add("Properties", New Dictionary(Of String, Object) From {
                         {"ID", P(0)}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", P(1)}, {"Location", "Kissimmee"}, {"Bedrooms", 3}, {"Sleeps", 6},

@@ -15,7 +15,7 @@ Public Class QuotesTests
         Using Job As New QuotesJob
             Dim Panel As New panelMCRateSettings
             Job.UsePanel("pnlMCRateSettings", Panel)
-            Job.ClickNav("naveditrates")
+            ClickNav(Job.Main, "naveditrates")
 
             ' New Set: a weekly set.
             Member(Of Control)(Panel, "txtNewSetName").Text = "Summer"
@@ -89,7 +89,7 @@ Public Class QuotesTests
     Public Sub TheQuoteSettingsAreSavedAndLoadedAgain()
         Using Job As New QuotesJob
             Job.UsePanel("pnlQuoteSettings", Nothing)
-            Job.ClickNav("navgeneralquotesettings")
+            ClickNav(Job.Main, "navgeneralquotesettings")
             Dim Panel As PanelQuoteSettings = Job.Panel("pnlQuoteSettings")
             Assert.Equal(8, CInt(Member(Of BindingSource)(Panel, "bsQuoteSettings").Current("BalanceDueWeeks")))
 
@@ -99,7 +99,7 @@ Public Class QuotesTests
             Job.Enter(Panel, "ckChargeTax1OnRental", True)
             Job.Enter(Panel, "txtPercentOfCleanFeeToMConMCBooking", 40D)
             ' Going to the same page again saves all first, then loads the settings again.
-            Job.ClickNav("navgeneralquotesettings")
+            ClickNav(Job.Main, "navgeneralquotesettings")
             Assert.Empty(Job.Closer.Texts)
             SyncLock Job.Store.Lock
                 Dim Options As DataRow = Job.Store.Table("QuoteOptions").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("PropertyID")) = 10)
@@ -120,7 +120,7 @@ Public Class QuotesTests
     Public Sub ANewTaxLocationIsChosenAndTheTaxableSettingsCopied()
         Using Job As New QuotesJob
             Job.UsePanel("pnlQuoteSettings", Nothing)
-            Job.ClickNav("navgeneralquotesettings")
+            ClickNav(Job.Main, "navgeneralquotesettings")
             Dim Panel As PanelQuoteSettings = Job.Panel("pnlQuoteSettings")
             ' Add Tax Location: first with no name, which is refused, then Orlando.
             Dim Tries As New Queue(Of String)({"", "Orlando"})
@@ -166,7 +166,7 @@ Public Class QuotesTests
     Public Sub OnlineBookingsNeedTermsWhichCantBeDeletedWhileUsed()
         Using Job As New QuotesJob
             Job.UsePanel("pnlQuoteSettings", Nothing)
-            Job.ClickNav("navgeneralquotesettings")
+            ClickNav(Job.Main, "navgeneralquotesettings")
             Dim Panel As PanelQuoteSettings = Job.Panel("pnlQuoteSettings")
             ' Online bookings can't be allowed before a set of terms exists.
             Job.Enter(Panel, "ckAllowOnlineBookings", True)
@@ -201,7 +201,7 @@ Public Class QuotesTests
     Public Sub ACartExtraIsAddedAndOfferedOnAProperty()
         Using Job As New QuotesJob
             Job.UsePanel("pnlQuoteAdditions", Nothing)
-            Job.ClickNav("navquoteadditions")
+            ClickNav(Job.Main, "navquoteadditions")
             Dim Panel As panelQuoteAdditions = Job.Panel("pnlQuoteAdditions")
             Member(Of Control)(Panel, "txtNewItemCode").Text = "POOLHEAT"
             Member(Of Control)(Panel, "txtNewItemDescription").Text = "Pool heating"
@@ -248,7 +248,7 @@ Public Class QuotesTests
         Implements IDisposable
 
         Public ReadOnly Store As CylavioServer.DataStore
-        Public ReadOnly Closer As New MessageBoxAnswerer
+        Public ReadOnly Closer As New MessageBoxAnswers
         Public ReadOnly Main As frmCylavio
         Private ReadOnly DataFile As String = NewDataFile("quotes-test")
         Private ReadOnly Replaced As New List(Of KeyValuePair(Of String, Object))
@@ -261,13 +261,7 @@ Public Class QuotesTests
             StartService(Store)
             Main = MainForm()
             Main.Show()
-            Dim Account As PanelAccount = GeneralValue("PnlAccount")
-            Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
-            Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
-            ' Past the licence check, in this process only.
-            User.MC = True
-            User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
-            SetGeneral("DemoMode", False)
+            SignOnPastLicence("pw-test", "")
             Assert.Equal(10, CInt(GeneralValue("PropertyID")))
             ' The expired licence's notice at logon.
             Closer.Captions.Clear()
@@ -294,31 +288,11 @@ Public Class QuotesTests
         ''' </summary>
         Public Sub Enter(ByVal Panel As Control, ByVal Name As String, ByVal Value As Object)
             Dim Editor As DevExpress.XtraEditors.BaseEdit = Member(Of DevExpress.XtraEditors.BaseEdit)(Panel, Name)
-            Dim Pages As New List(Of TabPage)
-            Dim P As Control = Editor.Parent
-            While P IsNot Nothing
-                If TypeOf P Is TabPage Then Pages.Insert(0, CType(P, TabPage))
-                P = P.Parent
-            End While
-            For Each Page As TabPage In Pages
-                CType(Page.Parent, TabControl).SelectedTab = Page
-            Next
-            Application.DoEvents()
+            ShowPageOf(Editor)
             Editor.EditValue = Value
             For Each B As Binding In Editor.DataBindings
                 B.WriteValue()
             Next
-            Application.DoEvents()
-        End Sub
-
-        ''' <summary>
-        ''' Clicks a link of the main window's side menu, as the user does.
-        ''' </summary>
-        Public Sub ClickNav(ByVal ItemName As String)
-            Dim Nav As DevExpress.XtraNavBar.NavBarControl = Member(Of DevExpress.XtraNavBar.NavBarControl)(Main, "Nav")
-            Dim Link As DevExpress.XtraNavBar.NavBarItemLink = Nav.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).
-                SelectMany(Function(G) G.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)).First(Function(L) String.Equals(L.Item.Name, ItemName, StringComparison.OrdinalIgnoreCase))
-            GetType(DevExpress.XtraNavBar.NavBarControl).GetMethod("PerformLinkClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Nav, New Object() {Link})
             Application.DoEvents()
         End Sub
 
@@ -341,12 +315,7 @@ Public Class QuotesTests
 
         Private Sub Seed()
             SyncLock Store.Lock
-                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                    {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
-                    {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
-                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                    {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
-                    {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+                SeedCompanyAndOwner(Store)
                 For Each P As Object() In {New Object() {10, "Villa Sol"}, New Object() {11, "Casa Luna"}}
                     Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
                         {"ID", P(0)}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", P(1)}, {"MCPropertyName", P(1)}, {"Bedrooms", 3},
@@ -368,44 +337,6 @@ Public Class QuotesTests
                 End If
             Next
             File.Delete(DataFile)
-        End Sub
-    End Class
-
-    ''' <summary>
-    ''' Answers the program's message boxes (they would wait for a user) and keeps their texts: a
-    ''' box whose text holds an answer's words gets that answer, any other is closed.
-    ''' </summary>
-    Private Class MessageBoxAnswerer
-        Implements IDisposable
-
-        Public ReadOnly Captions As New List(Of String)
-        Public ReadOnly Texts As New List(Of String)
-        Private ReadOnly Answers As New List(Of KeyValuePair(Of String, DialogResult))
-        Private ReadOnly Ticker As New Timer With {.Interval = 200}
-
-        Public Sub New()
-            AddHandler Ticker.Tick, AddressOf AnswerMessageBoxes
-            Ticker.Start()
-        End Sub
-
-        Public Sub Answer(ByVal Words As String, ByVal Result As DialogResult)
-            Answers.Add(New KeyValuePair(Of String, DialogResult)(Words, Result))
-        End Sub
-
-        Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
-            For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(M) M.GetType().Name = "MessageBoxForm").ToList
-                ' Mono's message box keeps its text in this field.
-                Dim Field As FieldInfo = F.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                Dim Text As String = If(Field Is Nothing, "", CStr(Field.GetValue(F)))
-                Captions.Add(F.Text)
-                Texts.Add(Text)
-                Dim Reply = Answers.FirstOrDefault(Function(A) Text.Contains(A.Key))
-                If Reply.Key Is Nothing Then F.Close() Else F.DialogResult = Reply.Value
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Ticker.Dispose()
         End Sub
     End Class
 

@@ -109,13 +109,7 @@ Public Class ReportsTests
             Store = New CylavioServer.DataStore(DataFile)
             Seed()
             StartService(Store)
-            Dim Account As PanelAccount = GeneralValue("PnlAccount")
-            Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
-            Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
-            ' Past the licence check, in this process only.
-            User.MC = True
-            User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
-            SetGeneral("DemoMode", False)
+            SignOnPastLicence("pw-test", "")
             SetGeneral("PropertyID", 10)
             ' The licence warning of the logon is not the reports' concern.
             Closer.Captions.Clear()
@@ -165,12 +159,7 @@ Public Class ReportsTests
 
         Private Sub Seed()
             SyncLock Store.Lock
-                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                    {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
-                    {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
-                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                    {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
-                    {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+                SeedCompanyAndOwner(Store)
                 Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
                     {"ID", 10}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Sol"}, {"MinOwnerAccountBalance", 500D},
                     {"DatePropertyAdded", Date.Today.AddYears(-1)}}))

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports PelveNex
 
@@ -63,10 +62,7 @@ Public Class SettingsTests
             SignOnPastLicence("pw-test", "")
             Closer.Texts.Clear()
             Dim Panel As New PanelGeneralSettings
-            Window = New Form With {.Width = 1200, .Height = 800}
-            Panel.Dock = DockStyle.Fill
-            Window.Controls.Add(Panel)
-            Window.Show()
+            Window = Host(Panel)
             Panel.GetMCSettings()
             Assert.Equal("16:00", Member(Of Control)(Panel, "cmbDefaultCheckinTime").Text)
             ' The quick property setup tab lists the company's property.
@@ -120,10 +116,7 @@ Public Class SettingsTests
             Dim Account As PanelAccount = SignOnPastLicence("pw-test", "admin-pw")
             Assert.True(Member(Of DevExpress.XtraNavBar.NavBarItem)(MainForm(), "navAccessControl").Enabled, "navAccessControl")
             Dim Panel As New panelAccessControl
-            Window = New Form With {.Width = 1200, .Height = 800}
-            Panel.Dock = DockStyle.Fill
-            Window.Controls.Add(Panel)
-            Window.Show()
+            Window = Host(Panel)
             Panel.GetUsers()
             Dim BSAccessControl As BindingSource = Member(Of BindingSource)(Panel, "BSAccessControl")
             Assert.Equal(1, BSAccessControl.Count)
@@ -192,10 +185,7 @@ Public Class SettingsTests
             SignOnPastLicence("pw-test", "")
             SetGeneral("ApplicationDataFolder", Folder)
             ' The menu's "Copy Data Locally".
-            Dim Nav As DevExpress.XtraNavBar.NavBarControl = Member(Of DevExpress.XtraNavBar.NavBarControl)(MainForm(), "Nav")
-            Dim Link As DevExpress.XtraNavBar.NavBarItemLink = Nav.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).
-                SelectMany(Function(G) G.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)).First(Function(L) L.Item.Name = "navBackup")
-            GetType(DevExpress.XtraNavBar.NavBarControl).GetMethod("PerformLinkClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Nav, New Object() {Link})
+            ClickNav(MainForm(), "navBackup")
             Assert.Contains("Backup complete", Closer.Captions)
 
             ' As the data viewer reads it.
@@ -217,49 +207,13 @@ Public Class SettingsTests
     End Sub
 
     ''' <summary>
-    ''' Selects the tab pages a control sits on, as the user clicks them.
-    ''' </summary>
-    Private Shared Sub ShowPageOf(ByVal C As Control)
-        Dim Pages As New List(Of TabPage)
-        Dim P As Control = C.Parent
-        While P IsNot Nothing
-            If TypeOf P Is TabPage Then Pages.Insert(0, CType(P, TabPage))
-            P = P.Parent
-        End While
-        For Each Page As TabPage In Pages
-            CType(Page.Parent, TabControl).SelectedTab = Page
-        Next
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>
-    ''' A real logon of the company (its licence has expired, so 001 turns demo mode on), then past
-    ''' the licence check in this process only.
-    ''' </summary>
-    Private Shared Function SignOnPastLicence(ByVal Password As String, ByVal StaffPassword As String) As PanelAccount
-        Dim Account As PanelAccount = GeneralValue("PnlAccount")
-        Assert.Equal("1", Account.LogOn("sunnymc", Password, StaffPassword, False))
-        Assert.True(CBool(GeneralValue("DemoMode")))
-        Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
-        User.MC = True
-        User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
-        SetGeneral("DemoMode", False)
-        Return Account
-    End Function
-
-    ''' <summary>
     ''' A management company with its owner's property and a booking; with SecureTrack on, its
     ''' administrator staff user.
     ''' </summary>
     Private Shared Sub Seed(ByVal Store As CylavioServer.DataStore, ByVal AccessControl As Boolean)
         SyncLock Store.Lock
-            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
-                {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)},
-                {"EnableAccessControl", AccessControl}}))
-            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
-                {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+            SeedCompanyAndOwner(Store)
+            Store.Table("Users").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 1)("EnableAccessControl") = AccessControl
             Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
                 {"ID", 10}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Sol"}, {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
             Store.Table("Bookings").Rows.Add(NewRow(Store, "Bookings", New Dictionary(Of String, Object) From {

@@ -41,6 +41,21 @@ Friend Module TestSupport
     End Function
 
     ''' <summary>
+    ''' The management company the tests sign on as (user 1, sunnymc; its licence long expired, as
+    ''' the stand-in reports for everyone) and its property owner (user 2, villaowner).
+    ''' </summary>
+    Public Sub SeedCompanyAndOwner(ByVal Store As CylavioServer.DataStore)
+        SyncLock Store.Lock
+            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
+                {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
+            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
+                {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+        End SyncLock
+    End Sub
+
+    ''' <summary>
     ''' A field of 001's module General (Friend in its assembly): the proxies and the logged-on state.
     ''' </summary>
     Public Function GeneralValue(ByVal Name As String) As Object
@@ -77,6 +92,50 @@ Friend Module TestSupport
         If CBool(GeneralValue("LoggedOn")) Then CType(GeneralValue("PnlAccount"), PanelAccount).LogOff()
     End Sub
 
+    ''' <summary>
+    ''' The user signed on set past the licence check, in this process only.
+    ''' </summary>
+    Public Function PastTheLicenceCheck() As CylavioS.SecureUsers
+        Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
+        User.MC = True
+        User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
+        SetGeneral("DemoMode", False)
+        Return User
+    End Function
+
+    ''' <summary>
+    ''' A real logon of the company (its licence has expired, so 001 turns demo mode on), then past
+    ''' the licence check in this process only.
+    ''' </summary>
+    Public Function SignOnPastLicence(ByVal Password As String, ByVal StaffPassword As String) As PanelAccount
+        Dim Account As PanelAccount = GeneralValue("PnlAccount")
+        Assert.Equal("1", Account.LogOn("sunnymc", Password, StaffPassword, False))
+        Assert.True(CBool(GeneralValue("DemoMode")))
+        PastTheLicenceCheck()
+        Return Account
+    End Function
+
+    ''' <summary>
+    ''' The company logs on in the main window (the program leaves MC mode: the licence has expired)
+    ''' and is then set past the licence check, in this process only; the logon's message boxes
+    ''' are forgotten.
+    ''' </summary>
+    Public Function CompanyPastTheLicenceCheck(ByVal Captions As List(Of String), ByVal Texts As List(Of String)) As frmCylavio
+        Dim Main As frmCylavio = MainForm()
+        Main.Show()
+        Dim Account As PanelAccount = GeneralValue("PnlAccount")
+        Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
+        Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
+        Assert.False(User.MC)
+        Assert.True(CBool(GeneralValue("DemoMode")))
+        Assert.Contains("MC Version Expired", Captions)
+        Captions.Clear()
+        Texts.Clear()
+        PastTheLicenceCheck()
+        Assert.Equal(10, CInt(GeneralValue("PropertyID")))
+        Return Main
+    End Function
+
     Public Function FreePort() As Integer
         Dim L As New TcpListener(IPAddress.Loopback, 0)
         L.Start()
@@ -99,6 +158,69 @@ Friend Module TestSupport
         Dim Button As Control = Member(Of Control)(Panel, Name)
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Button, New Object() {EventArgs.Empty})
     End Sub
+
+    ''' <summary>
+    ''' Clicks a link of the main window's side menu, as the user does.
+    ''' </summary>
+    Public Sub ClickNav(ByVal Main As frmCylavio, ByVal ItemName As String)
+        Dim Nav As DevExpress.XtraNavBar.NavBarControl = Member(Of DevExpress.XtraNavBar.NavBarControl)(Main, "Nav")
+        Dim Link As DevExpress.XtraNavBar.NavBarItemLink = Nav.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).
+            SelectMany(Function(G) G.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)).First(Function(L) String.Equals(L.Item.Name, ItemName, StringComparison.OrdinalIgnoreCase))
+        GetType(DevExpress.XtraNavBar.NavBarControl).GetMethod("PerformLinkClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Nav, New Object() {Link})
+        Application.DoEvents()
+    End Sub
+
+    Public Function Edit(ByVal Panel As Object, ByVal Name As String) As DevExpress.XtraEditors.BaseEdit
+        Return Member(Of DevExpress.XtraEditors.BaseEdit)(Panel, Name)
+    End Function
+
+    Public Function AllControls(ByVal Parent As Control) As IEnumerable(Of Control)
+        Return Parent.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(AllControls(C)))
+    End Function
+
+    ''' <summary>
+    ''' Selects the tab pages a control sits on, as the user clicks them.
+    ''' </summary>
+    Public Sub ShowPageOf(ByVal C As Control)
+        Dim Pages As New List(Of TabPage)
+        Dim P As Control = C.Parent
+        While P IsNot Nothing
+            If TypeOf P Is TabPage Then Pages.Insert(0, CType(P, TabPage))
+            P = P.Parent
+        End While
+        For Each Page As TabPage In Pages
+            CType(Page.Parent, TabControl).SelectedTab = Page
+        Next
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Answers Yes to the program's message boxes and keeps their texts.
+    ''' </summary>
+    Public Function AnswerYes(ByVal Texts As List(Of String)) As Timer
+        Dim Ticker As New Timer With {.Interval = 200}
+        AddHandler Ticker.Tick, Sub()
+                                    For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(M) M.GetType().Name = "MessageBoxForm").ToList
+                                        Dim Text As FieldInfo = F.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                        Texts.Add(If(Text Is Nothing, "", CStr(Text.GetValue(F))))
+                                        F.DialogResult = DialogResult.Yes
+                                    Next
+                                End Sub
+        Ticker.Start()
+        Return Ticker
+    End Function
+
+    ''' <summary>
+    ''' Shows a panel in a window of its own, filling it; the caller disposes the window.
+    ''' </summary>
+    Public Function Host(ByVal Panel As Control) As Form
+        Dim Window As New Form With {.Width = 1200, .Height = 800}
+        Panel.Dock = DockStyle.Fill
+        Window.Controls.Add(Panel)
+        Window.Show()
+        Application.DoEvents()
+        Return Window
+    End Function
 
 End Module
 
@@ -168,6 +290,80 @@ Friend Class FormAnswerer
         Finally
             Busy = False
         End Try
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ticker.Dispose()
+    End Sub
+End Class
+
+''' <summary>
+''' Answers the message boxes the program shows as a user who agrees: Yes (or OK) is clicked, and
+''' their captions and texts are kept.
+''' </summary>
+Friend Class MessageBoxAnswerer
+    Implements IDisposable
+
+    Public ReadOnly Captions As New List(Of String)
+    Public ReadOnly Texts As New List(Of String)
+    Private ReadOnly Answered As New HashSet(Of Form)
+    Private ReadOnly Ticker As New Timer With {.Interval = 200}
+
+    Public Sub New()
+        AddHandler Ticker.Tick, AddressOf Answer
+        Ticker.Start()
+    End Sub
+
+    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            If F.GetType().Name <> "MessageBoxForm" OrElse Not F.Visible OrElse Not Answered.Add(F) Then Continue For
+            Captions.Add(F.Text)
+            ' Mono's message box keeps its text in this field.
+            Dim Text As FieldInfo = F.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+            Texts.Add(If(Text Is Nothing, "", CStr(Text.GetValue(F))))
+            Dim Agree As Button = F.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Yes")
+            If Agree Is Nothing Then Agree = F.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "OK")
+            If Agree IsNot Nothing Then Agree.PerformClick() Else F.Close()
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ticker.Dispose()
+    End Sub
+End Class
+
+''' <summary>
+''' Answers the program's message boxes (they would wait for a user) and keeps their captions and
+''' texts: a box whose text holds an answer's words gets that answer, any other is closed.
+''' </summary>
+Friend Class MessageBoxAnswers
+    Implements IDisposable
+
+    Public ReadOnly Captions As New List(Of String)
+    Public ReadOnly Texts As New List(Of String)
+    Private ReadOnly Answers As New List(Of KeyValuePair(Of String, DialogResult))
+    Private ReadOnly Ticker As New Timer With {.Interval = 200}
+
+    Public Sub New()
+        AddHandler Ticker.Tick, AddressOf AnswerMessageBoxes
+        Ticker.Start()
+    End Sub
+
+    Public Sub Answer(ByVal Words As String, ByVal Result As DialogResult)
+        Answers.Add(New KeyValuePair(Of String, DialogResult)(Words, Result))
+    End Sub
+
+    Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(M) M.GetType().Name = "MessageBoxForm").ToList
+            ' Mono's message box keeps its text in this field.
+            Dim Field As FieldInfo = F.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+            Dim Text As String = If(Field Is Nothing, "", CStr(Field.GetValue(F)))
+            If Not F.Visible OrElse F.DialogResult <> DialogResult.None Then Continue For
+            Captions.Add(F.Text)
+            Texts.Add(Text)
+            Dim Reply = Answers.FirstOrDefault(Function(A) Text.Contains(A.Key))
+            If Reply.Key Is Nothing Then F.Close() Else F.DialogResult = Reply.Value
+        Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

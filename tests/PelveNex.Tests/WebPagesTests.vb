@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports PelveNex
 
@@ -89,7 +88,7 @@ Public Class WebPagesTests
             End SyncLock
 
             BSWebPages.Position = BSWebPages.Find("PageName", "rates")
-            Job.Answers.Yes.Add("this page can not be undeleted")
+            Job.Answers.Answer("this page can not be undeleted", DialogResult.Yes)
             Click(Panel, "btnDeletePage")
             Assert.Equal(1, BSWebPages.Count)
             SyncLock Job.Store.Lock
@@ -139,7 +138,7 @@ Public Class WebPagesTests
                 Assert.True(CBool(News("Enabled")))
             End SyncLock
 
-            Job.Answers.Yes.Add("Are you sure you want to delete news item")
+            Job.Answers.Answer("Are you sure you want to delete news item", DialogResult.Yes)
             Click(Panel, "btnDeleteNews")
             Assert.Equal(0, BSNews.Count)
             SyncLock Job.Store.Lock
@@ -232,10 +231,7 @@ Public Class WebPagesTests
             ' The "Website Editor" button, then the menu's "View Web Enquiries": those of the last two
             ' months.
             Click(MainForm(), "btnWebsiteEditor")
-            Dim Nav As DevExpress.XtraNavBar.NavBarControl = Member(Of DevExpress.XtraNavBar.NavBarControl)(MainForm(), "Nav")
-            Dim Link As DevExpress.XtraNavBar.NavBarItemLink = Nav.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).
-                SelectMany(Function(G) G.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)).First(Function(L) L.Item.Name.ToLower = "navviewenquiries")
-            GetType(DevExpress.XtraNavBar.NavBarControl).GetMethod("PerformLinkClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Nav, New Object() {Link})
+            ClickNav(MainForm(), "navviewenquiries")
             Dim Panel As PanelViewWebEnquiries = GeneralValue("pnlViewWebEnquiries")
             Dim BSEnquiries As BindingSource = Member(Of BindingSource)(Panel, "BSEnquiries")
             Assert.Equal(1, BSEnquiries.Count)
@@ -243,7 +239,7 @@ Public Class WebPagesTests
             Assert.Equal("Villa Sol", Member(Of Control)(Panel, "lblProperty").Text)
             Assert.Equal("7", Member(Of Control)(Panel, "lblNights").Text)
 
-            Job.Answers.Yes.Add("Are you sure you would like to delete the selected Enquiry?")
+            Job.Answers.Answer("Are you sure you would like to delete the selected Enquiry?", DialogResult.Yes)
             Click(Panel, "btnDelete")
             Assert.Equal(0, BSEnquiries.Count)
             SyncLock Job.Store.Lock
@@ -261,7 +257,7 @@ Public Class WebPagesTests
 
     ''' <summary>
     ''' A company with its owner's property, signed on past the licence check with the SEO package;
-    ''' message boxes are answered (Yes to those whose text holds one of Yes), and at the end it
+    ''' message boxes are answered (Yes to those whose text holds words answered Yes), and at the end it
     ''' signs off, which saves what is open.
     ''' </summary>
     Private Class WebPagesJob
@@ -275,12 +271,7 @@ Public Class WebPagesTests
             SignedOut()
             Store = New CylavioServer.DataStore(DataFile)
             SyncLock Store.Lock
-                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                    {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
-                    {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
-                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                    {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
-                    {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+                SeedCompanyAndOwner(Store)
                 Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
                     {"ID", 10}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Sol"}, {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
                 Store.Save()
@@ -290,13 +281,8 @@ Public Class WebPagesTests
             If Not MainForm().Visible Then MainForm().Show()
             ' A real logon (the company's licence has expired, so 001 turns demo mode on), then past
             ' the licence check and with the SEO package in this process only.
-            Dim Account As PanelAccount = GeneralValue("PnlAccount")
-            Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
-            Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
-            User.MC = True
-            User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
-            User.SEOPackage = True
-            SetGeneral("DemoMode", False)
+            SignOnPastLicence("pw-test", "")
+            CType(GeneralValue("eUser"), CylavioS.SecureUsers).SEOPackage = True
             Answers.Texts.Clear()
         End Sub
 
@@ -307,41 +293,6 @@ Public Class WebPagesTests
                 Answers.Dispose()
                 File.Delete(DataFile)
             End Try
-        End Sub
-    End Class
-
-    ''' <summary>
-    ''' Answers the program's message boxes: Yes to those whose text holds one of Yes, the others
-    ''' closed; their texts are kept.
-    ''' </summary>
-    Private Class MessageBoxAnswers
-        Implements IDisposable
-
-        Public ReadOnly Texts As New List(Of String)
-        Public ReadOnly Yes As New List(Of String)
-        Private ReadOnly Ticker As New Timer With {.Interval = 200}
-
-        Public Sub New()
-            AddHandler Ticker.Tick, AddressOf Answer
-            Ticker.Start()
-        End Sub
-
-        Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
-            For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(M) M.GetType().Name = "MessageBoxForm").ToList
-                Dim Field As FieldInfo = F.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                Dim Text As String = If(Field Is Nothing, "", CStr(Field.GetValue(F)))
-                If Not F.Visible OrElse F.DialogResult <> DialogResult.None Then Continue For
-                Texts.Add(Text)
-                If Yes.Any(Function(Y) Text.Contains(Y)) Then
-                    F.DialogResult = DialogResult.Yes
-                Else
-                    F.Close()
-                End If
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Ticker.Dispose()
         End Sub
     End Class
 

@@ -21,7 +21,7 @@ Public Class WebsiteTests
         StartService(Store)
         Dim Boxes As New MessageBoxAnswerer
         Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes)
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes.Captions, Boxes.Texts)
             Click(Main, "btnWebsiteEditor")
             ClickNav(Main, "navwebdomainname")
             Dim Panel As PanelWebDomain = GeneralValue("pnlWebDomain")
@@ -77,7 +77,7 @@ Public Class WebsiteTests
         StartService(Store)
         Dim Boxes As New MessageBoxAnswerer
         Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes)
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes.Captions, Boxes.Texts)
             Click(Main, "btnWebsiteEditor")
             ClickNav(Main, "navsortproperties")
             Dim Panel As panelWebPropertySortOrderMC = GeneralValue("pnlWebPropertySortOrderMC")
@@ -131,7 +131,7 @@ Public Class WebsiteTests
                                             CType(F.AcceptButton, Button).PerformClick()
                                         End Sub)
         Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes)
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes.Captions, Boxes.Texts)
             Click(Main, "btnWebsiteEditor")
             ClickNav(Main, "navdescriptions")
             Dim Panel As PanelDescriptions = GeneralValue("pnlText")
@@ -219,7 +219,7 @@ Public Class WebsiteTests
         SetGeneral("RootPath", New Uri(New Uri(CStr(GeneralValue("VS").Url)), "/").ToString)
         Dim Boxes As New MessageBoxAnswerer
         Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes)
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes.Captions, Boxes.Texts)
             Click(Main, "btnWebsiteEditor")
             ClickNav(Main, "navimagegallery")
             Dim Panel As PanelImages = GeneralValue("pnlStills")
@@ -296,7 +296,7 @@ Public Class WebsiteTests
         StartService(Store)
         Dim Boxes As New MessageBoxAnswerer
         Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes)
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes.Captions, Boxes.Texts)
             Click(Main, "btnWebsiteEditor")
             ClickNav(Main, "navgeneralwebsettings")
             Dim Panel As PanelWebGeneralSettings = GeneralValue("pnlWebGeneralSettings")
@@ -353,12 +353,7 @@ Public Class WebsiteTests
     ''' </summary>
     Private Shared Sub SeedCompany(ByVal Store As CylavioServer.DataStore)
         SyncLock Store.Lock
-            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
-                {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
-            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
-                {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+            SeedCompanyAndOwner(Store)
             For Each P As Object() In {New Object() {10, "Villa Sol"}, New Object() {11, "Casa Luna"}, New Object() {12, "Villa Mar"}}
                 Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
                     {"ID", P(0)}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", P(1)}, {"MCPropertyName", P(1)},
@@ -368,31 +363,6 @@ Public Class WebsiteTests
             Store.Save()
         End SyncLock
     End Sub
-
-    ''' <summary>
-    ''' The company logs on (the program leaves MC mode: the licence has expired) and is then set
-    ''' past the licence check, in this process only.
-    ''' </summary>
-    Private Shared Function CompanyPastTheLicenceCheck(ByVal Boxes As MessageBoxAnswerer) As frmCylavio
-        Dim Main As frmCylavio = MainForm()
-        Main.Show()
-        Dim Account As PanelAccount = GeneralValue("PnlAccount")
-        Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
-        Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
-        Assert.False(User.MC)
-        Assert.Contains("MC Version Expired", Boxes.Captions)
-        Boxes.Captions.Clear()
-        Boxes.Texts.Clear()
-        User.MC = True
-        User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
-        SetGeneral("DemoMode", False)
-        Assert.Equal(10, CInt(GeneralValue("PropertyID")))
-        Return Main
-    End Function
-
-    Private Shared Function Edit(ByVal Panel As Object, ByVal Name As String) As DevExpress.XtraEditors.BaseEdit
-        Return Member(Of DevExpress.XtraEditors.BaseEdit)(Panel, Name)
-    End Function
 
     ''' <summary>
     ''' Enters a value in an editor of the panel and leaves it, which hands the value to its binding.
@@ -420,58 +390,8 @@ Public Class WebsiteTests
         Return CType(Panel.GetType().GetField(Name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(Panel), T)
     End Function
 
-    Private Shared Function AllControls(ByVal Parent As Control) As IEnumerable(Of Control)
-        Return Parent.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(AllControls(C)))
-    End Function
-
     Private Shared Function Rows(ByVal Source As BindingSource) As List(Of DataRow)
         Return Source.Cast(Of DataRowView).Select(Function(V) V.Row).ToList
     End Function
 
-    ''' <summary>
-    ''' Clicks a link of the main window's side menu, as the user does.
-    ''' </summary>
-    Private Shared Sub ClickNav(ByVal Main As frmCylavio, ByVal ItemName As String)
-        Dim Nav As DevExpress.XtraNavBar.NavBarControl = Member(Of DevExpress.XtraNavBar.NavBarControl)(Main, "Nav")
-        Dim Link As DevExpress.XtraNavBar.NavBarItemLink = Nav.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).
-            SelectMany(Function(G) G.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)).First(Function(L) String.Equals(L.Item.Name, ItemName, StringComparison.OrdinalIgnoreCase))
-        GetType(DevExpress.XtraNavBar.NavBarControl).GetMethod("PerformLinkClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Nav, New Object() {Link})
-        Application.DoEvents()
-    End Sub
-
-End Class
-
-''' <summary>
-''' Answers the message boxes the program shows as a user who agrees: Yes (or OK) is clicked, and
-''' their captions and texts are kept.
-''' </summary>
-Friend Class MessageBoxAnswerer
-    Implements IDisposable
-
-    Public ReadOnly Captions As New List(Of String)
-    Public ReadOnly Texts As New List(Of String)
-    Private ReadOnly Answered As New HashSet(Of Form)
-    Private ReadOnly Ticker As New Timer With {.Interval = 200}
-
-    Public Sub New()
-        AddHandler Ticker.Tick, AddressOf Answer
-        Ticker.Start()
-    End Sub
-
-    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
-        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            If F.GetType().Name <> "MessageBoxForm" OrElse Not F.Visible OrElse Not Answered.Add(F) Then Continue For
-            Captions.Add(F.Text)
-            ' Mono's message box keeps its text in this field.
-            Dim Text As FieldInfo = F.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-            Texts.Add(If(Text Is Nothing, "", CStr(Text.GetValue(F))))
-            Dim Agree As Button = F.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Yes")
-            If Agree Is Nothing Then Agree = F.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "OK")
-            If Agree IsNot Nothing Then Agree.PerformClick() Else F.Close()
-        Next
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Ticker.Dispose()
-    End Sub
 End Class

@@ -18,7 +18,7 @@ Public Class WorksOrdersTests
     <Fact>
     Public Sub ListsAddsCostsAndChargesTheCompanysWorksOrders()
         Using Job As New CompanyJob("wo-test")
-            Job.ClickNav("navworksordering")
+            ClickNav(Job.Main, "navworksordering")
             Dim Panel As PanelWorksOrders = GeneralValue("pnlMCWorksOrder")
             Assert.True(Panel.Visible)
             Dim BSWorksOrders As BindingSource = Member(Of BindingSource)(Panel, "BSWorksOrders")
@@ -97,7 +97,7 @@ Public Class WorksOrdersTests
             End SyncLock
 
             ' User Change Tracking shows the order's history, newest first, and the logon.
-            Job.ClickNav("navuserchangetracking")
+            ClickNav(Job.Main, "navuserchangetracking")
             Dim Tracking As panelUserChangeTracking = GeneralValue("pnlUserChangeTracking")
             Assert.True(Tracking.Visible)
             Member(Of DevExpress.XtraEditors.CheckEdit)(Tracking, "ckInserts").Checked = True
@@ -124,7 +124,7 @@ Public Class WorksOrdersTests
     <Fact>
     Public Sub ShowsTheCleaningScheduleOfADateRangeSavesAChangedCleanAndChargesIt()
         Using Job As New CompanyJob("cleans-test")
-            Job.ClickNav("navcleaningschedule")
+            ClickNav(Job.Main, "navcleaningschedule")
             Dim Panel As PanelCleaningSchedule = GeneralValue("pnlCleaningSchedule")
             Assert.True(Panel.Visible)
             Member(Of DevExpress.XtraEditors.DateEdit)(Panel, "dteStart").EditValue = Date.Today
@@ -162,7 +162,7 @@ Public Class WorksOrdersTests
 
             ' Cleans to Owner Account lists both at the cost of a three-bedroom clean: the first
             ' is charged to the owner, the second set aside; none is left.
-            Job.ClickNav("navcleansescrow")
+            ClickNav(Job.Main, "navcleansescrow")
             Dim ToCharge As panelCleansEscrow = GeneralValue("pnlCleansEscrow")
             Dim BSToCharge As BindingSource = Member(Of BindingSource)(ToCharge, "BSCleans")
             Assert.Equal({200, 201}, BSToCharge.List.Cast(Of DataRowView).Select(Function(R) CInt(R("ID"))).ToArray)
@@ -187,7 +187,7 @@ Public Class WorksOrdersTests
     <Fact>
     Public Sub ListsAddsAndRecategorisesContacts()
         Using Job As New CompanyJob("contacts-test")
-            Job.ClickNav("navcontacts")
+            ClickNav(Job.Main, "navcontacts")
             Dim Panel As panelContacts = GeneralValue("pnlContacts")
             Assert.True(Panel.Visible)
             Dim BSContacts As BindingSource = Member(Of BindingSource)(Panel, "BSContacts")
@@ -226,7 +226,7 @@ Public Class WorksOrdersTests
     <Fact>
     Public Sub AddsChecksAndDeletesAPropertysInventoryItems()
         Using Job As New CompanyJob("inventory-test")
-            Job.ClickNav("navmcinventory")
+            ClickNav(Job.Main, "navmcinventory")
             Dim Panel As PanelInventories = GeneralValue("pnlMCInventory")
             Assert.True(Panel.Visible)
             Dim BSInventory As BindingSource = Member(Of BindingSource)(Panel, "BSInventory")
@@ -236,8 +236,8 @@ Public Class WorksOrdersTests
             ' Add New asks for the item.
             Using Asker As New FormAnswerer(Function(F) F.Text = "New Inventory Item",
                                             Sub(F)
-                                                Descendants(F).OfType(Of TextBox).First.Text = "Beach towels (6)"
-                                                Descendants(F).OfType(Of Button).First(Function(B) B.Text.Replace("&", "") = "OK").PerformClick()
+                                                AllControls(F).OfType(Of TextBox).First.Text = "Beach towels (6)"
+                                                AllControls(F).OfType(Of Button).First(Function(B) B.Text.Replace("&", "") = "OK").PerformClick()
                                             End Sub)
                 Click(Panel, "btnAddItem")
             End Using
@@ -312,7 +312,7 @@ Public Class WorksOrdersTests
             End SyncLock
 
             ' The dashboard's Voicemail tab lists the week's messages with their property and caller.
-            Job.ClickNav("navdashboard")
+            ClickNav(Job.Main, "navdashboard")
             Dim Dashboard As panelDashBoard = GeneralValue("pnlDashboard")
             Member(Of DevExpress.XtraTab.XtraTabControl)(Dashboard, "tbTiles").SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(Dashboard, "tbVoicemail")
             Application.DoEvents()
@@ -376,10 +376,6 @@ Public Class WorksOrdersTests
         Return BSInventory.List.Cast(Of DataRowView).Select(Function(R) CStr(R("InventoryItem"))).ToArray
     End Function
 
-    Private Shared Function Descendants(ByVal Parent As Control) As IEnumerable(Of Control)
-        Return Parent.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(Descendants(C)))
-    End Function
-
     ''' <summary>
     ''' The company signed in on the main window, past its licence check (in this process only),
     ''' with its data seeded; on Dispose signed out and its data file removed.
@@ -399,28 +395,12 @@ Public Class WorksOrdersTests
             Seed()
             StartService(Store)
             Main.Show()
-            Dim Account As PanelAccount = GeneralValue("PnlAccount")
-            Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "staff-pw", False))
-            Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
-            User.MC = True
-            User.VersionDetails.MCVersionExpiryDate = Date.Today.AddYears(1)
-            SetGeneral("DemoMode", False)
+            SignOnPastLicence("pw-test", "staff-pw")
             Assert.Equal(10, CInt(GeneralValue("PropertyID")))
             Click(Main, "btnManagementCompany")
             ' The expired licence's notice at logon.
             Closer.Captions.Clear()
             Closer.Texts.Clear()
-        End Sub
-
-        ''' <summary>
-        ''' Clicks a link of the main window's navigation bar.
-        ''' </summary>
-        Public Sub ClickNav(ByVal ItemName As String)
-            Dim Nav As DevExpress.XtraNavBar.NavBarControl = Member(Of DevExpress.XtraNavBar.NavBarControl)(Main, "Nav")
-            Dim Link As DevExpress.XtraNavBar.NavBarItemLink = Nav.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).
-                SelectMany(Function(G) G.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)).First(Function(L) String.Equals(L.Item.Name, ItemName, StringComparison.OrdinalIgnoreCase))
-            GetType(DevExpress.XtraNavBar.NavBarControl).GetMethod("PerformLinkClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Nav, New Object() {Link})
-            Application.DoEvents()
         End Sub
 
         ''' <summary>
@@ -433,18 +413,14 @@ Public Class WorksOrdersTests
         ''' </summary>
         Private Sub Seed()
             SyncLock Store.Lock
-                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                    {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"FirstName", "Sam"}, {"LastName", "Sunny"},
-                    {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}, {"EnableAccessControl", True}}))
+                SeedCompanyAndOwner(Store)
+                Store.Table("Users").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 1)("EnableAccessControl") = True
                 Dim Staff As DataRow = NewRow(Store, "AccessControl", New Dictionary(Of String, Object) From {
                     {"AccessControlID", 7}, {"UserID", 1}, {"Description", "Mia Manager"}, {"UserPassword", "staff-pw"}, {"Administrator", True}})
                 For Each Flag As String In CylavioServer.DataStore.AccessFlags()
                     Staff(Flag) = True
                 Next
                 Store.Table("AccessControl").Rows.Add(Staff)
-                Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                    {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"FirstName", "Olga"}, {"LastName", "Owner"},
-                    {"Email", "owner@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
                 For Each P As Object() In {New Object() {10, "Villa Sol", "1 Beach Road"}, New Object() {11, "Casa Luna", "2 Hill Street"}}
                     Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
                         {"ID", P(0)}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", P(1)}, {"PropertyAddress1", P(2)}, {"PropertyCity", "Sunville"}, {"Bedrooms", 3},
