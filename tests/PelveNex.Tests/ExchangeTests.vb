@@ -189,7 +189,7 @@ Public Class ExchangeTests
     <Fact>
     Public Sub ACompanyApprovesOneAgentBookingAndDeniesAnother()
         Using Job As New ExchangeJob("sunnymc", "pw-test")
-            ' The company works with the agent bookings module (the stand-in's logon reports no modules).
+            ' The company works with the agent bookings module (an account setting its seeded logon has off).
             CType(GeneralValue("eUser"), CylavioS.SecureUsers).ShowOldAgentModule = True
             Dim Panel As panelSuperSites = Job.ShowSuperSites()
             Member(Of DevExpress.XtraTab.XtraTabControl)(Panel, "tabMain").SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(Panel, "tabAgentBookings")
