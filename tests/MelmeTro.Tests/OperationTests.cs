@@ -195,6 +195,17 @@ namespace MelmeTro.Tests
         }
 
         [Fact]
+        public void AccountWriteToFileSavesTheAddRequestInsteadOfSendingIt()
+        {
+            string file = Path.Combine(dir, "account.xml");
+
+            Run("qbAddAccount", "name=Savings", "type=Bank", "writetofile=" + file);
+
+            Assert.Contains("<AccountAddRq><AccountAdd><Name>Savings</Name>", File.ReadAllText(file));
+            Assert.Empty(Run("qbSearchAccount", "name=Savings"));
+        }
+
+        [Fact]
         public void RemoteConnectorLicenceCheckRefuses()
         {
             // The Remote Connector component is internal to 003; it is created as the connector service creates it.

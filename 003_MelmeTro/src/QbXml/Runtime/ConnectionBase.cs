@@ -19,7 +19,11 @@ namespace QbXml.Transactions
     {
         public static string BuildAdd(IRequestOwner host)
         {
-            QbXmlRequestBase request = host.RequestObject as QbXmlRequestBase;
+            return BuildAdd(host.RequestObject as QbXmlRequestBase);
+        }
+
+        public static string BuildAdd(QbXmlRequestBase request)
+        {
             if (request == null)
                 return "";
             if (request.OutgoingRequest.Length > 0)
@@ -61,7 +65,12 @@ namespace QbXml.Transactions
 
         protected internal override string ReadSetting(ConfigSource setting)
         {
-            return this.GetSessionParameter(setting);
+            string result = this.GetSessionParameter(setting);
+            // FullRequest=True, set by the writetofile paths, builds the add request unsent, so the
+            // getters of the last outgoing request return it.
+            if (setting.NameEquals("FullRequest") && !setting.IsRead() && setting.GetBoolValue())
+                RequestPreview.BuildAdd(this as QbXmlRequestBase);
+            return result;
         }
 
         /// <summary>

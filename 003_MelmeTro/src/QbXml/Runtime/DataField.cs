@@ -207,15 +207,18 @@ namespace QbXml.Transactions
             this.ConditionalValue = mode;
         }
 
+        /// <summary>
+        /// The access of a name part set by its name composite (0 read-only, 1 write-only, 2 read
+        /// and write); the parts of a parsed name keep being sent.
+        /// </summary>
         internal void SetPresence(int mode)
         {
-            this.ConditionalValue = mode;
-            this.DefaultValue = mode;
+            this.Ordinal = mode;
         }
 
         internal int GetPresence()
         {
-            return this.ConditionalValue;
+            return this.Ordinal;
         }
 
         /// <summary>
