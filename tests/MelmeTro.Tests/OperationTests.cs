@@ -76,6 +76,15 @@ namespace MelmeTro.Tests
         }
 
         [Fact]
+        public void GenericAddAddsTheObjectFromItsProperties()
+        {
+            string id = Run("qbAdd", "objectname=Customer", "property=Name", "propertyvalue=Zed")[0].GetAttr("ListID");
+
+            RSBItem got = Assert.Single(Run("qbGetCustomer", "id=" + id));
+            Assert.Equal("Zed", got.GetAttr("name"));
+        }
+
+        [Fact]
         public void InvoiceWithLinesIsAddedAndReadBack()
         {
             Run("qbAddCustomer", "name=Acme");

@@ -1,7 +1,8 @@
 // Stands in for the integration engine: an example host that runs one of 003_MelmeTro's operations (or
 // formatters) the way the engine does, and prints what it pushes.
 //
-//   RsbHost <operation> name=value ...      run the operation with these inputs (a repeated name adds a value)
+//   RsbHost <operation> name=value ...      run the operation with these inputs (a repeated name adds a value;
+//                                           name#i=value gives name its i-th value, from 1)
 //   RsbHost <operation> -info               print the operation's <rsb:info> description
 //   RsbHost <formatter> value=... param=... run a formatter (e.g. getitemcount) on the values with the parameters
 //
@@ -64,6 +65,10 @@ namespace RsbHost
                     if (key.StartsWith("_") && dot > 0)
                     {
                         session.GetRecord(key.Substring(0, dot))[key.Substring(dot + 1)] = value;
+                    }
+                    else if (char.IsDigit(key[key.Length - 1]) && key.IndexOf('#') > 0)
+                    {
+                        input.SetAttr(key, value);
                     }
                     else
                     {

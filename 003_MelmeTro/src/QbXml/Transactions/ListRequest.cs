@@ -221,7 +221,7 @@ namespace QbXml.Transactions
                 openTag,
                 BuildFieldsXml(mode),
                 closeTag,
-                GetRequestFooter()
+                ((QbConnection)this).GetRequestFooter()
             });
             return result;
         }
@@ -279,7 +279,7 @@ namespace QbXml.Transactions
 
         internal string GetXChildCount()
         {
-            string result = BuildRequest() + RequestBody.e() + GetRequestFooter();
+            string result = ((QbConnection)this).BuildRequest() + RequestBody.e() + ((QbConnection)this).GetRequestFooter();
             return result;
         }
 

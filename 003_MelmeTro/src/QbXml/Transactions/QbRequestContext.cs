@@ -100,12 +100,12 @@ namespace QbXml.Transactions
 		/// <summary>Gives each single input the info declares with a default, and the caller left out, that default.</summary>
 		private void ApplyDefaults(string info)
 		{
-			MatchCollection inputs = Regex.Matches(info ?? "", "<input\\s+name\\s*=\\s*['\"]?([^'\"\\s/>]+)");
+			MatchCollection inputs = Regex.Matches(info ?? "", "<(?:rsb:)?input\\s+name\\s*=\\s*['\"]?([^'\"\\s/>]+)");
 			for (int i = 0; i < inputs.Count; i++)
 			{
 				int end = i + 1 < inputs.Count ? inputs[i + 1].Index : info.Length;
 				string rest = info.Substring(inputs[i].Index, end - inputs[i].Index);
-				int close = rest.IndexOf("<output", StringComparison.Ordinal);
+				int close = rest.IndexOf('<', 1);
 				if (close > 0) rest = rest.Substring(0, close);
 				Match def = Regex.Match(rest, "\\s(?:def|default)\\s*=\\s*(?:'([^']*)'|\"([^\"]*)\")", RegexOptions.IgnoreCase);
 				string name = inputs[i].Groups[1].Value;
