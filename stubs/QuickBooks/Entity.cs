@@ -99,18 +99,20 @@ namespace QbDesktop
         internal static bool IsLine(XElement e)
         {
             string n = e.Name.LocalName;
-            return n.EndsWith("LineRet") || n.EndsWith("LineGroupRet");
+            // A journal entry's returned lines keep their plain names.
+            return n.EndsWith("LineRet") || n.EndsWith("LineGroupRet") || n == "JournalDebitLine" || n == "JournalCreditLine";
         }
 
-        /// <summary>Fills each line's Amount from Quantity × Rate and the transaction's total from its lines or applied payments.</summary>
+        /// <summary>Fills each line's Amount from Quantity × Rate (× Cost on a purchase) and the transaction's total from its lines or applied payments.</summary>
         internal static void ComputeAmounts(XElement ret)
         {
             string type = TypeOf(ret);
             List<XElement> lines = ret.Descendants().Where(e => e.Name.LocalName.EndsWith("LineRet")).ToList();
             foreach (XElement line in lines)
             {
-                if (line.Element("Amount") == null && line.Element("Quantity") != null && line.Element("Rate") != null)
-                    line.Add(new XElement("Amount", Format(Amount(line, "Quantity") * Amount(line, "Rate"))));
+                string price = line.Element("Rate") != null ? "Rate" : "Cost";
+                if (line.Element("Amount") == null && line.Element("Quantity") != null && line.Element(price) != null)
+                    line.Add(new XElement("Amount", Format(Amount(line, "Quantity") * Amount(line, price))));
             }
             foreach (XElement group in ret.Descendants().Where(e => e.Name.LocalName.EndsWith("LineGroupRet")))
                 SetChild(group, "TotalAmount", Format(group.Elements().Where(e => e.Name.LocalName.EndsWith("LineRet")).Sum(l => Amount(l, "Amount"))));
@@ -126,12 +128,32 @@ namespace QbDesktop
                 SetChild(ret, field, "0.00");
         }
 
+        /// <summary>
+        /// Completes an employee's payroll aggregate as QuickBooks keeps it: a pay period (the preferences' weekly one
+        /// unless given) and, in each hours block, an accrual period (beginning of year) and the yearly reset flag.
+        /// </summary>
+        internal static void CompletePayrollInfo(XElement employee)
+        {
+            XElement payroll = employee.Element("EmployeePayrollInfo");
+            if (payroll == null)
+                return;
+            if (payroll.Element("PayPeriod") == null)
+                payroll.AddFirst(new XElement("PayPeriod", "Weekly"));
+            foreach (XElement hours in payroll.Elements().Where(e => e.Name == "SickHours" || e.Name == "VacationHours"))
+            {
+                if (hours.Element("AccrualPeriod") == null)
+                    hours.AddFirst(new XElement("AccrualPeriod", "BeginningOfYear"));
+                if (hours.Element("IsResettingHoursEachNewYear") == null)
+                    hours.Add(new XElement("IsResettingHoursEachNewYear", "false"));
+            }
+        }
+
         /// <summary>The amount of a transaction (a journal entry's is the sum of its debit lines).</summary>
         internal static decimal TransactionAmount(XElement ret)
         {
             string type = TypeOf(ret);
             if (type == "JournalEntry")
-                return ret.Elements("JournalDebitLineRet").Sum(l => Amount(l, "Amount"));
+                return ret.Elements("JournalDebitLine").Sum(l => Amount(l, "Amount"));
             if (type == "TimeTracking")
                 return 0m;
             string field;

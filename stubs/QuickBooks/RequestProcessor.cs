@@ -185,11 +185,58 @@ namespace QbDesktop
                 if (ret.Element("IsActive") == null && ret.Element("Name") != null)
                     ret.Element("Name").AddAfterSelf(new XElement("IsActive", "true"));
                 SetFullName(company, ret);
+                if (type == "Employee")
+                    Entity.CompletePayrollInfo(ret);
             }
             ResolveRefs(company, ret);
+            if (type == "InventoryAdjustment")
+                AdjustmentDifferences(company, ret);
+            foreach (XElement applied in ret.Elements("AppliedToTxnRet"))
+                CompleteAppliedTo(company, applied);
             Entity.ComputeAmounts(ret);
             company.Entities.Add(ret);
             return ret;
+        }
+
+        /// <summary>
+        /// A payment's applied-to transaction as QuickBooks returns it: the paid transaction's type, date, number and
+        /// remaining balance, and the amount paid.
+        /// </summary>
+        private static void CompleteAppliedTo(Company company, XElement applied)
+        {
+            string id = Entity.Text(applied, "TxnID");
+            XElement paid = company.Transactions().FirstOrDefault(t => Entity.Text(t, "TxnID") == id);
+            if (paid == null)
+                return;
+            decimal paidBefore = company.Transactions().SelectMany(t => t.Elements("AppliedToTxnRet"))
+                .Where(a => Entity.Text(a, "TxnID") == id).Sum(a => Entity.Amount(a, "PaymentAmount"));
+            decimal balance = Entity.TransactionAmount(paid) - paidBefore - Entity.Amount(applied, "PaymentAmount");
+            applied.Element("TxnID").AddAfterSelf(new XElement("TxnType", Entity.TypeOf(paid)),
+                new XElement("TxnDate", Entity.Text(paid, "TxnDate")), new XElement("RefNumber", Entity.Text(paid, "RefNumber")),
+                new XElement("BalanceRemaining", Entity.Format(balance)), new XElement("Amount", Entity.Format(Entity.Amount(applied, "PaymentAmount"))));
+        }
+
+        /// <summary>
+        /// An inventory adjustment's lines as QuickBooks returns them: the quantity difference (a new quantity less the
+        /// item's quantity on hand) and, for a value adjustment, the value difference in place of the adjustment asked for.
+        /// </summary>
+        private static void AdjustmentDifferences(Company company, XElement ret)
+        {
+            foreach (XElement line in ret.Elements("InventoryAdjustmentLineRet"))
+            {
+                XElement adjustment = line.Element("QuantityAdjustment") ?? line.Element("ValueAdjustment");
+                if (adjustment == null)
+                    continue;
+                string itemId = line.Element("ItemRef") == null ? "" : Entity.Text(line.Element("ItemRef"), "ListID");
+                XElement item = company.Entities.Elements().FirstOrDefault(e => itemId.Length > 0 && Entity.Text(e, "ListID") == itemId);
+                decimal quantity = adjustment.Element("NewQuantity") != null
+                    ? Entity.Amount(adjustment, "NewQuantity") - (item == null ? 0m : Entity.Amount(item, "QuantityOnHand"))
+                    : Entity.Amount(adjustment, "QuantityDifference");
+                var differences = new List<XElement> { new XElement("QuantityDifference", quantity.ToString(System.Globalization.CultureInfo.InvariantCulture)) };
+                if (adjustment.Element("NewValue") != null)
+                    differences.Add(new XElement("ValueDifference", Entity.Format(Entity.Amount(adjustment, "NewValue") - (item == null ? 0m : Entity.Amount(item, "TotalValue")))));
+                adjustment.ReplaceWith(differences);
+            }
         }
 
         private static XElement Mod(Company company, string type, XElement rq)
@@ -209,6 +256,13 @@ namespace QbDesktop
             changes.Elements().Where(e => e.Name == "ListID" || e.Name == "TxnID" || e.Name == "EditSequence").Remove();
             List<XElement> lines = changes.Elements().Where(Entity.IsLine).ToList();
             lines.ForEach(l => l.Remove());
+            // A journal entry's JournalLineMod changes the debit or credit line it names (a new one is of its JournalLineType).
+            foreach (XElement line in lines.Where(l => l.Name == "JournalLineRet"))
+            {
+                XElement existing = ret.Elements().Where(Entity.IsLine).FirstOrDefault(o => Entity.Text(o, "TxnLineID") == Entity.Text(line, "TxnLineID"));
+                line.Name = existing != null ? existing.Name : Entity.Text(line, "JournalLineType") == "Credit" ? "JournalCreditLine" : "JournalDebitLine";
+                line.Elements("JournalLineType").Remove();
+            }
             Merge(ret, changes);
 
             // The lines of a kind that the request names are the transaction's lines from now on: TxnLineID -1
@@ -228,7 +282,7 @@ namespace QbDesktop
                     else
                     {
                         var copy = new XElement(existing);
-                        if (line.Element("Amount") == null && (line.Element("Quantity") != null || line.Element("Rate") != null))
+                        if (line.Element("Amount") == null && (line.Element("Quantity") != null || line.Element("Rate") != null || line.Element("Cost") != null))
                             copy.Elements("Amount").Remove();
                         Merge(copy, line);
                         updated.Add(copy);
@@ -251,14 +305,17 @@ namespace QbDesktop
             return ret;
         }
 
-        /// <summary>A request aggregate as QuickBooks returns it: &lt;XAdd&gt;/&lt;XMod&gt; aggregates become &lt;XRet&gt;.</summary>
+        /// <summary>The modify aggregates whose returned form is the plain name, not &lt;XRet&gt;.</summary>
+        private static readonly HashSet<string> PlainMods = new HashSet<string> { "EmployeePayrollInfoMod", "SalesOrPurchaseMod", "SalesAndPurchaseMod" };
+
+        /// <summary>A request aggregate as QuickBooks returns it: &lt;XAdd&gt;/&lt;XMod&gt; aggregates become &lt;XRet&gt; (or &lt;X&gt;, see PlainMods).</summary>
         private static XElement Convert(XElement e)
         {
             string name = e.Name.LocalName;
             if (!e.HasElements)
                 return new XElement(name, e.Value);
             if (name.EndsWith("Add") || name.EndsWith("Mod"))
-                name = name.Substring(0, name.Length - 3) + "Ret";
+                name = name.Substring(0, name.Length - 3) + (PlainMods.Contains(name) ? "" : "Ret");
             return new XElement(name, e.Elements().Select(Convert));
         }
 
@@ -658,9 +715,29 @@ namespace QbDesktop
                     case "FullNameWithChildren":
                         if (list.Any(r => UnderName(Entity.Text(r, "FullName"), v))) return true;
                         break;
+                    case "EntityTypeFilter":
+                    case "ItemTypeFilter":
+                        if (list.Any(r => TypeIs(company, r, by.Name.LocalName, v))) return true;
+                        break;
                 }
             }
             return false;
+        }
+
+        /// <summary>Whether the list entity a reference names is of the type an entity or item type filter gives.</summary>
+        private static bool TypeIs(Company company, XElement reference, string filter, string value)
+        {
+            XElement target = company.All().FirstOrDefault(e => !Entity.IsTransaction(Entity.TypeOf(e)) && Entity.RefMatches(reference, e));
+            string type = target == null ? "" : Entity.TypeOf(target);
+            if (filter == "EntityTypeFilter")
+                return type == value;
+            switch (value)
+            {
+                case "Assembly": return type == "ItemInventoryAssembly";
+                case "InventoryAndAssembly": return type == "ItemInventory" || type == "ItemInventoryAssembly";
+                case "AllExceptFixedAsset": return Entity.Family(type) == "Item" && type != "ItemFixedAsset";
+                default: return type == "Item" + value;
+            }
         }
 
         private static bool UnderName(string fullName, string parent)

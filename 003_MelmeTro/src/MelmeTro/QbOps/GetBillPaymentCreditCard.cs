@@ -42,6 +42,7 @@ namespace MelmeTro.QbOps
 				{
 					// Logged only once an id is known to be present.
 					LogRequest(ctx, qbBillPayment);
+					qbBillPayment.WritePaymentCount(1);
 					qbBillPayment.ExecutePaymentOperationSix(ctx.GetInput("id"));
 
 					PushBillPayment(ctx, qbBillPayment, "Get BillPayment Success.");

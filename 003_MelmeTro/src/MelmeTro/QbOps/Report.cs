@@ -227,7 +227,7 @@ namespace MelmeTro.QbOps
 				string transactiontypes = ctx.GetInput("transactiontypes#" + (i+1));
 				if(!StringHelper.EL(transactiontypes))
 				{
-					txnTypeFilter = new ReportTxnTypeFilterList();
+					if (txnTypeFilter == null) txnTypeFilter = new ReportTxnTypeFilterList();
 					txnTypeFilter.AddType(TxnTypeFilterValue.Parse(transactiontypes));
 				}
 			}

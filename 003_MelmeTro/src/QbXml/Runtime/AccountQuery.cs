@@ -63,8 +63,8 @@ namespace QbXml.Transactions
             AccountNumber = new TextField(this, "", "AccountNumber", "AccountNumber", 1, 1, 2, 7);
             BankNumber = new TextField(this, "", "BankNumber", "BankNumber", 1, 1, 2, 25);
             Desc = new TextField(this, "", "Description", "Desc", 1, 1, 2, 200);
-            Balance = new DollarAmount(this, "", "Balance", "Balance", 2, 2, 0);
-            TotalBalance = new DollarAmount(this, "", "NonInclusiveBalance", "TotalBalance", 2, 2, 0);
+            Balance = new DollarAmount(this, "", "Balance", "TotalBalance", 2, 2, 0);
+            TotalBalance = new DollarAmount(this, "", "NonInclusiveBalance", "Balance", 2, 2, 0);
             OpenBalance = new DollarAmount(this, "", "OpeningBalance", "OpenBalance", 1, 2, 2);
             OpenBalanceDate = new DateField(this, "", "OpeningBalanceDate", "OpenBalanceDate", 1, 2, 2);
             TaxLineId = new TextField(this, "", "TaxLineID", "TaxLineID", 1, 1, 2);

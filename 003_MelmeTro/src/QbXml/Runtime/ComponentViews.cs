@@ -119,26 +119,26 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// Hours accrual as EEmployee calls it: wf/iA accrual period, wP/iO hours available,
-    /// wu/is hours accrued, wh/iv maximum hours, wm/iJ hours used, wt/ib reset each year,
-    /// wA/iC accrual start date.
+    /// Hours accrual as EEmployee calls it: wf/iA accrual period, wP/iO accrual start date,
+    /// wu/is hours accrued, wh/iv hours available, wm/iJ maximum hours, wt/ib reset each year,
+    /// wA/iC hours used.
     /// </summary>
     internal sealed partial class HoursAccrual
     {
         public int wf() { return OwnerHasKey(); }
         public void iA(int value) { SetAccrualPeriod(value); }
-        public new string wP() { return MarkModified(); }
-        public void iO(string value) { SetValueText(value); }
+        public new string wP() { return OwnerLacksValue(); }
+        public void iO(string value) { SetAccrualStartDate(value); }
         public string wu() { return GetOrdinal(); }
         public void @is(string value) { SetHoursAccrued(value); }
-        public string wh() { return IsModified(); }
-        public void iv(string value) { SetOtherText(value); }
-        public string wm() { return IsForced(); }
-        public void iJ(string value) { SetHoursUsed(value); }
+        public string wh() { return MarkModified(); }
+        public void iv(string value) { SetValueText(value); }
+        public string wm() { return IsModified(); }
+        public void iJ(string value) { SetOtherText(value); }
         public bool wt() { return MarkForced(); }
         public void ib(bool value) { SetResetEachYear(value); }
-        public string wA() { return OwnerLacksValue(); }
-        public void iC(string value) { SetAccrualStartDate(value); }
+        public string wA() { return IsForced(); }
+        public void iC(string value) { SetHoursUsed(value); }
     }
 }
 

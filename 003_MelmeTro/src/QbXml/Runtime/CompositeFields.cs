@@ -159,6 +159,13 @@ namespace QbXml.Transactions
             DataField field = (name == null || name.Length == 0) ? (this.FieldCount > 0 ? this.Fields[0] : null) : this.FindField(name);
             if (field == null)
                 throw new QbStatusException(401, "The field does not exist: " + this.GetFieldName() + "." + name);
+            ListReferenceField reference = field as ListReferenceField;
+            if (reference != null && reference.OwnerLacksValue().Length > 0 && reference.GetOrdinal().Length > 0)
+            {
+                // A reference read back carries both its id and its name (its request form holds only one).
+                return "<" + reference.GetTag() + "><ListID>" + reference.OwnerLacksValue() + "</ListID><FullName>" +
+                    XmlTextCodec.Escape(reference.GetOrdinal()) + "</FullName></" + reference.GetTag() + ">";
+            }
             return field.ToXmlValue();
         }
 

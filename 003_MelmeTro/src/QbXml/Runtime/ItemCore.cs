@@ -139,6 +139,7 @@ namespace QbXml.Transactions
         {
             Description.Tag = "ItemDesc";
             Price.Tag = "Price";
+            PricePercent.Tag = "PricePercent";
             Account.Tag = "AccountRef";
             salesOrPurchase.Fields = new DataField[0];
             salesOrPurchase.FieldCount = 0;
@@ -179,7 +180,8 @@ namespace QbXml.Transactions
                     break;
                 case 5:
                     Price.Tag = "DiscountRate";
-                    body = new DataField[] { Parent, Sublevel, Description, SalesTaxCode, Price, Account };
+                    PricePercent.Tag = "DiscountRatePercent";
+                    body = new DataField[] { Parent, Sublevel, Description, SalesTaxCode, Price, PricePercent, Account };
                     break;
                 case 6:
                     Price.Tag = "TaxRate";

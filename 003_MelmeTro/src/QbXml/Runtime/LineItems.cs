@@ -34,6 +34,96 @@ namespace QbXml.Transactions
             return "ExpenseLineRet";
         }
 
+        // The expense list's callers (EBill, ECheck, ECCCharge, ...) read and write the account, amount,
+        // memo, customer and class under these names, not under the item line's.
+        public new string OwnerHasKey()
+        {
+            return Item.OwnerLacksValue();
+        }
+
+        public new void SetTypeName(string value)
+        {
+            EnsureEditableLine();
+            Item.SetXmlTag(value);
+        }
+
+        public new string OwnerLacksValue()
+        {
+            return Item.GetOrdinal();
+        }
+
+        public new void SetModTag(string value)
+        {
+            EnsureEditableLine();
+            Item.SetFullName(value);
+        }
+
+        public new string GetOrdinal()
+        {
+            return Amount.OwnerLacksValue();
+        }
+
+        public new void SetEntityTypeName(string value)
+        {
+            EnsureEditableLine();
+            Amount.ParseAmount(value);
+        }
+
+        public new string MarkModified()
+        {
+            return Description.OwnerLacksValue();
+        }
+
+        public new void SetValueText(string value)
+        {
+            EnsureEditableLine();
+            Description.SetValueAndMark(value);
+        }
+
+        public new string MarkForced()
+        {
+            return Customer.GetOrdinal();
+        }
+
+        public new void SetCustomerName(string value)
+        {
+            EnsureEditableLine();
+            Customer.SetFullName(value);
+        }
+
+        public new string IsModified()
+        {
+            return Customer.OwnerLacksValue();
+        }
+
+        public new void SetOtherText(string value)
+        {
+            EnsureEditableLine();
+            Customer.SetXmlTag(value);
+        }
+
+        public new string GetPresence()
+        {
+            return Class.GetOrdinal();
+        }
+
+        public new void SetExtraTag(string value)
+        {
+            EnsureEditableLine();
+            Class.SetFullName(value);
+        }
+
+        public new string IsForced()
+        {
+            return Class.OwnerLacksValue();
+        }
+
+        public new void SetRequiredVersion(string value)
+        {
+            EnsureEditableLine();
+            Class.SetXmlTag(value);
+        }
+
         /// <summary>Billable status, 0 to 3.</summary>
         public new int GetFieldName()
         {
@@ -58,7 +148,7 @@ namespace QbXml.Transactions
         public void SetSalesTaxCodeId(string value)
         {
             EnsureEditableLine();
-            SalesTaxCode.SetXmlTag(value);
+            SalesTaxCode.SetFullName(value);
         }
     }
 

@@ -217,14 +217,15 @@ namespace QbXml.Transactions
             BillAddress.ApplyAddressText(value);
         }
 
+        // EEstimate hands the ...Id setters the reference's name and the ...Name setters its id.
         public void SetCustomerMessageId(string value)
         {
-            CustomerMessage.SetXmlTag(value);
+            CustomerMessage.SetFullName(value);
         }
 
         public void SetCustomerMessageName(string value)
         {
-            CustomerMessage.SetFullName(value);
+            CustomerMessage.SetXmlTag(value);
         }
 
         public string GetCustomerMessageId()
@@ -259,12 +260,12 @@ namespace QbXml.Transactions
 
         public void SetSalesRepId(string value)
         {
-            SalesRep.SetXmlTag(value);
+            SalesRep.SetFullName(value);
         }
 
         public void SetSalesRepName(string value)
         {
-            SalesRep.SetFullName(value);
+            SalesRep.SetXmlTag(value);
         }
 
         public string GetSalesRepId()
@@ -279,22 +280,22 @@ namespace QbXml.Transactions
 
         public void SetTaxItemId(string value)
         {
-            TaxItem.SetXmlTag(value);
+            TaxItem.SetFullName(value);
         }
 
         public void SetTaxItemName(string value)
         {
-            TaxItem.SetFullName(value);
+            TaxItem.SetXmlTag(value);
         }
 
         public void SetTermsId(string value)
         {
-            Terms.SetXmlTag(value);
+            Terms.SetFullName(value);
         }
 
         public void SetTermsName(string value)
         {
-            Terms.SetFullName(value);
+            Terms.SetXmlTag(value);
         }
 
         public string GetTermsId()
@@ -305,6 +306,47 @@ namespace QbXml.Transactions
         public string GetTermsName()
         {
             return Terms.GetOrdinal();
+        }
+
+        // EEstimate reads and writes these header fields under these names, not under TransactionBase's.
+        public new void SendRequest(string value)
+        {
+            ((TextField)DueDate).SetValueAndMark(value);
+        }
+
+        public new string GetXText()
+        {
+            return DueDate.OwnerLacksValue();
+        }
+
+        public new string ResetMessageSetId()
+        {
+            return BillAddress.GetPresence();
+        }
+
+        public new string GetCompanyFileName()
+        {
+            return Subtotal2.OwnerLacksValue();
+        }
+
+        public new string EstablishSession()
+        {
+            return SalesTaxTotal.OwnerLacksValue();
+        }
+
+        public new string CloseSession()
+        {
+            return Memo.OwnerLacksValue();
+        }
+
+        public new string GetDllVersion()
+        {
+            return TaxItem.GetOrdinal();
+        }
+
+        public new string GetSupportedVersions()
+        {
+            return TaxItem.OwnerLacksValue();
         }
     }
 }

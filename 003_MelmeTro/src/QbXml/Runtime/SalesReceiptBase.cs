@@ -133,7 +133,7 @@ namespace QbXml.Transactions
         public string getItemName(int index) { return GetLine("ItemName", index); }
         public void setItemName(int index, string value) { SetLine("ItemName", index, value); }
         public string getItemLineID(int index) { return GetLine("LineId", index); }
-        public void setItemLineID(int index, string value) { SetLine("LineId", index, value); }
+        public void setItemLineID(int index, string value) { SetLine("TxnLineID", index, value); }
         public string getItemDescription(int index) { return GetLine("Desc", index); }
         public void setItemDescription(int index, string value) { SetLine("Desc", index, value); }
         public string getItemQuantity(int index) { return GetLine("Quantity", index); }

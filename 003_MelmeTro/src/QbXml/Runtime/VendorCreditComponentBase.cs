@@ -157,21 +157,21 @@ namespace QbXml.Transactions
         public void SetExpenseLineAccountID(int index, string value) { Component.set_ExpenseLineDetailCustomerAcctNumbers(index, value); }
         /// <summary>The expense line memo.</summary>
         public string ExpenseLinePaidThru(int index) { return Expense(index).OwnerHasName(); }
-        public void SetExpenseLinePaidThru(int index, string value) { Component.set_ExpenseLineDetailCustomerTxnIds(index, value); }
-        public string ExpenseLineAmount(int index) { return Component.get_ExpenseLineDetailProjects(index); }
-        public void SetExpenseLineAmount(int index, string value) { Component.set_ExpenseLineDetailPONumbers(index, value); }
+        public void SetExpenseLinePaidThru(int index, string value) { Component.set_ExpenseLineClasses(index, value); }
+        public string ExpenseLineAmount(int index) { return Component.get_ExpenseLineDetailDesc(index); }
+        public void SetExpenseLineAmount(int index, string value) { Component.set_ExpenseLineDetailDesc(index, value); }
         public int ExpenseLineBillingStatus(int index) { return Component.get_ExpenseLineDetailIncremented(index); }
         public void SetExpenseLineBillingStatus(int index, int value) { Component.set_ExpenseLineDetailIncremented(index, value); }
         public string ExpenseLineCustomer(int index) { return Expense(index).GetCustomerName(); }
         public void SetExpenseLineCustomer(int index, string value) { Expense(index).SetCustomerRef(value); }
         public string ExpenseLineCustomerID(int index) { return Expense(index).GetCustomerRef(); }
-        public void SetExpenseLineCustomerID(int index, string value) { Component.set_ExpenseLineDetailSalesReceiptTxnIds(index, value); }
-        public string ExpenseLineClass(int index) { return Component.get_ExpenseLineDetailDesc(index); }
-        public void SetExpenseLineClass(int index, string value) { Component.set_ExpenseLineDetailProjects(index, value); }
-        public string ExpenseLineClassID(int index) { return Component.get_ExpenseLineClasses(index); }
+        public void SetExpenseLineCustomerID(int index, string value) { Component.set_ExpenseLineDetailProjects(index, value); }
+        public string ExpenseLineClass(int index) { return Component.get_ExpenseLineDetailPOTxnIds(index); }
+        public void SetExpenseLineClass(int index, string value) { Component.set_ExpenseLineDetailPOTxnIds(index, value); }
+        public string ExpenseLineClassID(int index) { return Component.get_ExpenseLineDetailPONumbers(index); }
         public void SetExpenseLineClassID(int index, string value) { Expense(index).SetClassName(value); }
         public string ExpenseLineTaxCode(int index) { return Component.get_ExpenseLineItems(index); }
-        public void SetExpenseLineTaxCode(int index, string value) { Component.set_ExpenseLineDetailPOTxnIds(index, value); }
+        public void SetExpenseLineTaxCode(int index, string value) { Component.set_ExpenseLineItems(index, value); }
         public string ExpenseLineTaxCodeID(int index) { return Component.get_ExpenseLineCustomers(index); }
         public void SetExpenseLineTaxCodeID(int index, string value) { Component.set_ExpenseLineCustomers(index, value); }
     }

@@ -105,8 +105,8 @@ namespace QbXml.Transactions
 			Fields[FieldCount++] = AppliedToTxn;
 			Fields[FieldCount++] = AddressBlockInst;
 			Fields[FieldCount++] = AddressBlockOut;
-			//Default to the check payment method
-			SetPaymentMethod(0);
+			//Default to the check payment method; a reset for a reply keeps the method chosen
+			SetPaymentMethod(mnPaymentMethod);
 		}
 		protected internal override void ThrowUpdateNotSupported()
 		{

@@ -84,13 +84,13 @@ namespace QbXml.Transactions
             {
                 base.SetTypeName("ItemInventoryAssemblyLine");
                 GetFieldValue("ItemInventoryAssemblyLine");
-                this.itemRef.SetXmlTag("ItemInventoryRef");
+                this.itemRef.Tag = "ItemInventoryRef";
             }
             else
             {
                 base.SetTypeName("ItemGroupLine");
                 GetFieldValue("ItemGroupLine");
-                this.itemRef.SetXmlTag("ItemRef");
+                this.itemRef.Tag = "ItemRef";
             }
         }
 

@@ -657,7 +657,7 @@ namespace QbXml.Transactions
 
         public virtual void SetQbxmlVersion(string version)
         {
-            this.QbxmlVersion = version;
+            this.QbxmlVersion = version == null ? "" : version;
         }
 
         public void SetMessageSetId(string id)

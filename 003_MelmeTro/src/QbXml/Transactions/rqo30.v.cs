@@ -32,7 +32,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// Private so the set stays closed. Every value comes from the static fields or from Parse.
         /// </summary>
-        private ItemTypeFilterValue( string value) : base( "ItemTypeFilter")
+        private ItemTypeFilterValue( string value) : base( "ItemTypeFilter", value)
         {
             this.name = value;
         }

@@ -1,0 +1,87 @@
+// Tests of 003_MelmeTro's list jobs found wrong in a sweep of their round trips: each runs 003's own operations the
+// way the integration engine runs them (QbRequestContext.Run) against the QuickBooks stand-in, with a company file
+// in a temporary folder.
+
+using System;
+using System.Collections.Generic;
+using System.IO;
+using MelmeTro;
+using QbXml.Transactions;
+using Xunit;
+
+namespace MelmeTro.Tests
+{
+    public class ListSweepTests : IDisposable
+    {
+        private readonly string dir = Path.Combine(Path.GetTempPath(), "melmetro-tests-" + Guid.NewGuid().ToString("N"));
+        private readonly QbSessionScope session = new QbSessionScope();
+
+        public ListSweepTests()
+        {
+            Directory.CreateDirectory(dir);
+        }
+
+        public void Dispose()
+        {
+            Directory.Delete(dir, true);
+        }
+
+        private class Collector : RSBCallback
+        {
+            public readonly List<RSBItem> Items = new List<RSBItem>();
+
+            public void FireItem(RSBItem item)
+            {
+                Items.Add(item);
+            }
+        }
+
+        /// <summary>Runs the operation on the temporary company file with name=value inputs (a repeated name adds a value).</summary>
+        private List<RSBItem> Run(string operation, params string[] inputs)
+        {
+            QbItemWrapper input = new QbItemWrapper();
+            input.SetAttr("conn", "CompanyFile=\"" + Path.Combine(dir, "Company.xml") + "\"");
+            foreach (string pair in inputs)
+            {
+                int eq = pair.IndexOf('=');
+                input.SetAttr(pair.Substring(0, eq) + "#", pair.Substring(eq + 1));
+            }
+            Collector collector = new Collector();
+            QbRequestContext.Run(operation, input, collector, session);
+            return collector.Items;
+        }
+
+        [Fact]
+        public void EmployeeSickHoursKeepTheirFieldsAndAreUpdated()
+        {
+            string id = Run("qbAddEmployee", "name=Fay Wu", "sicktimeaccrualstartdate=2026-01-01",
+                "sicktimeavailable=4:00", "sicktimemaximum=40:00", "sicktimeused=2:00")[0].GetAttr("id");
+
+            RSBItem employee = Assert.Single(Run("qbGetEmployee", "id=" + id));
+            Assert.Equal("2026-01-01", employee.GetAttr("sicktimeaccrualstartdate"));
+            Assert.Equal("4:00", employee.GetAttr("sicktimeavailable"));
+            Assert.Equal("40:00", employee.GetAttr("sicktimemaximum"));
+            Assert.Equal("2:00", employee.GetAttr("sicktimeused"));
+
+            Run("qbUpdateEmployee", "id=" + id, "sicktimeused=3:00");
+            employee = Assert.Single(Run("qbGetEmployee", "id=" + id));
+            Assert.Equal("3:00", employee.GetAttr("sicktimeused"));
+            Assert.Equal("40:00", employee.GetAttr("sicktimemaximum"));
+        }
+
+        [Fact]
+        public void GroupItemLinesNameTheirItems()
+        {
+            Run("qbAddItem", "name=Widget", "type=Service", "price=10");
+            Run("qbAddItem", "name=Gadget", "type=Service", "price=4");
+            string id = Run("qbAddItem", "name=Kit", "type=Group",
+                "lineitemname=Widget", "lineitemquantity=2", "lineitemname=Gadget", "lineitemquantity=5")[0].GetAttr("id");
+
+            RSBItem kit = Assert.Single(Run("qbGetItem", "id=" + id));
+            Assert.Equal(2, kit.GetAttrCount("lineitemname"));
+            Assert.Equal("Widget", kit.GetAttr("lineitemname", 0));
+            Assert.Equal("Gadget", kit.GetAttr("lineitemname", 1));
+            Assert.Equal("5", kit.GetAttr("lineitemquantity", 1));
+        }
+    }
+}
