@@ -414,6 +414,7 @@ Partial Public Class frmCylavio
         General.pnl360Tour.txt360Tour.DataBindings.Clear()
         General.pnl360Tour.txt360Tour.DataBindings.Add("EditValue", BSProperty, "HP_360Tour")
 
+        General.pnl360Tour.txtYouTubeID.DataBindings.Clear()
         General.pnl360Tour.txtYouTubeID.DataBindings.Add("EditValue", BSProperty, "YouTubeID")
 
 

@@ -61,12 +61,13 @@ Partial Public Class CylavioService
     ''' StatementDate, ContactID, Category, CategoryName, Description, Credit, Debit, RunningTotal
     ''' from the opening balance, PaymentMethod, AllowOwnerToViewInvoice, ImageURL; by date) with the
     ''' lookups Contacts, EscrowCategories and PaymentMethods, the balances before and after the
-    ''' period and the property's last month end. MCUserID 0: the owner (OwnerUserID) signed in.
+    ''' period and the property's last month end. MCUserID 0: the owner's view (OwnerUserID), asked by
+    ''' the owner or the owner's company.
     ''' </summary>
     Public Function GetEscrowAccount(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal OwnerUserID As Integer, ByVal PropertyID As Integer, ByVal GetMonth As Integer, ByVal GetYear As Integer) As strucEscrowAccount
         SyncLock Store.Lock
             Dim AccountID As Integer = If(MCUserID = 0, OwnerUserID, MCUserID)
-            Store.SignedIn(Username, Password, AccountID)
+            Store.SignedInFor(Username, Password, AccountID)
             Dim P As DataRow = EscrowPropertyOf(AccountID, PropertyID)
             Dim StartDate As New Date(GetYear, If(GetMonth = 0, 1, GetMonth), 1)
             Dim EndDate As Date = If(GetMonth = 0, New Date(GetYear, 12, 31), StartDate.AddMonths(1).AddDays(-1))

@@ -900,11 +900,11 @@ Partial Public Class CylavioService
     ''' <summary>
     ''' The inventory check list of a property the account sees (GetAllForMCReport: of all of
     ''' them), by property and item (table Inventory: ID, PropertyID, MCPropertyName,
-    ''' InventoryItem, MCComments, ItemOK).
+    ''' InventoryItem, MCComments, ItemOK). In owner mode UserID is the owner, whose company may ask.
     ''' </summary>
     Public Function GetInventory(ByVal Username As String, ByVal password As String, ByVal UserID As Integer, ByVal PropertyID As Integer, ByVal OwnerMode As Boolean, ByVal GetAllForMCReport As Boolean) As DataSet
         SyncLock Store.Lock
-            Store.SignedIn(Username, password, UserID)
+            Store.SignedInFor(Username, password, UserID)
             Dim Properties As Dictionary(Of Integer, DataRow) = Store.PropertiesOf(UserID).ToDictionary(Function(P) CInt(P("ID")))
             Dim Result As DataTable = NewTable("Inventory", "ID:Int32 PropertyID:Int32 MCPropertyName:String InventoryItem:String MCComments:String ItemOK:Boolean")
             For Each I As DataRow In Store.Table("Inventory").Rows.Cast(Of DataRow).Where(

@@ -469,7 +469,7 @@ Partial Public Class CylavioService
     Public Function SaveUserDetails(ByVal Username As String, ByVal OriginalPassword As String, ByVal LoggedOnUserID As String, ByVal dsUser As DataSet) As Integer
         Dim Fields() As String = {"Title", "FirstName", "LastName", "Email", "Website", "UserName", "Address1", "Address2", "City",
                                   "State", "Country", "ZipCode", "Telephone", "mcname", "mcaddress1", "mcaddress2", "MCCity",
-                                  "MCState", "MCZip", "mccontactname", "MCTelephone", "MCEmail", "MCWebsite"}
+                                  "MCState", "MCZip", "mccontactname", "MCTelephone", "MCEmail", "MCWebsite", "RestrictIP"}
         SyncLock Store.Lock
             Dim User As DataRow = Store.SignedIn(Username, OriginalPassword, CInt(LoggedOnUserID))
             For Each R As DataRow In dsUser.Tables("users").Rows
@@ -1322,7 +1322,8 @@ Partial Public Class CylavioService
         SyncLock Store.Lock
             Dim MC As DataRow = Store.SignedIn(Username, password, MCUserID)
             Dim Region As DataRow = Store.Table("TaxRegions").Rows.Cast(Of DataRow).FirstOrDefault(Function(R) CInt(R("ID")) = SelectTaxRegion AndAlso CInt(R("MCUserID")) = MCUserID)
-            If Region Is Nothing Then Throw New Exception("There is no tax region with ID " & SelectTaxRegion)
+            ' No region chosen (a company that has set none up): a report of no properties.
+            If Region Is Nothing Then Region = Store.Table("TaxRegions").NewRow
             Dim Rate As Decimal = CDec(Region({"SalesTaxRate", "TouristTaxRate", "OtherTaxRate"}(GetTaxType)))
             Dim StartDate As New Date(SelectYear, SelectMonth, 1)
             Dim EndDate As Date = StartDate.AddMonths(1).AddDays(-1)
@@ -1330,7 +1331,7 @@ Partial Public Class CylavioService
             Dim Result As DataTable = NewTable("ScheduleA", "PropertyID:Int32 Location:String PropertyAddress1:String OwnerName:String TouristTaxAccount:String OwnerNights:Int32 MCNights:Int32 " &
                                                             "OwnerAmount:Decimal MCAmount:Decimal TotalBaseRate:Decimal TotalTouristTax:Decimal")
             Dim Bookings As List(Of KeyValuePair(Of DataRow, DataRow)) = Store.BookingsOf(MCUserID).Where(Function(X) InRange(X.Key("DateFrom"), StartDate, EndDate) AndAlso Not IsDBNull(X.Key("DateTo"))).ToList
-            Dim InRegion = Store.PropertiesOf(MCUserID).Where(Function(P) String.Equals(CStr(P("Location")).Trim, CStr(Region("Location")).Trim, StringComparison.OrdinalIgnoreCase))
+            Dim InRegion = Store.PropertiesOf(MCUserID).Where(Function(P) Region.RowState <> DataRowState.Detached AndAlso String.Equals(CStr(P("Location")).Trim, CStr(Region("Location")).Trim, StringComparison.OrdinalIgnoreCase))
             For Each P As DataRow In InRegion.OrderBy(Function(R) Store.NameOfProperty(R))
                 Dim OwnerNights As Integer = 0
                 Dim MCNights As Integer = 0

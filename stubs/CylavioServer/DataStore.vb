@@ -72,6 +72,17 @@ Partial Public Class DataStore
         Return R
     End Function
 
+    ''' <summary>
+    ''' The signed-in account acting for an owner: the owner, or the management company that
+    ''' manages the owner (the owner views a company opens).
+    ''' </summary>
+    Public Function SignedInFor(ByVal Username As String, ByVal Password As String, ByVal OwnerUserID As Integer) As DataRow
+        Dim R As DataRow = FindUser(Username, Password)
+        Dim Owner As DataRow = UserByID(OwnerUserID)
+        If R IsNot Nothing AndAlso Owner IsNot Nothing AndAlso CInt(Owner("MCUserID")) = CInt(R("ID")) Then Return SignedIn(Username, Password, CInt(R("ID")))
+        Return SignedIn(Username, Password, OwnerUserID)
+    End Function
+
     Public Function UserByID(ByVal UserID As Integer) As DataRow
         Return Table("Users").Rows.Cast(Of DataRow).FirstOrDefault(Function(R) CInt(R("ID")) = UserID)
     End Function
@@ -142,6 +153,8 @@ Partial Public Class DataStore
         ' The account's own SecureTrack settings; its staff users are rows of AccessControl.
         Column(T, "EnableAccessControl", GetType(Boolean), False)
         Column(T, "GoToDashboardOnLogon", GetType(Boolean), False)
+        ' Logons only from the account's IPRestrictions addresses: -1 on, 0 off (the values of 001's check box).
+        Column(T, "RestrictIP", GetType(Integer), 0)
 
         T = Define("AccessControl")
         Column(T, "AccessControlID", GetType(Integer))

@@ -233,20 +233,26 @@ Namespace DevExpress.XtraPivotGrid
 
 #End Region
 
-        ' A list of the fields to show or hide.
+        ' A list of the fields to show or hide, in a tool window beside the grid (one at a time).
+        Private _fieldList As Form
+
         Public Sub FieldsCustomization()
-            Using dlg As New Form() With {.Text = "PivotGrid Field List", .Width = 280, .Height = 360, .FormBorderStyle = FormBorderStyle.SizableToolWindow, .StartPosition = FormStartPosition.CenterParent}
-                Dim list As New CheckedListBox() With {.Dock = DockStyle.Fill, .CheckOnClick = True}
-                For Each f In Fields
-                    If f IsNot Nothing Then list.Items.Add(If(String.IsNullOrEmpty(f.Caption), If(f.FieldName, f.Name), f.Caption), f.Visible)
-                Next
-                AddHandler list.ItemCheck, Sub(s, e)
-                                               Fields(e.Index).Visible = e.NewValue = CheckState.Checked
-                                               RefreshData()
-                                           End Sub
-                dlg.Controls.Add(list)
-                dlg.ShowDialog(FindForm())
-            End Using
+            If _fieldList IsNot Nothing AndAlso Not _fieldList.IsDisposed Then
+                _fieldList.Activate()
+                Return
+            End If
+            Dim dlg As New Form() With {.Text = "PivotGrid Field List", .Width = 280, .Height = 360, .FormBorderStyle = FormBorderStyle.SizableToolWindow, .StartPosition = FormStartPosition.CenterParent}
+            Dim list As New CheckedListBox() With {.Dock = DockStyle.Fill, .CheckOnClick = True}
+            For Each f In Fields
+                If f IsNot Nothing Then list.Items.Add(If(String.IsNullOrEmpty(f.Caption), If(f.FieldName, f.Name), f.Caption), f.Visible)
+            Next
+            AddHandler list.ItemCheck, Sub(s, e)
+                                           Fields(e.Index).Visible = e.NewValue = CheckState.Checked
+                                           RefreshData()
+                                       End Sub
+            dlg.Controls.Add(list)
+            _fieldList = dlg
+            dlg.Show(FindForm())
         End Sub
 
         Private Shared ReadOnly LayoutValues As String() = {"Name", "FieldName", "Caption", "Area", "AreaIndex", "Visible", "GroupInterval", "UnboundFieldName", "UnboundExpression"}

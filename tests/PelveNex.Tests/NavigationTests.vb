@@ -1,0 +1,99 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports PelveNex
+
+''' <summary>
+''' The company's side menu opened as a user clicks it: the tax reports of a company that has set
+''' up no tax region, the IP restrictions of its account, and the owner's account and inventory of
+''' the chosen property that the company opens from Property Details.
+''' </summary>
+Public Class NavigationTests
+
+    <Fact>
+    Public Sub TheCompanyOpensTaxReportsIPRestrictionsAndItsOwnersViewsWithoutAnError()
+        Using Job As New NavigationJob
+            ' No tax region yet: the tourist and sales tax tabs show empty reports.
+            ClickNav(Job.Main, "navTaxReports")
+            Dim Tax As panelSalesTouristTaxReports = GeneralValue("pnlSalesTaxReports")
+            Dim Tabs As DevExpress.XtraTab.XtraTabControl = Member(Of DevExpress.XtraTab.XtraTabControl)(Tax, "tabTax")
+            Tabs.SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(Tax, "tbTouristTax")
+            Assert.Equal(0, Member(Of BindingSource)(Tax, "BSScheduleA").Count)
+            Tabs.SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(Tax, "tbSalesTax")
+            Assert.Equal(0, Member(Of BindingSource)(Tax, "BSSalesTax").Count)
+            Assert.Empty(Job.Closer.Texts)
+
+            ' IP restrictions shows the account's switch, off.
+            Click(Job.Main, "btnUserAccount")
+            ClickNav(Job.Main, "navIP")
+            Dim IP As panelIPRestrictions = GeneralValue("pnlIPRestrictions")
+            Assert.True(IP.Visible)
+            Assert.False(Member(Of DevExpress.XtraEditors.CheckEdit)(IP, "ckRestrictIP").Checked)
+
+            ' The owner's inventory and account of Villa Sol, opened by the company.
+            Click(Job.Main, "btnPropertyDetails")
+            ClickNav(Job.Main, "navOwnerinventory")
+            Dim Inventory As PanelInventories = GeneralValue("pnlInventory")
+            Assert.Equal({"Hair dryer"}, Member(Of BindingSource)(Inventory, "BSInventory").List.Cast(Of DataRowView).Select(Function(R) CStr(R("InventoryItem"))).ToArray)
+            ClickNav(Job.Main, "navOwnerEscrow")
+            ' (No month has been finalized, so the owner's view shows no month.)
+            Assert.Equal({"Can not view selected month"}, Job.Closer.Captions)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The company signed in on the main window as its office manager, past its licence check (in
+    ''' this process only), with its data seeded; on Dispose signed out and its data file removed.
+    ''' </summary>
+    Private Class NavigationJob
+        Implements IDisposable
+
+        Public ReadOnly Store As CylavioServer.DataStore
+        Public ReadOnly Closer As New MessageBoxCloser
+        Public ReadOnly Main As frmCylavio = MainForm()
+        Private ReadOnly DataFile As String = NewDataFile("navigation-test")
+
+        Public Sub New()
+            SignedOut()
+            Store = New CylavioServer.DataStore(DataFile)
+            Seed()
+            StartService(Store)
+            Main.Show()
+            SignOnPastLicence("pw-test", "staff-pw")
+            Click(Main, "btnManagementCompany")
+            ' The expired licence's notice at logon.
+            Closer.Captions.Clear()
+            Closer.Texts.Clear()
+        End Sub
+
+        ''' <summary>
+        ''' A management company and its office manager (a SecureTrack staff user with every
+        ''' right); its owner's property with a stay and an inventory item.
+        ''' </summary>
+        Private Sub Seed()
+            SyncLock Store.Lock
+                SeedCompanyAndOwner(Store)
+                Store.Table("Users").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 1)("EnableAccessControl") = True
+                Dim Staff As DataRow = NewRow(Store, "AccessControl", New Dictionary(Of String, Object) From {
+                    {"AccessControlID", 7}, {"UserID", 1}, {"Description", "Mia Manager"}, {"UserPassword", "staff-pw"}, {"Administrator", True}})
+                For Each Flag As String In CylavioServer.DataStore.AccessFlags()
+                    Staff(Flag) = True
+                Next
+                Store.Table("AccessControl").Rows.Add(Staff)
+                Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
+                    {"ID", 10}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Sol"}, {"PropertyAddress1", "1 Beach Road"}, {"PropertyCity", "Sunville"},
+                    {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
+                Store.Table("Bookings").Rows.Add(NewRow(Store, "Bookings", New Dictionary(Of String, Object) From {
+                    {"ID", 100}, {"PropertyID", 10}, {"DateFrom", Date.Today}, {"DateTo", Date.Today.AddDays(7)}, {"Name", "Ann Guest"}, {"BaseRentalAmount", 700D}}))
+                Store.Table("Inventory").Rows.Add(NewRow(Store, "Inventory", New Dictionary(Of String, Object) From {{"ID", 1}, {"PropertyID", 10}, {"InventoryItem", "Hair dryer"}}))
+                Store.Save()
+            End SyncLock
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            SignedOut()
+            Closer.Dispose()
+            File.Delete(DataFile)
+        End Sub
+    End Class
+
+End Class
