@@ -12,7 +12,7 @@ Partial Public Class CylavioSService
             Dim User As DataRow = Store.Table("Users").Rows.Cast(Of DataRow).FirstOrDefault(
                 Function(U) String.Equals(CStr(U("UserName")), Trim(Username), StringComparison.OrdinalIgnoreCase) AndAlso String.Equals(CStr(U("Email")), Trim(EmailAddress), StringComparison.OrdinalIgnoreCase))
             If User Is Nothing Then Return "No account has this user name and email address."
-            Store.SendEmail(CInt(Store.ManagingAccount(User)("ID")), CStr(User("Email")), "Your Cylavio password", "User name: " & CStr(User("UserName")) & vbNewLine & "Password: " & CStr(User("Password")))
+            Store.AddEmail(CInt(Store.ManagingAccount(User)("ID")), CStr(User("Email")), "Your Cylavio password", "User name: " & CStr(User("UserName")) & vbNewLine & "Password: " & CStr(User("Password")))
             Store.Save()
             Return ""
         End SyncLock

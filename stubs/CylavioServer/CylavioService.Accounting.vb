@@ -855,7 +855,7 @@ Partial Public Class CylavioService
 
             For Each Recipient As String() In Recipients.GroupBy(Function(R) R(0).ToLowerInvariant).Select(Function(G) G.First)
                 Dim Fill = Function(Text As String) Text.Replace("[FirstName]", Recipient(1)).Replace("[LastName]", Recipient(2)).Replace("[MCCompanyName]", CStr(MC("mcname")))
-                Store.SendEmail(UserID, Recipient(0), Fill(CStr(T("Subject"))), Fill(Body))
+                Store.AddEmail(UserID, Recipient(0), Fill(CStr(T("Subject"))), Fill(Body))
             Next
             Store.Save()
             Return ""

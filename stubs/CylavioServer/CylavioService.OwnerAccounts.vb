@@ -5,23 +5,6 @@ Partial Public Class CylavioService
 
 #Region "Owner accounts"
 
-    ''' <summary>
-    ''' A property the account sees, or a fault.
-    ''' </summary>
-    Private Function EscrowPropertyOf(ByVal UserID As Integer, ByVal PropertyID As Integer) As DataRow
-        Dim P As DataRow = Store.PropertiesOf(UserID).FirstOrDefault(Function(R) CInt(R("ID")) = PropertyID)
-        If P Is Nothing Then Throw New Exception("There is no property with ID " & PropertyID)
-        Return P
-    End Function
-
-    ''' <summary>
-    ''' The account whose lists (categories, contacts) a property's owner account uses: its
-    ''' management company, else its owner.
-    ''' </summary>
-    Private Shared Function CompanyOf(ByVal P As DataRow) As Integer
-        Return If(CInt(P("MCUserID")) > 0, CInt(P("MCUserID")), CInt(P("UserID")))
-    End Function
-
     Private Function EscrowCategoriesOf(ByVal MCUserID As Integer) As DataTable
         Dim Categories As DataTable = NewTable("EscrowCategories", "ID:Int32 MCUserID:Int32 Category:String")
         For Each C As DataRow In Store.Table("EscrowCategories").Rows.Cast(Of DataRow).Where(Function(R) CInt(R("MCUserID")) = MCUserID).OrderBy(Function(R) CStr(R("Category")))
@@ -68,7 +51,7 @@ Partial Public Class CylavioService
         SyncLock Store.Lock
             Dim AccountID As Integer = If(MCUserID = 0, OwnerUserID, MCUserID)
             Store.SignedInFor(Username, Password, AccountID)
-            Dim P As DataRow = EscrowPropertyOf(AccountID, PropertyID)
+            Dim P As DataRow = PropertyOf(AccountID, PropertyID)
             Dim StartDate As New Date(GetYear, If(GetMonth = 0, 1, GetMonth), 1)
             Dim EndDate As Date = If(GetMonth = 0, New Date(GetYear, 12, 31), StartDate.AddMonths(1).AddDays(-1))
 
@@ -92,7 +75,7 @@ Partial Public Class CylavioService
             For Each Method As String In {"Credit Card", "Check", "Cash", "Wire", "Other", "Not Specified"}
                 PaymentMethods.Rows.Add(PaymentMethods.Rows.Count, Method)
             Next
-            Result.EscrowAccount = Pack(Account, ContactsOf(CompanyOf(P), "ID", "FileAs", Nothing), EscrowCategoriesOf(CompanyOf(P)), PaymentMethods)
+            Result.EscrowAccount = Pack(Account, ContactsOf(DataStore.CompanyOfProperty(P), "ID", "FileAs", Nothing), EscrowCategoriesOf(DataStore.CompanyOfProperty(P)), PaymentMethods)
             Return Result
         End SyncLock
     End Function
@@ -105,7 +88,7 @@ Partial Public Class CylavioService
         SyncLock Store.Lock
             Dim User As DataRow = Store.FindUser(Username, Password)
             If User Is Nothing OrElse CBool(User("Locked")) Then Throw New Exception("Username or password incorrect")
-            Dim P As DataRow = EscrowPropertyOf(CInt(User("ID")), PropertyID)
+            Dim P As DataRow = PropertyOf(CInt(User("ID")), PropertyID)
             Dim Result As New strucEscrowAccount With {.ErrorMessage = ""}
             If Not IsDBNull(P("LastMonthEnd")) Then Result.MonthEndDate = CDate(P("LastMonthEnd")).Date
             Return Result
@@ -118,7 +101,7 @@ Partial Public Class CylavioService
     Public Function GetOwnerMinimumEscrowBalance(ByVal UserName As String, ByVal Password As String, ByVal OwnerUserID As Integer, ByVal PropertyID As Integer) As Decimal
         SyncLock Store.Lock
             Store.SignedIn(UserName, Password, OwnerUserID)
-            Return CDec(EscrowPropertyOf(OwnerUserID, PropertyID)("MinOwnerAccountBalance"))
+            Return CDec(PropertyOf(OwnerUserID, PropertyID)("MinOwnerAccountBalance"))
         End SyncLock
     End Function
 
@@ -140,7 +123,7 @@ Partial Public Class CylavioService
     Public Function EscrowAddPayment(ByVal UserName As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StaffID As Integer, ByVal PropertyID As Integer, ByVal StatementDate As Date, ByVal Category As Integer, ByVal Description As String, ByVal Amount As Decimal, ByVal ContactID As Integer, ByVal RecurringPaymentID As Integer, ByVal CleanID As Integer, ByVal InvoiceRowID As Integer, ByVal BookingID As Integer, ByVal WorkOrderID As Integer, ByVal GuestPaymentID As Integer, ByVal PaymentMethod As Integer) As String
         SyncLock Store.Lock
             Store.SignedIn(UserName, Password, MCUserID)
-            Dim P As DataRow = EscrowPropertyOf(MCUserID, PropertyID)
+            Dim P As DataRow = PropertyOf(MCUserID, PropertyID)
             If If(Description, "").Trim = "" Then Return "You must enter a description"
             Dim Finalized As String = Store.FinalizedError(P, StatementDate)
             If Finalized <> "" Then Return Finalized
@@ -188,7 +171,7 @@ Partial Public Class CylavioService
     Public Function EscrowUpdateTransactions(ByVal UserName As String, ByVal Password As String, ByVal UserID As Integer, ByVal StaffID As Integer, ByVal PropertyID As Integer, ByVal dsTransactions As DataSet) As String
         SyncLock Store.Lock
             Store.SignedIn(UserName, Password, UserID)
-            Dim P As DataRow = EscrowPropertyOf(UserID, PropertyID)
+            Dim P As DataRow = PropertyOf(UserID, PropertyID)
             If dsTransactions Is Nothing OrElse Not dsTransactions.Tables.Contains("Escrow") Then Return ""
             Dim Errors As New List(Of String)
             For Each R As DataRow In dsTransactions.Tables("Escrow").Rows
@@ -236,7 +219,7 @@ Partial Public Class CylavioService
     Public Function EscrowDeleteTransaction(ByVal UserName As String, ByVal Password As String, ByVal UserID As Integer, ByVal StaffID As Integer, ByVal PropertyID As Integer, ByVal TransactionID As Integer) As String
         SyncLock Store.Lock
             Store.SignedIn(UserName, Password, UserID)
-            Dim P As DataRow = EscrowPropertyOf(UserID, PropertyID)
+            Dim P As DataRow = PropertyOf(UserID, PropertyID)
             Dim E As DataRow = Store.Table("EscrowTransactions").Rows.Cast(Of DataRow).FirstOrDefault(Function(X) CInt(X("ID")) = TransactionID AndAlso CInt(X("PropertyID")) = PropertyID)
             If E Is Nothing Then Return "There is no transaction with ID " & TransactionID
             If Store.FinalizedError(P, CDate(E("StatementDate"))) <> "" Then Return "You can not delete this transaction because that month has been finalized"
@@ -254,7 +237,7 @@ Partial Public Class CylavioService
     Public Function SetEscrowMonthEnd(ByVal Username As String, ByVal Password As String, ByVal PropertyID As Integer, ByVal LoggedOnUserID As Integer, ByVal MonthEndDate As Date, ByVal AllProperties As Boolean) As String
         SyncLock Store.Lock
             Store.SignedIn(Username, Password, LoggedOnUserID)
-            Dim Properties As List(Of DataRow) = If(AllProperties, Store.PropertiesOf(LoggedOnUserID), New List(Of DataRow) From {EscrowPropertyOf(LoggedOnUserID, PropertyID)})
+            Dim Properties As List(Of DataRow) = If(AllProperties, Store.PropertiesOf(LoggedOnUserID), New List(Of DataRow) From {PropertyOf(LoggedOnUserID, PropertyID)})
             Dim Errors As New List(Of String)
             For Each P As DataRow In Properties
                 If Not IsDBNull(P("LastMonthEnd")) AndAlso CDate(P("LastMonthEnd")).Date >= MonthEndDate.Date Then

@@ -189,7 +189,7 @@ Partial Public Class CylavioService
     Public Function CalcPoolHeat(ByVal Username As String, ByVal password As String, ByVal UserID As Integer, ByVal PropertyID As Integer, ByVal ArrivalDate As Date, ByVal DepartureDate As Date) As Decimal
         SyncLock Store.Lock
             Store.SignedIn(Username, password, UserID)
-            SummaryPropertyOf(UserID, PropertyID)
+            PropertyOf(UserID, PropertyID)
             Dim Charge As Decimal = Store.PoolHeatCharge(PropertyID, ArrivalDate, DepartureDate)
             Store.Save()
             Return Charge
@@ -199,12 +199,6 @@ Partial Public Class CylavioService
 #End Region
 
 #Region "Saved quotes"
-
-    Private Function SummaryPropertyOf(ByVal UserID As Integer, ByVal PropertyID As Integer) As DataRow
-        Dim P As DataRow = Store.PropertiesOf(UserID).FirstOrDefault(Function(R) CInt(R("ID")) = PropertyID)
-        If P Is Nothing Then Throw New Exception("There is no property with ID " & PropertyID)
-        Return P
-    End Function
 
     Private Function PropertyRow(ByVal PropertyID As Integer) As DataRow
         Return Store.Table("Properties").Rows.Cast(Of DataRow).First(Function(P) CInt(P("ID")) = PropertyID)
@@ -802,9 +796,9 @@ Partial Public Class CylavioService
         Dim Body As String = BookingEmail(B, UserID, TemplateID, DefaultSubject, Subject)
         If Preview Then Return Body
         If If(ToAddress, "").Trim = "" OrElse Not ToAddress.Contains("@") Then Return "Please enter a valid email address"
-        Store.SendEmail(UserID, ToAddress.Trim, Subject, Body)
+        Store.AddEmail(UserID, ToAddress.Trim, Subject, Body)
         Dim MC As DataRow = Store.UserByID(UserID)
-        If CopyToMC AndAlso CStr(MC("Email")) <> "" Then Store.SendEmail(UserID, CStr(MC("Email")), Subject, Body)
+        If CopyToMC AndAlso CStr(MC("Email")) <> "" Then Store.AddEmail(UserID, CStr(MC("Email")), Subject, Body)
         Store.Save()
         Return ""
     End Function
@@ -1021,7 +1015,7 @@ Partial Public Class CylavioService
     Public Function GetDefaultCleaner(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal PropertyID As Integer) As Integer
         SyncLock Store.Lock
             Store.SignedIn(Username, Password, MCUserID)
-            Dim P As DataRow = SummaryPropertyOf(MCUserID, PropertyID)
+            Dim P As DataRow = PropertyOf(MCUserID, PropertyID)
             If CInt(P("DefaultCleaner")) > 0 Then Return CInt(P("DefaultCleaner"))
             Return Store.Table("MCSettings").Rows.Cast(Of DataRow).Where(Function(S) CInt(S("MCUserID")) = DataStore.CompanyOfProperty(P)).Select(Function(S) CInt(S("DefaultCleaner"))).FirstOrDefault
         End SyncLock
@@ -1057,7 +1051,7 @@ Partial Public Class CylavioService
     Public Function DeleteClean(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StaffID As Integer, ByVal PropertyID As Integer, ByVal CleanID As Integer) As String
         SyncLock Store.Lock
             Store.SignedIn(Username, Password, MCUserID)
-            SummaryPropertyOf(MCUserID, PropertyID)
+            PropertyOf(MCUserID, PropertyID)
             Dim C As DataRow = Store.Table("Cleans").Rows.Cast(Of DataRow).FirstOrDefault(Function(R) CInt(R("ID")) = CleanID AndAlso CInt(R("PropertyID")) = PropertyID)
             If C Is Nothing Then Return "Clean " & CleanID & " not found"
             C.Delete()
@@ -1073,7 +1067,7 @@ Partial Public Class CylavioService
     Public Function AddBlackoutDates(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StaffID As Integer, ByVal PropertyID As Integer, ByVal GuestName As String, ByVal dteArrive As Date, ByVal dteDepart As Date, ByVal OwnerBooking As Integer) As Integer
         SyncLock Store.Lock
             Store.SignedIn(Username, Password, MCUserID)
-            SummaryPropertyOf(MCUserID, PropertyID)
+            PropertyOf(MCUserID, PropertyID)
             If dteDepart.Date <= dteArrive.Date Then Return 0
             If Not Store.DatesFree(PropertyID, dteArrive, dteDepart, 0) Then Return -1
             Dim Bookings As DataTable = Store.Table("Bookings")

@@ -8,21 +8,12 @@ Partial Public Class CylavioService
 #Region "Quote settings"
 
     ''' <summary>
-    ''' A property the account sees, or a fault.
-    ''' </summary>
-    Private Function QuotePropertyOf(ByVal UserID As Integer, ByVal PropertyID As Integer) As DataRow
-        Dim P As DataRow = Store.PropertiesOf(UserID).FirstOrDefault(Function(R) CInt(R("ID")) = PropertyID)
-        If P Is Nothing Then Throw New Exception("There is no property with ID " & PropertyID)
-        Return P
-    End Function
-
-    ''' <summary>
     ''' A property's quote options (QuoteOptions, one row) with its currency and tax location.
     ''' </summary>
     Public Function WEBGetQuoteOptions(ByVal Username As String, ByVal Password As String, ByVal OwnerUserID As Integer, ByVal MCUserID As Integer, ByVal PropertyID As Integer) As DataSet
         SyncLock Store.Lock
             Store.SignedIn(Username, Password, MCUserID)
-            Dim P As DataRow = QuotePropertyOf(MCUserID, PropertyID)
+            Dim P As DataRow = PropertyOf(MCUserID, PropertyID)
             Dim Options As DataTable = Store.Table("QuoteOptions").Clone
             Options.Columns.Add("Currency", GetType(String))
             Options.Columns.Add("PropertyTaxRateLocation", GetType(Integer))
@@ -65,7 +56,7 @@ Partial Public Class CylavioService
     Public Function CopyTaxableSettingsToAllProperties(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal SourcePropertyID As Integer) As String
         SyncLock Store.Lock
             Store.SignedIn(Username, Password, UserID)
-            QuotePropertyOf(UserID, SourcePropertyID)
+            PropertyOf(UserID, SourcePropertyID)
             Dim Source As DataRow = Store.QuoteOptionsOf(SourcePropertyID)
             For Each P As DataRow In Store.PropertiesOf(UserID)
                 Dim Options As DataRow = Store.QuoteOptionsOf(CInt(P("ID")))
@@ -158,7 +149,7 @@ Partial Public Class CylavioService
     Public Function GetOnlineBookingSettings(ByVal Username As String, ByVal password As String, ByVal MCUserID As Integer, ByVal PropertyID As Integer) As DataSet
         SyncLock Store.Lock
             Store.SignedIn(Username, password, MCUserID)
-            QuotePropertyOf(MCUserID, PropertyID)
+            PropertyOf(MCUserID, PropertyID)
             Dim Options As DataRow = Store.QuoteOptionsOf(PropertyID)
             Dim Settings As DataTable = NewTable("OnlineBookingSettings", "PropertyID:Int32")
             For Each Name As String In OnlineBookingColumns
@@ -180,7 +171,7 @@ Partial Public Class CylavioService
     Public Function SaveOnlineBookingSettings(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal PropertyID As Integer, ByVal dsOnlineBookings As DataSet) As String
         SyncLock Store.Lock
             Store.SignedIn(Username, Password, MCUserID)
-            QuotePropertyOf(MCUserID, PropertyID)
+            PropertyOf(MCUserID, PropertyID)
             If dsOnlineBookings Is Nothing OrElse dsOnlineBookings.Tables.Count = 0 Then Return ""
             Dim Options As DataRow = Store.QuoteOptionsOf(PropertyID)
             For Each R As DataRow In dsOnlineBookings.Tables(0).Rows
@@ -635,7 +626,7 @@ Partial Public Class CylavioService
             Dim MCUserID As Integer = CInt(Store.ManagingAccount(User)("ID"))
             Dim Assigned As New HashSet(Of Integer)
             If PropertyID > 0 Then
-                QuotePropertyOf(UserID, PropertyID)
+                PropertyOf(UserID, PropertyID)
                 For Each A As DataRow In Store.Table("QuoteAdditionProperties").Rows
                     If CInt(A("PropertyID")) = PropertyID Then Assigned.Add(CInt(A("QuoteAdditionID")))
                 Next

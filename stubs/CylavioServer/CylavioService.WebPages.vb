@@ -336,12 +336,6 @@ Partial Public Class CylavioService
 
 #Region "Guest reviews"
 
-    Private Function ReviewPropertyOf(ByVal UserID As Integer, ByVal PropertyID As Integer) As DataRow
-        Dim P As DataRow = Store.PropertiesOf(UserID).FirstOrDefault(Function(R) CInt(R("ID")) = PropertyID)
-        If P Is Nothing Then Throw New Exception("There is no property with ID " & PropertyID)
-        Return P
-    End Function
-
     ''' <summary>
     ''' The guests' reviews of a property (PropertyID 0: of all the account's properties) that are
     ''' approved, not approved or either (GuestReviews: ID, PropertyID, GuestName, GuestEmail,
@@ -354,7 +348,7 @@ Partial Public Class CylavioService
             If PropertyID = 0 Then
                 PropertyIDs.UnionWith(Store.PropertiesOf(UserID).Select(Function(P) CInt(P("ID"))))
             Else
-                PropertyIDs.Add(CInt(ReviewPropertyOf(UserID, PropertyID)("ID")))
+                PropertyIDs.Add(CInt(PropertyOf(UserID, PropertyID)("ID")))
             End If
             Dim Reviews As DataTable = Store.Table("GuestReviews").Clone
             For Each R As DataRow In Store.Table("GuestReviews").Rows.Cast(Of DataRow).Where(Function(G) PropertyIDs.Contains(CInt(G("PropertyID")))).OrderByDescending(Function(G) CDate(G("ReviewDate"))).ThenByDescending(Function(G) CInt(G("ID")))
@@ -372,7 +366,7 @@ Partial Public Class CylavioService
     Public Function AddGuestReview(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal PropertyID As Integer) As Integer
         SyncLock Store.Lock
             Store.SignedIn(Username, Password, UserID)
-            ReviewPropertyOf(UserID, PropertyID)
+            PropertyOf(UserID, PropertyID)
             Dim Reviews As DataTable = Store.Table("GuestReviews")
             Dim R As DataRow = Reviews.NewRow
             R("ID") = Store.NewID(Reviews)
@@ -387,7 +381,7 @@ Partial Public Class CylavioService
     Public Function DeleteGuestReview(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal PropertyID As Integer, ByVal ReviewID As Integer) As String
         SyncLock Store.Lock
             Store.SignedIn(Username, Password, UserID)
-            ReviewPropertyOf(UserID, PropertyID)
+            PropertyOf(UserID, PropertyID)
             Dim R As DataRow = Store.Table("GuestReviews").Rows.Cast(Of DataRow).FirstOrDefault(Function(G) CInt(G("ID")) = ReviewID AndAlso CInt(G("PropertyID")) = PropertyID)
             If R Is Nothing Then Return "There is no review with ID " & ReviewID
             R.Delete()
@@ -407,8 +401,8 @@ Partial Public Class CylavioService
                 If Changed.RowState <> DataRowState.Modified Then Continue For
                 Dim Stored As DataRow = Store.Table("GuestReviews").Rows.Cast(Of DataRow).FirstOrDefault(Function(G) CInt(G("ID")) = CInt(Changed("ID")))
                 If Stored Is Nothing Then Return "There is no review with ID " & CInt(Changed("ID"))
-                ReviewPropertyOf(UserID, CInt(Stored("PropertyID")))
-                ReviewPropertyOf(UserID, CInt(Changed("PropertyID")))
+                PropertyOf(UserID, CInt(Stored("PropertyID")))
+                PropertyOf(UserID, CInt(Changed("PropertyID")))
                 DataStore.CopyValues(Changed, Stored)
             Next
             Store.Save()

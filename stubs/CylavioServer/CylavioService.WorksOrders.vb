@@ -193,8 +193,8 @@ Partial Public Class CylavioService
             If Contact Is Nothing Then Return "The works order is not allocated to a contact."
             If CStr(Contact("EmailAddress")).Trim = "" Then Return CStr(Contact("FileAs")) & " has no email address."
             Dim Subject As String = "Work Order " & WOID & ": " & CStr(W("Name"))
-            Store.SendEmail(CInt(UserID), CStr(Contact("EmailAddress")).Trim, Subject, EmailBody)
-            If CopyToSelf Then Store.SendEmail(CInt(UserID), If(CStr(User("MCEmail")) <> "", CStr(User("MCEmail")), CStr(User("Email"))), Subject, EmailBody)
+            Store.AddEmail(CInt(UserID), CStr(Contact("EmailAddress")).Trim, Subject, EmailBody)
+            If CopyToSelf Then Store.AddEmail(CInt(UserID), If(CStr(User("MCEmail")) <> "", CStr(User("MCEmail")), CStr(User("Email"))), Subject, EmailBody)
             Store.Save()
             Return ""
         End SyncLock

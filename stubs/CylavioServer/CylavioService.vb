@@ -559,6 +559,15 @@ Partial Public Class CylavioService
         Return T
     End Function
 
+    ''' <summary>
+    ''' A property the account sees, or a fault.
+    ''' </summary>
+    Private Function PropertyOf(ByVal UserID As Integer, ByVal PropertyID As Integer) As DataRow
+        Dim P As DataRow = Store.PropertiesOf(UserID).FirstOrDefault(Function(R) CInt(R("ID")) = PropertyID)
+        If P Is Nothing Then Throw New Exception("There is no property with ID " & PropertyID)
+        Return P
+    End Function
+
     Private Shared Function Pack(ByVal ParamArray Tables() As DataTable) As DataSet
         Dim Ds As New DataSet
         Ds.Tables.AddRange(Tables)

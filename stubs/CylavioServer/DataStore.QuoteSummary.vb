@@ -62,7 +62,8 @@ Partial Public Class DataStore
     End Sub
 
     ''' <summary>
-    ''' The account whose lists (rate sets, extras, quote types, templates) a property uses: its
+    ''' The account whose lists (rate sets, extras, quote types, templates, owner-account categories and
+    ''' contacts) a property uses: its
     ''' management company, else its owner.
     ''' </summary>
     Public Shared Function CompanyOfProperty(ByVal P As DataRow) As Integer
@@ -173,12 +174,5 @@ Partial Public Class DataStore
         Dim Bit As Integer = 1 << ((CInt(Day.DayOfWeek) + 6) Mod 7)
         Return (Days And Bit) <> 0
     End Function
-
-    ''' <summary>
-    ''' A guest's email from the company, kept with the notifications the service sends.
-    ''' </summary>
-    Public Sub SendEmail(ByVal MCUserID As Integer, ByVal ToAddress As String, ByVal Subject As String, ByVal Body As String)
-        AddEmail(MCUserID, ToAddress, Subject, Body)
-    End Sub
 
 End Class

@@ -494,7 +494,10 @@ Partial Public Class DataStore
         Return Ds
     End Function
 
-    Private Sub AddEmail(ByVal MCUserID As Integer, ByVal ToAddress As String, ByVal Subject As String, ByVal Body As String)
+    ''' <summary>
+    ''' An email from the company, kept with the notifications the service sends.
+    ''' </summary>
+    Public Sub AddEmail(ByVal MCUserID As Integer, ByVal ToAddress As String, ByVal Subject As String, ByVal Body As String)
         Dim Emails As DataTable = Table("Emails")
         Dim R As DataRow = Emails.NewRow
         R("ID") = NewID(Emails)
