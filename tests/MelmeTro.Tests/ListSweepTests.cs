@@ -11,46 +11,9 @@ using Xunit;
 
 namespace MelmeTro.Tests
 {
-    public class ListSweepTests : IDisposable
+    // The operations run as in OperationTests (its Run, on its temporary company file).
+    public partial class OperationTests
     {
-        private readonly string dir = Path.Combine(Path.GetTempPath(), "melmetro-tests-" + Guid.NewGuid().ToString("N"));
-        private readonly QbSessionScope session = new QbSessionScope();
-
-        public ListSweepTests()
-        {
-            Directory.CreateDirectory(dir);
-        }
-
-        public void Dispose()
-        {
-            Directory.Delete(dir, true);
-        }
-
-        private class Collector : RSBCallback
-        {
-            public readonly List<RSBItem> Items = new List<RSBItem>();
-
-            public void FireItem(RSBItem item)
-            {
-                Items.Add(item);
-            }
-        }
-
-        /// <summary>Runs the operation on the temporary company file with name=value inputs (a repeated name adds a value).</summary>
-        private List<RSBItem> Run(string operation, params string[] inputs)
-        {
-            QbItemWrapper input = new QbItemWrapper();
-            input.SetAttr("conn", "CompanyFile=\"" + Path.Combine(dir, "Company.xml") + "\"");
-            foreach (string pair in inputs)
-            {
-                int eq = pair.IndexOf('=');
-                input.SetAttr(pair.Substring(0, eq) + "#", pair.Substring(eq + 1));
-            }
-            Collector collector = new Collector();
-            QbRequestContext.Run(operation, input, collector, session);
-            return collector.Items;
-        }
-
         [Fact]
         public void EmployeeSickHoursKeepTheirFieldsAndAreUpdated()
         {

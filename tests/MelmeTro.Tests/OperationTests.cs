@@ -13,7 +13,7 @@ using Xunit;
 
 namespace MelmeTro.Tests
 {
-    public class OperationTests : IDisposable
+    public partial class OperationTests : IDisposable
     {
         private readonly string dir = Path.Combine(Path.GetTempPath(), "melmetro-tests-" + Guid.NewGuid().ToString("N"));
         private readonly QbSessionScope session = new QbSessionScope();
