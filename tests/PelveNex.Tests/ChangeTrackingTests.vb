@@ -131,15 +131,8 @@ Public Class ChangeTrackingTests
         Private Sub Seed()
             SyncLock Store.Lock
                 SeedCompanyAndOwner(Store)
-                Dim Company As DataRow = Store.Table("Users").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 1)
-                Company("EnableAccessControl") = True
-                Company("EnableAuditing") = True
-                Dim Staff As DataRow = NewRow(Store, "AccessControl", New Dictionary(Of String, Object) From {
-                    {"AccessControlID", 7}, {"UserID", 1}, {"Description", "Mia Manager"}, {"UserPassword", "staff-pw"}, {"Administrator", True}})
-                For Each Flag As String In CylavioServer.DataStore.AccessFlags()
-                    Staff(Flag) = True
-                Next
-                Store.Table("AccessControl").Rows.Add(Staff)
+                SeedOfficeManager(Store)
+                Store.Table("Users").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 1)("EnableAuditing") = True
                 Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
                     {"ID", 10}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Sol"}, {"PropertyAddress1", "1 Beach Road"}, {"PropertyCity", "Sunville"},
                     {"DatePropertyAdded", Date.Today.AddYears(-1)}}))

@@ -56,6 +56,22 @@ Friend Module TestSupport
     End Sub
 
     ''' <summary>
+    ''' The company's SecureTrack on, with its office manager: staff user 7, Mia Manager (password
+    ''' staff-pw), an administrator with every right.
+    ''' </summary>
+    Public Sub SeedOfficeManager(ByVal Store As CylavioServer.DataStore)
+        SyncLock Store.Lock
+            Store.Table("Users").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 1)("EnableAccessControl") = True
+            Dim Staff As DataRow = NewRow(Store, "AccessControl", New Dictionary(Of String, Object) From {
+                {"AccessControlID", 7}, {"UserID", 1}, {"Description", "Mia Manager"}, {"UserPassword", "staff-pw"}, {"Administrator", True}})
+            For Each Flag As String In CylavioServer.DataStore.AccessFlags()
+                Staff(Flag) = True
+            Next
+            Store.Table("AccessControl").Rows.Add(Staff)
+        End SyncLock
+    End Sub
+
+    ''' <summary>
     ''' A field of 001's module General (Friend in its assembly): the proxies and the logged-on state.
     ''' </summary>
     Public Function GeneralValue(ByVal Name As String) As Object

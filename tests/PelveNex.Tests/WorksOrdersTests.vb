@@ -414,13 +414,7 @@ Public Class WorksOrdersTests
         Private Sub Seed()
             SyncLock Store.Lock
                 SeedCompanyAndOwner(Store)
-                Store.Table("Users").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 1)("EnableAccessControl") = True
-                Dim Staff As DataRow = NewRow(Store, "AccessControl", New Dictionary(Of String, Object) From {
-                    {"AccessControlID", 7}, {"UserID", 1}, {"Description", "Mia Manager"}, {"UserPassword", "staff-pw"}, {"Administrator", True}})
-                For Each Flag As String In CylavioServer.DataStore.AccessFlags()
-                    Staff(Flag) = True
-                Next
-                Store.Table("AccessControl").Rows.Add(Staff)
+                SeedOfficeManager(Store)
                 For Each P As Object() In {New Object() {10, "Villa Sol", "1 Beach Road"}, New Object() {11, "Casa Luna", "2 Hill Street"}}
                     Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
                         {"ID", P(0)}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", P(1)}, {"PropertyAddress1", P(2)}, {"PropertyCity", "Sunville"}, {"Bedrooms", 3},
