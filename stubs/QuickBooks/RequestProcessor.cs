@@ -253,6 +253,7 @@ namespace QbDesktop
                 throw new StatusError(3200, "The provided edit sequence \"" + sequence + "\" is out-of-date.");
 
             XElement changes = Convert(mod);
+            ResolveRefs(company, changes);
             changes.Elements().Where(e => e.Name == "ListID" || e.Name == "TxnID" || e.Name == "EditSequence").Remove();
             List<XElement> lines = changes.Elements().Where(Entity.IsLine).ToList();
             lines.ForEach(l => l.Remove());
@@ -395,7 +396,7 @@ namespace QbDesktop
                 ret.Element("Sublevel").Value = sublevel.ToString();
         }
 
-        /// <summary>Gives each reference both its ListID and its FullName where the list entity is known.</summary>
+        /// <summary>Gives each reference both its ListID and its FullName; a reference to a list entity the file doesn't hold is refused.</summary>
         private static void ResolveRefs(Company company, XElement ret)
         {
             foreach (XElement r in ret.Descendants().Where(e => e.Name.LocalName.EndsWith("Ref") && e.Name != "ParentRef").ToList())
@@ -408,7 +409,7 @@ namespace QbDesktop
                 List<XElement> found = company.All().Where(e => !Entity.IsTransaction(Entity.TypeOf(e)) && Entity.RefMatches(r, e)).ToList();
                 XElement target = found.FirstOrDefault(e => RefKindMatches(want, Entity.TypeOf(e))) ?? found.FirstOrDefault();
                 if (target == null)
-                    continue;
+                    throw new StatusError(3140, "There is an invalid reference to QuickBooks " + (want.EndsWith("Account") ? "Account" : want) + " \"" + Entity.Text(r, "FullName") + Entity.Text(r, "ListID") + "\" in the " + Entity.TypeOf(ret) + ".");
                 if (hasId)
                     r.Add(new XElement("FullName", Entity.Text(target, "FullName")));
                 else
@@ -436,6 +437,7 @@ namespace QbDesktop
             {
                 case "Invoice":
                     Entity.SetChild(ret, "BalanceRemaining", Entity.Format(Entity.OpenAmount(company, stored)));
+                    Entity.SetChild(ret, "AppliedAmount", Entity.Format(-Entity.Applied(company, Entity.IdOf(stored))));
                     Entity.SetChild(ret, "IsPaid", Entity.IsPaid(company, stored).Value ? "true" : "false");
                     break;
                 case "Bill":
@@ -611,8 +613,9 @@ namespace QbDesktop
                     case "PaidStatus":
                     case "PaidStatusFilter":
                         string paid = f.HasElements ? Entity.Text(f, "PaidStatus") : f.Value;
-                        if (paid == "PaidOnly" || paid == "NotPaidOnly")
-                            tests.Add(e => Entity.IsPaid(company, e) != (paid == "NotPaidOnly"));
+                        // A transaction query asks for Open (unpaid) or Closed (paid) transactions.
+                        if (paid == "PaidOnly" || paid == "NotPaidOnly" || paid == "Closed" || paid == "Open")
+                            tests.Add(e => Entity.IsPaid(company, e) != (paid == "NotPaidOnly" || paid == "Open"));
                         break;
                     case "TypeFilter":
                         List<string> types = f.Elements("TxnTypeFilter").Select(t => t.Value).ToList();

@@ -2,6 +2,7 @@
 // session on a company file. Failures are raised as COMExceptions with the request processor's HRESULTs.
 
 using System;
+using System.Collections.Generic;
 using System.IO;
 using System.Runtime.InteropServices;
 
@@ -25,7 +26,11 @@ namespace QbDesktop
         private const int SessionAlreadyBegun = -2147220463;
         private const int ConnectionAlreadyOpen = -2147220462;
 
+        /// <summary>The company file QuickBooks keeps open for each application: the one its last session named.</summary>
+        private static readonly Dictionary<string, string> OpenFiles = new Dictionary<string, string>();
+
         private bool open;
+        private string application;
         private bool readOnly;
         private string ticket = "";
         private Company company;
@@ -35,6 +40,7 @@ namespace QbDesktop
             if (open)
                 throw new COMException("The connection is already open.", ConnectionAlreadyOpen);
             open = true;
+            application = applicationName ?? "";
             this.readOnly = readOnly;
         }
 
@@ -44,7 +50,14 @@ namespace QbDesktop
                 throw new COMException("The connection is not open.", ConnectionNotOpen);
             if (ticket.Length > 0)
                 throw new COMException("A session is already open.", SessionAlreadyBegun);
-            string path = String.IsNullOrEmpty(companyFile) ? DefaultCompanyFile() : Path.GetFullPath(companyFile);
+            string path;
+            lock (OpenFiles)
+            {
+                if (String.IsNullOrEmpty(companyFile))
+                    path = OpenFiles.ContainsKey(application) ? OpenFiles[application] : DefaultCompanyFile();
+                else
+                    path = OpenFiles[application] = Path.GetFullPath(companyFile);
+            }
             string folder = Path.GetDirectoryName(path);
             if (!Directory.Exists(folder))
                 throw new COMException("The company file " + path + " does not exist.", FileNotFound);
@@ -98,7 +111,7 @@ namespace QbDesktop
                 throw new COMException("The session was not begun.", SessionNotBegun);
         }
 
-        /// <summary>The company file used when none is named: Company.xml in QuickBooks under the application data folder.</summary>
+        /// <summary>The company file used when none is named nor open: Company.xml in QuickBooks under the application data folder.</summary>
         private static string DefaultCompanyFile()
         {
             string folder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "QuickBooks");

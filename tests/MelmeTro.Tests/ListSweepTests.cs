@@ -46,5 +46,19 @@ namespace MelmeTro.Tests
             Assert.Equal("Gadget", kit.GetAttr("lineitemname", 1));
             Assert.Equal("5", kit.GetAttr("lineitemquantity", 1));
         }
+
+        [Fact]
+        public void ConnectionTestAndCloseReportSuccess()
+        {
+            Run("qbAddCustomer", "name=Acme");
+            Assert.Equal("true", Assert.Single(Run("quickbooksadoTestConnection")).GetAttr("success"));
+            Assert.Equal("true", Assert.Single(Run("quickbooksadoCloseConnection")).GetAttr("success"));
+        }
+
+        [Fact]
+        public void CompanyNamesTheFileTheConnectionOpened()
+        {
+            Assert.Equal(CompanyFile, Assert.Single(Run("qbGetCompany")).GetAttr("openedcompanyfile"));
+        }
     }
 }

@@ -85,6 +85,22 @@ namespace MelmeTro.Tests
         }
 
         [Fact]
+        public void GenericAddAndUpdateWithRawXmlPushTheResponse()
+        {
+            const string head = "<?xml version=\"1.0\"?><?qbxml version=\"13.0\"?><QBXML><QBXMLMsgsRq onError=\"stopOnError\">";
+            const string tail = "</QBXMLMsgsRq></QBXML>";
+
+            RSBItem added = Assert.Single(Run("qbAdd", "objectname=Customer",
+                "rawxml=" + head + "<CustomerAddRq><CustomerAdd><Name>Zed</Name></CustomerAdd></CustomerAddRq>" + tail));
+            Assert.Equal("Zed", added.GetAttr("Name"));
+
+            RSBItem updated = Assert.Single(Run("qbUpdate", "objectname=Customer", "rawxml=" + head + "<CustomerModRq><CustomerMod><ListID>"
+                + added.GetAttr("ListID") + "</ListID><EditSequence>" + added.GetAttr("EditSequence") + "</EditSequence><Phone>555-0101</Phone>"
+                + "</CustomerMod></CustomerModRq>" + tail));
+            Assert.Equal("555-0101", updated.GetAttr("Phone"));
+        }
+
+        [Fact]
         public void InvoiceWithLinesIsAddedAndReadBack()
         {
             Run("qbAddCustomer", "name=Acme");
@@ -160,6 +176,20 @@ namespace MelmeTro.Tests
             string request = File.ReadAllText(log);
             Assert.Contains("<CustomerQueryRq iterator=\"Start\">", request);
             Assert.Contains("<MaxReturned>2</MaxReturned>", request);
+        }
+
+        [Fact]
+        public void SearchWithAPageSizeGoesOnToItsNextPage()
+        {
+            foreach (string name in new[] { "Ann", "Ben", "Cat" })
+            {
+                Run("qbAddCustomer", "name=" + name);
+            }
+
+            List<RSBItem> first = Run("qbSearchCustomer", "pagesize=2", "connectionguid=" + dir);
+            List<RSBItem> second = Run("qbSearchCustomer", "pagesize=2", "connectionguid=" + dir, "rows@next=" + first[1].GetAttr("rows@next"));
+
+            Assert.Equal("Cat", Assert.Single(second).GetAttr("name"));
         }
 
         [Fact]

@@ -79,6 +79,37 @@ namespace MelmeTro.Tests
         }
 
         [Fact]
+        public void CustomersNamedInConditionsJoinedByOrAreAllFound()
+        {
+            RunCommand("INSERT INTO Customers (Name) VALUES ('Ann')");
+            RunCommand("INSERT INTO Customers (Name) VALUES ('Ben')");
+            RunCommand("INSERT INTO Customers (Name) VALUES ('Cat')");
+
+            DataTable found = GetTable("SELECT Name FROM Customers WHERE Name = 'Ann' OR Name = 'Cat'");
+
+            Assert.Equal(new object[] { "Ann", "Cat" }, Array.ConvertAll(found.Select(), r => r["Name"]));
+        }
+
+        [Fact]
+        public void ADepositsSecondLineIsUpdatedAndReported()
+        {
+            RunCommand("INSERT INTO Accounts (Name, Type) VALUES ('Operational', 'Bank')");
+            RunCommand("INSERT INTO Accounts (Name, Type) VALUES ('Rental Income', 'Income')");
+            string id = RunCommand("INSERT INTO Deposits (DepositToAccount, ItemAggregate) VALUES ('Operational', '<DepositLineItems>"
+                + "<Row><ItemAccount>Rental Income</ItemAccount><ItemAmount>100</ItemAmount></Row>"
+                + "<Row><ItemAccount>Rental Income</ItemAccount><ItemAmount>50</ItemAmount></Row></DepositLineItems>')");
+            object line = GetTable("SELECT ID FROM DepositLineItems WHERE DepositId = @id", new QuickBooksParameter("@id", id)).Rows[1]["ID"];
+
+            QuickBooksConnection connection = new QuickBooksConnection(ConnectionString + "QBXML Version=13.0;");
+            QuickBooksCommand update = new QuickBooksCommand("UPDATE DepositLineItems SET ItemMemo = 'R-2' WHERE ID = @line", connection);
+            update.Parameters.AddWithValue("@line", line);
+
+            Assert.Equal(1, update.ExecuteNonQuery());
+            Assert.Equal(line, connection.GetLastResult()["id"]);
+            Assert.Equal("R-2", connection.GetLastResult()["itemmemo"]);
+        }
+
+        [Fact]
         public void AnUnknownTableGivesTheProvidersError()
         {
             QuickBooksException e = Assert.Throws<QuickBooksException>(() => GetTable("SELECT Name FROM Vessels"));

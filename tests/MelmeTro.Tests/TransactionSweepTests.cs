@@ -42,5 +42,65 @@ namespace MelmeTro.Tests
             Assert.Equal("5 Oak St", estimate.GetAttr("billingline1"));
             Assert.Equal("", estimate.GetAttr("taxagencyid"));
         }
+
+        [Fact]
+        public void InvoiceKeepsItsBalanceAppliedAmountAndTemplateApart()
+        {
+            Run("qbAddAccount", "name=Fx Receivables", "type=AccountsReceivable");
+            Run("qbAddCustomer", "name=Acme");
+            Run("qbAddItem", "name=Widget", "type=Service");
+            string id = Run("qbAddInvoice", "customername=Acme", "account=Fx Receivables",
+                "itemname=Widget", "itemquantity=30", "itemrate=10")[0].GetAttr("id");
+            Run("qbAddReceivePayment", "customername=Acme", "amount=150", "autoapply=Custom",
+                "appliedtorefid=" + id, "appliedtopaymentamount=150");
+
+            RSBItem invoice = Assert.Single(Run("qbGetInvoice", "id=" + id));
+            Assert.Equal("150.00", invoice.GetAttr("balance"));
+            Assert.Equal("-150.00", invoice.GetAttr("appliedamount"));
+            Assert.Equal("Fx Receivables", invoice.GetAttr("account"));
+
+            string file = Path.Combine(dir, "invoice.xml");
+            Run("qbAddInvoice", "customername=Acme", "template=Intuit Product Invoice", "ponumber=PO-7", "linktotxnid=" + id,
+                "itemname=Widget", "writetofile=" + file);
+            string request = File.ReadAllText(file);
+            Assert.Contains("<TemplateRef><FullName>Intuit Product Invoice</FullName></TemplateRef>", request);
+            Assert.Contains("<PONumber>PO-7</PONumber>", request);
+            Assert.Contains("<LinkToTxnID>" + id + "</LinkToTxnID>", request);
+        }
+
+        [Fact]
+        public void TimeTrackingTakesItsDurationInHoursAndMinutes()
+        {
+            Run("qbAddEmployee", "name=Ann Lee");
+            string id = Run("qbAddTimeTracking", "employeename=Ann Lee", "date=2026-12-10", "duration=2:30")[0].GetAttr("id");
+
+            Assert.Equal("2:30", Assert.Single(Run("qbGetTimeTracking", "id=" + id)).GetAttr("duration"));
+        }
+
+        [Fact]
+        public void UnpaidTransactionsLeaveOutThePaidInvoice()
+        {
+            Run("qbAddCustomer", "name=Acme");
+            Run("qbAddItem", "name=Widget", "type=Service");
+            string paid = Run("qbAddInvoice", "customername=Acme", "itemname=Widget", "itemquantity=1", "itemrate=100")[0].GetAttr("id");
+            string open = Run("qbAddInvoice", "customername=Acme", "itemname=Widget", "itemquantity=1", "itemrate=40")[0].GetAttr("id");
+            Run("qbAddReceivePayment", "customername=Acme", "amount=100", "autoapply=Custom",
+                "appliedtorefid=" + paid, "appliedtopaymentamount=100");
+
+            List<RSBItem> unpaid = Run("qbSearchTransactions", "type=Invoice", "paidstatus=UNPAID");
+
+            Assert.Equal(open, Assert.Single(unpaid).GetAttr("id"));
+        }
+
+        [Fact]
+        public void DepositToAnAccountTheFileLacksIsRefused()
+        {
+            Run("qbAddAccount", "name=Rental Income", "type=Income");
+
+            Exception e = Assert.ThrowsAny<Exception>(() => Run("qbAddDeposit", "deposittoaccount=Petty Cash",
+                "itemaccount=Rental Income", "itemamount=100"));
+            Assert.Contains("\"Petty Cash\"", e.Message);
+            Assert.DoesNotContain("Petty Cash", File.ReadAllText(CompanyFile));
+        }
     }
 }

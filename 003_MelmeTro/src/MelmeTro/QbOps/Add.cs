@@ -37,6 +37,8 @@ namespace MelmeTro.QbOps{
 						eobj.GetResolvedName("FullRequest=True");
 						WriteToFile(ctx, eobj.GetLabel());
 					}
+				}else{
+					ProcessResponse("Object added successfully.", eobj);
 				}
 			}finally{
 				// Close the QuickBoooks Connection

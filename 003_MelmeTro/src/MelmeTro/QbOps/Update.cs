@@ -26,7 +26,7 @@ namespace MelmeTro.QbOps
                 OpenQBConnection(ctx, qbo);
 
                 // DoAction handles the request on its own when it returns true, as with rawxml,
-                // and the generic update path is then skipped.
+                // and the generic update path is then skipped; the response is processed on both.
                 if (!DoAction(qbo))
                 {
                     
@@ -61,9 +61,8 @@ namespace MelmeTro.QbOps
                     LogAction(ctx, qbo);
 
                     qbo.Reset();
-
-                    ProcessResponse("Object updated successfully.", qbo);
                 }
+                ProcessResponse("Object updated successfully.", qbo);
             }
             finally
             {

@@ -438,15 +438,20 @@ namespace MelmeTro.QuickbooksadoOps {
       for (; i < results.Count(); i++) {
         DataRecord resultsRow = (DataRecord)results.Get(i);
 
-        // An empty lineId accepts every row. Otherwise only the row whose line key equals lineId
-        // is emitted.
-        if (!(lineId.Equals("") || resultsRow.GetValue(lineKey).Equals(lineId)))
+        // An empty lineId accepts every row. Otherwise only the row holding a line whose line key
+        // equals lineId is emitted, with that line's values (the k-th of each repeated key).
+        int k = 1;
+        while (!lineId.Equals("") && k < resultsRow.GetCount(lineKey) && !resultsRow.GetValue(lineKey, k).Equals(lineId)) k++;
+        if (!(lineId.Equals("") || lineId.Equals(resultsRow.GetValue(lineKey, k))))
           continue;
 
         DataRecord output = ((QbItemWrapper)_ctx.GetOutputItem()).GetRecord();
 
         output.SetSize(resultsRow.GetSize());
         output.SetEntries(resultsRow.GetEntries());
+        if (!lineId.Equals(""))
+          foreach (string key in resultsRow.GetKeys(null))
+            if (resultsRow.GetCount(key) > 1) output[key] = resultsRow.GetValue(key, k);
 
         int j;
         for (j = 0; j < pseudoColumnIterator.Length; j++) {

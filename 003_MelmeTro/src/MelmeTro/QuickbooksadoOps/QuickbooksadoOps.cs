@@ -220,6 +220,8 @@ namespace MelmeTro.QuickbooksadoOps
 			
 			// Close the connections of the registered queries.
 			ctx.Call("qbCloseConnections", _input);
+			ctx.SetOutput("success", "true");
+			ctx.PushItem();
 		
 		}
 

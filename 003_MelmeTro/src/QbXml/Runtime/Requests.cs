@@ -14,6 +14,7 @@ namespace QbXml.Transactions
         internal DollarAmount SuggestedDiscountAmount;
         internal DateField SuggestedDiscountDate;
         internal DollarAmount BalanceInHomeCurrency;
+        internal TextField LinkToTxnId;
 
         public InvoiceTransaction(object component, object owner) : base(owner)
         {
@@ -35,7 +36,7 @@ namespace QbXml.Transactions
         internal override int GetSecondaryLinkIndex()
         {
             // The slot of InvoiceLines in Fields.
-            return 37;
+            return 38;
         }
 
         /// <summary>
@@ -54,6 +55,7 @@ namespace QbXml.Transactions
             SuggestedDiscountAmount = new DollarAmount(this, "", "SuggestedDiscountAmount", "SuggestedDiscountAmount", 2, 2, 0);
             SuggestedDiscountDate = new DateField(this, "", "SuggestedDiscountDate", "SuggestedDiscountDate", 2, 2, 0);
             BalanceInHomeCurrency = new DollarAmount(this, "", "BalanceInHomeCurrency", "BalanceRemainingInHomeCurrency", 2, 2, 0);
+            LinkToTxnId = new TextField(this, "", "LinkToTxnID", "LinkToTxnID", 1, 2, 2);
             IsFinanceCharge.SetRequiredVersion("2.0");
             ItemRef.SetRequiredVersion("3.0");
             Fields = new DataField[]
@@ -63,7 +65,7 @@ namespace QbXml.Transactions
                 IsPending, IsFinanceCharge, PoNumber, Terms, DueDate, SalesRep, Fob, ShipDate, ShipMethod,
                 Subtotal2, TaxItem, SalesTaxPercentage, SalesTaxTotal, AppliedAmount, BalanceRemaining,
                 Memo, IsPaid, CustomerMessage, IsToBePrinted, IsToBeEmailed, IsTaxIncluded,
-                CustomerSalesTax, Other, ExchangeRate, InvoiceLines, ChildQuery,
+                CustomerSalesTax, Other, ExchangeRate, LinkToTxnId, InvoiceLines, ChildQuery,
                 Subtotal, Balance, CurrencyCode, Currency, BillAddressBlock, ShipAddressBlock,
                 SuggestedDiscountAmount, SuggestedDiscountDate, BalanceInHomeCurrency
             };
@@ -101,10 +103,46 @@ namespace QbXml.Transactions
             return IsFinanceCharge.OwnerLacksValue();
         }
 
-        /// <summary>The header's text view of GetXText (the ship date).</summary>
+        /// <summary>The template's name.</summary>
         public new string GetXText()
         {
-            return ((TransactionBase)this).GetXText();
+            return ItemRef.GetOrdinal();
+        }
+
+        // EInvoice reads and writes these under these names, not under ReceivableTransactionBase's.
+        public new string IsIncludeLinkedTxns()
+        {
+            return AppliedAmount.OwnerLacksValue();
+        }
+
+        public new string QueryDataExt()
+        {
+            return BalanceRemaining.OwnerLacksValue();
+        }
+
+        public new string GetXElement()
+        {
+            return ItemRef.OwnerLacksValue();
+        }
+
+        public new void SetMessageSetId(string value)
+        {
+            ItemRef.SetXmlTag(value);
+        }
+
+        public new void BuildGetXml(string value)
+        {
+            ItemRef.SetFullName(value);
+        }
+
+        public new string ResetMessageSetId()
+        {
+            return LinkToTxnId.OwnerLacksValue();
+        }
+
+        public new void NotifyStatusText(string value)
+        {
+            LinkToTxnId.SetValueAndMark(value);
         }
 
         /// <summary>Whether the invoice is paid (read-only).</summary>

@@ -54,8 +54,8 @@ namespace QbXml.Transactions
         public string getId() { return Get("Id"); }
         public string getDate() { return Get("TransactionDate"); }
         public void setDate(string value) { Set("TransactionDate", value); }
-        public string getDuration() { return Get("Duration"); }
-        public void setDuration(string value) { Set("Duration", value); }
+        public string getDuration() { return Component.GetDuration(); }
+        public void setDuration(string value) { Component.SetDuration(value); }
         public string getNotes() { return Get("Notes"); }
         public void setNotes(string value) { Set("Notes", value); }
         public int getBillableStatus() { return Component.GetBillableStatus(); }

@@ -168,7 +168,7 @@ namespace QbXml.Transactions
 		public RSBItem GetOutputItem() { return output; }
 		public RSBItem CreateItem() { return new QbItemWrapper(); }
 
-		public void Call(string operation, RSBItem input) { Run(operation, input, null, session); }
+		public void Call(string operation, RSBItem input) { Run(operation, input, callback, session); }
 		public void Call(string operation, RSBItem input, RSBCallback callback) { Run(operation, input, callback, session); }
 		public void Call(string operation, RSBItem input, RSBCallback callback, object output, object state) { Run(operation, input, callback, session); }
 

@@ -295,8 +295,8 @@ namespace QbXml.Transactions
             bool c = this.IsVersionSupported("5.0") && this.iterateResults && this.GetMaxReturned() > 0 && this.Criteria.GetCategory().Equals("");
             if (c)
             {
-                // These QueryTypes never get iterator="Start" on the first request. IterateSearch,
-                // however, still accepts some of them, such as 2, 19, 22–36 and 38.
+                // These QueryTypes never get iterator="Start" on the first request, and
+                // IterateSearch refuses them.
                 switch (this.QueryType)
                 {
                     case 2:
@@ -1291,10 +1291,9 @@ namespace QbXml.Transactions
             {
                 throw new QbStatusException(201, "QueryType must be specified prior to search.");
             }
-            // Iterator continuation is allowed only for QueryTypes 2, 19, 38 and 22 through 36.
-            // Every other type throws, whether or not its first request was started with an
-            // iterator.
-            if (this.QueryType != 2 && this.QueryType != 19 && this.QueryType != 38 && (this.QueryType < 22 || this.QueryType > 36))
+            // Iterator continuation is allowed only for the QueryTypes that UseIteratorStart starts
+            // with an iterator; 2, 19, 22 through 36, 38 and 42 throw.
+            if (this.QueryType == 2 || this.QueryType == 19 || this.QueryType == 38 || this.QueryType == 42 || (this.QueryType >= 22 && this.QueryType <= 36))
             {
                 throw new QbStatusException(201, "This QueryType does not support Iterator Queries.");
             }

@@ -477,11 +477,11 @@ namespace QbXml.Transactions
         /// comparison. parentname always yields STARTSWITH, whatever the operator or wildcards. For
         /// the others, "=" yields EXACT, and for LIKE the position of % decides. For example,
         /// '%abc%' gives CONTAINS, '%abc' gives ENDSWITH, 'abc%' gives STARTSWITH, and 'abc' gives
-        /// EXACT.
+        /// EXACT. Conditions joined by OR give none, as in AppendName.
         /// </summary>
         private static void AppendNameMatchType(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !(criterion is CompoundCriterion && ((CompoundCriterion)criterion).IsOr))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -693,11 +693,11 @@ namespace QbXml.Transactions
         /// Supplies the Name filter value for the same columns and operators as
         /// AppendNameMatchType, with one leading and one trailing % removed. For example, '%abc%'
         /// becomes 'abc'. For parentname, a ":" is appended unless already present, so 'Acme%'
-        /// becomes 'Acme:'.
+        /// becomes 'Acme:'. Conditions joined by OR give no filter: their rows are filtered locally.
         /// </summary>
         private static void AppendName(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !(criterion is CompoundCriterion && ((CompoundCriterion)criterion).IsOr))
             {
                 if (criterion is CompoundCriterion)
                 {
