@@ -85,7 +85,7 @@ namespace MelmeTro.Tests
         }
 
         [Fact]
-        public void GenericAddAndUpdateWithRawXmlPushTheResponse()
+        public void GenericAddUpdateAndDeleteWithRawXmlPushTheResponse()
         {
             const string head = "<?xml version=\"1.0\"?><?qbxml version=\"13.0\"?><QBXML><QBXMLMsgsRq onError=\"stopOnError\">";
             const string tail = "</QBXMLMsgsRq></QBXML>";
@@ -98,6 +98,10 @@ namespace MelmeTro.Tests
                 + added.GetAttr("ListID") + "</ListID><EditSequence>" + added.GetAttr("EditSequence") + "</EditSequence><Phone>555-0101</Phone>"
                 + "</CustomerMod></CustomerModRq>" + tail));
             Assert.Equal("555-0101", updated.GetAttr("Phone"));
+
+            RSBItem deleted = Assert.Single(Run("qbDelete", "rawxml=" + head + "<ListDelRq><ListDelType>Customer</ListDelType><ListID>"
+                + added.GetAttr("ListID") + "</ListID></ListDelRq>" + tail));
+            Assert.Equal("Zed", deleted.GetAttr("FullName"));
         }
 
         [Fact]

@@ -19,7 +19,7 @@ namespace MelmeTro.QbOps {
             try {
                 OpenQBConnection(ctx, qbObject);
                 // When DoAction reports it handled the request, the id is neither read nor
-                // required, and no success message is produced here.
+                // required; the response is processed on both paths.
                 if (!DoAction(qbObject)) {
                     string id = rsbContext.GetInput("id");
                     // Validation runs after the connection is opened, so a missing id still passes
@@ -32,8 +32,8 @@ namespace MelmeTro.QbOps {
                     // sent.
                     LogAction(ctx, qbObject);
                     qbObject.Refresh();
-                    ProcessResponse("Object deleted successfully.", qbObject);
                 }
+                ProcessResponse("Object deleted successfully.", qbObject);
             } finally {
                 // Runs on every path, including the missing-id exception and any failure from
                 // Refresh.

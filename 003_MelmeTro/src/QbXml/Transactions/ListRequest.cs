@@ -456,7 +456,9 @@ namespace QbXml.Transactions
                     int num = int.Parse(text2);
                     string statusMessage = base.Document.FindValueByName(element, "statusMessage");
                     QbException ex = MapStatusException(num, statusMessage, -1);
-                    string text3 = base.Document.GetAltValue(element);
+                    // A delete reply holds loose fields rather than one object, so its reply
+                    // element is kept whole.
+                    string text3 = element.Pt().Equals("ListDelRs") || element.Pt().Equals("TxnDelRs") ? base.Document.GetValue(element) : base.Document.GetAltValue(element);
                     // A nonzero error code either throws or, in lenient mode, replaces the entry's
                     // XML with the failed message wrapped in its own QBXML envelope.
                     flag = ex != null && ex.ReadErrorCode() != 0;
