@@ -285,7 +285,7 @@ Module General
 #Region "Phone related methods"
     Public Function GetExchangeRate(ByVal FromCurrency As String, ByVal ToCurrency As String, Optional ByVal Amount As Decimal = 1) As Decimal
         If FromCurrency = ToCurrency Then
-            Return 1
+            Return Amount
         End If
         Dim RatesClient As New CylavioExchangeRate.ratesSoapClient
         Try

@@ -259,6 +259,10 @@ Partial Public Class PanelAccount
         End If
         pnlNewUser.Visible = False
         pnlLogin.Enabled = True
+        ' The edits are dropped, so the next Save All does not send them; the boxes read the values
+        ' again (Mono tells of the rollback before it restores them).
+        eUser.UserTable.RejectChanges()
+        BSUserDetails.ResetBindings(False)
         ' Cancel only ever shows navCreateUser; when eUser.MC is False it leaves the item as it
         ' was.
         If eUser.MC Then 'Only Mc owners allowed to create users

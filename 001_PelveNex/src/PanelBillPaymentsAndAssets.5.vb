@@ -191,7 +191,7 @@ Partial Public Class PanelBillPaymentsAndAssets
                       intPropertyID,
                       General.ConvertDateKindToUnspecified(CDate(dteOwnerAccountDate.EditValue)),
                       intCategoryID,
-                      strInvoiceNumber,
+                      strDescription,
                       Decimal.Negate(curAmount),
                       intContactID,
                       0,

@@ -414,6 +414,10 @@ Partial Public Class PanelBookings
             Dim ds As DataSet = VS.GetBookings(Username, Password, OwnerUserID, UserID, PropertyID, True, 0, False, ConvertDateKindToUnspecified(dtShowBookingsSince.EditValue))
             dsBookings = ds
             BSBookings.DataSource = dsBookings.Tables("bookings")
+            'alert when two bookings that are not cancelled overlap
+            Dim Live = dsBookings.Tables("bookings").Rows.Cast(Of DataRow).Where(Function(b) b("Cancelled") = 0).ToList
+            Dim Clash = (From b1 In Live From b2 In Live Where b1("ID") < b2("ID") AndAlso DateClash(b1("DateFrom"), b1("DateTo"), b2("DateFrom"), b2("DateTo"), enumDateBandType.Booking)).FirstOrDefault
+            If Clash IsNot Nothing Then Alert("You have overlapping bookings", "Bookings " & Clash.b1("ID") & " and " & Clash.b2("ID") & " overlap")
 
             Application.DoEvents()
             Cursor = Cursors.Default

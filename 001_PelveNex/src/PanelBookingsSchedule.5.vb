@@ -324,8 +324,8 @@ Partial Public Class PanelBookingsSchedule
                 Exit Sub
             End If
 
-            ' Only a null SupplierProperty lets the paste continue. Any stored value stops it.
-            If Not (IsDBNull(sc1.SelectedResource.CustomFields("SupplierProperty"))) Then
+            ' A null or False SupplierProperty lets the paste continue. True stops it.
+            If Not (IsDBNull(sc1.SelectedResource.CustomFields("SupplierProperty"))) AndAlso sc1.SelectedResource.CustomFields("SupplierProperty") Then
                 MsgBoxDX("Cannot move to a supplier property",
                      "Supplier property", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub

@@ -18,4 +18,10 @@ Public Class frmConcepts
         ' Each query builds a fresh panel and editor.
         e.Control = p1
     End Sub
+
+    ' Validates on close as Windows does, as the main window does (frmCylavio.2.vb): Mono's close
+    ' validates every field, the templates panel's hidden, empty new-template box too.
+    Public Overrides Function ValidateChildren() As Boolean
+        Return If(Type.GetType("Mono.Runtime") Is Nothing, MyBase.ValidateChildren(), Validate())
+    End Function
 End Class

@@ -96,7 +96,9 @@ Public Class frmVoidBill
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         If General.MsgBoxDX("This will process the voiding / deletion of bills as per your settings. Do you want to proceed?", "Confirm", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-
+            General.MsgBoxDX(General.VS.VoidBills(General.Username, General.Password, General.UserID, dsBills), "Void Bill", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            DialogResult = Windows.Forms.DialogResult.OK
+            Me.Close()
         End If
     End Sub
 

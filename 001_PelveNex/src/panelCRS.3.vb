@@ -391,6 +391,7 @@ Partial Public Class panelCRS
             Cursor = Cursors.WaitCursor
 
             Dim dsQuaraVanBookings As DataSet = VS.CRSAgentGetConfirmedBookingList(Username, Password, UserID, 1624)
+            BSTOBookingsList.DataSource = dsQuaraVanBookings.Tables(0)
 
             Cursor = Cursors.Default
 

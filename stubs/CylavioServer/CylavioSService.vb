@@ -63,6 +63,9 @@ Partial Public Class CylavioSService
         SyncLock Store.Lock
             Dim R As DataRow = Store.FindUser(Trim(UserID), Password)
             If R Is Nothing OrElse CBool(R("Locked")) Then Return New SecureUsers
+            ' With RestrictIP on, only the addresses of the account's IP list may sign on.
+            If CInt(R("RestrictIP")) <> 0 AndAlso Not Store.Table("IPRestrictions").Rows.Cast(Of DataRow).Any(
+                Function(S) CInt(S("UserID")) = CInt(R("ID")) AndAlso CStr(S("IPAddress")) = SoapHost.Request.RemoteEndPoint.Address.ToString) Then Return New SecureUsers
 
             Dim ID As Integer = CInt(R("ID"))
             Dim Access As New sAccessControl With {.UserID = ID, .EnableAccessControl = CBool(R("EnableAccessControl"))}
@@ -70,6 +73,7 @@ Partial Public Class CylavioSService
                 Dim Staff As DataRow = Store.Table("AccessControl").Rows.Cast(Of DataRow).FirstOrDefault(
                     Function(S) CInt(S("UserID")) = ID AndAlso CStr(S("UserPassword")) = If(UserPassword, "") AndAlso Not CBool(S("Locked")))
                 If Staff Is Nothing OrElse If(UserPassword, "") = "" Then Return New SecureUsers
+                Access.UserID = CInt(Staff("AccessControlID"))
                 Access.Description = CStr(Staff("Description"))
                 Access.Administrator = CBool(Staff("Administrator"))
                 For Each Flag As String In DataStore.AccessFlags()
@@ -104,10 +108,13 @@ Partial Public Class CylavioSService
             U.Email = CStr(R("Email"))
             U.Telephone = CStr(R("Telephone"))
             U.Website = CStr(R("Website"))
-            U.MC = CBool(R("MC"))
+            U.MapURL = If(Store.SiteOf(R) = "", "", Store.SiteOf(R) & "/map.aspx")
+            ' A SuperSite agent works as a company of its own, licensed as an agent only.
+            U.SupersiteAgentOnly = CStr(R("UserType")) = "SuperSiteAgent"
+            U.MC = CBool(R("MC")) OrElse U.SupersiteAgentOnly
             U.DemoMode = CBool(R("DemoMode"))
             U.IsUserManaged = Managed
-            U.MCUserID = CInt(R("MCUserID"))
+            U.MCUserID = CInt(MC("ID"))
             U.MCCompanyName = CStr(MC("mcname"))
             U.DateAdded = CDate(R("DateAdded"))
             U.LastLogonDate = If(IsDBNull(R("LastLogonDate")), Date.MinValue, CDate(R("LastLogonDate")))
@@ -302,8 +309,10 @@ Partial Public Class CylavioSService
 
     ''' <summary>
     ''' The secure details of a property the company sees (table PropertyDetails: ID, PropertyID,
-    ''' CategoryID, Item, AccountReference, ContactID); FullReport adds the category's name
-    ''' (Category) and the supplier's (FileAs), by category and item.
+    ''' CategoryID, Item, AccountReference, ContactID); FullReport gives the detail sheet instead:
+    ''' the property's one row in PropertyDetails (PropertyID, PropertyName) with its items, which
+    ''' add the category's name (Category) and the supplier's (FileAs), under it in Items (relation
+    ''' Items), by category and item.
     ''' </summary>
     Public Function GetPropertyDetails(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal PropertyID As Integer, ByVal FullReport As Boolean) As DataSet
         SyncLock Store.Lock
@@ -328,6 +337,16 @@ Partial Public Class CylavioSService
             End If
             Dim Ds As New DataSet
             Ds.Tables.Add(Details)
+            If FullReport Then
+                Details.TableName = "Items"
+                Dim Sheet As DataTable = Ds.Tables.Add("PropertyDetails")
+                Sheet.Columns.Add("PropertyID", GetType(Integer))
+                Sheet.Columns.Add("PropertyName", GetType(String))
+                For Each P As DataRow In Store.PropertiesOf(MCUserID).Where(Function(R) CInt(R("ID")) = PropertyID)
+                    Sheet.Rows.Add(PropertyID, Store.NameOfProperty(P))
+                Next
+                Ds.Relations.Add("Items", Sheet.Columns("PropertyID"), Details.Columns("PropertyID"))
+            End If
             Ds.AcceptChanges()
             Return Ds
         End SyncLock

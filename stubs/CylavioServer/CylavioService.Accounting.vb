@@ -200,6 +200,34 @@ Partial Public Class CylavioService
     End Function
 
     ''' <summary>
+    ''' Voids the bills selected in the void form's list (GetVoidBillDetails' columns): one marked
+    ''' DeleteBill is deleted, any other voided (unpaid, its check number cleared). What was done,
+    ''' a line a bill.
+    ''' </summary>
+    Public Function VoidBills(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal ds As DataSet) As String
+        SyncLock Store.Lock
+            Store.SignedIn(Username, Password, UserID)
+            Dim Done As New List(Of String)
+            For Each R As DataRow In ds.Tables(0).Rows.Cast(Of DataRow).Where(Function(X) CBool(X("Selected")))
+                Dim I As DataRow = Store.InvoiceOf(UserID, CInt(R("ID")))
+                If I Is Nothing Then
+                    Done.Add("There is no bill with ID " & CInt(R("ID")))
+                ElseIf CBool(R("DeleteBill")) Then
+                    Done.Add(CStr(I("Item")) & " deleted")
+                    I.Delete()
+                Else
+                    I("InvoicePaid") = False
+                    I("CheckNumber") = ""
+                    I("Void") = True
+                    Done.Add(CStr(I("Item")) & " voided")
+                End If
+            Next
+            Store.Save()
+            Return String.Join(vbNewLine, Done)
+        End SyncLock
+    End Function
+
+    ''' <summary>
     ''' Removes the scanned invoice of a bill (and from its owner-account entry). "" when removed.
     ''' </summary>
     Public Function DeleteInvoiceScan(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal PropertyID As Integer, ByVal InvoiceRowID As Integer) As String
@@ -594,7 +622,8 @@ Partial Public Class CylavioService
 
     ''' <summary>
     ''' The tax details of the owners of the company's properties (Owners), the countries of the
-    ''' 1042 forms (CountryCodes: IRSCode, Country) and the company's own 1042 details (User).
+    ''' 1042 forms (CountryCodes: IRSCode, Country) and the company's own 1042 details with its
+    ''' name, contact and address (User).
     ''' </summary>
     Public Function GetOwner1099Settings(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer) As DataSet
         SyncLock Store.Lock
@@ -609,8 +638,10 @@ Partial Public Class CylavioService
             Next
             Dim Countries As DataTable = Store.Table("CountryCodes1042").Copy
             Countries.TableName = "CountryCodes"
-            Dim User As DataTable = NewTable("User", "ID:Int32 MCEIN1042:String MCEIN1042Type:Int32")
-            User.Rows.Add(MC("ID"), MC("MCEIN1042"), MC("MCEIN1042Type"))
+            Dim User As DataTable = NewTable("User", "ID:Int32 MCEIN1042:String MCEIN1042Type:Int32 MCName:String FirstName:String LastName:String FullName:String " &
+                                                     "Address1:String Address2:String City:String State:String Country:String ZipCode:String")
+            User.Rows.Add(MC("ID"), MC("MCEIN1042"), MC("MCEIN1042Type"), MC("mcname"), MC("FirstName"), MC("LastName"), (CStr(MC("FirstName")) & " " & CStr(MC("LastName"))).Trim,
+                          MC("Address1"), MC("Address2"), MC("City"), MC("State"), MC("Country"), MC("ZipCode"))
             Return Pack(Owners, Countries, User)
         End SyncLock
     End Function

@@ -8,19 +8,19 @@ Partial Public Class CylavioService
     ''' <summary>
     ''' The company's email templates of a category (TemplateRowID > 0: only that one), by name;
     ''' NameListOnly leaves out the subject and text (EmailTemplates: ID, TemplateName, Subject,
-    ''' Template); category 0 gives all of them (AllEmailTemplates).
+    ''' Template, Default); category 0 gives all of them (AllEmailTemplates).
     ''' </summary>
     Public Function GetEmailTemplates(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal TemplateRowID As Integer, ByVal NameListOnly As Boolean, ByVal TemplateCategory As Integer) As DataSet
         SyncLock Store.Lock
             Store.SignedIn(Username, Password, UserID)
             If TemplateCategory = 0 Then Return AllEmailTemplates(UserID)
-            Dim Result As DataTable = NewTable("EmailTemplates", If(NameListOnly, "ID:Int32 TemplateName", "ID:Int32 TemplateName Subject Template"))
+            Dim Result As DataTable = NewTable("EmailTemplates", If(NameListOnly, "ID:Int32 TemplateName Default:Boolean", "ID:Int32 TemplateName Subject Template Default:Boolean"))
             For Each R As DataRow In Store.Table("EmailTemplates").Rows.Cast(Of DataRow).OrderBy(Function(T) CStr(T("TemplateName")))
                 If CInt(R("MCUserID")) <> UserID OrElse CInt(R("TemplateCategory")) <> TemplateCategory OrElse (TemplateRowID > 0 AndAlso CInt(R("ID")) <> TemplateRowID) Then Continue For
                 If NameListOnly Then
-                    Result.Rows.Add(R("ID"), R("TemplateName"))
+                    Result.Rows.Add(R("ID"), R("TemplateName"), R("IsDefault"))
                 Else
-                    Result.Rows.Add(R("ID"), R("TemplateName"), R("Subject"), R("Template"))
+                    Result.Rows.Add(R("ID"), R("TemplateName"), R("Subject"), R("Template"), R("IsDefault"))
                 End If
             Next
             Return Pack(Result)
@@ -455,6 +455,18 @@ Partial Public Class CylavioService
                 .CurrencyName = Currency.C1Name
                 .CanMCEditBooking = .BookingCategoryID <> 56
                 .DatesAvailable = Store.DatesFree(.PropertyID, .dtDateFrom, .dtDateTo, BookingID)
+                ' The property's and the company's details the arrival information shows.
+                .WebPropertyName = CStr(Prop("PropertyName"))
+                .PropertyAddress = GetPropertyAddress(Username, Password, CStr(UserID), .PropertyID, True)
+                .PropertyTelephone = CStr(Prop("Telephone"))
+                .PropertyArrivalDepartureDetails = CStr(Prop("ArrivalDepartureDetails"))
+                .GC = CStr(Prop("GC")) : .AC = CStr(Prop("AC")) : .WiFiName = CStr(Prop("WiFiName")) : .WiFiCode = CStr(Prop("WiFiCode"))
+                .XCO = CDec(Prop("xco")) : .YCO = CDec(Prop("yco"))
+                Dim MC As DataRow = Store.UserByID(MCUserID)
+                .MCContactDetails = New strucMCContactDetails With {
+                    .CompanyName = CStr(MC("mcname")), .FirstName = CStr(MC("FirstName")), .LastName = CStr(MC("LastName")),
+                    .FullName = (CStr(MC("FirstName")) & " " & CStr(MC("LastName"))).Trim, .Telephone = CStr(MC("MCTelephone")),
+                    .EmailAddress = CStr(MC("MCEmail"))}
 
                 Dim Region As DataRow = Store.Table("TaxRegions").Rows.Cast(Of DataRow).FirstOrDefault(Function(T) CInt(T("MCUserID")) = MCUserID AndAlso CStr(T("Location")) = CStr(Prop("Location")))
                 If Region IsNot Nothing Then

@@ -95,7 +95,7 @@ Partial Public Class CylavioService
     End Function
 
     Private Sub CheckScheduleAccess(ByVal UserID As Integer, ByVal MCUserID As Integer)
-        If Not Store.Table("MCScheduleAccess").Rows.Cast(Of DataRow).Any(Function(A) CInt(A("MCUserID")) = MCUserID AndAlso CInt(A("AuthorisedUserID")) = UserID) Then
+        If MCUserID <> UserID AndAlso Not Store.Table("MCScheduleAccess").Rows.Cast(Of DataRow).Any(Function(A) CInt(A("MCUserID")) = MCUserID AndAlso CInt(A("AuthorisedUserID")) = UserID) Then
             Throw New Exception("You are not authorised to view this schedule.")
         End If
     End Sub

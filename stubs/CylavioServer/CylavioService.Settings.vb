@@ -438,11 +438,10 @@ Partial Public Class CylavioService
 #Region "IP address, CRS access"
 
     ''' <summary>
-    ''' The address the caller reaches the service from: the service listens on 127.0.0.1 only, so
-    ''' every caller comes from there.
+    ''' The address the caller reaches the service from.
     ''' </summary>
     Public Function GetIPAddress() As String
-        Return "127.0.0.1"
+        Return SoapHost.Request.RemoteEndPoint.Address.ToString
     End Function
 
     Public Function IsUserCylavioBookingAdmin(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer) As Boolean

@@ -322,8 +322,8 @@ Partial Public Class CylavioService
     ''' Stores an uploaded file (f) under its name and ImageType, replacing an earlier upload of the
     ''' same name and type by the account for the same property, invoice or booking. A property's
     ''' large photo (type 0) joins the end of its photo list; a library image (7) the account's
-    ''' library. Photos and booking forms (types 0-2, 6) need a property the account sees. "" when
-    ''' stored.
+    ''' library; a bill's scanned invoice (3) becomes the scan (ImageURL) of the bill InvoiceRowID.
+    ''' Photos and booking forms (types 0-2, 6) need a property the account sees. "" when stored.
     ''' </summary>
     Public Function UploadFile(ByVal f() As Byte, ByVal fileName As String, ByVal PropertyID As Integer, ByVal UserName As String, ByVal Password As String, ByVal ImageType As Integer, ByVal UserID As Integer, ByVal TopBanner As Boolean, ByVal InvoiceRowID As Integer, ByVal BookingID As Integer, ByVal FileUploadComment As String) As String
         SyncLock Store.Lock
@@ -363,6 +363,8 @@ Partial Public Class CylavioService
                 Dim Existing As List(Of DataRow) = LibraryOf(AccountID)
                 Library.Rows.Add(Store.NewID(Library), AccountID, fileName, "", If(Existing.Any, Existing.Max(Function(I) CInt(I("SortOrder"))) + 1, 0))
             End If
+            Dim Bill As DataRow = If(ImageType = 3, Store.InvoiceOf(AccountID, InvoiceRowID), Nothing)
+            If Bill IsNot Nothing Then Bill("ImageURL") = fileName
             Store.Save()
             Return ""
         End SyncLock

@@ -32,30 +32,33 @@ Partial Public Class CylavioService
     End Function
 
     ''' <summary>
-    ''' The website domain of the account, or of its management company for a managed owner.
+    ''' The full address of the website of the account, or of its management company for a managed
+    ''' owner (001 adds its pages' paths to it); "" when it has no domain.
     ''' </summary>
     Public Function GetDomainName(ByVal UserID As Integer) As String
         SyncLock Store.Lock
             Dim User As DataRow = Store.UserByID(UserID)
             If User Is Nothing Then Return ""
-            Return CStr(Store.ManagingAccount(User)("DomainName"))
+            Return Store.SiteOf(User)
         End SyncLock
     End Function
 
     ''' <summary>
     ''' The Properties table of what the signed-in account sees (FetchUserID > 0: only that owner's),
-    ''' with each owner's name in ownername.
+    ''' with each owner's name in ownername and the first address line in address1.
     ''' </summary>
     Public Function GetPropertyList2(ByVal UserName As String, ByVal Password As String, ByVal LoggedOnUserID As Integer, ByVal FetchUserID As Integer, ByVal XCO As Decimal, ByVal YCO As Decimal) As DataSet
         SyncLock Store.Lock
             Store.SignedIn(UserName, Password, LoggedOnUserID)
             Dim Properties As DataTable = Store.Table("Properties").Clone
             Properties.Columns.Add("ownername", GetType(String))
+            Properties.Columns.Add("address1", GetType(String))
             For Each R As DataRow In Store.PropertiesOf(LoggedOnUserID)
                 If FetchUserID > 0 AndAlso CInt(R("UserID")) <> FetchUserID Then Continue For
                 Dim Row As DataRow = Properties.Rows.Add(R.ItemArray)
                 Dim Owner As DataRow = Store.UserByID(CInt(R("UserID")))
                 Row("ownername") = If(Owner Is Nothing, "", (CStr(Owner("FirstName")) & " " & CStr(Owner("LastName"))).Trim)
+                Row("address1") = R("PropertyAddress1")
             Next
             Dim Ds As New DataSet
             Ds.Tables.Add(Properties)
@@ -939,7 +942,7 @@ Partial Public Class CylavioService
     Public Function Report_FullPaymentDetails(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
         SyncLock Store.Lock
             Dim Bookings As Dictionary(Of Integer, KeyValuePair(Of DataRow, DataRow)) = SelectBookings(Username, Password, MCUserID, Function(B, P) True).ToDictionary(Function(X) CInt(X.Key("ID")))
-            Dim Result As DataTable = NewTable("Report", "PaymentDate:DateTime BookingID MCPropertyName Name Description PaymentMethod Amount:Decimal")
+            Dim Result As DataTable = NewTable("Report", "PaymentDate:DateTime BookingID MCPropertyName Name Description PaymentMethod:String Amount:Decimal")
             Dim Payments = Store.Table("GuestPayments").Rows.Cast(Of DataRow).Where(Function(G) Bookings.ContainsKey(CInt(G("BookingID"))) AndAlso InRange(G("PaymentReceivedDate"), StartDate, EndDate))
             For Each G As DataRow In Payments.OrderBy(Function(R) CDate(R("PaymentReceivedDate")))
                 Dim X As KeyValuePair(Of DataRow, DataRow) = Bookings(CInt(G("BookingID")))

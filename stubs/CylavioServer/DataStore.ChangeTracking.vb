@@ -61,7 +61,7 @@ Partial Public Class DataStore
     ''' <summary>
     ''' The account's settings of SecureUsers, columns of Users by the same names.
     ''' </summary>
-    Private Shared ReadOnly AccountSettings() As String = {"EnableAuditing", "ShowOldAgentModule", "IsCylavioAdmin", "RentalExchangeEnabled"}
+    Private Shared ReadOnly AccountSettings() As String = {"EnableAuditing", "ShowOldAgentModule", "IsCylavioAdmin", "RentalExchangeEnabled", "AOAEnabed"}
 
     ''' <summary>
     ''' Records a booking as it is after an Insert or Update, or before a Delete.

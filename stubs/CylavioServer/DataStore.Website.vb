@@ -179,6 +179,15 @@ Partial Public Class DataStore
     End Sub
 
     ''' <summary>
+    ''' The full address of the website of an account, or of its management company for a managed
+    ''' owner: "http://" and its default domain; "" when it has none.
+    ''' </summary>
+    Public Function SiteOf(ByVal User As DataRow) As String
+        Dim Domain As String = CStr(ManagingAccount(User)("DomainName"))
+        Return If(Domain = "", "", "http://" & Domain)
+    End Function
+
+    ''' <summary>
     ''' Adds a settings row's columns named in Spec (separated by spaces): "Name:Int32" and
     ''' "Name:Boolean" default to 0 and False, "Name:Text" is a string defaulting to Text, a number
     ''' Text an Int32 defaulting to it, and a bare name a string defaulting to "".

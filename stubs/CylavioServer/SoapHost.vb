@@ -23,6 +23,11 @@ Public Class SoapHost
     ''' </summary>
     Private ReadOnly Serializers As New Dictionary(Of String, XmlSerializer())
 
+    ''' <summary>
+    ''' The request the operation on this thread answers: its RemoteEndPoint is the caller's address.
+    ''' </summary>
+    <ThreadStatic> Public Shared Request As HttpListenerRequest
+
     Public Sub New(ByVal Port As Integer)
         Listener.Prefixes.Add("http://127.0.0.1:" & Port & "/")
     End Sub
@@ -48,6 +53,7 @@ Public Class SoapHost
     Private Sub Answer(ByVal State As Object)
         Dim Context As HttpListenerContext = CType(State, HttpListenerContext)
         Dim Service As Object = Nothing
+        Request = Context.Request
         Try
             If Context.Request.HttpMethod <> "POST" OrElse Not Services.TryGetValue(Context.Request.Url.AbsolutePath, Service) Then
                 Context.Response.StatusCode = 404

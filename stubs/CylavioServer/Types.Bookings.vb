@@ -134,6 +134,17 @@ Public Class sBookingRateDetails
     Public Tentitive As Boolean
     Public TentitiveExpireDate As Date
     Public AOACategory As Integer
+    Public WebPropertyName As String
+    Public PropertyAddress As String
+    Public PropertyTelephone As String
+    Public PropertyArrivalDepartureDetails As String
+    Public GC As String
+    Public AC As String
+    Public WiFiName As String
+    Public WiFiCode As String
+    Public XCO As Decimal
+    Public YCO As Decimal
+    Public MCContactDetails As strucMCContactDetails
 End Class
 
 <XmlType([Namespace]:="http://cylavio.net/")>

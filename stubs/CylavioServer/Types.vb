@@ -167,6 +167,9 @@ Public Class SecureUsers
     Public ShowOldAgentModule As Boolean
     Public IsCylavioAdmin As Boolean
     Public RentalExchangeEnabled As Boolean
+    Public AOAEnabed As Boolean
+    Public SupersiteAgentOnly As Boolean
+    Public MapURL As String
 End Class
 
 Public Enum BackupProcess

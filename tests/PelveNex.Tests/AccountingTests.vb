@@ -5,9 +5,10 @@ Imports PelveNex
 
 ''' <summary>
 ''' The accounting jobs of a management company: a bill added, paid by check, opened for voiding
-''' and deleted; the owners paid from their owner-account balances; an invoice batch of a vendor;
-''' the sales / tourist tax report of the bookings posted to the owner accounts; and an e-mail
-''' template saved and sent to the owners.
+''' and deleted; the bills of a check voided or deleted; a bill charged to the owner account and
+''' given its scanned invoice; the owners paid from their owner-account balances; an invoice batch
+''' of a vendor; the sales / tourist tax report of the bookings posted to the owner accounts; the
+''' 1099 forms printed; and an e-mail template saved and sent to the owners.
 ''' </summary>
 Public Class AccountingTests
 
@@ -238,6 +239,109 @@ Public Class AccountingTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheVoidFormVoidsOrDeletesTheSelectedBillsOfACheck()
+        Using Job As New AccountingJob
+            For Each B As Object() In {New Object() {30, "Water June"}, New Object() {31, "Gas June"}}
+                Job.AddBill(B(0), B(1), New Dictionary(Of String, Object) From {{"InvoicePaid", True}, {"CheckNumber", "3001"}, {"DateInvoicePaid", Date.Today}})
+            Next
+            Dim Panel As PanelBillPaymentsAndAssets = Job.ShowBills()
+            CType(GeneralValue("eUser"), CylavioS.SecureUsers).AccountsModuleEnabled = True
+            Dim Result As DialogResult
+            Using Void As New FormAnswerer(Function(F) TypeOf F Is frmVoidBill,
+                                           Sub(F)
+                                               ' Water June, the bill, is selected; Gas June of the same check is selected too, to be deleted.
+                                               Dim Gas As DataRow = Member(Of BindingSource)(F, "BSBills").Cast(Of DataRowView).Single(Function(R) CInt(R("ID")) = 31).Row
+                                               Gas("Selected") = True
+                                               Gas("DeleteBill") = True
+                                               Click(F, "btnOK")
+                                               Result = F.DialogResult
+                                               F.Close()
+                                           End Sub)
+                Click(Panel, "btnDeleteInvoice")
+            End Using
+            Assert.Equal(DialogResult.OK, Result)
+            Assert.Contains(Job.Texts, Function(T) T.StartsWith("This will process the voiding / deletion of bills"))
+            Assert.Contains(Job.Texts, Function(T) T.Replace(vbCr, "") = "Water June voided" & vbLf & "Gas June deleted")
+            SyncLock Job.Store.Lock
+                Dim Water As DataRow = Job.Store.Table("Invoices").Rows.Cast(Of DataRow).Single()
+                Assert.Equal(30, CInt(Water("ID")))
+                Assert.False(CBool(Water("InvoicePaid")))
+                Assert.Equal("", CStr(Water("CheckNumber")))
+            End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ABillWithNeitherInvoiceNorAccountNumberIsChargedToTheOwnerAccount()
+        Using Job As New AccountingJob
+            Job.AddBill(30, "Garden", New Dictionary(Of String, Object))
+            Dim Panel As PanelBillPaymentsAndAssets = Job.ShowBills()
+            Edit(Panel, "dteOwnerAccountDate").EditValue = Date.Today
+            Click(Panel, "btnAddToOwnerAccount")
+            Assert.Contains(Job.Texts, Function(T) T.StartsWith("This will apply the selected invoice as a debit to the Owner Account."))
+            SyncLock Job.Store.Lock
+                Dim Entry As DataRow = Job.Store.Table("EscrowTransactions").Rows.Cast(Of DataRow).Single(Function(E) CInt(E("InvoiceRowID")) = 30)
+                Assert.Equal("Ref # ", CStr(Entry("Description")))
+                Assert.Equal(40D, CDec(Entry("Debit")))
+            End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnInvoiceScanUploadedForABillBecomesItsScan()
+        Using Job As New AccountingJob
+            Job.AddBill(30, "Garden", New Dictionary(Of String, Object) From {{"InvoiceNumber", "G-5"}})
+            Dim Panel As PanelBillPaymentsAndAssets = Job.ShowBills()
+            Dim Scan As String = Path.Combine(Path.GetTempPath(), "scan-" & Guid.NewGuid().ToString("N") & ".pdf")
+            File.WriteAllText(Scan, "%PDF-1.4")
+            Using Dialog As New FormAnswerer(Function(F) TypeOf F Is frmUploadInvoice,
+                                             Sub(F)
+                                                 ' The scan dropped on the form.
+                                                 Member(Of TextEdit)(F, "txtFile").Text = Scan
+                                                 CType(F, frmUploadInvoice).UploadSelectedFile()
+                                             End Sub)
+                Click(Panel, "btnScanInvoice")
+            End Using
+            File.Delete(Scan)
+            SyncLock Job.Store.Lock
+                Assert.Equal(Path.GetFileName(Scan), CStr(Job.Store.InvoiceOf(1, 30)("ImageURL")))
+            End SyncLock
+            Dim Shown As DataRowView = CType(Member(Of BindingSource)(Panel, "BSInvoices").Current, DataRowView)
+            Assert.Equal(Path.GetFileName(Scan), CStr(Shown("ImageURL")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub The1099FormsPrintWithTheCompanysNameAndAddress()
+        Using Job As New AccountingJob
+            SyncLock Job.Store.Lock
+                Dim MC As DataRow = Job.Store.UserByID(1)
+                MC("Address1") = "1 Beach Road"
+                MC("City") = "Orlando"
+                MC("State") = "FL"
+                MC("ZipCode") = "32801"
+            End SyncLock
+            MainForm().ShowTaxReports()
+            Dim Panel As panelSalesTouristTaxReports = GeneralValue("pnlSalesTaxReports")
+            Member(Of DevExpress.XtraTab.XtraTabControl)(Panel, "tabTax").SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(Panel, "tb1099sAnd1042s")
+            Click(Panel, "btnLoad1099Reports")
+            Member(Of BaseEdit)(Panel, "radViewType").EditValue = 2
+            Member(Of DevExpress.XtraGrid.Views.Grid.GridView)(Panel, "GridView1099Report").SelectRow(0)
+            Dim Shown As New List(Of String)
+            Using Previews As New FormAnswerer(Function(F) F.Text.StartsWith("Print Preview"), Sub(F)
+                                                                                                   Shown.Add(F.Text)
+                                                                                                   F.Close()
+                                                                                               End Sub)
+                Click(Panel, "btnPrint1099")
+            End Using
+            Assert.Equal({"Print Preview - rpt1099red"}, Shown.ToArray)
+            Dim Company As panelSalesTouristTaxReports.sMCDetails = Panel.GetMCDetails()
+            Assert.Equal("Sunny Rentals", Company.CompanyName)
+            Assert.Equal(String.Join(Environment.NewLine, "1 Beach Road", "Orlando", "FL  32801", ""), Company.FullAddress)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A company signed in past its licence check, with two properties of its owner (Villa Sol with
     ''' 1000 in its owner account, of which the owner keeps 100; Villa Mar), a vendor with an account
@@ -286,6 +390,20 @@ Public Class AccountingTests
             Click(Panel, "btnRefresh")
             Return Panel
         End Function
+
+        ''' <summary>
+        ''' A bill of 40 for Villa Sol's utilities, received and due today, with these values.
+        ''' </summary>
+        Public Sub AddBill(ByVal ID As Integer, ByVal Item As String, ByVal Values As Dictionary(Of String, Object))
+            SyncLock Store.Lock
+                Dim Bill As DataRow = NewRow(Store, "Invoices", Values)
+                For Each V As Object() In {New Object() {"ID", ID}, New Object() {"MCUserID", 1}, New Object() {"PropertyID", 10}, New Object() {"Item", Item},
+                                           New Object() {"Amount", 40D}, New Object() {"CategoryID", 2}, New Object() {"DateInvoiceReceived", Date.Today}, New Object() {"DateInvoicePaymentDue", Date.Today}}
+                    Bill(CStr(V(0))) = V(1)
+                Next
+                Store.Table("Invoices").Rows.Add(Bill)
+            End SyncLock
+        End Sub
 
         Private Sub Seed()
             SyncLock Store.Lock

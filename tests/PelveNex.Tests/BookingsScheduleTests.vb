@@ -49,6 +49,53 @@ Public Class BookingsScheduleTests
     End Sub
 
     <Fact>
+    Public Sub ACutBookingPastesOntoAnotherOwnPropertyButNotOntoASupplierProperty()
+        Dim DataFile As String = NewDataFile("schedule-paste-test")
+        Dim Store As CylavioServer.DataStore = SignedOnCompany(DataFile)
+        SyncLock Store.Lock
+            ' The company's holding (AOA) property and a supplier property; Ann's booking has an AOA category.
+            For Each P As Object() In {New Object() {13, "Holding", True, False}, New Object() {14, "Villa Prov", False, True}}
+                Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
+                    {"ID", P(0)}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", P(1)}, {"AOAProperty", P(2)}, {"SupplierProperty", P(3)}, {"Bedrooms", 3}, {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
+            Next
+            Store.Table("AOACategories").Rows.Add(NewRow(Store, "AOACategories", New Dictionary(Of String, Object) From {{"ID", 1}, {"MCUserID", 1}, {"Description", "Standard"}, {"Rank", 1}}))
+            Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 100)("AOACategory") = 1
+        End SyncLock
+        Dim Closer As New MessageBoxCloser
+        Try
+            MainForm().ShowBookingSchedule()
+            Dim Panel As PanelBookingsSchedule = GeneralValue("pnlMCBookingsSchedule")
+            Dim Sc1 As DevExpress.XtraScheduler.SchedulerControl = Member(Of DevExpress.XtraScheduler.SchedulerControl)(Panel, "sc1")
+            Dim Storage As DevExpress.XtraScheduler.SchedulerStorage = Member(Of DevExpress.XtraScheduler.SchedulerStorage)(Panel, "SS1")
+            Dim PropertyOfAnn = Function()
+                                    SyncLock Store.Lock
+                                        Return CInt(Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 100)("PropertyID"))
+                                    End SyncLock
+                                End Function
+
+            ' Select Ann's booking (Villa Sol) and Cut: it goes to the holding property.
+            Sc1.SelectedAppointments.Add(Storage.GetAppointments(Date.Today, Date.Today.AddDays(30)).Cast(Of DevExpress.XtraScheduler.Appointment).Single(Function(A) CInt(A.GetValue(Storage, "ID")) = 100))
+            Click(Panel, "btnCut")
+            Assert.Equal(13, PropertyOfAnn())
+
+            ' Paste onto the supplier property: refused. Onto Villa Mar, free on Ann's dates: moved.
+            Sc1.SelectedResource = Storage.Resources.GetResourceById(14)
+            Click(Panel, "btnPaste")
+            Assert.Equal({"Supplier property"}, Closer.Captions)
+            Assert.Equal(13, PropertyOfAnn())
+            Sc1.SelectedResource = Storage.Resources.GetResourceById(11)
+            Click(Panel, "btnPaste")
+            Assert.Equal({"Supplier property"}, Closer.Captions)
+            Assert.Equal(11, PropertyOfAnn())
+            Assert.Equal(11, CInt(Storage.GetAppointments(Date.Today, Date.Today.AddDays(30)).Cast(Of DevExpress.XtraScheduler.Appointment).Single(Function(A) CInt(A.GetValue(Storage, "ID")) = 100).ResourceId))
+        Finally
+            Closer.Dispose()
+            SignedOut()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TheBookingsListShowsAllBookingsAndSearchesThem()
         Dim DataFile As String = NewDataFile("bookingslist-test")
         SignedOnCompany(DataFile)
@@ -108,6 +155,31 @@ Public Class BookingsScheduleTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TheCompanyPicksItsOwnScheduleFromTheCompaniesList()
+        Dim DataFile As String = NewDataFile("ownschedule-test")
+        Dim Store As CylavioServer.DataStore = SignedOnCompany(DataFile)
+        SyncLock Store.Lock
+            ' The other company lets this one see its schedule, so the list of companies shows.
+            Store.Table("MCScheduleAccess").Rows.Add(5, 1)
+        End SyncLock
+        Dim Closer As New MessageBoxCloser
+        Try
+            MainForm().ShowBookingSchedule()
+            Dim Panel As PanelBookingsSchedule = GeneralValue("pnlMCBookingsSchedule")
+            Assert.Equal(1, CInt(Member(Of BindingSource)(Panel, "bsMCs").Cast(Of DataRowView).First()("MCUserID")))
+            Edit(Panel, "gleMCs").EditValue = 1
+            Click(Panel, "btnRefreshMCView")
+            Assert.Equal({"Villa Mar", "Villa Sol"}, Member(Of BindingSource)(Panel, "BSResources").Cast(Of DataRowView).Select(Function(R) CStr(R("MCPropertyName"))).ToArray)
+            Assert.Equal({"Ann Guest", "Dora Depart", "Eve Arrive"}, Member(Of BindingSource)(Panel, "BSAllBookings").Cast(Of DataRowView).Select(Function(R) CStr(R("Name"))).OrderBy(Function(N) N).ToArray)
+            Assert.Empty(Closer.Captions)
+        Finally
+            Closer.Dispose()
+            SignedOut()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' The service with a management company's data, the company logged on through the program
     ''' and, in this process only, past its (expired) licence check.
@@ -134,7 +206,7 @@ Public Class BookingsScheduleTests
     Private Shared Sub Seed(ByVal Store As CylavioServer.DataStore)
         SyncLock Store.Lock
             Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"DateAdded", Date.Today.AddYears(-2)}}))
+                {"ID", 1}, {"UserName", "sunnymc"}, {"Password", "pw-test"}, {"Email", "mc@example.com"}, {"MC", True}, {"mcname", "Sunny Rentals"}, {"AOAEnabed", True}, {"DateAdded", Date.Today.AddYears(-2)}}))
             Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
                 {"ID", 2}, {"UserName", "villaowner"}, {"Password", "pw-owner"}, {"Email", "owner@example.com"}, {"FirstName", "Olga"}, {"LastName", "Owner"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
             Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {

@@ -110,6 +110,59 @@ Public Class BookingsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub OverlappingBookingsRaiseTheOverlappingBookingsAlert()
+        Using Job As New BookingsJob
+            SyncLock Job.Store.Lock
+                Job.Store.Table("Bookings").Rows.Add(NewRow(Job.Store, "Bookings", New Dictionary(Of String, Object) From {
+                    {"ID", 103}, {"PropertyID", 10}, {"Name", "Cy Overlap"}, {"DateFrom", Date.Today.AddDays(12)}, {"DateTo", Date.Today.AddDays(14)},
+                    {"BookingCategory", 14}, {"DateAdded", Date.Today}}))
+            End SyncLock
+            Job.ShowBookings()
+            ' The alert whose caption the main window's click opens the bookings for.
+            Dim Alert As Form = Application.OpenForms.Cast(Of Form).Single(Function(F) F.Controls.OfType(Of Label).Any(Function(L) L.Text = "You have overlapping bookings"))
+            Assert.Contains("Bookings 101 and 103 overlap", Alert.Controls.OfType(Of Label).Last().Text)
+            Alert.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintsTheAvailabilityCalendar()
+        Using Job As New BookingsJob
+            Dim Panel As PanelBookings = Job.ShowBookings()
+            Edit(Panel, "cmbPrintCalendarYear").EditValue = Date.Today.Year
+            Edit(Panel, "cmbPrintCalendarMonth").EditValue = Date.Today.Month
+            Dim Preview As String = Nothing
+            Using Closer As New FormAnswerer(Function(F) F.Text.StartsWith("Print Preview"),
+                                             Sub(F)
+                                                 Preview = F.Text
+                                                 F.Close()
+                                             End Sub)
+                Click(Panel, "btnPrintCalendar")
+            End Using
+            Assert.Equal("Print Preview - ReportAvailabilityCalendar", Preview)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheSummarysArrivalInformationTabShowsTheBooking()
+        Using Job As New BookingsJob
+            Dim F As New frmTotalBookingSummary
+            Try
+                F.BookingID = 101
+                F.Show()
+                Member(Of DevExpress.XtraTab.XtraTabControl)(F, "tabRates").SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(F, "tbArrivalInformation")
+                Dim Info As String = Member(Of Control)(F, "txtArrivalInformation").Text
+                Assert.Contains("Booking ID: 101", Info)
+                Assert.Contains("Guest Name: Ben Upcoming", Info)
+                Assert.Contains("Management Company: Sunny Rentals", Info)
+            Finally
+                F.Close()
+                F.Dispose()
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A management company signed in (past the licence check in this process) with its owner's
     ''' property chosen: a past, an upcoming (with a party of three) and a cancelled booking, a

@@ -7,7 +7,7 @@ Imports PelveNex
 ''' The Reservation Exchange jobs: a company takes a CRS reservation into one of its properties on
 ''' the exchange; the CRS administrator adds, edits and deletes reservations and confirms or takes
 ''' back a requested one; a company lets its SuperSite agent book its properties at a rate set and
-''' approves or denies the agent's bookings.
+''' approves or denies the agent's bookings; an agent it creates signs on as a SuperSite agent.
 ''' </summary>
 Public Class ExchangeTests
 
@@ -144,6 +144,35 @@ Public Class ExchangeTests
     End Sub
 
     <Fact>
+    Public Sub TheTourOperatorsUpcomingArrivalsAreListedAndPrinted()
+        Using Job As New ExchangeJob("crsadmin", "pw-admin")
+            ' The reservation requested into Villa Sol, confirmed, is of the tour operator's contact 1624.
+            SyncLock Job.Store.Lock
+                Job.Reservation(3)("Confirmed") = -1
+                Job.Reservation(3)("Supplier") = 1624
+                Job.Store.Save()
+            End SyncLock
+            Dim Panel As panelCRS = Job.ShowExchange()
+            Member(Of DevExpress.XtraTab.XtraTabControl)(Panel, "tabControl").SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(Panel, "tbQuaraVan")
+            Member(Of DevExpress.XtraTab.XtraTabControl)(Panel, "tabQuaraVan").SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(Panel, "tbQuaraVanUpcomingArrivals")
+            Application.DoEvents()
+            Dim Arrivals As BindingSource = Member(Of BindingSource)(Panel, "BSTOBookingsList")
+            Assert.Same(Arrivals, Member(Of DevExpress.XtraGrid.GridControl)(Panel, "GridControl1").DataSource)
+            Assert.Equal({"TO-503 Vic Requested 7 10"}, Arrivals.Cast(Of DataRowView).Select(Function(R) R("Ref") & " " & R("GuestName") & " " & R("Nights") & " " & R("PropertyID")).ToArray)
+
+            Dim Previews As New List(Of String)
+            Using Closer As New FormAnswerer(Function(F) F.Text.StartsWith("Print Preview"), Sub(F)
+                                                                                                 Previews.Add(F.Text)
+                                                                                                 F.Close()
+                                                                                             End Sub)
+                Click(Panel, "btnTOPrintProperty")
+            End Using
+            Assert.Equal({"Print Preview - CRSAdminPrintProperty"}, Previews)
+            Assert.Empty(Job.Answers.Texts)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ACompanyLetsItsAgentBookPropertiesAtARateSet()
         Using Job As New ExchangeJob("sunnymc", "pw-test")
             Dim Panel As panelSuperSites = Job.ShowSuperSites()
@@ -217,6 +246,32 @@ Public Class ExchangeTests
                 Assert.DoesNotContain(Job.Store.Table("Bookings").Rows.Cast(Of DataRow), Function(B) CInt(B("ID")) = 301)
                 Assert.DoesNotContain(Job.Store.Table("Emails").Rows.Cast(Of DataRow), Function(E) CStr(E("Subject")) = "Booking declined")
             End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnAgentTheCompanyCreatesSignsOnAsASuperSiteAgent()
+        Using Job As New ExchangeJob("sunnymc", "pw-test")
+            ' Create SuperSite agent, filled in and sent.
+            Using Form As New frmAddSuperSiteAgent
+                For Each Box As String() In {New String() {"txtNewUserName", "sunagent"}, New String() {"txtNewPassword", "pw-sun"}, New String() {"txtEmailAddress", "sun@example.com"},
+                                            New String() {"txtFirstName", "Sue"}, New String() {"txtLastName", "Sun"}, New String() {"txtCompanyName", "Sun Travel"}}
+                    Member(Of Control)(Form, Box(0)).Text = Box(1)
+                Next
+                Form.CreateAgent()
+            End Using
+            Assert.Contains("Agent Created", Job.Answers.Captions)
+            SignedOut()
+            ' The link as the main window starts with it (an owner's logon earlier in this run hid it).
+            Dim Link As DevExpress.XtraNavBar.NavBarItem = Member(Of DevExpress.XtraNavBar.NavBarItem)(MainForm(), "navBookingAgents")
+            Link.Visible = True
+            Assert.NotEqual("0", CType(GeneralValue("PnlAccount"), PanelAccount).LogOn("sunagent", "pw-sun", "", False))
+            Assert.True(Link.Visible)
+            Assert.True(PastTheLicenceCheck().SupersiteAgentOnly)
+            ' An agent's licence adds no property.
+            Job.Answers.Captions.Clear()
+            MainForm().AddNewProperty()
+            Assert.Equal({"Cannot add property"}, Job.Answers.Captions.ToArray)
         End Using
     End Sub
 

@@ -235,6 +235,71 @@ Public Class PropertiesTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TheChooserShowsAndTakesThePropertysFirstAddressLine()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("property-address-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        SeedCompany(Store)
+        SyncLock Store.Lock
+            StoredProperty(Store, 10)("PropertyAddress1") = "1 Sea Road"
+        End SyncLock
+        StartService(Store)
+        Dim Closer As New MessageBoxCloser
+        Try
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
+            Dim Chosen = Function() CType(Member(Of BindingSource)(Main, "BSPropertyList").Current, DataRowView)
+            Assert.Equal("1 Sea Road", CStr(Chosen()("Address1")))
+            Click(Main, "btnPropertyDetails")
+            ClickNav(Main, "navPropertyAddress")
+            Dim Address1 As Control = Member(Of Control)(GeneralValue("grpPropertyLocation"), "txtPropertyAddress1")
+            Address1.Text = "2 Sea Road"
+            GetType(Control).GetMethod("OnValidated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Address1, New Object() {EventArgs.Empty})
+            Assert.Equal("2 Sea Road", CStr(Chosen()("Address1")))
+            Assert.Empty(Closer.Captions)
+        Finally
+            SignedOut()
+            Closer.Dispose()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PrintsThePropertysDetailSheetWithItsSecureItems()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("property-sheet-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        SeedCompany(Store)
+        SyncLock Store.Lock
+            For Each D As Object() In {New Object() {1, "Pool pump", "PP-1"}, New Object() {2, "Electricity", "EL-9"}}
+                Store.Table("SecurePropertyDetails").Rows.Add(NewRow(Store, "SecurePropertyDetails", New Dictionary(Of String, Object) From {
+                    {"ID", D(0)}, {"PropertyID", 10}, {"CategoryID", 0}, {"Item", D(1)}, {"AccountReference", D(2)}, {"ContactID", 0}}))
+            Next
+        End SyncLock
+        StartService(Store)
+        Dim Closer As New MessageBoxCloser
+        Try
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
+            Click(Main, "btnManagementCompany")
+            ClickNav(Main, "navmcpropertydetails")
+            Closer.Captions.Clear()
+            Dim Preview As String = Nothing
+            Using Previewer As New FormAnswerer(Function(F) F.Text.StartsWith("Print Preview"),
+                                                Sub(F)
+                                                    Preview = F.Text
+                                                    F.Close()
+                                                End Sub)
+                Click(GeneralValue("pnlMCPropertyDetails"), "btnPrint")
+            End Using
+            Assert.Equal("Print Preview - PropertyDetailReport", Preview)
+            Assert.Empty(Closer.Captions)
+        Finally
+            SignedOut()
+            Closer.Dispose()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' A management company (its licence long expired, as the stand-in reports for everyone), its
     ''' owner and the owner's property, with its features, class and lock-box code.

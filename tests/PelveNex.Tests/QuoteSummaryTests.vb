@@ -144,6 +144,37 @@ Public Class QuoteSummaryTests
     End Sub
 
     <Fact>
+    Public Sub AQuoteIsEmailedWithTheDefaultQuoteTemplate()
+        Using Job As New QuoteJob
+            SyncLock Job.Store.Lock
+                For Each T As Object() In {New Object() {1, "Autumn offer", False}, New Object() {2, "Standard quote", True}}
+                    Job.Store.Table("EmailTemplates").Rows.Add(NewRow(Job.Store, "EmailTemplates", New Dictionary(Of String, Object) From {
+                        {"ID", T(0)}, {"MCUserID", 1}, {"TemplateCategory", 7}, {"TemplateName", T(1)}, {"Subject", T(1) & " for you"}, {"IsDefault", T(2)}}))
+                Next
+                Job.Store.Save()
+            End SyncLock
+            Job.Answers.Texts.Clear()
+            Dim F As New frmTotalBookingSummary
+            Try
+                F.BookingID = 200
+                F.Show()
+                ' The Email drop-down lists the quote templates with the default one chosen.
+                Member(Of DevExpress.XtraBars.PopupControlContainer)(F, "popupEmailQuote").ShowPopup(Drawing.Point.Empty)
+                Assert.Equal(2, CInt(Edit(F, "gleQuoteTemplate").EditValue))
+                Member(Of Control)(F, "txtEmailAddressQuote").Text = "quinn@example.com"
+                Click(F, "btnAcceptEmailQuote")
+            Finally
+                F.Close()
+                F.Dispose()
+            End Try
+            Assert.Equal({"Quote sent by email"}, Job.Answers.Texts)
+            SyncLock Job.Store.Lock
+                Assert.Equal("Standard quote for you", CStr(Job.Store.Table("Emails").Rows.Cast(Of DataRow).Single(Function(E) CStr(E("ToAddress")) = "quinn@example.com")("Subject")))
+            End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ABookingIsMovedToAnotherPropertyFromTheBookingsManager()
         Using Job As New QuoteJob
             Dim Panel As New PanelBookings

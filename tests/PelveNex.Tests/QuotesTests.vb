@@ -239,6 +239,26 @@ Public Class QuotesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AQuickConversionToTheSameCurrencyGivesTheAmount()
+        Using Job As New QuotesJob
+            Dim Result As Object = Nothing
+            Using Converter As New FormAnswerer(Function(F) TypeOf F Is frmQuickCurrencyConvert,
+                                                Sub(F)
+                                                    Edit(F, "gleQuickConvertFrom").EditValue = "USD"
+                                                    Edit(F, "gleQuickConvertTo").EditValue = "USD"
+                                                    Edit(F, "txtQuickConvertFrom").EditValue = 100D
+                                                    Click(F, "btnConvert")
+                                                    Result = Edit(F, "txtQuickConvertFromResult").EditValue
+                                                    Click(F, "btnCancel")
+                                                End Sub)
+                Member(Of DevExpress.XtraBars.BarButtonItem)(Job.Main, "btnQuickCurrencyConvert").PerformClick()
+            End Using
+            Assert.Equal(100D, CDec(Result))
+            Assert.Empty(Job.Closer.Texts)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A company signed in past its licence check in the main window, with its owner's property
     ''' (ID 10, selected); the Quotes Manager panels it opens are made for this test's service and

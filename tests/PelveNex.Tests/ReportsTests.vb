@@ -5,8 +5,8 @@ Imports PelveNex
 
 ''' <summary>
 ''' The Reporting section's jobs: standard reports picked on the panel and viewed in their print
-''' preview (arrivals, owner account balances, occupancy of the selected property), and a new
-''' custom report added through Add.
+''' preview (arrivals, owner account balances, occupancy of the selected property, full payment
+''' details), and a new custom report added through Add.
 ''' </summary>
 Public Class ReportsTests
 
@@ -56,6 +56,23 @@ Public Class ReportsTests
             ' Ann's seven nights of the ten at Villa Sol; Cat arrives after the period.
             Assert.Contains("Villa Sol" & vbTab & "1" & vbTab & "7" & vbTab & "70.0", Text)
             Assert.DoesNotContain("Villa Mar", Text)
+            Assert.Empty(Job.Closer.Captions)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheFullPaymentDetailsReportShowsEachPaymentWithItsMethod()
+        Using Job As New ReportJob
+            SyncLock Job.Store.Lock
+                Job.Store.Table("GuestPayments").Rows.Add(NewRow(Job.Store, "GuestPayments", New Dictionary(Of String, Object) From {
+                    {"ID", 1}, {"PropertyID", 10}, {"BookingID", 100}, {"PaymentReceivedDate", Date.Today.AddDays(-3)}, {"Description", "Deposit"}, {"C1Amount", 250D}, {"PaymentMethod", "Check"}}))
+            End SyncLock
+            Dim Panel As PanelCustomReports = Job.ShowReports()
+            Click(Member(Of Control)(Panel, "ReportFullPaymentDetails1"), "btnView")
+            Dim Text As String = Job.SinglePreview("FullPaymentDetailsReport")
+            Assert.Contains("Ann Guest", Text)
+            Assert.Contains("Deposit", Text)
+            Assert.Contains("Check", Text)
             Assert.Empty(Job.Closer.Captions)
         End Using
     End Sub

@@ -206,6 +206,129 @@ Public Class SettingsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub CancelOfTheAccountEditDropsTheEdits()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("account-cancel-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        Seed(Store, False)
+        StartService(Store)
+        Dim Closer As New MessageBoxCloser
+        Try
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
+            ClickNav(Main, "navEditAccount")
+            Dim Account As PanelAccount = GeneralValue("PnlAccount")
+            Dim FirstName As Control = Member(Of Control)(Account, "txtFirstName")
+            FirstName.Text = "Samuel"
+            ' What leaving the box does.
+            FirstName.DataBindings(0).WriteValue()
+            Click(Account, "btnCancelUpdateUser")
+            Main.SaveAllSettings()
+            SyncLock Store.Lock
+                Assert.Equal("Sam", CStr(Store.UserByID(1)("FirstName")))
+            End SyncLock
+            Assert.Equal("Sam", FirstName.Text)
+        Finally
+            SignedOut()
+            Closer.Dispose()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheSignedInStaffUserCannotDeleteItself()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("staff-self-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        Seed(Store, False)
+        SeedOfficeManager(Store)
+        StartService(Store)
+        Dim Closer As New MessageBoxCloser
+        Try
+            SignOnPastLicence("pw-test", "staff-pw")
+            ClickNav(MainForm(), "navAccessControl")
+            Dim Panel As panelAccessControl = GeneralValue("pnlAccessControl")
+            Assert.Equal("Mia Manager", CStr(Member(Of BindingSource)(Panel, "BSAccessControl").Current("Description")))
+            Assert.False(Member(Of Control)(Panel, "btnDeleteUser").Enabled)
+            Click(Panel, "btnDeleteUser")
+            Assert.Contains("You cannot delete the user you are logged in as", Closer.Texts)
+            SyncLock Store.Lock
+                Assert.Equal(1, Store.Table("AccessControl").Rows.Count)
+            End SyncLock
+        Finally
+            SignedOut()
+            Closer.Dispose()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RemovesAnIPAddressAddedInTheSameVisit()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("ip-remove-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        Seed(Store, False)
+        StartService(Store)
+        Dim Closer As New MessageBoxCloser
+        Try
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
+            ClickNav(Main, "navIP")
+            Dim Panel As panelIPRestrictions = GeneralValue("pnlIPRestrictions")
+            ' The panel offers this machine's address; it and another are added and saved.
+            Dim Own As String = Edit(Panel, "txtIP").Text
+            Click(Panel, "btnAdd")
+            Edit(Panel, "txtIP").EditValue = "192.0.2.7"
+            Click(Panel, "btnAdd")
+            Main.SaveAllSettings()
+            ' The other one is removed again and saved, twice.
+            Dim BSIP As BindingSource = Member(Of BindingSource)(Panel, "bsIP")
+            BSIP.Position = BSIP.Find("IPAddress", "192.0.2.7")
+            Click(Panel, "btnRemove")
+            Main.SaveAllSettings()
+            Main.SaveAllSettings()
+            Assert.Empty(Closer.Texts)
+            SyncLock Store.Lock
+                Assert.Equal({Own}, Store.Table("IPRestrictions").Rows.Cast(Of DataRow).Select(Function(R) CStr(R("IPAddress"))).ToArray)
+            End SyncLock
+        Finally
+            SignedOut()
+            Closer.Dispose()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RestrictedIPsRefuseALogonFromAnAddressNotListed()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("ip-refuse-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        Seed(Store, False)
+        StartService(Store)
+        Dim Closer As New MessageBoxCloser
+        Try
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
+            ClickNav(Main, "navIP")
+            Dim Panel As panelIPRestrictions = GeneralValue("pnlIPRestrictions")
+            ' This machine's address: the one the service is reached at here.
+            Assert.Equal(New Uri(CStr(GeneralValue("Cylavio").Url)).Host, Edit(Panel, "txtIP").Text)
+            ' Only another address is listed and the restriction ticked.
+            Edit(Panel, "txtIP").EditValue = "192.0.2.7"
+            Click(Panel, "btnAdd")
+            Dim RestrictIP As DevExpress.XtraEditors.CheckEdit = Member(Of DevExpress.XtraEditors.CheckEdit)(Panel, "ckRestrictIP")
+            RestrictIP.Checked = True
+            RestrictIP.DataBindings(0).WriteValue()
+            Main.SaveAllSettings()
+            Dim Account As PanelAccount = GeneralValue("PnlAccount")
+            Account.LogOff()
+            Assert.Equal("0", Account.LogOn("sunnymc", "pw-test", "", False))
+            Assert.Contains("Username or password incorrect", Closer.Texts)
+        Finally
+            SignedOut()
+            Closer.Dispose()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' A management company with its owner's property and a booking; with SecureTrack on, its
     ''' administrator staff user.

@@ -248,6 +248,31 @@ Public Class WebPagesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheConceptLabWindowWithItsTemplatesCloses()
+        Using Job As New WebPagesJob
+            Dim Templates As Integer
+            Dim Closed As Boolean
+            Using Windows As New FormAnswerer(Function(F) TypeOf F Is frmConceptLabMessage OrElse TypeOf F Is frmConcepts,
+                                              Sub(F)
+                                                  If TypeOf F Is frmConceptLabMessage Then
+                                                      Click(F, "btnContinue")
+                                                      Return
+                                                  End If
+                                                  Templates = AllControls(F).OfType(Of panelNewsLettersTemplates).Count
+                                                  ' A user's close: the window's close message, as the window system delivers it.
+                                                  GetType(Form).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                                                      Invoke(F, New Object() {Message.Create(F.Handle, &H10, IntPtr.Zero, IntPtr.Zero)})
+                                                  Closed = Not F.Visible
+                                                  If Not Closed Then F.Dispose()
+                                              End Sub)
+                Click(MainForm(), "btnConceptLabs")
+            End Using
+            Assert.Equal(1, Templates)
+            Assert.True(Closed)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The HTML editor (SpiceLogic's control) inside one of 001's editor panels.
     ''' </summary>

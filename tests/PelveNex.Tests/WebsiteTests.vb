@@ -8,7 +8,8 @@ Imports PelveNex
 ''' items added, reordered and saved, and the set copied for agents; a property's photos are
 ''' listed, reordered, captioned, deleted and uploaded; domain names are added, made default and
 ''' deleted; the general website settings and currency conversions are saved and loaded; the
-''' website's property order is saved.
+''' website's property order is saved; the previews, embed codes, custom pages and property map
+''' are addressed on the company's site.
 ''' </summary>
 Public Class WebsiteTests
 
@@ -340,6 +341,43 @@ Public Class WebsiteTests
             Assert.Equal("The Villa", Edit(Panel, "HP_Overview_ButtonLabel").Text)
             Assert.Equal(True, Edit(Panel, "HP_ShowGrid").EditValue)
             Assert.Equal("1100", Edit(Panel, "txtPageWidth").Text)
+        Finally
+            SignedOut()
+            Boxes.Dispose()
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheCompanysPagesEmbedCodesAndMapAreAddressedOnItsSite()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("web-site-address-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        SeedCompany(Store)
+        SyncLock Store.Lock
+            ' The domain as the domain screen stores it, and a custom page.
+            Store.UserByID(1)("DomainName") = "sunny-rentals.example"
+            Store.Table("WebMCPages").Rows.Add(NewRow(Store, "WebMCPages", New Dictionary(Of String, Object) From {{"ID", 1}, {"UserID", 1}, {"PageName", "rates"}}))
+            Store.Save()
+        End SyncLock
+        StartService(Store)
+        Dim Boxes As New MessageBoxAnswerer
+        Try
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes.Captions, Boxes.Texts)
+            Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
+            ' The previews open WebsitePreviewURL and its pages; the logo the site that GetDomainName gives for eUser.MCUserID.
+            Assert.Equal("http://sunny-rentals.example", CStr(GeneralValue("WebsitePreviewURL")))
+            Assert.Equal("http://sunny-rentals.example", CStr(GeneralValue("VS").GetDomainName(User.MCUserID)))
+            Click(Main, "btnWebsiteEditor")
+            ClickNav(Main, "navembedhtml")
+            Assert.Contains("src=""http://sunny-rentals.example/EmbedDetails.aspx?PropertyID=10""", Member(Of Control)(GeneralValue("PnlEmbedHTML"), "txtPropertyDetails").Text)
+            ClickNav(Main, "naveditwebpages")
+            Assert.Equal("http://sunny-rentals.example/content/rates.aspx", Member(Of Control)(GeneralValue("pnlEditWebpages"), "link1").Text)
+            ' The Property Map shows the map page of the company's site.
+            ClickNav(Main, "navpropertymap")
+            Assert.True(CType(GeneralValue("pnlPropertyMap"), Control).Visible)
+            Assert.Equal("http://sunny-rentals.example/map.aspx", User.MapURL)
+            Assert.Empty(Boxes.Captions)
         Finally
             SignedOut()
             Boxes.Dispose()

@@ -1,5 +1,6 @@
 ''' <summary>
-''' The property's secure details (table PropertyDetails of GetPropertyDetails).
+''' The property's secure details: its row of PropertyDetails (GetPropertyDetails' full report),
+''' its secure items under it (relation Items).
 ''' </summary>
 Public Class PropertyDetailReport
 

@@ -83,7 +83,9 @@ Namespace DevExpress.XtraScheduler
             MyBase.OnPaint(e)
             If CustomDrawDayNumberCellEvent Is Nothing Then Return
             For Each Cell As Global.System.Collections.Generic.KeyValuePair(Of Date, Global.System.Drawing.Rectangle) In DayCells()
-                RaiseEvent CustomDrawDayNumberCell(Me, New Global.DevExpress.XtraEditors.Calendar.CustomDrawDayNumberCellEventArgs() With {.Date = Cell.Key, .Bounds = Cell.Value, .Graphics = e.Graphics})
+                Dim Args As New Global.DevExpress.XtraEditors.Calendar.CustomDrawDayNumberCellEventArgs() With {.Date = Cell.Key, .Bounds = Cell.Value, .Graphics = e.Graphics}
+                Args.Style.Font = Font
+                RaiseEvent CustomDrawDayNumberCell(Me, Args)
             Next
         End Sub
     End Class
