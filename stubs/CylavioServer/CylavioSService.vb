@@ -112,6 +112,7 @@ Partial Public Class CylavioSService
             ' A SuperSite agent works as a company of its own, licensed as an agent only.
             U.SupersiteAgentOnly = CStr(R("UserType")) = "SuperSiteAgent"
             U.MC = CBool(R("MC")) OrElse U.SupersiteAgentOnly
+            U.HasSupersiteAgents = Store.Table("SuperSiteAgents").Rows.Cast(Of DataRow).Any(Function(A) CInt(A("MCUserID")) = ID)
             U.DemoMode = CBool(R("DemoMode"))
             U.IsUserManaged = Managed
             U.MCUserID = CInt(MC("ID"))

@@ -132,7 +132,7 @@ Partial Public Class DataStore
                     T.Rows.Add(Row)
                 Case DataRowState.Modified, DataRowState.Deleted
                     Dim ID As Integer = CInt(R("ID", If(R.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)))
-                    Dim Row As DataRow = T.Rows.Cast(Of DataRow).FirstOrDefault(Function(S) CInt(S("ID")) = ID AndAlso CInt(S(CompanyColumn)) = MCUserID)
+                    Dim Row As DataRow = T.Select().FirstOrDefault(Function(S) CInt(S("ID")) = ID AndAlso CInt(S(CompanyColumn)) = MCUserID)
                     If Row Is Nothing Then Throw New Exception("There is no row with ID " & ID & " in " & TableName)
                     If R.RowState = DataRowState.Deleted Then
                         Row.Delete()

@@ -169,6 +169,7 @@ Public Class SecureUsers
     Public RentalExchangeEnabled As Boolean
     Public AOAEnabed As Boolean
     Public SupersiteAgentOnly As Boolean
+    Public HasSupersiteAgents As Boolean
     Public MapURL As String
 End Class
 

@@ -252,6 +252,8 @@ Public Class ExchangeTests
     <Fact>
     Public Sub AnAgentTheCompanyCreatesSignsOnAsASuperSiteAgent()
         Using Job As New ExchangeJob("sunnymc", "pw-test")
+            ' The company with an agent quotes as one of its agents.
+            Assert.True(CType(GeneralValue("eUser"), CylavioS.SecureUsers).HasSupersiteAgents)
             ' Create SuperSite agent, filled in and sent.
             Using Form As New frmAddSuperSiteAgent
                 For Each Box As String() In {New String() {"txtNewUserName", "sunagent"}, New String() {"txtNewPassword", "pw-sun"}, New String() {"txtEmailAddress", "sun@example.com"},
