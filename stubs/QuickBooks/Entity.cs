@@ -122,6 +122,9 @@ namespace QbDesktop
                 return;
             if (lines.Count > 0)
                 SetChild(ret, field, Format(lines.Sum(l => Amount(l, "Amount"))));
+            // Sales documents carry the lines' sum as their subtotal too.
+            if (lines.Count > 0 && (type == "SalesOrder" || type == "SalesReceipt" || type == "Estimate" || type == "CreditMemo"))
+                SetChild(ret, "Subtotal", Format(lines.Sum(l => Amount(l, "Amount"))));
             else if (ret.Element(field) == null && ret.Elements("AppliedToTxnRet").Any())
                 SetChild(ret, field, Format(ret.Elements("AppliedToTxnRet").Sum(a => Amount(a, "PaymentAmount"))));
             else if (ret.Element(field) == null)

@@ -152,6 +152,7 @@ namespace MelmeTro.Tests
             RSBItem receipt = Assert.Single(Run("qbGetSalesReceipt", "id=" + id));
             Assert.Equal("1 Main St", receipt.GetAttr("billingline1"));
             Assert.Equal("Springfield", receipt.GetAttr("billingcity"));
+            Assert.Equal("20.00", receipt.GetAttr("subtotal"));
         }
 
         [Fact]
