@@ -328,14 +328,7 @@ Public Class AccountingTests
             Click(Panel, "btnLoad1099Reports")
             Member(Of BaseEdit)(Panel, "radViewType").EditValue = 2
             Member(Of DevExpress.XtraGrid.Views.Grid.GridView)(Panel, "GridView1099Report").SelectRow(0)
-            Dim Shown As New List(Of String)
-            Using Previews As New FormAnswerer(Function(F) F.Text.StartsWith("Print Preview"), Sub(F)
-                                                                                                   Shown.Add(F.Text)
-                                                                                                   F.Close()
-                                                                                               End Sub)
-                Click(Panel, "btnPrint1099")
-            End Using
-            Assert.Equal({"Print Preview - rpt1099red"}, Shown.ToArray)
+            Assert.Equal({"Print Preview - rpt1099red"}, PrintPreviews(Sub() Click(Panel, "btnPrint1099")))
             Dim Company As panelSalesTouristTaxReports.sMCDetails = Panel.GetMCDetails()
             Assert.Equal("Sunny Rentals", Company.CompanyName)
             Assert.Equal(String.Join(Environment.NewLine, "1 Beach Road", "Orlando", "FL  32801", ""), Company.FullAddress)

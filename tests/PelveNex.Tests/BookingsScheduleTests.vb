@@ -12,11 +12,9 @@ Public Class BookingsScheduleTests
 
     <Fact>
     Public Sub TheScheduleShowsTheCompanysPropertiesAndBookingsAndSavesADragToAnotherProperty()
-        Dim DataFile As String = NewDataFile("schedule-test")
-        Dim Store As CylavioServer.DataStore = SignedOnCompany(DataFile)
         Dim Answers As New List(Of String)
-        Dim Yes As Timer = AnswerYes(Answers)
-        Try
+        Using Job As New CompanyJob("schedule-test"),
+              Yes As Timer = AnswerYes(Answers)
             MainForm().ShowBookingSchedule()
             Dim Panel As PanelBookingsSchedule = GeneralValue("pnlMCBookingsSchedule")
             Dim Resources As BindingSource = Member(Of BindingSource)(Panel, "BSResources")
@@ -35,41 +33,35 @@ Public Class BookingsScheduleTests
             Assert.Single(Answers)
             Assert.Contains("Move from property Villa Sol to Villa Mar", Answers(0))
             Assert.Equal(11, Edited.ResourceId)
-            SyncLock Store.Lock
-                Dim Moved As DataRow = Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 100)
+            SyncLock Job.Store.Lock
+                Dim Moved As DataRow = Job.Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 100)
                 Assert.Equal(11, CInt(Moved("PropertyID")))
                 Assert.Equal(Date.Today.AddDays(5), CDate(Moved("DateFrom")))
                 Assert.Equal(Date.Today.AddDays(12), CDate(Moved("DateTo")))
             End SyncLock
-        Finally
-            Yes.Dispose()
-            SignedOut()
-            File.Delete(DataFile)
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub ACutBookingPastesOntoAnotherOwnPropertyButNotOntoASupplierProperty()
-        Dim DataFile As String = NewDataFile("schedule-paste-test")
-        Dim Store As CylavioServer.DataStore = SignedOnCompany(DataFile)
-        SyncLock Store.Lock
-            ' The company's holding (AOA) property and a supplier property; Ann's booking has an AOA category.
-            For Each P As Object() In {New Object() {13, "Holding", True, False}, New Object() {14, "Villa Prov", False, True}}
-                Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
-                    {"ID", P(0)}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", P(1)}, {"AOAProperty", P(2)}, {"SupplierProperty", P(3)}, {"Bedrooms", 3}, {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
-            Next
-            Store.Table("AOACategories").Rows.Add(NewRow(Store, "AOACategories", New Dictionary(Of String, Object) From {{"ID", 1}, {"MCUserID", 1}, {"Description", "Standard"}, {"Rank", 1}}))
-            Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 100)("AOACategory") = 1
-        End SyncLock
-        Dim Closer As New MessageBoxCloser
-        Try
+        Using Job As New CompanyJob("schedule-paste-test"),
+              Closer As New MessageBoxCloser
+            SyncLock Job.Store.Lock
+                ' The company's holding (AOA) property and a supplier property; Ann's booking has an AOA category.
+                For Each P As Object() In {New Object() {13, "Holding", True, False}, New Object() {14, "Villa Prov", False, True}}
+                    Job.Store.Table("Properties").Rows.Add(NewRow(Job.Store, "Properties", New Dictionary(Of String, Object) From {
+                        {"ID", P(0)}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", P(1)}, {"AOAProperty", P(2)}, {"SupplierProperty", P(3)}, {"Bedrooms", 3}, {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
+                Next
+                Job.Store.Table("AOACategories").Rows.Add(NewRow(Job.Store, "AOACategories", New Dictionary(Of String, Object) From {{"ID", 1}, {"MCUserID", 1}, {"Description", "Standard"}, {"Rank", 1}}))
+                Job.Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 100)("AOACategory") = 1
+            End SyncLock
             MainForm().ShowBookingSchedule()
             Dim Panel As PanelBookingsSchedule = GeneralValue("pnlMCBookingsSchedule")
             Dim Sc1 As DevExpress.XtraScheduler.SchedulerControl = Member(Of DevExpress.XtraScheduler.SchedulerControl)(Panel, "sc1")
             Dim Storage As DevExpress.XtraScheduler.SchedulerStorage = Member(Of DevExpress.XtraScheduler.SchedulerStorage)(Panel, "SS1")
             Dim PropertyOfAnn = Function()
-                                    SyncLock Store.Lock
-                                        Return CInt(Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 100)("PropertyID"))
+                                    SyncLock Job.Store.Lock
+                                        Return CInt(Job.Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 100)("PropertyID"))
                                     End SyncLock
                                 End Function
 
@@ -88,19 +80,13 @@ Public Class BookingsScheduleTests
             Assert.Equal({"Supplier property"}, Closer.Captions)
             Assert.Equal(11, PropertyOfAnn())
             Assert.Equal(11, CInt(Storage.GetAppointments(Date.Today, Date.Today.AddDays(30)).Cast(Of DevExpress.XtraScheduler.Appointment).Single(Function(A) CInt(A.GetValue(Storage, "ID")) = 100).ResourceId))
-        Finally
-            Closer.Dispose()
-            SignedOut()
-            File.Delete(DataFile)
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub TheBookingsListShowsAllBookingsAndSearchesThem()
-        Dim DataFile As String = NewDataFile("bookingslist-test")
-        SignedOnCompany(DataFile)
-        Dim Closer As New MessageBoxCloser
-        Try
+        Using Job As New CompanyJob("bookingslist-test"),
+              Closer As New MessageBoxCloser
             ' As the program's MC module and its "Bookings List" link make and show it.
             Dim Panel As New panelBookingsList
             MainForm().AddPanel(Panel)
@@ -120,19 +106,13 @@ Public Class BookingsScheduleTests
             Assert.Equal({"Carl Cancel"}, Names())
             Assert.True(CBool(Bookings.Cast(Of DataRowView).Single()("Cancelled")))
             Assert.Empty(Closer.Captions)
-        Finally
-            Closer.Dispose()
-            SignedOut()
-            File.Delete(DataFile)
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub TheDashboardShowsTodaysArrivalsAndDepartures()
-        Dim DataFile As String = NewDataFile("dashboard-test")
-        SignedOnCompany(DataFile)
-        Dim Closer As New MessageBoxCloser
-        Try
+        Using Job As New CompanyJob("dashboard-test"),
+              Closer As New MessageBoxCloser
             MainForm().ShowDashboard()
             Dim Panel As panelDashBoard = GeneralValue("pnlDashboard")
             Dim Tabs As DevExpress.XtraTab.XtraTabControl = Member(Of DevExpress.XtraTab.XtraTabControl)(Panel, "tabDashboard")
@@ -148,23 +128,17 @@ Public Class BookingsScheduleTests
             Assert.Equal({"Dora Depart", "Eve Arrive"}, Panel.BSDepartingBookings.Cast(Of DataRowView).Select(Function(R) CStr(R("Name"))).ToArray)
             Assert.Equal("Villa Sol", CStr(Panel.BSDepartingBookings.Cast(Of DataRowView).First()("MCPropertyName")))
             Assert.Empty(Closer.Captions)
-        Finally
-            Closer.Dispose()
-            SignedOut()
-            File.Delete(DataFile)
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub TheCompanyPicksItsOwnScheduleFromTheCompaniesList()
-        Dim DataFile As String = NewDataFile("ownschedule-test")
-        Dim Store As CylavioServer.DataStore = SignedOnCompany(DataFile)
-        SyncLock Store.Lock
-            ' The other company lets this one see its schedule, so the list of companies shows.
-            Store.Table("MCScheduleAccess").Rows.Add(5, 1)
-        End SyncLock
-        Dim Closer As New MessageBoxCloser
-        Try
+        Using Job As New CompanyJob("ownschedule-test"),
+              Closer As New MessageBoxCloser
+            SyncLock Job.Store.Lock
+                ' The other company lets this one see its schedule, so the list of companies shows.
+                Job.Store.Table("MCScheduleAccess").Rows.Add(5, 1)
+            End SyncLock
             MainForm().ShowBookingSchedule()
             Dim Panel As PanelBookingsSchedule = GeneralValue("pnlMCBookingsSchedule")
             Assert.Equal(1, CInt(Member(Of BindingSource)(Panel, "bsMCs").Cast(Of DataRowView).First()("MCUserID")))
@@ -173,30 +147,39 @@ Public Class BookingsScheduleTests
             Assert.Equal({"Villa Mar", "Villa Sol"}, Member(Of BindingSource)(Panel, "BSResources").Cast(Of DataRowView).Select(Function(R) CStr(R("MCPropertyName"))).ToArray)
             Assert.Equal({"Ann Guest", "Dora Depart", "Eve Arrive"}, Member(Of BindingSource)(Panel, "BSAllBookings").Cast(Of DataRowView).Select(Function(R) CStr(R("Name"))).OrderBy(Function(N) N).ToArray)
             Assert.Empty(Closer.Captions)
-        Finally
-            Closer.Dispose()
-            SignedOut()
-            File.Delete(DataFile)
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
     ''' The service with a management company's data, the company logged on through the program
-    ''' and, in this process only, past its (expired) licence check.
+    ''' and, in this process only, past its (expired) licence check. Disposing signs out and
+    ''' deletes the data file.
     ''' </summary>
-    Private Shared Function SignedOnCompany(ByVal DataFile As String) As CylavioServer.DataStore
-        SignedOut()
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        Seed(Store)
-        StartService(Store)
-        Dim Account As PanelAccount = GeneralValue("PnlAccount")
-        ' The logon's notice of the expired licence is closed.
-        Using New MessageBoxCloser
-            Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
-        End Using
-        PastTheLicenceCheck()
-        Return Store
-    End Function
+    Private NotInheritable Class CompanyJob
+        Implements IDisposable
+
+        Public ReadOnly Store As CylavioServer.DataStore
+        Private ReadOnly DataFile As String
+
+        Public Sub New(ByVal Prefix As String)
+            SignedOut()
+            DataFile = NewDataFile(Prefix)
+            Store = New CylavioServer.DataStore(DataFile)
+            Seed(Store)
+            StartService(Store)
+            Dim Account As PanelAccount = GeneralValue("PnlAccount")
+            ' The logon's notice of the expired licence is closed.
+            Using New MessageBoxCloser
+                Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "", False))
+            End Using
+            PastTheLicenceCheck()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            SignedOut()
+            File.Delete(DataFile)
+        End Sub
+    End Class
 
     ''' <summary>
     ''' A company with two properties of its owner and one of another company's; bookings that

@@ -132,15 +132,7 @@ Public Class BookingsTests
             Dim Panel As PanelBookings = Job.ShowBookings()
             Edit(Panel, "cmbPrintCalendarYear").EditValue = Date.Today.Year
             Edit(Panel, "cmbPrintCalendarMonth").EditValue = Date.Today.Month
-            Dim Preview As String = Nothing
-            Using Closer As New FormAnswerer(Function(F) F.Text.StartsWith("Print Preview"),
-                                             Sub(F)
-                                                 Preview = F.Text
-                                                 F.Close()
-                                             End Sub)
-                Click(Panel, "btnPrintCalendar")
-            End Using
-            Assert.Equal("Print Preview - ReportAvailabilityCalendar", Preview)
+            Assert.Equal("Print Preview - ReportAvailabilityCalendar", PrintPreviews(Sub() Click(Panel, "btnPrintCalendar")).LastOrDefault)
         End Using
     End Sub
 

@@ -160,14 +160,7 @@ Public Class ExchangeTests
             Assert.Same(Arrivals, Member(Of DevExpress.XtraGrid.GridControl)(Panel, "GridControl1").DataSource)
             Assert.Equal({"TO-503 Vic Requested 7 10"}, Arrivals.Cast(Of DataRowView).Select(Function(R) R("Ref") & " " & R("GuestName") & " " & R("Nights") & " " & R("PropertyID")).ToArray)
 
-            Dim Previews As New List(Of String)
-            Using Closer As New FormAnswerer(Function(F) F.Text.StartsWith("Print Preview"), Sub(F)
-                                                                                                 Previews.Add(F.Text)
-                                                                                                 F.Close()
-                                                                                             End Sub)
-                Click(Panel, "btnTOPrintProperty")
-            End Using
-            Assert.Equal({"Print Preview - CRSAdminPrintProperty"}, Previews)
+            Assert.Equal({"Print Preview - CRSAdminPrintProperty"}, PrintPreviews(Sub() Click(Panel, "btnTOPrintProperty")))
             Assert.Empty(Job.Answers.Texts)
         End Using
     End Sub

@@ -1,4 +1,3 @@
-Imports System.IO
 Imports System.Windows.Forms
 Imports PelveNex
 
@@ -10,17 +9,8 @@ Public Class OwnerNavigationTests
 
     <Fact>
     Public Sub IPRestrictionsShowsTheOwnersSetting()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("owner-ip-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        SeedOwner(Store)
-        StartService(Store)
-        Dim Closer As New MessageBoxCloser
-        Try
-            Dim Main As frmCylavio = MainForm()
-            Main.Show()
-            Dim Account As PanelAccount = GeneralValue("PnlAccount")
-            Assert.Equal("5", Account.LogOn("selfowner", "pw-self", "", False))
+        Using Job As New ServiceJob(Of MessageBoxCloser)("owner-ip-test", AddressOf SeedOwner)
+            Dim Main As frmCylavio = SelfOwnerSignedOn()
             Assert.False(CBool(GeneralValue("DemoMode")))
             Click(Main, "btnUserAccount")
             ClickNav(Main, "navip")
@@ -29,29 +19,16 @@ Public Class OwnerNavigationTests
             Dim RestrictIP As DevExpress.XtraEditors.CheckEdit = Member(Of DevExpress.XtraEditors.CheckEdit)(Restrictions, "ckRestrictIP")
             Assert.Equal(0, CInt(RestrictIP.EditValue))
             Assert.False(RestrictIP.Checked)
-            Assert.Empty(Closer.Captions)
-        Finally
-            SignedOut()
-            Closer.Dispose()
-            File.Delete(DataFile)
-        End Try
+            Assert.Empty(Job.Boxes.Captions)
+        End Using
     End Sub
 
     <Fact>
     Public Sub The360TourPageOpensAgainForTheNextProperty()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("owner-360-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        SeedOwner(Store)
-        StartService(Store)
-        Dim Closer As New MessageBoxCloser
-        Try
-            Dim Main As frmCylavio = MainForm()
-            Main.Show()
-            Dim Account As PanelAccount = GeneralValue("PnlAccount")
-            Assert.Equal("5", Account.LogOn("selfowner", "pw-self", "", False))
+        Using Job As New ServiceJob(Of MessageBoxCloser)("owner-360-test", AddressOf SeedOwner)
+            Dim Main As frmCylavio = SelfOwnerSignedOn()
             Click(Main, "btnWebsiteEditor")
-            Closer.Captions.Clear()
+            Job.Boxes.Captions.Clear()
             ClickNav(Main, "nav360")
             Dim YouTubeID As DevExpress.XtraEditors.BaseEdit = Edit(GeneralValue("pnl360Tour"), "txtYouTubeID")
             Assert.Equal("vid-sol", CStr(YouTubeID.EditValue))
@@ -62,22 +39,16 @@ Public Class OwnerNavigationTests
             Assert.Equal(21, CInt(GeneralValue("PropertyID")))
             Assert.Equal("vid-luna", CStr(YouTubeID.EditValue))
             Assert.Equal(1, YouTubeID.DataBindings.Count)
-            Assert.Empty(Closer.Captions)
-        Finally
-            SignedOut()
-            Closer.Dispose()
-            File.Delete(DataFile)
-        End Try
+            Assert.Empty(Job.Boxes.Captions)
+        End Using
     End Sub
 
     ''' <summary>
     ''' An owner of his own (no management company) with two properties.
     ''' </summary>
     Private Shared Sub SeedOwner(ByVal Store As CylavioServer.DataStore)
+        SeedSelfOwner(Store)
         SyncLock Store.Lock
-            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                {"ID", 5}, {"UserName", "selfowner"}, {"Password", "pw-self"}, {"FirstName", "Sia"}, {"LastName", "Self"},
-                {"Email", "sia@example.com"}, {"DateAdded", Date.Today.AddYears(-1)}}))
             Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
                 {"ID", 20}, {"UserID", 5}, {"PropertyName", "Casa Sol"}, {"YouTubeID", "vid-sol"}, {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
             Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {

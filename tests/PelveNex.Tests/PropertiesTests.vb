@@ -1,4 +1,3 @@
-Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports PelveNex
@@ -12,14 +11,8 @@ Public Class PropertiesTests
 
     <Fact>
     Public Sub ShowsAndSavesAPropertysFeaturesAndTheCompanysDetails()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("property-details-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        SeedCompany(Store)
-        StartService(Store)
-        Dim Closer As New MessageBoxCloser
-        Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
+        Using Job As New ServiceJob(Of MessageBoxCloser)("property-details-test", AddressOf SeedCompany)
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
             Click(Main, "btnPropertyDetails")
             ClickNav(Main, "navbedsbathssize")
             Dim Features As PanelPropertyDetails = GeneralValue("grpPropertyDetails")
@@ -36,10 +29,10 @@ Public Class PropertiesTests
             ' Leaving the page saves it; the company's own details of the property are shown.
             ' (The module's other panels load their own jobs' data; their messages are not this job's.)
             Click(Main, "btnManagementCompany")
-            Closer.Captions.Clear()
+            Job.Boxes.Captions.Clear()
             ClickNav(Main, "navmcpropertydetails")
-            SyncLock Store.Lock
-                Dim P As DataRow = StoredProperty(Store, 10)
+            SyncLock Job.Store.Lock
+                Dim P As DataRow = StoredProperty(Job.Store, 10)
                 Assert.Equal(4, CInt(P("Bedrooms")))
                 Assert.True(CBool(P("Pool")))
             End SyncLock
@@ -48,7 +41,7 @@ Public Class PropertiesTests
             Assert.Equal(2, CInt(Edit(Details, "glePropertyClass").EditValue))
             Assert.Equal("Villa Sol", Member(Of Control)(Details, "lblCurrentProperty").Text)
             Assert.Equal("1234", Edit(Details, "txtLBC").Text)
-            Assert.Empty(Closer.Captions)
+            Assert.Empty(Job.Boxes.Captions)
             Enter(Details, "txtWiFiCode", "sunny-wifi")
 
             ' On the General tab: the class and the cleaning fee.
@@ -57,44 +50,34 @@ Public Class PropertiesTests
             Enter(Details, "glePropertyClass", 3)
             Enter(Details, "txtMC_CleaningFee", 85D)
             Main.SaveAllSettings()
-            SyncLock Store.Lock
-                Dim P As DataRow = StoredProperty(Store, 10)
+            SyncLock Job.Store.Lock
+                Dim P As DataRow = StoredProperty(Job.Store, 10)
                 Assert.Equal(3, CInt(P("PropertyClass")))
                 Assert.Equal(85D, CDec(P("mc_cleaningfee")))
                 Assert.Equal("sunny-wifi", CStr(P("WiFiCode")))
                 Assert.Equal(4, CInt(P("Bedrooms")))
             End SyncLock
-            Assert.Empty(Closer.Captions)
-        Finally
-            SignedOut()
-            Closer.Dispose()
-            File.Delete(DataFile)
-        End Try
+            Assert.Empty(Job.Boxes.Captions)
+        End Using
     End Sub
 
     <Fact>
     Public Sub AddsAPropertyThroughTheWizardOncePastTheLicencesPropertyLimit()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("add-property-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        SeedCompany(Store)
-        StartService(Store)
-        Dim Closer As New MessageBoxCloser
-        Dim Driver As New Timer With {.Interval = 100}
-        Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
+        Using Job As New ServiceJob(Of MessageBoxCloser)("add-property-test", AddressOf SeedCompany),
+              Driver As New Timer With {.Interval = 100}
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
 
             ' The licence grants no property: the program refuses.
             Main.AddNewProperty()
-            Assert.Contains("Can not add property", Closer.Captions)
-            SyncLock Store.Lock
-                Assert.Equal(1, Store.Table("Properties").Rows.Count)
+            Assert.Contains("Can not add property", Job.Boxes.Captions)
+            SyncLock Job.Store.Lock
+                Assert.Equal(1, Job.Store.Table("Properties").Rows.Count)
             End SyncLock
 
             ' Past the limit, in this process only: the wizard adds the property for the owner.
             Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
             User.VersionDetails.MaxProperties = 5
-            Closer.Captions.Clear()
+            Job.Boxes.Captions.Clear()
             AddHandler Driver.Tick, Sub(sender, e)
                                         Dim Wizard As frmAddPropertyWizard = Application.OpenForms.OfType(Of frmAddPropertyWizard).FirstOrDefault
                                         If Wizard Is Nothing Then Exit Sub
@@ -111,11 +94,11 @@ Public Class PropertiesTests
                                     End Sub
             Driver.Start()
             Main.AddNewProperty()
-            Assert.Empty(Closer.Captions)
+            Assert.Empty(Job.Boxes.Captions)
 
             Dim NewID As Integer
-            SyncLock Store.Lock
-                Dim P As DataRow = Store.Table("Properties").Rows.Cast(Of DataRow).Single(Function(R) CStr(R("PropertyName")) = "Casa Nueva")
+            SyncLock Job.Store.Lock
+                Dim P As DataRow = Job.Store.Table("Properties").Rows.Cast(Of DataRow).Single(Function(R) CStr(R("PropertyName")) = "Casa Nueva")
                 NewID = CInt(P("ID"))
                 Assert.Equal(2, CInt(P("UserID")))
                 Assert.Equal(1, CInt(P("MCUserID")))
@@ -124,32 +107,21 @@ Public Class PropertiesTests
             End SyncLock
             Assert.Equal(2, Member(Of BindingSource)(Main, "BSPropertyList").Count)
             Assert.Equal(NewID, CInt(GeneralValue("PropertyID")))
-        Finally
-            Driver.Dispose()
-            SignedOut()
-            Closer.Dispose()
-            File.Delete(DataFile)
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub EditsAndSavesADescription()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("description-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        SeedCompany(Store)
-        SyncLock Store.Lock
-            Store.Table("DescriptionSets").Rows.Add(1, 10, "Default", True)
-            Store.Table("Descriptions").Rows.Add(NewRow(Store, "Descriptions", New Dictionary(Of String, Object) From {
-                {"ID", 1}, {"PropertyID", 10}, {"DescriptionSetID", 1}, {"Title", "Overview"}, {"Description", "<p>A villa by the sea</p>"}, {"SortOrder", 0}}))
-            Store.Table("Descriptions").Rows.Add(NewRow(Store, "Descriptions", New Dictionary(Of String, Object) From {
-                {"ID", 2}, {"PropertyID", 10}, {"DescriptionSetID", 1}, {"Title", "Pool"}, {"Description", "<p>Heated pool</p>"}, {"SortOrder", 1}}))
-            Store.Save()
-        End SyncLock
-        StartService(Store)
-        Dim Closer As New MessageBoxCloser
-        Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
+        Using Job As New ServiceJob(Of MessageBoxCloser)("description-test", AddressOf SeedCompany)
+            SyncLock Job.Store.Lock
+                Job.Store.Table("DescriptionSets").Rows.Add(1, 10, "Default", True)
+                Job.Store.Table("Descriptions").Rows.Add(NewRow(Job.Store, "Descriptions", New Dictionary(Of String, Object) From {
+                    {"ID", 1}, {"PropertyID", 10}, {"DescriptionSetID", 1}, {"Title", "Overview"}, {"Description", "<p>A villa by the sea</p>"}, {"SortOrder", 0}}))
+                Job.Store.Table("Descriptions").Rows.Add(NewRow(Job.Store, "Descriptions", New Dictionary(Of String, Object) From {
+                    {"ID", 2}, {"PropertyID", 10}, {"DescriptionSetID", 1}, {"Title", "Pool"}, {"Description", "<p>Heated pool</p>"}, {"SortOrder", 1}}))
+                Job.Store.Save()
+            End SyncLock
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
             Click(Main, "btnPropertyDetails")
             ClickNav(Main, "navdescriptions")
             Dim Panel As PanelDescriptions = GeneralValue("pnlText")
@@ -159,48 +131,33 @@ Public Class PropertiesTests
 
             Html(Panel).BodyHtml = "<p>A villa by the sea, with a view</p>"
             Main.SaveAllSettings()
-            Assert.Empty(Closer.Captions)
-            SyncLock Store.Lock
-                Dim Overview As DataRow = Store.Table("Descriptions").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 1)
+            Assert.Empty(Job.Boxes.Captions)
+            SyncLock Job.Store.Lock
+                Dim Overview As DataRow = Job.Store.Table("Descriptions").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 1)
                 Assert.Equal("<p>A villa by the sea, with a view</p>", CStr(Overview("Description")))
             End SyncLock
 
             ' Choosing the next description shows its own text.
             Tree.SelectedNode = Tree.Nodes(1)
             Assert.Equal("<p>Heated pool</p>", Html(Panel).BodyHtml)
-        Finally
-            SignedOut()
-            Closer.Dispose()
-            File.Delete(DataFile)
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub ReadsChangesAndSavesAnOwnersRateBands()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("owner-rates-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        Dim Start As Date = Date.Today.AddDays(30)
-        SyncLock Store.Lock
-            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
-                {"ID", 5}, {"UserName", "selfowner"}, {"Password", "pw-self"}, {"FirstName", "Sia"}, {"LastName", "Self"},
-                {"Email", "sia@example.com"}, {"DateAdded", Date.Today.AddYears(-1)}}))
-            Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
-                {"ID", 20}, {"UserID", 5}, {"PropertyName", "Casa Sia"}, {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
-            Store.Table("OwnerRates").Rows.Add(NewRow(Store, "OwnerRates", New Dictionary(Of String, Object) From {
-                {"ID", 1}, {"PropertyID", 20}, {"DateFrom", Start}, {"DateTo", Start.AddDays(7)}, {"USRate", 700D}}))
-            Store.Save()
-        End SyncLock
-        StartService(Store)
-        Dim Closer As New MessageBoxCloser
-        Try
-            Dim Account As PanelAccount = GeneralValue("PnlAccount")
-            Dim Main As frmCylavio = MainForm()
-            Main.Show()
-            Assert.Equal("5", Account.LogOn("selfowner", "pw-self", "", False))
+        Using Job As New ServiceJob(Of MessageBoxCloser)("owner-rates-test", AddressOf SeedSelfOwner)
+            Dim Start As Date = Date.Today.AddDays(30)
+            SyncLock Job.Store.Lock
+                Job.Store.Table("Properties").Rows.Add(NewRow(Job.Store, "Properties", New Dictionary(Of String, Object) From {
+                    {"ID", 20}, {"UserID", 5}, {"PropertyName", "Casa Sia"}, {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
+                Job.Store.Table("OwnerRates").Rows.Add(NewRow(Job.Store, "OwnerRates", New Dictionary(Of String, Object) From {
+                    {"ID", 1}, {"PropertyID", 20}, {"DateFrom", Start}, {"DateTo", Start.AddDays(7)}, {"USRate", 700D}}))
+                Job.Store.Save()
+            End SyncLock
+            Dim Main As frmCylavio = SelfOwnerSignedOn()
             Assert.False(CBool(GeneralValue("DemoMode")))
             Click(Main, "btnQuotesManager")
-            Closer.Captions.Clear()
+            Job.Boxes.Captions.Clear()
             ClickNav(Main, "naveditrates")
             Dim Rates As RatesPanel = GeneralValue("grpRates")
             Dim BSRates As BindingSource = Member(Of BindingSource)(Rates, "BSRates")
@@ -215,9 +172,9 @@ Public Class PropertiesTests
             Assert.Equal(Start.AddDays(8), CDate(Added("DateFrom")).Date)
             Added("USRate") = 800D
             Main.SaveAllSettings()
-            Assert.Empty(Closer.Captions)
-            SyncLock Store.Lock
-                Dim Bands = Store.Table("OwnerRates").Rows.Cast(Of DataRow).Where(Function(R) CInt(R("PropertyID")) = 20).OrderBy(Function(R) CDate(R("DateFrom"))).ToList
+            Assert.Empty(Job.Boxes.Captions)
+            SyncLock Job.Store.Lock
+                Dim Bands = Job.Store.Table("OwnerRates").Rows.Cast(Of DataRow).Where(Function(R) CInt(R("PropertyID")) = 20).OrderBy(Function(R) CDate(R("DateFrom"))).ToList
                 Assert.Equal(2, Bands.Count)
                 Assert.Equal(750D, CDec(Bands(0)("USRate")))
                 Assert.Equal(Start.AddDays(8), CDate(Bands(1)("DateFrom")))
@@ -228,26 +185,16 @@ Public Class PropertiesTests
             ' Read back: both bands, as stored.
             Rates.LoadRates()
             Assert.Equal(2, BSRates.Count)
-        Finally
-            SignedOut()
-            Closer.Dispose()
-            File.Delete(DataFile)
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub TheChooserShowsAndTakesThePropertysFirstAddressLine()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("property-address-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        SeedCompany(Store)
-        SyncLock Store.Lock
-            StoredProperty(Store, 10)("PropertyAddress1") = "1 Sea Road"
-        End SyncLock
-        StartService(Store)
-        Dim Closer As New MessageBoxCloser
-        Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
+        Using Job As New ServiceJob(Of MessageBoxCloser)("property-address-test", AddressOf SeedCompany)
+            SyncLock Job.Store.Lock
+                StoredProperty(Job.Store, 10)("PropertyAddress1") = "1 Sea Road"
+            End SyncLock
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
             Dim Chosen = Function() CType(Member(Of BindingSource)(Main, "BSPropertyList").Current, DataRowView)
             Assert.Equal("1 Sea Road", CStr(Chosen()("Address1")))
             Click(Main, "btnPropertyDetails")
@@ -256,48 +203,26 @@ Public Class PropertiesTests
             Address1.Text = "2 Sea Road"
             GetType(Control).GetMethod("OnValidated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Address1, New Object() {EventArgs.Empty})
             Assert.Equal("2 Sea Road", CStr(Chosen()("Address1")))
-            Assert.Empty(Closer.Captions)
-        Finally
-            SignedOut()
-            Closer.Dispose()
-            File.Delete(DataFile)
-        End Try
+            Assert.Empty(Job.Boxes.Captions)
+        End Using
     End Sub
 
     <Fact>
     Public Sub PrintsThePropertysDetailSheetWithItsSecureItems()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("property-sheet-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        SeedCompany(Store)
-        SyncLock Store.Lock
-            For Each D As Object() In {New Object() {1, "Pool pump", "PP-1"}, New Object() {2, "Electricity", "EL-9"}}
-                Store.Table("SecurePropertyDetails").Rows.Add(NewRow(Store, "SecurePropertyDetails", New Dictionary(Of String, Object) From {
-                    {"ID", D(0)}, {"PropertyID", 10}, {"CategoryID", 0}, {"Item", D(1)}, {"AccountReference", D(2)}, {"ContactID", 0}}))
-            Next
-        End SyncLock
-        StartService(Store)
-        Dim Closer As New MessageBoxCloser
-        Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
+        Using Job As New ServiceJob(Of MessageBoxCloser)("property-sheet-test", AddressOf SeedCompany)
+            SyncLock Job.Store.Lock
+                For Each D As Object() In {New Object() {1, "Pool pump", "PP-1"}, New Object() {2, "Electricity", "EL-9"}}
+                    Job.Store.Table("SecurePropertyDetails").Rows.Add(NewRow(Job.Store, "SecurePropertyDetails", New Dictionary(Of String, Object) From {
+                        {"ID", D(0)}, {"PropertyID", 10}, {"CategoryID", 0}, {"Item", D(1)}, {"AccountReference", D(2)}, {"ContactID", 0}}))
+                Next
+            End SyncLock
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
             Click(Main, "btnManagementCompany")
             ClickNav(Main, "navmcpropertydetails")
-            Closer.Captions.Clear()
-            Dim Preview As String = Nothing
-            Using Previewer As New FormAnswerer(Function(F) F.Text.StartsWith("Print Preview"),
-                                                Sub(F)
-                                                    Preview = F.Text
-                                                    F.Close()
-                                                End Sub)
-                Click(GeneralValue("pnlMCPropertyDetails"), "btnPrint")
-            End Using
-            Assert.Equal("Print Preview - PropertyDetailReport", Preview)
-            Assert.Empty(Closer.Captions)
-        Finally
-            SignedOut()
-            Closer.Dispose()
-            File.Delete(DataFile)
-        End Try
+            Job.Boxes.Captions.Clear()
+            Assert.Equal("Print Preview - PropertyDetailReport", PrintPreviews(Sub() Click(GeneralValue("pnlMCPropertyDetails"), "btnPrint")).LastOrDefault)
+            Assert.Empty(Job.Boxes.Captions)
+        End Using
     End Sub
 
     ''' <summary>

@@ -10,212 +10,166 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub ChangesThePasswordAndSignsOnWithTheNewOne()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("password-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        Seed(Store, False)
-        StartService(Store)
-        Dim Closer As New MessageBoxCloser
-        Dim Answer As New Timer With {.Interval = 200}
-        AddHandler Answer.Tick, Sub()
-                                    Dim Dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) TypeOf F Is ChangePassword)
-                                    If Dialog Is Nothing Then Exit Sub
-                                    Answer.Stop()
-                                    Member(Of Control)(Dialog, "txtPW1").Text = "pw-new"
-                                    Member(Of Control)(Dialog, "txtPW2").Text = "pw-new"
-                                    Assert.True(Member(Of Control)(Dialog, "btnChange").Enabled)
-                                    Click(Dialog, "btnChange")
-                                End Sub
-        Try
+        Using Job As New ServiceJob(Of MessageBoxCloser)("password-test", Sub(Store) Seed(Store, False)),
+              Answer As New Timer With {.Interval = 200}
+            AddHandler Answer.Tick, Sub()
+                                        Dim Dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) TypeOf F Is ChangePassword)
+                                        If Dialog Is Nothing Then Exit Sub
+                                        Answer.Stop()
+                                        Member(Of Control)(Dialog, "txtPW1").Text = "pw-new"
+                                        Member(Of Control)(Dialog, "txtPW2").Text = "pw-new"
+                                        Assert.True(Member(Of Control)(Dialog, "btnChange").Enabled)
+                                        Click(Dialog, "btnChange")
+                                    End Sub
             Dim Account As PanelAccount = SignOnPastLicence("pw-test", "")
             Assert.True(Member(Of Control)(Account, "btnResetPassword").Enabled)
             Answer.Start()
             Click(Account, "btnResetPassword")
             Assert.Equal("pw-new", CStr(GeneralValue("Password")))
-            SyncLock Store.Lock
-                Assert.Equal("pw-new", CStr(Store.UserByID(1)("Password")))
+            SyncLock Job.Store.Lock
+                Assert.Equal("pw-new", CStr(Job.Store.UserByID(1)("Password")))
             End SyncLock
 
             Account.LogOff()
             Assert.Equal("0", Account.LogOn("sunnymc", "pw-test", "", False))
-            Assert.Contains("Username or password incorrect", Closer.Texts)
+            Assert.Contains("Username or password incorrect", Job.Boxes.Texts)
             Assert.Equal("1", Account.LogOn("sunnymc", "pw-new", "", False))
             Assert.Equal(1, CInt(GeneralValue("UserID")))
-        Finally
-            Answer.Dispose()
-            Closer.Dispose()
-            SignedOut()
-            File.Delete(DataFile)
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub SavesTheGeneralSettingsAndLoadsThemAgain()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("mcsettings-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        Seed(Store, False)
-        StartService(Store)
-        Dim Closer As New MessageBoxCloser
-        Dim Window As Form = Nothing
-        Try
+        Using Job As New ServiceJob(Of MessageBoxCloser)("mcsettings-test", Sub(Store) Seed(Store, False))
             SignOnPastLicence("pw-test", "")
-            Closer.Texts.Clear()
+            Job.Boxes.Texts.Clear()
             Dim Panel As New PanelGeneralSettings
-            Window = Host(Panel)
-            Panel.GetMCSettings()
-            Assert.Equal("16:00", Member(Of Control)(Panel, "cmbDefaultCheckinTime").Text)
-            ' The quick property setup tab lists the company's property.
-            ShowPageOf(Member(Of Control)(Panel, "GridProperties"))
-            Assert.Equal(1, Member(Of BindingSource)(Panel, "BSProperties").Count)
+            Using Window As Form = Host(Panel)
+                Panel.GetMCSettings()
+                Assert.Equal("16:00", Member(Of Control)(Panel, "cmbDefaultCheckinTime").Text)
+                ' The quick property setup tab lists the company's property.
+                ShowPageOf(Member(Of Control)(Panel, "GridProperties"))
+                Assert.Equal(1, Member(Of BindingSource)(Panel, "BSProperties").Count)
 
-            ' The user goes to the tabs of these settings and types or ticks them.
-            For Each Name As String In {"txtOwnerStatementHeader", "txtMCCommissionPercent", "ckAllowOwnersToSeeOwnerBookingAmount"}
-                ShowPageOf(Member(Of Control)(Panel, Name))
-            Next
-            Member(Of Control)(Panel, "txtOwnerStatementHeader").Text = "Sunny Rentals statement"
-            Member(Of Control)(Panel, "txtMCCommissionPercent").Text = "12.5"
-            Member(Of DevExpress.XtraEditors.CheckEdit)(Panel, "ckAllowOwnersToSeeOwnerBookingAmount").Checked = True
-            For Each Name As String In {"txtOwnerStatementHeader", "txtMCCommissionPercent", "ckAllowOwnersToSeeOwnerBookingAmount"}
-                ShowPageOf(Member(Of Control)(Panel, Name))
-                ' What leaving the box does.
-                Member(Of Control)(Panel, Name).DataBindings(0).WriteValue()
-            Next
-            Panel.SaveMCSettings()
-            Assert.Empty(Closer.Texts)
-            SyncLock Store.Lock
-                Dim Settings As DataRow = Store.Table("MCSettings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("MCUserID")) = 1)
-                Assert.Equal("Sunny Rentals statement", CStr(Settings("OwnerStatementHeader")))
-                Assert.Equal(12.5D, CDec(Settings("DefaultMCCommission")))
-                Assert.True(CBool(Settings("AllowOwnersToSeeOwnerBookingAmount")))
-            End SyncLock
+                ' The user goes to the tabs of these settings and types or ticks them.
+                For Each Name As String In {"txtOwnerStatementHeader", "txtMCCommissionPercent", "ckAllowOwnersToSeeOwnerBookingAmount"}
+                    ShowPageOf(Member(Of Control)(Panel, Name))
+                Next
+                Member(Of Control)(Panel, "txtOwnerStatementHeader").Text = "Sunny Rentals statement"
+                Member(Of Control)(Panel, "txtMCCommissionPercent").Text = "12.5"
+                Member(Of DevExpress.XtraEditors.CheckEdit)(Panel, "ckAllowOwnersToSeeOwnerBookingAmount").Checked = True
+                For Each Name As String In {"txtOwnerStatementHeader", "txtMCCommissionPercent", "ckAllowOwnersToSeeOwnerBookingAmount"}
+                    ShowPageOf(Member(Of Control)(Panel, Name))
+                    ' What leaving the box does.
+                    Member(Of Control)(Panel, Name).DataBindings(0).WriteValue()
+                Next
+                Panel.SaveMCSettings()
+                Assert.Empty(Job.Boxes.Texts)
+                SyncLock Job.Store.Lock
+                    Dim Settings As DataRow = Job.Store.Table("MCSettings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("MCUserID")) = 1)
+                    Assert.Equal("Sunny Rentals statement", CStr(Settings("OwnerStatementHeader")))
+                    Assert.Equal(12.5D, CDec(Settings("DefaultMCCommission")))
+                    Assert.True(CBool(Settings("AllowOwnersToSeeOwnerBookingAmount")))
+                End SyncLock
 
-            Dim Again As New PanelGeneralSettings
-            Window.Controls.Add(Again)
-            Again.GetMCSettings()
-            Assert.Equal("Sunny Rentals statement", Member(Of Control)(Again, "txtOwnerStatementHeader").Text)
-            Assert.True(Member(Of DevExpress.XtraEditors.CheckEdit)(Again, "ckAllowOwnersToSeeOwnerBookingAmount").Checked)
-        Finally
-            Closer.Dispose()
-            If Window IsNot Nothing Then Window.Dispose()
-            SignedOut()
-            File.Delete(DataFile)
-        End Try
+                Dim Again As New PanelGeneralSettings
+                Window.Controls.Add(Again)
+                Again.GetMCSettings()
+                Assert.Equal("Sunny Rentals statement", Member(Of Control)(Again, "txtOwnerStatementHeader").Text)
+                Assert.True(Member(Of DevExpress.XtraEditors.CheckEdit)(Again, "ckAllowOwnersToSeeOwnerBookingAmount").Checked)
+            End Using
+        End Using
     End Sub
 
     <Fact>
     Public Sub AddsAStaffUserWithPermissionsWhoThenSignsOn()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("access-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        Seed(Store, True)
-        StartService(Store)
-        Dim Closer As New MessageBoxCloser
-        Dim Window As Form = Nothing
-        Try
+        Using Job As New ServiceJob(Of MessageBoxCloser)("access-test", Sub(Store) Seed(Store, True))
             Dim Account As PanelAccount = SignOnPastLicence("pw-test", "admin-pw")
             Assert.True(Member(Of DevExpress.XtraNavBar.NavBarItem)(MainForm(), "navAccessControl").Enabled, "navAccessControl")
             Dim Panel As New panelAccessControl
-            Window = Host(Panel)
-            Panel.GetUsers()
-            Dim BSAccessControl As BindingSource = Member(Of BindingSource)(Panel, "BSAccessControl")
-            Assert.Equal(1, BSAccessControl.Count)
-            ' A name that is only spaces is refused.
-            Member(Of Control)(Panel, "txtNewUsername").Text = "  "
-            Member(Of Control)(Panel, "txtNewUserPassword").Text = "x"
-            Click(Panel, "btnAdd")
-            Assert.Contains("Username or Password cannot be blank", Closer.Texts)
+            Using Window As Form = Host(Panel)
+                Panel.GetUsers()
+                Dim BSAccessControl As BindingSource = Member(Of BindingSource)(Panel, "BSAccessControl")
+                Assert.Equal(1, BSAccessControl.Count)
+                ' A name that is only spaces is refused.
+                Member(Of Control)(Panel, "txtNewUsername").Text = "  "
+                Member(Of Control)(Panel, "txtNewUserPassword").Text = "x"
+                Click(Panel, "btnAdd")
+                Assert.Contains("Username or Password cannot be blank", Job.Boxes.Texts)
 
-            Member(Of Control)(Panel, "txtNewUsername").Text = "Cleaning desk"
-            Member(Of Control)(Panel, "txtNewUserPassword").Text = "desk-pw"
-            Click(Panel, "btnAdd")
-            Assert.Equal(2, BSAccessControl.Count)
-            BSAccessControl.Position = BSAccessControl.Find("Description", "Cleaning desk")
-            Assert.False(CBool(BSAccessControl.Current("Administrator")))
-            ' The user opens the Management Company group and ticks its boxes.
-            Member(Of DevExpress.XtraNavBar.NavBarGroup)(Panel, "NavBarGroup3").Expanded = True
-            Application.DoEvents()
-            For Each Name As String In {"MC_TMA", "MC_Dashboard", "MC_CleaningSchedule"}
-                Dim Tick As DevExpress.XtraEditors.CheckEdit = Member(Of DevExpress.XtraEditors.CheckEdit)(Panel, Name)
-                Tick.Checked = True
-                ' What leaving the box does.
-                Tick.DataBindings(0).WriteValue()
-            Next
-            Panel.SaveACL()
+                Member(Of Control)(Panel, "txtNewUsername").Text = "Cleaning desk"
+                Member(Of Control)(Panel, "txtNewUserPassword").Text = "desk-pw"
+                Click(Panel, "btnAdd")
+                Assert.Equal(2, BSAccessControl.Count)
+                BSAccessControl.Position = BSAccessControl.Find("Description", "Cleaning desk")
+                Assert.False(CBool(BSAccessControl.Current("Administrator")))
+                ' The user opens the Management Company group and ticks its boxes.
+                Member(Of DevExpress.XtraNavBar.NavBarGroup)(Panel, "NavBarGroup3").Expanded = True
+                Application.DoEvents()
+                For Each Name As String In {"MC_TMA", "MC_Dashboard", "MC_CleaningSchedule"}
+                    Dim Tick As DevExpress.XtraEditors.CheckEdit = Member(Of DevExpress.XtraEditors.CheckEdit)(Panel, Name)
+                    Tick.Checked = True
+                    ' What leaving the box does.
+                    Tick.DataBindings(0).WriteValue()
+                Next
+                Panel.SaveACL()
 
-            SyncLock Store.Lock
-                Dim Staff As DataRow = Store.Table("AccessControl").Rows.Cast(Of DataRow).Single(Function(R) CStr(R("Description")) = "Cleaning desk")
-                Assert.Equal(1, CInt(Staff("UserID")))
-                Assert.Equal("desk-pw", CStr(Staff("UserPassword")))
-                Assert.True(CBool(Staff("MC_Dashboard")), "MC_Dashboard")
-                Assert.True(CBool(Staff("MC_CleaningSchedule")))
-                Assert.False(CBool(Staff("MC_CopyDataLocally")))
-            End SyncLock
+                SyncLock Job.Store.Lock
+                    Dim Staff As DataRow = Job.Store.Table("AccessControl").Rows.Cast(Of DataRow).Single(Function(R) CStr(R("Description")) = "Cleaning desk")
+                    Assert.Equal(1, CInt(Staff("UserID")))
+                    Assert.Equal("desk-pw", CStr(Staff("UserPassword")))
+                    Assert.True(CBool(Staff("MC_Dashboard")), "MC_Dashboard")
+                    Assert.True(CBool(Staff("MC_CleaningSchedule")))
+                    Assert.False(CBool(Staff("MC_CopyDataLocally")))
+                End SyncLock
 
-            ' The new user signs on with the account's password and the staff password.
-            Account.LogOff()
-            Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "desk-pw", False))
-            Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
-            Assert.Equal("Cleaning desk", User.AccessControl.Description)
-            Assert.False(User.AccessControl.Administrator)
-            Assert.True(User.AccessControl.MC_Dashboard)
-            Assert.False(User.AccessControl.MC_CopyDataLocally)
-            Assert.False(Member(Of DevExpress.XtraNavBar.NavBarItem)(MainForm(), "navAccessControl").Enabled)
-            Assert.False(Member(Of DevExpress.XtraNavBar.NavBarItem)(MainForm(), "navBackup").Enabled)
-        Finally
-            Closer.Dispose()
-            If Window IsNot Nothing Then Window.Dispose()
-            SignedOut()
-            File.Delete(DataFile)
-        End Try
+                ' The new user signs on with the account's password and the staff password.
+                Account.LogOff()
+                Assert.Equal("1", Account.LogOn("sunnymc", "pw-test", "desk-pw", False))
+                Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
+                Assert.Equal("Cleaning desk", User.AccessControl.Description)
+                Assert.False(User.AccessControl.Administrator)
+                Assert.True(User.AccessControl.MC_Dashboard)
+                Assert.False(User.AccessControl.MC_CopyDataLocally)
+                Assert.False(Member(Of DevExpress.XtraNavBar.NavBarItem)(MainForm(), "navAccessControl").Enabled)
+                Assert.False(Member(Of DevExpress.XtraNavBar.NavBarItem)(MainForm(), "navBackup").Enabled)
+            End Using
+        End Using
     End Sub
 
     <Fact>
     Public Sub CopiesTheDataLocallyIntoBackupXml()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("backup-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        Seed(Store, False)
-        StartService(Store)
-        Dim Folder As String = Path.Combine(Path.GetTempPath(), "backup-test-" & Guid.NewGuid().ToString("N")) & "/"
-        Directory.CreateDirectory(Folder)
-        Dim OldFolder As String = CStr(GeneralValue("ApplicationDataFolder"))
-        Dim Closer As New MessageBoxCloser
-        Try
-            SignOnPastLicence("pw-test", "")
-            SetGeneral("ApplicationDataFolder", Folder)
-            ' The menu's "Copy Data Locally".
-            ClickNav(MainForm(), "navBackup")
-            Assert.Contains("Backup complete", Closer.Captions)
+        Using Job As New ServiceJob(Of MessageBoxCloser)("backup-test", Sub(Store) Seed(Store, False))
+            Dim Folder As String = Path.Combine(Path.GetTempPath(), "backup-test-" & Guid.NewGuid().ToString("N")) & "/"
+            Directory.CreateDirectory(Folder)
+            Dim OldFolder As String = CStr(GeneralValue("ApplicationDataFolder"))
+            Try
+                SignOnPastLicence("pw-test", "")
+                SetGeneral("ApplicationDataFolder", Folder)
+                ' The menu's "Copy Data Locally".
+                ClickNav(MainForm(), "navBackup")
+                Assert.Contains("Backup complete", Job.Boxes.Captions)
 
-            ' As the data viewer reads it.
-            Dim Backup As New DataSet
-            Backup.ReadXml(Folder & "Backup.xml")
-            Assert.Equal({"Users", "Properties", "Bookings", "Cleans", "WorksOrders", "Contacts", "Schedule"},
-                         Backup.Tables.Cast(Of DataTable).Select(Function(T) T.TableName).ToArray)
-            Assert.Equal(2, Backup.Tables("Users").Rows.Count)
-            Assert.Equal("Villa Sol", CStr(Backup.Tables("Properties").Rows(0)("PropertyName")))
-            Assert.Equal("Ann Guest", CStr(Backup.Tables("Bookings").Rows(0)("Name")))
-            Assert.Equal("Villa Sol", CStr(Backup.Tables("Bookings").Rows(0)("MCPropertyName")))
-        Finally
-            SetGeneral("ApplicationDataFolder", OldFolder)
-            Closer.Dispose()
-            SignedOut()
-            Directory.Delete(Folder, True)
-            File.Delete(DataFile)
-        End Try
+                ' As the data viewer reads it.
+                Dim Backup As New DataSet
+                Backup.ReadXml(Folder & "Backup.xml")
+                Assert.Equal({"Users", "Properties", "Bookings", "Cleans", "WorksOrders", "Contacts", "Schedule"},
+                             Backup.Tables.Cast(Of DataTable).Select(Function(T) T.TableName).ToArray)
+                Assert.Equal(2, Backup.Tables("Users").Rows.Count)
+                Assert.Equal("Villa Sol", CStr(Backup.Tables("Properties").Rows(0)("PropertyName")))
+                Assert.Equal("Ann Guest", CStr(Backup.Tables("Bookings").Rows(0)("Name")))
+                Assert.Equal("Villa Sol", CStr(Backup.Tables("Bookings").Rows(0)("MCPropertyName")))
+            Finally
+                SetGeneral("ApplicationDataFolder", OldFolder)
+                Directory.Delete(Folder, True)
+            End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub CancelOfTheAccountEditDropsTheEdits()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("account-cancel-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        Seed(Store, False)
-        StartService(Store)
-        Dim Closer As New MessageBoxCloser
-        Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
+        Using Job As New ServiceJob(Of MessageBoxCloser)("account-cancel-test", Sub(Store) Seed(Store, False))
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
             ClickNav(Main, "navEditAccount")
             Dim Account As PanelAccount = GeneralValue("PnlAccount")
             Dim FirstName As Control = Member(Of Control)(Account, "txtFirstName")
@@ -224,54 +178,34 @@ Public Class SettingsTests
             FirstName.DataBindings(0).WriteValue()
             Click(Account, "btnCancelUpdateUser")
             Main.SaveAllSettings()
-            SyncLock Store.Lock
-                Assert.Equal("Sam", CStr(Store.UserByID(1)("FirstName")))
+            SyncLock Job.Store.Lock
+                Assert.Equal("Sam", CStr(Job.Store.UserByID(1)("FirstName")))
             End SyncLock
             Assert.Equal("Sam", FirstName.Text)
-        Finally
-            SignedOut()
-            Closer.Dispose()
-            File.Delete(DataFile)
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub TheSignedInStaffUserCannotDeleteItself()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("staff-self-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        Seed(Store, False)
-        SeedOfficeManager(Store)
-        StartService(Store)
-        Dim Closer As New MessageBoxCloser
-        Try
+        Using Job As New ServiceJob(Of MessageBoxCloser)("staff-self-test", Sub(Store) Seed(Store, False))
+            SeedOfficeManager(Job.Store)
             SignOnPastLicence("pw-test", "staff-pw")
             ClickNav(MainForm(), "navAccessControl")
             Dim Panel As panelAccessControl = GeneralValue("pnlAccessControl")
             Assert.Equal("Mia Manager", CStr(Member(Of BindingSource)(Panel, "BSAccessControl").Current("Description")))
             Assert.False(Member(Of Control)(Panel, "btnDeleteUser").Enabled)
             Click(Panel, "btnDeleteUser")
-            Assert.Contains("You cannot delete the user you are logged in as", Closer.Texts)
-            SyncLock Store.Lock
-                Assert.Equal(1, Store.Table("AccessControl").Rows.Count)
+            Assert.Contains("You cannot delete the user you are logged in as", Job.Boxes.Texts)
+            SyncLock Job.Store.Lock
+                Assert.Equal(1, Job.Store.Table("AccessControl").Rows.Count)
             End SyncLock
-        Finally
-            SignedOut()
-            Closer.Dispose()
-            File.Delete(DataFile)
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub RemovesAnIPAddressAddedInTheSameVisit()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("ip-remove-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        Seed(Store, False)
-        StartService(Store)
-        Dim Closer As New MessageBoxCloser
-        Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
+        Using Job As New ServiceJob(Of MessageBoxCloser)("ip-remove-test", Sub(Store) Seed(Store, False))
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
             ClickNav(Main, "navIP")
             Dim Panel As panelIPRestrictions = GeneralValue("pnlIPRestrictions")
             ' The panel offers this machine's address; it and another are added and saved.
@@ -286,27 +220,17 @@ Public Class SettingsTests
             Click(Panel, "btnRemove")
             Main.SaveAllSettings()
             Main.SaveAllSettings()
-            Assert.Empty(Closer.Texts)
-            SyncLock Store.Lock
-                Assert.Equal({Own}, Store.Table("IPRestrictions").Rows.Cast(Of DataRow).Select(Function(R) CStr(R("IPAddress"))).ToArray)
+            Assert.Empty(Job.Boxes.Texts)
+            SyncLock Job.Store.Lock
+                Assert.Equal({Own}, Job.Store.Table("IPRestrictions").Rows.Cast(Of DataRow).Select(Function(R) CStr(R("IPAddress"))).ToArray)
             End SyncLock
-        Finally
-            SignedOut()
-            Closer.Dispose()
-            File.Delete(DataFile)
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub RestrictedIPsRefuseALogonFromAnAddressNotListed()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("ip-refuse-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        Seed(Store, False)
-        StartService(Store)
-        Dim Closer As New MessageBoxCloser
-        Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Closer.Captions, Closer.Texts)
+        Using Job As New ServiceJob(Of MessageBoxCloser)("ip-refuse-test", Sub(Store) Seed(Store, False))
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
             ClickNav(Main, "navIP")
             Dim Panel As panelIPRestrictions = GeneralValue("pnlIPRestrictions")
             ' This machine's address: the one the service is reached at here.
@@ -321,12 +245,8 @@ Public Class SettingsTests
             Dim Account As PanelAccount = GeneralValue("PnlAccount")
             Account.LogOff()
             Assert.Equal("0", Account.LogOn("sunnymc", "pw-test", "", False))
-            Assert.Contains("Username or password incorrect", Closer.Texts)
-        Finally
-            SignedOut()
-            Closer.Dispose()
-            File.Delete(DataFile)
-        End Try
+            Assert.Contains("Username or password incorrect", Job.Boxes.Texts)
+        End Using
     End Sub
 
     ''' <summary>

@@ -72,6 +72,28 @@ Friend Module TestSupport
     End Sub
 
     ''' <summary>
+    ''' An owner of his own, with no management company: user 5, selfowner (password pw-self).
+    ''' </summary>
+    Public Sub SeedSelfOwner(ByVal Store As CylavioServer.DataStore)
+        SyncLock Store.Lock
+            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                {"ID", 5}, {"UserName", "selfowner"}, {"Password", "pw-self"}, {"FirstName", "Sia"}, {"LastName", "Self"},
+                {"Email", "sia@example.com"}, {"DateAdded", Date.Today.AddYears(-1)}}))
+        End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' The main window shown and the owner of his own (SeedSelfOwner) logged on in it.
+    ''' </summary>
+    Public Function SelfOwnerSignedOn() As frmCylavio
+        Dim Main As frmCylavio = MainForm()
+        Main.Show()
+        Dim Account As PanelAccount = GeneralValue("PnlAccount")
+        Assert.Equal("5", Account.LogOn("selfowner", "pw-self", "", False))
+        Return Main
+    End Function
+
+    ''' <summary>
     ''' A field of 001's module General (Friend in its assembly): the proxies and the logged-on state.
     ''' </summary>
     Public Function GeneralValue(ByVal Name As String) As Object
@@ -238,7 +260,49 @@ Friend Module TestSupport
         Return Window
     End Function
 
+    ''' <summary>
+    ''' The captions of the print previews the program shows while it does this, each closed.
+    ''' </summary>
+    Public Function PrintPreviews(ByVal Action As Action) As String()
+        Dim Shown As New List(Of String)
+        Using Previews As New FormAnswerer(Function(F) F.Text.StartsWith("Print Preview"), Sub(F)
+                                                                                               Shown.Add(F.Text)
+                                                                                               F.Close()
+                                                                                           End Sub)
+            Action()
+        End Using
+        Return Shown.ToArray
+    End Function
+
 End Module
+
+''' <summary>
+''' A test's own data file, seeded and served by the service stand-in, with no one signed in; the
+''' program's message boxes are handled by Boxes (a MessageBoxCloser, MessageBoxAnswerer ...).
+''' Disposing signs out and deletes the data file.
+''' </summary>
+Friend Class ServiceJob(Of TBoxes As {IDisposable, New})
+    Implements IDisposable
+
+    Public ReadOnly Store As CylavioServer.DataStore
+    Public ReadOnly Boxes As TBoxes
+    Private ReadOnly DataFile As String
+
+    Public Sub New(ByVal Prefix As String, ByVal Seed As Action(Of CylavioServer.DataStore))
+        SignedOut()
+        DataFile = NewDataFile(Prefix)
+        Store = New CylavioServer.DataStore(DataFile)
+        Seed(Store)
+        StartService(Store)
+        Boxes = New TBoxes
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        SignedOut()
+        Boxes.Dispose()
+        File.Delete(DataFile)
+    End Sub
+End Class
 
 ''' <summary>
 ''' Closes the message boxes the program shows (they would wait for a user) and keeps their

@@ -15,14 +15,8 @@ Public Class WebsiteTests
 
     <Fact>
     Public Sub AddsDomainNamesMakesOneTheDefaultAndDeletesIt()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("web-domain-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        SeedCompany(Store)
-        StartService(Store)
-        Dim Boxes As New MessageBoxAnswerer
-        Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes.Captions, Boxes.Texts)
+        Using Job As New ServiceJob(Of MessageBoxAnswerer)("web-domain-test", AddressOf SeedCompany)
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
             Click(Main, "btnWebsiteEditor")
             ClickNav(Main, "navwebdomainname")
             Dim Panel As PanelWebDomain = GeneralValue("pnlWebDomain")
@@ -38,47 +32,37 @@ Public Class WebsiteTests
             Assert.Equal(2, Domains.Count)
             Assert.Equal({"sunny-rentals.example", "www.sunny-villas.example"}, Rows(Domains).Select(Function(R) CStr(R("DomainName"))).ToArray)
             Assert.Equal({True, False}, Rows(Domains).Select(Function(R) CBool(R("DefaultDomain"))).ToArray)
-            Assert.Equal({"Oops!"}, Boxes.Captions.ToArray)
-            Assert.Contains("not a valid domain name", Boxes.Texts.Single)
+            Assert.Equal({"Oops!"}, Job.Boxes.Captions.ToArray)
+            Assert.Contains("not a valid domain name", Job.Boxes.Texts.Single)
             Assert.Equal("nodot", Edit(Panel, "txtNewDomainName").Text)
 
             ' The second becomes the default: the account's website domain.
             Domains.Position = 1
             Click(Panel, "btnSetDefaultDomain")
             Assert.Equal({False, True}, Rows(Domains).Select(Function(R) CBool(R("DefaultDomain"))).ToArray)
-            SyncLock Store.Lock
-                Assert.Equal("www.sunny-villas.example", CStr(Store.UserByID(1)("DomainName")))
+            SyncLock Job.Store.Lock
+                Assert.Equal("www.sunny-villas.example", CStr(Job.Store.UserByID(1)("DomainName")))
             End SyncLock
 
             ' Deleting the default (confirmed) leaves the other as the default.
-            Boxes.Captions.Clear()
-            Boxes.Texts.Clear()
+            Job.Boxes.Captions.Clear()
+            Job.Boxes.Texts.Clear()
             Domains.Position = 1
             Click(Panel, "btnDeleteDomainName")
-            Assert.Equal({"Warning"}, Boxes.Captions.ToArray)
+            Assert.Equal({"Warning"}, Job.Boxes.Captions.ToArray)
             Assert.Equal(1, Domains.Count)
             Assert.True(CBool(Rows(Domains)(0)("DefaultDomain")))
-            SyncLock Store.Lock
-                Assert.Equal("sunny-rentals.example", CStr(Store.UserByID(1)("DomainName")))
-                Assert.Equal(1, Store.Table("DomainNames").Rows.Count)
+            SyncLock Job.Store.Lock
+                Assert.Equal("sunny-rentals.example", CStr(Job.Store.UserByID(1)("DomainName")))
+                Assert.Equal(1, Job.Store.Table("DomainNames").Rows.Count)
             End SyncLock
-        Finally
-            SignedOut()
-            Boxes.Dispose()
-            File.Delete(DataFile)
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub SavesTheWebsitesPropertyOrder()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("web-sort-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        SeedCompany(Store)
-        StartService(Store)
-        Dim Boxes As New MessageBoxAnswerer
-        Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes.Captions, Boxes.Texts)
+        Using Job As New ServiceJob(Of MessageBoxAnswerer)("web-sort-test", AddressOf SeedCompany)
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
             Click(Main, "btnWebsiteEditor")
             ClickNav(Main, "navsortproperties")
             Dim Panel As panelWebPropertySortOrderMC = GeneralValue("pnlWebPropertySortOrderMC")
@@ -94,45 +78,35 @@ Public Class WebsiteTests
             Dim Nav As Control = Member(Of Control)(Panel, "navProperties")
             GetType(Control).GetMethod("OnDragDrop", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Nav, New Object() {New DragEventArgs(Nothing, 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move)})
             Main.SaveAllSettings()
-            Assert.Empty(Boxes.Captions)
-            SyncLock Store.Lock
-                Assert.Equal({12, 11, 10}, Store.Table("Properties").Rows.Cast(Of DataRow).OrderBy(Function(R) CInt(R("WebSortOrder"))).Select(Function(R) CInt(R("ID"))).ToArray)
-                Assert.Equal(0, CInt(Store.UserByID(1)("WebSortType")))
+            Assert.Empty(Job.Boxes.Captions)
+            SyncLock Job.Store.Lock
+                Assert.Equal({12, 11, 10}, Job.Store.Table("Properties").Rows.Cast(Of DataRow).OrderBy(Function(R) CInt(R("WebSortOrder"))).Select(Function(R) CInt(R("ID"))).ToArray)
+                Assert.Equal(0, CInt(Job.Store.UserByID(1)("WebSortType")))
             End SyncLock
 
             ' Read back in the saved order.
             Panel.GetPropertySortList()
             Assert.Equal({"Villa Mar", "Casa Luna", "Villa Sol"}, Links.Cast(Of DevExpress.XtraNavBar.NavBarItemLink).Select(Function(L) L.Caption).ToArray)
-        Finally
-            SignedOut()
-            Boxes.Dispose()
-            File.Delete(DataFile)
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub AddsADescriptionSetWithItemsReordersAndSavesThemAndCopiesItForAgents()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("web-description-sets-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        SeedCompany(Store)
-        SyncLock Store.Lock
-            Store.Table("DescriptionSets").Rows.Add(NewRow(Store, "DescriptionSets", New Dictionary(Of String, Object) From {
-                {"ID", 1}, {"PropertyID", 10}, {"SetName", "Default"}, {"DefaultSet", True}}))
-            Store.Table("Descriptions").Rows.Add(NewRow(Store, "Descriptions", New Dictionary(Of String, Object) From {
-                {"ID", 1}, {"PropertyID", 10}, {"DescriptionSetID", 1}, {"Title", "Overview"}, {"Description", "<p>A villa by the sea</p>"}}))
-            Store.Save()
-        End SyncLock
-        StartService(Store)
-        Dim Boxes As New MessageBoxAnswerer
         Dim Titles As New Queue(Of String)({"Pool", "Garden"})
-        Dim Prompts As New FormAnswerer(Function(F) F.Modal AndAlso F.GetType().Name <> "MessageBoxForm" AndAlso AllControls(F).OfType(Of TextBox).Any,
-                                        Sub(F)
-                                            AllControls(F).OfType(Of TextBox).First.Text = Titles.Dequeue
-                                            CType(F.AcceptButton, Button).PerformClick()
-                                        End Sub)
-        Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes.Captions, Boxes.Texts)
+        Using Job As New ServiceJob(Of MessageBoxAnswerer)("web-description-sets-test", AddressOf SeedCompany),
+              Prompts As New FormAnswerer(Function(F) F.Modal AndAlso F.GetType().Name <> "MessageBoxForm" AndAlso AllControls(F).OfType(Of TextBox).Any,
+                                          Sub(F)
+                                              AllControls(F).OfType(Of TextBox).First.Text = Titles.Dequeue
+                                              CType(F.AcceptButton, Button).PerformClick()
+                                          End Sub)
+            SyncLock Job.Store.Lock
+                Job.Store.Table("DescriptionSets").Rows.Add(NewRow(Job.Store, "DescriptionSets", New Dictionary(Of String, Object) From {
+                    {"ID", 1}, {"PropertyID", 10}, {"SetName", "Default"}, {"DefaultSet", True}}))
+                Job.Store.Table("Descriptions").Rows.Add(NewRow(Job.Store, "Descriptions", New Dictionary(Of String, Object) From {
+                    {"ID", 1}, {"PropertyID", 10}, {"DescriptionSetID", 1}, {"Title", "Overview"}, {"Description", "<p>A villa by the sea</p>"}}))
+                Job.Store.Save()
+            End SyncLock
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
             Click(Main, "btnWebsiteEditor")
             ClickNav(Main, "navdescriptions")
             Dim Panel As PanelDescriptions = GeneralValue("pnlText")
@@ -156,12 +130,12 @@ Public Class WebsiteTests
             Tree.SelectedNode = Tree.Nodes(2)
             Click(Panel, "btnMoveDescriptionUp")
             Main.SaveAllSettings()
-            Assert.Empty(Boxes.Captions)
-            SyncLock Store.Lock
-                Dim Sets As DataRow = Store.Table("DescriptionSets").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = NewSetID)
+            Assert.Empty(Job.Boxes.Captions)
+            SyncLock Job.Store.Lock
+                Dim Sets As DataRow = Job.Store.Table("DescriptionSets").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = NewSetID)
                 Assert.Equal("Summer", CStr(Sets("SetName")))
                 Assert.Equal("Heated pool", CStr(Sets("ConfigXMLBullet1")))
-                Assert.Equal({"Overview", "Garden", "Pool"}, Store.Table("Descriptions").Rows.Cast(Of DataRow).Where(Function(R) CInt(R("DescriptionSetID")) = NewSetID).
+                Assert.Equal({"Overview", "Garden", "Pool"}, Job.Store.Table("Descriptions").Rows.Cast(Of DataRow).Where(Function(R) CInt(R("DescriptionSetID")) = NewSetID).
                                  OrderBy(Function(R) CInt(R("SortOrder"))).Select(Function(R) CStr(R("Title"))).ToArray)
             End SyncLock
 
@@ -172,8 +146,8 @@ Public Class WebsiteTests
             Edit(Panel, "txtHeadline").EditValue = "Sun all day"
             Click(Panel, "btnSubmitAddEditDescriptionSet")
             Assert.Equal(NewSetID, CInt(SetChooser.EditValue))
-            SyncLock Store.Lock
-                Assert.Equal("Sun all day", CStr(Store.Table("DescriptionSets").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = NewSetID)("Headline")))
+            SyncLock Job.Store.Lock
+                Assert.Equal("Sun all day", CStr(Job.Store.Table("DescriptionSets").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = NewSetID)("Headline")))
             End SyncLock
 
             ' The set is copied for agents, once.
@@ -181,15 +155,10 @@ Public Class WebsiteTests
             Dim AgentSetID As Integer = CInt(SetChooser.EditValue)
             Assert.NotEqual(NewSetID, AgentSetID)
             Assert.Equal({"Overview", "Garden", "Pool"}, Tree.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text).ToArray)
-            Boxes.Texts.Clear()
+            Job.Boxes.Texts.Clear()
             Click(Panel, "btnDuplicateForAgent")
-            Assert.Contains("An agent description already exists", Boxes.Texts)
-        Finally
-            SignedOut()
-            Prompts.Dispose()
-            Boxes.Dispose()
-            File.Delete(DataFile)
-        End Try
+            Assert.Contains("An agent description already exists", Job.Boxes.Texts)
+        End Using
     End Sub
 
     <Fact>
@@ -283,26 +252,20 @@ Public Class WebsiteTests
 
     <Fact>
     Public Sub SavesAndLoadsTheGeneralWebsiteSettingsAndCurrencyConversions()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("web-general-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        SeedCompany(Store)
-        SyncLock Store.Lock
-            For Each C As Object() In {New Object() {1, "EUR", 0.9D}, New Object() {2, "GBP", 0.8D}}
-                Store.Table("CurrencyConversions").Rows.Add(NewRow(Store, "CurrencyConversions", New Dictionary(Of String, Object) From {
-                    {"ID", C(0)}, {"UserID", 1}, {"FromCurrency", "USD"}, {"ToCurrency", C(1)}, {"Rate", C(2)}}))
-            Next
-            Store.Save()
-        End SyncLock
-        StartService(Store)
-        Dim Boxes As New MessageBoxAnswerer
-        Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes.Captions, Boxes.Texts)
+        Using Job As New ServiceJob(Of MessageBoxAnswerer)("web-general-test", AddressOf SeedCompany)
+            SyncLock Job.Store.Lock
+                For Each C As Object() In {New Object() {1, "EUR", 0.9D}, New Object() {2, "GBP", 0.8D}}
+                    Job.Store.Table("CurrencyConversions").Rows.Add(NewRow(Job.Store, "CurrencyConversions", New Dictionary(Of String, Object) From {
+                        {"ID", C(0)}, {"UserID", 1}, {"FromCurrency", "USD"}, {"ToCurrency", C(1)}, {"Rate", C(2)}}))
+                Next
+                Job.Store.Save()
+            End SyncLock
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
             Click(Main, "btnWebsiteEditor")
             ClickNav(Main, "navgeneralwebsettings")
             Dim Panel As PanelWebGeneralSettings = GeneralValue("pnlWebGeneralSettings")
             Assert.True(Panel.Visible)
-            Assert.Empty(Boxes.Captions)
+            Assert.Empty(Job.Boxes.Captions)
             Assert.Equal("Overview", Edit(Panel, "HP_Overview_ButtonLabel").Text)
             Assert.Equal("1200", Edit(Panel, "txtPageWidth").Text)
 
@@ -311,12 +274,12 @@ Public Class WebsiteTests
             Enter(Panel, "HP_ShowGrid", True)
             Enter(Panel, "txtPageWidth", "1100")
             Main.SaveAllSettings()
-            Assert.Empty(Boxes.Captions)
-            SyncLock Store.Lock
-                Dim Settings As DataRow = Store.Table("WebGeneralSettings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("MCUserID")) = 1)
+            Assert.Empty(Job.Boxes.Captions)
+            SyncLock Job.Store.Lock
+                Dim Settings As DataRow = Job.Store.Table("WebGeneralSettings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("MCUserID")) = 1)
                 Assert.Equal("The Villa", CStr(Settings("HP_Overview_ButtonLabel")))
                 Assert.True(CBool(Settings("HP_ShowGrid")))
-                Assert.Equal(1100, CInt(Store.Table("WebAdvancedSettings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("MCUserID")) = 1)("HP_PageWidth")))
+                Assert.Equal(1100, CInt(Job.Store.Table("WebAdvancedSettings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("MCUserID")) = 1)("HP_PageWidth")))
             End SyncLock
 
             ' The second conversion becomes the default (confirmed); the first gets a new rate.
@@ -324,12 +287,12 @@ Public Class WebsiteTests
             Assert.Equal(2, Rates.Count)
             Rates.Position = 1
             Click(Panel, "btnMakeDefault")
-            Assert.Equal("Set as default", Boxes.Captions.Single)
+            Assert.Equal("Set as default", Job.Boxes.Captions.Single)
             Assert.Equal({False, True}, Rows(Rates).Select(Function(R) CBool(R("UserDefault"))).ToArray)
             Rows(Rates)(0)("Rate") = 0.92D
             Main.SaveAllSettings()
-            SyncLock Store.Lock
-                Dim Stored = Store.Table("CurrencyConversions").Rows.Cast(Of DataRow).OrderBy(Function(R) CInt(R("ID"))).ToList
+            SyncLock Job.Store.Lock
+                Dim Stored = Job.Store.Table("CurrencyConversions").Rows.Cast(Of DataRow).OrderBy(Function(R) CInt(R("ID"))).ToList
                 Assert.Equal(0.92D, CDec(Stored(0)("Rate")))
                 Assert.Equal({False, True}, Stored.Select(Function(R) CBool(R("UserDefault"))).ToArray)
             End SyncLock
@@ -341,29 +304,19 @@ Public Class WebsiteTests
             Assert.Equal("The Villa", Edit(Panel, "HP_Overview_ButtonLabel").Text)
             Assert.Equal(True, Edit(Panel, "HP_ShowGrid").EditValue)
             Assert.Equal("1100", Edit(Panel, "txtPageWidth").Text)
-        Finally
-            SignedOut()
-            Boxes.Dispose()
-            File.Delete(DataFile)
-        End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub TheCompanysPagesEmbedCodesAndMapAreAddressedOnItsSite()
-        SignedOut()
-        Dim DataFile As String = NewDataFile("web-site-address-test")
-        Dim Store As New CylavioServer.DataStore(DataFile)
-        SeedCompany(Store)
-        SyncLock Store.Lock
-            ' The domain as the domain screen stores it, and a custom page.
-            Store.UserByID(1)("DomainName") = "sunny-rentals.example"
-            Store.Table("WebMCPages").Rows.Add(NewRow(Store, "WebMCPages", New Dictionary(Of String, Object) From {{"ID", 1}, {"UserID", 1}, {"PageName", "rates"}}))
-            Store.Save()
-        End SyncLock
-        StartService(Store)
-        Dim Boxes As New MessageBoxAnswerer
-        Try
-            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes.Captions, Boxes.Texts)
+        Using Job As New ServiceJob(Of MessageBoxAnswerer)("web-site-address-test", AddressOf SeedCompany)
+            SyncLock Job.Store.Lock
+                ' The domain as the domain screen stores it, and a custom page.
+                Job.Store.UserByID(1)("DomainName") = "sunny-rentals.example"
+                Job.Store.Table("WebMCPages").Rows.Add(NewRow(Job.Store, "WebMCPages", New Dictionary(Of String, Object) From {{"ID", 1}, {"UserID", 1}, {"PageName", "rates"}}))
+                Job.Store.Save()
+            End SyncLock
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
             Dim User As CylavioS.SecureUsers = GeneralValue("eUser")
             ' The previews open WebsitePreviewURL and its pages; the logo the site that GetDomainName gives for eUser.MCUserID.
             Assert.Equal("http://sunny-rentals.example", CStr(GeneralValue("WebsitePreviewURL")))
@@ -377,12 +330,8 @@ Public Class WebsiteTests
             ClickNav(Main, "navpropertymap")
             Assert.True(CType(GeneralValue("pnlPropertyMap"), Control).Visible)
             Assert.Equal("http://sunny-rentals.example/map.aspx", User.MapURL)
-            Assert.Empty(Boxes.Captions)
-        Finally
-            SignedOut()
-            Boxes.Dispose()
-            File.Delete(DataFile)
-        End Try
+            Assert.Empty(Job.Boxes.Captions)
+        End Using
     End Sub
 
     ''' <summary>
