@@ -61,8 +61,7 @@ Partial Public Class CylavioService
     ''' </summary>
     Public Function GeoCode2(ByVal UserName As String, ByVal Password As String, ByVal Addr As String, ByVal PropertyID As Integer) As sGeoCordinates
         SyncLock Store.Lock
-            Dim User As DataRow = Store.FindUser(UserName, Password)
-            If User Is Nothing OrElse CBool(User("Locked")) Then Throw New Exception("Username or password incorrect")
+            Dim User As DataRow = AccountOf(UserName, Password)
             Dim Entry As DataRow = Store.GazetteerEntry(Addr)
             If Entry Is Nothing Then Return New sGeoCordinates With {.Lat = "", .Lng = ""}
             Return New sGeoCordinates With {.Lat = CStr(Entry("Lat")), .Lng = CStr(Entry("Lng"))}

@@ -86,8 +86,7 @@ Partial Public Class CylavioService
     ''' </summary>
     Public Function GetEscrowLastMonthEnd(ByVal Username As String, ByVal Password As String, ByVal PropertyID As Integer) As strucEscrowAccount
         SyncLock Store.Lock
-            Dim User As DataRow = Store.FindUser(Username, Password)
-            If User Is Nothing OrElse CBool(User("Locked")) Then Throw New Exception("Username or password incorrect")
+            Dim User As DataRow = AccountOf(Username, Password)
             Dim P As DataRow = PropertyOf(CInt(User("ID")), PropertyID)
             Dim Result As New strucEscrowAccount With {.ErrorMessage = ""}
             If Not IsDBNull(P("LastMonthEnd")) Then Result.MonthEndDate = CDate(P("LastMonthEnd")).Date

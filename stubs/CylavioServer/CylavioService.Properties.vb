@@ -257,8 +257,7 @@ Partial Public Class CylavioService
     End Function
 
     Private Function Sees(ByVal UserName As String, ByVal Password As String, ByVal PropertyID As Integer) As Boolean
-        Dim User As DataRow = Store.FindUser(UserName, Password)
-        If User Is Nothing OrElse CBool(User("Locked")) Then Throw New Exception("Username or password incorrect")
+        Dim User As DataRow = AccountOf(UserName, Password)
         Return Store.PropertiesOf(CInt(User("ID"))).Any(Function(P) CInt(P("ID")) = PropertyID)
     End Function
 

@@ -679,8 +679,7 @@ Partial Public Class CylavioService
     ''' </summary>
     Public Function GetBookingEscrowPayments(ByVal UserName As String, ByVal Password As String, ByVal PropertyID As Integer, ByVal BookingID As Integer) As DataSet
         SyncLock Store.Lock
-            Dim User As DataRow = Store.FindUser(UserName, Password)
-            If User Is Nothing OrElse CBool(User("Locked")) Then Throw New Exception("Username or password incorrect")
+            Dim User As DataRow = AccountOf(UserName, Password)
             SummaryBookingOf(CInt(User("ID")), PropertyID, BookingID)
             Dim Result As DataTable = NewTable("Escrow", "ID:Int32 StatementDate:DateTime Description:String Credit:Decimal Debit:Decimal")
             For Each E As DataRow In Store.Table("EscrowTransactions").Rows.Cast(Of DataRow).Where(Function(R) CInt(R("PropertyID")) = PropertyID AndAlso CInt(R("BookingID")) = BookingID).OrderBy(Function(R) CDate(R("StatementDate")))

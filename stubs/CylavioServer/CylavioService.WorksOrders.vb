@@ -857,8 +857,7 @@ Partial Public Class CylavioService
     ''' </summary>
     Public Function DeleteProperty(ByVal UserName As String, ByVal Password As String, ByVal PropertyID As Integer, ByVal userID As Integer) As String
         SyncLock Store.Lock
-            Dim User As DataRow = Store.FindUser(UserName, Password)
-            If User Is Nothing OrElse CBool(User("Locked")) Then Throw New Exception("Username or password incorrect")
+            Dim User As DataRow = AccountOf(UserName, Password)
             Dim P As DataRow = Store.PropertiesOf(CInt(User("ID"))).FirstOrDefault(Function(R) CInt(R("ID")) = PropertyID)
             If P Is Nothing OrElse CInt(P("UserID")) <> userID Then Return "There is no property with ID " & PropertyID
             Store.DeletePropertyData(PropertyID)

@@ -1268,8 +1268,7 @@ Partial Public Class CylavioService
     ''' </summary>
     Public Function GetDescription(ByVal PropertyID As Integer, ByVal UserName As String, ByVal Password As String, ByVal DescriptionID As Integer) As String
         SyncLock Store.Lock
-            Dim User As DataRow = Store.FindUser(UserName, Password)
-            If User Is Nothing OrElse CBool(User("Locked")) Then Throw New Exception("Username or password incorrect")
+            Dim User As DataRow = AccountOf(UserName, Password)
             If Not Store.PropertiesOf(CInt(User("ID"))).Any(Function(P) CInt(P("ID")) = PropertyID) Then Return ""
             Dim R As DataRow = Store.Table("Descriptions").Rows.Cast(Of DataRow).FirstOrDefault(Function(D) CInt(D("ID")) = DescriptionID AndAlso CInt(D("PropertyID")) = PropertyID)
             If R Is Nothing Then Return ""

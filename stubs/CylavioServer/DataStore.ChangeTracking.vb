@@ -13,12 +13,7 @@ Partial Public Class DataStore
     Private Sub CreateChangeTrackingAreaTables()
         Dim T As DataTable
 
-        T = Define("BookingsAudit")
-        Column(T, "ID", GetType(Integer))
-        Column(T, "MCUserID", GetType(Integer))
-        Column(T, "StaffID", GetType(Integer), 0)
-        Column(T, "StatusCode", GetType(String), "")
-        Column(T, "StatusDate", GetType(Date))
+        T = DefineAudit("BookingsAudit")
         Column(T, "BookingID", GetType(Integer))
         Column(T, "PropertyID", GetType(Integer))
         Column(T, "Name", GetType(String), "")
@@ -31,12 +26,7 @@ Partial Public Class DataStore
             Column(T, Name, GetType(Decimal), 0D)
         Next
 
-        T = Define("OwnerAccountAudit")
-        Column(T, "ID", GetType(Integer))
-        Column(T, "MCUserID", GetType(Integer))
-        Column(T, "StaffID", GetType(Integer), 0)
-        Column(T, "StatusCode", GetType(String), "")
-        Column(T, "StatusDate", GetType(Date))
+        T = DefineAudit("OwnerAccountAudit")
         Column(T, "TransactionID", GetType(Integer))
         Column(T, "PropertyID", GetType(Integer))
         Column(T, "StatementDate", GetType(Date))
@@ -64,21 +54,43 @@ Partial Public Class DataStore
     Private Shared ReadOnly AccountSettings() As String = {"EnableAuditing", "ShowOldAgentModule", "IsCylavioAdmin", "RentalExchangeEnabled", "AOAEnabed"}
 
     ''' <summary>
-    ''' Records a booking as it is after an Insert or Update, or before a Delete.
+    ''' A change-history table: each row's ID, the company (MCUserID), the staff user (StaffID), what
+    ''' was done (StatusCode Insert, Update or Delete) and when (StatusDate).
     ''' </summary>
-    Public Sub AuditBooking(ByVal MCUserID As Integer, ByVal StaffID As Integer, ByVal StatusCode As String, ByVal B As DataRow)
-        Dim Audit As DataTable = Table("BookingsAudit")
+    Private Function DefineAudit(ByVal Name As String) As DataTable
+        Dim T As DataTable = Define(Name)
+        Column(T, "ID", GetType(Integer))
+        Column(T, "MCUserID", GetType(Integer))
+        Column(T, "StaffID", GetType(Integer), 0)
+        Column(T, "StatusCode", GetType(String), "")
+        Column(T, "StatusDate", GetType(Date))
+        Return T
+    End Function
+
+    ''' <summary>
+    ''' A new row, not yet added, of a change-history table: who did what, now.
+    ''' </summary>
+    Private Function NewAudit(ByVal TableName As String, ByVal MCUserID As Integer, ByVal StaffID As Integer, ByVal StatusCode As String) As DataRow
+        Dim Audit As DataTable = Table(TableName)
         Dim A As DataRow = Audit.NewRow
         A("ID") = NewID(Audit)
         A("MCUserID") = MCUserID
         A("StaffID") = StaffID
         A("StatusCode") = StatusCode
         A("StatusDate") = Date.Now
+        Return A
+    End Function
+
+    ''' <summary>
+    ''' Records a booking as it is after an Insert or Update, or before a Delete.
+    ''' </summary>
+    Public Sub AuditBooking(ByVal MCUserID As Integer, ByVal StaffID As Integer, ByVal StatusCode As String, ByVal B As DataRow)
+        Dim A As DataRow = NewAudit("BookingsAudit", MCUserID, StaffID, StatusCode)
         A("BookingID") = B("ID")
         For Each Name As String In {"PropertyID", "Name", "DateFrom", "DateTo", "PoolHeat", "Cancelled", "BookingCategory"}.Concat(BookingAuditAmounts)
             A(Name) = B(Name)
         Next
-        Audit.Rows.Add(A)
+        A.Table.Rows.Add(A)
     End Sub
 
     ''' <summary>
@@ -86,18 +98,12 @@ Partial Public Class DataStore
     ''' gives the entry back.
     ''' </summary>
     Public Function AuditOwnerAccount(ByVal MCUserID As Integer, ByVal StaffID As Integer, ByVal StatusCode As String, ByVal E As DataRow) As DataRow
-        Dim Audit As DataTable = Table("OwnerAccountAudit")
-        Dim A As DataRow = Audit.NewRow
-        A("ID") = NewID(Audit)
-        A("MCUserID") = MCUserID
-        A("StaffID") = StaffID
-        A("StatusCode") = StatusCode
-        A("StatusDate") = Date.Now
+        Dim A As DataRow = NewAudit("OwnerAccountAudit", MCUserID, StaffID, StatusCode)
         A("TransactionID") = E("ID")
         For Each Name As String In {"PropertyID", "StatementDate", "Category", "Description", "Credit", "Debit"}
             A(Name) = E(Name)
         Next
-        Audit.Rows.Add(A)
+        A.Table.Rows.Add(A)
         Return E
     End Function
 

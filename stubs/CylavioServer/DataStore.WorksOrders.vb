@@ -68,12 +68,7 @@ Partial Public Class DataStore
         ' The change history the company's users leave (StatusCode Insert, Update or Delete, by the
         ' staff user StaffID at StatusDate), each row holding the works order or clean as it then
         ' was; and the account's logons.
-        T = Define("WOAudit")
-        Column(T, "ID", GetType(Integer))
-        Column(T, "MCUserID", GetType(Integer))
-        Column(T, "StaffID", GetType(Integer), 0)
-        Column(T, "StatusCode", GetType(String), "")
-        Column(T, "StatusDate", GetType(Date))
+        T = DefineAudit("WOAudit")
         Column(T, "WorksOrderID", GetType(Integer))
         Column(T, "PropertyID", GetType(Integer))
         Column(T, "Description", GetType(String), "")
@@ -86,12 +81,7 @@ Partial Public Class DataStore
         Column(T, "AssignedTo", GetType(Integer), 0)
         Column(T, "Complete", GetType(Boolean))
 
-        T = Define("CleansAudit")
-        Column(T, "ID", GetType(Integer))
-        Column(T, "MCUserID", GetType(Integer))
-        Column(T, "StaffID", GetType(Integer), 0)
-        Column(T, "StatusCode", GetType(String), "")
-        Column(T, "StatusDate", GetType(Date))
+        T = DefineAudit("CleansAudit")
         Column(T, "CleanID", GetType(Integer))
         Column(T, "BookingID", GetType(Integer), 0)
         Column(T, "PropertyID", GetType(Integer))
@@ -141,39 +131,27 @@ Partial Public Class DataStore
     ''' Records a works order as it is after an Insert or Update, or before a Delete.
     ''' </summary>
     Public Sub AuditWorksOrder(ByVal MCUserID As Integer, ByVal StaffID As Integer, ByVal StatusCode As String, ByVal W As DataRow)
-        Dim Audit As DataTable = Table("WOAudit")
-        Dim A As DataRow = Audit.NewRow
-        A("ID") = NewID(Audit)
-        A("MCUserID") = MCUserID
-        A("StaffID") = StaffID
-        A("StatusCode") = StatusCode
-        A("StatusDate") = Date.Now
+        Dim A As DataRow = NewAudit("WOAudit", MCUserID, StaffID, StatusCode)
         A("WorksOrderID") = W("ID")
         A("Description") = W("Name")
         For Each Name As String In {"PropertyID", "DateFrom", "DateTo", "WOTimeTaken", "WOMileage", "WOEscrowCharge", "WOVisibleToOwner", "AssignedTo", "Complete"}
             A(Name) = W(Name)
         Next
-        Audit.Rows.Add(A)
+        A.Table.Rows.Add(A)
     End Sub
 
     ''' <summary>
     ''' Records a clean as it is after an Update, or before a Delete.
     ''' </summary>
     Public Sub AuditClean(ByVal MCUserID As Integer, ByVal StaffID As Integer, ByVal StatusCode As String, ByVal C As DataRow)
-        Dim Audit As DataTable = Table("CleansAudit")
-        Dim A As DataRow = Audit.NewRow
-        A("ID") = NewID(Audit)
-        A("MCUserID") = MCUserID
-        A("StaffID") = StaffID
-        A("StatusCode") = StatusCode
-        A("StatusDate") = Date.Now
+        Dim A As DataRow = NewAudit("CleansAudit", MCUserID, StaffID, StatusCode)
         A("CleanID") = C("ID")
         A("Description") = C("Comments")
         A("CleanDate") = C("Date")
         For Each Name As String In {"BookingID", "PropertyID", "CleanerID", "CleanType"}
             A(Name) = C(Name)
         Next
-        Audit.Rows.Add(A)
+        A.Table.Rows.Add(A)
     End Sub
 
     ''' <summary>
