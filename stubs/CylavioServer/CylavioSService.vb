@@ -108,7 +108,8 @@ Partial Public Class CylavioSService
             U.Email = CStr(R("Email"))
             U.Telephone = CStr(R("Telephone"))
             U.Website = CStr(R("Website"))
-            U.MapURL = If(Store.SiteOf(R) = "", "", Store.SiteOf(R) & "/map.aspx")
+            Dim Site As String = Store.SiteOf(R)
+            U.MapURL = If(Site = "", "", Site & "/map.aspx")
             ' A SuperSite agent works as a company of its own, licensed as an agent only.
             U.SupersiteAgentOnly = CStr(R("UserType")) = "SuperSiteAgent"
             U.MC = CBool(R("MC")) OrElse U.SupersiteAgentOnly
