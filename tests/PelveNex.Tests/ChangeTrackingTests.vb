@@ -1,4 +1,3 @@
-Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports PelveNex
@@ -55,7 +54,7 @@ Public Class ChangeTrackingTests
             Assert.Equal("Gardener", CStr(Entry("Description")))
             Assert.Equal(80D, CDec(Entry("Debit")))
             Assert.Equal("Maintenance", CStr(Entry("Category")))
-            Assert.Empty(Job.Closer.Texts)
+            Assert.Empty(Job.Boxes.Texts)
         End Using
     End Sub
 
@@ -87,12 +86,12 @@ Public Class ChangeTrackingTests
             Click(Panel, "btnGetXY")
             Assert.Equal("28.3364", Member(Of Control)(Panel, "txtX").Text)
             Assert.Equal("-81.5290", Member(Of Control)(Panel, "txtY").Text)
-            Assert.Empty(Job.Closer.Texts)
+            Assert.Empty(Job.Boxes.Texts)
 
             Member(Of Control)(Panel, "txtPropertyAddress1").Text = "9 Nowhere Lane"
             Click(Panel, "btnGetXY")
-            Assert.Equal({"Co-Ordinates"}, Job.Closer.Captions)
-            Assert.StartsWith("The co-ordinates returned could not be determined.", Job.Closer.Texts.Single)
+            Assert.Equal({"Co-Ordinates"}, Job.Boxes.Captions)
+            Assert.StartsWith("The co-ordinates returned could not be determined.", Job.Boxes.Texts.Single)
             Assert.Equal("28.3364", Member(Of Control)(Panel, "txtX").Text)
         End Using
     End Sub
@@ -102,25 +101,14 @@ Public Class ChangeTrackingTests
     ''' this process only), with its data seeded; on Dispose signed out and its data file removed.
     ''' </summary>
     Private Class AuditedJob
-        Implements IDisposable
+        Inherits ServiceJob(Of MessageBoxCloser)
 
-        Public ReadOnly Store As CylavioServer.DataStore
-        Public ReadOnly Closer As New MessageBoxCloser
-        Public ReadOnly Main As frmCylavio = MainForm()
-        Private ReadOnly DataFile As String = NewDataFile("tracking-test")
+        Public ReadOnly Main As frmCylavio
 
         Public Sub New()
-            SignedOut()
-            Store = New CylavioServer.DataStore(DataFile)
-            Seed()
-            StartService(Store)
-            Main.Show()
-            SignOnPastLicence("pw-test", "staff-pw")
+            MyBase.New("tracking-test", AddressOf Seed)
+            Main = OfficeManagerSignedOn(Boxes.Captions, Boxes.Texts)
             Assert.True(CType(GeneralValue("eUser"), CylavioS.SecureUsers).EnableAuditing)
-            Click(Main, "btnManagementCompany")
-            ' The expired licence's notice at logon.
-            Closer.Captions.Clear()
-            Closer.Texts.Clear()
         End Sub
 
         ''' <summary>
@@ -128,7 +116,7 @@ Public Class ChangeTrackingTests
         ''' with every right); its owner's property with a stay and a works order; an owner-account
         ''' category; the gazetteer's entry of the property's address.
         ''' </summary>
-        Private Sub Seed()
+        Private Shared Sub Seed(ByVal Store As CylavioServer.DataStore)
             SyncLock Store.Lock
                 SeedCompanyAndOwner(Store)
                 SeedOfficeManager(Store)
@@ -145,12 +133,6 @@ Public Class ChangeTrackingTests
                 Store.Table("Gazetteer").Rows.Add("1 Beach Road, Sunville", "28.3364", "-81.5290")
                 Store.Save()
             End SyncLock
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            SignedOut()
-            Closer.Dispose()
-            File.Delete(DataFile)
         End Sub
     End Class
 

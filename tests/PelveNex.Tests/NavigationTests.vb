@@ -1,4 +1,3 @@
-Imports System.IO
 Imports System.Windows.Forms
 Imports PelveNex
 
@@ -20,7 +19,7 @@ Public Class NavigationTests
             Assert.Equal(0, Member(Of BindingSource)(Tax, "BSScheduleA").Count)
             Tabs.SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(Tax, "tbSalesTax")
             Assert.Equal(0, Member(Of BindingSource)(Tax, "BSSalesTax").Count)
-            Assert.Empty(Job.Closer.Texts)
+            Assert.Empty(Job.Boxes.Texts)
 
             ' IP restrictions shows the account's switch, off.
             Click(Job.Main, "btnUserAccount")
@@ -36,7 +35,7 @@ Public Class NavigationTests
             Assert.Equal({"Hair dryer"}, Member(Of BindingSource)(Inventory, "BSInventory").List.Cast(Of DataRowView).Select(Function(R) CStr(R("InventoryItem"))).ToArray)
             ClickNav(Job.Main, "navOwnerEscrow")
             ' (No month has been finalized, so the owner's view shows no month.)
-            Assert.Equal({"Can not view selected month"}, Job.Closer.Captions)
+            Assert.Equal({"Can not view selected month"}, Job.Boxes.Captions)
         End Using
     End Sub
 
@@ -45,31 +44,20 @@ Public Class NavigationTests
     ''' this process only), with its data seeded; on Dispose signed out and its data file removed.
     ''' </summary>
     Private Class NavigationJob
-        Implements IDisposable
+        Inherits ServiceJob(Of MessageBoxCloser)
 
-        Public ReadOnly Store As CylavioServer.DataStore
-        Public ReadOnly Closer As New MessageBoxCloser
-        Public ReadOnly Main As frmCylavio = MainForm()
-        Private ReadOnly DataFile As String = NewDataFile("navigation-test")
+        Public ReadOnly Main As frmCylavio
 
         Public Sub New()
-            SignedOut()
-            Store = New CylavioServer.DataStore(DataFile)
-            Seed()
-            StartService(Store)
-            Main.Show()
-            SignOnPastLicence("pw-test", "staff-pw")
-            Click(Main, "btnManagementCompany")
-            ' The expired licence's notice at logon.
-            Closer.Captions.Clear()
-            Closer.Texts.Clear()
+            MyBase.New("navigation-test", AddressOf Seed)
+            Main = OfficeManagerSignedOn(Boxes.Captions, Boxes.Texts)
         End Sub
 
         ''' <summary>
         ''' A management company and its office manager (a SecureTrack staff user with every
         ''' right); its owner's property with a stay and an inventory item.
         ''' </summary>
-        Private Sub Seed()
+        Private Shared Sub Seed(ByVal Store As CylavioServer.DataStore)
             SyncLock Store.Lock
                 SeedCompanyAndOwner(Store)
                 SeedOfficeManager(Store)
@@ -81,12 +69,6 @@ Public Class NavigationTests
                 Store.Table("Inventory").Rows.Add(NewRow(Store, "Inventory", New Dictionary(Of String, Object) From {{"ID", 1}, {"PropertyID", 10}, {"InventoryItem", "Hair dryer"}}))
                 Store.Save()
             End SyncLock
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            SignedOut()
-            Closer.Dispose()
-            File.Delete(DataFile)
         End Sub
     End Class
 

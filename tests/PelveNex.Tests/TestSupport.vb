@@ -154,6 +154,22 @@ Friend Module TestSupport
     End Function
 
     ''' <summary>
+    ''' The main window shown, the company (SeedCompanyAndOwner) signed on in it as its office
+    ''' manager (SeedOfficeManager) past the licence check, in this process only, and its
+    ''' management-company view opened; the logon's message boxes are forgotten.
+    ''' </summary>
+    Public Function OfficeManagerSignedOn(ByVal Captions As List(Of String), ByVal Texts As List(Of String)) As frmCylavio
+        Dim Main As frmCylavio = MainForm()
+        Main.Show()
+        SignOnPastLicence("pw-test", "staff-pw")
+        Click(Main, "btnManagementCompany")
+        ' The expired licence's notice at logon.
+        Captions.Clear()
+        Texts.Clear()
+        Return Main
+    End Function
+
+    ''' <summary>
     ''' The company logs on in the main window (the program leaves MC mode: the licence has expired)
     ''' and is then set past the licence check, in this process only; the logon's message boxes
     ''' are forgotten.

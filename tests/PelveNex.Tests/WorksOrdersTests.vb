@@ -1,4 +1,3 @@
-Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports PelveNex
@@ -38,8 +37,8 @@ Public Class WorksOrdersTests
                                             End Sub)
                 Click(Panel, "btnAddWorksOrder")
             End Using
-            Assert.Contains("Can not add task", Job.Closer.Captions)
-            Job.Closer.Captions.Clear()
+            Assert.Contains("Can not add task", Job.Boxes.Captions)
+            Job.Boxes.Captions.Clear()
             Dim Added As DataRow
             SyncLock Job.Store.Lock
                 Added = Job.Store.Table("WorksOrders").Rows.Cast(Of DataRow).Single(Function(R) CStr(R("Name")) = "Replace pool pump")
@@ -71,7 +70,7 @@ Public Class WorksOrdersTests
 
             ' Send to Owner Account charges the owner the order's charge once.
             Click(Panel, "btnWorksOrderToEscrow")
-            Assert.Empty(Job.Closer.Captions)
+            Assert.Empty(Job.Boxes.Captions)
             Assert.True(CBool(BSWorksOrders.Current("InEscrow")))
             SyncLock Job.Store.Lock
                 Assert.True(CBool(Added("InEscrow")))
@@ -86,7 +85,7 @@ Public Class WorksOrdersTests
             Member(Of DevExpress.XtraEditors.RadioGroup)(Panel, "radPlaintext").EditValue = True
             Member(Of DevExpress.XtraEditors.CheckEdit)(Panel, "ckCopyToSelf").Checked = False
             Click(Panel, "btnEmailWO")
-            Assert.Equal({"Email sent"}, Job.Closer.Captions)
+            Assert.Equal({"Email sent"}, Job.Boxes.Captions)
             SyncLock Job.Store.Lock
                 Dim Mail As DataRow = Job.Store.Table("Emails").Rows.Cast(Of DataRow).Single
                 Assert.Equal("bob@handy.example", CStr(Mail("ToAddress")))
@@ -117,7 +116,7 @@ Public Class WorksOrdersTests
             Assert.Equal("Mia Manager", CStr(Logon("Description")))
             Assert.Equal("Desktop", CStr(Logon("Application")))
             Assert.Equal("2014.018", CStr(Logon("Version")))
-            Assert.Equal({"Email sent"}, Job.Closer.Captions)
+            Assert.Equal({"Email sent"}, Job.Boxes.Captions)
         End Using
     End Sub
 
@@ -145,7 +144,7 @@ Public Class WorksOrdersTests
             Clean("IsComplete") = True
             Clean("CleanComments") = "Towels replaced"
             Job.Main.SaveAllSettings()
-            Assert.Empty(Job.Closer.Captions)
+            Assert.Empty(Job.Boxes.Captions)
             SyncLock Job.Store.Lock
                 Dim Stored As DataRow = Job.Store.Table("Cleans").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 200)
                 Assert.Equal(5, CInt(Stored("CleanerID")))
@@ -169,10 +168,10 @@ Public Class WorksOrdersTests
             Assert.Equal({90D, 90D}, BSToCharge.List.Cast(Of DataRowView).Select(Function(R) CDec(R("CleaningFee"))).ToArray)
             BSToCharge.List.Cast(Of DataRowView).First(Function(R) CInt(R("ID")) = 200)("Process") = -1
             BSToCharge.List.Cast(Of DataRowView).First(Function(R) CInt(R("ID")) = 201)("CleanIgnoreEscrow") = -1
-            Job.Closer.Answers("Process Cleans to Owner Account") = DialogResult.Yes
+            Job.Boxes.Answers("Process Cleans to Owner Account") = DialogResult.Yes
             Click(ToCharge, "btnProcess")
             Assert.Equal(0, BSToCharge.Count)
-            Assert.Equal({"Process Cleans to Owner Account", "No cleans to process"}, Job.Closer.Captions)
+            Assert.Equal({"Process Cleans to Owner Account", "No cleans to process"}, Job.Boxes.Captions)
             SyncLock Job.Store.Lock
                 Dim Charge As DataRow = Job.Store.Table("EscrowTransactions").Rows.Cast(Of DataRow).Single
                 Assert.Equal(200, CInt(Charge("CleanID")))
@@ -199,7 +198,7 @@ Public Class WorksOrdersTests
             Member(Of Control)(Panel, "txtCompanyName").Text = "Acme"
             Member(Of Control)(Panel, "txtEmailAddress").Text = "ann@acme.example"
             Click(Panel, "btnAddContact")
-            Assert.Empty(Job.Closer.Captions)
+            Assert.Empty(Job.Boxes.Captions)
             Dim Added As DataRow
             SyncLock Job.Store.Lock
                 Added = Job.Store.Table("Contacts").Rows.Cast(Of DataRow).Single(Function(R) CStr(R("LastName")) = "Lee")
@@ -215,7 +214,7 @@ Public Class WorksOrdersTests
             BSContacts.Position = BSContacts.Find("ID", 4)
             BSContacts.Current("Category") = 1
             Job.Main.SaveAllSettings()
-            Assert.Empty(Job.Closer.Captions)
+            Assert.Empty(Job.Boxes.Captions)
             SyncLock Job.Store.Lock
                 Assert.Equal("General", CStr(Job.Store.Table("Contacts").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 4)("CategoryName")))
                 Assert.Equal(0, CInt(Job.Store.Table("Cleans").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 200)("CleanerID")))
@@ -241,7 +240,7 @@ Public Class WorksOrdersTests
                                             End Sub)
                 Click(Panel, "btnAddItem")
             End Using
-            Assert.Empty(Job.Closer.Captions)
+            Assert.Empty(Job.Boxes.Captions)
             Assert.Equal({"Beach towels (6)", "Hair dryer"}, Items(BSInventory))
 
             ' The company checks the towels; SaveAll sends it.
@@ -258,7 +257,7 @@ Public Class WorksOrdersTests
 
             ' Delete, once confirmed, removes the hair dryer.
             BSInventory.Position = BSInventory.Find("InventoryItem", "Hair dryer")
-            Job.Closer.Answers("Delete Item") = DialogResult.Yes
+            Job.Boxes.Answers("Delete Item") = DialogResult.Yes
             Click(Panel, "btnDeleteItem")
             Assert.Equal({"Beach towels (6)"}, Items(BSInventory))
             SyncLock Job.Store.Lock
@@ -331,7 +330,7 @@ Public Class WorksOrdersTests
                 Assert.Equal("Called back", CStr(Stored("Comments")))
                 Assert.True(CBool(Stored("Listened")))
             End SyncLock
-            Job.Closer.Answers("Delete voicemail?") = DialogResult.Yes
+            Job.Boxes.Answers("Delete voicemail?") = DialogResult.Yes
             Click(Voicemail, "btnDeleteVoicemail")
             Assert.Equal(0, BSVoicemails.Count)
             SyncLock Job.Store.Lock
@@ -381,26 +380,14 @@ Public Class WorksOrdersTests
     ''' with its data seeded; on Dispose signed out and its data file removed.
     ''' </summary>
     Private Class CompanyJob
-        Implements IDisposable
+        Inherits ServiceJob(Of MessageBoxes)
 
-        Public ReadOnly Store As CylavioServer.DataStore
-        Public ReadOnly Closer As New MessageBoxes
-        Public ReadOnly Main As frmCylavio = MainForm()
-        Private ReadOnly DataFile As String
+        Public ReadOnly Main As frmCylavio
 
         Public Sub New(ByVal Prefix As String)
-            SignedOut()
-            DataFile = NewDataFile(Prefix)
-            Store = New CylavioServer.DataStore(DataFile)
-            Seed()
-            StartService(Store)
-            Main.Show()
-            SignOnPastLicence("pw-test", "staff-pw")
+            MyBase.New(Prefix, AddressOf Seed)
+            Main = OfficeManagerSignedOn(Boxes.Captions, Boxes.Texts)
             Assert.Equal(10, CInt(GeneralValue("PropertyID")))
-            Click(Main, "btnManagementCompany")
-            ' The expired licence's notice at logon.
-            Closer.Captions.Clear()
-            Closer.Texts.Clear()
         End Sub
 
         ''' <summary>
@@ -411,7 +398,7 @@ Public Class WorksOrdersTests
         ''' properties have three); two inventory items (one of another property); two
         ''' notifications (one to pop up); a voicemail of this week and an older one.
         ''' </summary>
-        Private Sub Seed()
+        Private Shared Sub Seed(ByVal Store As CylavioServer.DataStore)
             SyncLock Store.Lock
                 SeedCompanyAndOwner(Store)
                 SeedOfficeManager(Store)
@@ -457,12 +444,6 @@ Public Class WorksOrdersTests
                     {"PropertyID", 10}, {"ContactID", 3}}))
                 Store.Save()
             End SyncLock
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            SignedOut()
-            Closer.Dispose()
-            File.Delete(DataFile)
         End Sub
     End Class
 
