@@ -91,6 +91,19 @@ namespace MelmeTro.Tests
         }
 
         [Fact]
+        public void CustomersWithBalancesInConditionsJoinedByOrAreAllFound()
+        {
+            RunCommand("INSERT INTO Items (Name, Type) VALUES ('Night', 'Service')");
+            RunCommand("INSERT INTO Customers (Name) VALUES ('Ann')");
+            RunCommand("INSERT INTO Customers (Name) VALUES ('Cat')");
+            RunCommand("EXEC qbAddInvoice @customername = 'Cat', @itemname = 'Night', @itemamount = '170'");
+
+            DataTable found = GetTable("SELECT Name FROM Customers WHERE Balance < 10 OR Balance > 125");
+
+            Assert.Equal(new object[] { "Ann", "Cat" }, Array.ConvertAll(found.Select(), r => r["Name"]));
+        }
+
+        [Fact]
         public void ADepositsSecondLineIsUpdatedAndReported()
         {
             RunCommand("INSERT INTO Accounts (Name, Type) VALUES ('Operational', 'Bank')");

@@ -309,6 +309,15 @@ namespace QbXml.Transactions
         }
 
         /// <summary>
+        /// Conditions joined by OR give no QuickBooks filter: one side's value would drop the other
+        /// side's rows, so their rows are filtered locally.
+        /// </summary>
+        private static bool IsOrGroup(ICriterion criterion)
+        {
+            return criterion is CompoundCriterion && ((CompoundCriterion)criterion).IsOr;
+        }
+
+        /// <summary>
         /// Takes the lower bound of the modified-date filter from the first timemodified comparison
         /// using &gt; or &gt;=. A strict &gt; is passed on like &gt;=. Once the builder holds text,
         /// further calls do nothing, so only the first match in agk-then-E order counts, and a
@@ -316,10 +325,9 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendStartModifiedDate(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
-                // Compound nodes are not evaluated as a whole. Each side is searched, agk before
-                // E, and the operator joining them is not inspected.
+                // Each side of an AND is searched, agk before E; an OR group is skipped.
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
@@ -366,7 +374,7 @@ namespace QbXml.Transactions
         {
             if (criterion is CompoundCriterion)
             {
-                if (builder.Length == 0)
+                if (builder.Length == 0 && !IsOrGroup(criterion))
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
                     AppendEndModifiedDate(compound.agk, builder, parameters);
@@ -402,7 +410,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendStartTxnDate(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -440,7 +448,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendEndTxnDate(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -481,7 +489,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendNameMatchType(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0 && !(criterion is CompoundCriterion && ((CompoundCriterion)criterion).IsOr))
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -554,7 +562,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendReferenceNumberMatchType(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -618,7 +626,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendMinBalance(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -657,7 +665,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendMaxBalance(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -697,7 +705,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendName(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0 && !(criterion is CompoundCriterion && ((CompoundCriterion)criterion).IsOr))
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -756,7 +764,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendReferenceNumber(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -803,7 +811,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendEntity(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -854,7 +862,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendItem(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -904,7 +912,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendAccount(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -954,7 +962,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendClass(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -1006,7 +1014,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendEntityMatchType(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -1045,7 +1053,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendAccountMatchType(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -1081,7 +1089,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendItemMatchType(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
@@ -1117,7 +1125,7 @@ namespace QbXml.Transactions
         /// </summary>
         private static void AppendClassMatchType(ICriterion criterion, System.Text.StringBuilder builder, AttributeList<ColumnInfo> parameters)
         {
-            if (builder.Length == 0)
+            if (builder.Length == 0 && !IsOrGroup(criterion))
             {
                 if (criterion is CompoundCriterion)
                 {
