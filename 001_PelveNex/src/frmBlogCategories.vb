@@ -137,7 +137,9 @@ Public Class frmBlogCategories
 
         'close form
         Me.Close()
-        Me.Dispose()
+        ' Mono's dialog loop, once its form is disposed inside it, waits for a quit message that any
+        ' message pumping before then swallows, and ShowDialog never returns; Close alone ends it.
+        If Type.GetType("Mono.Runtime") Is Nothing Then Me.Dispose()
     End Sub
 
     Public Sub SaveBlogCategories()

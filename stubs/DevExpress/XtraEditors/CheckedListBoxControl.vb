@@ -76,12 +76,12 @@ Namespace DevExpress.XtraEditors
             Return MyBase.GetItemCheckState(index)
         End Function
 
-        ' The checked items (rows when bound).
+        ' The checked items (their ValueMember values when bound).
         Public Shadows ReadOnly Property CheckedItems As Global.System.Collections.IList
             Get
                 Dim list As New Global.System.Collections.ArrayList()
                 For i As Integer = 0 To MyBase.Items.Count - 1
-                    If GetItemCheckState(i) = Global.System.Windows.Forms.CheckState.Checked Then list.Add(MyBase.Items(i))
+                    If GetItemCheckState(i) = Global.System.Windows.Forms.CheckState.Checked Then list.Add(If(DataSource Is Nothing, MyBase.Items(i), GetItemValue(i)))
                 Next
                 Return list
             End Get
