@@ -221,13 +221,6 @@ Partial Public Class CylavioSService
         SyncLock Store.Lock
             Store.SignedIn(Username, Password, UserID)
             If dsIP Is Nothing OrElse dsIP.Tables.Count = 0 Then Return ""
-            ' The client keeps the addresses it added without the ID they got here: a removal of
-            ' one comes without its ID and is found by its address.
-            For Each R As DataRow In dsIP.Tables(0).Select("", "", DataViewRowState.Deleted)
-                If Not IsDBNull(R("ID", DataRowVersion.Original)) Then Continue For
-                Store.Table("IPRestrictions").Select().First(Function(S) CInt(S("UserID")) = UserID AndAlso CStr(S("IPAddress")) = CStr(R("IPAddress", DataRowVersion.Original))).Delete()
-                R.AcceptChanges()
-            Next
             Store.SaveRowsOfCompany("IPRestrictions", UserID, dsIP.Tables(0), "UserID")
             Store.Save()
             Return ""

@@ -12,8 +12,8 @@ Partial Public Class CylavioSService
 
     ''' <summary>
     ''' Creates an account: "1" when the user name is taken, "2" when details are missing or the email
-    ''' address is in use, "0" when created. MCUserID > 0 makes it an owner managed by that company; a
-    ''' sign-up of one's own (MCUserID 0) must give a telephone number.
+    ''' address is in use, the new account's ID (never 1 or 2) when created. MCUserID > 0 makes it an
+    ''' owner managed by that company; a sign-up of one's own (MCUserID 0) must give a telephone number.
     ''' </summary>
     Public Function SignupNewUser(ByVal UserName As String, ByVal Password As String, ByVal Email As String, ByVal Telephone As String, ByVal Title As String, ByVal FirstName As String, ByVal LastName As String, ByVal MCUserID As Integer, ByVal UserType As String, ByVal WebSignUp As Boolean, ByVal SendWelcomeEmail As Boolean) As String
         UserName = Trim(UserName)
@@ -36,7 +36,7 @@ Partial Public Class CylavioSService
             End If
 
             Dim User As DataRow = Users.NewRow
-            User("ID") = Store.NewID(Users)
+            User("ID") = Math.Max(Store.NewID(Users), 3)
             User("UserName") = UserName
             User("Password") = Password
             User("Email") = Email
@@ -50,7 +50,7 @@ Partial Public Class CylavioSService
             User("DateAdded") = Date.Now
             Users.Rows.Add(User)
             Store.Save()
-            Return "0"
+            Return CStr(User("ID"))
         End SyncLock
     End Function
 

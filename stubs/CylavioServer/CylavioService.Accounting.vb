@@ -200,9 +200,11 @@ Partial Public Class CylavioService
     End Function
 
     ''' <summary>
-    ''' Voids the bills selected in the void form's list (GetVoidBillDetails' columns): one marked
-    ''' DeleteBill is deleted, any other voided (unpaid, its check number cleared). What was done,
-    ''' a line a bill.
+    ''' Does to the bills selected in the void form's list (GetVoidBillDetails' columns) what their
+    ''' ticked columns say: RecreateBill adds an unpaid copy; CreditOwnerAccount credits the owner
+    ''' account today with the bill's owner-account debit; DeleteFromOwnerAccount deletes that debit
+    ''' unless its month is closed; DeleteBill deletes the bill, VoidBill voids it (unpaid, its check
+    ''' number cleared). What was done, a line each.
     ''' </summary>
     Public Function VoidBills(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal ds As DataSet) As String
         SyncLock Store.Lock
@@ -212,10 +214,32 @@ Partial Public Class CylavioService
                 Dim I As DataRow = Store.InvoiceOf(UserID, CInt(R("ID")))
                 If I Is Nothing Then
                     Done.Add("There is no bill with ID " & CInt(R("ID")))
-                ElseIf CBool(R("DeleteBill")) Then
+                    Continue For
+                End If
+                If CBool(R("RecreateBill")) Then
+                    Dim Copy As DataRow = Store.AddInvoice(UserID, CInt(I("PropertyID")), CInt(I("StaffID")))
+                    For Each Name As String In {"InvoiceNumber", "Item", "AccountReferenceNumber", "Comments", "CheckPayableTo", "ImageURL", "CategoryID", "ContactID", "Amount", "DateInvoiceReceived", "DateInvoicePaymentDue"}
+                        Copy(Name) = I(Name)
+                    Next
+                    Done.Add(CStr(I("Item")) & " recreated")
+                End If
+                Dim Entry As DataRow = OwnerAccountEntryOf(CInt(I("ID")))
+                If Entry IsNot Nothing AndAlso CBool(R("CreditOwnerAccount")) Then
+                    Store.AddEscrowTransaction(CInt(Entry("PropertyID")), UserID, Date.Today, CInt(Entry("Category")), CStr(Entry("Description")), CDec(Entry("Debit")), CInt(Entry("ContactID")), 5)
+                    Done.Add(CStr(I("Item")) & " credited to the owner account")
+                End If
+                If Entry IsNot Nothing AndAlso CBool(R("DeleteFromOwnerAccount")) Then
+                    If CBool(R("InOwnerAccountClosedMonth")) Then
+                        Done.Add(CStr(I("Item")) & " not deleted from the owner account: its month is closed")
+                    Else
+                        Entry.Delete()
+                        Done.Add(CStr(I("Item")) & " deleted from the owner account")
+                    End If
+                End If
+                If CBool(R("DeleteBill")) Then
                     Done.Add(CStr(I("Item")) & " deleted")
                     I.Delete()
-                Else
+                ElseIf CBool(R("VoidBill")) Then
                     I("InvoicePaid") = False
                     I("CheckNumber") = ""
                     I("Void") = True

@@ -316,7 +316,7 @@ Partial Public Class CylavioService
     ''' <summary>
     ''' Adds a booking (CreateAsBooking) or a quote for a property the account sees and returns its
     ''' ID: -1 when a booking's dates are not free, 0 for dates that give no stay. A rent of 0 is
-    ''' worked out from the property's nightly rates (an owner booking pays none); the guest list
+    ''' priced as a quote of the stay (an owner booking pays none); the guest list
     ''' becomes the party. An owner booking goes in the Owner Booking category, others in the
     ''' company's.
     ''' </summary>
@@ -327,16 +327,7 @@ Partial Public Class CylavioService
             If Prop Is Nothing OrElse dteDepart.Date <= dteArrive.Date Then Return 0
             If CreateAsBooking AndAlso Not Store.DatesFree(PropertyID, dteArrive, dteDepart, 0) Then Return -1
 
-            If BaseRentalAmount = 0 AndAlso Not OwnerBooking Then
-                Dim Night As Date = dteArrive.Date
-                While Night < dteDepart.Date
-                    Dim N As Date = Night
-                    Dim Rate As DataRow = Store.Table("PropertyRates").Rows.Cast(Of DataRow).FirstOrDefault(Function(R) CInt(R("PropertyID")) = PropertyID AndAlso
-                                                                                                              CDate(R("DateFrom")).Date <= N AndAlso CDate(R("DateTo")).Date >= N)
-                    If Rate IsNot Nothing Then BaseRentalAmount += CDec(Rate("NightlyRate"))
-                    Night = Night.AddDays(1)
-                End While
-            End If
+            If BaseRentalAmount = 0 AndAlso Not OwnerBooking Then BaseRentalAmount = QuoteStay(Prop, dteArrive, dteDepart, PoolHeat, RateSetOverride).Rent
 
             Dim Bookings As DataTable = Store.Table("Bookings")
             Dim B As DataRow = Bookings.NewRow
@@ -462,11 +453,13 @@ Partial Public Class CylavioService
                 .PropertyArrivalDepartureDetails = CStr(Prop("ArrivalDepartureDetails"))
                 .GC = CStr(Prop("GC")) : .AC = CStr(Prop("AC")) : .WiFiName = CStr(Prop("WiFiName")) : .WiFiCode = CStr(Prop("WiFiCode"))
                 .XCO = CDec(Prop("xco")) : .YCO = CDec(Prop("yco"))
+                ' The company details' e-mail and telephone, else the account's own.
                 Dim MC As DataRow = Store.UserByID(MCUserID)
                 .MCContactDetails = New strucMCContactDetails With {
                     .CompanyName = CStr(MC("mcname")), .FirstName = CStr(MC("FirstName")), .LastName = CStr(MC("LastName")),
-                    .FullName = (CStr(MC("FirstName")) & " " & CStr(MC("LastName"))).Trim, .Telephone = CStr(MC("MCTelephone")),
-                    .EmailAddress = CStr(MC("MCEmail"))}
+                    .FullName = (CStr(MC("FirstName")) & " " & CStr(MC("LastName"))).Trim,
+                    .Telephone = If(CStr(MC("MCTelephone")) <> "", CStr(MC("MCTelephone")), CStr(MC("Telephone"))),
+                    .EmailAddress = If(CStr(MC("MCEmail")) <> "", CStr(MC("MCEmail")), CStr(MC("Email")))}
 
                 Dim Region As DataRow = Store.Table("TaxRegions").Rows.Cast(Of DataRow).FirstOrDefault(Function(T) CInt(T("MCUserID")) = MCUserID AndAlso CStr(T("Location")) = CStr(Prop("Location")))
                 If Region IsNot Nothing Then

@@ -261,12 +261,13 @@ Partial Public Class CylavioService
 
     ''' <summary>
     ''' The property a reservation was requested for, with its codes, features, company and photos
-    ''' (CRS administrator).
+    ''' (CRS administrator, or an account that may list the reservation through
+    ''' CRSAgentGetConfirmedBookingList).
     ''' </summary>
     Public Function CRSGetAdminPropertyDetails(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal CylavioBookingID As Integer, ByVal PropertyID As Integer) As strucAdminPropertyDetails
         SyncLock Store.Lock
-            CRSAdministrator(Username, Password, MCUserID)
             Dim C As DataRow = ReservationOf(CylavioBookingID)
+            If C Is Nothing OrElse Not CRSAgentGetConfirmedBookingList(Username, Password, MCUserID, CInt(C("Supplier"))).Tables(0).Rows.Cast(Of DataRow).Any(Function(R) CInt(R("ID")) = CylavioBookingID) Then CRSAdministrator(Username, Password, MCUserID)
             If C Is Nothing OrElse CInt(C("PropertyID")) <> PropertyID OrElse PropertyID = 0 Then Throw New Exception("This booking is not in that property.")
             Dim P As DataRow = Store.Table("Properties").Rows.Cast(Of DataRow).First(Function(R) CInt(R("ID")) = PropertyID)
             Dim MC As DataRow = Store.ManagingAccount(Store.UserByID(CInt(P("UserID"))))

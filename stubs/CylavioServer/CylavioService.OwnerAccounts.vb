@@ -349,25 +349,10 @@ Partial Public Class CylavioService
                 Next
             End If
             If dsPayments.Tables.Contains("EscrowRecurringPaymentsProperties") Then
-                Dim Stored As DataTable = Store.Table("EscrowRecurringPaymentsProperties")
-                For Each R As DataRow In dsPayments.Tables("EscrowRecurringPaymentsProperties").Rows
-                    Select Case R.RowState
-                        Case DataRowState.Added
-                            If RecurringPaymentOf(UserID, CInt(R("EscrowRecurringPaymentsID"))) Is Nothing Then Return "There is no recurring charge with ID " & CInt(R("EscrowRecurringPaymentsID"))
-                            Stored.Rows.Add(Store.NewID(Stored), R("EscrowRecurringPaymentsID"), UserID, R("PropertyID"), R("Amount"))
-                        Case DataRowState.Modified, DataRowState.Deleted
-                            Dim Version As DataRowVersion = If(R.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)
-                            Dim ID As Integer = CInt(R("ID", Version))
-                            Dim X As DataRow = Stored.Rows.Cast(Of DataRow).FirstOrDefault(Function(Y) CInt(Y("ID")) = ID AndAlso CInt(Y("MCUserID")) = UserID)
-                            If X Is Nothing Then Continue For
-                            If R.RowState = DataRowState.Deleted Then
-                                X.Delete()
-                            Else
-                                X("PropertyID") = R("PropertyID")
-                                X("Amount") = R("Amount")
-                            End If
-                    End Select
+                For Each R As DataRow In dsPayments.Tables("EscrowRecurringPaymentsProperties").Select("", "", DataViewRowState.Added Or DataViewRowState.ModifiedCurrent)
+                    If RecurringPaymentOf(UserID, CInt(R("EscrowRecurringPaymentsID"))) Is Nothing Then Return "There is no recurring charge with ID " & CInt(R("EscrowRecurringPaymentsID"))
                 Next
+                Store.SaveRowsOfCompany("EscrowRecurringPaymentsProperties", UserID, dsPayments.Tables("EscrowRecurringPaymentsProperties"))
             End If
             Store.Save()
             Return ""

@@ -911,9 +911,9 @@ Partial Public Class CylavioService
 #Region "Booking dialogs: finder, photos, card country list"
 
     ''' <summary>
-    ''' The bookings (no quotes) of the properties the account sees arriving on or after DateFrom and
-    ''' departing on or before DateTo ("": any), of a guest whose name holds GuestName, of a property
-    ''' and a booking ID (0: any); Cancelled comes as -1 and 0.
+    ''' The bookings (no quotes) of the properties the account sees that overlap DateFrom to DateTo
+    ''' (departing on or after DateFrom and arriving on or before DateTo; "": any), of a guest whose
+    ''' name holds GuestName, of a property and a booking ID (0: any); Cancelled comes as -1 and 0.
     ''' </summary>
     Public Function GetBookingFinderBookingsList(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal DateFrom As String, ByVal DateTo As String, ByVal GuestName As String, ByVal PropertyID As Integer, ByVal BookingID As Integer) As DataSet
         SyncLock Store.Lock
@@ -923,7 +923,7 @@ Partial Public Class CylavioService
             Dim Depart As Date = If(If(DateTo, "").Trim = "", Date.MaxValue, Date.Parse(DateTo, CultureInfo.InvariantCulture))
             For Each X As KeyValuePair(Of DataRow, DataRow) In Store.BookingsOf(UserID).OrderBy(Function(R) CDate(R.Key("DateFrom")))
                 Dim B As DataRow = X.Key
-                If CBool(B("IsQuote")) OrElse CDate(B("DateFrom")).Date < Arrive.Date OrElse CDate(B("DateTo")).Date > Depart.Date Then Continue For
+                If CBool(B("IsQuote")) OrElse CDate(B("DateTo")).Date < Arrive.Date OrElse CDate(B("DateFrom")).Date > Depart.Date Then Continue For
                 If (PropertyID > 0 AndAlso CInt(B("PropertyID")) <> PropertyID) OrElse (BookingID > 0 AndAlso CInt(B("ID")) <> BookingID) Then Continue For
                 If CStr(B("Name")).IndexOf(If(GuestName, "").Trim, StringComparison.OrdinalIgnoreCase) < 0 Then Continue For
                 Result.Rows.Add(B("ID"), B("PropertyID"), Store.NameOfProperty(X.Value), B("Name"), B("DateFrom"), B("DateTo"), If(CBool(B("Cancelled")), -1, 0))

@@ -6,8 +6,9 @@ Partial Public Class DataStore
     ''' What the Bookings Manager and the Total Booking Summary read beyond the columns above: a
     ''' booking's references, checklist flags, referrer and agent, check-in details, cancellation,
     ''' tentative expiry, quote flag and base charges with the company's commission; the booking
-    ''' categories every account has; the guests in a booking's party; the days a rate lets a stay
-    ''' start and end; the company's email templates; and how each guest payment was made.
+    ''' categories every account has, with their flags and colours; the guests in a booking's party;
+    ''' the days a rate lets a stay start and end; the company's email templates; and how each guest
+    ''' payment was made.
     ''' </summary>
     Private Sub CreateBookingsAreaTables()
         Dim T As DataTable
@@ -36,7 +37,12 @@ Partial Public Class DataStore
         Column(T, "MCUserID", GetType(Integer), 0)
         Column(T, "Code", GetType(String), "")
         Column(T, "Description", GetType(String), "")
-        Column(T, "OwnerBooking", GetType(Boolean), False)
+        For Each Name As String In {"OwnerBooking", "TaxExempt", "AllowMoveOnBookingScheduler"}
+            Column(T, Name, GetType(Boolean), False)
+        Next
+        ' Their colours as 001's settings store them (ARGB integers): white back, black text.
+        Column(T, "Color", GetType(Integer), &HFFFFFFFF)
+        Column(T, "TextColor", GetType(Integer), &HFF000000)
         If T.Rows.Count = 0 Then
             For Each Category As String In {"12 OB Owner Booking", "14 MC Management Company Booking", "16 TO Tour Operator Booking", "43 BO Blackout Dates",
                                             "56 CRS CRS Booking", "122 ONL Online Booking", "152 PL CRS Packlate Booking"}

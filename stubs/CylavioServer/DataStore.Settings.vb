@@ -4,7 +4,7 @@ Partial Public Class DataStore
 
     ''' <summary>
     ''' Each management company's general settings and tax names, cleaning costs, booking
-    ''' requirements, booking categories' flags with its default categories (IDs), telephone
+    ''' requirements, default booking categories (IDs), telephone
     ''' settings, its SuperSite agents, the CRS administrators and the addresses an account's logons may come from.
     ''' </summary>
     Private Sub CreateSettingsAreaTables()
@@ -41,11 +41,6 @@ Partial Public Class DataStore
         Column(T, "MCUserID", GetType(Integer))
         Column(T, "Item", GetType(String), "")
         Column(T, "Code", GetType(String), "")
-
-        T = Define("BookingCategories")
-        For Each Name As String In {"OwnerBooking", "TaxExempt", "AllowMoveOnBookingScheduler"}
-            Column(T, Name, GetType(Boolean), False)
-        Next
 
         T = Define("DefaultBookingCategories")
         Column(T, "MCUserID", GetType(Integer))
@@ -117,8 +112,9 @@ Partial Public Class DataStore
     End Function
 
     ''' <summary>
-    ''' Applies the added, changed and deleted rows of a company's list (found by ID) to the stored
-    ''' table; added rows get a new ID and the company. Columns the stored table lacks are ignored.
+    ''' Applies the added, changed and deleted rows of a company's list (found by ID; one the client
+    ''' added earlier in the same visit has none there, and is found by its original values) to the
+    ''' stored table; added rows get a new ID and the company. Columns the stored table lacks are ignored.
     ''' </summary>
     Public Sub SaveRowsOfCompany(ByVal TableName As String, ByVal MCUserID As Integer, ByVal Changes As DataTable, Optional ByVal CompanyColumn As String = "MCUserID")
         Dim T As DataTable = Table(TableName)
@@ -131,8 +127,8 @@ Partial Public Class DataStore
                     Row(CompanyColumn) = MCUserID
                     T.Rows.Add(Row)
                 Case DataRowState.Modified, DataRowState.Deleted
-                    Dim ID As Integer = CInt(R("ID", If(R.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)))
-                    Dim Row As DataRow = T.Select().FirstOrDefault(Function(S) CInt(S("ID")) = ID AndAlso CInt(S(CompanyColumn)) = MCUserID)
+                    Dim ID As Object = R("ID", DataRowVersion.Original)
+                    Dim Row As DataRow = T.Select().FirstOrDefault(Function(S) CInt(S(CompanyColumn)) = MCUserID AndAlso If(IsDBNull(ID), SameValues(R, S), CInt(S("ID")) = CInt(ID)))
                     If Row Is Nothing Then Throw New Exception("There is no row with ID " & ID & " in " & TableName)
                     If R.RowState = DataRowState.Deleted Then
                         Row.Delete()
@@ -153,5 +149,14 @@ Partial Public Class DataStore
             Target(C.ColumnName) = Source(C)
         Next
     End Sub
+
+    ''' <summary>
+    ''' Whether the target holds the source's original values in the columns both rows have, leaving
+    ''' the ID and null values alone.
+    ''' </summary>
+    Public Shared Function SameValues(ByVal Source As DataRow, ByVal Target As DataRow) As Boolean
+        Return Source.Table.Columns.Cast(Of DataColumn).All(Function(C) C.ColumnName = "ID" OrElse Not Target.Table.Columns.Contains(C.ColumnName) OrElse
+                                                                IsDBNull(Source(C, DataRowVersion.Original)) OrElse Source(C, DataRowVersion.Original) = Target(C.ColumnName))
+    End Function
 
 End Class

@@ -31,16 +31,23 @@ Partial Public Class DataStore
         File.Move(TempFile, FileName)
     End Sub
 
+    ''' <summary>
+    ''' Undoes what an operation that faulted changed since the last Save.
+    ''' </summary>
+    Public Sub Rollback()
+        Data.RejectChanges()
+    End Sub
+
     Public Function Table(ByVal Name As String) As DataTable
         Return Data.Tables(Name)
     End Function
 
     ''' <summary>
-    ''' Next free value of a table's ID column.
+    ''' Next free value of a table's ID column (rows deleted in this operation left out).
     ''' </summary>
     Public Function NewID(ByVal T As DataTable) As Integer
         Dim MaxID As Integer = 0
-        For Each R As DataRow In T.Rows
+        For Each R As DataRow In T.Select()
             If CInt(R("ID")) > MaxID Then MaxID = CInt(R("ID"))
         Next
         Return MaxID + 1

@@ -23,7 +23,7 @@ Module Program
         End If
 
         Dim Store As New DataStore(DataFile)
-        Dim Host As New SoapHost(Port)
+        Dim Host As New SoapHost(Port, Store)
         Host.AddService("/Cylavio.asmx", New CylavioService(Store))
         Host.AddService("/CylavioS.asmx", New CylavioSService(Store))
         Host.AddService("/rates.asmx", New RatesService(Store))

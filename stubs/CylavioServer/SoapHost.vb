@@ -16,6 +16,7 @@ Public Class SoapHost
     Private Const SoapNs As String = "http://schemas.xmlsoap.org/soap/envelope/"
 
     Private ReadOnly Listener As New HttpListener
+    Private ReadOnly Store As DataStore
     Private ReadOnly Services As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
 
     ''' <summary>
@@ -28,8 +29,9 @@ Public Class SoapHost
     ''' </summary>
     <ThreadStatic> Public Shared Request As HttpListenerRequest
 
-    Public Sub New(ByVal Port As Integer)
+    Public Sub New(ByVal Port As Integer, ByVal Store As DataStore)
         Listener.Prefixes.Add("http://127.0.0.1:" & Port & "/")
+        Me.Store = Store
     End Sub
 
     Public Sub AddService(ByVal Path As String, ByVal Service As Object)
@@ -86,11 +88,15 @@ Public Class SoapHost
             Dim Pair() As XmlSerializer = GetSerializers(Service, Method, Operation.NamespaceURI)
             Dim Args() As Object = CType(Pair(0).Deserialize(New XmlNodeReader(Operation)), Object())
             Dim Result As Object
-            Try
-                Result = Method.Invoke(Service, Args)
-            Catch ex As TargetInvocationException
-                Throw ex.InnerException
-            End Try
+            SyncLock Store.Lock
+                Try
+                    Result = Method.Invoke(Service, Args)
+                Catch ex As TargetInvocationException
+                    ' An operation that faults leaves the data as it was.
+                    Store.Rollback()
+                    Throw ex.InnerException
+                End Try
+            End SyncLock
 
             WriteEnvelope(Context, 200, Sub(Writer As XmlWriter)
                                             If Method.ReturnType Is GetType(Void) Then

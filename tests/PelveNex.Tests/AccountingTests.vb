@@ -250,7 +250,8 @@ Public Class AccountingTests
             Dim Result As DialogResult
             Using Void As New FormAnswerer(Function(F) TypeOf F Is frmVoidBill,
                                            Sub(F)
-                                               ' Water June, the bill, is selected; Gas June of the same check is selected too, to be deleted.
+                                               ' Water June, the bill, is selected, to be voided; Gas June of the same check is selected too, to be deleted.
+                                               Member(Of BindingSource)(F, "BSBills").Cast(Of DataRowView).Single(Function(R) CInt(R("ID")) = 30)("VoidBill") = True
                                                Dim Gas As DataRow = Member(Of BindingSource)(F, "BSBills").Cast(Of DataRowView).Single(Function(R) CInt(R("ID")) = 31).Row
                                                Gas("Selected") = True
                                                Gas("DeleteBill") = True
@@ -268,6 +269,42 @@ Public Class AccountingTests
                 Assert.Equal(30, CInt(Water("ID")))
                 Assert.False(CBool(Water("InvoicePaid")))
                 Assert.Equal("", CStr(Water("CheckNumber")))
+            End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheVoidFormRecreatesBillsAndDeletesOrCreditsTheirOwnerAccountEntries()
+        Using Job As New AccountingJob
+            ' Both bills of check 3001 are in Villa Sol's owner account: Water June in last month, which is closed; Gas June today.
+            SyncLock Job.Store.Lock
+                Job.Store.Table("Properties").Rows.Cast(Of DataRow).Single(Function(P) CInt(P("ID")) = 10)("LastMonthEnd") = Date.Today.AddDays(-Date.Today.Day)
+                For Each B As Object() In {New Object() {30, "Water June", Date.Today.AddDays(-Date.Today.Day)}, New Object() {31, "Gas June", Date.Today}}
+                    Job.AddBill(B(0), B(1), New Dictionary(Of String, Object) From {{"InvoicePaid", True}, {"CheckNumber", "3001"}, {"DateInvoicePaid", Date.Today}})
+                    Job.Store.AddEscrowTransaction(10, 1, B(2), 2, "Ref # ", -40D, 0, 5)("InvoiceRowID") = B(0)
+                Next
+            End SyncLock
+            Dim Panel As PanelBillPaymentsAndAssets = Job.ShowBills()
+            CType(GeneralValue("eUser"), CylavioS.SecureUsers).AccountsModuleEnabled = True
+            Using Void As New FormAnswerer(Function(F) TypeOf F Is frmVoidBill,
+                                           Sub(F)
+                                               ' Water June is voided and its closed month credited; Gas June deleted, recreated and taken from the owner account.
+                                               Dim Rows = Member(Of BindingSource)(F, "BSBills").Cast(Of DataRowView).ToDictionary(Function(R) CInt(R("ID")), Function(R) R.Row)
+                                               Assert.True(CBool(Rows(30)("InOwnerAccountClosedMonth")))
+                                               Rows(30)("VoidBill") = True
+                                               Rows(30)("CreditOwnerAccount") = True
+                                               For Each Column As String In {"Selected", "DeleteBill", "RecreateBill", "DeleteFromOwnerAccount"}
+                                                   Rows(31)(Column) = True
+                                               Next
+                                               Click(F, "btnOK")
+                                           End Sub)
+                Click(Panel, "btnDeleteInvoice")
+            End Using
+            SyncLock Job.Store.Lock
+                ' Villa Sol's 1000 again: Gas June's debit gone, Water June's balanced by the credit.
+                Assert.Equal(1000D, Job.Store.EscrowBalance(10, Date.Today))
+                Dim Bills = Job.Store.Table("Invoices").Rows.Cast(Of DataRow).Where(Function(I) I.RowState <> DataRowState.Deleted).ToList
+                Assert.Equal({"30 Water June False True", "32 Gas June False False"}, Bills.Select(Function(I) I("ID") & " " & I("Item") & " " & I("InvoicePaid") & " " & I("Void")).ToArray)
             End SyncLock
         End Using
     End Sub

@@ -113,6 +113,10 @@ Public Class BookingsScheduleTests
     Public Sub TheDashboardShowsTodaysArrivalsAndDepartures()
         Using Job As New CompanyJob("dashboard-test"),
               Closer As New MessageBoxCloser
+            SyncLock Job.Store.Lock
+                ' Eve's booking in the company's category, as 001 files the bookings it makes.
+                Job.Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 103)("BookingCategory") = 14
+            End SyncLock
             MainForm().ShowDashboard()
             Dim Panel As panelDashBoard = GeneralValue("pnlDashboard")
             Dim Tabs As DevExpress.XtraTab.XtraTabControl = Member(Of DevExpress.XtraTab.XtraTabControl)(Panel, "tabDashboard")
@@ -122,6 +126,7 @@ Public Class BookingsScheduleTests
             Assert.Equal("Eve Arrive", CStr(Arrivals("Name")))
             Assert.Equal("Villa Mar", CStr(Arrivals("MCPropertyName")))
             Assert.Equal(103, CInt(Arrivals("BookingID")))
+            Assert.Equal({"MC", Drawing.Color.White.ToArgb, Drawing.Color.Black.ToArgb}, {Arrivals("Code"), Arrivals("Color"), Arrivals("TextColor")})
 
             Tabs.SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(Panel, "tbDepartures")
             ' Departures from today to three days on, the soonest first.

@@ -36,6 +36,13 @@ Public Class BookingsTests
     <Fact>
     Public Sub AnAddedBookingIsListedAndItsSummaryOpens()
         Using Job As New BookingsJob
+            SyncLock Job.Store.Lock
+                ' Villa Sol is quoted from a weekly rate set of 770.
+                Job.Store.Table("Properties").Rows(0)("MCQuoteRateSetID") = 1
+                Job.Store.Table("RateSets").Rows.Add(NewRow(Job.Store, "RateSets", New Dictionary(Of String, Object) From {{"ID", 1}, {"MCUserID", 1}, {"SetName", "Main"}, {"WeeklyDailyMonthly", 0}}))
+                Job.Store.Table("RateBands").Rows.Add(NewRow(Job.Store, "RateBands", New Dictionary(Of String, Object) From {
+                    {"ID", 1}, {"RateSetID", 1}, {"DateFrom", Date.Today}, {"DateTo", Date.Today.AddYears(1)}, {"USRate", 770D}}))
+            End SyncLock
             Dim Panel As PanelBookings = Job.ShowBookings()
             Panel.AddBooking()
             Dim Form As AddBooking = Member(Of AddBooking)(Panel, "AddBooking1")
@@ -63,8 +70,8 @@ Public Class BookingsTests
                 Booking = Job.Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CStr(R("Name")) = "Cara New")
             End SyncLock
             Assert.Equal(Date.Today.AddDays(17), CDate(Booking("DateFrom")))
-            ' Seven nights at the property's nightly rate of 100.
-            Assert.Equal(700D, CDec(Booking("BaseRentalAmount")))
+            ' Priced as a quote of the stay: a week of its rate set's 770.
+            Assert.Equal(770D, CDec(Booking("BaseRentalAmount")))
             Dim BSBookings As BindingSource = Member(Of BindingSource)(Panel, "BSBookings")
             Assert.Equal(4, BSBookings.Count)
             Assert.Equal(CInt(Booking("ID")), CInt(BSBookings.Current("ID")))
@@ -139,6 +146,9 @@ Public Class BookingsTests
     <Fact>
     Public Sub TheSummarysArrivalInformationTabShowsTheBooking()
         Using Job As New BookingsJob
+            SyncLock Job.Store.Lock
+                Job.Store.Table("Users").Rows(0)("Telephone") = "555 0100"
+            End SyncLock
             Dim F As New frmTotalBookingSummary
             Try
                 F.BookingID = 101
@@ -148,6 +158,8 @@ Public Class BookingsTests
                 Assert.Contains("Booking ID: 101", Info)
                 Assert.Contains("Guest Name: Ben Upcoming", Info)
                 Assert.Contains("Management Company: Sunny Rentals", Info)
+                Assert.Contains("Management Company Email: mc@example.com", Info)
+                Assert.Contains("Management Company Telephone: 555 0100", Info)
             Finally
                 F.Close()
                 F.Dispose()

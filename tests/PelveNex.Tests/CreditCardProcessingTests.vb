@@ -92,6 +92,27 @@ Public Class CreditCardProcessingTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AssignsAPaymentToABookingPickedAroundItsArrivalDay()
+        Dim Shown As String = Nothing
+        Using Job As New ServiceJob(Of MessageBoxCloser)("cc-assign-test", AddressOf Seed),
+              Picker As New FormAnswerer(Function(F) TypeOf F Is frmBookingPicker, Sub(F)
+                                                                                    Shown = Member(Of Control)(F, "lblBookingCount").Text
+                                                                                    Click(F, "btnOK")
+                                                                                    F.Close()
+                                                                                End Sub)
+            SyncLock Job.Store.Lock
+                StoredPayment(Job.Store)("BookingID") = 0
+            End SyncLock
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
+            Main.ShowCreditCardScreen()
+            Click(GeneralValue("pnlMCCC"), "btnAssignToBooking")
+            ' The picker lists the booking that arrives on the payment's arrival day.
+            Assert.Equal("Displaying 1 booking", Shown)
+            Assert.Equal(100, CInt(StoredPayment(Job.Store)("BookingID")))
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A management company (its licence long expired, as the stand-in reports for everyone), its
     ''' owner's property with a booking, a guest's pending card payment for it, the company's Visa fee,

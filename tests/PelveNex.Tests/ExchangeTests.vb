@@ -145,7 +145,7 @@ Public Class ExchangeTests
 
     <Fact>
     Public Sub TheTourOperatorsUpcomingArrivalsAreListedAndPrinted()
-        Using Job As New ExchangeJob("crsadmin", "pw-admin")
+        Using Job As New ExchangeJob("suntours", "pw-tour")
             ' The reservation requested into Villa Sol, confirmed, is of the tour operator's contact 1624.
             SyncLock Job.Store.Lock
                 Job.Reservation(3)("Confirmed") = -1
@@ -352,6 +352,9 @@ Public Class ExchangeTests
                 Users.Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
                     {"ID", 4}, {"UserName", "crsadmin"}, {"Password", "pw-admin"}, {"FirstName", "Cora"}, {"LastName", "Admin"}, {"Email", "crs@example.com"},
                     {"MC", True}, {"mcname", "CRS"}, {"DateAdded", Date.Today.AddYears(-3)}, {"CylavioBookingAdmin", True}, {"CylavioBookingsAllowed", True}}))
+                ' A tour operator's account (one of the two the program gives the Upcoming Arrivals tab to), not a CRS administrator.
+                Users.Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                    {"ID", 15426}, {"UserName", "suntours"}, {"Password", "pw-tour"}, {"mcname", "Sun Tours"}, {"Email", "tours@example.com"}, {"DateAdded", Date.Today.AddYears(-1)}, {"CylavioBookingsAllowed", True}}))
                 Store.Table("SuperSiteAgents").Rows.Add(NewRow(Store, "SuperSiteAgents", New Dictionary(Of String, Object) From {
                     {"MCUserID", 1}, {"AgentUserID", 3}, {"DateAdded", Date.Today.AddMonths(-6)}}))
                 For Each P As Object() In {New Object() {10, "Villa Sol", 4, 8, True}, New Object() {11, "Casa Luna", 2, 4, False}}

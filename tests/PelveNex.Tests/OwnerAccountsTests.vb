@@ -123,6 +123,81 @@ Public Class OwnerAccountsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub EmailAllOwnersSendsEachTickedPropertysStatement()
+        Using Job As New ServiceJob(Of MessageBoxCloser)("email-all-owners-test", AddressOf SeedTwoOwners)
+            ClickNav(OfficeManagerSignedOn(Job.Boxes.Captions, Job.Boxes.Texts), "navEscrowAccounts")
+            Dim Dialog As Form = Nothing
+            Dim Ticked As Integer
+            ' "Email All Owners...": the properties listed and ticked, a template picked, "Email All".
+            Using EmailAll As New FormAnswerer(Function(F) TypeOf F Is frmEmailAllOwnerAccounts,
+                                               Sub(F)
+                                                   Dialog = F
+                                                   Ticked = Member(Of DevExpress.XtraEditors.CheckedListBoxControl)(F, "lstAccountsToProcess").CheckedItems.Count
+                                                   Edit(F, "gleNewsLetter").EditValue = 4
+                                                   Click(F, "btnEmail")
+                                               End Sub)
+                Click(GeneralValue("pnlMCEscrow"), "btnEmailAllOwners")
+            End Using
+            Assert.Equal(2, Ticked)
+            Assert.True(Dialog.IsDisposed)
+            Assert.Equal({"Emails sent"}, Job.Boxes.Texts)
+            SyncLock Job.Store.Lock
+                Assert.Equal({"ben@example.com", "owner@example.com"}, Job.Store.Table("Emails").Rows.Cast(Of DataRow).
+                             Where(Function(E) CStr(E("Subject")) = "Your statement").Select(Function(E) CStr(E("ToAddress"))).OrderBy(Function(A) A).ToArray)
+            End SyncLock
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The company (SeedCompanyAndOwner) with its office manager, a second owner, a property of
+    ''' each owner and an owners' e-mail template.
+    ''' </summary>
+    Private Shared Sub SeedTwoOwners(ByVal Store As CylavioServer.DataStore)
+        SyncLock Store.Lock
+            SeedCompanyAndOwner(Store)
+            SeedOfficeManager(Store)
+            Store.Table("Users").Rows.Add(NewRow(Store, "Users", New Dictionary(Of String, Object) From {
+                {"ID", 3}, {"UserName", "secondowner"}, {"Password", "pw-2"}, {"FirstName", "Ben"}, {"LastName", "Second"},
+                {"Email", "ben@example.com"}, {"MCUserID", 1}, {"DateAdded", Date.Today.AddYears(-2)}}))
+            For Each P As Object() In {New Object() {10, 2, "Villa Sol"}, New Object() {11, 3, "Casa Luna"}}
+                Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
+                    {"ID", P(0)}, {"UserID", P(1)}, {"MCUserID", 1}, {"PropertyName", P(2)}, {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
+            Next
+            Store.Table("EmailTemplates").Rows.Add(NewRow(Store, "EmailTemplates", New Dictionary(Of String, Object) From {
+                {"ID", 4}, {"MCUserID", 1}, {"TemplateCategory", 1}, {"TemplateName", "Monthly statement"}, {"Subject", "Your statement"}}))
+            Store.Save()
+        End SyncLock
+    End Sub
+
+    <Fact>
+    Public Sub APropertyAddedToAChargeInTheSameVisitIsRemovedAgain()
+        Using Job As New OwnerAccountJob
+            Dim Main As frmCylavio = MainForm()
+            Main.Show()
+            Click(Main, "btnManagementCompany")
+            ClickNav(Main, "navEscrowRecurring")
+            Dim Panel As panelRecurringCharges = GeneralValue("pnlEscrowRecurring")
+            Click(Panel, "btnAddRecurringPayment")
+            ' The new charge's "all properties" box is unticked, as its check editor does.
+            CType(Member(Of BindingSource)(Panel, "bsEscrowRecurringPayments").Current, DataRowView)("ApplyToAllProperties") = 0
+            Panel.EnableDisablePropertyList(False)
+            ' Villa Sol is added to the charge's property list and saved, then removed and saved.
+            Click(Panel, "btnAddProperty")
+            Dim Properties As BindingSource = Member(Of BindingSource)(Panel, "bsEscrowRecurringPaymentsProperties")
+            CType(Properties.Current, DataRowView)("PropertyID") = 10
+            Properties.EndEdit()
+            Main.SaveAllSettings()
+            ' What Remove does once the user confirms.
+            Properties.RemoveCurrent()
+            Main.SaveAllSettings()
+            Assert.Empty(Job.Closer.Texts)
+            SyncLock Job.Store.Lock
+                Assert.Equal(0, Job.Store.Table("EscrowRecurringPaymentsProperties").Rows.Count)
+            End SyncLock
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A company signed in past its licence check, with its owner's property, owner-account
     ''' categories and entries (last month 1000 in; this month 200 rent in, 50 pool service out;
@@ -134,6 +209,8 @@ Public Class OwnerAccountsTests
         Public ReadOnly Store As CylavioServer.DataStore
         Public ReadOnly Closer As New MessageBoxCloser
         Private ReadOnly DataFile As String = NewDataFile("owner-accounts-test")
+        ' The program's own Owner Account panel, given back at the end.
+        Private ReadOnly ProgramPanel As Object = GeneralValue("pnlMCEscrow")
         Private Window As Form
 
         Public Sub New()
@@ -184,10 +261,10 @@ Public Class OwnerAccountsTests
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
-            Closer.Dispose()
             If Window IsNot Nothing Then Window.Dispose()
-            SetGeneral("pnlMCEscrow", Nothing)
+            SetGeneral("pnlMCEscrow", ProgramPanel)
             SignedOut()
+            Closer.Dispose()
             File.Delete(DataFile)
         End Sub
     End Class

@@ -111,6 +111,39 @@ Public Class PropertiesTests
     End Sub
 
     <Fact>
+    Public Sub AddsAPropertyForANewOwnerThroughTheWizard()
+        Using Job As New ServiceJob(Of MessageBoxCloser)("add-owner-property-test", AddressOf SeedCompany),
+              Driver As New Timer With {.Interval = 100}
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
+            CType(GeneralValue("eUser"), CylavioS.SecureUsers).VersionDetails.MaxProperties = 5
+            AddHandler Driver.Tick, Sub(sender, e)
+                                        Dim Wizard As frmAddPropertyWizard = Application.OpenForms.OfType(Of frmAddPropertyWizard).FirstOrDefault
+                                        If Wizard Is Nothing Then Exit Sub
+                                        Driver.Stop()
+                                        WizardNext(Wizard)
+                                        Member(Of DevExpress.XtraEditors.CheckEdit)(Wizard, "ckNewOwner").Checked = True
+                                        WizardNext(Wizard)
+                                        For Each Box As String() In {New String() {"txtNewUserName", "newowner"}, New String() {"txtNewPassword", "pw-new"},
+                                                                     New String() {"txtEmailAddress", "nina@example.com"}, New String() {"txtFirstName", "Nina"}, New String() {"txtLastName", "New"}}
+                                            Edit(Wizard, Box(0)).EditValue = Box(1)
+                                        Next
+                                        WizardNext(Wizard)
+                                        Edit(Wizard, "txtPropertyName").EditValue = "Casa Nina"
+                                        WizardNext(Wizard)
+                                        WizardNext(Wizard)
+                                    End Sub
+            Driver.Start()
+            Main.AddNewProperty()
+            Assert.Empty(Job.Boxes.Captions)
+            SyncLock Job.Store.Lock
+                Dim Owner As DataRow = Job.Store.Table("Users").Rows.Cast(Of DataRow).Single(Function(R) CStr(R("UserName")) = "newowner")
+                Assert.Equal(1, CInt(Owner("MCUserID")))
+                Assert.Equal(Owner("ID"), Job.Store.Table("Properties").Rows.Cast(Of DataRow).Single(Function(R) CStr(R("PropertyName")) = "Casa Nina")("UserID"))
+            End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EditsAndSavesADescription()
         Using Job As New ServiceJob(Of MessageBoxCloser)("description-test", AddressOf SeedCompany)
             SyncLock Job.Store.Lock

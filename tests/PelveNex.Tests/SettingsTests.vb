@@ -228,6 +228,82 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub RemovesACleaningFeeAddedInTheSameVisit()
+        Using Job As New ServiceJob(Of MessageBoxCloser)("cleans-remove-test", Sub(Store) Seed(Store, False))
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
+            ClickNav(Main, "navMCSettings")
+            Dim Panel As PanelGeneralSettings = GeneralValue("pnlMCSettings")
+            ' A fee for three bedrooms is added in the grid's new row and saved, then deleted and saved.
+            Dim Fees As BindingSource = Member(Of BindingSource)(Panel, "BSCleaningCosts")
+            Dim Fee As DataRowView = CType(Fees.AddNew(), DataRowView)
+            Fee("Bedrooms") = 3
+            Fee("CleaningFee") = 90D
+            Fee.EndEdit()
+            Main.SaveAllSettings()
+            Click(Panel, "btnDeleteCleanFee")
+            Main.SaveAllSettings()
+            Assert.Empty(Job.Boxes.Texts)
+            SyncLock Job.Store.Lock
+                Assert.Equal(0, Job.Store.Table("CleaningCosts").Rows.Count)
+            End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SavesABookingRequirementRemovedAndOneAddedTogether()
+        Using Job As New ServiceJob(Of MessageBoxAnswerer)("requirement-swap-test", AddressOf SeedRequirements)
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
+            ClickNav(Main, "navMCSettings")
+            Dim Panel As PanelGeneralSettings = GeneralValue("pnlMCSettings")
+            ' Tab Cleans, then tab Bookings: selecting it loads the requirements.
+            ShowPageOf(Member(Of Control)(Panel, "gridCleaningCosts"))
+            ShowPageOf(Member(Of Control)(Panel, "gridBookingRequirements"))
+            Dim Requirements As BindingSource = Member(Of BindingSource)(Panel, "BSBookingRequirements")
+            Requirements.Position = Requirements.Find("Code", "DEP")
+            Click(Panel, "btnDeleteBookingRequirement")
+            Dim Requirement As DataRowView = CType(Requirements.AddNew(), DataRowView)
+            Requirement("Item") = "Arrival time"
+            Requirement("Code") = "ARR"
+            Requirement.EndEdit()
+            Main.SaveAllSettings()
+            Main.SaveAllSettings()
+            Assert.Equal({"Are you sure you would like to delete the selected item?"}, Job.Boxes.Texts)
+            SyncLock Job.Store.Lock
+                Assert.Equal({"PASS", "ARR"}, Job.Store.Table("BookingRequirements").Rows.Cast(Of DataRow).Select(Function(R) CStr(R("Code"))).ToArray)
+            End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASaveThatFailsLeavesTheBookingRequirementsAsTheyWere()
+        Using Job As New ServiceJob(Of MessageBoxCloser)("requirement-fail-test", AddressOf SeedRequirements)
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
+            ClickNav(Main, "navMCSettings")
+            Dim Panel As PanelGeneralSettings = GeneralValue("pnlMCSettings")
+            ShowPageOf(Member(Of Control)(Panel, "gridCleaningCosts"))
+            ShowPageOf(Member(Of Control)(Panel, "gridBookingRequirements"))
+            ' Another session removes the deposit requirement meanwhile; this one renames both and saves twice.
+            SyncLock Job.Store.Lock
+                Job.Store.Table("BookingRequirements").Rows(1).Delete()
+                Job.Store.Save()
+            End SyncLock
+            Dim Requirements As BindingSource = Member(Of BindingSource)(Panel, "BSBookingRequirements")
+            CType(Requirements(0), DataRowView)("Item") = "Passport scan"
+            CType(Requirements(1), DataRowView)("Item") = "Deposit received"
+            Requirements.EndEdit()
+            Main.SaveAllSettings()
+            Main.SaveAllSettings()
+            Assert.Contains("Error saving data: SaveAllSettings: There is no row with ID 2 in BookingRequirements", Job.Boxes.Texts)
+            SyncLock Job.Store.Lock
+                Assert.Equal("Passport copy", CStr(Job.Store.Table("BookingRequirements").Rows(0)("Item")))
+            End SyncLock
+            ' The user leaves the tab and comes back: the list is loaded again, without the edits.
+            ShowPageOf(Member(Of Control)(Panel, "gridCleaningCosts"))
+            ShowPageOf(Member(Of Control)(Panel, "gridBookingRequirements"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RestrictedIPsRefuseALogonFromAnAddressNotListed()
         Using Job As New ServiceJob(Of MessageBoxCloser)("ip-refuse-test", Sub(Store) Seed(Store, False))
             Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
@@ -247,6 +323,18 @@ Public Class SettingsTests
             Assert.Equal("0", Account.LogOn("sunnymc", "pw-test", "", False))
             Assert.Contains("Username or password incorrect", Job.Boxes.Texts)
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' Seed's company with two booking requirements: 1 Passport copy (PASS) and 2 Deposit paid (DEP).
+    ''' </summary>
+    Private Shared Sub SeedRequirements(ByVal Store As CylavioServer.DataStore)
+        Seed(Store, False)
+        SyncLock Store.Lock
+            Store.Table("BookingRequirements").Rows.Add(1, 1, "Passport copy", "PASS")
+            Store.Table("BookingRequirements").Rows.Add(2, 1, "Deposit paid", "DEP")
+            Store.Save()
+        End SyncLock
     End Sub
 
     ''' <summary>

@@ -17,7 +17,7 @@ Friend Module TestSupport
     ''' </summary>
     Public Sub StartService(ByVal Store As CylavioServer.DataStore)
         Dim Port As Integer = FreePort()
-        Dim Host As New CylavioServer.SoapHost(Port)
+        Dim Host As New CylavioServer.SoapHost(Port, Store)
         Host.AddService("/Cylavio.asmx", New CylavioServer.CylavioService(Store))
         Host.AddService("/CylavioS.asmx", New CylavioServer.CylavioSService(Store))
         Host.Start()
