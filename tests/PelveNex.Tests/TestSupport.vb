@@ -124,9 +124,13 @@ Friend Module TestSupport
 
     ''' <summary>
     ''' The program as no one is signed in: a user an earlier test left signed in is signed off
-    ''' through the program's own Log Off.
+    ''' through the program's own Log Off. Earlier tests' web browsers are finalized now: under Mono
+    ''' one finalized later, between a new browser's creation and its first page, leaves that browser
+    ''' without navigation (NullReferenceException in WebBrowser.Navigate).
     ''' </summary>
     Public Sub SignedOut()
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         If CBool(GeneralValue("LoggedOn")) Then CType(GeneralValue("PnlAccount"), PanelAccount).LogOff()
     End Sub
 
