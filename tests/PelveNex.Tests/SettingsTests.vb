@@ -255,10 +255,7 @@ Public Class SettingsTests
             Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
             ClickNav(Main, "navMCSettings")
             Dim Panel As PanelGeneralSettings = GeneralValue("pnlMCSettings")
-            ' Tab Cleans, then tab Bookings: selecting it loads the requirements.
-            ShowPageOf(Member(Of Control)(Panel, "gridCleaningCosts"))
-            ShowPageOf(Member(Of Control)(Panel, "gridBookingRequirements"))
-            Dim Requirements As BindingSource = Member(Of BindingSource)(Panel, "BSBookingRequirements")
+            Dim Requirements As BindingSource = RequirementsLoaded(Panel)
             Requirements.Position = Requirements.Find("Code", "DEP")
             Click(Panel, "btnDeleteBookingRequirement")
             Dim Requirement As DataRowView = CType(Requirements.AddNew(), DataRowView)
@@ -280,14 +277,12 @@ Public Class SettingsTests
             Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
             ClickNav(Main, "navMCSettings")
             Dim Panel As PanelGeneralSettings = GeneralValue("pnlMCSettings")
-            ShowPageOf(Member(Of Control)(Panel, "gridCleaningCosts"))
-            ShowPageOf(Member(Of Control)(Panel, "gridBookingRequirements"))
+            Dim Requirements As BindingSource = RequirementsLoaded(Panel)
             ' Another session removes the deposit requirement meanwhile; this one renames both and saves twice.
             SyncLock Job.Store.Lock
                 Job.Store.Table("BookingRequirements").Rows(1).Delete()
                 Job.Store.Save()
             End SyncLock
-            Dim Requirements As BindingSource = Member(Of BindingSource)(Panel, "BSBookingRequirements")
             CType(Requirements(0), DataRowView)("Item") = "Passport scan"
             CType(Requirements(1), DataRowView)("Item") = "Deposit received"
             Requirements.EndEdit()
@@ -298,8 +293,7 @@ Public Class SettingsTests
                 Assert.Equal("Passport copy", CStr(Job.Store.Table("BookingRequirements").Rows(0)("Item")))
             End SyncLock
             ' The user leaves the tab and comes back: the list is loaded again, without the edits.
-            ShowPageOf(Member(Of Control)(Panel, "gridCleaningCosts"))
-            ShowPageOf(Member(Of Control)(Panel, "gridBookingRequirements"))
+            RequirementsLoaded(Panel)
         End Using
     End Sub
 
@@ -324,6 +318,16 @@ Public Class SettingsTests
             Assert.Contains("Username or password incorrect", Job.Boxes.Texts)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The booking requirements of the settings panel: tab Cleans, then tab Bookings, whose
+    ''' selection loads them.
+    ''' </summary>
+    Private Shared Function RequirementsLoaded(ByVal Panel As PanelGeneralSettings) As BindingSource
+        ShowPageOf(Member(Of Control)(Panel, "gridCleaningCosts"))
+        ShowPageOf(Member(Of Control)(Panel, "gridBookingRequirements"))
+        Return Member(Of BindingSource)(Panel, "BSBookingRequirements")
+    End Function
 
     ''' <summary>
     ''' Seed's company with two booking requirements: 1 Passport copy (PASS) and 2 Deposit paid (DEP).
