@@ -12,30 +12,35 @@ Partial Public Class PanelGeneralSettings
 
 
     Public Sub BindMCSettings()
-        ' The Static flag lives for the life of this panel instance, so the bindings below are
-        ' added only on the first call. Adding the same property binding twice would throw. Later
-        ' calls keep the bindings made against the table that was current on that first call.
-        Static Dim bMCSettingsBound As Boolean = False
+        ' Clears each binding before adding it because GetMCSettings replaces dsMCSettings on every
+        ' load, as BindDefaultBookingCategories does.
+        txtMinimumEscrowAccountBalance.DataBindings.Clear()
+        txtMinimumEscrowAccountBalance.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "MinimumEscrowBalance")
+        ckSendOnlyBaseOwnerAmountToOwnerAccount.DataBindings.Clear()
+        ckSendOnlyBaseOwnerAmountToOwnerAccount.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "SendOnlyBaseOwnerAmountToOwnerAccount")
+        txtOwnerStatementHeader.DataBindings.Clear()
+        txtOwnerStatementHeader.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "OwnerStatementHeader")
+        txtFooter.DataBindings.Clear()
+        txtFooter.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "OwnerStatementFooter")
+        txtGuestBookingConfirmationFooter.DataBindings.Clear()
+        txtGuestBookingConfirmationFooter.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "GuestBookingConfirmationFooter")
+        txtMCCommissionPercent.DataBindings.Clear()
+        txtMCCommissionPercent.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "DefaultMCCommission")
+        cmbDefaultCheckinTime.DataBindings.Clear()
+        cmbDefaultCheckinTime.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "DefaultCheckinTime")
+        cmbDefaultCheckoutTime.DataBindings.Clear()
+        cmbDefaultCheckoutTime.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "DefaultCheckoutTime")
+        radTaxReportsBasedOnDepartureDate.DataBindings.Clear()
+        radTaxReportsBasedOnDepartureDate.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "TaxReportsBasedOnDepartureDate")
+        radCleaningChargeHourly.DataBindings.Clear()
+        radCleaningChargeHourly.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "CleaningChargeHourly")
+        txtCleaningChargeHourlyRate.DataBindings.Clear()
+        txtCleaningChargeHourlyRate.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "CleaningChargeHourlyRate")
+        ckAllowOwnersToSeeOwnerBookingAmount.DataBindings.Clear()
+        ckAllowOwnersToSeeOwnerBookingAmount.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "AllowOwnersToSeeOwnerBookingAmount")
+        gleDefaultCleaner.DataBindings.Clear()
+        gleDefaultCleaner.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "DefaultCleaner")
 
-        If Not bMCSettingsBound Then
-            txtMinimumEscrowAccountBalance.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "MinimumEscrowBalance")
-            ckSendOnlyBaseOwnerAmountToOwnerAccount.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "SendOnlyBaseOwnerAmountToOwnerAccount")
-            txtOwnerStatementHeader.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "OwnerStatementHeader")
-            txtFooter.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "OwnerStatementFooter")
-            txtGuestBookingConfirmationFooter.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "GuestBookingConfirmationFooter")
-            txtMCCommissionPercent.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "DefaultMCCommission")
-            cmbDefaultCheckinTime.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "DefaultCheckinTime")
-            cmbDefaultCheckoutTime.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "DefaultCheckoutTime")
-            radTaxReportsBasedOnDepartureDate.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "TaxReportsBasedOnDepartureDate")
-            radCleaningChargeHourly.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "CleaningChargeHourly")
-            txtCleaningChargeHourlyRate.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "CleaningChargeHourlyRate")
-            ckAllowOwnersToSeeOwnerBookingAmount.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "AllowOwnersToSeeOwnerBookingAmount")
-            gleDefaultCleaner.DataBindings.Add("EditValue", dsMCSettings.Tables(0), "DefaultCleaner")
-
-            bMCSettingsBound = True
-        End If
-
-        ' The escrow categories reload on every call, unlike the bindings above.
         LoadEscrowCategories()
     End Sub
 
@@ -241,7 +246,7 @@ Partial Public Class PanelGeneralSettings
 
 
     Public Sub BindTwilioSettings()
-        ' Bindings are added only once per panel instance; see BindMCSettings.
+        ' Bindings are added only once per panel instance: adding the same one twice would throw.
         Static Dim bTwilioSettingsBound As Boolean = False
 
         If Not bTwilioSettingsBound Then

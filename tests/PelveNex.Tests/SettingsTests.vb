@@ -50,6 +50,8 @@ Public Class SettingsTests
                 ' The quick property setup tab lists the company's property.
                 ShowPageOf(Member(Of Control)(Panel, "GridProperties"))
                 Assert.Equal(1, Member(Of BindingSource)(Panel, "BSProperties").Count)
+                ' The user comes back to General Settings in the same logon: they load again.
+                Panel.GetMCSettings()
 
                 ' The user goes to the tabs of these settings and types or ticks them.
                 For Each Name As String In {"txtOwnerStatementHeader", "txtMCCommissionPercent", "ckAllowOwnersToSeeOwnerBookingAmount"}
