@@ -413,6 +413,8 @@ Partial Public Class PanelBookings
             Cursor = Cursors.WaitCursor
             Dim ds As DataSet = VS.GetBookings(Username, Password, OwnerUserID, UserID, PropertyID, True, 0, False, ConvertDateKindToUnspecified(dtShowBookingsSince.EditValue))
             dsBookings = ds
+            ' Mono shows the row at the old position of a shorter new list before moving it.
+            If ResetPosition Then BSBookings.Position = 0
             BSBookings.DataSource = dsBookings.Tables("bookings")
             'alert when two bookings that are not cancelled overlap
             Dim Live = dsBookings.Tables("bookings").Rows.Cast(Of DataRow).Where(Function(b) b("Cancelled") = 0).ToList

@@ -316,7 +316,8 @@ Partial Public Class CylavioService
     ''' <summary>
     ''' Adds a booking (CreateAsBooking) or a quote for a property the account sees and returns its
     ''' ID: -1 when a booking's dates are not free, 0 for dates that give no stay. A rent of 0 is
-    ''' priced as a quote of the stay (an owner booking pays none); the guest list
+    ''' priced as a quote of the stay, with its other charges of 0 (an owner booking pays none;
+    ''' a booking gets -3 when the stay prices at no rent); the guest list
     ''' becomes the party. An owner booking goes in the Owner Booking category, others in the
     ''' company's.
     ''' </summary>
@@ -327,7 +328,14 @@ Partial Public Class CylavioService
             If Prop Is Nothing OrElse dteDepart.Date <= dteArrive.Date Then Return 0
             If CreateAsBooking AndAlso Not Store.DatesFree(PropertyID, dteArrive, dteDepart, 0) Then Return -1
 
-            If BaseRentalAmount = 0 AndAlso Not OwnerBooking Then BaseRentalAmount = QuoteStay(Prop, dteArrive, dteDepart, PoolHeat, RateSetOverride).Rent
+            If BaseRentalAmount = 0 AndAlso Not OwnerBooking Then
+                Dim Q As StayQuote = QuoteStay(Prop, dteArrive, dteDepart, PoolHeat, RateSetOverride)
+                If Q.Rent = 0 AndAlso CreateAsBooking Then Return -3
+                BaseRentalAmount = Q.Rent
+                If BaseCleaningFeeAmount = 0 Then BaseCleaningFeeAmount = Q.CleaningFee
+                If BasePoolHeatAmount = 0 Then BasePoolHeatAmount = Q.PoolHeat
+                If BaseBookingFeeAmount = 0 Then BaseBookingFeeAmount = Q.BookingFee
+            End If
 
             Dim Bookings As DataTable = Store.Table("Bookings")
             Dim B As DataRow = Bookings.NewRow

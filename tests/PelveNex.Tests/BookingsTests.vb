@@ -28,6 +28,12 @@ Public Class BookingsTests
             Finally
                 ShowCancelled.Checked = True
             End Try
+            ' Villa Mar, chosen next in the main window, has fewer bookings: its one booking is listed
+            ' and Save All saves.
+            Edit(MainForm(), "PL").EditValue = 12
+            Click(MainForm(), "btnSaveAll")
+            Assert.Equal(110, CInt(BSBookings.Current("ID")))
+            Assert.Equal(1, BSBookings.Count)
             ' No message beyond the logon's licence notice.
             Assert.All(Job.Closer.Captions, Sub(Caption) Assert.Equal("MC Version Expired", Caption))
         End Using
@@ -37,8 +43,16 @@ Public Class BookingsTests
     Public Sub AnAddedBookingIsListedAndItsSummaryOpens()
         Using Job As New BookingsJob
             SyncLock Job.Store.Lock
-                ' Villa Sol is quoted from a weekly rate set of 770.
+                ' Villa Sol is quoted from a weekly rate set of 770 with a cleaning fee of 50, Casa Luna
+                ' from its nightly rates of 120 (none after a year) with a booking fee of 30.
                 Job.Store.Table("Properties").Rows(0)("MCQuoteRateSetID") = 1
+                Job.Store.QuoteOptionsOf(10)("ChargeCleaningFee") = True
+                Job.Store.QuoteOptionsOf(10)("CleaningFeeDollars") = 50D
+                Job.Store.Table("Properties").Rows.Add(NewRow(Job.Store, "Properties", New Dictionary(Of String, Object) From {{"ID", 11}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Casa Luna"}}))
+                Job.Store.Table("PropertyRates").Rows.Add(NewRow(Job.Store, "PropertyRates", New Dictionary(Of String, Object) From {
+                    {"ID", 2}, {"PropertyID", 11}, {"DateFrom", Date.Today}, {"DateTo", Date.Today.AddYears(1)}, {"NightlyRate", 120D}}))
+                Job.Store.QuoteOptionsOf(11)("ChargeBookingFee") = 1
+                Job.Store.QuoteOptionsOf(11)("BookingFeeAmount") = 30D
                 Job.Store.Table("RateSets").Rows.Add(NewRow(Job.Store, "RateSets", New Dictionary(Of String, Object) From {{"ID", 1}, {"MCUserID", 1}, {"SetName", "Main"}, {"WeeklyDailyMonthly", 0}}))
                 Job.Store.Table("RateBands").Rows.Add(NewRow(Job.Store, "RateBands", New Dictionary(Of String, Object) From {
                     {"ID", 1}, {"RateSetID", 1}, {"DateFrom", Date.Today}, {"DateTo", Date.Today.AddYears(1)}, {"USRate", 770D}}))
@@ -58,24 +72,48 @@ Public Class BookingsTests
             Arrive.EditValue = Date.Today.AddDays(17)
             Depart.EditValue = Date.Today.AddDays(24)
             Dim Summary As String = Nothing
+            Dim Totals As New List(Of String)
+            ' What the Quote panel shows for a week from day 17 at a property.
+            Dim Quote = Function(PropertyID As Integer) Format(GeneralValue("VS").WebGetQuotes("sunnymc", "pw-test", 1, Date.Today.AddDays(17), Date.Today.AddDays(24), False, PropertyID, 0, 0, 0, 0, 0).Tables(0).Rows(0)("Currency1I"), "0.00")
+            Dim Quotes As String() = {Quote(10), Quote(11)}
             Using Closer As New FormAnswerer(Function(F) TypeOf F Is frmTotalBookingSummary,
                                              Sub(F)
                                                  Summary = F.Text
+                                                 Totals.Add(Member(Of Control)(F, "lblGrandTotalIncludingTax").Text)
                                                  F.Close()
                                              End Sub)
                 Click(Form, "btnAddNewBooking")
+                Dim Booking As DataRow
+                SyncLock Job.Store.Lock
+                    Booking = Job.Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CStr(R("Name")) = "Cara New")
+                End SyncLock
+                Assert.Equal(Date.Today.AddDays(17), CDate(Booking("DateFrom")))
+                ' Priced as a quote of the stay: a week of its rate set's 770.
+                Assert.Equal(770D, CDec(Booking("BaseRentalAmount")))
+                Dim BSBookings As BindingSource = Member(Of BindingSource)(Panel, "BSBookings")
+                Assert.Equal(4, BSBookings.Count)
+                Assert.Equal(CInt(Booking("ID")), CInt(BSBookings.Current("ID")))
+                Assert.StartsWith("Booking ID " & CInt(Booking("ID")) & ", Cara New", Summary)
+
+                ' Casa Luna chosen, as the main window reloads the bookings for it.
+                SetGeneral("PropertyID", 11)
+                Panel.GetBookings(True)
+                For Each Stay As Object() In {New Object() {"Cy Nightly", Date.Today.AddDays(17)}, New Object() {"Di Norates", Date.Today.AddYears(1).AddDays(10)}}
+                    Panel.AddBooking()
+                    Arrive.EditValue = Stay(1)
+                    Depart.EditValue = CDate(Stay(1)).AddDays(7)
+                    Member(Of Control)(Form, "txtAddGuestName").Text = Stay(0)
+                    Click(Form, "btnAddNewBooking")
+                Next
             End Using
-            Dim Booking As DataRow
+            ' Each summary shows what a quote of its stay charges: 770 + 50 cleaning and 840 + 30 booking fee.
+            Assert.Equal({"820.00", "870.00"}, Quotes)
+            Assert.Equal(Quotes, Totals)
+            ' No rates a year on: the -3 message, nothing stored.
+            Assert.Contains(Job.Closer.Texts, Function(T) T.StartsWith("Booking could not be added because the calculated rate came back as zero."))
             SyncLock Job.Store.Lock
-                Booking = Job.Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CStr(R("Name")) = "Cara New")
+                Assert.DoesNotContain(Job.Store.Table("Bookings").Rows.Cast(Of DataRow), Function(R) CStr(R("Name")) = "Di Norates")
             End SyncLock
-            Assert.Equal(Date.Today.AddDays(17), CDate(Booking("DateFrom")))
-            ' Priced as a quote of the stay: a week of its rate set's 770.
-            Assert.Equal(770D, CDec(Booking("BaseRentalAmount")))
-            Dim BSBookings As BindingSource = Member(Of BindingSource)(Panel, "BSBookings")
-            Assert.Equal(4, BSBookings.Count)
-            Assert.Equal(CInt(Booking("ID")), CInt(BSBookings.Current("ID")))
-            Assert.StartsWith("Booking ID " & CInt(Booking("ID")) & ", Cara New", Summary)
         End Using
     End Sub
 
@@ -170,7 +208,7 @@ Public Class BookingsTests
     ''' <summary>
     ''' A management company signed in (past the licence check in this process) with its owner's
     ''' property chosen: a past, an upcoming (with a party of three) and a cancelled booking, a
-    ''' nightly rate of 100 and a 10% sales tax.
+    ''' nightly rate of 100 and a 10% sales tax; the owner's Villa Mar has one booking.
     ''' </summary>
     Private Class BookingsJob
         Implements IDisposable
@@ -207,6 +245,10 @@ Public Class BookingsTests
                 Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
                     {"ID", 10}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Sol"}, {"Location", "Kissimmee"},
                     {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
+                Store.Table("Properties").Rows.Add(NewRow(Store, "Properties", New Dictionary(Of String, Object) From {
+                    {"ID", 12}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Mar"}, {"DatePropertyAdded", Date.Today.AddYears(-1)}}))
+                Store.Table("Bookings").Rows.Add(NewRow(Store, "Bookings", New Dictionary(Of String, Object) From {
+                    {"ID", 110}, {"PropertyID", 12}, {"Name", "Mia Mar"}, {"DateFrom", Date.Today.AddDays(30)}, {"DateTo", Date.Today.AddDays(37)}, {"BookingCategory", 14}}))
                 Store.Table("TaxRegions").Rows.Add(NewRow(Store, "TaxRegions", New Dictionary(Of String, Object) From {
                     {"ID", 1}, {"MCUserID", 1}, {"Location", "Kissimmee"}, {"SalesTaxRate", 10D}}))
                 Store.Table("PropertyRates").Rows.Add(NewRow(Store, "PropertyRates", New Dictionary(Of String, Object) From {
