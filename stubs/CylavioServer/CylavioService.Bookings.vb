@@ -63,8 +63,9 @@ Partial Public Class CylavioService
     ''' The bookings of a property the account sees (PropertyID 0: of all of them; BookingID > 0:
     ''' only that one) that depart on or after FromDate, by arrival date, cancelled ones only when
     ''' asked for; quotes are not bookings. The Boolean columns come as -1 and 0, with what the
-    ''' panel shows besides: the category code, the agent, the amount still due and whether the
-    ''' company may edit the booking. OwnerUserID is not used; BookingScheduleScreen gives the schedule's bookings.
+    ''' panel shows besides: the category code, the agent, the total with tax and extras, the amount
+    ''' paid and still due, the nights and whether the company may edit the booking. OwnerUserID is
+    ''' not used; BookingScheduleScreen gives the schedule's bookings.
     ''' </summary>
     Public Function GetBookings(ByVal Username As String, ByVal Password As String, ByVal OwnerUserID As Integer, ByVal LoggedOnUserID As Integer, ByVal PropertyID As Integer, ByVal ReturnCancelled As Boolean, ByVal BookingID As Integer, ByVal BookingScheduleScreen As Boolean, ByVal FromDate As Date) As DataSet
         SyncLock Store.Lock
@@ -78,7 +79,10 @@ Partial Public Class CylavioService
             For Each Name As String In {"MCPropertyName", "CategoryCode", "MCName", "FileAs", "StatusCode"}
                 Result.Columns.Add(Name, GetType(String))
             Next
+            Result.Columns.Add("TotalIncTax", GetType(Decimal))
+            Result.Columns.Add("AmountPaid", GetType(Decimal))
             Result.Columns.Add("AmountDue", GetType(Decimal))
+            Result.Columns.Add("Nights", GetType(Integer))
             Result.Columns.Add("CanMCEditBooking", GetType(Boolean))
             Result.Columns.Add("b2b", GetType(Integer))
 
@@ -100,7 +104,10 @@ Partial Public Class CylavioService
                 Dim Referrer As DataRow = Store.Table("Contacts").Rows.Cast(Of DataRow).FirstOrDefault(Function(C) CInt(C("ID")) = CInt(B("ReferrerContactID")))
                 Row("FileAs") = If(Referrer Is Nothing, "", CStr(Referrer("FileAs")))
                 Row("StatusCode") = If(CBool(B("Cancelled")), "X", If(CBool(B("Tentitive")), "T", ""))
-                Row("AmountDue") = CDec(B("TotalCharge")) - Store.AmountPaid(CInt(B("ID")))
+                Row("TotalIncTax") = TotalIncTax(B)
+                Row("AmountPaid") = Store.AmountPaid(CInt(B("ID")))
+                Row("AmountDue") = CDec(Row("TotalIncTax")) - CDec(Row("AmountPaid"))
+                Row("Nights") = (CDate(B("DateTo")).Date - CDate(B("DateFrom")).Date).Days
                 Row("CanMCEditBooking") = CInt(B("BookingCategory")) <> 56
                 ' A back-to-back booking: another booking of the property departs the day it arrives.
                 Row("b2b") = If(Rows.Any(Function(O) O.Key IsNot B AndAlso CInt(O.Key("PropertyID")) = CInt(B("PropertyID")) AndAlso Not CBool(O.Key("Cancelled")) AndAlso
@@ -387,8 +394,9 @@ Partial Public Class CylavioService
     ''' <summary>
     ''' A booking or quote of a property the account sees with its charges, the taxes of the
     ''' property's tax region (Tax1 sales, Tax2 tourist, Tax3 other tax; charged on every charge),
-    ''' its extras (Extras) and what the guest has paid. BookingID 0 in the result when there is
-    ''' no such booking.
+    ''' whether its category is tax exempt (TaxExempt: its charges and extras untaxed), its extras
+    ''' (Extras) and what the guest has paid. BookingID 0 in the result when there is no such
+    ''' booking.
     ''' </summary>
     Public Function GetBookingRateDetails(ByVal Username As String, ByVal Password As String, ByVal UserID As Integer, ByVal BookingID As Integer) As sBookingRateDetails
         SyncLock Store.Lock
@@ -424,6 +432,7 @@ Partial Public Class CylavioService
                 .BookingCategoryID = CInt(B("BookingCategory"))
                 .BookingCategoryCode = If(Category Is Nothing, "", CStr(Category("Code")))
                 .BookingCategoryDescription = If(Category Is Nothing, "", CStr(Category("Description")))
+                .TaxExempt = IsTaxExempt(B)
                 .dtDateFrom = CDate(B("DateFrom"))
                 .dtDateTo = CDate(B("DateTo"))
                 .DateFrom = Format(.dtDateFrom, "dd MMM yyyy")

@@ -142,9 +142,10 @@ Partial Public Class CylavioService
     ''' The company's bookings (table Bookings) whose stay (SearchOnDate 0), booking date (1) or
     ''' cancellation date (2) falls from StartDate to EndDate; BookingID > 0 picks that booking
     ''' alone. SearchString must be in the guest's name, the property's name, the comments or the
-    ''' references. Cancelled bookings only with IncludeCancelled; the money columns are filled
-    ''' only with IncludeFinancials. NextBookingArriveDate is the arrival of the property's next
-    ''' booking, BackToBack (-1) when that arrives on the day this one departs.
+    ''' references. Cancelled bookings only with IncludeCancelled; the money columns (each charge
+    ''' before tax, its tax and with tax, as TaxedCharges gives them, their totals and the due
+    ''' from the total with tax) only with IncludeFinancials. NextBookingArriveDate is the arrival
+    ''' of the property's next booking, BackToBack (-1) when that arrives on the day this one departs.
     ''' </summary>
     Public Function GetMCAllBookings(ByVal Username As String, ByVal password As String, ByVal MCUserID As Integer, ByVal BookingID As Integer, ByVal SearchString As String, ByVal StartDate As Date, ByVal EndDate As Date, ByVal WebVersion As Boolean, ByVal SearchOnDate As Integer, ByVal IncludeFinancials As Boolean, ByVal IncludeCancelled As Boolean) As DataSet
         SyncLock Store.Lock
@@ -195,15 +196,18 @@ Partial Public Class CylavioService
                 Next
                 If IncludeFinancials Then
                     Dim Paid As Decimal = Store.AmountPaid(CInt(B("ID")))
-                    Row("RentalExTax") = B("BaseRentalAmount")
-                    Row("RentalIncTax") = B("BaseRentalAmount")
-                    Row("TotalExTax") = B("TotalCharge")
-                    Row("TotalIncTax") = B("TotalCharge")
-                    Row("ExtrasExTax") = Store.Table("BookingExtras").Rows.Cast(Of DataRow).Where(Function(E) CInt(E("BookingID")) = CInt(B("ID"))).Sum(Function(E) CDec(E("TotalPrice")))
-                    Row("ExtrasIncTax") = Row("ExtrasExTax")
+                    Dim Charges As Dictionary(Of String, Decimal()) = TaxedCharges(B)
+                    For Each C As KeyValuePair(Of String, Decimal()) In Charges
+                        Row(C.Key & "ExTax") = C.Value(0)
+                        Row("TaxOn" & C.Key) = C.Value(1)
+                        Row(C.Key & "IncTax") = C.Value(0) + C.Value(1)
+                    Next
+                    Row("TotalExTax") = Charges.Values.Sum(Function(C) C(0))
+                    Row("TotalTax") = Charges.Values.Sum(Function(C) C(1))
+                    Row("TotalIncTax") = CDec(Row("TotalExTax")) + CDec(Row("TotalTax"))
                     Row("MCCommission") = Math.Round(CDec(B("BaseRentalAmount")) * CDec(X.Value("CommissionPercent")) / 100D, 2)
                     Row("AmountReceived") = Paid
-                    Row("AmountDue") = CDec(B("TotalCharge")) - Paid
+                    Row("AmountDue") = CDec(Row("TotalIncTax")) - Paid
                 End If
                 Result.Rows.Add(Row)
             Next

@@ -216,29 +216,44 @@ Partial Public Class CylavioService
     End Function
 
     ''' <summary>
-    ''' A booking's or quote's total including tax: its charges taxed as its taxable settings say,
-    ''' and its extras taxed as their cart items say.
+    ''' A booking's or quote's charges before tax and the tax on each, by the name its columns give
+    ''' them (Rental, CleaningFee, BookingFee, PoolHeat, Extras): its charges taxed as its taxable
+    ''' settings say, its extras as their cart items say; none taxed in a tax-exempt category.
     ''' </summary>
-    Private Function TotalIncTax(ByVal B As DataRow) As Decimal
+    Private Function TaxedCharges(ByVal B As DataRow) As Dictionary(Of String, Decimal())
         Dim P As DataRow = PropertyRow(CInt(B("PropertyID")))
         Dim S As sApplyTaxTo = TaxSettingsOf(B, P)
-        Dim Percents() As Decimal = {S.Tax1Percent, S.Tax2Percent, S.Tax3Percent}
-        Dim Total As Decimal = 0
+        Dim Percents() As Decimal = If(IsTaxExempt(B), New Decimal() {0D, 0D, 0D}, New Decimal() {S.Tax1Percent, S.Tax2Percent, S.Tax3Percent})
+        Dim Result As New Dictionary(Of String, Decimal())
         For Each Charge As KeyValuePair(Of String, Boolean()) In New Dictionary(Of String, Boolean()) From {
-                {"BaseRentalAmount", {S.ChargeTax1OnRental, S.ChargeTax2OnRental, S.ChargeTax3OnRental}},
-                {"BaseCleaningFeeAmount", {S.ChargeTax1OnCleanFee, S.ChargeTax2OnCleanFee, S.ChargeTax3OnCleanFee}},
-                {"BaseBookingFeeAmount", {S.ChargeTax1OnBookingFee, S.ChargeTax2OnBookingFee, S.ChargeTax3OnBookingFee}},
-                {"BasePoolHeatAmount", {S.ChargeTax1OnPoolHeat, S.ChargeTax2OnPoolHeat, S.ChargeTax3OnPoolHeat}}}
-            Dim Amount As Decimal = CDec(B(Charge.Key))
-            Total += Amount
+                {"Rental", {S.ChargeTax1OnRental, S.ChargeTax2OnRental, S.ChargeTax3OnRental}},
+                {"CleaningFee", {S.ChargeTax1OnCleanFee, S.ChargeTax2OnCleanFee, S.ChargeTax3OnCleanFee}},
+                {"BookingFee", {S.ChargeTax1OnBookingFee, S.ChargeTax2OnBookingFee, S.ChargeTax3OnBookingFee}},
+                {"PoolHeat", {S.ChargeTax1OnPoolHeat, S.ChargeTax2OnPoolHeat, S.ChargeTax3OnPoolHeat}}}
+            Dim Amount As Decimal = CDec(B("Base" & Charge.Key & "Amount"))
+            Dim Tax As Decimal = 0
             For i As Integer = 0 To 2
-                If Charge.Value(i) Then Total += TaxOf(Percents(i), Amount)
+                If Charge.Value(i) Then Tax += TaxOf(Percents(i), Amount)
             Next
+            Result(Charge.Key) = {Amount, Tax}
         Next
-        For Each E As DataRow In Store.Table("BookingExtras").Rows.Cast(Of DataRow).Where(Function(R) CInt(R("BookingID")) = CInt(B("ID")))
-            Total += CDec(E("TotalPrice")) + ExtraTax(CartItemOf(E), Percents, CDec(E("TotalPrice"))).Sum
-        Next
-        Return Total
+        Dim Extras As List(Of DataRow) = Store.Table("BookingExtras").Rows.Cast(Of DataRow).Where(Function(R) CInt(R("BookingID")) = CInt(B("ID"))).ToList
+        Result("Extras") = {Extras.Sum(Function(E) CDec(E("TotalPrice"))), Extras.Sum(Function(E) ExtraTax(CartItemOf(E), Percents, CDec(E("TotalPrice"))).Sum)}
+        Return Result
+    End Function
+
+    ''' <summary>
+    ''' Whether a booking's category is tax exempt.
+    ''' </summary>
+    Private Function IsTaxExempt(ByVal B As DataRow) As Boolean
+        Return Store.Table("BookingCategories").Rows.Cast(Of DataRow).Any(Function(C) CInt(C("ID")) = CInt(B("BookingCategory")) AndAlso CBool(C("TaxExempt")))
+    End Function
+
+    ''' <summary>
+    ''' A booking's or quote's total including tax: its charges and their taxes (TaxedCharges).
+    ''' </summary>
+    Private Function TotalIncTax(ByVal B As DataRow) As Decimal
+        Return TaxedCharges(B).Values.Sum(Function(C) C(0) + C(1))
     End Function
 
     Private Function CartItemOf(ByVal E As DataRow) As DataRow
@@ -533,13 +548,13 @@ Partial Public Class CylavioService
     ''' <summary>
     ''' The summary's extras with what the dialog reads of each booked extra besides: its row
     ''' (QuoteAdditionBookedID), unit price, total tax and the company's share of it; the taxes
-    ''' are those its cart item charges.
+    ''' are those its cart item charges, none in a tax-exempt category.
     ''' </summary>
     Private Function WithBookedExtraColumns(ByVal Extras As DataTable, ByVal Details As sBookingRateDetails) As DataTable
         For Each Spec As String In {"QuoteAdditionBookedID:Int32", "ItemPrice:Decimal", "TotalTax:Decimal", "PercentOfFeeToMConMCBooking:Int32", "PercentOfFeeToMConOwnerBooking:Int32"}
             Extras.Columns.Add(Spec.Split(":"c)(0), Type.GetType("System." & Spec.Split(":"c)(1)))
         Next
-        Dim Percents() As Decimal = {Details.Tax1Percent, Details.Tax2Percent, Details.Tax3Percent}
+        Dim Percents() As Decimal = If(Details.TaxExempt, New Decimal() {0D, 0D, 0D}, New Decimal() {Details.Tax1Percent, Details.Tax2Percent, Details.Tax3Percent})
         For Each R As DataRow In Extras.Rows
             Dim E As DataRow = Store.Table("BookingExtras").Rows.Cast(Of DataRow).First(Function(X) CInt(X("ID")) = CInt(R("ID")))
             Dim Taxes() As Decimal = ExtraTax(CartItemOf(E), Percents, CDec(E("TotalPrice")))
@@ -589,10 +604,8 @@ Partial Public Class CylavioService
             Store.SignedIn(Username, Password, UserID)
             Dim B As DataRow = SummaryBookingOf(UserID, PropertyID, BookingID)
             Dim S As sApplyTaxTo = TaxSettingsOf(B, PropertyRow(PropertyID))
-            Dim Rent As Decimal = CDec(B("BaseRentalAmount"))
-            Dim Others As Decimal = TotalIncTax(B) - Rent - TaxOf(If(S.ChargeTax1OnRental, S.Tax1Percent, 0D), Rent) - TaxOf(If(S.ChargeTax2OnRental, S.Tax2Percent, 0D), Rent) -
-                                    TaxOf(If(S.ChargeTax3OnRental, S.Tax3Percent, 0D), Rent)
-            Dim RentTax As Decimal = If(S.ChargeTax1OnRental, S.Tax1Percent, 0D) + If(S.ChargeTax2OnRental, S.Tax2Percent, 0D) + If(S.ChargeTax3OnRental, S.Tax3Percent, 0D)
+            Dim Others As Decimal = TotalIncTax(B) - TaxedCharges(B)("Rental").Sum
+            Dim RentTax As Decimal = If(IsTaxExempt(B), 0D, If(S.ChargeTax1OnRental, S.Tax1Percent, 0D) + If(S.ChargeTax2OnRental, S.Tax2Percent, 0D) + If(S.ChargeTax3OnRental, S.Tax3Percent, 0D))
             Return Math.Round((TotalAmountIncTaxRequired - Others) / (1 + RentTax / 100), 2, MidpointRounding.AwayFromZero)
         End SyncLock
     End Function

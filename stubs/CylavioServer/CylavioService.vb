@@ -591,8 +591,9 @@ Partial Public Class CylavioService
     End Function
 
     ''' <summary>
-    ''' A report column's value for a booking (B) of a property (P): the computed ones, else the
-    ''' booking's column of that name, else the property's.
+    ''' A report column's value for a booking (B) of a property (P): the computed ones (TotalCharge
+    ''' its total with tax, AmountDue that less its payments), else the booking's column of that
+    ''' name, else the property's.
     ''' </summary>
     Private Function BookingValue(ByVal B As DataRow, ByVal P As DataRow, ByVal Name As String) As Object
         Select Case Name
@@ -604,8 +605,10 @@ Partial Public Class CylavioService
                 Return Store.OwnerNameOf(P)
             Case "AmountPaid"
                 Return Store.AmountPaid(CInt(B("ID")))
+            Case "TotalCharge"
+                Return TotalIncTax(B)
             Case "AmountDue"
-                Return CDec(B("TotalCharge")) - Store.AmountPaid(CInt(B("ID")))
+                Return TotalIncTax(B) - Store.AmountPaid(CInt(B("ID")))
             Case "MCCommission"
                 Return Math.Round(CDec(B("BaseRentalAmount")) * CDec(P("CommissionPercent")) / 100D, 2)
         End Select
@@ -725,7 +728,7 @@ Partial Public Class CylavioService
         Return BookingReport(Username, Password, MCUserID, "MCPropertyName Name DateFrom BalanceDueDate TotalCharge AmountPaid AmountDue",
                              Function(B, P)
                                  Dim Paid As Decimal = Store.AmountPaid(CInt(B("ID")))
-                                 Return Not IsDBNull(B("DateTo")) AndAlso CDate(B("DateTo")).Date >= EndDate.Date AndAlso DateOf(B("BalanceDueDate")).Date <= StartDate.Date AndAlso Paid < CDec(B("TotalCharge")) AndAlso (IncludeBookingsWithNoPayment OrElse Paid > 0)
+                                 Return Not IsDBNull(B("DateTo")) AndAlso CDate(B("DateTo")).Date >= EndDate.Date AndAlso DateOf(B("BalanceDueDate")).Date <= StartDate.Date AndAlso CDec(BookingValue(B, P, "AmountDue")) > 0 AndAlso (IncludeBookingsWithNoPayment OrElse Paid > 0)
                              End Function,
                              Function(R) Format(R("BalanceDueDate"), "yyyyMMdd") & CStr(R("MCPropertyName")))
     End Function
@@ -739,7 +742,7 @@ Partial Public Class CylavioService
         Dim DateColumn As String = {"DateAdded", "DateFrom", "DateTo"}(DateRangeRule)
         Return BookingReport(Username, Password, MCUserID, "BookingID MCPropertyName Name DateAdded DateFrom DateTo BaseRentalAmount MCCommission",
                              Function(B, P) InRange(B(DateColumn), StartDate, EndDate) AndAlso
-                                 (Not OnlyReportIfFullPaymentReceivedFromAgent OrElse Store.AmountPaid(CInt(B("ID"))) >= CDec(B("TotalCharge"))))
+                                 (Not OnlyReportIfFullPaymentReceivedFromAgent OrElse CDec(BookingValue(B, P, "AmountDue")) <= 0))
     End Function
 
     ''' <summary>
@@ -762,7 +765,7 @@ Partial Public Class CylavioService
     Public Function Report_RalletraAgentOweRalletra(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal StartDate As Date, ByVal EndDate As Date) As DataSet
         Return BookingReport(Username, Password, MCUserID, "AgentName BookingID MCPropertyName Name DateFrom DateTo AmountDue",
                              Function(B, P) CStr(B("AgentName")) <> "" AndAlso InRange(B("DateFrom"), StartDate, EndDate) AndAlso
-                                 Store.AmountPaid(CInt(B("ID"))) < CDec(B("TotalCharge")),
+                                 CDec(BookingValue(B, P, "AmountDue")) > 0,
                              Function(R) CStr(R("AgentName")) & Format(R("DateFrom"), "yyyyMMdd"))
     End Function
 

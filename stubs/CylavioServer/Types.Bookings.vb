@@ -78,6 +78,7 @@ Public Class sBookingRateDetails
     Public BookingCategoryCode As String
     Public BookingCategoryDescription As String
     Public BookingCategoryID As Integer
+    Public TaxExempt As Boolean
     Public OwnerBooking As Boolean
     Public DateFrom As String
     Public DateTo As String

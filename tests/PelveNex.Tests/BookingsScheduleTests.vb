@@ -105,6 +105,18 @@ Public Class BookingsScheduleTests
             Click(Panel, "btnSearch")
             Assert.Equal({"Carl Cancel"}, Names())
             Assert.True(CBool(Bookings.Cast(Of DataRowView).Single()("Cancelled")))
+
+            ' The taxed bookings on Villa Mar, listed with financials: each charge before tax, its tax and with tax.
+            SeedTaxedBookings(Job.Store, 11)
+            Member(Of DevExpress.XtraEditors.CheckEdit)(Panel, "ckIncludeFinancials").Checked = True
+            Member(Of Control)(Panel, "txtSearchString").Text = ""
+            Click(Panel, "btnSearch")
+            Dim Figures = Function(ID As Integer, Columns As String) Columns.Split(" "c).Select(Function(C) Bookings.Cast(Of DataRowView).Single(Function(R) CInt(R("ID")) = ID)(C)).ToArray
+            Assert.Equal(New Object() {1000D, 150D, 1150D, 100D, 10D, 110D, 50D, 5D, 55D, 70D, 7D, 77D, 80D, 12D, 92D, 1300D, 184D, 1484D, 0D, 1484D},
+                         Figures(300, "RentalExTax TaxOnRental RentalIncTax CleaningFeeExTax TaxOnCleaningFee CleaningFeeIncTax BookingFeeExTax TaxOnBookingFee BookingFeeIncTax " &
+                                      "PoolHeatExTax TaxOnPoolHeat PoolHeatIncTax ExtrasExTax TaxOnExtras ExtrasIncTax TotalExTax TotalTax TotalIncTax AmountReceived AmountDue"))
+            Assert.Equal(New Object() {0D, 650D}, Figures(304, "TotalTax TotalIncTax"))
+            Assert.Equal(New Object() {60D}, Figures(302, "AmountDue"))
             Assert.Empty(Closer.Captions)
         End Using
     End Sub

@@ -40,6 +40,21 @@ Public Class BookingsTests
     End Sub
 
     <Fact>
+    Public Sub ListsEachBookingsTotalPaidDueAndNightsWithTax()
+        Using Job As New BookingsJob
+            SyncLock Job.Store.Lock
+                Job.Store.Table("Properties").Rows.Add(NewRow(Job.Store, "Properties", New Dictionary(Of String, Object) From {{"ID", 13}, {"UserID", 2}, {"MCUserID", 1}, {"PropertyName", "Villa Tax"}}))
+                SeedTaxedBookings(Job.Store, 13)
+            End SyncLock
+            SetGeneral("PropertyID", 13)
+            Dim BSBookings As BindingSource = Member(Of BindingSource)(Job.ShowBookings(), "BSBookings")
+            ' Total Amt, Amt Paid and Amt Due as each booking's summary gives them with tax and extras; a week each.
+            Assert.Equal({"1484.00 0.00 1484.00 7", "690.00 300.00 390.00 7", "460.00 400.00 60.00 7", "460.00 460.00 0.00 7", "650.00 0.00 650.00 7"},
+                         BSBookings.Cast(Of DataRowView).Select(Function(R) String.Join(" ", Format(R("TotalIncTax"), "0.00"), Format(R("AmountPaid"), "0.00"), Format(R("AmountDue"), "0.00"), R("Nights"))))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnAddedBookingIsListedAndItsSummaryOpens()
         Using Job As New BookingsJob
             SyncLock Job.Store.Lock

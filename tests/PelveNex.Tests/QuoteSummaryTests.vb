@@ -117,6 +117,31 @@ Public Class QuoteSummaryTests
     End Sub
 
     <Fact>
+    Public Sub TheSummaryOfABookingInATaxExemptCategoryChargesNoTax()
+        Using Job As New QuoteJob
+            SeedTaxedBookings(Job.Store, 11)
+            SyncLock Job.Store.Lock
+                Job.Store.Table("BookingExtras").Rows.Add(NewRow(Job.Store, "BookingExtras", New Dictionary(Of String, Object) From {
+                    {"ID", Job.Store.NewID(Job.Store.Table("BookingExtras"))}, {"BookingID", 304}, {"ItemDescription", "Beach cart"}, {"Qty", 1}, {"TotalPrice", 80D}}))
+            End SyncLock
+            ' Before tax, tax, total and balance: 304's rent 600, cleaning 50 and an extra of 80 from
+            ' no cart item untaxed; 300 as the seed says.
+            For Each Expected As String() In {New String() {"304", "730.00", "0.00", "730.00", "730.00"}, New String() {"300", "1300.00", "184.00", "1484.00", "1484.00"}}
+                Dim F As New frmTotalBookingSummary
+                Try
+                    F.BookingID = CInt(Expected(0))
+                    F.Show()
+                    Member(Of DevExpress.XtraTab.XtraTabControl)(F, "tabRates").SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(F, "tbGuestPayments")
+                    Assert.Equal(Expected, {Expected(0)}.Concat({"lblGrandTotalExcludingTax", "lblGrandTotalTax", "lblGrandTotalIncludingTax", "lblBalanceDue"}.Select(Function(L) Member(Of Control)(F, L).Text)).ToArray)
+                Finally
+                    F.Close()
+                    F.Dispose()
+                End Try
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AQuoteIsBookedFromItsSummaryAndShownInTheBookingsManager()
         Using Job As New QuoteJob
             Job.Answers.Yes = True

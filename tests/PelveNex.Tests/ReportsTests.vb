@@ -6,7 +6,7 @@ Imports PelveNex
 ''' <summary>
 ''' The Reporting section's jobs: standard reports picked on the panel and viewed in their print
 ''' preview (arrivals, owner account balances, occupancy of the selected property, full payment
-''' details), and a new custom report added through Add.
+''' details, payments due and commissions), and a new custom report added through Add.
 ''' </summary>
 Public Class ReportsTests
 
@@ -73,6 +73,45 @@ Public Class ReportsTests
             Assert.Contains("Ann Guest", Text)
             Assert.Contains("Deposit", Text)
             Assert.Contains("Check", Text)
+            Assert.Empty(Job.Closer.Captions)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Payments Due, Commissions (only where full payment has been received) and the agent-owes
+    ''' report (shown to Cylavio administrators) charge each booking of SeedTaxedBookings its total
+    ''' with tax: Cy PreTax, who paid his 400 before tax, still owes 60; Di Full owes nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub PaymentReportsChargeAndDueTheTotalWithTax()
+        Using Job As New ReportJob
+            SeedTaxedBookings(Job.Store, 10)
+            Dim Panel As PanelCustomReports = Job.ShowReports()
+            Dim Due As Control = Member(Of Control)(Panel, "ReportControl_PaymentsDue1")
+            Member(Of DevExpress.XtraEditors.CheckEdit)(Due, "ckIncludeBookingsWithNoPayment").Checked = True
+            Click(Due, "btnView")
+            Dim Lines As String() = Job.SinglePreview("PaymentsDue").Split({vbCrLf}, StringSplitOptions.None)
+            For Each Booking As String() In {({"Ava Every", "1,484.00", "0.00", "1,484.00"}), ({"Ben Part", "690.00", "300.00", "390.00"}), ({"Cy PreTax", "460.00", "400.00", "60.00"}), ({"Ed Exempt", "650.00", "0.00", "650.00"})}
+                Assert.Single(Lines, Function(L) L.StartsWith("Villa Sol" & vbTab & Booking(0) & vbTab) AndAlso L.EndsWith(vbTab & String.Join(vbTab, Booking.Skip(1))))
+            Next
+            Assert.DoesNotContain(Lines, Function(L) L.Contains("Di Full"))
+            Job.Previews.Clear()
+            Dim Commissions As StandardReport = Member(Of StandardReport)(Panel, "CommissionReport1")
+            Dim AgentOwes As StandardReport = Member(Of StandardReport)(Panel, "RepRalletraAgentOweRalletra1")
+            For Each Report As StandardReport In {Commissions, AgentOwes}
+                Report.StartDate = Date.Today
+                Report.EndDate = Date.Today.AddDays(70)
+            Next
+            Member(Of DevExpress.XtraEditors.CheckEdit)(Commissions, "ckOnlyWherePaymentReceived").Checked = True
+            Click(Commissions, "btnView")
+            Dim Text As String = Job.SinglePreview("repCommissionReport")
+            Assert.Contains("Di Full", Text)
+            Assert.DoesNotContain("Cy PreTax", Text)
+            Job.Previews.Clear()
+            Click(AgentOwes, "btnView")
+            Lines = Job.SinglePreview("reportRalletraAgentOweRalletra").Split({vbCrLf}, StringSplitOptions.None)
+            Assert.Single(Lines, Function(L) L.Contains("Cy PreTax") AndAlso L.EndsWith(vbTab & "60.00"))
+            Assert.DoesNotContain(Lines, Function(L) L.Contains("Di Full"))
             Assert.Empty(Job.Closer.Captions)
         End Using
     End Sub

@@ -56,6 +56,47 @@ Friend Module TestSupport
     End Sub
 
     ''' <summary>
+    ''' Five bookings of a property in a tax region of sales tax 10% and tourist tax 5% (both on
+    ''' every charge but where a booking's own settings say otherwise), arriving in 20 to 60 days,
+    ''' each stored with its TotalCharge before tax and extras and its balance due yesterday
+    ''' (ID name: before tax, tax, total, paid, due):
+    ''' 300 Ava Every: rent 1000, cleaning 100, booking fee 50, pool heat 70 and an extra of 80 from
+    '''     no cart item, tourist tax on the rent alone: 1300, 184, 1484, 0, 1484.
+    ''' 301 Ben Part: rent 500, cleaning 100: 600, 90, 690, 300, 390.
+    ''' 302 Cy PreTax, booked by agent Tia Travel: rent 400: 400, 60, 460, 400, 60.
+    ''' 303 Di Full, booked by agent Tia Travel: rent 400: 400, 60, 460, 460, 0.
+    ''' 304 Ed Exempt: rent 600, cleaning 50, in tax-exempt category 200 (EX): 650, 0, 650, 0, 650.
+    ''' </summary>
+    Public Sub SeedTaxedBookings(ByVal Store As CylavioServer.DataStore, ByVal PropertyID As Integer)
+        SyncLock Store.Lock
+            Store.Table("Properties").Rows.Cast(Of DataRow).Single(Function(P) CInt(P("ID")) = PropertyID)("Location") = "Taxville"
+            Store.Table("TaxRegions").Rows.Add(NewRow(Store, "TaxRegions", New Dictionary(Of String, Object) From {
+                {"ID", Store.NewID(Store.Table("TaxRegions"))}, {"MCUserID", 1}, {"Location", "Taxville"}, {"SalesTaxRate", 10D}, {"TouristTaxRate", 5D}}))
+            Store.Table("BookingCategories").Rows.Add(NewRow(Store, "BookingCategories", New Dictionary(Of String, Object) From {
+                {"ID", 200}, {"MCUserID", 1}, {"Code", "EX"}, {"Description", "Exempt"}, {"TaxExempt", True}}))
+            For Each B As Object() In {New Object() {300, "Ava Every", 20, 1000D, 100D, 50D, 70D, 0D, ""}, New Object() {301, "Ben Part", 30, 500D, 100D, 0D, 0D, 300D, ""},
+                                       New Object() {302, "Cy PreTax", 40, 400D, 0D, 0D, 0D, 400D, "Tia Travel"}, New Object() {303, "Di Full", 50, 400D, 0D, 0D, 0D, 460D, "Tia Travel"},
+                                       New Object() {304, "Ed Exempt", 60, 600D, 50D, 0D, 0D, 0D, ""}}
+                Store.Table("Bookings").Rows.Add(NewRow(Store, "Bookings", New Dictionary(Of String, Object) From {
+                    {"ID", B(0)}, {"PropertyID", PropertyID}, {"Name", B(1)}, {"DateFrom", Date.Today.AddDays(CInt(B(2)))}, {"DateTo", Date.Today.AddDays(CInt(B(2)) + 7)},
+                    {"BookingCategory", If(CInt(B(0)) = 304, 200, 14)}, {"BaseRentalAmount", B(3)}, {"BaseCleaningFeeAmount", B(4)}, {"BaseBookingFeeAmount", B(5)},
+                    {"BasePoolHeatAmount", B(6)}, {"PoolHeat", CDec(B(6)) > 0}, {"TotalCharge", CDec(B(3)) + CDec(B(4)) + CDec(B(5)) + CDec(B(6))}, {"AgentName", B(8)},
+                    {"DateAdded", Date.Today.AddDays(-10)}, {"BalanceDueDate", Date.Today.AddDays(-1)}}))
+                If CDec(B(7)) > 0 Then Store.Table("GuestPayments").Rows.Add(NewRow(Store, "GuestPayments", New Dictionary(Of String, Object) From {
+                    {"ID", Store.NewID(Store.Table("GuestPayments"))}, {"PropertyID", PropertyID}, {"BookingID", B(0)}, {"PaymentReceivedDate", Date.Today.AddDays(-3)},
+                    {"Description", "Payment"}, {"C1Amount", B(7)}}))
+            Next
+            Store.Table("BookingExtras").Rows.Add(NewRow(Store, "BookingExtras", New Dictionary(Of String, Object) From {
+                {"ID", Store.NewID(Store.Table("BookingExtras"))}, {"BookingID", 300}, {"ItemDescription", "Beach cart"}, {"Qty", 1}, {"ItemPrice", 80D}, {"TotalPrice", 80D}}))
+            Dim Settings As DataRow = NewRow(Store, "BookingTaxSettings", New Dictionary(Of String, Object) From {{"BookingID", 300}, {"Tax1Percent", 10D}, {"Tax2Percent", 5D}, {"ChargeTax2OnRental", True}})
+            For Each Name As String In {"Rental", "CleanFee", "BookingFee", "PoolHeat"}
+                Settings("ChargeTax1On" & Name) = True
+            Next
+            Store.Table("BookingTaxSettings").Rows.Add(Settings)
+        End SyncLock
+    End Sub
+
+    ''' <summary>
     ''' The company's SecureTrack on, with its office manager: staff user 7, Mia Manager (password
     ''' staff-pw), an administrator with every right.
     ''' </summary>
