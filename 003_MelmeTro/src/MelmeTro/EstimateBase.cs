@@ -484,14 +484,14 @@ namespace MelmeTro
 							if (!StringHelper.IsEmpty(itemlineid))
 							{
 								deleteItem += itemlineid + ",";								
-								for(lineitemindex=0; lineitemindex<lineids.Length; lineitemindex++)
+								for(lineitemindex=0; lineitemindex<estimate.ItemCount(); lineitemindex++)
 								{							
-									if (lineids[lineitemindex].Equals(itemlineid))
+									if (itemlineid.Equals(estimate.ReadItemWp(lineitemindex)))
 									{
 										break;
 									}
 								}
-								if (lineitemindex == lineids.Length)
+								if (lineitemindex == estimate.ItemCount())
 								{
 									throw new ProviderException("The line item of lineid " + itemlineid + " can not be found.");
 								}
@@ -711,7 +711,7 @@ namespace MelmeTro
 							for (int i=0;i < lineids.Length;i++)
 							{
 								String id = lineids[i];
-								if (deleteItem.IndexOf(id) == -1) 
+								if (("," + deleteItem).IndexOf("," + id + ",") == -1) 
 								{
 									for (int index=0; index<estimate.ItemCount(); index++)
 									{
