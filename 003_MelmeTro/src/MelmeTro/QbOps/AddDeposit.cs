@@ -106,8 +106,8 @@ namespace MelmeTro.QbOps
             string[] previouse_txnids = null;
             int itemCount = 0;
 
-            // The existing line references are copied before any line changes. Line-id lookups and
-            // the absent-line pass both work against this original list.
+            // The existing line references are copied before any line changes. The absent-line
+            // pass works against this original list.
             if (GetJobType() == 1)
             {
                 previouse_txnids = new string[deposit.GetItemCount()];
@@ -176,7 +176,7 @@ namespace MelmeTro.QbOps
                     }
                     else
                     {
-                        // Update and delete lines both need a line id found in the original list.
+                        // Update and delete lines both need a line id found in the current list.
                         // An unknown id raises an error naming that id.
                         if (!StringHelper.isEmpty(itemlineid))
                         {
@@ -184,15 +184,15 @@ namespace MelmeTro.QbOps
                             // below can skip them.
                             deleteItems += itemlineid + ",";
                             int i;
-                            for (i = 0; i < previouse_txnids.Length; ++i)
+                            for (i = 0; i < deposit.GetItemCount(); ++i)
                             {
-                                if (previouse_txnids[i].Equals(itemlineid))
+                                if (itemlineid.Equals(deposit.GetItemReference(i)))
                                 {
                                     index = i;
                                     break;
                                 }
                             }
-                            if (i == previouse_txnids.Length)
+                            if (i == deposit.GetItemCount())
                             {
                                 throw new ProviderException("The line item of lineid " + itemlineid + " can not be found.");
                             }
@@ -287,7 +287,7 @@ namespace MelmeTro.QbOps
                     for (int i = 0; i < previouse_txnids.Length; i++)
                     {
                         string preTxnId = previouse_txnids[i];
-                        if (deleteItems.IndexOf(preTxnId) == -1)
+                        if (("," + deleteItems).IndexOf("," + preTxnId + ",") == -1)
                         {
                             int j;
                             for (j = 0; j < deposit.GetItemCount(); j++)
