@@ -77,6 +77,7 @@ namespace MelmeTro.QbOps
           throw new ProviderException("Customer name is missing.");
 
         customer.setName(ctx.GetInput("customername"));
+        customer.GetByName(ctx.GetInput("customername"));
         receipt.setCustomerName(ctx.GetInput("customername"));
         // The customer's stored billing and shipping addresses are passed as the starting values
         // for the receipt addresses; the address inputs are applied over them.
