@@ -88,7 +88,7 @@ namespace MelmeTro.QbOps {
                 "<input name=accountspayableid  desc='Reference to the Accounts Payable account.'/>" +
                 "<input name=includelinkedtxns  desc='Boolean indicating whether to include linked transactions in the response.' />" +
                 "<input name=linktotxnid        desc='The LinkToTxnId property allows you to link to an entire transaction, pulling in all of its line items.'/>" +
-                "<input name=exchangerate       desc='Exchange Rate is the market price for which this currency can be exchanged for the currency used by the QuickBooks company file as the 'home' currency.'/>" +
+                "<input name=exchangerate       desc='Exchange Rate is the market price for which this currency can be exchanged for the currency used by the QuickBooks company file as the &apos;home&apos; currency.'/>" +
                 "<input name=istaxincluded      desc='Determines if tax is included in the transaction amount. Only available in international editions of QuickBooks.'/>" +
                 "<input name=memo               desc='Memo of transaction.'/>";
             return temp;
@@ -279,8 +279,8 @@ namespace MelmeTro.QbOps {
             LineItemGroupList groups = new LineItemGroupList();
             int inputcount = 0;
             if (GetJobType() == 1) {
-                // Snapshot of the line ids as loaded, before any add or remove. Line lookups and
-                // the absent-line sweep both use these original positions and ids.
+                // Snapshot of the line ids as loaded, before any add or remove. The absent-line
+                // sweep uses these original ids.
                 itemlineids = new string[bill.GetSecondListCount()];
                 for (int i = 0; i < bill.GetSecondListCount(); i++) {
                     itemlineids[i] = bill.ReadSecondItemName(i);
@@ -351,8 +351,8 @@ namespace MelmeTro.QbOps {
                     }
                     if (behavior.ToUpper().Equals("ADD")) {
                         lineid = "-1";
-                        // New lines are appended after the existing ones, so indexes read from
-                        // itemlineids stay valid for the lines matched later in this loop.
+                        // New lines are appended after the existing ones. Later lines are matched
+                        // by id in the list as it now stands.
                         itemIndex = bill.GetSecondListCount();//Append to the line
                         bill.AddSecondListItem();
                     } else {
@@ -360,23 +360,21 @@ namespace MelmeTro.QbOps {
                             usedLineIds += (lineid + ",");
                             //Locate the item
                             int j = 0;
-                            for (; j < itemlineids.Length; j++) {
-                                if (itemlineids[j].Equals(lineid)) {
+                            for (; j < bill.GetSecondListCount(); j++) {
+                                if (lineid.Equals(bill.ReadSecondItemName(j))) {
                                     itemIndex = j;
                                     break;
                                 }
                             }
-                            if (j == itemlineids.Length)//No such LineItem
+                            if (j == bill.GetSecondListCount())//No such LineItem
                                 throw new ProviderException("The line item of lineid " + lineid + " can not be found.");
                         } else {
                             throw new ProviderException("The itemlineid must be specified for update or delete line items.");
                         }
                     }
                     if (behavior.ToUpper().Equals("DELETE")) {
-                        // After a removal, every later line moves down one place, yet itemlineids
-                        // still holds the original positions. With two DELETE rows in one request,
-                        // the second index is taken from the list as it was before the first
-                        // removal.
+                        // After a removal, every later line moves down one place, so each row is
+                        // located by id in the list as it now stands.
                         bill.RemoveSecondListItem(itemIndex);
                         continue;
                     }
@@ -507,9 +505,8 @@ namespace MelmeTro.QbOps {
                         bill.AddSecondListItem();
                         bill.WriteSecondItemCode(index, group.GetGroupTag());
                     } else {
-                        // usedLineIds is a comma-joined string, and the IndexOf check below is a
-                        // substring test. A line whose id is a substring of a used id, or of a
-                        // group's line id, counts as used and is kept.
+                        // usedLineIds is a comma-joined string, and the IndexOf check below
+                        // matches whole ids between commas.
                         usedLineIds += (lineid + ",");
                         int j = 0;
                         for (; j < index; j++) {
@@ -527,7 +524,7 @@ namespace MelmeTro.QbOps {
                         for (int i = 0; i < itemlineids.Length; i++) {
                             //If the lineitem is not used, delete it
                             String lineid = itemlineids[i];
-                            if (usedLineIds.IndexOf(lineid) == -1) {
+                            if (("," + usedLineIds).IndexOf("," + lineid + ",") == -1) {
                                 //Locate the item
                                 int j = 0;
                                 for (; j < bill.GetSecondListCount(); j++) {
@@ -605,21 +602,21 @@ namespace MelmeTro.QbOps {
                             usedLineIds += (expenselineid + ",");
                             //Locate the item
                             int j = 0;
-                            for (; j < expenselineids.Length; j++) {
-                                if (expenselineids[j].Equals(expenselineid)) {
+                            for (; j < bill.GetListItemCount(); j++) {
+                                if (expenselineid.Equals(bill.ReadListItemReference(j))) {
                                     expenseIndex = j;
                                     break;
                                 }
                             }
-                            if (j == expenselineids.Length)//No such LineItem
+                            if (j == bill.GetListItemCount())//No such LineItem
                                 throw new ProviderException("The expense item of lineid " + expenselineid + " can not be found.");
                         } else {
                             throw new ProviderException("The expenselineid must be specified for update or delete line items.");
                         }
                     }
                     if (behavior.ToUpper().Equals("DELETE")) {
-                        // After a removal, later lines shift down one place, while expenselineids
-                        // keeps the indexes from before this request.
+                        // After a removal, later lines shift down one place, so each row is
+                        // located by id in the list as it now stands.
                         bill.RemoveListItem(expenseIndex);
                         continue;
                     }
@@ -669,9 +666,9 @@ namespace MelmeTro.QbOps {
                     for (int i = 0; i < expenselineids.Length; i++) {
                         //If the lineitem is not used, delete it
                         String lineid = expenselineids[i];
-                        // The used-id test is a substring match on a comma-joined string. An id
-                        // contained in another used id counts as used and is not deleted.
-                        if (usedLineIds.IndexOf(lineid) == -1) {
+                        // The used-id test matches whole ids between commas in a comma-joined
+                        // string.
+                        if (("," + usedLineIds).IndexOf("," + lineid + ",") == -1) {
                             //Locate the item
                             int j = 0;
                             for (; j < bill.GetListItemCount(); j++) {
