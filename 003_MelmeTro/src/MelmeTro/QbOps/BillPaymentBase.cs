@@ -42,12 +42,14 @@ namespace MelmeTro.QbOps
         protected internal void GetAppliedToData(RSBContext ctx, EBillPayment billPayment)
         {
             string[] refIds = null;
+            bool[] removed = null;
             int numOfLines = ctx.GetInputCount("appliedtorefid");
             if (GetJobType() == (int) JobType.JOBTYPEUPDATE)
             {
                 // Snapshot of the existing ref ids, taken before any line is added or removed.
                 // Matched positions index into this snapshot.
                 refIds = new string[billPayment.GetPaymentListCount()];
+                removed = new bool[refIds.Length];
                 for (int j = 0; j < billPayment.GetPaymentListCount(); j++)
                 {
                     refIds[j] = billPayment.ReadPaymentItemEight(j);
@@ -82,11 +84,12 @@ namespace MelmeTro.QbOps
                     {
                         throw new ProviderException("The appliedto_behavior must be specified for Update items.");
                     }
-                    // An added line is appended at the end, but realIndex stays i. Values are
-                    // therefore written at position i of the list.
+                    // An added line is appended at the end, and values are written at that
+                    // last position of the list.
                     if (itemBehavior.ToUpper().Equals("ADD"))
                     {
                         billPayment.AddPaymentListItem();
+                        realIndex = billPayment.GetPaymentListCount() - 1;
                     }
                     else
                     {
@@ -99,6 +102,11 @@ namespace MelmeTro.QbOps
                             if (refIds[lineIndex].Equals(refId))
                             {
                                 realIndex = lineIndex;
+                                for (int k = 0; k < lineIndex; k++)
+                                {
+                                    if (removed[k]) realIndex--;
+                                }
+                                removed[lineIndex] |= itemBehavior.ToUpper().Equals("DELETE");
                                 break;
                             }
                         }
@@ -109,8 +117,8 @@ namespace MelmeTro.QbOps
                     }
                     if (itemBehavior.ToUpper().Equals("DELETE"))
                     {
-                        // Removing a line shifts the later lines down, while later matches still
-                        // use positions from the snapshot.
+                        // Removing a line shifts the later lines down; later matches account for
+                        // the lines removed before them.
                         billPayment.RemovePaymentListItem(realIndex);
                         continue; // Continue with next i for loop
                     }
@@ -163,9 +171,8 @@ namespace MelmeTro.QbOps
                     for (int i = 0; i < refIds.Length; i++)
                     {
                         string refId = refIds[i];
-                        // The test is a substring search in the comma-joined list, so id "1"
-                        // counts as present when "12," was given.
-                        if (retrievedAppliedToRefIds.IndexOf(refId) == -1)
+                        // The test matches whole ids between commas in the comma-joined list.
+                        if (("," + retrievedAppliedToRefIds).IndexOf("," + refId + ",") == -1)
                         {
                             int lineIndex = 0;
                             for (; lineIndex < billPayment.GetPaymentListCount(); lineIndex++)
