@@ -107,7 +107,7 @@ namespace MelmeTro.QbOps
                                   "<output name=referencenumber             desc='Reference number for the transaction.'/>" +
                                   "<output name=date                        desc='Date of transaction.'/>" +
                                   "<output name=amount                      desc='The amount of transaction.'/>" +
-                                  "<output name=exchangerate                desc='Exchange Rate is the market price for which this currency can be exchanged for the currency used by the QuickBooks company file as the 'home' currency.'/>" +
+                                  "<output name=exchangerate                desc='Exchange Rate is the market price for which this currency can be exchanged for the currency used by the QuickBooks company file as the &apos;home&apos; currency.'/>" +
                                 "<output name=istaxincluded               desc='Determines if tax is included in the transaction amount. Only available in international editions of QuickBooks.'/>" +
                                 "<output name=timemodified                desc='When the transaction was modified.'/>" +
                                 "<output name=timecreated                 desc='When the transaction was created.'/>" +
@@ -126,7 +126,7 @@ namespace MelmeTro.QbOps
                               "<input name=payeename                  desc='The payee name, reference to entity from whom merchandise was purchased.'/>" +
                               "<input name=referencenumber            desc='Reference number for the transaction.'/>" +
                               "<input name=date                       desc='The date of the transaction. The standard formatting for dates is YYYY-MM-DD; i.e., September 2, 2002 is formatted as 2002-09-02.' />" +
-                              "<input name=exchangerate               desc='Exchange Rate is the market price for which this currency can be exchanged for the currency used by the QuickBooks company file as the 'home' currency.'/>" +
+                              "<input name=exchangerate               desc='Exchange Rate is the market price for which this currency can be exchanged for the currency used by the QuickBooks company file as the &apos;home&apos; currency.'/>" +
                               "<input name=istaxincluded              desc='Determines if tax is included in the transaction amount. Only available in international editions of QuickBooks.'/>" +
                               CCChargeBase.InCustomField +
                               GetInExpenseLineInfo() +
@@ -299,9 +299,9 @@ namespace MelmeTro.QbOps
                             // id yet and so are never protected from deleteabsentlines.
                             strUpdatedItemLineIds = strUpdatedItemLineIds + strItemLineId + ",";
                             int j = 0;
-                            for (j = 0; j < arrItemLineIds.Length;j++ )
+                            for (j = 0; j < charge.GetRecordCount();j++ )
                             {
-                                if (arrItemLineIds[j].Equals(strItemLineId))
+                                if (strItemLineId.Equals(charge.GetRecordTitle(j)))
                                 {
                                     nItemIndex = j;
                                     break;
@@ -309,7 +309,7 @@ namespace MelmeTro.QbOps
                             }
                             // The loop ran to the end without a match, so the id is not on the
                             // charge and the request fails rather than editing the wrong line.
-                            if (j == arrItemLineIds.Length)
+                            if (j == charge.GetRecordCount())
                             {
                                 throw new ProviderException("The line item of lineid " + strItemLineId + " can not be found.");
                             }
@@ -453,9 +453,8 @@ namespace MelmeTro.QbOps
                         for (int i = 0; i < arrItemLineIds.Length; i++)
                         {
                             var itemLindId = arrItemLineIds[i];
-                            // This is a substring search in the comma-joined id list, not an exact
-                            // match against each id.
-                            if (strUpdatedItemLineIds.IndexOf(itemLindId) == -1)
+                            // This matches whole ids between commas in the comma-joined id list.
+                            if (("," + strUpdatedItemLineIds).IndexOf("," + itemLindId + ",") == -1)
                             { //delete this line
                                 // Records are matched by line id, not by snapshot index, because
                                 // earlier removals may have shifted positions.
@@ -554,16 +553,16 @@ namespace MelmeTro.QbOps
                         {
                             strUpdatedExpenseLineIds = strUpdatedExpenseLineIds + strExpenseLineId + ",";
                             int j = 0;
-                            for (j = 0; j < arrExpenseLineIds.Length;j++ )
+                            for (j = 0; j < charge.GetItemCount();j++ )
                             {
-                                if (arrExpenseLineIds[j].Equals(strExpenseLineId))
+                                if (strExpenseLineId.Equals(charge.GetItemNote(j)))
                                 {
                                     nExpenseItemIndex = j;
                                     break;
                                 }
                             }
                             // No stored expense line has this id.
-                            if (j == arrExpenseLineIds.Length)
+                            if (j == charge.GetItemCount())
                             {
                                 throw new ProviderException("The expense item of lineid " + strExpenseLineId + " can not be found.");
                             }
@@ -607,7 +606,7 @@ namespace MelmeTro.QbOps
                     for (int i = 0; i < arrExpenseLineIds.Length; i++)
                     {
                         var expenseLineId = arrExpenseLineIds[i];
-                        if (strUpdatedExpenseLineIds.IndexOf(expenseLineId) == -1)
+                        if (("," + strUpdatedExpenseLineIds).IndexOf("," + expenseLineId + ",") == -1)
                         { //delete this line
                             for (int j = 0; j < charge.GetItemCount(); j++)
                             {
