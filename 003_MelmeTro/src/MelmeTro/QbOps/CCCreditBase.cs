@@ -72,7 +72,7 @@ namespace MelmeTro.QbOps{
 								  "<input name=payeename                  desc='The payee name, reference to entity from whom merchandise was purchased.'/>" +
 								  "<input name=referencenumber            desc='Reference number for the transaction.'/>" +
 								  "<input name=date                       desc='The date of the transaction. The standard formatting for dates is YYYY-MM-DD; i.e., September 2, 2002 is formatted as 2002-09-02.' />" +
-								  "<input name=exchangerate               desc='Exchange Rate is the market price for which this currency can be exchanged for the currency used by the QuickBooks company file as the 'home' currency.'/>" +
+								  "<input name=exchangerate               desc='Exchange Rate is the market price for which this currency can be exchanged for the currency used by the QuickBooks company file as the &apos;home&apos; currency.'/>" +
 								  "<input name=istaxincluded              desc='Determines if tax is included in the transaction amount. Only available in international editions of QuickBooks.'/>" +
 
 								  QBBase.InCustomField+
@@ -256,16 +256,16 @@ namespace MelmeTro.QbOps{
 						    strLineIDs = strLineIDs + lineid+",";
 							
 						    int j=0;
-							for(; j<lineids.Length; j++){
-								if (lineids[j].Equals(lineid)){
+							for(; j<credit.GetRecordCount(); j++){
+								if (lineid.Equals(credit.GetRecordTag(j))){
 									linePos = j;
 									break;
 								}
 							}//for
 
-							// Reaching the end of the snapshot without a break means no existing
+							// Reaching the end of the live list without a break means no existing
 							// line has this id.
-							if (j == lineids.Length){
+							if (j == credit.GetRecordCount()){
 								throw new ProviderException("The line item of lineid " + lineid + " can not be found.");
 							}
 						}else{
@@ -426,9 +426,9 @@ namespace MelmeTro.QbOps{
 							for(int i=0; i<lineids.Length; i++){
 								string lineid = lineids[i];
 
-								// An existing line is kept when its id occurs anywhere in the
+								// An existing line is kept when its id is one of the
 								// comma-joined referenced ids.
-								if (strLineIDs.IndexOf(lineid) != -1){
+								if (("," + strLineIDs).IndexOf("," + lineid + ",") != -1){
 									continue;
 								}
 
@@ -520,14 +520,14 @@ namespace MelmeTro.QbOps{
 							strLineIDs = strLineIDs + xlineid+",";
 
 						    int j;
-							for(j=0; j< lineids.Length; j++){
-								if (lineids[j].Equals(xlineid)){
+							for(j=0; j< credit.GetEntryCount(); j++){
+								if (xlineid.Equals(credit.GetEntryTag(j))){
 									p = j;
 									break;
 								}
 							}
 							// No existing expense line has this id.
-							if (j == lineids.Length){
+							if (j == credit.GetEntryCount()){
 								throw new ProviderException("The expense item of lineid " + xlineid + " can not be found.");
 							}
 						}else{
@@ -610,7 +610,7 @@ namespace MelmeTro.QbOps{
 							for(int i=0; i< lineids.Length; i++){
 								string lineid = lineids[i];
 
-								if (strLineIDs.IndexOf(lineid) != -1){
+								if (("," + strLineIDs).IndexOf("," + lineid + ",") != -1){
 									continue;
 								}
 
@@ -938,7 +938,7 @@ namespace MelmeTro.QbOps{
 								"<output name=date                        desc='Date of transaction.'/>" +
 								"<output name=amount                      desc='The amount of transaction.'/>" +
 								"<output name=istaxincluded               desc='Determines if tax is included in the transaction amount. Only available in international editions of QuickBooks.'/>" +
-								"<output name=exchangerate                desc='Exchange Rate is the market price for which this currency can be exchanged for the currency used by the QuickBooks company file as the 'home' currency.'/>" +
+								"<output name=exchangerate                desc='Exchange Rate is the market price for which this currency can be exchanged for the currency used by the QuickBooks company file as the &apos;home&apos; currency.'/>" +
 								"<output name=timemodified                desc='When the transaction was modified.'/>" +
 								"<output name=timecreated                 desc='When the transaction was created.'/>" +
 								QBBase.OutCustomField +
