@@ -707,12 +707,11 @@ namespace MelmeTro.QbOps
 						handledlines += itemlineid + ",";
 						bool found=false;
 
-						// The match uses the ids captured before this loop, so index points at the
-						// original position; after an earlier DELETE in the same request the
-						// positions can shift.
-						for(int i=0;i<oldlinelist.Length;i++)
+						// The match uses the current lines, so index stays right after an earlier
+						// DELETE in the same request.
+						for(int i=0;i<check.GetEntryCount();i++)
 						{
-							if(oldlinelist[i].Equals(itemlineid))
+							if(itemlineid.Equals(check.GetEntryName(i)))
 							{
 								index=i;
 								found=true;
@@ -1030,11 +1029,11 @@ namespace MelmeTro.QbOps
 						handledlines += expenselineid + ",";
 						bool found=false;
 
-						// Matches use the ids captured before this loop, so a DELETE earlier in
-						// the same request can shift the positions of later lines.
-						for(int i=0;i<oldlinelist.Length;i++)
+						// Matches use the current lines, so a DELETE earlier in the same request
+						// does not misplace later lines.
+						for(int i=0;i<check.GetRecordCount();i++)
 						{
-							if(oldlinelist[i].Equals(expenselineid))
+							if(expenselineid.Equals(check.GetExtendedRecordCode(i)))
 							{
 								index=i;
 								found=true;
