@@ -386,7 +386,7 @@ namespace MelmeTro.QbOps
                     if (GetJobType() == JobType.Add)
                     {
                         customer.Config($"AdditionalNotesCount={i + 1}");
-                        customer.Config($"AdditionalNotesAggregate[{i}]=<Note>{ctx.GetInput("note", i)}</Note>");
+                        customer.Config($"AdditionalNotesAggregate[{i}]=<Note>{StringHelper.EscapeXml(ctx.GetInput("note", i) ?? "")}</Note>");
                     }
                     else if (GetJobType() == JobType.Update)
                     {
@@ -398,14 +398,14 @@ namespace MelmeTro.QbOps
                         }
                         if (colBehavior == "ADD")
                         {
-                            newNodeCount += 1;
                             int newCount = existingCount + newNodeCount;
+                            newNodeCount += 1;
                             customer.Config($"AdditionalNotesCount={newCount + 1}");
-                            customer.Config($"AdditionalNotesAggregate[{newCount}]=<NoteID>{newCount}</NoteID><Note>{ctx.GetInput("note", i)}</Note>");
+                            customer.Config($"AdditionalNotesAggregate[{newCount}]=<NoteID>{newCount}</NoteID><Note>{StringHelper.EscapeXml(ctx.GetInput("note", i) ?? "")}</Note>");
                         }
                         else if (colBehavior == "UPDATE")
                         {
-                            customer.Config($"AdditionalNotesAggregate[{noteIdStr}]=<NoteID>{noteIdStr}</NoteID><Note>{ctx.GetInput("note", i)}</Note>");
+                            customer.Config($"AdditionalNotesAggregate[{noteIdStr}]=<NoteID>{noteIdStr}</NoteID><Note>{StringHelper.EscapeXml(ctx.GetInput("note", i) ?? "")}</Note>");
                         }
                     }
                 }
@@ -549,17 +549,10 @@ namespace MelmeTro.QbOps
                                 { 
                                     EAddress addrObj = (EAddress)addresses.GetItem(i);
                                     string shippingLoc = addrObj.LookupField("Name");
-                                    if (deletedAddrs.IndexOf(shippingLoc) == -1)
+                                    if (("," + deletedAddrs).IndexOf("," + shippingLoc + ",") == -1)
                                     {
-                                        for (int j = 0; j < System.Int32.Parse(customer.Config("ShipToAddressCount")); j++)
-                                        {
-                                            string aggregate = customer.Config($"ShipToAddressAggregate[{j}]");
-                                            if (shippingLoc.Equals(GetXMLValue(aggregate, "Name")))
-                                            {
-                                                customer.Config($"ShipToAddressAggregate[{j}]=");
-                                                break;
-                                            }
-                                        }
+                                        addresses.RemoveAt(i);
+                                        i--;
                                     }
                                 }
                             }
