@@ -274,8 +274,8 @@ public class InvoiceBase : QBBase
             int n = 0;
             int i;
 
-            // Update mode. The line ids are captured before any edits, so later lookups and the
-            // deleteabsentlines pass work against the lines as they were loaded. A line with an
+            // Update mode. The line ids are captured before any edits, so the deleteabsentlines
+            // pass works against the lines as they were loaded. A line with an
             // item group id is also recorded as a group entry in itemGroups, so its nested lines
             // can be reattached after the main loop.
             if (GetJobType() == 1)
@@ -315,7 +315,7 @@ public class InvoiceBase : QBBase
             }
 
             // Comma-joined list of the line ids this request touched, for example "12-1,12-3,".
-            // The deleteabsentlines pass checks it with a substring search.
+            // The deleteabsentlines pass checks it for whole ids.
             string keyLineIds = "";
             for (i = 0; i < n; i++)
             {
@@ -381,17 +381,17 @@ public class InvoiceBase : QBBase
                     {
                         keyLineIds += lineId + ",";
                         int j;
-                        for (j = 0; j < lineIds.Length; j++)
+                        for (j = 0; j < invoice.GetLineCount(); j++)
                         {
-                            if (lineIds[j].Equals(lineId))
+                            if (lineId.Equals(invoice.GetLineText(j)))
                             {
                                 index = j;
                                 break;
                             }
                         }
-                        // The loop only ends at lineIds.Length when no id matched, so an unknown
-                        // id fails the request instead of editing the wrong line.
-                        if (j == lineIds.Length) throw new ProviderException("The line item of lineid " + lineId + " can not be found.");
+                        // The loop only ends at the current line count when no id matched, so an
+                        // unknown id fails the request instead of editing the wrong line.
+                        if (j == invoice.GetLineCount()) throw new ProviderException("The line item of lineid " + lineId + " can not be found.");
                     }
                     else throw new ProviderException("The itemlineid must be specified for update or delete line items.");
 
@@ -545,9 +545,9 @@ public class InvoiceBase : QBBase
                         for (i = 0; i < lineIds.Length; i++)
                         {
                             string lineId = lineIds[i];
-                            // Substring test against the comma-joined list. A snapshot id is kept
-                            // whenever its text appears anywhere in keyLineIds.
-                            if (keyLineIds.IndexOf(lineId) == -1)
+                            // Whole-id test against the comma-joined list. A snapshot id is kept
+                            // only when it is listed in keyLineIds.
+                            if (("," + keyLineIds).IndexOf("," + lineId + ",") == -1)
                             {
                                 for (int j = 0; j < invoice.GetLineCount(); j++)
                                 {
