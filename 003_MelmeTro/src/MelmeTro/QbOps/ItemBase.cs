@@ -340,7 +340,7 @@ namespace MelmeTro.QbOps
 							behavior	= ctx.GetInput("item_behavior",i);
 
 						// By default input row i targets line i. ADD and UPDATE move the target;
-						// DELETE removes by this same index.
+						// DELETE removes the line whose label matches the id, else this index.
 						int currGrpIdx=i;
 						if(GetJobType() == JobType.jtFormatImport)
 							item.AddLine();
@@ -350,6 +350,14 @@ namespace MelmeTro.QbOps
 							{
 								// A deleted line has nothing left to write to, so the rest of the
 								// pass is skipped.
+								for(int j=0;j<item.GetLineCount();j++)
+								{
+									if(item.GetLineLabel(j).Equals(id))
+									{
+										currGrpIdx = j;
+										break;
+									}
+								}
 								item.RemoveLine(currGrpIdx);
 								continue;
 							}
@@ -405,6 +413,14 @@ namespace MelmeTro.QbOps
 						{
 							if(behavior.Equals("DELETE"))
 							{
+								for(int j=0;j<item.GetDetailCount();j++)
+								{
+									if(item.GetDetailName(j).Equals(id))
+									{
+										currGrpIdx = j;
+										break;
+									}
+								}
 								item.RemoveDetail(currGrpIdx);
 								continue;
 							}
@@ -604,9 +620,9 @@ namespace MelmeTro.QbOps
 
 			// The stored 0 or 1 is turned back into false or true. Any other stored text is passed
 			// through unchanged.
-			if(item.ConvertText("IsActive").Equals("0"))
+			if("0".Equals(item.ConvertText("IsActive")))
                 ctx.SetOutput("isactive", "false");
-            else if (item.ConvertText("IsActive").Equals("1"))
+            else if ("1".Equals(item.ConvertText("IsActive")))
                 ctx.SetOutput("isactive", "true");
             else
                 ctx.SetOutput("isactive", item.ConvertText("IsActive") ?? "");
@@ -808,7 +824,7 @@ namespace MelmeTro.QbOps
 			"<input name=preferredvendor           desc='Preferred vendor for this item.'/>" +
 			"<input name=quantityonhand            desc='Quantity in stock for this item (if this is an inventory item).'/>" +
 			"<input name=reorderpoint              desc='Quantity that the user will get reminded to reorder this item (if this is an inventory item).'/>" +
-            "<input name=partnumber                desc='The manufacturer's Part Number for the Item. This property requires QBXML Version 7.0 or higher and is only applicable to Inventory and Non-Inventory item types.'/>" +
+            "<input name=partnumber                desc='The manufacturer&apos;s Part Number for the Item. This property requires QBXML Version 7.0 or higher and is only applicable to Inventory and Non-Inventory item types.'/>" +
 			"<input name=inventorydate             desc='The date when the item was converted into an inventory item.'/>" +
 			"<input name=paymentmethodname         desc='The method of payment, i.e., Check, Credit Card, etc.'/>" +
 			"<input name=paymentmethodid           desc='The method of payment, i.e., Check, Credit Card, etc.'/>" +
@@ -863,7 +879,7 @@ namespace MelmeTro.QbOps
 			"<output name=preferredvendor          desc='Preferred vendor for this item.'/>" +
 			"<output name=quantityonhand           desc='Quantity in stock for this inventory item.'/>" +
 			"<output name=reorderpoint             desc='Quantity that the user will get reminded to reorder this inventory item.'/>" +
-			"<output name=partnumber               desc='The manufacturer's Part Number for the Item. This property requires QBXML Version 7.0 or higher and is only applicable to Inventory and Non-Inventory item types.'/>" +
+			"<output name=partnumber               desc='The manufacturer&apos;s Part Number for the Item. This property requires QBXML Version 7.0 or higher and is only applicable to Inventory and Non-Inventory item types.'/>" +
 			"<output name=quantityonorder          desc='The number of these items that have been ordered from vendors, but not received.'/>" +
 			"<output name=quantityonsalesorder     desc='The number of these items that have been ordered by customers, but not delivered.'/>" +
 			"<output name=inventorydate            desc='The date when the item was converted into an inventory item.'/>" +
