@@ -165,9 +165,8 @@ namespace MelmeTro.QbOps
 
 			if (GetJobType() == JobType.UPDATE)
 			{
-				// This snapshots the line ids that exist before any edit. Lookups, and the
-				// delete-absent pass, go by this snapshot, so later adds and removes on E do not
-				// change it.
+				// This snapshots the line ids that exist before any edit. The delete-absent pass
+				// goes by this snapshot, so later adds and removes on E do not change it.
 				lineIds = new String[E.GetSplitCount()];
 				for (int i = 0; i < E.GetSplitCount(); i++)
 				{
@@ -259,22 +258,22 @@ namespace MelmeTro.QbOps
 					else if (!StringHelper.IsEmpty(inputLineId))
 					{
 						// Ids sent for update or delete are collected as comma-joined text. The
-						// delete-absent pass keeps any old line whose id occurs anywhere in this
+						// delete-absent pass keeps any old line whose id is listed in this
 						// text.
 						updatedLineIds += inputLineId + ",";
 
 						int j;
-						for (j = 0; j < lineIds.Length; j++)
+						for (j = 0; j < E.GetSplitCount(); j++)
 						{
-							if (lineIds[j].Equals(inputLineId))
+							if (inputLineId.Equals(E.GetSplitMemo(j)))
 							{
 								lineIndex = j;
 								break;
 							}
 						}
-						// The loop only runs to the end when no snapshot id matched, so an unknown
+						// The loop only runs to the end when no current line matched, so an unknown
 						// line id fails the whole request.
-						if (j == lineIds.Length)
+						if (j == E.GetSplitCount())
 						{
 							throw new ProviderException("The line item of lineid " + inputLineId + " can not be found.");
 						}
@@ -496,7 +495,7 @@ namespace MelmeTro.QbOps
 							// Old lines whose id was not mentioned in this request are removed by
 							// searching the live list by id, because indexes shift after each
 							// removal.
-							if (updatedLineIds.IndexOf(lineId) == -1)
+							if (("," + updatedLineIds).IndexOf("," + lineId + ",") == -1)
 							{
 								for (int j = 0; j < E.GetSplitCount(); j++)
 								{
@@ -592,16 +591,16 @@ namespace MelmeTro.QbOps
 						// deleteabsentlines.
 						updatedLineIds += inputLineId + ",";
 						int j;
-						for (j = 0; j < lineIds.Length; j++)
+						for (j = 0; j < E.GetLineCount(); j++)
 						{
-							if (lineIds[j].Equals(inputLineId))
+							if (inputLineId.Equals(E.GetLineDate(j)))
 							{
 								lineIndex = j;
 								break;
 							}
 						}
-						// No snapshot id matched, so the request fails.
-						if (j == lineIds.Length)
+						// No current line matched, so the request fails.
+						if (j == E.GetLineCount())
 						{
 							throw new ProviderException("The expense item of lineid " + inputLineId + " can not be found.");
 						}
@@ -693,7 +692,7 @@ namespace MelmeTro.QbOps
 					for (int i = 0; i < lineIds.Length; i++)
 					{
 						String lineId = lineIds[i];
-						if (updatedLineIds.IndexOf(lineId) == -1)
+						if (("," + updatedLineIds).IndexOf("," + lineId + ",") == -1)
 						{
 							for (int j = 0; j < E.GetLineCount(); j++)
 							{
