@@ -269,13 +269,12 @@ namespace MelmeTro.QbOps
 						if (!StringHelper.EL(lineid))
 						{
 							int l = 0;
-							while (l < originalLineIds.Length)
+							while (l < journalentry.GetEntryLineCount())
 							{
-								if (originalLineIds[l].Equals(lineid))
+								if (lineid.Equals(journalentry.GetLineDate(l)))
 								{
-									// Positions come from the original list; a delete earlier in
-									// the same request shifts later lines down, so the order of
-									// update and delete inputs matters.
+									// Positions come from the current list, so a delete earlier in
+									// the same request is already reflected.
 									updatePosition = l;
 									break;
 								}
@@ -361,7 +360,10 @@ namespace MelmeTro.QbOps
 
 				// 0 is a debit and 1 is a credit, matching GetLineType and the line counts in
 				// BuildJournalEntryOutput.
-				journalentry.SetLineQuantity(updatePosition,linetype_intvalue);
+				if (!StringHelper.EL(ctx.GetInput("linetype", linePositions[n])))
+				{
+					journalentry.SetLineQuantity(updatePosition,linetype_intvalue);
+				}
 				n++;
 			}
 
