@@ -72,8 +72,8 @@ namespace MelmeTro.QbOps
 		{
             String[] existingAppliedtolines = null;
 			int count = ctx.GetInputCount("appliedtorefid");
-            // For an update, existing line ids are snapshotted before any change, so that refids
-            // can be looked up and absent lines found later.
+            // For an update, existing line ids are snapshotted before any change, so that absent
+            // lines can be found later.
             if (this.GetJobType() == 1)
             {
                 existingAppliedtolines = new String[recpayment.GetLineCount()];
@@ -118,6 +118,7 @@ namespace MelmeTro.QbOps
                     if (appliedtoBehavior.ToUpper().Equals("ADD"))
                     {
                         recpayment.AddLine();
+                        found = recpayment.GetLineCount() - 1;
                     }
                     else
                     {
@@ -125,11 +126,11 @@ namespace MelmeTro.QbOps
                         // deleteabsentlines check below.
                         appliedtolines += appliedtorefid + ",";
                         int r;
-                        for (r=0; r < existingAppliedtolines.Length; r++)
+                        for (r=0; r < recpayment.GetLineCount(); r++)
                         {
                             // The first line whose id equals the refid wins, so a duplicate refid
                             // always resolves to the same line.
-                            if (existingAppliedtolines[r].Equals(appliedtorefid))
+                            if (String.Equals(recpayment.GetLineId(r), appliedtorefid))
                             {
                                 found = r;
                                 break;
@@ -138,7 +139,7 @@ namespace MelmeTro.QbOps
 
                         // The loop reaching the end means no existing line matched, so the row is
                         // rejected rather than written to a wrong index.
-                        if (r == existingAppliedtolines.Length)
+                        if (r == recpayment.GetLineCount())
                         {
                             throw new ProviderException("The appliedto item of refid " + appliedtorefid + " can not be found.");
                         }
@@ -148,8 +149,8 @@ namespace MelmeTro.QbOps
                     // longer exists.
                     if (appliedtoBehavior.ToUpper().Equals("DELETE"))
                     {
-                        // Index found comes from the snapshot, so it matches the current line
-                        // position only while no earlier line has been removed or added.
+                        // Index found comes from the current lines, so it matches the current line
+                        // position even after earlier lines have been removed or added.
                         recpayment.RemoveLine(found);
                         continue;
                     }
@@ -217,9 +218,9 @@ namespace MelmeTro.QbOps
                     for (int z = 0; z < existingAppliedtolines.Length; z++)
                     {
                         String s = existingAppliedtolines[z];
-                        // This is a substring test on the comma list, so an id contained in a
-                        // longer referenced refid counts as present and is kept.
-                        if (appliedtolines.IndexOf(s) == -1)
+                        // This is a whole-id test on the comma list, so only a referenced refid
+                        // counts as present and is kept.
+                        if (("," + appliedtolines).IndexOf("," + s + ",") == -1)
                         {
                             for (int r = 0; r < recpayment.GetLineCount(); r++)
                             {
@@ -285,7 +286,7 @@ namespace MelmeTro.QbOps
 				recpayment.SetDepositAccount(accountsreceivableid);
 			}
 
-			string accountsreceivable = ctx.GetInput("accountsreceivable");
+			string accountsreceivable = ctx.GetInput("accountsreceivablename");
 			if(IsPresent(accountsreceivable))
 			{
 				recpayment.SetMemo(accountsreceivable);
