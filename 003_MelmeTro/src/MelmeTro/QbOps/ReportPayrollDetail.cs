@@ -260,6 +260,6 @@ namespace MelmeTro.QbOps
         /// <summary>
         /// This field holds the report type chosen in Exec.
         /// </summary>
-        PayrollDetailReportType QBType = null;
+        PayrollDetailReportType QBType = PayrollDetailReportType.EmployeeStateTaxesDetail;
     }
 }
