@@ -166,9 +166,9 @@ namespace MelmeTro.QbOps
 
             desc.Append("<input name=");
             desc.Append("summarizecolumnsby        ");
-            // The attribute is single-quoted, so the apostrophe in "report's" ends it early.
+            // The attribute is single-quoted, so the apostrophe in "report's" is written as &apos;.
             // &apos; is what keeps a quote inside a single-quoted attribute.
-            desc.Append(" desc='SummarizeColumnsBy determines which data the report calculates and how the columns will be labeled across the top of the report. For example, if you set the value to TwoWeek, the report's column labels might be Feb 10-23, 02, Feb 24-Mar9, 02, and so on.'  values='");
+            desc.Append(" desc='SummarizeColumnsBy determines which data the report calculates and how the columns will be labeled across the top of the report. For example, if you set the value to TwoWeek, the report&apos;s column labels might be Feb 10-23, 02, Feb 24-Mar9, 02, and so on.'  values='");
             desc.Append(SummarizeColumnsFilter.GetAllNames());
             desc.Append("' default='");
             // The summarizecolumnsby default is taken from SummarizeRowsByValue.None.
