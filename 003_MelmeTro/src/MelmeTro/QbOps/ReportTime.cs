@@ -126,8 +126,8 @@ namespace MelmeTro.QbOps
 
             desc.Append("<input name=");
             desc.Append("summarizecolumnsby        ");
-            // The attribute is single-quoted, so the apostrophe in "report's" ends it early.
-            desc.Append(" desc='SummarizeColumnsBy determines which data the report calculates and how the columns will be labeled across the top of the report. For example, if you set the value to TwoWeek, the report's column labels might be Feb 10-23, 02, Feb 24-Mar9, 02, and so on.'  values='");
+            // The attribute is single-quoted, so the apostrophe in "report's" is written as an entity.
+            desc.Append(" desc='SummarizeColumnsBy determines which data the report calculates and how the columns will be labeled across the top of the report. For example, if you set the value to TwoWeek, the report&apos;s column labels might be Feb 10-23, 02, Feb 24-Mar9, 02, and so on.'  values='");
             desc.Append(SummarizeColumnsFilter.GetAllNames());
             desc.Append("' default='");
             // The summarizecolumnsby default comes from SummarizeRowsByValue.None.
@@ -184,7 +184,7 @@ namespace MelmeTro.QbOps
             desc.Append(" desc='The number of rows in the report.' />");
             desc.Append("<output name=");
             desc.Append("numcolumns               ");
-            desc.Append(" desc='The number of columns in the report.' /> />");
+            desc.Append(" desc='The number of columns in the report.' />");
             desc.Append("<output name=");
             desc.Append("numcoltitlerows          ");
             desc.Append(" desc='The number of rows to allocate for column titles.' />");
@@ -195,9 +195,9 @@ namespace MelmeTro.QbOps
             desc.Append(" desc='The type of data that the #(th) column contains. ' />");
             desc.Append("<output name=");
             desc.Append("column_datatype#         ");
-            // The apostrophe in "column's" sits inside a single-quoted attribute, so the attribute
-            // ends there.
-            desc.Append(" desc='The #(th) column's data type: IDTYPE, STRTYPE, and so on. ' />");
+            // The apostrophe in "column's" sits inside a single-quoted attribute, so it is
+            // written as an entity.
+            desc.Append(" desc='The #(th) column&apos;s data type: IDTYPE, STRTYPE, and so on. ' />");
             desc.Append("<output name=");
             desc.Append("titlerow_value#          ");
             desc.Append(" desc='The data in the cell of the report. ' />");
