@@ -790,6 +790,21 @@ namespace MelmeTro.QbOps
 						{
 							throw new ProviderException("The line item of lineid " + lineid + " can not be found.");
 						}
+						// Lines may have been removed earlier in this request, so the current
+						// position of the line is found again by its line id.
+						currentLineId = -1;
+						for (int k = 0; k < salesorder.GetItemCount(); k++)
+						{
+							if (lineid.Equals(salesorder.GetLineOption(k)))
+							{
+								currentLineId = k;
+								break;
+							}
+						}
+						if (currentLineId == -1)
+						{
+							throw new ProviderException("The line item of lineid " + lineid + " can not be found.");
+						}
 					}
 					else
 					{
@@ -1013,13 +1028,12 @@ namespace MelmeTro.QbOps
 					if (temp.Contains("salesorderlineitems"))
 					{
 						// Each original line id not found in the comma-joined list of ids touched
-						// by this request is removed from the order. The match is a substring
-						// search, so an id contained inside another supplied id counts as present
-						// and is kept.
+						// by this request is removed from the order. The match is on whole ids, so
+						// an id contained inside another supplied id does not count as present.
 						for (int i = 0; i < itemLineIds.Length; i++)
 						{
 							string itemLineId = itemLineIds[i];
-							if (itemlineids.IndexOf(itemLineId) == - 1)
+							if (("," + itemlineids).IndexOf("," + itemLineId + ",") == - 1)
 							{
 								// Indexes shift after every RemoveItemAt, so the current position
 								// of each line is found again by its line id instead of reusing
