@@ -637,6 +637,14 @@ QBBase.GetInputAddrInfo("billing", "SalesReceipt", "billing ")  +
                             {
                                 throw new ProviderException("The line item of lineid " + lineid + " can not be found.");
                             }
+                            for (int cur = 0; cur < salesreceipt.LineCount(); cur++)
+                            {
+                                if (lineid.Equals(salesreceipt.getItemLineID(cur)))
+                                {
+                                    itemindex = cur;
+                                    break;
+                                }
+                            }
                         }
                         else
                         {
@@ -644,9 +652,8 @@ QBBase.GetInputAddrInfo("billing", "SalesReceipt", "billing ")  +
                         }
                         if (behavior.ToUpper().Equals("DELETE"))
                         {
-                            // The line is removed at the index it had when the receipt was loaded.
-                            // prevLines is not rebuilt after a removal, so the indexes found for
-                            // later inputs still refer to the original order.
+                            // The line is removed at its current index, found by its line id, so
+                            // earlier removals do not shift which line is deleted.
                             salesreceipt.RemoveLine(itemindex);
                             continue;
                         }
