@@ -154,9 +154,9 @@ namespace MelmeTro.QbOps {
                             }
 				        }
                      }
-                     // There is no maxResults != 0 guard here. When no rows were emitted and
-                     // maxResults is 0, the two are equal and the connection closes right away.
-                     if ((maxResults == curRecord) || search.GetResultCount() == 0)
+                     // A maxResults of 0 means no limit, so only a nonzero maxResults that has
+                     // been reached closes the connection here.
+                     if ((maxResults != 0 && maxResults == curRecord) || search.GetResultCount() == 0)
                      {
                          CloseQBConnection(ctx,search,connectionGuid);
                      }
