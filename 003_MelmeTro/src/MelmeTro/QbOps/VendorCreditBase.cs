@@ -279,15 +279,15 @@ namespace MelmeTro.QbOps
                         {
                             clearStr += iLineId + ",";
                             int x;
-                            for(x = 0; x < keepFileoutputLine.Length; x++)
+                            for(x = 0; x < eobj.GetItemLineCount(); x++)
                             {
-                                if(keepFileoutputLine[x].Equals(iLineId))
+                                if(iLineId.Equals(eobj.ItemLineID(x)))
                                 {
                                     tempLineItemCount = x;
                                     break;
                                 }
                             }
-                            if(x == keepFileoutputLine.Length)
+                            if(x == eobj.GetItemLineCount())
                             {
                                 throw new ProviderException("The line item of lineid " + iLineId + " can not be found.");
                             }
@@ -562,15 +562,15 @@ namespace MelmeTro.QbOps
                         {
                             clearStr += eLineId + ",";
                             int x;
-                            for(x = 0; x < keepFileoutputExpense.Length; x++)
+                            for(x = 0; x < eobj.GetItemCount(); x++)
                             {
-                                if(keepFileoutputExpense[x].Equals(eLineId))
+                                if(eLineId.Equals(eobj.ExpenseLineID(x)))
                                 {
                                     exp_count = x;
                                     break;
                                 }
                             }
-                            if(x == keepFileoutputExpense.Length)
+                            if(x == eobj.GetItemCount())
                             {
                                 throw new ProviderException("The expense item of lineid " + eLineId + " can not be found.");
                             }
