@@ -39,7 +39,7 @@ namespace MelmeTro.QbOps
 		@"<output name='phone'                         desc='The phone number of the employee.'/>"+
 		@"<output name='printas'                       desc='The name to be printed.'/>"+
 		@"<output name='mobilephone'                   desc='The employees mobile phone number.'/>"+
-		@"<output name='pager'                         desc='The employee's pager number.'/>"+
+		@"<output name='pager'                         desc='The employees pager number.'/>"+
 		@"<output name='pagerpin'                      desc='A personal identification number for the employees pager.'/>"+
 		@"<output name='fax'                           desc='The employees fax number.'/>"+
 		@"<output name='birthdate'                     desc='The employees date of birth.'/>"+
@@ -94,7 +94,7 @@ namespace MelmeTro.QbOps
 				@"<input name='phone'                          desc='The phone number of the employee.'/>"+
                 @"<input name='printas'                        desc='The name to be printed.'/>"+
                 @"<input name='mobilephone'                    desc='The employees mobile phone number.'/>"+
-                @"<input name='pager'                          desc='The employee's pager number.'/>"+
+                @"<input name='pager'                          desc='The employees pager number.'/>"+
                 @"<input name='pagerpin'                       desc='A personal identification number for the employees pager.'/>" +
                 @"<input name='fax'                            desc='The employees fax number.'/>"+
                 @"<input name='birthdate'                      desc='The employees date of birth.'/>"+                
