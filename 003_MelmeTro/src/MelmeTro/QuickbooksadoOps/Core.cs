@@ -791,12 +791,11 @@ namespace MelmeTro.QuickbooksadoOps {
      * @return The encoded string
      */
     public string XmlEncode(string str) {
-      str = Replace(str, "\"", "&quot;");
       str = Replace(str, "&", "&amp;");
+      str = Replace(str, "\"", "&quot;");
       str = Replace(str, "'", "&apos;");
       str = Replace(str, "<", "&lt;");
       str = Replace(str, ">", "&gt;");
-      str = Replace(str, "&", "&amp;");
       string result = str;
       return result;
     }
