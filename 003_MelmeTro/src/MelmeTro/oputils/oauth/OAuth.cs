@@ -477,7 +477,7 @@ namespace MelmeTro.oputils.oauth {
 		  }
 		  // A form-encoded body also takes part in the signature; its pairs are merged with the
 		  // query pairs before sorting.
-		  if (tHTTP.GetBody().Length > 0 && tHTTP.GetLastError().ToLower().Equals("application/x-www-form-urlencoded")) {
+		  if (tHTTP.GetBody().Length > 0 && tHTTP.Downloader.GetContentType().ToLower().Equals("application/x-www-form-urlencoded")) {
 		    if (tUrl.Length > 0) {
 		      tUrl += "&";
 		    }
