@@ -44,7 +44,7 @@ namespace QbXml.Transactions {
 					}
 					// Wraps the note only when it is not already wrapped. Level 0 uses the plain
 					// AdditionalNotes tags; other levels use the tags for the value.
-					if (!(noteXml.StartsWith(note.OpenTag()) || noteXml.StartsWith(note.CloseTagForValue()))) {
+					if (!(noteXml.StartsWith(note.OpenTag()) || noteXml.StartsWith(note.OpenTagForValue()))) {
 						noteXml = (RequestedLevel == 0 ? note.OpenTag() : note.OpenTagForValue()) + noteXml + (RequestedLevel == 0 ? note.CloseTag() : note.CloseTagForValue());
 					}
 					xml += noteXml;
