@@ -606,6 +606,9 @@ namespace QbXml.Transactions {
 			}
 
 			request.AllowWriteStreamBuffering = false;
+			if(allowCompression && acceptEncoding.Length > 0) {
+				request.AutomaticDecompression = System.Net.DecompressionMethods.GZip | System.Net.DecompressionMethods.Deflate;
+			}
 
 			ConnectionList headerList = new ConnectionList();
 			HttpHeaderParser.ih(headerList, BuildRequestHeaders(method, false));
@@ -686,7 +689,7 @@ namespace QbXml.Transactions {
 			System.IAsyncResult asyncResult = null;
 			AsyncFlag completion = new AsyncFlag();
 
-			if(sendBody) {
+			if(sendBody && ShouldSendBody()) {
 				System.IO.Stream requestStream = null;
 				try {
 					asyncResult = request.BeginGetRequestStream(new System.AsyncCallback(OnAsyncComplete), completion);
@@ -827,9 +830,9 @@ namespace QbXml.Transactions {
 							bytesTransferred += read;
 							if(bodyMode == 1) {
 								if(transferredDataLimit > 0) {
-									// Limits the bytes kept in memory using the running total,
-									// after the current block was already added to it.
-									read = Math.Min(read, (int)(transferredDataLimit - bytesTransferred));
+									// Limits the bytes kept in memory using the total counted
+									// before the current block.
+									read = (int) Math.Max(0, Math.Min(read, transferredDataLimit - (bytesTransferred - read)));
 								}
 
 								if(read > 0) {
@@ -1143,8 +1146,8 @@ namespace QbXml.Transactions {
 
 		/// <summary>
 		/// Extracts name=value from an auth challenge, handling an optional quoted value. The end
-		/// index excludes the closing quote; with no comma, the last character is assumed to be
-		/// that quote. For realm="x", nonce="y" with name realm, the result is x.
+		/// index excludes the closing quote; with no comma, a trailing quote is dropped if
+		/// present. For realm="x", nonce="y" with name realm, the result is x.
 		/// </summary>
 		internal static string GetAuthParameter(string header, string name) {
 			int start = 0;
@@ -1177,7 +1180,10 @@ namespace QbXml.Transactions {
 				}
 			}
 			if(-1 == end) {
-				end = header.Length - 1; //exclude trailing "
+				end = header.Length;
+				if(end > start && header[end - 1] == '"') {
+					end--; //exclude trailing "
+				}
 			}
 			return HttpText.ED(header, start, end);
 		}
@@ -1551,6 +1557,9 @@ namespace QbXml.Transactions {
 								}
 							}
 						} else {
+							if(transferMode == 3 || transferMode == 1) {
+								remainingLength -= Math.Min(data.Length, remainingLength);
+							}
 							bytesTransferred += data.Length;
 						}
 
@@ -1578,7 +1587,7 @@ namespace QbXml.Transactions {
 								// While a redirect is pending, the body is only drained; the
 								// response is marked complete once enough bytes have arrived, so
 								// the connection can be reused for the next hop.
-								if(redirectLocation.Length > 0 && bytesTransferred + data.Length >= remainingLength) {
+								if(redirectLocation.Length > 0 && remainingLength == 0) {
 									responseState = 3;
 								}
 								break;
