@@ -338,7 +338,7 @@ namespace QbXml.Transactions
         /// </summary>
         private string GetObjectType(string elementName)
         {
-            bool flag = elementName.StartsWith("Item");
+            bool flag = elementName.StartsWith("Item") && !elementName.StartsWith("ItemAssembliesCanBuild");
             string result;
             if (flag)
             {
