@@ -20,9 +20,9 @@ namespace QbXml.Transactions
                 case 3000: return 803;
                 case 3090: return 804;
                 case 3100: return 805;
-                // 3101 maps to 106, the "Invalid dollar amount." code, rather than into the 8xx
+                // 3101 maps to 806, within the 8xx
                 // range used by its neighbours.
-                case 3101: return 106;
+                case 3101: return 806;
                 case 3120: return 807;
                 // 3130 and 3140 both map to 808, so they cannot be told apart after translation.
                 case 3130: return 808;
