@@ -323,7 +323,7 @@ namespace QbXml.Transactions
 			}
 			else
 			{
-				hours = int.Parse(text);
+				minutes = 0;
 			}
 			this.Value = (60 * hours + minutes) * sign;
 			this.UsesDurationFormat = true;
