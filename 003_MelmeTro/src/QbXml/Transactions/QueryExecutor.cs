@@ -602,12 +602,13 @@ namespace QbXml.Transactions
 			ResultCache2 oldN = Session.ResultCache;
 			Session.ResultCache = newN;
 
+			DataResult rows = null;
 			try
 			{
 				int nCount = 0;
 
 				int tt = 0;
-				DataResult rows = ResultCache.K(tt, PARAMS, REC);
+				rows = ResultCache.K(tt, PARAMS, REC);
 
 				// A missing target table makes this a no-op that reports 0 rows.
 				if (!DB.v(Q))
@@ -665,6 +666,11 @@ namespace QbXml.Transactions
 			finally
 			{
 				Session.ResultCache = oldN;
+
+				if (rows != null)
+				{
+					rows.R();
+				}
 			}
 
 			return new EmptyResult();
