@@ -31,11 +31,11 @@ namespace QbXml.Transactions
         private static System.String AccountMatchTypeAttr = "QBAccountMatchType";
         private static System.String EntityMatchTypeAttr = "QBEntityMatchType";
         /// <summary>
-        /// The match-type constants for entity, item and class all hold the same string. In
+        /// The match-type constants for entity, item and class each hold their own string. In
         /// GetQueryAttr the entity branch is tested first.
         /// </summary>
-        private static System.String ItemMatchTypeAttr = "QBEntityMatchType";
-        private static System.String ClassMatchTypeAttr = "QBEntityMatchType";
+        private static System.String ItemMatchTypeAttr = "QBItemMatchType";
+        private static System.String ClassMatchTypeAttr = "QBClassMatchType";
         private static System.String ValidateQueryAttr = "QBValidateQuery";
 
         /// <summary>
