@@ -56,6 +56,7 @@ namespace QbXml.Transactions {
 			EditSequence	= new TextField(this, "",       "EditSequence","EditSequence",               2, 0, 2, 16);																	// EditSequence
 			TxnNumber	= new IntField(this, 0,        "TransactionNumber","TxnNumber",             2, 2, 0);																	// TransactionNumber
 
+			Customer	= new ListReferenceField(this, "",       "Customer",   "CustomerRef",                 1, 1, 2);																	// Customer
 			RefNumber	= new TextField(this, "",       "RefNumber",  "RefNumber",                   1, 1, 2, 20);																// RefNumber
 			TxnDate	= new DateField(this, "",       "TransactionDate", "TxnDate",                1, 1, 2);																	// TransactionDate
 			ShipDate	= new DateField(this, "",       "ShipDate",   "ShipDate",                    1, 1, 2);																	// ShipDate
