@@ -106,7 +106,7 @@ namespace QbXml.Transactions
                                                         bool skip = false;
                                                         try
                                                         {
-                                                            string text2 = HttpText.ED(value, num + 2, num2 - 1);
+                                                            string text2 = HttpText.ED(value, num + 2, num2);
                                                             flag = !(text2.Length == 0);
                                                             if (flag)
                                                             {
