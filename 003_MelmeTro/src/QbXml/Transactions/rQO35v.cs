@@ -545,7 +545,7 @@ namespace QbXml.Transactions
 
         internal override bool IsIncluded()
         {
-            for (int index = 0; index < this.FieldCount - 1; index++)
+            for (int index = 0; index < this.FieldCount; index++)
             {
                 if (base.Fields[index].IsIncluded())
                 {
