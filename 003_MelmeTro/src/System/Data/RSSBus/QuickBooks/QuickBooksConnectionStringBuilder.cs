@@ -870,8 +870,8 @@ namespace System.Data.RSSBus.QuickBooks {
     /// three copies are kept by hand.
     /// </summary>
     public override void Clear() {
-      // Only fields are reset here; the base table is not cleared. Callers that need an empty
-      // table rely on the ConnectionString setter, whose parsing clears it.
+      // The base table is emptied and every field is reset to its default.
+      base.Clear();
       applicationId = "";
       applicationName = "";
       autoCache = false;
