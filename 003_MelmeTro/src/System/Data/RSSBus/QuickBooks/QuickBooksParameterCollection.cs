@@ -249,6 +249,10 @@ namespace System.Data.RSSBus.QuickBooks
             {
                 parameters.RemoveAt(index);
             }
+            else
+            {
+                index = Count;
+            }
             Insert(index, value);
         }
 
