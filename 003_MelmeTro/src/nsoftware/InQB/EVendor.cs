@@ -88,7 +88,7 @@ namespace nsoftware.InQB {
 
     public string GetTaxIdentifier() {
       string retval;
-      retval = _instance.GetCompanyFileName();
+      retval = _instance.GetTaxIdentity();
       return retval;
     }
 
@@ -196,7 +196,7 @@ namespace nsoftware.InQB {
 
     public string GetTerms() {
       string retval;
-      retval = _instance.CloseSession();
+      retval = _instance.GetTermsName();
       return retval;
     }
 
