@@ -355,7 +355,7 @@ namespace nsoftware.InQB
 			// kept.
 			QbXml.Transactions.ConnectionList new_list = new QbXml.Transactions.ConnectionList();
 			for (int i = 0; i < this.Count; i++) {  
-				new_list.Add(this[i].Clone());
+				new_list.Add(this.CastToNative(this[i].Clone()));
 			}
 			return new AuthorizedUserList(new_list, this.readOnly);
 		}
