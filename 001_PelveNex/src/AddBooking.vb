@@ -84,7 +84,7 @@ Public Class AddBooking
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
-        If PropID = 0 Then MsgBoxDX("No propertyID selected", "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+        If PropID = 0 Then MsgBoxDX("No propertyID selected", "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk) : Exit Sub
         With Me
             Dim strError As String = ""
             'Validate the form
