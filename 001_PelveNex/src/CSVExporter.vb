@@ -60,8 +60,8 @@ Public Class CSVExporter
 
                 ' escape quotes in case value itself contains quotes
                 value = value.Replace("""", """""")
-                ' add quotes if comma is within value 
-                If value.Contains(",") Then
+                ' add quotes if comma, delimiter, quote or line break is within value 
+                If value.Contains(",") OrElse value.Contains(TextDelimiter.ToString()) OrElse value.Contains("""") OrElse value.Contains(vbCr) OrElse value.Contains(vbLf) Then
                     ' Quotes were doubled first, so this wrapping never leaves an unescaped
                     ' inner quote.
                     value = """" & value & """"
@@ -94,8 +94,9 @@ Public Class CSVExporter
         For Each IngixColumnName As DataColumn In InputTable.Columns
             ' get column name
             Dim ColumnName As String = IngixColumnName.ColumnName.ToString()
-            ' add quotes if comma is within name
-            If ColumnName.Contains(",") Then
+            ' escape quotes and add quotes if comma, delimiter, quote or line break is within name
+            ColumnName = ColumnName.Replace("""", """""")
+            If ColumnName.Contains(",") OrElse ColumnName.Contains(TextDelimiter.ToString()) OrElse ColumnName.Contains("""") OrElse ColumnName.Contains(vbCr) OrElse ColumnName.Contains(vbLf) Then
                 ColumnName = """" & ColumnName & """"
             End If
             ' add content to string builder
