@@ -17,7 +17,7 @@ Public Class CleaningReport2
 
             Dim sEndDate As String
 
-            Dim report As New repCleaningReport2
+            Using report As New repCleaningReport2
             report.DataSource = ds
 
             Dim sStartDate As String = Format(dteStartDate.EditValue, "d")
@@ -26,6 +26,7 @@ Public Class CleaningReport2
             report.lblTitle.Text = "Cleaning Report. Departures Between " & sStartDate & " and " & sEndDate
 
             report.ShowRibbonPreviewDialog()
+            End Using
         Catch ex As Exception
             ' A failure in the data call skips the reset above.
             Me.Cursor = Cursors.Default
@@ -38,7 +39,11 @@ Public Class CleaningReport2
 #Region " Lookup Events "
 
     Private Sub gleCleaner_QueryPopUp(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles gleCleaner.QueryPopUp
-        GetCleaners()
+        Try
+            GetCleaners()
+        Catch ex As Exception
+            MsgBoxDX("Error getting cleaners: " + ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+        End Try
     End Sub
 
 #End Region
@@ -53,8 +58,11 @@ Public Class CleaningReport2
 
         Dim ds As DataSet
         Me.Cursor = Cursors.WaitCursor
-        ds = VS.GetCleaners(Username, Password, UserID)
-        Me.Cursor = Cursors.Default
+        Try
+            ds = VS.GetCleaners(Username, Password, UserID)
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
         gleCleaner.Properties.DataSource = ds.Tables(0)
         Loaded = True
     End Sub
