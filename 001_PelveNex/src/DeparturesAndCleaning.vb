@@ -51,11 +51,16 @@ Public Class DeparturesAndCleaning
         ' popup. It is set after the data source, so a failed load retries on the next popup.
         Static blnLoaded As Boolean
         If blnLoaded = False Then
-            Me.Cursor = Cursors.WaitCursor
-            Dim DS As DataSet = VS.GetCleaners(General.Username, General.Password, General.UserID)
-            Me.Cursor = Cursors.Default
-            gleCleaner.Properties.DataSource = DS.Tables(0)
-            blnLoaded = True
+            Try
+                Me.Cursor = Cursors.WaitCursor
+                Dim DS As DataSet = VS.GetCleaners(General.Username, General.Password, General.UserID)
+                Me.Cursor = Cursors.Default
+                gleCleaner.Properties.DataSource = DS.Tables(0)
+                blnLoaded = True
+            Catch ex As Exception
+                Me.Cursor = Cursors.Default
+                MsgBoxDX("Error getting cleaners: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End Try
 
         End If
     End Sub
