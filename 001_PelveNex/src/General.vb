@@ -295,6 +295,12 @@ Module General
             Return Money
         Catch ex As Exception
             Throw New Exception("Error getting live exchange rate: " & ex.Message)
+        Finally
+            If RatesClient.State = System.ServiceModel.CommunicationState.Faulted Then
+                RatesClient.Abort()
+            Else
+                RatesClient.Close()
+            End If
         End Try
     End Function
 
@@ -989,6 +995,8 @@ Module General
 
                 fs.Close()
                 fs.Dispose()
+            Else
+                MsgBoxDX("The file is too large to upload. Files must be smaller than 3 MB.", "Upload Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
 
@@ -1006,18 +1014,19 @@ Module General
             SizeLcl = 0
         End If
 
+        Dim sChunk As Stream = Nothing
+        Dim fsLocal As FileStream = Nothing
+        Dim myHttpWebResponse As HttpWebResponse = Nothing
         Try
             Dim wRemote As HttpWebRequest
             Dim bBuffer As Byte()
             Dim iBytesRead As Integer
             Dim iTotalBytesRead As Long
             Dim SizeRemote As Long
-            Dim sChunk As Stream
-            Dim fsLocal As FileStream
             Dim msTempMemoryStream As New MemoryStream
             Dim bTempBuffer As Byte()
             wRemote = WebRequest.Create(RemotePath)
-            Dim myHttpWebResponse As HttpWebResponse = wRemote.GetResponse()
+            myHttpWebResponse = wRemote.GetResponse()
             SizeRemote = myHttpWebResponse.ContentLength
 
             If Not SizeRemote = SizeLcl Then
@@ -1027,7 +1036,7 @@ Module General
 
                 End Try
 
-                frmCylavio.PBStatus.EditValue = SizeRemote + 1
+                frmCylavio.PB1.Maximum = SizeRemote + 1
                 sChunk = myHttpWebResponse.GetResponseStream
                 ReDim bBuffer(0 To 8192)
                 iTotalBytesRead = 0
@@ -1056,6 +1065,9 @@ Module General
 
             Return True
         Catch ex As Exception
+            If fsLocal IsNot Nothing Then fsLocal.Close()
+            If sChunk IsNot Nothing Then sChunk.Close()
+            If myHttpWebResponse IsNot Nothing Then myHttpWebResponse.Close()
             Return False
         End Try
     End Function
@@ -1275,7 +1287,7 @@ Module General
             "zero", "one", "two", "three", "four", _
             "five", "six", "seven", "eight", "nine", _
             "ten", "eleven", "twelve", "thirteen", "fourteen", _
-            "fifteen", "sixteen", "seventeen", "eightteen", "nineteen"}
+            "fifteen", "sixteen", "seventeen", "eighteen", "nineteen"}
 
         ' Static strings for tens place values 20, 30, etc.
         Static tens() As String = { _
