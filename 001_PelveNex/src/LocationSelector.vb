@@ -69,6 +69,8 @@ Public Class LocationSelector
 
             Catch ex As Exception
 
+            Finally
+                CascadeUpdates = True
             End Try
         End Set
     End Property
@@ -258,14 +260,18 @@ Public Class LocationSelector
 
     Private Sub gleCommunity_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles gleCommunity.EditValueChanged
         ' Goes through the property so the parent editors follow the picked community.
-        CommunityID = gleCommunity.EditValue
+        If gleCommunity.EditValue = 0 Then
+            _CommunityID = 0
+        Else
+            CommunityID = gleCommunity.EditValue
+        End If
     End Sub
 
     ''' <summary>
     ''' The checked radio enables its own level and every level above it, and disables the levels
     ''' below.
     ''' </summary>
-    Private Sub ckCommunity_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckCountry.CheckedChanged, ckCountry.CheckedChanged, ckCity.CheckedChanged, ckCommunity.CheckedChanged
+    Private Sub ckCommunity_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckCountry.CheckedChanged, ckState.CheckedChanged, ckCity.CheckedChanged, ckCommunity.CheckedChanged
         If ckCountry.Checked Then
             gleCountry.Enabled = True
             gleState.Enabled = False
