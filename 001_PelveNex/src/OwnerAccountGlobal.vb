@@ -99,6 +99,9 @@ Public Class OwnerAccountGlobal
         ' Keeps the end date from going before the start. SetDates assigns the start first so this
         ' limit is already in place.
         dteEndDate.Properties.MinValue = CDate(dteStartDate.EditValue)
+        If dteEndDate.EditValue IsNot Nothing AndAlso CDate(dteEndDate.EditValue) < CDate(dteStartDate.EditValue) Then
+            dteEndDate.EditValue = dteStartDate.EditValue
+        End If
         If UpdatingDate = False Then
             cmbQuickPick.Text = "Custom"
         End If
