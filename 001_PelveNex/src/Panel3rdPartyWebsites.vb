@@ -176,6 +176,10 @@ Public Class Panel3rdPartyWebsites
 
         'save the property list and rate and description sets
         Try
+            ' Posts the focused grid row and any open cell editor to the data source.
+            GridViewHomeAwayProperties.PostEditor()
+            GridViewHomeAwayProperties.UpdateCurrentRow()
+            BSHomeAwayPropertyList.EndEdit()
             If dsHomeAwayPropertyList.HasChanges Then
 
                 Me.Cursor = Cursors.WaitCursor
