@@ -25,6 +25,7 @@ Partial Public Class PanelAccount
             Cursor = Cursors.Default
             MsgBoxDX("Error logging on: " & ex.Message, "Logon Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
             LogOff()
+            Return "0"
         End Try
 
         UserID = eUser.ID
