@@ -63,25 +63,25 @@ Partial Public Class PanelAccount
                 'Get mc details and prefill!
                 With General.eUser.MCAddress.Tables("mc").Rows(0)
                     txtMCAddress1.Properties.ReadOnly = True
-                    txtMCAddress1.Text = .Item("address1")
+                    txtMCAddress1.Text = .Item("address1").ToString()
                     txtMCAddress2.Properties.ReadOnly = True
-                    txtMCAddress2.Text = .Item("address2")
+                    txtMCAddress2.Text = .Item("address2").ToString()
                     txtMCCity.Properties.ReadOnly = True
-                    txtMCCity.Text = .Item("city")
+                    txtMCCity.Text = .Item("city").ToString()
                     txtMCState.Properties.ReadOnly = True
-                    txtMCState.Text = .Item("state")
+                    txtMCState.Text = .Item("state").ToString()
                     txtMCZip.Properties.ReadOnly = True
-                    txtMCZip.Text = .Item("zipcode")
+                    txtMCZip.Text = .Item("zipcode").ToString()
                     txtMCName.Properties.ReadOnly = True
-                    txtMCName.Text = .Item("mcname")
+                    txtMCName.Text = .Item("mcname").ToString()
                     txtMCContactName.Properties.ReadOnly = True
-                    txtMCContactName.Text = .Item("name")
+                    txtMCContactName.Text = .Item("name").ToString()
                     txtMCTelephone.Properties.ReadOnly = True
-                    txtMCTelephone.Text = .Item("telephone")
+                    txtMCTelephone.Text = .Item("telephone").ToString()
                     txtMCEmail.Properties.ReadOnly = True
-                    txtMCEmail.Text = .Item("email")
+                    txtMCEmail.Text = .Item("email").ToString()
                     txtMCWebsite.Properties.ReadOnly = True
-                    txtMCWebsite.Text = .Item("website")
+                    txtMCWebsite.Text = .Item("website").ToString()
                 End With
             Else
                 txtMCAddress1.DataBindings.Clear()
