@@ -159,6 +159,9 @@ Public Class PanelAccountingModule
     Private Sub dteStartDate_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dteStartDate.EditValueChanged
         ' Keeps the end date from being set before the start date.
         dteEndDate.Properties.MinValue = dteStartDate.EditValue
+        If CDate(dteEndDate.EditValue) < CDate(dteStartDate.EditValue) Then
+            dteEndDate.EditValue = dteStartDate.EditValue
+        End If
     End Sub
 
 
@@ -237,7 +240,7 @@ Public Class PanelAccountingModule
                 ' QBXmlValue escapes &, <, >, quotes and apostrophes, so names containing them
                 ' keep the XML well formed and cannot end the SQL literal.
                 s &= "<Row><ItemAccount>" & QBXmlValue(GridViewDepositsFromGuests.GetRowCellValue(i, "Account"))
-                s &= "</ItemAccount><ItemAmount>" & GridViewDepositsFromGuests.GetRowCellValue(i, "Amount")
+                s &= "</ItemAccount><ItemAmount>" & Convert.ToString(GridViewDepositsFromGuests.GetRowCellValue(i, "Amount"), System.Globalization.CultureInfo.InvariantCulture)
                 s &= "</ItemAmount>"
                 s &= "<ItemMemo>" & QBXmlValue(GridViewDepositsFromGuests.GetRowCellValue(i, "Reservation")) & "</ItemMemo>"
                 ' The payee is added to every line, and only when it is not blank; whitespace
@@ -291,8 +294,8 @@ Public Class PanelAccountingModule
     End Sub
 
     Public Function GetQBExport_GuestPayments() As DataSet
-        Dim StartDate As Date = General.ConvertDateKindToUnspecified(dteStartDate.DateTime.Date)
-        Dim EndDate As Date = General.ConvertDateKindToUnspecified(dteEndDate.DateTime.Date)
+        Dim StartDate As Date = General.ConvertDateKindToUnspecified(dteDepositsFrom.DateTime.Date)
+        Dim EndDate As Date = General.ConvertDateKindToUnspecified(dteDepositsTo.DateTime.Date)
 
 
         Me.Cursor = Cursors.WaitCursor
@@ -321,7 +324,7 @@ Public Class PanelAccountingModule
         Dim result As String
         Dim s As String = ""
         s = "INSERT INTO DepositLineItems (DepositToAccount, ItemAccount#1, ItemEntityName#1, ItemMemo#1, ItemAmount#1) VALUES "
-        s &= " ('" & QBSqlText(cmbBankAccount.Text) & "', '" & QBSqlText(cmbQBAccount.Text) & "', 'Test Payee', '" & QBSqlText(txtDescription.Text) & "', " & amount & ")"
+        s &= " ('" & QBSqlText(cmbBankAccount.Text) & "', '" & QBSqlText(cmbQBAccount.Text) & "', 'Test Payee', '" & QBSqlText(txtDescription.Text) & "', " & amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
         result = QBRunSQLCommand(s)
 
     End Sub
@@ -359,12 +362,13 @@ Public Class PanelAccountingModule
     Public Function QBGetTable(SQL As String, TableName As String) As DataTable
 
         Dim QBConnectionString As String = CreateQBConnectionString()
-        Dim QBConnection As New QuickBooksConnection(QBConnectionString)
+        Using QBConnection As New QuickBooksConnection(QBConnectionString)
 
         Dim adapter As New QuickBooksDataAdapter(SQL, QBConnection)
         Dim dt As New DataTable
         adapter.Fill(dt)
         Return dt
+        End Using
     End Function
 
     ''' <summary>
@@ -374,14 +378,16 @@ Public Class PanelAccountingModule
         Try
 
             Dim QBConnectionString As String = CreateQBConnectionString()
-            Dim QBConnection As New QuickBooksConnection(QBConnectionString)
-            Dim cmd As New QuickBooksCommand(SQL, QBConnection)
-            cmd.ExecuteNonQuery()
-            Dim result As Hashtable = QBConnection.GetLastResult()
-            ' Returns the id of the record just written, as reported in the connection's last
-            ' result.
-            Dim LastID As String = result.Item("id")
-            Return LastID
+            Using QBConnection As New QuickBooksConnection(QBConnectionString)
+                Using cmd As New QuickBooksCommand(SQL, QBConnection)
+                    cmd.ExecuteNonQuery()
+                    Dim result As Hashtable = QBConnection.GetLastResult()
+                    ' Returns the id of the record just written, as reported in the connection's last
+                    ' result.
+                    Dim LastID As String = result.Item("id")
+                    Return LastID
+                End Using
+            End Using
 
         Catch ex As Exception
             Throw New Exception("Error connecting to Quickbooks: " & ex.Message)
