@@ -119,7 +119,8 @@ Partial Public Class PanelBillPaymentsAndAssets
         BSInvoices.DataSource = dsInvoices.Tables("Invoices")
 
         ' set a check in the grid for "has image"
-        Dim CheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit = TryCast(Me.GridInvoiceReport.RepositoryItems.Add("CheckEdit"), DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit)
+        Dim CheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit = TryCast(Me.GridViewInvoices.Columns("Img").ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit)
+        If CheckEdit1 Is Nothing Then CheckEdit1 = TryCast(Me.GridInvoiceReport.RepositoryItems.Add("CheckEdit"), DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit)
         CheckEdit1.PictureChecked = My.Resources.navScanner16
         CheckEdit1.PictureUnchecked = My.Resources.navBlank16
         CheckEdit1.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Style14
@@ -225,7 +226,7 @@ Partial Public Class PanelBillPaymentsAndAssets
             ' get the current invoice number
             Dim ID As Integer = CInt(BSInvoices.Current("ID"))
             ' get the invoice number
-            Dim strInvoiceNumber As String = CStr(BSInvoices.Current("InvoiceNumber"))
+            Dim strInvoiceNumber As String = BSInvoices.Current("InvoiceNumber").ToString
             If strInvoiceNumber = "" Then
                 ' Falls back to the account reference number only when the invoice number is
                 ' empty.
@@ -247,6 +248,7 @@ Partial Public Class PanelBillPaymentsAndAssets
                     If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                         GetInvoices()
                     End If
+                    frm.Dispose()
 
                 Else
 
@@ -289,6 +291,7 @@ Partial Public Class PanelBillPaymentsAndAssets
                     ' The wait message is hidden before the modal void form opens.
                     General.HidePleaseWait()
                     frm.ShowDialog()
+                    frm.Dispose()
                     ' Reloads after the void form whatever the user did there.
                     GetInvoices()
 
