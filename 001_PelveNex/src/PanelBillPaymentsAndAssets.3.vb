@@ -271,6 +271,7 @@ Partial Public Class PanelBillPaymentsAndAssets
         Dim TotalAmount As Decimal
         Dim Count As Integer
         Dim DifferentSuppliers As Boolean
+        Dim FirstPayableTo As String = ""
 
         ' In the asset view nothing is recalculated. The check tab is disabled there anyway.
         If GridInvoiceReport.MainView Is GridViewInvoices Then
@@ -295,12 +296,13 @@ Partial Public Class PanelBillPaymentsAndAssets
             'create a invoice summary to display and create a list of invoice id's
             For Each row In rows
                 'make sure the invoice isn't paid
-                If row("InvoicePaid") = 0 Then
+                If row IsNot Nothing AndAlso row("InvoicePaid") = 0 Then
                     'check if all selected invoices have the same contact id
                     If Count = 0 Then
                         ' The first unpaid row fixes the supplier. If no unpaid row is selected,
                         ' ContactID stays 0 and the payee address comes back empty.
                         ContactID = row("ContactID")
+                        FirstPayableTo = row("CheckPayableTo").ToString
                     Else
                         If ContactID <> row("ContactID") Then DifferentSuppliers = True
                     End If
@@ -342,10 +344,10 @@ Partial Public Class PanelBillPaymentsAndAssets
 
             'fill in the check payable to details
             Dim CheckPayableTo As String
-            ' Payable-to comes from the focused row of BSInvoices, which need not be one of the
-            ' selected unpaid bills.
-            If BSInvoices.Position >= 0 Then
-                CheckPayableTo = BSInvoices.Current("CheckPayableTo").ToString
+            ' Payable-to comes from the first selected unpaid bill, the same one that fixes the
+            ' supplier.
+            If Count > 0 Then
+                CheckPayableTo = FirstPayableTo
                 txtCheckPayableTo.Text = CheckPayableTo
             Else
                 txtCheckPayableTo.Text = ""
