@@ -417,7 +417,7 @@ Partial Public Class PanelBillPaymentsAndAssets
         'get the property ID for the dragged item
         Dim srcRow As DataRow = CType(e.Data.GetData(GetType(DataRow)), DataRow)
 
-        If Not srcRow Is Nothing Then
+        If Not srcRow Is Nothing AndAlso srcRow.Table Is gridInvoiceBatch.DataSource Then
 
             'get the ID of the dragged item
             Dim PID As Integer = srcRow("PropertyID")
