@@ -81,10 +81,10 @@ Partial Public Class PanelBillPaymentsAndAssets
     End Sub
 
     ''' <summary>
-    ''' This also runs on the payee's EditValueChanging, when its Text still holds the value from
-    ''' before the edit.
+    ''' This also runs on the payee's EditValueChanged, when its Text already holds the value from
+    ''' after the edit.
     ''' </summary>
-    Private Sub txtBatchCheckNumber_EditValueChanged(sender As Object, e As EventArgs) Handles txtBatchCheckNumber.EditValueChanged, txtBatchCheckPayableTo.EditValueChanging
+    Private Sub txtBatchCheckNumber_EditValueChanged(sender As Object, e As EventArgs) Handles txtBatchCheckNumber.EditValueChanged, txtBatchCheckPayableTo.EditValueChanged
         Dim check As String = txtBatchCheckNumber.EditValue.ToString.Trim
         If check = "" Then
             ckBatchPrintOnCheck.Enabled = False
