@@ -85,16 +85,14 @@ Partial Public Class PanelBookings
             If BSBookings.Position >= 0 Then
                 dsPartyMembers = VS.GetPartyMembers(Username, Password, OwnerUserID, BSBookings.Current("ID"), PropertyID)
                 bsPartyMembers.DataSource = dsPartyMembers.Tables(0)
+                ' Counting runs only after this booking's guests have been loaded.
+                CountMembers()
             End If
 
         Catch ex As Exception
 
             MsgBoxDX("LoadPartyMembers: Error reading party members: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
-
-        ' This runs even when no row is current or the load failed, so it recounts whatever
-        ' dsPartyMembers already holds. Its own Try only prints an error.
-        CountMembers()
 
     End Sub
 
@@ -226,7 +224,6 @@ Partial Public Class PanelBookings
             CalcNights()
             Cursor = Cursors.Default
         Catch ex As Exception
-            tabBookingDetails.EndUpdate()
             Cursor = Cursors.Default
             MsgBoxDX("BSBookings_CurrentChanged, Error 1: " & ex.Message, "Oops!")
 
