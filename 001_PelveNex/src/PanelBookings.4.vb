@@ -418,9 +418,9 @@ Partial Public Class PanelBookings
         Me.Cursor = Cursors.WaitCursor
         Dim BookingID As Integer = BSBookings.Current("ID")
         ' The wide date range means all cleans for this BookingID are returned regardless of date.
-        ' The strings are converted to dates using the current culture.
-        Dim CleanDateFrom As Date = "1 Jan 2000"
-        Dim CleanDateTo As Date = "31 Dec 2070"
+        ' The dates are built from numbers, so they do not depend on the current culture.
+        Dim CleanDateFrom As Date = New Date(2000, 1, 1)
+        Dim CleanDateTo As Date = New Date(2070, 12, 31)
 
         ' dsCleans is replaced, so any unsaved edits in the old dataset are lost; callers save
         ' first where that matters.
@@ -542,7 +542,7 @@ Partial Public Class PanelBookings
         If ckShowCancelled.Checked Then
             pnlBookings.BSBookings.Filter = ""
         Else
-            pnlBookings.BSBookings.Filter = "cancelled=false"
+            pnlBookings.BSBookings.Filter = "cancelled=0"
 
         End If
     End Sub
