@@ -28,13 +28,13 @@ Partial Public Class PanelBookings
             Dim BookingID As Integer
             Dim BookingDateFrom As Date
             Try
-                ' If no booking is current, the warning is shown but building continues, and
-                ' BookingID stays 0 in the link.
+                ' If no booking is current, the warning is shown and no link is built.
                 BookingID = CType(BSBookings.Current("ID"), Integer)
                 BookingDateFrom = CType(BSBookings.Current("datefrom"), Date)
 
             Catch ex As Exception
                 XtraMessageBox.Show("You need to add and select a booking first", "Credit Card Processing", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Return ""
             End Try
             ' Settings are saved before the link is built, so the payment page reads the latest
             ' stored values.
@@ -45,7 +45,7 @@ Partial Public Class PanelBookings
             ' Val reads only the leading number. "120.50 EUR" gives 120.5, and text with no number
             ' gives 0, which leaves the amount out of the link.
             If Val(txtCCAmount.Text) > 0 Then
-                AmountLink = "&a=" & Val(txtCCAmount.Text)
+                AmountLink = "&a=" & Val(txtCCAmount.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
             End If
 
             Dim PaymentLink As String = "&PT="
@@ -65,6 +65,7 @@ Partial Public Class PanelBookings
 
     Private Sub lnkCCPaymentLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkCCPaymentLink.LinkClicked
         Dim Link As String = BuildCCLink()
+        If Link = "" Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         ' Opens the link with the system's default handler, usually the browser.
         Process.Start(Link)
@@ -74,6 +75,7 @@ Partial Public Class PanelBookings
 
     Private Sub btnCCCopyToClipboard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCCCopyToClipboard.Click
         Dim Link As String = BuildCCLink()
+        If Link = "" Then Exit Sub
         Clipboard.SetText(Link)
     End Sub
 
@@ -140,6 +142,7 @@ Partial Public Class PanelBookings
                 PreviewForm = New frmPreviewBookingConfirmation
                 PreviewForm.HTML = sMsg
                 PreviewForm.ShowDialog()
+                PreviewForm.Dispose()
                 Exit Sub
             End If
 
@@ -320,13 +323,15 @@ Partial Public Class PanelBookings
         Dim ds As DataSet
         Try
             Me.Cursor = Cursors.WaitCursor
-            ' Loads change history only for the current booking ID. Errors are swallowed, so the
-            ' grid keeps whatever it showed before.
+            ' Loads change history only for the current booking ID. On error the grid is cleared
+            ' and the error is shown.
             ds = VS.GetBookingsAudit(Username, Password, UserID, 0, PropertyID, Date.Now, Date.Now, 0, True, True, True, BSBookings.Current("ID"))
             gridBookings.DataSource = ds.Tables(0)
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            gridBookings.DataSource = Nothing
+            MsgBoxDX("Error: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
 
