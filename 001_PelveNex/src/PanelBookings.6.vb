@@ -117,6 +117,7 @@ Partial Public Class PanelBookings
         If BSBookings.Position >= 0 Then
             Dim fBookingActions = New frmBookingActions(BSBookings.Current.Item("ID"))
             fBookingActions.ShowDialog()
+            fBookingActions.Dispose()
         End If
     End Sub
 
@@ -127,7 +128,7 @@ Partial Public Class PanelBookings
 
     Private Sub btnUpdateDates_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUpdateDates.Click
         If BSBookings.Position >= 0 Then
-            Dim fEditDates = New frmEditDates
+            Using fEditDates As New frmEditDates
             fEditDates.BookingID = BSBookings.Current.Item("ID")
             fEditDates.Arrive = BSBookings.Current.Item("DateFrom")
             fEditDates.Depart = BSBookings.Current.Item("DateTo")
@@ -147,6 +148,7 @@ Partial Public Class PanelBookings
                     CalcNights()
                 End If
             End If
+            End Using
         End If
     End Sub
 
@@ -159,6 +161,7 @@ Partial Public Class PanelBookings
             ' appears.
             fViewUploadedImages.GetUploadedImages()
             fViewUploadedImages.ShowDialog()
+            fViewUploadedImages.Dispose()
         End If
     End Sub
 
