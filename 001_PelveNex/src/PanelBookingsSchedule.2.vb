@@ -167,7 +167,8 @@ Partial Public Class PanelBookingsSchedule
         Dim newConflicts As New AppointmentBaseCollection()
         For i As Integer = 0 To orgConflicts.Count - 1
             Dim rId As Integer = CInt((orgConflicts(i)).ResourceId)
-            If Not SS1.Resources.GetResourceById(rId).CustomFields("AOAProperty") Then
+            If Not If(IsDBNull(SS1.Resources.GetResourceById(rId).CustomFields("AOAProperty")), False,
+                      SS1.Resources.GetResourceById(rId).CustomFields("AOAProperty")) Then
                 newConflicts.Add(e.Conflicts(i))
             End If
         Next i
@@ -206,7 +207,9 @@ Partial Public Class PanelBookingsSchedule
                             ' The hatch is narrowed by one pixel on each side, so a 40 pixel cell
                             ' gets a 38 pixel fill.
                             rect.Inflate(-1, 0)
-                            e.Cache.Graphics.FillRectangle(New System.Drawing.Drawing2D.HatchBrush(Drawing2D.HatchStyle.ZigZag, Color.Green, Color.Transparent), rect)
+                            Using hb As New System.Drawing.Drawing2D.HatchBrush(Drawing2D.HatchStyle.ZigZag, Color.Green, Color.Transparent)
+                                e.Cache.Graphics.FillRectangle(hb, rect)
+                            End Using
                             ' Marking the cell handled stops later default drawing from painting
                             ' over the hatch.
                             e.Handled = True
@@ -235,11 +238,15 @@ Partial Public Class PanelBookingsSchedule
             ' The start date of the booking being allocated is hatched green and its finish date
             ' red.
             If cell.Interval.Start.Date = StartDate Then
-                e.Cache.Graphics.FillRectangle(New System.Drawing.Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent60, Color.Green, Color.Transparent), e.Bounds)
+                Using hb As New System.Drawing.Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent60, Color.Green, Color.Transparent)
+                    e.Cache.Graphics.FillRectangle(hb, e.Bounds)
+                End Using
             End If
 
             If cell.Interval.Start.Date = FinishDate Then
-                e.Cache.Graphics.FillRectangle(New System.Drawing.Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent60, Color.Red, Color.Transparent), e.Bounds)
+                Using hb As New System.Drawing.Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent60, Color.Red, Color.Transparent)
+                    e.Cache.Graphics.FillRectangle(hb, e.Bounds)
+                End Using
             End If
 
             e.Handled = True
@@ -265,11 +272,15 @@ Partial Public Class PanelBookingsSchedule
                         Dim FinishDate As Date = sc1.SelectedAppointments(0).End.Date
 
                         If cell.Interval.Start.Date = StartDate Then
-                            e.Cache.Graphics.FillRectangle(New System.Drawing.Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent60, Color.Green, Color.Transparent), e.Bounds)
+                            Using hb As New System.Drawing.Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent60, Color.Green, Color.Transparent)
+                                e.Cache.Graphics.FillRectangle(hb, e.Bounds)
+                            End Using
                         End If
 
                         If cell.Interval.Start.Date = FinishDate Then
-                            e.Cache.Graphics.FillRectangle(New System.Drawing.Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent60, Color.Red, Color.Transparent), e.Bounds)
+                            Using hb As New System.Drawing.Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent60, Color.Red, Color.Transparent)
+                                e.Cache.Graphics.FillRectangle(hb, e.Bounds)
+                            End Using
                         End If
 
                     Else
@@ -278,7 +289,9 @@ Partial Public Class PanelBookingsSchedule
                         If sc1.SelectedInterval.Duration.Days = 1 Then
                             ' A single selected day is filled solid blue.
                             If cell.Interval.Start.Date = sc1.SelectedInterval.Start.Date Then
-                                e.Cache.Graphics.FillRectangle(New SolidBrush(Color.Blue), e.Bounds)
+                                Using sb As New SolidBrush(Color.Blue)
+                                    e.Cache.Graphics.FillRectangle(sb, e.Bounds)
+                                End Using
                             End If
                         End If
 
@@ -288,14 +301,18 @@ Partial Public Class PanelBookingsSchedule
                             ' since end marks the beginning of the next day
                             ' it can be excluded from the selected interval
                             If cell.Interval.Start.Date = sc1.SelectedInterval.Start.Date Then
-                                e.Cache.Graphics.FillRectangle(New System.Drawing.Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent60, Color.Green, Color.Transparent), e.Bounds)
+                                Using hb As New System.Drawing.Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent60, Color.Green, Color.Transparent)
+                                    e.Cache.Graphics.FillRectangle(hb, e.Bounds)
+                                End Using
 
                             End If
                             ' Selection end is exclusive, so one minute is stepped back to find
                             ' the last selected day; for a selection from the 3rd 00:00 to the 6th
                             ' 00:00 this gives the 5th 23:59, and the 5th is marked red.
                             If cell.Interval.Start.Date = DateAdd(DateInterval.Minute, -1, sc1.SelectedInterval.End).Date Then
-                                e.Cache.Graphics.FillRectangle(New System.Drawing.Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent60, Color.Red, Color.Transparent), e.Bounds)
+                                Using hb As New System.Drawing.Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent60, Color.Red, Color.Transparent)
+                                    e.Cache.Graphics.FillRectangle(hb, e.Bounds)
+                                End Using
                             End If
                         End If
                     End If
