@@ -37,6 +37,7 @@ Partial Public Class PanelBookingsSchedule
         Dim CurrentPropertyIndex As Integer = sc1.ActiveView.FirstVisibleResourceIndex
 
         ' Hidden so the navigation buttons do not show up in the captured images.
+        Dim CurrentNavigationButtonVisibility As DevExpress.XtraScheduler.NavigationButtonVisibility = sc1.ActiveView.NavigationButtonVisibility
         sc1.ActiveView.NavigationButtonVisibility = DevExpress.XtraScheduler.NavigationButtonVisibility.Never
 
         g = PrintingSystem1.Graph
@@ -55,15 +56,14 @@ Partial Public Class PanelBookingsSchedule
         ' conversion to Integer throws.
         TotalItems = Math.Ceiling(TotalProperties / PropertiesPerPage)
 
-        ' ReDim b(TotalItems) gives TotalItems + 1 slots. That covers the extra pass the inclusive
-        ' loop makes when TotalProperties is an exact multiple of PropertiesPerPage, e.g. 20 and
-        ' 10 give passes 0, 10 and 20.
+        ' ReDim b(TotalItems) gives TotalItems + 1 slots, one more than the loop needs, e.g. 20
+        ' and 10 give passes 0 and 10.
         ReDim b(TotalItems)
 
         CurrentResourceIndex = 0
 
         'display recent screenshot
-        For i = 0 To TotalProperties Step PropertiesPerPage
+        For i = 0 To TotalProperties - 1 Step PropertiesPerPage
 
             sc1.ActiveView.FirstVisibleResourceIndex = i
             ' The capture reads pixels off the screen, so the scheduler has to finish repainting
@@ -75,9 +75,9 @@ Partial Public Class PanelBookingsSchedule
             Dim bmp As Image = ScreenShot.CaptureWindow(SplitContainerControl2.Handle)
 
             b(CurrentResourceIndex) = g.DrawImage(bmp, New RectangleF( _
-            0, FinalHeight * i, bmp.Width, bmp.Height), BorderSide.None, Color.Transparent)
+            0, FinalHeight, bmp.Width, bmp.Height), BorderSide.None, Color.Transparent)
 
-            FinalHeight = b(CurrentResourceIndex).Size.Height
+            FinalHeight += b(CurrentResourceIndex).Size.Height
 
             ' No break after the last expected page, so the preview does not end with a blank
             ' page.
@@ -95,7 +95,7 @@ Partial Public Class PanelBookingsSchedule
         PrintingSystem1.PreviewFormEx.Show()
 
         sc1.ActiveView.FirstVisibleResourceIndex = CurrentPropertyIndex
-        sc1.ResourceNavigator.Visibility = DevExpress.XtraScheduler.ResourceNavigatorVisibility.Auto
+        sc1.ActiveView.NavigationButtonVisibility = CurrentNavigationButtonVisibility
 
         Me.Cursor = Cursors.Default
     End Sub
