@@ -21,18 +21,21 @@ Partial Public Class PanelBookingsSchedule
         Dim mc, k, diff, Line, x As Integer
         Dim shdate, edate As Date
         Const MaxDateOffset As Integer = 2
+        Dim SSf As frmSS = Nothing
+        Dim inUpdate As Boolean = False
 
         Try
             Me.Cursor = Cursors.WaitCursor
             General.ShowPleaseWait("Creating Spreadsheet")
 
-            Dim SSf As New frmSS
+            SSf = New frmSS
             Dim sheet As Worksheet = SSf.SS1.ActiveWorksheet
             SSf.Show()
 
 
             ' BeginUpdate batches the cell writes until EndUpdate.
             SSf.SS1.BeginUpdate()
+            inUpdate = True
             Line = 0 : mc = 0
             sheet.Cells(Line, mc).Font.FontStyle = SpreadsheetFontStyle.Bold
             sheet.Cells(Line, mc).Value = "Reservations Export"
@@ -102,10 +105,12 @@ Partial Public Class PanelBookingsSchedule
                 Line += 1
             Next rwV
 
+            inUpdate = False
             SSf.SS1.EndUpdate()
             Me.Cursor = Cursors.Default
             General.HidePleaseWait()
         Catch ex As Exception
+            If inUpdate Then SSf.SS1.EndUpdate()
             Me.Cursor = Cursors.Default
             General.HidePleaseWait()
             MsgBoxDX("Error: " + ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
@@ -164,6 +169,7 @@ Partial Public Class PanelBookingsSchedule
                 ' its current property.
                 If frmMAOAB.DestinationPropertyID > 0 Then sc1.SelectedAppointments(0).ResourceId = frmMAOAB.DestinationPropertyID
             End If
+            frmMAOAB.Dispose()
         Else
             Dim frmMB As New frmMoveBooking
             frmMB.Owner = ParentForm
@@ -172,6 +178,7 @@ Partial Public Class PanelBookingsSchedule
             General.HidePleaseWait()
             Me.Cursor = Cursors.Default
             If frmMB.ShowDialog = Windows.Forms.DialogResult.OK AndAlso frmMB.NewPID > 0 Then sc1.SelectedAppointments(0).ResourceId = frmMB.NewPID
+            frmMB.Dispose()
         End If
     End Sub
 
