@@ -66,6 +66,7 @@ Partial Public Class PanelCreditCardProcessing
                 Cursor = Cursors.Default
             End If
         Catch ex As Exception
+            Cursor = Cursors.Default
             MsgBoxDX("Error loading Credit Card grid layout. Default layout used", "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
@@ -149,6 +150,7 @@ Partial Public Class PanelCreditCardProcessing
         Catch ex As Exception
             Cursor = Cursors.Default
             MsgBox(ex.Message)
+            Exit Sub
         End Try
         Cursor = Cursors.Default
         Try
@@ -334,6 +336,10 @@ Partial Public Class PanelCreditCardProcessing
                 btnCCLink.Enabled = False
             End If
         Catch ex As Exception
+            grpNonMerchantButtons.Enabled = False
+            grpMerchantButtons.Enabled = False
+            pnlDeleteAndComment.Enabled = False
+            MsgBoxDX("Error: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
     Public Sub PrintCardDetails()
