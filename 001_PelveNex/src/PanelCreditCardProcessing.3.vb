@@ -215,11 +215,16 @@ Partial Public Class PanelCreditCardProcessing
 
             ' A value of 0 or less means no booking was picked, and the service is not called.
             If BookingID > 0 Then
-                Me.txtBookingID.Text = BookingID
                 Dim CCID As Integer = BSCC.Current("ID")
                 Cursor = Windows.Forms.Cursors.WaitCursor
                 Dim Result As String = VS.AssignCCPaymentToBooking(Username, Password, UserID, CCID, BookingID)
                 Cursor = Windows.Forms.Cursors.Default
+                If Result <> "" Then
+                    MsgBoxDX("Error assigning payment to booking: " & Result, "Oops!", Windows.Forms.MessageBoxButtons.OK,
+                             Windows.Forms.MessageBoxIcon.Asterisk)
+                Else
+                    Me.txtBookingID.Text = BookingID
+                End If
 
             End If
 
