@@ -302,7 +302,13 @@ Partial Public Class PanelCustomReports
             Catch ex As Exception
 
             End Try
+        Else
+            Me.Cursor = Cursors.Default
+            General.HidePleaseWait()
         End If
+
+        RemoveHandler designer2.Shown, AddressOf cs
+        designer2.Dispose()
 
     End Sub
 
@@ -346,9 +352,9 @@ Partial Public Class PanelCustomReports
 
             General.Status("")
 
-            Me.Cursor = Cursors.Default
-
         End If
+
+        Me.Cursor = Cursors.Default
 
     End Sub
 
