@@ -132,6 +132,7 @@ Partial Public Class PanelCustomReports
     End Sub
 
     Private Sub btnCopyReport_Click(sender As Object, e As EventArgs) Handles btnCopyReport.Click
+        If lstReports.SelectedItem Is Nothing Then Exit Sub
         Dim f As New frmAddCopyRenameReport
         ' A report must be selected here, because the full path of the existing file is handed to
         ' the dialog.
@@ -146,6 +147,7 @@ Partial Public Class PanelCustomReports
     End Sub
 
     Private Sub btnRenameReport_Click(sender As Object, e As EventArgs) Handles btnRenameReport.Click
+        If lstReports.SelectedItem Is Nothing Then Exit Sub
         Dim f As New frmAddCopyRenameReport
         f.SetFormType(ReportsFolder & lstReports.SelectedItem.ToString.Trim & ".repx") = frmAddCopyRenameReport.FormTypes.Rename
         f.ShowDialog()
