@@ -1419,7 +1419,7 @@ Partial Class PanelCustomReports
         '
         'SaveXLSFile
         '
-        Me.SaveXLSFile.DefaultExt = "csv"
+        Me.SaveXLSFile.DefaultExt = "xls"
         Me.SaveXLSFile.Filter = "Excel Files|*.xls"
         Me.SaveXLSFile.Title = "Export to Microsoft Excel"
         '
