@@ -62,6 +62,7 @@ Public Class PanelCustomWebPages
         ' Save pending edits first, because GetCustomWebPages below replaces the whole DataSet and
         ' would drop unsaved changes.
         SaveCustomWebPages()
+        If DSWebpages.HasChanges Then Return
         Try
             Dim FileName As String = txtNewPageFileName.Text
             Dim Title As String = txtNewPageTitle.Text
@@ -74,6 +75,7 @@ Public Class PanelCustomWebPages
             ' corrected.
             If result = 0 Then
                 MsgBoxDX("Error adding page: " & result, "Can not add page", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                Return
             Else
                 btnAdd.HideDropDown()
             End If
@@ -92,6 +94,7 @@ Public Class PanelCustomWebPages
         ' Save before reading the current row, since a successful delete reloads the DataSet and
         ' would drop unsaved edits.
         SaveCustomWebPages()
+        If DSWebpages.HasChanges Then Return
         ' Position is below 0 when the list has no rows, so there is nothing to delete.
         If BSWebPages.Position < 0 Then Return
         Dim PageName As String = BSWebPages.Current("PageName")
@@ -141,7 +144,7 @@ Public Class PanelCustomWebPages
         If BSWebPages.Position < 0 Then Return
         Dim Webpage As String = link1.Text
         ' Process.Start opens the text as a URL only with a scheme; the link text may lack one.
-        If Webpage.ToLower.Contains("http://") = False Then
+        If Webpage.ToLower.Contains("http://") = False AndAlso Webpage.ToLower.Contains("https://") = False Then
             Webpage = "http://" & Webpage
         End If
         Process.Start(Webpage)
