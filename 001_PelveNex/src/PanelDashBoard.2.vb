@@ -97,6 +97,7 @@ Partial Public Class panelDashBoard
             LoadSchedule()
             Exit Sub
         End If
+        Try
         Me.Cursor = Cursors.WaitCursor
         ShowPleaseWait("Loading Dashboard Data ...")
         Dim ePage As New CylavioWS.eDashBoardPage
@@ -132,6 +133,11 @@ Partial Public Class panelDashBoard
         ' listed and 0 is not.
         BSOwnerAccountBalances.Filter = "TodaysBalance<0"
         HidePleaseWait()
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            HidePleaseWait()
+            XtraMessageBox.Show(ex.Message)
+        End Try
     End Sub
 #End Region
 
