@@ -97,7 +97,11 @@ Public Class PanelDescriptions
             ds.Tables.Add(dtD)
             Dim RetText As String = VS.SaveDescriptions(PropertyID, Username, Password, ds, OwnerUserID)
             Me.Cursor = Cursors.Default
-            IsDescriptionSortDirty = False
+            If RetText <> "" Then
+                MsgBox("Error saving description order:" & vbCrLf & vbCrLf & RetText)
+            Else
+                IsDescriptionSortDirty = False
+            End If
         End If
     End Sub
     ''' <summary>
@@ -196,6 +200,9 @@ Public Class PanelDescriptions
                         Dim DescriptionID As Integer = tvDescriptions.SelectedNode.Tag
                         phase = "call WS function"
                         Dim ret As String = VS.DeleteDescription(PropertyID, Username, Password, DescriptionID, OwnerUserID, nSet)
+                        If ret <> "" Then
+                            MsgBoxDX("Error Deleting Description: " & ret, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        End If
                         phase = "get descriptions"
                         ' GetDescriptions rebuilds the tree from the server, so the deleted node
                         ' is gone and the first node is selected again.
@@ -223,8 +230,9 @@ Public Class PanelDescriptions
             ' Renamed titles reach the server only through the sort-order save, so the order is
             ' marked dirty.
             IsDescriptionSortDirty = True
-            If tvDescriptions.SelectedNode.Text.Length > 30 Then
-                tvDescriptions.SelectedNode.Text = Microsoft.VisualBasic.Left(tvDescriptions.SelectedNode.Text, 30)
+            If e.Label IsNot Nothing AndAlso e.Label.Length > 30 Then
+                e.CancelEdit = True
+                e.Node.Text = Microsoft.VisualBasic.Left(e.Label, 30)
             End If
         Catch ex As Exception
             Me.Cursor = Cursors.Default
@@ -296,10 +304,14 @@ Public Class PanelDescriptions
                 Dim nid As Integer = VS.AddDescription(PropertyID, Username, Password, NewDesc, OwnerUserID, nSet)
                 If nid > 0 Then
                     GetDescriptions()
+                    If tvDescriptions.Nodes.Count > 0 Then
+                        NewHTMLEditor.HtmlEditor.Enabled = True
+                        ' Selects the last node, where the new description is expected after the reload.
+                        tvDescriptions.SelectedNode = tvDescriptions.Nodes.Item(tvDescriptions.Nodes.Count - 1)
+                    End If
+                Else
+                    MsgBox("Error adding description")
                 End If
-                NewHTMLEditor.HtmlEditor.Enabled = True
-                ' Selects the last node, where the new description is expected after the reload.
-                tvDescriptions.SelectedNode = tvDescriptions.Nodes.Item(tvDescriptions.Nodes.Count - 1)
                 Me.Cursor = Cursors.Default
             End If
         Else
