@@ -226,7 +226,7 @@ Partial Class PanelGeneralSettings
         Me.spinCalendarCols.IsFloatValue = False
         Me.spinCalendarCols.Mask.EditMask = "N00"
         Me.spinCalendarCols.MaxValue = New Decimal(New Integer() {4, 0, 0, 0})
-        Me.spinCalendarCols.MinValue = New Decimal(New Integer() {1, 0, 0, -2147418112})
+        Me.spinCalendarCols.MinValue = New Decimal(New Integer() {1, 0, 0, 0})
         Me.spinCalendarCols.Name = "spinCalendarCols"
         '
         'BandedGridColumn7
