@@ -181,7 +181,7 @@ Partial Class PanelImages
         Me.btnMoveImageDown.Name = "btnMoveImageDown"
         Me.btnMoveImageDown.Size = New System.Drawing.Size(48, 48)
         Me.btnMoveImageDown.TabIndex = 63
-        Me.btnMoveImageDown.Text = "Move sort order down"
+        Me.btnMoveImageDown.ToolTip = "Move sort order down"
         '
         'btnMoveImageUp
         '
