@@ -38,7 +38,11 @@ Public Class PanelImages
             ds = New DataSet
             ds.Tables.Add(dt)
             result = General.VS.SaveImages(General.PropertyID, General.Username, General.Password, ds, General.OwnerUserID)
-            General.IsImageSortDirty = False
+            If result = "" Then
+                General.IsImageSortDirty = False
+            Else
+                MsgBox("Error saving image data: " & vbCrLf & vbCrLf & result)
+            End If
             Me.Cursor = Cursors.Default
             General.Status("")
         End If
@@ -73,7 +77,9 @@ Public Class PanelImages
 
                     Try
                         General.HTTPDownloadFile(imageurl, filepath)
-                        ImageList1.Images.Add(filename, Image.FromFile(filepath))
+                        Using thumb As Image = Image.FromFile(filepath)
+                            ImageList1.Images.Add(filename, New Bitmap(thumb))
+                        End Using
                         ' i advances only after a successful download, so each node's image index
                         ' matches its thumbnail's position in ImageList1 even when some downloads
                         ' fail.
@@ -95,6 +101,7 @@ Public Class PanelImages
                 End If
             End If
             frmCylavio.Cursor = Cursors.Default
+            Return True
 
 
         Catch ex As Exception
@@ -127,6 +134,7 @@ Public Class PanelImages
                 frmCylavio.PBStatus.EditValue = i
                 frmCylavio.lblProgress.Caption = "Processing file '" & Path.GetFileName(filename) & "' (" & i & " of " & FileCount & ")"
 
+                If frmImagePreview.pic1.Image IsNot Nothing Then frmImagePreview.pic1.Image.Dispose()
                 frmImagePreview.pic1.Image = Image.FromFile(filename)
                 frmImagePreview.Visible = True
                 Application.DoEvents()
@@ -151,6 +159,8 @@ Public Class PanelImages
 
             Next
             frmImagePreview.Hide()
+            frmImagePreview.pic1.Image.Dispose()
+            frmImagePreview.pic1.Image = Nothing
             frmCylavio.PBStatus.EditValue = 0
             frmCylavio.lblProgress.Caption = "Image Upload complete."
             lstFileUpload.Items.Clear()
@@ -163,7 +173,10 @@ Public Class PanelImages
         ' Edits during property loading do not mark the sort as changed.
         If Not General.LoadingProperty Then General.IsImageSortDirty = True
         ' Keeps captions within the 100-character limit used when saving.
-        If Me.tvImages.SelectedNode.Text.Length > 100 Then Me.tvImages.SelectedNode.Text = Strings.Left(Me.tvImages.SelectedNode.Text, 100)
+        If e.Label IsNot Nothing AndAlso e.Label.Length > 100 Then
+            e.CancelEdit = True
+            e.Node.Text = Strings.Left(e.Label, 100)
+        End If
     End Sub
 
     Private Sub pnlDragDrop_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pnlDragDrop.DragEnter
