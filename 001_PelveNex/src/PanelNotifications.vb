@@ -61,8 +61,9 @@ Public Class PanelNotifications
     Public Sub GetNotificationsCompleted(ByVal sender As Object, e As CylavioWS.GetNotificationsCompletedEventArgs)
         Try
             lblPolling.Visible = False
-            ' The request above has already sent the previous download date. This overwrites it
-            ' before the results are checked, so the comparison further down sees the new value.
+            ' The request above has already sent the previous download date. It is kept here
+            ' before it is overwritten, so the comparison further down sees the previous value.
+            Dim PreviousDownloadDate As Date = My.Settings.LastNotificationDownloadDate
             My.Settings.LastNotificationDownloadDate = Date.Now 'set date here so that it only runs once even if multiple users logged in
 
             ' With no data set, the grid, counters and popups keep their previous state.
@@ -91,7 +92,7 @@ Public Class PanelNotifications
             Next
 
             If My.Settings.NotificationSounds And e.Result.DS.Tables(0).Rows.Count > 0 Then
-                If LastDate > My.Settings.LastNotificationDownloadDate Then 'always play a notification sound if new notification meets criteria
+                If LastDate > PreviousDownloadDate Then 'always play a notification sound if new notification meets criteria
                     ' The sound follows the type code the service reports for the last
                     ' notification. Codes 0 to 3 have their own sound, and any other code plays
                     ' the generic one.
@@ -131,6 +132,7 @@ Public Class PanelNotifications
 
             'popups here
             StopTimer()
+            Try
             For Each dr In e.Result.DS.Tables(0).Rows
                 ' Only unread rows flagged for a forced popup are shown. Each one is then marked
                 ' read and unflagged in the local table, and the counters are raised again.
@@ -148,9 +150,12 @@ Public Class PanelNotifications
                     GetNotificationCounters()
                 End If
             Next
-            StartTimer(False)
+            Finally
+                StartTimer(False)
+            End Try
 
         Catch ex As Exception
+            RefreshingDatset = False
             Cursor = Cursors.Default
             General.Status("Error getting notifications")
         End Try
@@ -204,9 +209,10 @@ Public Class PanelNotifications
     End Sub
     Private Sub link1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles link1.LinkClicked
         If BSNotifications.Position >= 0 Then
-            Dim prefix As String = link1.Text.Trim.ToLower.Replace("http://", "")
+            Dim prefix As String = link1.Text.Trim
+            If prefix.StartsWith("http://", StringComparison.OrdinalIgnoreCase) Then prefix = prefix.Substring(7)
             Try
-                If prefix.StartsWith("https://") Then
+                If prefix.StartsWith("https://", StringComparison.OrdinalIgnoreCase) Then
                     Process.Start(prefix)
                 Else
                     Process.Start("http://" & prefix)
