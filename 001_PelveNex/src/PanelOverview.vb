@@ -59,7 +59,11 @@ Public Class PanelOverview
         ' pid is the selected property and uid the owner's user ID, not the signed-in user's. With
         ' no property selected the link still carries the current ID.
         txtCCPaymentURL.Text = "https://secure.payments.example/cc/cc-payment.aspx?pid=" & CStr(General.PropertyID) & "&uid=" & CStr(General.OwnerUserID)
-        lblSelectedPropertyID.Text = CStr(General.PropertyID)
+        If General.PropertyID > 0 Then
+            lblSelectedPropertyID.Text = CStr(General.PropertyID)
+        Else
+            lblSelectedPropertyID.Text = "-"
+        End If
 
     End Sub
 
