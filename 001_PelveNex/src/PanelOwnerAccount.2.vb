@@ -244,7 +244,7 @@ Partial Public Class PanelOwnerAccount
             Catch ex As Exception
                 Me.Cursor = Cursors.Default
                 MsgBoxDX("Error: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Return True
+                Return False
             End Try
         End If
         ' This point is reached only when the view is not Monthly.
