@@ -170,6 +170,7 @@ Partial Public Class PanelOwnerAccount
                 RepEscrow.ExportToHtml(FileName)
 
                 Dim HTMLText As String = My.Computer.FileSystem.ReadAllText(FileName)
+                My.Computer.FileSystem.DeleteFile(FileName)
                 Return HTMLText
 
             Else
@@ -308,6 +309,12 @@ Partial Public Class PanelOwnerAccount
             Me.Cursor = Cursors.WaitCursor
             Status("Creating Email")
             Dim strHTML As String = PrintReport(False, True)
+            If strHTML Is Nothing Then
+                Me.Cursor = Cursors.Default
+                Status("")
+                popupEmailOwner.HidePopup()
+                Exit Sub
+            End If
             Status("Sending to Server")
             ' A test goes to the current user's own address. A real send passes an empty address
             ' and the owner's user ID.
@@ -423,6 +430,7 @@ Partial Public Class PanelOwnerAccount
             ' The main form is disabled so the property cannot be changed while the loop selects
             ' each one in turn.
             frmCylavio.Enabled = False
+            Try
             For Each dRow As DataRow In dsPropertyList.Tables(0).Rows
                 Dim PropID As Integer = CInt(dRow("ID"))
                 ' PrintReport takes the property name from frmCylavio.PL, so each property is
@@ -431,7 +439,9 @@ Partial Public Class PanelOwnerAccount
                 PrintReport(False, False)
                 Application.DoEvents()
             Next
+            Finally
             frmCylavio.Enabled = True
+            End Try
         End If
     End Sub
 
