@@ -186,6 +186,7 @@ Public Class PanelSavedQuotes
                     GetQuoteTypes()
                     SelectQuoteType(intRowID)
                     Me.Cursor = Cursors.Default
+                    If strReturn <> "" Then MsgBoxDX("Error editing quote type: " & strReturn, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Catch ex As Exception
                     Me.Cursor = Cursors.Default
                     MsgBoxDX("Error editing quote type: " & ex.Message(), "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -205,6 +206,7 @@ Public Class PanelSavedQuotes
                         Dim strReturn As String = VS.DeleteQuoteType(Username, Password, UserID, intRowID)
                         GetQuoteTypes()
                         Me.Cursor = Cursors.Default
+                        If strReturn <> "" Then MsgBoxDX("Error deleting Quote Type: " & strReturn, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Catch ex As Exception
                         Me.Cursor = Cursors.Default
                         MsgBoxDX("Error deleting Quote Type: " & ex.Message(), "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -294,6 +296,7 @@ Public Class PanelSavedQuotes
             F.BookingID = BSQuotes.Current("ID")
             ' A quote ID of 0 opens no dialog.
             If F.BookingID <> 0 Then F.ShowDialog()
+            F.Dispose()
         End If
     End Sub
     Private Sub tabSavedQuotes_SelectedPageChanging(sender As Object, e As DevExpress.XtraTab.TabPageChangingEventArgs) Handles tabSavedQuotes.SelectedPageChanging
@@ -301,11 +304,14 @@ Public Class PanelSavedQuotes
         If e.Page Is tbQuoteToBookingHTML Then
             Try
                 Me.Cursor = Cursors.WaitCursor
-                dsQuoteToBookingHTML = VS.GetQuoteToBookingHTML(Username, Password, UserID)
-                BSQuoteToBookingHTML.DataSource = dsQuoteToBookingHTML.Tables(0)
+                BSQuoteToBookingHTML.EndEdit()
+                If Not dsQuoteToBookingHTML.HasChanges Then
+                    dsQuoteToBookingHTML = VS.GetQuoteToBookingHTML(Username, Password, UserID)
+                    BSQuoteToBookingHTML.DataSource = dsQuoteToBookingHTML.Tables(0)
+                End If
                 ' Static keeps this flag for the life of the panel, so BodyHtml is bound once.
-                ' Each visit to the tab reloads the DataSet and only replaces the DataSource of
-                ' the same BindingSource.
+                ' Each visit to the tab without unsaved edits reloads the DataSet and only
+                ' replaces the DataSource of the same BindingSource.
                 Static blBoundControls = False
                 If Not blBoundControls Then
                     HTML1.HtmlEditor.DataBindings.Add("BodyHtml", BSQuoteToBookingHTML, "QuoteToBookingHTML")
