@@ -24,11 +24,17 @@ Public Class PanelViewWebEnquiries
         Dim dteEnquiriesTo As Date = CDate(dteEnd.EditValue)
         Me.Cursor = Cursors.WaitCursor
         General.Status("Reading Enquiries")
-        dsEnquiries = General.VS.GetEnquiries(General.Username, General.Password, CStr(General.UserID), dteEnquiriesFrom, dteEnquiriesTo)
-        ' Only the first table of the returned set is shown.
-        BSEnquiries.DataSource = dsEnquiries.Tables(0)
-        BindControls()
-        General.Status("Enquiries Loaded")
+        Try
+            dsEnquiries = General.VS.GetEnquiries(General.Username, General.Password, CStr(General.UserID), dteEnquiriesFrom, dteEnquiriesTo)
+            ' Only the first table of the returned set is shown.
+            BSEnquiries.DataSource = dsEnquiries.Tables(0)
+            BindControls()
+            General.Status("Enquiries Loaded")
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            General.Status("Error Reading Enquiries")
+            General.MsgBoxDX("Error reading Enquiries: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End Try
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -118,7 +124,7 @@ Public Class PanelViewWebEnquiries
     Private Sub lblEmailAddress_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblEmailAddress.Click
         Dim sEmail As String = Me.lblEmailAddress.Text.Trim.ToLower
         If sEmail <> "" Then
-            System.Diagnostics.Process.Start("mailto://" & sEmail)
+            System.Diagnostics.Process.Start("mailto:" & sEmail)
         End If
     End Sub
 
