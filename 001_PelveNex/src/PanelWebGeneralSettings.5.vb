@@ -193,6 +193,7 @@ Partial Public Class PanelWebGeneralSettings
                 ' The cursor is reset after the message box, so it stays as a wait cursor while
                 ' the error shows.
                 If FuncResp <> "" Then MsgBoxDX("Error saving exchange rates: " + FuncResp, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                If FuncResp = "" Then Me.dsExchangeRates.AcceptChanges()
                 Me.Cursor = Cursors.Default
             End If
         Catch ex As Exception
@@ -206,6 +207,7 @@ Partial Public Class PanelWebGeneralSettings
         ' Save before deleting, because the reload after the delete replaces the dataset and would
         ' discard unsaved edits.
         SaveCurrenyConversions()
+        If Me.dsExchangeRates.HasChanges Then Exit Sub
         ' A position below zero means the grid has no current row, so there is nothing to delete.
         If Me.BSExchangeRate.Position < 0 Then Exit Sub
         ' Only Yes goes ahead. No and Cancel both leave the row in place.
@@ -217,6 +219,7 @@ Partial Public Class PanelWebGeneralSettings
         ' now holds.
         GetCurrencyConversions()
         Me.Cursor = Cursors.Default
+        If FuncResp <> "" Then MsgBoxDX("Error deleting currency conversion: " + FuncResp, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
     End Sub
 
 
@@ -231,6 +234,7 @@ Partial Public Class PanelWebGeneralSettings
             ' The list reloads so the grid shows the new default row.
             GetCurrencyConversions()
             Me.Cursor = Cursors.Default
+            If FuncResp <> "" Then MsgBoxDX("Error setting default: " + FuncResp, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             MsgBoxDX("Error setting default: " + ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
