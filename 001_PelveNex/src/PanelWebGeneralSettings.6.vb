@@ -171,6 +171,9 @@ Partial Public Class PanelWebGeneralSettings
             ' The local name is the URL's last segment appended by plain concatenation, so
             ' ApplicationDataFolder must end with a path separator.
             Dim targetfile As String = General.ApplicationDataFolder & System.IO.Path.GetFileName(imgfilenameWithheader)
+            Dim oldImage As Image = Me.pnlDatePicker.ContentImage
+            Me.pnlDatePicker.ContentImage = Nothing
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             General.HTTPDownloadFile(imgfilenameWithheader, targetfile)
             ' Image.FromFile keeps the file open until the image is disposed.
             Me.pnlDatePicker.ContentImage = Image.FromFile(targetfile)
@@ -281,6 +284,9 @@ Partial Public Class PanelWebGeneralSettings
             If imgfilename = "" Then Exit Sub
             Dim imgfilenameWithHeader As String = "http://" & imgfilename
             Dim targetfile As String = General.ApplicationDataFolder & System.IO.Path.GetFileName(imgfilenameWithHeader)
+            Dim oldImage As Image = Me.pnlSearch.ContentImage
+            Me.pnlSearch.ContentImage = Nothing
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             General.HTTPDownloadFile(imgfilenameWithHeader, targetfile)
             Me.pnlSearch.ContentImage = Image.FromFile(targetfile)
             Me.pnlSearch.Width = Me.pnlSearch.ContentImage.Width
