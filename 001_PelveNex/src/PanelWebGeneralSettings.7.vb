@@ -65,6 +65,8 @@ Partial Public Class PanelWebGeneralSettings
                 ' Unsaved edits go out first, because the reload after the delete replaces the
                 ' DataSet.
                 SaveWebsiteLocationLists()
+                ' A failed save leaves rows pending; stop here so the reload does not drop them.
+                If dsWebsiteLocationLists.HasChanges Then Return
                 Try
                     Cursor = Cursors.WaitCursor
                     Dim tmp As String = VS.DeleteWebsiteLocation(Username, Password, UserID, vid)
