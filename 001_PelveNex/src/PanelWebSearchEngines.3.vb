@@ -130,7 +130,9 @@ Partial Public Class PanelWebSearchEngines
         ' With no categories, editing is disabled, because a blog entry needs a category.
         If ds.Tables(0).Rows.Count = 0 Then
             EnableBlogEdits(False)
-            General.MsgBoxDX("You must add at least 1 blog category before you can add a blog entry." & vbCrLf & vbCr & "Would you like to add a category now?", "Add category", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            If General.MsgBoxDX("You must add at least 1 blog category before you can add a blog entry." & vbCrLf & vbCr & "Would you like to add a category now?", "Add category", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes AndAlso (F Is Nothing OrElse Not F.Visible) Then
+                EditBlogCategories()
+            End If
         Else
             EnableBlogEdits(True)
             ' The first category returned becomes the preselected category in the add-entry
@@ -163,10 +165,16 @@ Partial Public Class PanelWebSearchEngines
         ' call after the reload fetches it once for the final position.
         LoadingBlogList = True
         Cursor = Cursors.WaitCursor
-        dsBlog = General.VS.GetBlogEntries(General.Username, General.Password, General.UserID)
-        BSBlog.DataSource = dsBlog.Tables(0)
-        LoadingBlogList = False
-        Cursor = Cursors.Default
+        Try
+            dsBlog = General.VS.GetBlogEntries(General.Username, General.Password, General.UserID)
+            BSBlog.DataSource = dsBlog.Tables(0)
+        Catch ex As Exception
+            Cursor = Cursors.Default
+            General.MsgBoxDX("Error getting blog entries: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Finally
+            LoadingBlogList = False
+            Cursor = Cursors.Default
+        End Try
 
         GetBlogTextPreview()
 
@@ -213,6 +221,7 @@ Partial Public Class PanelWebSearchEngines
                 End If
             Catch ex As Exception
                 Cursor = Cursors.Default
+                General.MsgBoxDX("Error adding blog entry: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End Try
 
         End If
@@ -269,6 +278,9 @@ Partial Public Class PanelWebSearchEngines
                 Cursor = Cursors.WaitCursor
                 Dim deleteres As String = General.VS.DeleteBlogEntry(General.Username, General.Password, General.UserID, ID)
                 Cursor = Cursors.Default
+                If deleteres <> "" Then
+                    General.MsgBoxDX("Error deleting blog entry: " & deleteres, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
                 GetBlogEntries()
             End If
         End If
@@ -325,11 +337,14 @@ Partial Public Class PanelWebSearchEngines
 
             General.HidePleaseWait()
 
-            Cursor = Cursors.WaitCursor
-            Dim NewBodyTxt As String = frm.PanelHTMLEditor1.HtmlEditor.BodyHtml
-            WBBlog.DocumentText = NewBodyTxt
-            Dim res As String = General.VS.SaveBlogText(General.Username, General.Password, General.UserID, ID, NewBodyTxt)
-            Cursor = Cursors.Default
+            If Result = DialogResult.OK AndAlso Not General.DemoMode Then
+                Cursor = Cursors.WaitCursor
+                Dim NewBodyTxt As String = frm.PanelHTMLEditor1.HtmlEditor.BodyHtml
+                WBBlog.DocumentText = NewBodyTxt
+                Dim res As String = General.VS.SaveBlogText(General.Username, General.Password, General.UserID, ID, NewBodyTxt)
+                Cursor = Cursors.Default
+            End If
+            frm.Dispose()
 
         End If
 
@@ -527,6 +542,9 @@ Partial Public Class PanelWebSearchEngines
                 If res1 = "" Then
                     General.Status("News item deleted")
                     GetNews()
+                Else
+                    Cursor = Cursors.Default
+                    General.MsgBoxDX("Error deleting news item: " & res1, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
                 Cursor = Cursors.Default
 
@@ -600,6 +618,10 @@ Partial Public Class PanelWebSearchEngines
             SaveSEO()
         End If
 
+        If e.PrevPage Is tbNews Then
+            SaveNews()
+        End If
+
     End Sub
 
     Private Sub btnViewSEOReport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnViewSEOReport.Click
@@ -627,6 +649,7 @@ Partial Public Class PanelWebSearchEngines
             ' followed by " - Score = " and the SEOScore value with "%" appended.
             frm.Text = ("SEO Report " & Format(BSSEOReports.Current.Item("ReportDate"), "MMM dd, yyyy") & " - Score = " & BSSEOReports.Current.Item("SEOScore")) & "%"
             frm.ShowDialog()
+            frm.Dispose()
 
         End If
 
