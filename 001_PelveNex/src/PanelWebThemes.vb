@@ -21,7 +21,7 @@ Public Class PanelWebThemes
         ' settings table.
         BSTheme.DataSource = dsTheme.Tables(0)
 
-        Dim dsLanguages As DataSet = General.VS.GetWebsiteLanguages(General.Username, General.Password, 12345)
+        Dim dsLanguages As DataSet = General.VS.GetWebsiteLanguages(General.Username, General.Password, General.UserID)
         gleWebsiteLanguage.Properties.DataSource = dsLanguages.Tables(0)
 
         BindControls()
@@ -121,6 +121,8 @@ Public Class PanelWebThemes
                 'get original dimensions
                 Dim originalHeight As Integer = pb.Image.Height
                 Dim originalWidth As Integer = pb.Image.Width
+                pb.Image.Dispose()
+                pb.Dispose()
 
                 ' A mismatch in either dimension rejects the image. For example, a 900 x 199 top
                 ' banner fails.
