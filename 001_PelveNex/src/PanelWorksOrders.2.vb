@@ -136,6 +136,7 @@ Partial Public Class PanelWorksOrders
             GridViewWorksOrders.Columns("WOSalesTaxAmount").OptionsColumn.ShowInCustomizationForm = True
             GridViewWorksOrders.Columns("WOSalesTaxDate").OptionsColumn.ShowInCustomizationForm = True
             WOEscrowCategory.OptionsColumn.ShowInCustomizationForm = True
+            colDateAdded.OptionsColumn.ShowInCustomizationForm = True
 
             GridViewWorksOrders.Columns("IsComplete").OptionsColumn.AllowEdit = True
             GridViewWorksOrders.Columns("Subject").OptionsColumn.AllowEdit = True
