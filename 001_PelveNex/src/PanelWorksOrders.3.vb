@@ -79,12 +79,12 @@ Partial Public Class PanelWorksOrders
             ' -1 is the Visual Basic value of True. Setting it on the grid row means the check at
             ' the top of this method warns about a second charge without reloading the list.
             GridViewWorksOrders.SetRowCellValue(GridViewWorksOrders.FocusedRowHandle, "InEscrow", -1)
+            Status("Added WO to Owner Account")
         Else
             Me.Cursor = Cursors.Default
             MsgBoxDX("Error adding Works Order to Owner Account." & vbNewLine & vbNewLine & ErrorMessage, "Error processing works order", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
-        Status("Added WO to Owner Account")
         Me.Cursor = Cursors.Default
     End Sub
 
