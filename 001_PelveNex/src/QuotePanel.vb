@@ -198,6 +198,9 @@ Public Class QuotePanel
                 pnlAddAsBooking.Enabled = False
             End If
             webUS.DocumentText = BSPropertyQuotes.Current("currency1html")
+        Else
+            pnlAddAsBooking.Enabled = False
+            webUS.DocumentText = ""
         End If
 
     End Sub
