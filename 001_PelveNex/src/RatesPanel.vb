@@ -69,6 +69,7 @@ Public Class RatesPanel
 
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBoxDX("Error getting owner rates: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
