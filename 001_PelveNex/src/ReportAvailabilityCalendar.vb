@@ -44,6 +44,7 @@ Public Class ReportAvailabilityCalendar
             Else
                 e.Graphics.DrawString(e.Date.Day.ToString, e.Style.Font, Brushes.Black, e.Bounds, mysf)
             End If
+            mysf.Dispose()
             ' Stops the navigator drawing its own cell over this image and number.
             e.Handled = True
         End With
