@@ -52,5 +52,8 @@ Public Class ReportControl_ArrivalsProperty
         ' Keeps the end date from being picked earlier than the start date, whenever the start
         ' date changes.
         dteEndDate.Properties.MinValue = CDate(dteStartDate.EditValue)
+        If CDate(dteEndDate.EditValue) < CDate(dteStartDate.EditValue) Then
+            dteEndDate.EditValue = CDate(dteStartDate.EditValue)
+        End If
     End Sub
 End Class
