@@ -37,7 +37,8 @@ Public Class ReportControl_BookingReport1
                                          General.ConvertDateKindToUnspecified(CDate(dteEndDate.EditValue)))
             Me.Cursor = Cursors.Default
             Dim subTitle As String
-            With New BookingReport1
+            Using rpt As New BookingReport1
+            With rpt
 
                 ' Only the first table is used. A DataSet with no tables throws here, and the
                 ' message box reports it.
@@ -51,6 +52,7 @@ Public Class ReportControl_BookingReport1
                 .ShowRibbonPreviewDialog()
 
             End With
+            End Using
         Catch ex As Exception
             ' Needed because an exception before the service call returns skips the reset above.
             Me.Cursor = Cursors.Default
