@@ -28,6 +28,7 @@ Public Class ReportControl_OwnerAccountPayments
                 IsLoaded = True
             End If
         Catch ex As Exception
+            MsgBoxDX("Error loading categories: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         End Try
     End Sub
 
