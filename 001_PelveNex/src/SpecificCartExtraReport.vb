@@ -30,6 +30,7 @@ Public Class SpecificCartExtraReport
             Cursor = Cursors.Default
         Catch ex As Exception
             Cursor = Cursors.Default
+            MsgBoxDX("Error getting cart items: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         End Try
 
     End Sub
