@@ -139,8 +139,8 @@ Public Class frmAddCopyRenameReport
                         MsgBoxDX("Error creating new report: " & ex.Message & vbNewLine & "Phase = " & phase, "Can not create report", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
                     End Try
-                    ' This holds the text as typed, while the file name used the trimmed text.
-                    ResultingReportTitle = txtTopPanelReportName.Text
+                    ' This holds the trimmed text, matching the file name that was saved.
+                    ResultingReportTitle = txtTopPanelReportName.Text.Trim
                 End If
             Case FormTypes.Copy
                 Dim fullpath As String = (ReportPath & txtBottomPanelReportName.Text.Trim & ".repx").Trim
@@ -161,7 +161,7 @@ Public Class frmAddCopyRenameReport
                         MsgBoxDX("Could not copy report: " & ex.Message, "Error copying report", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         Exit Sub
                     End Try
-                    ResultingReportTitle = txtBottomPanelReportName.Text
+                    ResultingReportTitle = txtBottomPanelReportName.Text.Trim
                 End If
 
             Case FormTypes.Rename
@@ -181,7 +181,7 @@ Public Class frmAddCopyRenameReport
                         MsgBoxDX("Could not rename report: " & ex.Message, "Error renaming report", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         Exit Sub
                     End Try
-                    ResultingReportTitle = txtBottomPanelReportName.Text
+                    ResultingReportTitle = txtBottomPanelReportName.Text.Trim
                 End If
 
 
