@@ -91,7 +91,7 @@ Public Class frmAddInvoice
 
         ' The check number text is what gets saved as the memo field. The account reference is
         ' what appears on the printed check's memo line.
-        Dim MemoField As String = txtCheckNumber.EditValue.ToString.Trim        ' this is now used for the memo field for reference numbers
+        Dim MemoField As String = Convert.ToString(txtCheckNumber.EditValue).Trim        ' this is now used for the memo field for reference numbers
 
         Dim Success As Integer
 
