@@ -40,7 +40,7 @@ Public Class frmAddWorksOrder
             lblToptext.Text = "Use this form to add a new works order. By default this will not be visible to the owner, but you can change this in the works order list after you have added this."
         Else
             'this is basic to management.. they see everything so we have no choose for them
-            ckWOVisibleToOwner.Visible = True
+            ckWOVisibleToOwner.Visible = False
             ckWOVisibleToOwner.Checked = True
             lblToptext.Text = "Use this form to request your Management Company to perform a task by a specified date"
         End If
