@@ -32,6 +32,9 @@ Public Class frmBlogCategories
     ''' </summary>
     Private Sub btnNewCategory_Click(sender As System.Object, e As System.EventArgs) Handles btnNewCategory.Click
         SaveBlogCategories()
+        If dsBlogCategories.HasChanges = True Then
+            Return
+        End If
         AddBlogCategory()
     End Sub
 
@@ -71,6 +74,9 @@ Public Class frmBlogCategories
     ''' </summary>
     Private Sub btnDeleteCategory_Click(sender As System.Object, e As System.EventArgs) Handles btnDeleteCategory.Click
         SaveBlogCategories()
+        If dsBlogCategories.HasChanges = True Then
+            Return
+        End If
         DeleteBlogCategory()
     End Sub
 
@@ -155,7 +161,13 @@ Public Class frmBlogCategories
             Cursor = Cursors.WaitCursor
 
             'send changes back to server
-            strResult = VS.SaveBlogCategories(Username, Password, UserID, dsBlogCategories.GetChanges)
+            Try
+                strResult = VS.SaveBlogCategories(Username, Password, UserID, dsBlogCategories.GetChanges)
+            Catch ex As Exception
+                Cursor = Cursors.Default
+                MsgBoxDX("Error: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Return
+            End Try
             Cursor = Cursors.Default
             ' AcceptChanges runs only on success. After a failure the rows stay pending and are
             ' sent again on the next save.
