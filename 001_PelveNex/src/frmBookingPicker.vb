@@ -19,7 +19,7 @@ Public Class frmBookingPicker
 
         Me.Cursor = Cursors.WaitCursor
         ' CInt(Nothing) is 0, so a cleared property sends 0, like the designer default.
-        Dim ds As DataSet = VS.GetBookingFinderBookingsList(Username, Password, UserID, ArriveDate, DepartDate, txtGuestName.EditValue.ToString, CInt(gleProperty.EditValue), BookingID)
+        Dim ds As DataSet = VS.GetBookingFinderBookingsList(Username, Password, UserID, ArriveDate, DepartDate, If(txtGuestName.EditValue Is Nothing, "", txtGuestName.EditValue.ToString), CInt(gleProperty.EditValue), BookingID)
         ' The Filter survives the new table, so cancelled rows stay hidden unless the box is
         ' ticked.
         BSBookings.DataSource = ds.Tables(0)
