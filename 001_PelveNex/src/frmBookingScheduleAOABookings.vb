@@ -104,7 +104,7 @@ Public Class frmBookingScheduleAOABookings
                 Cursor = Cursors.Default
                 If res = "" Then
                     Dim rows As DataRow() = General.pnlMCBookingsSchedule.DSScheduledBookings.Tables(0).Select("ID=" & BookingID)
-                    If Not rows Is Nothing Then
+                    If rows.Length > 0 Then
                         ' Updating the cached row avoids reloading every booking from the server.
                         rows(0)("VillaID") = VillaID
                     Else
