@@ -75,6 +75,7 @@ Partial Public Class frmCylavio
                 Return MyBase.ProcessCmdKey(msg, keyData)
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
 
@@ -129,7 +130,7 @@ Partial Public Class frmCylavio
                         vbNewLine &
                         "Are you sure you would like to exit?", "Invoice Batch", MessageBoxButtons.YesNo,
                         MessageBoxIcon.Warning)
-                    ' Cancelling only sets e.Cancel. The rest of this handler still runs, so
+                    ' Cancelling only sets e.Cancel. The saves below still run, so
                     ' layouts and settings are saved even when the window stays open.
                     If result = DialogResult.No Then
                         e.Cancel = True
@@ -140,7 +141,7 @@ Partial Public Class frmCylavio
         ' All saves share one Try, so an exception in one skips every save after it, and the close
         ' still goes ahead.
         Try
-            pnlNotifications.StopTimer()
+            If Not e.Cancel Then pnlNotifications.StopTimer()
             If pnlDashboard IsNot Nothing Then
                 pnlDashboard.Voicemail1.SaveVoicemails()
             End If
@@ -527,6 +528,7 @@ Partial Public Class frmCylavio
         Else
             Dim f As New frmAddNewUser
             f.ShowDialog()
+            f.Dispose()
             InfoScreen("infoUserAccountCreateUser")
         End If
     End Sub
