@@ -464,6 +464,7 @@ Partial Public Class frmCylavio
     Sub ShowUserChangeTracking()
         If LoggedOn = False Then
             ShowNotLoggedIn()
+            Exit Sub
         End If
         CreateUserChangeTracking()
         ShowPanel(pnlUserChangeTracking)
