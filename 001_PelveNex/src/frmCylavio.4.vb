@@ -231,7 +231,7 @@ Partial Public Class frmCylavio
             If General.eUser.MC Then
                 General.AllowOwnerToEditDetails = True
 
-            ElseIf General.dsProperty.Tables(0).Rows(0).Item("MCAllowOwnerToEditDetails") = 0 Then
+            ElseIf General.dsProperty.Tables(0).Rows.Count = 0 OrElse General.dsProperty.Tables(0).Rows(0).Item("MCAllowOwnerToEditDetails") = 0 Then
                 General.AllowOwnerToEditDetails = False
             Else
                 General.AllowOwnerToEditDetails = True
