@@ -161,6 +161,7 @@ Partial Public Class frmCylavio
             ' catches its own exceptions, showing its own message box. A failure there does not
             ' stop the saves that follow.
             SavePropertyDetails()
+            Dim propertyNotSaved As Boolean = Not DemoMode AndAlso dsProperty.HasChanges
             If Not grpPropertyLocation Is Nothing Then grpPropertyLocation.SavePropertyLocationDetails()
             If Not PnlEmbedHTML Is Nothing Then PnlEmbedHTML.SaveHomeAwayDetails()
 
@@ -286,10 +287,15 @@ Partial Public Class frmCylavio
                 pnlPropertyDisplayOptions.SaveWebPropertyDisplayOptions()
             End If
 
-            Status("All data saved")
             ' Reached only when no save above threw. After an exception the remaining panels are
-            ' not saved and the dirty flags stay set, so the data still counts as unsaved.
-            SetIsDirtyAll(False)
+            ' not saved and the dirty flags stay set, so the data still counts as unsaved. The
+            ' flags also stay set when the property details were not saved.
+            If propertyNotSaved Then
+                Status("Property details were not saved")
+            Else
+                Status("All data saved")
+                SetIsDirtyAll(False)
+            End If
         Catch ex As Exception
             HidePleaseWait()
             btnSaveAll.BackColor = Color.Transparent
@@ -321,10 +327,12 @@ Partial Public Class frmCylavio
                 Dim ds As DataSet = dsProperty.GetChanges
                 Dim succes As Boolean = VS.SavePropertyDetailsDS(ds, PropertyID, UserID, _
                                                                  OwnerUserID, Username, Password)
-                ' When the service returns False, nothing is accepted and no message is shown. The
+                ' When the service returns False, nothing is accepted and a message is shown. The
                 ' same changes stay pending and are sent again on the next save.
                 If succes Then
                     dsProperty.AcceptChanges()
+                Else
+                    MessageBox.Show("Property details could not be saved.", "Error Saving Property Settings", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 End If
             Catch ex As Exception
                 ' After an exception the changes also stay pending. Status and Cursor are reset
@@ -385,8 +393,12 @@ Partial Public Class frmCylavio
                 LoggingOn = True
                 ' The return value is the number of properties the user still has, and it decides
                 ' which branch follows.
-                Dim proptotal As Integer = RefreshOwnerPropertyLists(General.UserID)
-                LoggingOn = False
+                Dim proptotal As Integer
+                Try
+                    proptotal = RefreshOwnerPropertyLists(General.UserID)
+                Finally
+                    LoggingOn = False
+                End Try
                 General.Status("Property Deleted")
                 If proptotal > 0 Then
                     ' Picks the first property in the refreshed list, moves BSPropertyList to it
