@@ -75,6 +75,7 @@ Partial Public Class frmCylavio
             ' height fits). When the controlling side already fits, the file is copied byte for
             ' byte and keeps its original format and quality.
             If Portrait = True And ImgWidth <= MaxWidth Or Portrait = False And ImgHeight <= MaxHeight Then
+                Resize.Dispose()
                 FileCopy(Filename, OutPutFile)
                 Return "OK"
             End If
@@ -107,6 +108,8 @@ Partial Public Class frmCylavio
         g.InterpolationMode = InterpolationMode.HighQualityBilinear
         g.CompositingQuality = CompositingQuality.HighQuality
         g.DrawImage(Resize, 0, 0, ResizedWidth, ResizedHeight)
+        g.Dispose()
+        Resize.Dispose()
 
         ' Compression is a Long so that the Int64 EncoderParameter overload is picked, which is
         ' the type the JPEG Quality parameter takes. The range is 0 to 100.
@@ -115,6 +118,7 @@ Partial Public Class frmCylavio
         encoderParameters.Param(0) = encoderParameter
         jpgImageCodecInfo = GetEncoderInfo("image/jpeg")
         ResizedBitmap.Save(OutPutFile, jpgImageCodecInfo, encoderParameters)
+        ResizedBitmap.Dispose()
         Return "OK"
     End Function
 
