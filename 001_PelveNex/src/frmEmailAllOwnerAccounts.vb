@@ -15,6 +15,7 @@ Public Class frmEmailAllOwnerAccounts
             ' The month combo's first entry closes the dialog; its index and the year text are
             ' also passed to the account query.
             CloseForm()
+            Exit Sub
         End If
 
         ' //populate newsletter template
@@ -108,6 +109,9 @@ Public Class frmEmailAllOwnerAccounts
         Catch ex As Exception
 
             Me.Cursor = Cursors.Default
+
+            General.ProcessingBatchOwnerAccountEmails = False
+            frmCylavio.PL.EditValue = OriginalPropertyID
 
             General.MsgBoxDX("There was an error trying to send the emails to your owners: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
