@@ -46,18 +46,18 @@ Public Class frmLiveCCPayment
     Sub TakePayment()
         Dim udtCardDetails As New CylavioS.strucCardDetails
         ' These reads run before the Try, so an exception here is not caught by the handler below.
-        udtCardDetails.CardType = cmbCardType.EditValue.ToString()
-        udtCardDetails.CardNumber = txtCardNumber.EditValue.ToString()
+        udtCardDetails.CardType = Convert.ToString(cmbCardType.EditValue)
+        udtCardDetails.CardNumber = Convert.ToString(txtCardNumber.EditValue)
         ' Month items are "01" to "12"; CInt turns "09" into 9.
         udtCardDetails.ExpiryMonth = CInt(cmbExpiryMonth.EditValue.ToString())
         udtCardDetails.ExpiryYear = CInt(cmbExpiryYear.EditValue.ToString())
-        udtCardDetails.SecurityCode = txtSecurityCode.EditValue.ToString()
-        udtCardDetails.NameOnCard = txtNameOnCard.EditValue.ToString()
-        udtCardDetails.StreetAddress = txtAddress1.EditValue.ToString
-        udtCardDetails.City = txtCity.EditValue.ToString
-        udtCardDetails.State = txtState.EditValue.ToString
-        udtCardDetails.ZipCode = txtZipCode.EditValue.ToString
-        udtCardDetails.Country = txtCountry.EditValue.ToString
+        udtCardDetails.SecurityCode = Convert.ToString(txtSecurityCode.EditValue)
+        udtCardDetails.NameOnCard = Convert.ToString(txtNameOnCard.EditValue)
+        udtCardDetails.StreetAddress = Convert.ToString(txtAddress1.EditValue)
+        udtCardDetails.City = Convert.ToString(txtCity.EditValue)
+        udtCardDetails.State = Convert.ToString(txtState.EditValue)
+        udtCardDetails.ZipCode = Convert.ToString(txtZipCode.EditValue)
+        udtCardDetails.Country = Convert.ToString(txtCountry.EditValue)
 
         Try
 
@@ -65,13 +65,14 @@ Public Class frmLiveCCPayment
             ShowPleaseWait("Processing transaction ...")
 
             ' The radio values 0 and 1 are cast straight to enumTransactionType, so they must keep
-            ' matching its members. Val returns 0 for blank amount text.
+            ' matching its members. Blank amount text gives 0.
             Dim udtResults As CylavioS.strucPaymentResults = _
-            Cylavio.TakeLiveCCPayment(Username, Password, UserID, PropertyID, Me.BookingID, udtCardDetails, CType(CInt(radPaymentType.EditValue), CylavioS.enumTransactionType), txtComment.EditValue.ToString, CDec(Val(txtAmount.Text.ToString)))
+            Cylavio.TakeLiveCCPayment(Username, Password, UserID, PropertyID, Me.BookingID, udtCardDetails, CType(CInt(radPaymentType.EditValue), CylavioS.enumTransactionType), txtComment.EditValue.ToString, If(txtAmount.Text.Trim() = "", 0D, CDec(txtAmount.Text)))
 
             HidePleaseWait()
 
             If udtResults.Approved = True Then
+                PaymentApproved = True
                 MsgBoxDX("Approved. Approval Code: " & udtResults.ApprovalCode, "Approved", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 MsgBoxDX("Declined:" & udtResults.ErrorMessage & vbNewLine & vbNewLine & udtResults.Message, "Declined", MessageBoxButtons.OK, MessageBoxIcon.Information)
