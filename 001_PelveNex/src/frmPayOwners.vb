@@ -9,7 +9,7 @@ Public Class frmPayOwners
         InitializeComponent()
         ' The data must load before AutoSelectChecks reads Tables(0).
         GetProperties()
-        AutoSelectChecks()
+        If dsProperties.Tables.Count > 0 Then AutoSelectChecks()
 
     End Sub
 
