@@ -63,8 +63,8 @@ Public Class frmPopupContact
     Private Sub txtEmail_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles txtEmail.LinkClicked
         Dim URL As String = txtEmail.Text.Trim
         If URL <> "" Then
-            If Not URL.StartsWith("mailto://") Then
-                URL = "mailto://" & URL
+            If Not URL.StartsWith("mailto:") Then
+                URL = "mailto:" & URL
             End If
             System.Diagnostics.Process.Start(URL)
         End If
