@@ -18,6 +18,15 @@ Public Class frmPopupThumbnails
     Dim SelectedFileName As String
     Dim SelectedImageUserID As Integer
     Dim SelectedFileTitle As String
+    Private ImageCache As New System.Collections.Generic.Dictionary(Of String, Image)
+
+    Private Sub ClearImageCache()
+        For Each img As Image In ImageCache.Values
+            img.Dispose()
+        Next
+        ImageCache.Clear()
+    End Sub
+
     Sub RefreshImages()
 
         If General.pnlStills Is Nothing Or General.pnlWebImageLibrary Is Nothing Then Exit Sub
@@ -30,6 +39,7 @@ Public Class frmPopupThumbnails
 
         Dim dsImages As DataSet = General.VS.GetImageLibraryList(General.Username, General.Password, General.UserID, General.PropertyID)
 
+        ClearImageCache()
         BSImages.DataSource = dsImages.Tables(0)
         gridImages.DataSource = BSImages
         BSImages.ResetBindings(False)
@@ -74,7 +84,9 @@ Public Class frmPopupThumbnails
 
         Else
 
-            ImageN.Content.InsertHtml("<img height=""" & EmbedHeight & """ border=""0"" alt=""" & TitleAttr & """ src=""" & ImageURLAttr & """>", False)
+            ' With no usable height the attribute is left out, so the image keeps its own size.
+            Dim HeightAttr As String = If(EmbedHeight > 0, "height=""" & EmbedHeight & """ ", "")
+            ImageN.Content.InsertHtml("<img " & HeightAttr & "border=""0"" alt=""" & TitleAttr & """ src=""" & ImageURLAttr & """>", False)
 
         End If
     End Sub
@@ -86,11 +98,18 @@ Public Class frmPopupThumbnails
             Dim PicFile As String = General.ApplicationDataFolder & Filename
 
             ' A missing or unreadable file leaves the cell empty.
-            If (IO.File.Exists(PicFile)) Then
+            If ImageCache.ContainsKey(PicFile) Then
+                e.Value = ImageCache(PicFile)
+            ElseIf (IO.File.Exists(PicFile)) Then
 
                 Try
-                    ' Image.FromFile keeps the file open while the image is alive.
-                    e.Value = Image.FromFile(PicFile)
+                    ' A copy is kept so the file is not held open; the copy is reused for later requests.
+                    Dim img As Image
+                    Using src As Image = Image.FromFile(PicFile)
+                        img = New Bitmap(src)
+                    End Using
+                    ImageCache(PicFile) = img
+                    e.Value = img
                 Catch ex As Exception
                     e.Value = Nothing
                 End Try
@@ -139,6 +158,10 @@ Public Class frmPopupThumbnails
         General.ImagesPopUpOpen = True
         lblPopupImageWidth.Enabled = ckIncludeLargePopup.Checked
         txtPopupImageWidth.Enabled = ckIncludeLargePopup.Checked
+    End Sub
+
+    Private Sub frmPopupThumbnails_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        ClearImageCache()
     End Sub
 
     Private Sub frmPopupThumbnails_VisibleChanged(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
