@@ -124,7 +124,7 @@ Public Class frmTemplateEditor
                     e.Cancel = True
             End Select
         Else
-            Me.Close()
+            e.Cancel = False
         End If
     End Sub
 
