@@ -167,7 +167,7 @@ Partial Public Class frmTotalBookingSummary
             [BID] = value
 
 
-            Me.Cursor = Cursors.Default
+            Me.Cursor = Cursors.WaitCursor
             GetBookingDetails()
 
             Me.Cursor = Cursors.Default
@@ -184,7 +184,9 @@ Partial Public Class frmTotalBookingSummary
     ''' </summary>
     Public ReadOnly Property GrandTotalIncludingTax() As Decimal
         Get
-            Return Val(lblGrandTotalIncludingTax.Text)
+            Dim result As Decimal
+            Decimal.TryParse(lblGrandTotalIncludingTax.Text, result)
+            Return result
         End Get
     End Property
 
