@@ -76,7 +76,7 @@ Partial Public Class frmTotalBookingSummary
             Dim decBookingFee As Decimal = CDec(lblBookingFeeIncludingTax.Text)
 
             ' MC's booking fee share is the whole pre-tax booking fee amount.
-            Dim decBookingFeeComm As Decimal = CDec(txtBaseBookingFeeAmount.EditValue)
+            Dim decBookingFeeComm As Decimal = If(IsDBNull(txtBaseBookingFeeAmount.EditValue), 0D, CDec(txtBaseBookingFeeAmount.EditValue))
 
             lblTotalBookingFee.Text = decBookingFeeComm.ToString("0.00")
 
@@ -84,7 +84,7 @@ Partial Public Class frmTotalBookingSummary
 
             ' The grand total is read back from its label, so this method must run after the grand
             ' totals have been shown.
-            Dim decGrandTotalIncTaxes As Decimal = Val(lblGrandTotalIncludingTax.Text)
+            Dim decGrandTotalIncTaxes As Decimal = GrandTotalIncludingTax
 
             ' Agent commission counts only when both hold: it is a supersite agent booking and MC
             ' takes the payment. Otherwise it is 0.
@@ -354,7 +354,14 @@ Partial Public Class frmTotalBookingSummary
             ' Only Yes deletes. No and Cancel both leave the extra in place.
             If General.MsgBoxDX(strPrompt, "Confirm", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question) = DialogResult.Yes Then
                 Me.Cursor = Cursors.WaitCursor
-                Dim strResult As String = General.VS.DeleteBookedQuoteAddition(General.Username, General.Password, General.UserID, BookingRateDetails.PropertyID, BookingRateDetails.BookingID, intQuoteAdditionID)
+                Dim strResult As String
+                Try
+                    strResult = General.VS.DeleteBookedQuoteAddition(General.Username, General.Password, General.UserID, BookingRateDetails.PropertyID, BookingRateDetails.BookingID, intQuoteAdditionID)
+                Catch ex As Exception
+                    Me.Cursor = Cursors.Default
+                    General.MsgBoxDX("Error deleting extra: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Exit Sub
+                End Try
                 Me.Cursor = Cursors.Default
 
                 ' Details are reloaded and flagged as updated even when the service reports an
@@ -437,12 +444,14 @@ Partial Public Class frmTotalBookingSummary
     Public Sub SaveBaseRates(ForceReload As Boolean)
         Try
             ' EndEdit moves pending grid edits into the rows so HasChanges can see them. Any
-            ' exception here, including an empty rate table, returns without saving.
+            ' exception here returns without saving. An empty rate table returns silently, and
+            ' any other error is shown.
             BookingRateDetails.dsBookingRateDetails.Tables(0).Rows(0).EndEdit()
             Me.BSBaseRates.EndEdit()
             Me.BSExtras.EndEdit()
 
         Catch ex As Exception
+            If Not TypeOf ex Is IndexOutOfRangeException Then General.MsgBoxDX("Error saving rates: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
 
         End Try
