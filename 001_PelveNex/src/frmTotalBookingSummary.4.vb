@@ -60,10 +60,16 @@ Partial Public Class frmTotalBookingSummary
     Sub ConvertQuoteToBooking(ByVal ShowConfirmationMessage As Boolean)
         ' Availability is checked before the demo-mode exit and before anything is saved. A failed
         ' check leaves the quote untouched.
-        If Not IsAvailability(DateFrom, DateTo, BookingRateDetails.PropertyID) Then
-            MsgBoxDX("This property no longer has availability for this booking.", "No availability", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Try
+            If Not IsAvailability(DateFrom, DateTo, BookingRateDetails.PropertyID) Then
+                MsgBoxDX("This property no longer has availability for this booking.", "No availability", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
+        Catch ex As Exception
+            Cursor = Cursors.Default
+            MsgBoxDX("Error checking availability: " & ex.Message, "oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
-        End If
+        End Try
 
         If DemoMode Then
             Exit Sub
@@ -80,7 +86,7 @@ Partial Public Class frmTotalBookingSummary
         Try
             strResult = ConvertQuoteToBooking(BookingRateDetails.PropertyID, BookingID)
             ' An empty string from the service means success. Any other result leaves the window
-            ' open and shows no message.
+            ' open and shows the returned text.
             If strResult = "" Then
 
                 ' Outbound bookings skip the schedule refresh but still raise the event and close
@@ -104,6 +110,8 @@ Partial Public Class frmTotalBookingSummary
                 ' BookingID are still available.
                 RaiseEvent QuoteConvertedToBooking(BookingID)
                 Me.Close()
+            Else
+                MsgBoxDX("Error converting to booking: " & strResult, "oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
         Catch ex As Exception
@@ -136,13 +144,19 @@ Partial Public Class frmTotalBookingSummary
         If Not IsQuote Then Exit Sub
         Dim strMessage As String = "Are you sure you wish to delete this quote?"
         If MsgBoxDX(strMessage, "Delete Quote", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = vbYes Then
-            ' The window closes whatever the service returns. QuoteDeleted is raised only for an
-            ' empty result.
-            Dim strResult As String = VS.DeleteQuote2(Username, Password, UserID, BookingRateDetails.PropertyID, BookingID)
-            Me.Close()
-            If strResult = "" Then
-                RaiseEvent QuoteDeleted(BookingID)
-            End If
+            ' The window closes and QuoteDeleted is raised only for an empty result.
+            Try
+                Dim strResult As String = VS.DeleteQuote2(Username, Password, UserID, BookingRateDetails.PropertyID, BookingID)
+                If strResult = "" Then
+                    Me.Close()
+                    RaiseEvent QuoteDeleted(BookingID)
+                Else
+                    MsgBoxDX("Error deleting quote: " & strResult, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
+            Catch ex As Exception
+                Cursor = Cursors.Default
+                MsgBoxDX("Error deleting quote: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End Try
         End If
     End Sub
 
@@ -180,7 +194,7 @@ Partial Public Class frmTotalBookingSummary
             SaveBaseRates(False)
             Dim strResult As String = VS.EmailQuote(Username, Password, BookingRateDetails.PropertyID, UserID, BookingID, txtEmailAddressQuote.Text, ckCopyQuoteToSelf.Checked, False, gleQuoteTemplate.EditValue)
             ' The address is cleared once the call returns, whatever the result. If the call
-            ' throws, no message is shown. The dropdown is hidden in every case.
+            ' throws, the error is shown. The dropdown is hidden in every case.
             txtEmailAddressQuote.Text = ""
             Cursor = Cursors.Default
             If strResult = "" Then
@@ -188,6 +202,7 @@ Partial Public Class frmTotalBookingSummary
             End If
         Catch ex As Exception
             Cursor = Cursors.Default
+            MsgBoxDX("Error sending quote by email: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally
             btnEmailQuote.HideDropDown()
         End Try
@@ -271,6 +286,7 @@ Partial Public Class frmTotalBookingSummary
         ' Credits count as positive and debits as negative. For example, a credit of 500 and a
         ' debit of 100 give a total of 400 already in the account.
         For Each row As DataRow In DSEpay.Tables(0).Rows
+            decAmountToDisplay = 0
             If row("Credit") > 0 Then decAmountToDisplay = row("Credit")
             If row("Debit") > 0 Then decAmountToDisplay = -row("Debit")
             dblTotalExistingEscrowPayments = dblTotalExistingEscrowPayments + decAmountToDisplay
@@ -460,7 +476,7 @@ Partial Public Class frmTotalBookingSummary
                 decPaidToDate = decPaidToDate + rw("Currency1Amount")
             End If
         Next
-        decBookingTotal = Val(lblGrandTotalIncludingTax.Text)
+        decBookingTotal = GrandTotalIncludingTax
         lblBookingTotal.Text = lblGrandTotalIncludingTax.Text
         lblPaidToDate.Text = Format(decPaidToDate, "0.00")
         decRemainingBalanceDue = decBookingTotal - decPaidToDate
