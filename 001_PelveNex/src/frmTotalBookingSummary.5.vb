@@ -186,7 +186,12 @@ Partial Public Class frmTotalBookingSummary
             TaxSettings.Tax3Percent = txtTax3Percent.EditValue
             Dim Result As String = VS.SaveChargeTaxOnSettings(Username, Password, UserID, BookingID, TaxSettings)
             ' The booking is reloaded only when the service returns an empty string.
-            If Result = "" Then GetBookingDetails()
+            If Result = "" Then
+                GetBookingDetails()
+            Else
+                Cursor = Cursors.Default
+                MsgBoxDX("Error: " & Result, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            End If
             Cursor = Cursors.Default
         Catch ex As Exception
             Cursor = Cursors.Default
@@ -359,6 +364,7 @@ Partial Public Class frmTotalBookingSummary
                 ' The pin goes on the second layer, which must be a VectorItemsLayer or this
                 ' assignment fails.
                 Dim trackImageLayer As DevExpress.XtraMap.VectorItemsLayer = Map1.Layers(1)
+                trackImageLayer.Items.Clear()
                 trackImageLayer.Items.Add(New DevExpress.XtraMap.MapPushpin() With {.Image = My.Resources.navPropertyDetalsIcon32, .Location = Location, .ToolTipPattern = BRD.WebPropertyName})
             End If
         End If
@@ -383,7 +389,12 @@ Partial Public Class frmTotalBookingSummary
         Try
             Cursor = Cursors.WaitCursor
             Dim Result As String = VS.SendBalanceDueReminder(Username, Password, UserID, BRD.PropertyID, BRD.BookingID)
-            Status("Balance due email sent")
+            If Result = "" Then
+                Status("Balance due email sent")
+            Else
+                Cursor = Cursors.Default
+                MsgBoxDX("Error: " & Result, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            End If
             Cursor = Cursors.Default
         Catch ex As Exception
             Cursor = Cursors.Default
@@ -406,6 +417,9 @@ Partial Public Class frmTotalBookingSummary
                     grpTentitiveBooking.Visible = False
                     btnMakeTentitive.Visible = True
                     BaseRatesUpdated = True
+                Else
+                    Cursor = Cursors.Default
+                    MsgBoxDX("Error: " & Result2, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 End If
                 Cursor = Cursors.Default
             Catch ex As Exception
