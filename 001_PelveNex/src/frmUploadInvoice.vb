@@ -73,9 +73,8 @@ Public Class frmUploadInvoice
     End Sub
 
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click
-        OpenFileDialog1.ShowDialog()
-        ' An empty FileName is taken as a cancelled dialog.
-        If OpenFileDialog1.FileName = "" Then
+        ' A dialog result other than OK, or an empty FileName, is taken as a cancelled dialog.
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK OrElse OpenFileDialog1.FileName = "" Then
             'the user cancelled the selection, so leave well alone
             Exit Sub
         Else
@@ -221,8 +220,8 @@ Public Class frmUploadInvoice
                         Exit Sub
                     End If
                 End While
-                VSTwain1.Acquire()
             End If
+            VSTwain1.Acquire()
         Catch ex As TwainException
             MsgBox(ex.Message)
         End Try
