@@ -98,6 +98,8 @@ Public Class frmViewUploadedPhotos
                 ' otherwise they stay pending and are sent again on the next save.
                 If sError = "" Then
                     dsImages.AcceptChanges()
+                Else
+                    MsgBoxDX("Error Saving: " & sError, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
 
                 Me.Cursor = Cursors.Default
@@ -129,6 +131,8 @@ Public Class frmViewUploadedPhotos
 
                     If sError = "" Then
                         GetUploadedImages()
+                    Else
+                        MsgBoxDX("Error Deleting: " & sError, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
 
                     Me.Cursor = Cursors.Default
