@@ -90,6 +90,8 @@ Public Class frmVoidBill
     Private Sub GridViewBills_Click(sender As Object, e As EventArgs) Handles GridViewBills.Click
         ' Totals are recounted only when the focused column is the Selected checkbox.
         If GridViewBills.FocusedColumn Is colSelected Then
+            GridViewBills.PostEditor()
+            GridViewBills.UpdateCurrentRow()
             UpdateSelectedCount()
         End If
     End Sub
