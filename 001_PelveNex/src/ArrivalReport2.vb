@@ -24,6 +24,7 @@ Public Class ArrivalReport2
             rep.txtSubTitle.Text = "Arrivals Between " & str & " and " & str2
             rep.txtMCName.Text = eUser.MCCompanyName
             rep.ShowRibbonPreviewDialog()
+            rep.Dispose()
 
         Catch ex As Exception
             ' A failure may skip the reset above, so restore the cursor here.

@@ -48,6 +48,7 @@ Public Class CommissionReport
 
             rep.txtMCName.Text = General.eUser.MCCompanyName
             rep.ShowRibbonPreviewDialog()
+            rep.Dispose()
         Catch ex As Exception
             ' The cursor is reset here too, because a failing service call skips the reset after
             ' the fetch.

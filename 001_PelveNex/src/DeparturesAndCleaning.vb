@@ -33,6 +33,7 @@ Public Class DeparturesAndCleaning
 
 
             r.ShowRibbonPreviewDialog()
+            r.Dispose()
 
 
         Catch ex As Exception

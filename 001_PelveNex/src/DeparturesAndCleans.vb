@@ -28,6 +28,7 @@ Public Class DeparturesAndCleans
             report.DataSource = DS.Tables(0)
             report.lblTitle.Text = "Cleans for bookings departing between " & Me.dteStartDate.EditValue & " and " & Me.dteEndDate.EditValue & ". Print Date " & Date.Now.Date
             report.ShowRibbonPreviewDialog()
+            report.Dispose()
         Catch ex As Exception
             ' Resets the cursor when the service call or the report setup throws.
             Me.Cursor = Cursors.Default

@@ -65,6 +65,7 @@ Public Class MonthlyOwnerAccountBalances
             rpt.txtSubTitle.Text = "Month End Balances from " & MonthName(dtStartDate.Month) & " " & dtStartDate.Year & " to " & MonthName(dtEndDate.Month) & " " & dtEndDate.Year
             rpt.txtMCName.Text = eUser.MCCompanyName
             rpt.ShowRibbonPreviewDialog()
+            rpt.Dispose()
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             General.MsgBoxDX("Error getting report: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -71,6 +71,7 @@ Public Class OwnerAccountGlobal
                 CType(Rpt.txtMCName, DevExpress.XtraReports.UI.XRFieldEmbeddableControl).Text = eUser.MCCompanyName
 
                 Rpt.ShowRibbonPreviewDialog()
+                Rpt.Dispose()
 
             Else
                 'Displays detail report
@@ -84,6 +85,7 @@ Public Class OwnerAccountGlobal
                 CType(Rpt2.txtMCName, DevExpress.XtraReports.UI.XRFieldEmbeddableControl).Text = eUser.MCCompanyName
 
                 Rpt2.ShowRibbonPreviewDialog()
+                Rpt2.Dispose()
 
             End If
 

@@ -207,6 +207,7 @@ Partial Public Class PanelBillPaymentsAndAssets
 
         ' The preview is modal, so the question below is asked only after the user closes it.
         RP.ShowRibbonPreviewDialog()
+        RP.Dispose()
 
         'ask if the check printed ok
         Me.Cursor = Cursors.Default

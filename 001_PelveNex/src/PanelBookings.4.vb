@@ -530,6 +530,7 @@ Partial Public Class PanelBookings
 
             NewReport.PaperKind = System.Drawing.Printing.PaperKind.Letter
             NewReport.ShowRibbonPreviewDialog()
+            NewReport.Dispose()
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             Me.Cursor = Cursors.Default

@@ -295,6 +295,7 @@ Partial Public Class PanelBookings
         ' Always starts the printed calendar on the 1st of the chosen month and year.
         RPT.DateNavigator1.DateTime = New DateTime(cmbPrintCalendarYear.EditValue, cmbPrintCalendarMonth.EditValue, 1)
         RPT.ShowRibbonPreviewDialog()
+        RPT.Dispose()
     End Sub
 
 #End Region

@@ -134,11 +134,13 @@ Public Class PanelCleaningSchedule
                 report.LoadLayout(LayoutFile)
                 report.DataSource = ds
                 DevExpress.XtraReports.UI.XtraReportExtensions.ShowRibbonPreviewDialog(report)
+                report.Dispose()
             Else
                 Dim report As New repCleaningReport2
                 report.DataSource = ds
                 report.lblTitle.Text = "Cleaning Report. Departures Between " & Format(dteStart.EditValue, "d") & " and " & Format(dteEnd.EditValue, "d")
                 report.ShowRibbonPreviewDialog()
+                report.Dispose()
             End If
         Catch ex As Exception
             Cursor = Cursors.Default

@@ -176,6 +176,7 @@ Partial Public Class PanelOwnerAccount
             Else
                 If PrintPreview Then
                     RepEscrow.ShowRibbonPreviewDialog()
+                    RepEscrow.Dispose()
                 Else
                     RepEscrow.Print()
                 End If
@@ -212,6 +213,7 @@ Partial Public Class PanelOwnerAccount
             Else
                 If PrintPreview Then
                     EscrowRep.ShowRibbonPreviewDialog()
+                    EscrowRep.Dispose()
                 Else
                     EscrowRep.Print()
                 End If

@@ -223,6 +223,7 @@ Partial Public Class PanelWorksOrders
         Me.Cursor = Cursors.Default
         If EmailWO = False Then
             rpt.ShowRibbonPreviewDialog()
+            rpt.Dispose()
             Return ""
         Else
             ' The HTML goes to a fixed file name, so every call overwrites the previous export
@@ -381,6 +382,7 @@ Partial Public Class PanelWorksOrders
 
             Me.Cursor = Cursors.Default
             rpt.ShowRibbonPreviewDialog()
+            rpt.Dispose()
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             MsgBoxDX("Error reading data: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -418,6 +420,7 @@ Partial Public Class PanelWorksOrders
 
             Me.Cursor = Cursors.Default
             rpt.ShowRibbonPreviewDialog()
+            rpt.Dispose()
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             MsgBoxDX("Error reading data: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -39,6 +39,7 @@ Public Class ReportControl_ArrivalsProperty
             rpt.txtSubTitle.Text = "Arrivals from " & dtmA & " to " & dtmB
             rpt.txtMCName.Text = eUser.MCCompanyName
             rpt.ShowRibbonPreviewDialog()
+            rpt.Dispose()
 
         Catch ex As Exception
             ' The service call can throw before the normal reset, so the cursor is restored here

@@ -30,6 +30,7 @@ Public Class ReportControl_BookedServices
             r.txtSubTitle.Text = "Booked Options from " & arrivalDate & " to " & dueDate
             r.txtMCName.Text = eUser.MCCompanyName
             r.ShowRibbonPreviewDialog()
+            r.Dispose()
         Catch ex As Exception
             ' The cursor is reset here as well, because a failing data call skips the reset after
             ' it.

@@ -60,6 +60,7 @@ Public Class ReportControl_BookingReportByAgent
                 rptReport.txtSubTitle.Text = "Arrivals from " & strStartIn & " to " & strendOut
                 rptReport.txtMCName.Text = General.eUser.MCCompanyName
                 rptReport.ShowRibbonPreviewDialog()
+                rptReport.Dispose()
             End If
         Catch ex As Exception
             Me.Cursor = Cursors.Default

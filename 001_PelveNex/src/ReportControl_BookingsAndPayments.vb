@@ -76,6 +76,7 @@ Public Class ReportControl_BookingsAndPayments
 
 
                 R.ShowRibbonPreviewDialog()
+                R.Dispose()
 
             End If
 

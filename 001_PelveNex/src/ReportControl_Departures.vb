@@ -57,6 +57,7 @@ Public Class ReportControl_Departures
                 rpt.txtSubTitle.Text = "Departures from " & DateStr & " to " & DateStr2
                 rpt.txtMCName.Text = eUser.MCCompanyName
                 rpt.ShowRibbonPreviewDialog()
+                rpt.Dispose()
             End If
         Catch ex As Exception
             Cursor = Cursors.Default

@@ -71,6 +71,7 @@ Public Class ReportControl_EmptyProperties
                 rep.txtSubTitle.Text = "Free Properties Report for " & Format(dteStartDate.EditValue, "MMM dd, yyyy") & vbCrLf & "(This includes properties where a booking departs on this date)"
                 rep.txtMCName.Text = eUser.MCCompanyName
                 rep.ShowRibbonPreviewDialog()
+                rep.Dispose()
             End If
         Catch ex As Exception
             Me.Cursor = Cursors.Default

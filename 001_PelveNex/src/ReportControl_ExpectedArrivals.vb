@@ -73,6 +73,7 @@ Public Class ReportControl_ExpectedArrivals
                 r.lblDue.Visible = ckShowCharges.Checked
                 r.txtDue.Visible = ckShowCharges.Checked
                 r.ShowRibbonPreviewDialog()
+                r.Dispose()
             End If
         Catch Ex As Exception
             Cursor = Cursors.Default

@@ -33,6 +33,7 @@ Public Class ReportControl_HotelLicenses
             xtr.DataSource = ds.Tables(0)
             xtr.txtContactDetails.Text = strGiverInfo
             xtr.ShowRibbonPreviewDialog()
+            xtr.Dispose()
         Catch ex As Exception
             Cursor = Cursors.Default
             MsgBoxDX("Error getting report: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -52,6 +52,7 @@ Public Class ReportControl_OccupiedProperties
                 report.txtMCName.Text = General.eUser.MCCompanyName
                 report.Parameters("ReportDate").Value = dteStartDate.EditValue
                 report.ShowRibbonPreviewDialog()
+                report.Dispose()
             End If
         Catch ex As Exception
             ' A failure in the service call skips the earlier reset, so the wait cursor is cleared

@@ -35,6 +35,7 @@ Public Class ReportControl_OwnerAccountBalances
             r.txtSubTitle.Text = "Owner Account Balances as of " & Format(Date.Now.Date, "MMM dd, yyyy")
             r.txtMCName.Text = eUser.MCCompanyName
             r.ShowRibbonPreviewDialog()
+            r.Dispose()
         Catch ex As Exception
             Cursor = Cursors.Default
             MsgBoxDX("Error getting report: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)

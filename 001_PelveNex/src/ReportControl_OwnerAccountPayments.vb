@@ -49,6 +49,7 @@ Public Class ReportControl_OwnerAccountPayments
             rpt.txtSubTitle.Text = "Owner Payments" & " from " & TxtBegDate & " to " & TxtEndDate
             rpt.txtMCName.Text = eUser.MCCompanyName
             rpt.ShowRibbonPreviewDialog()
+            rpt.Dispose()
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             MsgBoxDX("Error getting report: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)

@@ -24,6 +24,7 @@ Public Class ReportControl_PaymentsDue
             report.txtSubTitle.Text = "Bookings with Due / Overdue Payments"
             report.txtMCName.Text = eUser.MCCompanyName
             report.ShowRibbonPreviewDialog()
+            report.Dispose()
         Catch ex As Exception
             ' The service call can throw before the cursor is restored above, so reset it here
             ' too.

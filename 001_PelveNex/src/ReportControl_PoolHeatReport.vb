@@ -34,6 +34,7 @@ Public Class ReportControl_PoolHeatReport
             rpt.txtSubTitle.Text = "Pool Heat On/Off Schedule from " & SD & "  to " & ED
             rpt.txtMCName.Text = General.eUser.MCCompanyName
             rpt.ShowRibbonPreviewDialog()
+            rpt.Dispose()
 
         Catch ex As Exception
             ' Reset here too, because a failed service call skips the reset above.

@@ -39,6 +39,7 @@ Public Class ReportControl_RefundDeposits
             rptLanding.txtMCName.Text = eUser.MCCompanyName
 
             rptLanding.ShowRibbonPreviewDialog()
+            rptLanding.Dispose()
 
         Catch ex As Exception
             ' Restores the cursor if the service call throws before the reset above.

@@ -56,6 +56,7 @@ Public Class ReportFullPaymentDetails
                 rpt.txtSubTitle.Text = "Payments received from " & DateFrom & " to " & DateTo
                 rpt.txtMCName.Text = eUser.MCCompanyName
                 rpt.ShowRibbonPreviewDialog()
+                rpt.Dispose()
             End If
         Catch ex As Exception
             ' The query can throw before the cursor is reset above, so the cursor must be restored

@@ -70,6 +70,7 @@ Public Class ReportPropertyRates
                 rep.txtMCName.Text = eUser.MCCompanyName
 
                 rep.ShowRibbonPreviewDialog()
+                rep.Dispose()
 
             End If
 

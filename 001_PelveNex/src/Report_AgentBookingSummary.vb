@@ -34,6 +34,7 @@ Public Class Report_AgentBookingSummary
       r.txtSubTitle.Text = "Supersite Agent Bookings Placed from " & Format(Me.dteStartDate.EditValue, "d") & " to " & Format(Me.dteEndDate.EditValue, "d")
       r.txtMCName.Text = eUser.MCCompanyName
       r.ShowRibbonPreviewDialog()
+      r.Dispose()
 
     Catch ex As Exception
       ' The wait cursor set before the service call would otherwise stay on after that call or the

@@ -28,6 +28,7 @@ Public Class Report_Occupancy
             report.txtSubTitle.Text = "Nights Occupied Between " & s & " and " & e & " (" & AvailNights & " available nights)"
             report.txtMCName.Text = eUser.MCCompanyName
             report.ShowRibbonPreviewDialog()
+            report.Dispose()
         Catch ex As Exception
             ' Reset here as well, because an exception from the data call skips the reset that
             ' follows it.

@@ -62,6 +62,7 @@ Public Class SpecificCartExtraReport
 
             rep.txtMCName.Text = eUser.MCCompanyName
             rep.ShowRibbonPreviewDialog()
+            rep.Dispose()
 
         Catch ex As Exception
             Cursor = Cursors.Default

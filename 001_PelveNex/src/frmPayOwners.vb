@@ -116,6 +116,7 @@ Public Class frmPayOwners
         r.ShowPrintMarginsWarning = False
         Cursor = Cursors.Default
         r.ShowPreviewDialog()
+        r.Dispose()
 
         ' Bills and owner debits are created only after the preview closes and the user answers
         ' Yes.

@@ -166,5 +166,6 @@ Public Class frmViewUploadedPhotos
         HidePleaseWait()
 
         rptImages.ShowRibbonPreviewDialog()
+        rptImages.Dispose()
     End Sub
 End Class

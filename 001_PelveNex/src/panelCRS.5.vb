@@ -62,6 +62,7 @@ Partial Public Class panelCRS
         Rpt.ckGasFree.Checked = PropDetails.GasFree
 
         Rpt.ShowRibbonPreviewDialog()
+        Rpt.Dispose()
 
     End Sub
 
@@ -299,6 +300,7 @@ Partial Public Class panelCRS
         Rpt.ckGasFree.Checked = BSQuaraVanSearch.Current("GasFree")
 
         Rpt.ShowRibbonPreviewDialog()
+        Rpt.Dispose()
 
     End Sub
 

@@ -197,6 +197,7 @@ Partial Public Class panelMCSpecificPropertyDetails
                 Dim r As New PropertyDetailReport
                 r.DataSource = ds
                 r.ShowRibbonPreviewDialog()
+                r.Dispose()
             End If
             Me.Cursor = Cursors.Default
         Catch ex As Exception

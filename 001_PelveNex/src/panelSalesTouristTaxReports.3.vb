@@ -349,6 +349,7 @@ Partial Public Class panelSalesTouristTaxReports
         rpt.txtCollectionAlowance.Text = Format(ScheduleA.CollectionAllowance, "0.00")
         rpt.txtTotalTaxDue.Text = Format(ScheduleA.TotalTaxDue, "0.00")
         rpt.ShowRibbonPreviewDialog()
+        rpt.Dispose()
     End Sub
 
 #End Region
@@ -369,6 +370,7 @@ Partial Public Class panelSalesTouristTaxReports
         rpt.txtCollectionAlowance.Text = Format(SalesTaxStructure.CollectionAllowance, "0.00")
         rpt.txtTotalTaxDue.Text = Format(SalesTaxStructure.TotalTaxDue, "0.00")
         rpt.ShowRibbonPreviewDialog()
+        rpt.Dispose()
     End Sub
     Public Sub PrintOtherTax()
         GetOtherTax()
@@ -385,6 +387,7 @@ Partial Public Class panelSalesTouristTaxReports
         rpt.txtCollectionAlowance.Text = Format(OtherTaxStructure.CollectionAllowance, "0.00")
         rpt.txtTotalTaxDue.Text = Format(OtherTaxStructure.TotalTaxDue, "0.00")
         rpt.ShowRibbonPreviewDialog()
+        rpt.Dispose()
     End Sub
 #End Region
 

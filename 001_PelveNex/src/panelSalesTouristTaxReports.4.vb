@@ -202,6 +202,7 @@ Partial Public Class panelSalesTouristTaxReports
 
                     rptIRS.ShowPrintMarginsWarning = False
                     rptIRS.ShowRibbonPreviewDialog()
+                    rptIRS.Dispose()
                 Case 2
                     Select Case radPrintCopy.EditValue
                         Case 0
@@ -216,6 +217,7 @@ Partial Public Class panelSalesTouristTaxReports
 
                             rptIRS.ShowPrintMarginsWarning = False
                             rptIRS.ShowRibbonPreviewDialog()
+                            rptIRS.Dispose()
                         Case 1
                             'custom report
                             Dim rptIRS As New rpt1099black
@@ -226,6 +228,7 @@ Partial Public Class panelSalesTouristTaxReports
 
                             rptIRS.ShowPrintMarginsWarning = False
                             rptIRS.ShowRibbonPreviewDialog()
+                            rptIRS.Dispose()
 
                     End Select
 

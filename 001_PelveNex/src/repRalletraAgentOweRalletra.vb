@@ -64,6 +64,7 @@ Public Class repRalletraAgentOweRalletra
 
 
                 X.ShowRibbonPreviewDialog()
+                X.Dispose()
             End If
         Catch ex As Exception
             Cursor = Cursors.Default

@@ -60,6 +60,7 @@ Partial Public Class repRalletraNetRateReport
                 rpt.txtSubTitle.Text = "Arrivals from " & StartDate & " to " & EndDate
                 rpt.txtMCName.Text = General.eUser.MCCompanyName
                 rpt.ShowRibbonPreviewDialog()
+                rpt.Dispose()
             End If
         Catch myException As Exception
             Cursor = Cursors.Default
