@@ -167,7 +167,7 @@ Partial Public Class PanelCreditCardProcessing
             Dim u As String = ""
             ' The amount is left out when it is 0, negative or not numeric.
             If Val(Me.txtCCAmount.Text) > 0 Then
-                u = "&a=" & Val(Me.txtCCAmount.Text)
+                u = "&a=" & Val(Me.txtCCAmount.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
             End If
             Dim t As String = "&PT="
             ' For any payment type other than 0 or 1, PT is sent with no value.

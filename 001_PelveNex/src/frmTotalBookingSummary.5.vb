@@ -55,13 +55,13 @@ Partial Public Class frmTotalBookingSummary
                 "&bid=" & BookingID
             Dim Am As String = ""
             If Val(txtCCAmount.Text) > 0 Then
-                Am = "&a=" & Val(txtCCAmount.Text)
+                Am = "&a=" & Val(txtCCAmount.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
             End If
             ' An explicit Amount takes precedence over the amount typed in txtCCAmount, and it
             ' also drops the PT payment-type parameter. Example: txtCCAmount "150", Amount 0 and
             ' type 1 give "...&a=150&PT=sd", while Amount 200 gives "...&a=200".
             If Amount > 0 Then
-                Am = "&a=" & Amount
+                Am = "&a=" & Amount.ToString(System.Globalization.CultureInfo.InvariantCulture)
             End If
             Dim Ty As String = ""
             If Amount = 0 Then
@@ -315,7 +315,7 @@ Partial Public Class frmTotalBookingSummary
         ' No link is produced without a positive down payment, and the previous link text stays in
         ' place. Example: booking 123 with 50 gives "...bid=123&q=...&u=...&a=50".
         If DPAmount > 0 Then
-            Link = Link & "&a=" & DPAmount
+            Link = Link & "&a=" & DPAmount.ToString(System.Globalization.CultureInfo.InvariantCulture)
         Else
             MsgBoxDX("You must specify an amount", "Enter amount", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Exit Sub
