@@ -39,5 +39,8 @@ Public Class DeparturesAndCleans
     Private Sub dteStartDate_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dteStartDate.EditValueChanged
         ' Stops the end date from being picked earlier than the start date.
         Me.dteEndDate.Properties.MinValue = CDate(Me.dteStartDate.EditValue)
+        If CDate(Me.dteEndDate.EditValue) < CDate(Me.dteStartDate.EditValue) Then
+            Me.dteEndDate.EditValue = CDate(Me.dteStartDate.EditValue)
+        End If
     End Sub
 End Class

@@ -42,5 +42,8 @@ Public Class ReportControl_BookedServices
     Private Sub dteStartDate_EditValueChanged(sender As Object, e As EventArgs) Handles dteStartDate.EditValueChanged
         ' Keeps the end picker from going earlier than the start date.
         dteEndDate.Properties.MinValue = dteStartDate.EditValue
+        If CDate(dteEndDate.EditValue) < CDate(dteStartDate.EditValue) Then
+            dteEndDate.EditValue = CDate(dteStartDate.EditValue)
+        End If
     End Sub
 End Class

@@ -57,6 +57,9 @@ Public Class ReportControl_BookingDetail
     Private Sub dteStartDate_EditValueChanged(sender As System.Object, e As System.EventArgs) Handles dteStartDate.EditValueChanged
         ' Keeps the end date from being set before the start date.
         dteEndDate.Properties.MinValue = dteStartDate.EditValue
+        If CDate(dteEndDate.EditValue) < CDate(dteStartDate.EditValue) Then
+            dteEndDate.EditValue = CDate(dteStartDate.EditValue)
+        End If
     End Sub
 
     Private Sub btnExport_Click(sender As System.Object, e As System.EventArgs) Handles btnExport.Click

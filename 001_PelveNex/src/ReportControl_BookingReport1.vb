@@ -66,5 +66,8 @@ Public Class ReportControl_BookingReport1
     Private Sub dteStartDate_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dteStartDate.EditValueChanged
         ' Keeps the end date from being earlier than the start date.
         dteEndDate.Properties.MinValue = CDate(dteStartDate.EditValue)
+        If CDate(dteEndDate.EditValue) < CDate(dteStartDate.EditValue) Then
+            dteEndDate.EditValue = CDate(dteStartDate.EditValue)
+        End If
     End Sub
 End Class

@@ -74,6 +74,9 @@ Public Class ReportControl_BookingReportByAgent
     Private Sub dteStartDate_EditValueChanged(sender As Object, e As EventArgs) Handles dteStartDate.EditValueChanged
         ' Keeps the end date from being picked before the start date.
         dteEndDate.Properties.MinValue = CDate(dteStartDate.EditValue)
+        If CDate(dteEndDate.EditValue) < CDate(dteStartDate.EditValue) Then
+            dteEndDate.EditValue = CDate(dteStartDate.EditValue)
+        End If
     End Sub
 
     Private Sub btnExport_Click(sender As Object, e As EventArgs) Handles btnExport.Click

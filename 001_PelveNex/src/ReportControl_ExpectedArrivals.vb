@@ -83,6 +83,9 @@ Public Class ReportControl_ExpectedArrivals
 
     Private Sub dteStartDate_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dteStartDate.EditValueChanged
         dteEndDate.Properties.MinValue = CDate(dteStartDate.EditValue)
+        If CDate(dteEndDate.EditValue) < CDate(dteStartDate.EditValue) Then
+            dteEndDate.EditValue = CDate(dteStartDate.EditValue)
+        End If
     End Sub
 
 

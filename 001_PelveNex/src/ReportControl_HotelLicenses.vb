@@ -43,5 +43,8 @@ Public Class ReportControl_HotelLicenses
     Private Sub dteStartDate_EditValueChanged(sender As System.Object, e As System.EventArgs) Handles dteStartDate.EditValueChanged
         ' Stops the end date from being set earlier than the start date.
         Me.dteEndDate.Properties.MinValue = CDate(Me.dteStartDate.EditValue)
+        If CDate(Me.dteEndDate.EditValue) < CDate(Me.dteStartDate.EditValue) Then
+            Me.dteEndDate.EditValue = CDate(Me.dteStartDate.EditValue)
+        End If
     End Sub
 End Class

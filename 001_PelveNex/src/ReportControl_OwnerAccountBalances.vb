@@ -44,5 +44,8 @@ Public Class ReportControl_OwnerAccountBalances
 
     Private Sub dteStartDate_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dteStartDate.EditValueChanged
         dteEndDate.Properties.MinValue = CDate(dteStartDate.EditValue)
+        If CDate(dteEndDate.EditValue) < CDate(dteStartDate.EditValue) Then
+            dteEndDate.EditValue = CDate(dteStartDate.EditValue)
+        End If
     End Sub
 End Class

@@ -58,5 +58,8 @@ Public Class ReportControl_OwnerAccountPayments
 
     Private Sub dteStartDate_EditValueChanged(sender As System.Object, e As System.EventArgs) Handles dteStartDate.EditValueChanged
         dteEndDate.Properties.MinValue = dteStartDate.EditValue
+        If CDate(dteEndDate.EditValue) < CDate(dteStartDate.EditValue) Then
+            dteEndDate.EditValue = CDate(dteStartDate.EditValue)
+        End If
     End Sub
 End Class

@@ -46,5 +46,8 @@ Public Class ReportControl_PoolHeatReport
     Private Sub dteStartDate_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dteStartDate.EditValueChanged
         ' Stops the end picker offering dates before the start date.
         Me.dteEndDate.Properties.MinValue = CDate(Me.dteStartDate.EditValue)
+        If CDate(Me.dteEndDate.EditValue) < CDate(Me.dteStartDate.EditValue) Then
+            Me.dteEndDate.EditValue = CDate(Me.dteStartDate.EditValue)
+        End If
     End Sub
 End Class

@@ -74,6 +74,9 @@ Public Class SpecificCartExtraReport
         ' constructor sets the start date, which happens after the end date is already a month
         ' ahead.
         dteEndDate.Properties.MinValue = Me.dteStartDate.EditValue
+        If CDate(dteEndDate.EditValue) < CDate(Me.dteStartDate.EditValue) Then
+            dteEndDate.EditValue = CDate(Me.dteStartDate.EditValue)
+        End If
     End Sub
 
     Private Sub SpecificCartExtraReport_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

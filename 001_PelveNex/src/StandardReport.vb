@@ -60,6 +60,9 @@ Public Class StandardReport
         ' Keeps the end picker from going before the chosen start, so setting StartDate also
         ' raises the end minimum.
         dteEndDate.Properties.MinValue = CDate(dteStartDate.EditValue)
+        If CDate(dteEndDate.EditValue) < CDate(dteStartDate.EditValue) Then
+            dteEndDate.EditValue = CDate(dteStartDate.EditValue)
+        End If
     End Sub
 
 End Class
