@@ -57,8 +57,9 @@ Public Class PanelWebImageLibrary
 
     Private Sub tvImages_AfterLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles tvImages.AfterLabelEdit
         HasEditedDescriptions = True
-        If tvImages.SelectedNode.Text.Length > 100 Then
-            tvImages.SelectedNode.Text = Strings.Left(tvImages.SelectedNode.Text, 100)
+        If e.Label IsNot Nothing AndAlso e.Label.Length > 100 Then
+            e.CancelEdit = True
+            e.Node.Text = Strings.Left(e.Label, 100)
         End If
 
     End Sub
@@ -91,7 +92,9 @@ Public Class PanelWebImageLibrary
                 ' it.
                 Try
                     HTTPDownloadFile(serverPath, localpath)
-                    ImageList1.Images.Add(Filename, Image.FromFile(localpath))
+                    Using thumb As Image = Image.FromFile(localpath)
+                        ImageList1.Images.Add(Filename, New Bitmap(thumb))
+                    End Using
                     ' The node is keyed by the server file name, which delete and save read back
                     ' through Name.
                     tvImages.Nodes.Add(Filename, desc, i, i)
