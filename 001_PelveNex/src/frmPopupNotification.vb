@@ -22,7 +22,8 @@ Public Class frmPopupNotification
     End Sub
 
     Private Sub link1_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles link1.LinkClicked
-        Dim s As String = link1.Text.Trim.ToLower.Replace("http://", "")
+        Dim s As String = link1.Text.Trim
+        If s.StartsWith("http://", StringComparison.OrdinalIgnoreCase) Then s = s.Substring(7)
         Try
             Process.Start("http://" & s)
         Catch ex As Exception
