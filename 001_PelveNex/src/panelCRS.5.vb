@@ -260,7 +260,7 @@ Partial Public Class panelCRS
 
         ' Trimming and the empty check stop a bare mailto from opening when no address is shown.
         If mail <> "" Then
-            Diagnostics.Process.Start("mailto://" & mail) 'open email in the default mail program
+            Diagnostics.Process.Start("mailto:" & mail) 'open email in the default mail program
         End If
     End Sub
 
