@@ -57,6 +57,7 @@ namespace MelmeTro.QbOps
 					throw new ProviderException("Customer name is missing."); 
 				}
 				customer.setName(ctx.GetInput("customername"));
+				customer.GetByName(ctx.GetInput("customername"));
 				soObj.SetCustomerName(ctx.GetInput("customername"));
 				// The customer's stored billing address is passed as the default for the "billing"
 				// inputs, so a sales order gets the customer's address unless inputs override it.
