@@ -83,8 +83,8 @@ namespace MelmeTro.QbOps
       sb.Ef("<output name='ein'                   desc='The EIN of the company.'/>");
       sb.Ef("<output name='email'                 desc='Company email address.'/>");
       sb.Ef("<output name='fax'                   desc='Company fax number.'/>");
-      sb.Ef("<output name='firstmonthfiscal'      desc='The first month in the company's fiscal year.'/>");
-      sb.Ef("<output name='firsmonthtax'          desc='The first month in the company's tax year.'/>");
+      sb.Ef("<output name='firstmonthfiscal'      desc='The first month in the company&apos;s fiscal year.'/>");
+      sb.Ef("<output name='firsmonthtax'          desc='The first month in the company&apos;s tax year.'/>");
       sb.Ef("<output name='legaladdress'         desc='Full legal address of the company.'/>");
       sb.Ef(GetOutputAddrInfo("legal", "Company", "legal "));
       sb.Ef("<output name='legalname'            desc='Legal company name.'/>");

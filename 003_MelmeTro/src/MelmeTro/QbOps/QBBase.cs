@@ -69,7 +69,7 @@ namespace MelmeTro.QbOps
 		public static string InCreditCard = "<input name=creditcard_address        desc='The address associated with the CreditCard.'/>" +
 	                                        "<input name=creditcard_expmonth       desc='The expiration month associated with the CreditCard.'/>" +
 											"<input name=creditcard_expyear        desc='The expiration year associated with the CreditCard.'/>" +
-											"<input name=creditcard_nameoncard     desc='The name as it appears on the customer's CreditCard.'/>" +
+											"<input name=creditcard_nameoncard     desc='The name as it appears on the customer&apos;s CreditCard.'/>" +
 											"<input name=creditcard_number         desc='The credit card number on file for this customer.'/>" +
 											"<input name=creditcard_postalcode     desc='The postal code associated with the Address and " +
 											"Number on file for this customer.'/>";
@@ -88,7 +88,7 @@ namespace MelmeTro.QbOps
 		public static string OutCreditCard = "<output name=creditcard_address        desc='The address associated with the CreditCard.'/>" +
 											 "<output name=creditcard_expmonth       desc='The expiration month associated with the CreditCard.'/>" +
 											 "<output name=creditcard_expyear        desc='The expiration year associated with the CreditCard.'/>" +
-											 "<output name=creditcard_nameoncard     desc='The name as it appears on the customer's CreditCard.'/>" +
+											 "<output name=creditcard_nameoncard     desc='The name as it appears on the customer&apos;s CreditCard.'/>" +
 											 "<output name=creditcard_number         desc='The credit card number on file for this customer.'/>" +
 											 "<output name=creditcard_postalcode     desc='The postal code associated with the Address and " +
 											 "Number on file for this customer.'/>";
