@@ -470,13 +470,13 @@ GetInputAddrInfo("shipping", "PurchaseOrder", "shipping ") +
 					} else if (!StringHelper.IsNullOrEmpty(itli)) {
 						invalidLineIdMsg += itli + ",";
 						int j;
-						for (j = 0; j < lineItemIdArrayA.Length; j++) {
-							if (lineItemIdArrayA[j].Equals(itli)) {
+						for (j = 0; j < purchaseorder.GetLineCount(); j++) {
+							if (itli.Equals(purchaseorder.GetLineDescription(j))) {
 								lineItemLocation = j;
 								break;
 							}
 						}
-						if (j == lineItemIdArrayA.Length) {
+						if (j == purchaseorder.GetLineCount()) {
 							throw new ProviderException("The line item of lineid " + itli + " can not be found.");
 						}
 					} else {
@@ -626,7 +626,7 @@ GetInputAddrInfo("shipping", "PurchaseOrder", "shipping ") +
 					if (deleteAbsentLines.Contains("purchaseorderlineitems")) {
 						for (i = 0; i < lineItemIdArrayA.Length; i++) {
 							String id = lineItemIdArrayA[i];
-							if (invalidLineIdMsg.IndexOf(id) == -1) {
+							if (("," + invalidLineIdMsg).IndexOf("," + id + ",") == -1) {
 								for (j = 0; j < purchaseorder.GetLineCount(); j++) {
 									if (id.Equals(purchaseorder.GetLineDescription(j))) {
 										purchaseorder.RemoveLine(j);
