@@ -326,6 +326,34 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
+    Public Sub TheCheckIsPayableToTheSelectedBillsPayeeNotTheFocusedOnes()
+        Using Job As New AccountingJob
+            Job.AddBill(31, "Electricity", New Dictionary(Of String, Object) From {{"ContactID", 20}, {"CheckPayableTo", "Power Company Ltd"}})
+            Job.AddBill(32, "Water", New Dictionary(Of String, Object) From {{"ContactID", 20}, {"CheckPayableTo", "Water Utility Inc"}})
+            Dim Panel As PanelBillPaymentsAndAssets = Job.ShowBills()
+            Dim View As DevExpress.XtraGrid.Views.Grid.GridView = Member(Of DevExpress.XtraGrid.Views.Grid.GridView)(Panel, "GridViewInvoices")
+            Dim RowHandles As Integer() = Enumerable.Range(0, View.RowCount).ToArray
+            ' The electricity bill focused, only the water bill selected.
+            View.FocusedRowHandle = RowHandles.Single(Function(H) CInt(View.GetRowCellValue(H, "ID")) = 31)
+            View.ClearSelection()
+            View.SelectRow(RowHandles.Single(Function(H) CInt(View.GetRowCellValue(H, "ID")) = 32))
+            Assert.Equal("40.00", Member(Of Control)(Panel, "lblSelectedBillsTotal").Text)
+            Assert.Equal("Water Utility Inc", Member(Of TextEdit)(Panel, "txtCheckPayableTo").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheCsvExportQuotesValuesHoldingQuotesOrLineBreaks()
+        Dim Table As New DataTable("GuestPayments")
+        Table.Columns.Add("Details", GetType(String))
+        Table.Columns.Add("Account", GetType(String))
+        Table.Rows.Add("Ann ""Annie"" Guest", "Villa Sol")
+        Table.Rows.Add("Paid in" & vbLf & "two parts", "Villa Mar")
+        Assert.Equal("Details,Account" & Environment.NewLine & """Ann """"Annie"""" Guest"",Villa Sol" & Environment.NewLine & """Paid in" & vbLf & "two parts"",Villa Mar",
+                     New CSVExporter().CreateCSV(Table))
+    End Sub
+
+    <Fact>
     Public Sub AnInvoiceScanUploadedForABillBecomesItsScan()
         Using Job As New AccountingJob
             Job.AddBill(30, "Garden", New Dictionary(Of String, Object) From {{"InvoiceNumber", "G-5"}})

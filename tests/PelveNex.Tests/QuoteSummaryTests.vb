@@ -73,6 +73,13 @@ Public Class QuoteSummaryTests
                 Assert.DoesNotContain(Job.Store.Table("BookingExtras").Rows.Cast(Of DataRow), Function(R) CInt(R("BookingID")) = QuoteID)
             End SyncLock
             Assert.Contains("Are you sure you would like to delete the selected Quote?", Job.Answers.Texts)
+
+            ' A quote no property fits: nothing is left to be saved as a booking.
+            Member(Of DevExpress.XtraEditors.BaseEdit)(Quoter, "cmbBedrooms").EditValue = 99
+            Click(Quoter, "btnQuote")
+            Member(Of DevExpress.XtraEditors.BaseEdit)(Quoter, "cmbBedrooms").EditValue = 0
+            Assert.Equal(0, Quotes.Count)
+            Assert.False(Member(Of Control)(Quoter, "pnlAddAsBooking").Enabled)
         End Using
     End Sub
 
@@ -138,6 +145,46 @@ Public Class QuoteSummaryTests
                     F.Dispose()
                 End Try
             Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ALiveCardPaymentFromTheSummaryChargesTheAmountTyped()
+        Using Job As New QuoteJob
+            SyncLock Job.Store.Lock
+                Job.Store.Table("MCCreditCards").Rows.Add(NewRow(Job.Store, "MCCreditCards", New Dictionary(Of String, Object) From {
+                    {"ID", 1}, {"MCUserID", 1}, {"CardType", "Visa"}, {"Percentage", 0D}}))
+                Job.Store.Table("MerchantAccounts").Rows.Add(NewRow(Job.Store, "MerchantAccounts", New Dictionary(Of String, Object) From {
+                    {"MCUserID", 1}, {"PEMFile", "sunny.pem"}, {"GatewayApproves", True}}))
+                Job.Store.Save()
+            End SyncLock
+            Dim Failure As Exception = Nothing
+            Dim F As New frmTotalBookingSummary
+            Try
+                F.BookingID = 101
+                F.Show()
+                Using Card As New FormAnswerer(Function(P) TypeOf P Is frmLiveCCPayment,
+                                               Sub(P)
+                                                   Try
+                                                       Member(Of Control)(P, "txtCardNumber").Text = "4111111111111111"
+                                                       Member(Of Control)(P, "txtNameOnCard").Text = "B Upcoming"
+                                                       Member(Of Control)(P, "txtAmount").Text = "1,250.00"
+                                                       Click(P, "btnTakePayment")
+                                                   Catch ex As Exception
+                                                       Failure = ex
+                                                   End Try
+                                                   P.Close()
+                                               End Sub)
+                    Click(F, "btnTakeLiveCardPayment")
+                End Using
+            Finally
+                F.Close()
+                F.Dispose()
+            End Try
+            Assert.Null(Failure)
+            SyncLock Job.Store.Lock
+                Assert.Equal(1250D, CDec(Job.Store.Table("CCPayments").Rows.Cast(Of DataRow).Single()("Amount")))
+            End SyncLock
         End Using
     End Sub
 

@@ -27,6 +27,21 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
+    Public Sub TheArrivalsReportOfALaterStartDayShowsThatDaysArrivals()
+        Using Job As New ReportJob
+            Dim Panel As PanelCustomReports = Job.ShowReports()
+            ' The start day picked past the shown end day: the end day follows it.
+            Dim Arrivals As Control = Member(Of Control)(Panel, "ReportControl_ArrivalsProperty1")
+            Edit(Arrivals, "dteStartDate").EditValue = Date.Today.AddDays(30)
+            Click(Arrivals, "btnView")
+            Dim Text As String = Job.SinglePreview("ArrivalsProperty")
+            Assert.Contains("Arrivals from " & Format(Date.Today.AddDays(30), "MMM dd, yyyy") & " to " & Format(Date.Today.AddDays(30), "MMM dd, yyyy"), Text)
+            Assert.Contains("Cat Later", Text)
+            Assert.DoesNotContain("Ann Guest", Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheOwnerAccountBalancesReportShowsEachPropertysBalance()
         Using Job As New ReportJob
             Dim Panel As PanelCustomReports = Job.ShowReports()

@@ -144,6 +144,13 @@ Public Class WebPagesTests
             SyncLock Job.Store.Lock
                 Assert.Equal(0, Job.Store.Table("NewsItems").Rows.Count)
             End SyncLock
+
+            ' A new item's title, then another tab and back: the title is kept.
+            Click(Panel, "btnAddNews")
+            BSNews.Current("Title") = "Spa open"
+            TabMain.SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(Panel, "tbSEOReports")
+            TabMain.SelectedTabPage = Member(Of DevExpress.XtraTab.XtraTabPage)(Panel, "tbNews")
+            Assert.Equal("Spa open", CStr(BSNews.Current("Title")))
         End Using
     End Sub
 
@@ -200,6 +207,17 @@ Public Class WebPagesTests
                 Assert.Equal(CategoryID, CInt(Entry("CategoryID")))
                 Assert.Equal(Date.Today, CDate(Entry("DateAdded")))
                 Assert.Equal("<p>Music in the park</p>", CStr(Entry("BlogText")))
+            End SyncLock
+            ' An edit that is cancelled is not saved.
+            Using EditEntry As New FormAnswerer(Function(F) TypeOf F Is frmHTMLEditor,
+                                                Sub(F)
+                                                    Editor(F, "PanelHTMLEditor1").BodyHtml = "<p>Draft</p>"
+                                                    F.DialogResult = DialogResult.Cancel
+                                                End Sub)
+                Click(Panel, "btnEditBlogEntry")
+            End Using
+            SyncLock Job.Store.Lock
+                Assert.Equal("<p>Music in the park</p>", CStr(Job.Store.Table("BlogEntries").Rows(0)("BlogText")))
             End SyncLock
 
             ' A category that holds an entry can't be deleted.
