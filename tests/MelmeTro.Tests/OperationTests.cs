@@ -142,6 +142,43 @@ namespace MelmeTro.Tests
         }
 
         [Fact]
+        public void InvoiceLineAfterADeletedLineIsUpdatedThroughItsLineId()
+        {
+            Run("qbAddCustomer", "name=Acme");
+            Run("qbAddItem", "name=Widget", "type=Service", "price=10");
+            string id = Run("qbAddInvoice", "customername=Acme",
+                "itemname=Widget", "itemquantity=1", "itemrate=10",
+                "itemname=Widget", "itemquantity=2", "itemrate=10")[0].GetAttr("id");
+            RSBItem before = Run("qbGetInvoice", "id=" + id)[0];
+
+            Run("qbUpdateInvoice", "id=" + id, "item_behavior=DELETE", "itemlineid=" + before.GetAttr("itemlineid", 0), "itemquantity=",
+                "item_behavior=UPDATE", "itemlineid=" + before.GetAttr("itemlineid", 1), "itemquantity=7");
+
+            RSBItem invoice = Assert.Single(Run("qbGetInvoice", "id=" + id));
+            Assert.Equal(before.GetAttr("itemlineid", 1), invoice.GetAttr("itemlineid", 0));
+            Assert.Equal("7", invoice.GetAttr("itemquantity", 0));
+            Assert.Equal("70.00", invoice.GetAttr("subtotal"));
+        }
+
+        [Fact]
+        public void ReceivePaymentUpdateAddsAnAppliedToLineBesideTheExistingOne()
+        {
+            Run("qbAddCustomer", "name=Acme");
+            Run("qbAddItem", "name=Widget", "type=Service");
+            string first = Run("qbAddInvoice", "customername=Acme", "itemname=Widget", "itemquantity=1", "itemrate=100")[0].GetAttr("id");
+            string second = Run("qbAddInvoice", "customername=Acme", "itemname=Widget", "itemquantity=1", "itemrate=40")[0].GetAttr("id");
+            string id = Run("qbAddReceivePayment", "customername=Acme", "amount=140", "autoapply=Custom",
+                "appliedtorefid=" + first, "appliedtopaymentamount=100")[0].GetAttr("id");
+
+            Run("qbUpdateReceivePayment", "id=" + id, "appliedto_behavior=ADD", "appliedtorefid=" + second, "appliedtopaymentamount=40");
+
+            RSBItem payment = Assert.Single(Run("qbGetReceivePayment", "id=" + id));
+            Assert.Equal(2, payment.GetAttrCount("appliedtorefid"));
+            Assert.Equal(first, payment.GetAttr("appliedtorefid", 0));
+            Assert.Equal(second, payment.GetAttr("appliedtorefid", 1));
+        }
+
+        [Fact]
         public void SalesReceiptIsAddedWithItsBillingAddress()
         {
             Run("qbAddCustomer", "name=Acme");
@@ -153,6 +190,66 @@ namespace MelmeTro.Tests
             Assert.Equal("1 Main St", receipt.GetAttr("billingline1"));
             Assert.Equal("Springfield", receipt.GetAttr("billingcity"));
             Assert.Equal("20.00", receipt.GetAttr("subtotal"));
+        }
+
+        [Fact]
+        public void SalesReceiptTakesTheCustomersStoredBillingAddress()
+        {
+            Run("qbAddCustomer", "name=Acme", "billingline1=9 Elm St");
+            Run("qbAddItem", "name=Widget", "type=Service", "price=10");
+            string id = Run("qbAddSalesReceipt", "customername=Acme", "itemname=Widget", "itemquantity=1", "itemrate=10")[0].GetAttr("id");
+
+            Assert.Equal("9 Elm St", Run("qbGetSalesReceipt", "id=" + id)[0].GetAttr("billingline1"));
+        }
+
+        [Fact]
+        public void DepositLineAfterADeletedLineIsUpdatedThroughItsLineId()
+        {
+            Run("qbAddAccount", "name=Operational", "type=Bank");
+            Run("qbAddAccount", "name=Rental Income", "type=Income");
+            string id = Run("qbAddDeposit", "deposittoaccount=Operational",
+                "itemaccount=Rental Income", "itemamount=100", "itemaccount=Rental Income", "itemamount=50")[0].GetAttr("id");
+            RSBItem before = Run("qbGetDeposit", "id=" + id)[0];
+
+            Run("qbUpdateDeposit", "id=" + id, "item_behavior=DELETE", "itemlineid=" + before.GetAttr("itemlineid", 0), "itemmemo=",
+                "item_behavior=UPDATE", "itemlineid=" + before.GetAttr("itemlineid", 1), "itemmemo=R-2");
+
+            RSBItem deposit = Assert.Single(Run("qbGetDeposit", "id=" + id));
+            Assert.Equal(before.GetAttr("itemlineid", 1), deposit.GetAttr("itemlineid", 0));
+            Assert.Equal("R-2", deposit.GetAttr("itemmemo", 0));
+        }
+
+        [Fact]
+        public void BillPaymentUpdateAddsAnAppliedToLineBesideTheExistingOne()
+        {
+            Run("qbAddVendor", "name=SupplyCo");
+            Run("qbAddAccount", "name=Office Expense", "type=Expense");
+            Run("qbAddAccount", "name=Checking", "type=Bank");
+            string first = Run("qbAddBill", "vendorname=SupplyCo", "date=2026-12-02", "expenseaccount=Office Expense", "expenseamount=100")[0].GetAttr("id");
+            string second = Run("qbAddBill", "vendorname=SupplyCo", "date=2026-12-02", "expenseaccount=Office Expense", "expenseamount=40")[0].GetAttr("id");
+            string id = Run("qbAddBillPaymentCheck", "payeename=SupplyCo", "bankaccountname=Checking", "date=2026-12-03",
+                "appliedtorefid=" + first, "appliedtoamount=100")[0].GetAttr("id");
+
+            Run("qbUpdateBillPaymentCheck", "id=" + id, "appliedto_behavior=ADD", "appliedtorefid=" + second, "appliedtoamount=40");
+
+            RSBItem payment = Assert.Single(Run("qbGetBillPaymentCheck", "id=" + id));
+            Assert.Equal(2, payment.GetAttrCount("appliedtorefid"));
+            Assert.Equal(first, payment.GetAttr("appliedtorefid", 0));
+            Assert.Equal(second, payment.GetAttr("appliedtorefid", 1));
+        }
+
+        [Fact]
+        public void CustomerShipToAddressesLeftOutAreDeletedWhenAsked()
+        {
+            string id = Run("qbAddCustomer", "qbxmlversion=13.0", "name=Acme", "shiptoname=Home", "shiptoaddr1=1 Main St",
+                "shiptoname=Work", "shiptoaddr1=2 Side St")[0].GetAttr("id");
+
+            Run("qbUpdateCustomer", "qbxmlversion=13.0", "id=" + id, "shiptobehavior=UPDATE", "shiptoname=Home", "shiptocity=Springfield",
+                "deleteabsentlines=CustomerShippingAddresses");
+
+            RSBItem shipTo = Assert.Single(Run("qbGetCustomer", "qbxmlversion=13.0", "id=" + id, "outputitem=shipto"));
+            Assert.Equal("Home", shipTo.GetAttr("shiptoname"));
+            Assert.Equal("Springfield", shipTo.GetAttr("shiptocity"));
         }
 
         [Fact]

@@ -75,6 +75,9 @@ namespace MelmeTro.Tests
             string id = Run("qbAddTimeTracking", "employeename=Ann Lee", "date=2026-12-10", "duration=2:30")[0].GetAttr("id");
 
             Assert.Equal("2:30", Assert.Single(Run("qbGetTimeTracking", "id=" + id)).GetAttr("duration"));
+
+            id = Run("qbAddTimeTracking", "employeename=Ann Lee", "date=2026-12-11", "duration=3:")[0].GetAttr("id");
+            Assert.Equal("3:00", Assert.Single(Run("qbGetTimeTracking", "id=" + id)).GetAttr("duration"));
         }
 
         [Fact]
@@ -90,6 +93,38 @@ namespace MelmeTro.Tests
             List<RSBItem> unpaid = Run("qbSearchTransactions", "type=Invoice", "paidstatus=UNPAID");
 
             Assert.Equal(open, Assert.Single(unpaid).GetAttr("id"));
+        }
+
+        [Fact]
+        public void VendorCreditLineAfterADeletedOneIsUpdated()
+        {
+            Run("qbAddVendor", "name=SupplyCo");
+            Run("qbAddItem", "name=Widget", "type=Service");
+            Run("qbAddItem", "name=Gadget", "type=Service");
+            RSBItem added = Run("qbAddVendorCredit", "vendorname=SupplyCo", "date=2026-12-01",
+                "itemname=Widget", "itemamount=10", "itemname=Gadget", "itemamount=20")[0];
+
+            RSBItem updated = Assert.Single(Run("qbUpdateVendorCredit", "qbxmlversion=8.0", "id=" + added.GetAttr("id"),
+                "itemlineid=" + added.GetAttr("itemlineid", 0), "item_behavior=DELETE", "itemamount=10",
+                "itemlineid=" + added.GetAttr("itemlineid", 1), "item_behavior=UPDATE", "itemamount=25"));
+            Assert.Equal("Gadget", updated.GetAttr("itemname"));
+            Assert.Equal("25", updated.GetAttr("itemamount"));
+        }
+
+        [Fact]
+        public void PurchaseOrderLineAfterADeletedOneIsUpdated()
+        {
+            Run("qbAddVendor", "name=SupplyCo");
+            Run("qbAddItem", "name=Widget", "type=Service");
+            Run("qbAddItem", "name=Gadget", "type=Service");
+            RSBItem added = Run("qbAddPurchaseOrder", "vendorname=SupplyCo", "terms=", "itemname=Widget", "itemquantity=1",
+                "itemname=Gadget", "itemquantity=2")[0];
+
+            RSBItem updated = Assert.Single(Run("qbUpdatePurchaseOrder", "id=" + added.GetAttr("id"), "terms=",
+                "itemlineid=" + added.GetAttr("itemlineid", 0), "item_behavior=DELETE", "itemquantity=1",
+                "itemlineid=" + added.GetAttr("itemlineid", 1), "item_behavior=UPDATE", "itemquantity=5"));
+            Assert.Equal("Gadget", updated.GetAttr("itemname"));
+            Assert.Equal("5", updated.GetAttr("itemquantity"));
         }
 
         [Fact]
