@@ -42,14 +42,12 @@ namespace MelmeTro.QbOps
         protected internal void GetAppliedToData(RSBContext ctx, EBillPayment billPayment)
         {
             string[] refIds = null;
-            bool[] removed = null;
             int numOfLines = ctx.GetInputCount("appliedtorefid");
             if (GetJobType() == (int) JobType.JOBTYPEUPDATE)
             {
                 // Snapshot of the existing ref ids, taken before any line is added or removed.
-                // Matched positions index into this snapshot.
+                // The delete-absent check uses this snapshot.
                 refIds = new string[billPayment.GetPaymentListCount()];
-                removed = new bool[refIds.Length];
                 for (int j = 0; j < billPayment.GetPaymentListCount(); j++)
                 {
                     refIds[j] = billPayment.ReadPaymentItemEight(j);
@@ -94,31 +92,26 @@ namespace MelmeTro.QbOps
                     else
                     {
                         // Both UPDATE and DELETE lines must name an existing ref id. A ref id that
-                        // is not in the snapshot throws.
+                        // is not among the current lines throws.
                         retrievedAppliedToRefIds = retrievedAppliedToRefIds + refId + ",";
                         int lineIndex = 0;
-                        for (; lineIndex < refIds.Length; lineIndex++)
+                        for (; lineIndex < billPayment.GetPaymentListCount(); lineIndex++)
                         {
-                            if (refIds[lineIndex].Equals(refId))
+                            if (refId.Equals(billPayment.ReadPaymentItemEight(lineIndex)))
                             {
                                 realIndex = lineIndex;
-                                for (int k = 0; k < lineIndex; k++)
-                                {
-                                    if (removed[k]) realIndex--;
-                                }
-                                removed[lineIndex] |= itemBehavior.ToUpper().Equals("DELETE");
                                 break;
                             }
                         }
-                        if (lineIndex == refIds.Length) // ref id does not match, exception
+                        if (lineIndex == billPayment.GetPaymentListCount()) // ref id does not match, exception
                         {
                             throw new ProviderException("The appliedto item of refid " + refId + " can not be found.");
                         }
                     }
                     if (itemBehavior.ToUpper().Equals("DELETE"))
                     {
-                        // Removing a line shifts the later lines down; later matches account for
-                        // the lines removed before them.
+                        // Removing a line shifts the later lines down; later matches look in the
+                        // current lines.
                         billPayment.RemovePaymentListItem(realIndex);
                         continue; // Continue with next i for loop
                     }

@@ -775,33 +775,17 @@ namespace MelmeTro.QbOps
 					{
 						itemlineids = itemlineids + lineid + ",";
 						int j = 0;
-						// The supplied line id must be one of the ids the order had before this
-						// request began; ids of lines added earlier in the same call are not in
-						// this array.
-						for (; j < itemLineIds.Length; j++)
+						// Lines may have been removed earlier in this request, so the line is found
+						// by its line id among the order's current lines.
+						for (; j < salesorder.GetItemCount(); j++)
 						{
-							if (itemLineIds[j].Equals(lineid))
+							if (lineid.Equals(salesorder.GetLineOption(j)))
 							{
 								currentLineId = j;
 								break;
 							}
 						}
-						if (j == itemLineIds.Length)
-						{
-							throw new ProviderException("The line item of lineid " + lineid + " can not be found.");
-						}
-						// Lines may have been removed earlier in this request, so the current
-						// position of the line is found again by its line id.
-						currentLineId = -1;
-						for (int k = 0; k < salesorder.GetItemCount(); k++)
-						{
-							if (lineid.Equals(salesorder.GetLineOption(k)))
-							{
-								currentLineId = k;
-								break;
-							}
-						}
-						if (currentLineId == -1)
+						if (j == salesorder.GetItemCount())
 						{
 							throw new ProviderException("The line item of lineid " + lineid + " can not be found.");
 						}

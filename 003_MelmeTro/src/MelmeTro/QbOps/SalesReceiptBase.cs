@@ -622,28 +622,20 @@ QBBase.GetInputAddrInfo("billing", "SalesReceipt", "billing ")  +
                             usedOld = usedOld + lineid + ",";
                             //find index of the line id
                             int index = 0;
-                            for (index = 0; index < prevLines.Length; index++)
+                            for (index = 0; index < salesreceipt.LineCount(); index++)
                             {
-                                if (prevLines[index].Equals(lineid))
+                                if (lineid.Equals(salesreceipt.getItemLineID(index)))
                                 {
                                     itemindex = index;
                                     break;
                                 }
                             }
-                            // The loop only reaches prevLines.Length when no earlier line had this
+                            // The loop only reaches the line count when no current line had this
                             // id, so an unknown line id stops the whole update before the receipt
                             // is changed any further.
-                            if (index == prevLines.Length)
+                            if (index == salesreceipt.LineCount())
                             {
                                 throw new ProviderException("The line item of lineid " + lineid + " can not be found.");
-                            }
-                            for (int cur = 0; cur < salesreceipt.LineCount(); cur++)
-                            {
-                                if (lineid.Equals(salesreceipt.getItemLineID(cur)))
-                                {
-                                    itemindex = cur;
-                                    break;
-                                }
                             }
                         }
                         else
