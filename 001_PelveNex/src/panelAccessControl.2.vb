@@ -166,7 +166,7 @@ Partial Public Class panelAccessControl
         Try
             Cursor = Cursors.WaitCursor
 
-            Dim ret As String = Cylavio.AddAccessControlList(Username, Password, UserID, txtNewUsername.Text, txtNewUserPassword.Text, ckAddAsAdministrator.Checked)
+            Dim ret As String = Cylavio.AddAccessControlList(Username, Password, UserID, NewUsername, txtNewUserPassword.Text, ckAddAsAdministrator.Checked)
 
             Cursor = Cursors.Default
             If ret = "" Then
@@ -220,9 +220,11 @@ Partial Public Class panelAccessControl
 
         btnRenameUser.HideDropDown()
         ' Password and Administrator come from the current row, so a rename leaves them unchanged.
-        Dim ret As String = Cylavio.UpdateAccessControl(Username, Password, UserID, BSAccessControl.Current("ID"), txtUsername.Text, BSAccessControl.Current("Password"), BSAccessControl.Current("Administrator"))
+        Dim ret As String = Cylavio.UpdateAccessControl(Username, Password, UserID, BSAccessControl.Current("ID"), txtUsername.Text.Trim, BSAccessControl.Current("Password"), BSAccessControl.Current("Administrator"))
         If ret = "" Then
-            General.eUser.AccessControl.Description = txtUsername.Text.Trim
+            If BSAccessControl.Current("ID") = eUser.AccessControl.UserID Then
+                General.eUser.AccessControl.Description = txtUsername.Text.Trim
+            End If
             txtUsername.Text = ""
             GetUsers()
             ' The title bar is redrawn after the stored description changes.
@@ -316,7 +318,7 @@ Partial Public Class panelAccessControl
 
             ' This comes after the branches above so it overrides them. The logged-in user's own
             ' row never has delete enabled.
-            If .Current("ID") = eUser.AccessControl.UserID Then btnDeleteUser.Enabled = False
+            If .Position >= 0 AndAlso .Current("ID") = eUser.AccessControl.UserID Then btnDeleteUser.Enabled = False
         End With
     End Sub
 
