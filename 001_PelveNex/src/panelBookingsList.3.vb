@@ -14,6 +14,7 @@ Partial Public Class panelBookingsList
         If Refresh = True Then
 
             ShowPleaseWait("Loading ...")
+            Try
 
             Me.Cursor = Cursors.WaitCursor
             Dim repositoryItem1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit = TryCast(GridBookings.RepositoryItems.Add("CheckEdit"), DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit)
@@ -130,7 +131,10 @@ Partial Public Class panelBookingsList
             End If
 
 
-            HidePleaseWait()
+            Finally
+                Me.Cursor = Cursors.Default
+                HidePleaseWait()
+            End Try
         End If
     End Sub
 
@@ -174,6 +178,7 @@ Partial Public Class panelBookingsList
 
         ' GetBookings replaces dsBookings, so pending edits are saved first or they would be lost.
         SaveBookingsTOPaid()
+        If Not DemoMode AndAlso dsBookings IsNot Nothing AndAlso dsBookings.HasChanges Then Exit Sub
         GetBookings(True)
 
     End Sub
@@ -206,14 +211,14 @@ Partial Public Class panelBookingsList
     End Sub
 
     Private Sub btnSearch_Click(sender As System.Object, e As System.EventArgs) Handles btnSearch.Click
-        GetBookings(True)
+        RefreshView()
         popupSearch.HidePopup()
     End Sub
 
     Private Sub btnRemoveFilters_Click(sender As System.Object, e As System.EventArgs) Handles btnRemoveFilters.Click
         txtBookingReference.Text = ""
         txtSearchString.Text = ""
-        GetBookings(True)
+        RefreshView()
     End Sub
 
     Private Sub GridBookings_Click(sender As Object, e As System.EventArgs) Handles GridBookings.Click
@@ -362,29 +367,29 @@ Partial Public Class panelBookingsList
 
 
             If ckViewPreviousGuests.Checked = True Then
-                F = F & "or dateto < #" & Format(Date.Now.Date, "dd MMM yyyy 23:59") & "# "
+                F = F & "or dateto < #" & Date.Now.Date.ToString("dd MMM yyyy 23:59", Globalization.CultureInfo.InvariantCulture) & "# "
             End If
 
 
             ' Current guests arrived before the end of today and leave after it. Anyone departing
             ' today counts as previous, not current.
             If ckViewCurrentGuests.Checked = True Then
-                F = F & " or (datefrom < #" & Format(Date.Now.Date, "dd MMM yyyy 23:59") & "# and dateto > #" & Format(Date.Now.Date, "dd MMM yyyy 23:59:59") & "#) "
+                F = F & " or (datefrom < #" & Date.Now.Date.ToString("dd MMM yyyy 23:59", Globalization.CultureInfo.InvariantCulture) & "# and dateto > #" & Date.Now.Date.ToString("dd MMM yyyy 23:59:59", Globalization.CultureInfo.InvariantCulture) & "#) "
             End If
 
             If ckViewGuestsArrivingToday.Checked = True Then
-                F = F & " or (datefrom >= #" & Format(Date.Now.Date, "dd MMM yyyy 00:00") & "# and datefrom <= #" & Format(Date.Now.Date, "dd MMM yyyy 23:59:59") & "#) "
+                F = F & " or (datefrom >= #" & Date.Now.Date.ToString("dd MMM yyyy 00:00", Globalization.CultureInfo.InvariantCulture) & "# and datefrom <= #" & Date.Now.Date.ToString("dd MMM yyyy 23:59:59", Globalization.CultureInfo.InvariantCulture) & "#) "
             End If
 
             ' Covers bookings arriving after midnight today through the end of day six. With today
             ' as day D, that is D to D+6 23:59:59, so it overlaps "arriving today".
             If ckViewGuestsArrivingWithinWeek.Checked = True Then
-                F = F & " or (datefrom > #" & Format(Date.Now.Date, "dd MMM yyyy 00:00:00") & "# and datefrom <= #" & Format(DateAdd(DateInterval.Day, 6, Date.Now.Date), "dd MMM yyyy 23:59:59") & "#) "
+                F = F & " or (datefrom > #" & Date.Now.Date.ToString("dd MMM yyyy 00:00:00", Globalization.CultureInfo.InvariantCulture) & "# and datefrom <= #" & DateAdd(DateInterval.Day, 6, Date.Now.Date).ToString("dd MMM yyyy 23:59:59", Globalization.CultureInfo.InvariantCulture) & "#) "
             End If
 
             ' Starts where the within-week range ends, so future arrivals begin on day D+7.
             If ckViewFutureGuests.Checked = True Then
-                F = F & " or datefrom > #" & Format(DateAdd(DateInterval.Day, 6, Date.Now.Date), "dd MMM yyyy 23:59:59") & "# "
+                F = F & " or datefrom > #" & DateAdd(DateInterval.Day, 6, Date.Now.Date).ToString("dd MMM yyyy 23:59:59", Globalization.CultureInfo.InvariantCulture) & "# "
             End If
 
             F = F & ")"
@@ -416,7 +421,7 @@ Partial Public Class panelBookingsList
         M.ShowDialog()
         ' The list reloads only when the move succeeded.
         If M.Successful Then
-            GetBookings(True)
+            RefreshView()
             Status("Booking moved")
         Else
             Status("Booking not moved")
@@ -461,12 +466,14 @@ Partial Public Class panelBookingsList
             F = New frmTotalBookingSummary
             F.BookingID = bsBookings.Current("ID")
             F.ShowDialog()
+            F.Dispose()
         End If
     End Sub
     Private Sub mnuBookingActionHistory_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuBookingActionHistory.ItemClick
         If bsBookings.Position >= 0 Then
             Dim A As New frmBookingActions(bsBookings.Current("ID"))
             A.ShowDialog()
+            A.Dispose()
         End If
     End Sub
     Public Sub LoadBookingsListLayout()
@@ -509,11 +516,14 @@ Partial Public Class panelBookingsList
         If R = DialogResult.OK Then
             If saveF.FileName <> "" Then
                 ShowPleaseWait("Loading ...")
+                Try
                 GridViewBookings.ExportToXls(saveF.FileName)
                 ' The exported file is opened with whatever program the system associates with
                 ' .xls.
                 System.Diagnostics.Process.Start(saveF.FileName)
+                Finally
                 HidePleaseWait()
+                End Try
             End If
         End If
     End Sub
