@@ -60,7 +60,7 @@ Partial Public Class panelBookingsList
                 Try
 
                     '' Now we can save our variable XmlFilter into a XML file as follows...
-                    Dim stream As New FileStream((path & ".cylavio"), FileMode.Create) '' create a new XML file with a stream.
+                    Using stream As New FileStream((path & ".cylavio"), FileMode.Create) '' create a new XML file with a stream.
                     ' The field names become the XML element names. Loading reads them back by
                     ' name, so renaming a field breaks files saved earlier.
                     Dim x As New XmlSerializer((XmlFilter.GetType)) '' specifies the sFilters structure to represent the root element generated to the XML file.
@@ -68,6 +68,7 @@ Partial Public Class panelBookingsList
                     x.Serialize(stream, XmlFilter)
                     '' Then close the stream as follows
                     stream.Close()
+                    End Using
 
                     Dim myPOptions As DevExpress.Utils.OptionsLayoutGrid = New DevExpress.Utils.OptionsLayoutGrid
                     myPOptions.StoreAppearance = True
@@ -78,14 +79,15 @@ Partial Public Class panelBookingsList
                     ' now write the DX layout file...
                     GridViewBookings.SaveLayoutToXml(path, DevExpress.Utils.OptionsLayoutBase.FullLayout)
 
+                    ' Marks the saved filter as the active one and starts the flashing indicator, with
+                    ' the file path as the tooltip.
+                    FilterLoaded = True
+                    FilterTimer.Enabled = True
+                    btnLoadFilters.ToolTip = path
+
                 Catch ex As Exception
                     General.MsgBoxDX("Error saving filters: " & ex.Message, "Oops!", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
                 End Try
-                ' Marks the saved filter as the active one and starts the flashing indicator, with
-                ' the file path as the tooltip.
-                FilterLoaded = True
-                FilterTimer.Enabled = True
-                btnLoadFilters.ToolTip = path
             Else
                 'reset the filters..
                 FilterLoaded = False
@@ -178,6 +180,12 @@ Partial Public Class panelBookingsList
 
                 Catch ex As Exception
                     General.MsgBoxDX("Error loading filters: " & ex.Message, "Oops!", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
+                    'set back to default filter
+                    FilterLoaded = False
+                    FilterTimer.Enabled = False
+                    btnLoadFilters.ToolTip = ""
+                    ckIncludeCancelled.Checked = False
+                    LoadBookingsListLayout()
                 End Try
             End If
         Else
