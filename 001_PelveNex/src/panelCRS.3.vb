@@ -457,6 +457,7 @@ Partial Public Class panelCRS
             btnDropDownRejectBooking.Enabled = False
             btnConfirmBooking.Enabled = False
             btnEmailTOToConfirm.Enabled = False
+            btnViewPropertyDetails.Enabled = False
         End If
 
     End Sub
