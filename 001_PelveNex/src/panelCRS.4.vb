@@ -104,16 +104,21 @@ Partial Public Class panelCRS
     End Sub
 
     Public Sub GetEmailTemplates()
-        Me.Cursor = Cursors.WaitCursor
-        dsEmailTemplates = VS.GetCRSEmailTemplates(Username, Password, UserID)
-        BSEmailTemplates.DataSource = dsEmailTemplates.Tables(0)
-        ' Existing bindings are cleared first because WinForms throws when a second binding is
-        ' added to the same property of a control.
-        reEmailTemplates.DataBindings.Clear()
-        reEmailTemplates.DataBindings.Add("HtmlText", BSEmailTemplates, "HTML")
-        txtEmailTemplateSubject.DataBindings.Clear()
-        txtEmailTemplateSubject.DataBindings.Add("EditValue", BSEmailTemplates, "Subject")
-        Me.Cursor = Cursors.Default
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            dsEmailTemplates = VS.GetCRSEmailTemplates(Username, Password, UserID)
+            BSEmailTemplates.DataSource = dsEmailTemplates.Tables(0)
+            ' Existing bindings are cleared first because WinForms throws when a second binding is
+            ' added to the same property of a control.
+            reEmailTemplates.DataBindings.Clear()
+            reEmailTemplates.DataBindings.Add("HtmlText", BSEmailTemplates, "HTML")
+            txtEmailTemplateSubject.DataBindings.Clear()
+            txtEmailTemplateSubject.DataBindings.Add("EditValue", BSEmailTemplates, "Subject")
+            Me.Cursor = Cursors.Default
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MsgBoxDX("Error getting email templates: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End Try
     End Sub
 
     Public Sub SaveEmailTemplates()
@@ -293,6 +298,7 @@ Partial Public Class panelCRS
     Private Sub btnDropDownRejectBooking_Click(sender As Object, e As EventArgs) Handles btnDropDownRejectBooking.Click
         ' The label text and colour tell the user whether they are rejecting a request or removing
         ' a confirmed booking. The reason box is cleared each time the drop-down opens.
+        If BSAdminCylavioBookings.Position < 0 Then Exit Sub
         If BSAdminCylavioBookings.Current("Confirmed") = -1 Then
             lblReason.ForeColor = Color.Red
             lblReason.Text = "Enter reason for removing confirmed booking"
