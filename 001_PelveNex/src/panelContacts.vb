@@ -279,6 +279,7 @@ Public Class panelContacts
         Try
             ' Pending edits are saved before GetContacts reloads and would discard them.
             SaveContacts()
+            If dsContact.HasChanges Then Exit Sub
             ' The filter is cleared so the new contact is in the list that Find searches.
             BSContacts.Filter = ""
 
