@@ -34,6 +34,7 @@ Partial Public Class panelDashBoard
         If tabDashboard.SelectedTabPage Is tbDepartures Then
             GridViewDepartingGuests.BeginUpdate()
             GridViewDepartingGuests.OptionsView.ShowViewCaption = True
+            GridViewDepartingGuests.ViewCaption = "Upcoming Guest Departures - Print date: " & Date.Today
             GridDepartingGuests.Print()
             GridViewDepartingGuests.OptionsView.ShowViewCaption = False
             GridViewDepartingGuests.EndUpdate()
@@ -240,7 +241,9 @@ Partial Public Class panelDashBoard
         ' Only the date part is compared, so every cell that starts on today's date is hatched,
         ' whatever its hour.
         If thisDate.Date = DateTime.Now.Date Then
-            e.Cache.Graphics.FillRectangle(New Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent60, Color.Blue, Color.Transparent), e.Bounds)
+            Using hatch As New Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent60, Color.Blue, Color.Transparent)
+                e.Cache.Graphics.FillRectangle(hatch, e.Bounds)
+            End Using
             ' Handled suppresses the default drawing only for today's cells; the other cells draw
             ' normally.
             e.Handled = True
