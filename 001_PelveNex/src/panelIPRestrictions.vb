@@ -101,7 +101,7 @@ Public Class panelIPRestrictions
     Function CheckIfIPAlreadyListed(ByVal IPAddress As String) As Boolean
         IPAddress = IPAddress.Trim
         For Each row As DataRow In dsIP.Tables(0).Rows
-            If row("IPAddress") = IPAddress Then
+            If row.RowState <> DataRowState.Deleted AndAlso row("IPAddress") = IPAddress Then
                 Return True
             End If
         Next
@@ -115,8 +115,10 @@ Public Class panelIPRestrictions
             Return False
         End If
         For Each IPRow In IPRows
-            i = IPRow 'test it's retrievable as an integer
-            If i > 255 Then
+            If Not Integer.TryParse(IPRow, i) Then 'test it's retrievable as an integer
+                Return False
+            End If
+            If i > 255 OrElse i < 0 Then
                 Return False
             End If
 
