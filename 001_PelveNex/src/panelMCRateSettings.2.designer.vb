@@ -1180,7 +1180,7 @@ Partial Class panelMCRateSettings
         Me.txtDaysInMonth.Properties.Mask.ShowPlaceHolders = False
         Me.txtDaysInMonth.Size = New System.Drawing.Size(52, 20)
         Me.txtDaysInMonth.TabIndex = 0
-        ConditionValidationRule1.ConditionOperator = CType(5, DevExpress.XtraEditors.DXErrorProvider.ConditionOperator)
+        ConditionValidationRule1.ConditionOperator = DevExpress.XtraEditors.DXErrorProvider.ConditionOperator.GreaterOrEqual
         ConditionValidationRule1.ErrorText = "Value must be > 0"
         ConditionValidationRule1.Value1 = 1
         Me.DxValidationProvider1.SetValidationRule(Me.txtDaysInMonth, ConditionValidationRule1)

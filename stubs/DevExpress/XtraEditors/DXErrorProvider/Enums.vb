@@ -1,7 +1,6 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraEditors.DXErrorProvider), built on System.Windows.Forms.
-' The comparisons validation rules make. The designer code sets some of them by number: CompareControlOperator 6
-' on a "to" date checked against its "from" date (GreaterOrEqual) and ConditionOperator 5 with Value1 = 1 for
-' "Value must be > 0" (GreaterOrEqual).
+' The comparisons validation rules make. The designer code sets one of them by number: CompareControlOperator 6
+' on a "to" date checked against its "from" date (GreaterOrEqual).
 
 Namespace DevExpress.XtraEditors.DXErrorProvider
 
