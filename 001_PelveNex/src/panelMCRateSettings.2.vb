@@ -109,7 +109,14 @@ Partial Public Class panelMCRateSettings
 
             ' An empty result means the set is unused. Otherwise the returned text lists its uses
             ' and is shown in a second confirmation.
-            Dim result As String = VS.CheckIfRateSetUsed(Username, Password, UserID, ID)
+            Dim result As String
+            Try
+                result = VS.CheckIfRateSetUsed(Username, Password, UserID, ID)
+            Catch ex As Exception
+                Me.Cursor = Cursors.Default
+                MsgBoxDX("Error deleting rate set: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End Try
             If result = "" Then
                 DeleteRateSetConfirmed(ID)
             Else
@@ -347,7 +354,13 @@ Partial Public Class panelMCRateSettings
         Me.Cursor = Cursors.WaitCursor
 
         Dim RateSetID As Integer = cmbRateSets.EditValue
-        dsRateBands = VS.GetRateBands(Username, Password, UserID, RateSetID)
+        Try
+            dsRateBands = VS.GetRateBands(Username, Password, UserID, RateSetID)
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MsgBoxDX("Error getting rate bands: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End Try
         bsRateBands.DataSource = dsRateBands.Tables(0)
         GridRateBands.DataSource = bsRateBands
         ValidateDates()
@@ -370,7 +383,7 @@ Partial Public Class panelMCRateSettings
             Dim ExistingID As Integer = 0
             If NewRateBand = False And bsRateBands.Position >= 0 Then ExistingID = CInt(bsRateBands.Current("ID"))
             For Each r As DataRow In dsRateBands.Tables(0).Rows
-                If ExistingID <> r("ID") Then
+                If r.RowState <> DataRowState.Deleted AndAlso ExistingID <> r("ID") Then
                     Dim DF As Date = r("DateFrom")
                     Dim DT As Date = r("DateTo")
                     If DateClash(DF, DT, TestDF, TestDT, enumDateBandType.Rate) Then Return True
@@ -397,7 +410,7 @@ Partial Public Class panelMCRateSettings
         If dsRateBands.Tables(0).Rows.Count = 0 Then Return Now.Date
         Dim MaxBandDate As Date = "1 Jan 2000"
         For Each r As DataRow In dsRateBands.Tables(0).Rows
-            If r("DateTo") > MaxBandDate Then MaxBandDate = r("DateTo")
+            If r.RowState <> DataRowState.Deleted AndAlso r("DateTo") > MaxBandDate Then MaxBandDate = r("DateTo")
         Next
         ' The time part is dropped before adding the day.
         MaxBandDate = MaxBandDate.Date
@@ -418,6 +431,7 @@ Partial Public Class panelMCRateSettings
         ' Pending grid edits are saved first because GetRateBands below replaces dsRateBands with
         ' a fresh load, which would drop any unsaved changes.
         SaveRateBands()
+        If dsRateBands.HasChanges Then Me.Cursor = Cursors.Default : Exit Sub
 
         Dim RateBandID As Integer
         Try
