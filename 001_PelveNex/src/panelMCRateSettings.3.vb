@@ -61,7 +61,8 @@ Partial Public Class panelMCRateSettings
             End If
 
             ' Check for missing bands
-            Dim intCount As Integer = dsRateBands.Tables(0).Rows.Count
+            Dim drBands As List(Of DataRow) = dsRateBands.Tables(0).Rows.Cast(Of DataRow).Where(Function(r) r.RowState <> DataRowState.Deleted).ToList
+            Dim intCount As Integer = drBands.Count
             ' The gap marking runs even when the editor dates are invalid, because it reads only
             ' the saved rows.
             Dim dtDateToTemp As Date
@@ -69,7 +70,7 @@ Partial Public Class panelMCRateSettings
             ' Each row is compared with the next row in table order, so the markers are only
             ' meaningful when rows are ordered by DateFrom. An empty table skips the loop.
             For i As Integer = 0 To intCount - 1
-                Dim dr As DataRow = dsRateBands.Tables(0).Rows(i)
+                Dim dr As DataRow = drBands(i)
                 ' The last row has no following band, so it can never show a gap.
                 If i = intCount - 1 Then
                     ' Last row, just clear any missing band field
@@ -80,7 +81,7 @@ Partial Public Class panelMCRateSettings
                 ' .Date strips the time of day so a stored time cannot create or hide a gap.
                 dtDateToTemp = dr("DateTo")
                 dtDateToTemp = dtDateToTemp.Date
-                dtDateFromTemp = dsRateBands.Tables(0).Rows(i + 1)("DateFrom")
+                dtDateFromTemp = drBands(i + 1)("DateFrom")
                 dtDateFromTemp = dtDateFromTemp.Date
 
                 ' A gap exists when the next band starts more than one day after this one ends.
@@ -119,6 +120,7 @@ Partial Public Class panelMCRateSettings
     Private Sub btnDeleteRateBand_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDeleteRateBand.Click
         ' Save any unsaved rate bands changes first
         SaveRateBands()
+        If dsRateBands.HasChanges And Not DemoMode Then Exit Sub
 
         ' Now delete the band
         DeleteRateBand()
@@ -269,6 +271,7 @@ Partial Public Class panelMCRateSettings
                     MsgBoxDX("Error saving property rates assignment:" & result, "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             Catch ex As Exception
+                Cursor = Cursors.Default
                 Status("")
                 MsgBoxDX("Error saving property rates assignment: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End Try
@@ -279,7 +282,7 @@ Partial Public Class panelMCRateSettings
 
     Private Sub btnImportRates_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnImportRates.Click
         SaveRateBands()
-        If DemoMode = True Then Exit Sub
+        If DemoMode = True Or dsRateBands.HasChanges Then Exit Sub
         Try
             ' Answering No leaves without calling the import. Pending band edits have already been
             ' saved by then.
