@@ -175,14 +175,15 @@ Partial Public Class panelMCSpecificPropertyDetails
 
     Public Sub ShowPopupContact(ContactID As Integer)
         Try
-            Dim frm As New frmPopupContact
-            ' Only positive IDs open the dialog. Zero or a negative ID does nothing.
-            If ContactID > 0 Then
-                frm.GetContact(ContactID)
-                frm.ShowDialog()
-            End If
+            Using frm As New frmPopupContact
+                ' Only positive IDs open the dialog. Zero or a negative ID does nothing.
+                If ContactID > 0 Then
+                    frm.GetContact(ContactID)
+                    frm.ShowDialog()
+                End If
+            End Using
         Catch ex As Exception
-
+            General.MsgBoxDX("Error showing contact: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
 
@@ -252,19 +253,24 @@ Partial Public Class panelMCSpecificPropertyDetails
         If General.DemoMode Then Exit Sub
         If BSSecurePropertyDetails.Position >= 0 Then
 
+            Dim SecurePropertyDetailID As Integer = BSSecurePropertyDetails.Current("ID")
+            Dim ContactID As Integer = BSSecurePropertyDetails.Current("ContactID")
+
             ' Saving comes first because a successful change reloads the grid through
             ' GetPropertyDetails, which would throw away any unsaved edits.
             SavePropertyDetails()
-
-            Dim SecurePropertyDetailID As Integer = BSSecurePropertyDetails.Current("ID")
-            Dim ContactID As Integer = BSSecurePropertyDetails.Current("ContactID")
 
             ' Rows without a contact (ContactID 0 or less) cannot become the default account, and
             ' the click does nothing for them.
             If ContactID > 0 Then
                 Me.Cursor = Cursors.WaitCursor
 
-                Dim sError As String = General.VS.SetDefaultInvoiceAccount(General.Username, General.Password, General.UserID, General.PropertyID, SecurePropertyDetailID, ContactID)
+                Dim sError As String
+                Try
+                    sError = General.VS.SetDefaultInvoiceAccount(General.Username, General.Password, General.UserID, General.PropertyID, SecurePropertyDetailID, ContactID)
+                Catch ex As Exception
+                    sError = ex.Message
+                End Try
                 Me.Cursor = Cursors.Default
                 If sError = "" Then
                     GetPropertyDetails()
@@ -283,11 +289,15 @@ Partial Public Class panelMCSpecificPropertyDetails
             ' nothing.
             If BSSecurePropertyDetails.Current("DefaultAccount") = -1 Then
 
-                SavePropertyDetails()
-
                 Dim SecurePropertyDetailID As Integer = BSSecurePropertyDetails.Current("ID")
+                SavePropertyDetails()
                 Me.Cursor = Cursors.WaitCursor
-                Dim sError As String = General.VS.ClearDefaultInvoiceAccount(General.Username, General.Password, General.UserID, General.PropertyID, SecurePropertyDetailID)
+                Dim sError As String
+                Try
+                    sError = General.VS.ClearDefaultInvoiceAccount(General.Username, General.Password, General.UserID, General.PropertyID, SecurePropertyDetailID)
+                Catch ex As Exception
+                    sError = ex.Message
+                End Try
                 Me.Cursor = Cursors.Default
                 If sError = "" Then
                     GetPropertyDetails()
