@@ -164,8 +164,9 @@ Public Class panelNewsLettersTemplates
             Me.Cursor = Cursors.Default
             If strResult <> "" Then
                 MsgBoxDX(strResult, "Oops", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                Status("Test email sent")
             End If
-            Status("Test email sent")
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             MsgBoxDX("Error sending test email: " & ex.Message, "Oops", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -264,6 +265,9 @@ Public Class panelNewsLettersTemplates
             Dim strResult As String = Cylavio.CreateDefaultGuestOwnerQuoteTemplates(Username, Password, UserID)
             GetTemplates()
             Me.Cursor = Cursors.Default
+            If strResult <> "" Then
+                MsgBoxDX("Error: " & strResult, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
@@ -286,6 +290,9 @@ Public Class panelNewsLettersTemplates
                         ' The list is reloaded only on an empty result, so the grid shows the new
                         ' default row in bold.
                         GetTemplates()
+                    Else
+                        Me.Cursor = Cursors.Default
+                        MsgBoxDX("Error: " & result, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                     Me.Cursor = Cursors.Default
                 Catch ex As Exception
@@ -312,6 +319,7 @@ Public Class panelNewsLettersTemplates
             End If
             frm.TemplateID = BSTemplates.Current("ID")
             frm.ShowDialog()
+            frm.Dispose()
         End If
     End Sub
 
@@ -330,6 +338,7 @@ Public Class panelNewsLettersTemplates
             End If
             frm.TemplateID = BSTemplates.Current("ID")
             frm.ShowDialog()
+            frm.Dispose()
         End If
     End Sub
 End Class
