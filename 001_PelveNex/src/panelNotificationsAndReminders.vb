@@ -60,6 +60,9 @@ Public Class panelNotificationsAndReminders
             ' sent again on the next save.
             If retval = "" Then
                 dsMC_Settings.AcceptChanges()
+            Else
+                Cursor = Cursors.Default
+                General.MsgBoxDX("Error: " & retval, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
             Cursor = Cursors.Default
