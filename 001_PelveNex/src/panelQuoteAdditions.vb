@@ -37,6 +37,7 @@ Public Class panelQuoteAdditions
             dsSelectProperties = VS.GetQASelectPropertyList(Username, Password, UserID)
             BSSelectProperties.DataSource = dsSelectProperties.Tables(0)
             BSSelectProperties.Filter = ""
+            If BSQuoteAdditions.Position >= 0 Then RemoveRowsFromSelectProperty()
             Dim somenames As CylavioWS.sTaxNames = VS.GetTaxNames(Username, Password, UserID)
             ' A tax checkbox is shown only when that tax has a name.
             ckChargeTax1.Visible = (somenames.Tax1 <> "")
@@ -339,7 +340,7 @@ Public Class panelQuoteAdditions
             drNew("PropertyID") = idProperty
             drNew("QuoteAdditionID") = idQA
             'select property table
-            drNew("MCPropertyName") = BSSelectProperties.Current("MCPropertyName")
+            drNew("MCPropertyName") = dsSelectProperties.Tables(0).Select("ID = " & idProperty)(0)("MCPropertyName")
             dsSelectedProperties.Tables(0).Rows.Add(drNew)
         Next
         ' The filter is rebuilt so the newly assigned properties drop out of the pick list.
@@ -381,7 +382,7 @@ Public Class panelQuoteAdditions
         If BSQuoteAdditions.Position >= 0 Then
             GetSelectedPropertyList()
             btnAddToList.Enabled = True
-            txtCode.Enabled = Not BSQuoteAdditions.Current("RentalGuardian")
+            txtCode.Enabled = eUser.IsCylavioAdmin OrElse Not BSQuoteAdditions.Current("RentalGuardian")
         Else
             btnAddToList.Enabled = False
         End If
