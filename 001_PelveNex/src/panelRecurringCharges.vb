@@ -75,6 +75,10 @@ Public Class panelRecurringCharges
         ' Pending edits are saved before LoadPayments rebuilds the DataSet. Without this step they
         ' would be lost.
         Call SaveRecurringPaymentChanges()
+        If dsEscrowRecurringPayments.HasChanges Then
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         Dim NewRecurringItemID As Integer = General.VS.EscrowAddRecurringPayment(General.Username, General.Password, General.UserID, 0, 0, "", 1, -1, 1)
 
         Call LoadPayments()
@@ -86,6 +90,7 @@ Public Class panelRecurringCharges
     Public Sub DeleteRecurringPayment()
         If General.DemoMode Then Exit Sub
         Call SaveRecurringPaymentChanges()
+        If dsEscrowRecurringPayments.HasChanges Then Exit Sub
         If bsEscrowRecurringPayments.Position >= 0 Then
             If General.MsgBoxDX("Are you sure you would like to delete this charge?", "Delete Charge?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 Dim ID As Integer = bsEscrowRecurringPayments.Current("ID")
@@ -138,6 +143,7 @@ Public Class panelRecurringCharges
         ' The new row gets the current charge's id, which makes it pass the properties filter.
         ' PropertyID stays 0 until a property is picked. This needs a current charge, and the row
         ' is only stored by the next save.
+        If bsEscrowRecurringPayments.Position < 0 Then Exit Sub
         Dim NewRow As DataRow = dsEscrowRecurringPayments.Tables("EscrowRecurringPaymentsProperties").NewRow
         NewRow("EscrowRecurringPaymentsID") = bsEscrowRecurringPayments.Current("ID")
         NewRow("Amount") = bsEscrowRecurringPayments.Current("DefaultAmount")
@@ -200,11 +206,16 @@ Public Class panelRecurringCharges
                 Exit Sub
             End If
             Call SaveRecurringPaymentChanges()
+            If dsEscrowRecurringPayments.HasChanges Then Exit Sub
 
             ' This is 0 for "All Months" and 1 to 12 for the months.
             Dim Month As Integer = cmbMonth.SelectedIndex
-            ' cmbYear accepts typed text. Text that is not a number makes this conversion throw.
-            Dim Year As Integer = cmbYear.Text
+            ' cmbYear accepts typed text. Text that is not a number stops the processing here.
+            Dim Year As Integer
+            If Not Integer.TryParse(cmbYear.Text, Year) Then
+                General.MsgBoxDX("Please enter a valid year", "Invalid year", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
             Dim RecurringPaymentID As Integer = bsEscrowRecurringPayments.Current("ID")
 
             Me.Cursor = Cursors.WaitCursor
