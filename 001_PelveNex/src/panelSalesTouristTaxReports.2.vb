@@ -124,6 +124,11 @@ Partial Public Class panelSalesTouristTaxReports
                 ' Only the changed rows are sent.
                 Dim OK = VS.SaveOwner1099Settings(Username, Password, UserID, dsOwners.GetChanges)
                 Me.Cursor = Cursors.Default
+                If OK = "" Then
+                    dsOwners.AcceptChanges()
+                Else
+                    MsgBoxDX("Error saving owners: " & OK, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
             Catch ex As Exception
                 Me.Cursor = Cursors.Default
                 MsgBoxDX("Error saving owners: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -143,6 +148,7 @@ Partial Public Class panelSalesTouristTaxReports
     Public Sub GetTaxReport()
 
         ShowPleaseWait("Loading Tax Reports...")
+        Try
 
         GetTaxSettings()
 
@@ -207,6 +213,11 @@ Partial Public Class panelSalesTouristTaxReports
         GetTaxRegions()
 
         HidePleaseWait()
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            HidePleaseWait()
+            MsgBoxDX("Error loading tax reports: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End Try
 
     End Sub
 
