@@ -294,7 +294,7 @@ Partial Public Class panelSalesTouristTaxReports
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim TaxRegion As Integer = gleOtherTaxRegion.EditValue
-            OtherTaxStructure = General.VS.GetScheduleAReport(General.Username, General.Password, General.UserID, cmbSalesTaxMonth.EditValue, cmbSalesTaxYear.EditValue, TaxRegion, ckSalesTaxMCOnly.Checked, CylavioWS.enumTaxType.OtherTax)
+            OtherTaxStructure = General.VS.GetScheduleAReport(General.Username, General.Password, General.UserID, cmbOtherTaxMonth.EditValue, cmbOtherTaxYear.EditValue, TaxRegion, ckOtherTaxMCOnly.Checked, CylavioWS.enumTaxType.OtherTax)
             BSOtherTax.DataSource = OtherTaxStructure.ds.Tables(0)
             txtOtherTaxCollectionAllowance.Text = OtherTaxStructure.CollectionAllowance
             txtOtherTaxDue.Text = OtherTaxStructure.TotalTaxDue
@@ -376,7 +376,7 @@ Partial Public Class panelSalesTouristTaxReports
         GetOtherTax()
         Dim rpt As New OtherTaxReport
         rpt.DataSource = OtherTaxStructure.ds
-        rpt.txtMainHeading.Text = OtherTaxLabel & " Report " & cmbSalesTaxYear.EditValue
+        rpt.txtMainHeading.Text = OtherTaxLabel & " Report " & cmbOtherTaxYear.EditValue
         rpt.txtCounty.Text = gleOtherTaxRegion.Text
         rpt.txtBusinessName.Text = OtherTaxStructure.MCDetails.CompanyName
         rpt.txtAddress.Text = OtherTaxStructure.MCDetails.Address
