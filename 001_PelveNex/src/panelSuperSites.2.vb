@@ -250,7 +250,7 @@ Partial Public Class panelSuperSites
 
     Private Sub btnApprove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApprove.Click
         If DemoMode = True Then Exit Sub
-        btnDenyBooking.HideDropDown()
+        btnApproveBooking.HideDropDown()
         Try
             If BSAgentBookings.Position >= 0 Then
                 Dim ReferrerContactID As Integer = BSAgentBookings.Current("ReferrerContactID")
