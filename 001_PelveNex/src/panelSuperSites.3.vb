@@ -45,7 +45,12 @@ Partial Public Class panelSuperSites
                 strErr = VS.AddAgentProperty _
                 (Username, Password, UserID, gleAgent.EditValue, _
                  dsAddPropertyList.GetChanges)
-                dsAddPropertyList.AcceptChanges()
+                If strErr = "" Then
+                    dsAddPropertyList.AcceptChanges()
+                Else
+                    Cursor = Cursors.Default
+                    MsgBoxDX("Adding Properties:" & strErr, "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
 
                 Cursor = Cursors.Default
                 GetAgentProperties(gleAgent.EditValue)
@@ -80,6 +85,9 @@ Partial Public Class panelSuperSites
                     ' Both the list row ID and the PropertyID are sent to identify the assignment.
                     strErr = VS.DeleteAgentProperty(Username, Password, UserID, gleAgent.EditValue, bsBookingAgentPropertyList.Current("ID"), bsBookingAgentPropertyList.Current("PropertyID"))
                     Cursor = Cursors.Default
+                    If strErr <> "" Then
+                        MsgBoxDX("Error deleting property from list:" & strErr, "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    End If
                     GetAgentProperties(gleAgent.EditValue)
                 End If
 
@@ -155,6 +163,9 @@ Partial Public Class panelSuperSites
                 If strErr = "" Then
                     Status("")
                     dsBookingsMadeForSuppliers.AcceptChanges()
+                Else
+                    Status("")
+                    MsgBoxDX("Error: " & strErr, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             End If
         Catch ex As Exception
@@ -276,6 +287,8 @@ Partial Public Class panelSuperSites
             GridPrinter.Landscape = True
             GridPrinter.ShowPreviewDialog()
         End If
+        GridPrinter.PrintingSystemBase.Dispose()
+        GridPrinter.Dispose()
     End Sub
 
     Private Sub btnAutoSetupAgentProperties_Click(sender As Object, e As EventArgs) Handles btnAutoSetupAgentProperties.Click
@@ -323,6 +336,7 @@ Partial Public Class panelSuperSites
             Dim F As New frmTotalBookingSummary
             F.BookingID = ID
             F.ShowDialog()
+            F.Dispose()
         End If
     End Sub
     Private Sub mnuTotalBookingSummary_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuTotalBookingSummary.ItemClick
@@ -342,6 +356,8 @@ Partial Public Class panelSuperSites
                 GetSuperSiteAgents()
                 GetAgentList()
             End If
+        Else
+            f.Dispose()
         End If
     End Sub
 
@@ -371,6 +387,9 @@ Partial Public Class panelSuperSites
                 If strErr = "" Then
                     Status("")
                     dsSupersiteAgents.AcceptChanges()
+                Else
+                    Status("")
+                    MsgBoxDX("Error Saving Supersite Agents: " & strErr, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             End If
         Catch ex As Exception
