@@ -84,6 +84,7 @@ Public Class panelWebPropertySortOrderMC
             Cursor = Cursors.Default
             If [error] = "" Then
                 General.Status("Sort order saved")
+                SortSettingsChanged = False
             Else
                 General.MsgBoxDX("Error saving sort order: " & [error], "Oops", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
@@ -91,8 +92,11 @@ Public Class panelWebPropertySortOrderMC
             Cursor = Cursors.Default
             General.MsgBoxDX("Error saving sort order: " & ex.Message, "Oops", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         End Try
-        General.Status("Sort Settings Saved")
-        SortSettingsChanged = False
+        If SortSettingsChanged = False Then
+            General.Status("Sort Settings Saved")
+        Else
+            General.Status("")
+        End If
     End Sub
 
     ''' <summary>
