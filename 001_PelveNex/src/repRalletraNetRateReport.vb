@@ -32,7 +32,7 @@ Partial Public Class repRalletraNetRateReport
             ds.WriteXml(General.ApplicationDataFolder & "Report_RalletraNetRate.xml", System.Data.XmlWriteMode.WriteSchema)
             If Export Then
                 Dim dlgSave As SaveFileDialog = New SaveFileDialog()
-                dlgSave.DefaultExt = "*.xls"
+                dlgSave.DefaultExt = "xls"
                 dlgSave.Title = "Excel Export"
                 dlgSave.Filter = "Excel (*.xls)|*.xls"
                 If dlgSave.ShowDialog() = DialogResult.OK Then
