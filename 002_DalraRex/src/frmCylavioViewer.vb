@@ -17,6 +17,7 @@ Partial Public Class frmCylavioViewer
 		If Not IO.File.Exists(ApplicationDataFolder & "Backup.xml") Then
 			XtraMessageBox.Show("Before you can view data offline you must perform a backup from Cylavio Property Manager.", "No Backup Found", MessageBoxButtons.OK, MessageBoxIcon.Information)
 			Application.Exit()
+			Return
 		End If
 		Try
 			Cursor = Cursors.WaitCursor
@@ -43,6 +44,7 @@ Partial Public Class frmCylavioViewer
 			Cursor = Cursors.Default
 		Catch ex As Exception
 			Cursor = Cursors.Default
+			XtraMessageBox.Show("The backup data could not be loaded." & Environment.NewLine & ex.Message, "Load Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 		End Try
 
 	End Sub
