@@ -160,6 +160,7 @@ Partial Public Class panelCRS
         ' Pending edits are saved first, because the reload replaces dsPacklateBookings and would
         ' drop any unsaved changes.
         SavePacklateBookingList()
+        If dsPacklateBookings.HasChanges Then Exit Sub
         Try
             Me.Cursor = Cursors.WaitCursor
             ' .Date strips the time, so whole days from both pickers are sent.
@@ -274,9 +275,17 @@ Partial Public Class panelCRS
         ' address is replaced here.
         Dim Demo As Boolean = If(eUser.ID = 15426 Or eUser.ID = 18270, True, False)
 
+        If BSQuaraVanSearch.Position < 0 Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         ' The image list for the selected property becomes the report's data source.
-        Dim dsImages As DataSet = VS.GetCRSImageList(Username, Password, UserID, BSQuaraVanSearch.Current("ID"))
+        Dim dsImages As DataSet = Nothing
+        Try
+            dsImages = VS.GetCRSImageList(Username, Password, UserID, BSQuaraVanSearch.Current("ID"))
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MsgBoxDX("Error getting Property Details: " & ex.Message, "Oops!", , MessageBoxIcon.Information)
+            Exit Sub
+        End Try
         Me.Cursor = Cursors.Default
 
         Dim Rpt As New QuaraVanViewPropertyDetailReport
