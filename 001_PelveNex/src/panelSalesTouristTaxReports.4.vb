@@ -72,6 +72,11 @@ Partial Public Class panelSalesTouristTaxReports
                 ' Only changed rows are sent. Nothing is sent when nothing changed.
                 Dim sRS As String = VS.Save1099And1042OverrideAmounts(Username, [Password], UserID, dsProperties.GetChanges)
                 Cursor = Cursors.Default
+                If sRS = "" Then
+                    dsProperties.AcceptChanges()
+                Else
+                    MsgBoxDX("Error saving 1099 / 1042 amounts: " & sRS, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
             Catch ex As Exception
                 Cursor = Cursors.Default
                 MsgBoxDX("Error saving 1099 / 1042 amounts: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -202,6 +207,7 @@ Partial Public Class panelSalesTouristTaxReports
 
                     rptIRS.ShowPrintMarginsWarning = False
                     rptIRS.ShowRibbonPreviewDialog()
+                    rptIRS.Watermark.Image.Dispose()
                     rptIRS.Dispose()
                 Case 2
                     Select Case radPrintCopy.EditValue
