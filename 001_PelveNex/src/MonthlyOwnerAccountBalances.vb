@@ -37,7 +37,7 @@ Public Class MonthlyOwnerAccountBalances
             ' Export
             If Export Then
                 Dim fd As New SaveFileDialog
-                fd.DefaultExt = "*.xls"
+                fd.DefaultExt = "xls"
                 fd.Title = "Excel Export"
                 fd.Filter = "Excel (*.xls)|*.xls"
                 If fd.ShowDialog = System.Windows.Forms.DialogResult.OK Then

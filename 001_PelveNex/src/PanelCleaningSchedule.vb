@@ -104,7 +104,7 @@ Public Class PanelCleaningSchedule
     
         Dim d = New OpenFileDialog()
         d.Filter = "Report files (*.repx)|*.repx"
-        d.DefaultExt = "*.repx"
+        d.DefaultExt = "repx"
         d.CheckFileExists = True
         d.Title = "Select Report file (or none to revert to default)"
         ' The dialog result is not checked. Cancelling leaves FileName empty, so an empty path is

@@ -25,7 +25,7 @@ Public Class ReportControl_BookingDetail
 
             If Export Then
                 Dim xx As New SaveFileDialog
-                xx.DefaultExt = "*.xls"
+                xx.DefaultExt = "xls"
                 xx.Title = "Excel Export"
                 xx.Filter = "Excel (*.xls)|*.xls"
                 If xx.ShowDialog = Windows.Forms.DialogResult.OK Then

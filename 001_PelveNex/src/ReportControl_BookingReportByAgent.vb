@@ -34,7 +34,7 @@ Public Class ReportControl_BookingReportByAgent
             If Export Then
                 ' process excel export here
                 Dim sfdSave As New SaveFileDialog
-                sfdSave.DefaultExt = "*.xls"
+                sfdSave.DefaultExt = "xls"
                 sfdSave.Title = "Excel Export"
                 sfdSave.Filter = "Excel (*.xls)|*.xls"
                 If sfdSave.ShowDialog = DialogResult.OK Then

@@ -25,7 +25,7 @@ Public Class ReportControl_BookingsAndPayments
             If Export Then
 
                 Dim sfd As New SaveFileDialog
-                sfd.DefaultExt = "*.xls"
+                sfd.DefaultExt = "xls"
                 sfd.Title = "Excel Export"
                 sfd.Filter = "Excel (*.xls)|*.xls"
                 If sfd.ShowDialog = DialogResult.OK Then

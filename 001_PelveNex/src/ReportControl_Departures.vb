@@ -26,7 +26,7 @@ Public Class ReportControl_Departures
             Cursor = Cursors.Default
             If Export Then
                 Dim sd As New SaveFileDialog
-                sd.DefaultExt = "*.xls"
+                sd.DefaultExt = "xls"
                 sd.Title = "Excel Export"
                 sd.Filter = "Excel (*.xls)|*.xls"
                 If sd.ShowDialog = Windows.Forms.DialogResult.OK Then

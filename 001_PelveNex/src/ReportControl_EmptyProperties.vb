@@ -35,7 +35,7 @@ Public Class ReportControl_EmptyProperties
 
                 '***EXPORT TO EXCEL*******************************************
                 Dim FileDialog As New SaveFileDialog
-                FileDialog.DefaultExt = "*.xls"
+                FileDialog.DefaultExt = "xls"
                 FileDialog.Title = "Excel Export"
                 FileDialog.Filter = "Excel (*.xls)|*.xls"
 

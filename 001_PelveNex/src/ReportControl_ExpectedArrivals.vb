@@ -37,7 +37,7 @@ Public Class ReportControl_ExpectedArrivals
             Cursor = Cursors.Default
             If Export Then
                 Dim SaveFileDialog As New System.Windows.Forms.SaveFileDialog
-                SaveFileDialog.DefaultExt = "*.xls"
+                SaveFileDialog.DefaultExt = "xls"
                 SaveFileDialog.Title = "Excel Export"
                 SaveFileDialog.Filter = "Excel (*.xls)|*.xls"
                 If SaveFileDialog.ShowDialog() = DialogResult.OK Then

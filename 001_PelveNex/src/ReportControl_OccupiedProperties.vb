@@ -26,7 +26,7 @@ Public Class ReportControl_OccupiedProperties
             If Export Then
                 'Excel export
                 Dim dlg As New SaveFileDialog
-                dlg.DefaultExt = "*.xls"
+                dlg.DefaultExt = "xls"
                 dlg.Title = "Excel Export"
                 dlg.Filter = "Excel (*.xls)|*.xls"
                 If dlg.ShowDialog = System.Windows.Forms.DialogResult.OK Then

@@ -26,7 +26,7 @@ Public Class ReportFullPaymentDetails
 
             If Export Then
                 Dim dlg As SaveFileDialog = New SaveFileDialog
-                dlg.DefaultExt = "*.xls"
+                dlg.DefaultExt = "xls"
                 dlg.Title = "Excel Export"
                 dlg.Filter = "Excel (*.xls)|*.xls"
 

@@ -35,7 +35,7 @@ Public Class ReportPropertyRates
             If Export Then
                 'Export GridControl to excel
                 Dim sdA As New SaveFileDialog
-                sdA.DefaultExt = "*.xls"
+                sdA.DefaultExt = "xls"
                 sdA.Title = "Excel Export"
                 sdA.Filter = "Excel (*.xls)|*.xls"
                 If sdA.ShowDialog = DialogResult.OK Then

@@ -25,7 +25,7 @@ Public Class repRalletraAgentOweRalletra
             If Export = True Then
                 ' Display the SaveFileDialog and get the Excel file name from the user.
                 Dim saveFileDlg As New SaveFileDialog()
-                saveFileDlg.DefaultExt = "*.xls"
+                saveFileDlg.DefaultExt = "xls"
                 saveFileDlg.Title = "Excel Export"
                 saveFileDlg.Filter = "Excel (*.xls)|*.xls"
 
