@@ -276,6 +276,7 @@ Module General
             Dim F As New frmTotalBookingSummary
             F.BookingID = BookingID
             F.ShowDialog()
+            F.Dispose()
 
         Catch ex As Exception
             General.MsgBoxDX("Error showing Total Booking Summary: " & ex.Message, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)

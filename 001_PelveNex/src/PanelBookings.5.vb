@@ -442,6 +442,7 @@ Partial Public Class PanelBookings
 
             ' Reloads without the True flag used elsewhere, and only if base rates changed.
             If F.BaseRatesUpdated Then GetBookings(False)
+            F.Dispose()
         End If
     End Sub
 

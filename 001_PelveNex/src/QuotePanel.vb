@@ -266,6 +266,7 @@ Public Class QuotePanel
                     Dim f As New frmTotalBookingSummary
                     f.BookingID = iResult
                     f.ShowDialog()
+                    f.Dispose()
                 End If
 
 
