@@ -191,6 +191,25 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
+    Public Sub TheOtherTaxReportIsForTheMonthChosenOnItsOwnPage()
+        Using Job As New AccountingJob
+            SyncLock Job.Store.Lock
+                Job.Store.Table("TaxRegions").Rows(0)("OtherTaxRate") = 2D
+            End SyncLock
+            MainForm().ShowTaxReports()
+            Dim Panel As panelSalesTouristTaxReports = GeneralValue("pnlSalesTaxReports")
+            ' The sales tax page on this month, the other tax page on last month of the bookings.
+            Edit(Panel, "cmbSalesTaxMonth").EditValue = Date.Today.Month
+            Edit(Panel, "cmbSalesTaxYear").EditValue = Date.Today.Year
+            Edit(Panel, "cmbOtherTaxMonth").EditValue = Date.Today.AddMonths(-1).Month
+            Edit(Panel, "cmbOtherTaxYear").EditValue = Date.Today.AddMonths(-1).Year
+            Click(Panel, "btnRefreshOtherTax")
+            ' 2% of the 1500 base rent.
+            Assert.Equal(30D, CDec(Edit(Panel, "txtOtherTaxDue").Text))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnEmailTemplateIsAddedWrittenAndSentToTheOwners()
         Using Job As New AccountingJob
             MainForm().ShowTemplates()
@@ -236,6 +255,27 @@ Public Class AccountingTests
                 Assert.Equal("News from Sunny Rentals", CStr(Sent("Subject")))
                 Assert.Contains("Dear Olga, spring is here.", CStr(Sent("Body")))
             End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BalanceDueRemindersOfADeletedTemplateAreReportedNotSaved()
+        Using Job As New AccountingJob, Notice As New FormAnswerer(Function(F) TypeOf F Is frmRentalExchangeMessage, Sub(F) F.Close())
+            MainForm().ShowTemplates()
+            Dim Templates As panelNewsLettersTemplates = GeneralValue("pnlTemplates")
+            Member(Of TextEdit)(Templates, "txtNewTemplateDescription").Text = "Balance due"
+            Click(Templates, "btnAddTemplate")
+            Dim TemplateID As Integer = CInt(Member(Of BindingSource)(Templates, "BSTemplates").Current("ID"))
+            MainForm().ShowBalanceDueReminders()
+            Dim Panel As panelNotificationsAndReminders = GeneralValue("pnlBalanceDueReminders")
+            Member(Of BindingSource)(Panel, "BSMC_Settings").Current("BalanceDueTemplateID") = TemplateID
+
+            ' The template deleted on its panel before the reminders are saved: the service refuses them.
+            Click(Templates, "btnDeleteTemplate")
+            Panel.SaveBalanceReminderSettings()
+            Assert.Contains("Error: There is no e-mail template with ID " & TemplateID, Job.Texts)
+            ' Reloaded, so the refused change is not left pending for a later save.
+            Panel.GetBalanceReminderSettings()
         End Using
     End Sub
 

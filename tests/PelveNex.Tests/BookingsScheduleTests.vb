@@ -99,12 +99,17 @@ Public Class BookingsScheduleTests
             Assert.Equal("Villa Sol", CStr(Ann("MCPropertyName")))
             Assert.Equal(7, CInt(Ann("NumNights")))
 
+            ' The tax report dates set from arrival before a search are saved, not dropped by its reload.
+            Click(Panel, "btnProcessTaxDate")
             ' Search, with cancelled bookings included.
             Member(Of DevExpress.XtraEditors.CheckEdit)(Panel, "ckIncludeCancelled").Checked = True
             Member(Of Control)(Panel, "txtSearchString").Text = "carl"
             Click(Panel, "btnSearch")
             Assert.Equal({"Carl Cancel"}, Names())
             Assert.True(CBool(Bookings.Cast(Of DataRowView).Single()("Cancelled")))
+            SyncLock Job.Store.Lock
+                Assert.Equal(Date.Today.AddDays(5), CDate(Job.Store.Table("Bookings").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 100)("TaxReportDate")))
+            End SyncLock
 
             ' The taxed bookings on Villa Mar, listed with financials: each charge before tax, its tax and with tax.
             SeedTaxedBookings(Job.Store, 11)

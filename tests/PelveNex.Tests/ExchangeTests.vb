@@ -220,7 +220,11 @@ Public Class ExchangeTests
 
             Pending.Position = Pending.Find("ID", 300)
             Member(Of DevExpress.XtraEditors.CheckEdit)(Panel, "ckNotifyAgentApprove").Checked = True
+            ' Approved from the Approve Booking drop-down, which closes.
+            Dim ApprovePopup As DevExpress.XtraBars.PopupControlContainer = Member(Of DevExpress.XtraBars.PopupControlContainer)(Panel, "popupApproveBooking")
+            ApprovePopup.ShowPopup(Point.Empty)
             Click(Panel, "btnApprove")
+            Assert.False(ApprovePopup.FindForm().Visible)
             Assert.Contains(Job.Answers.Texts, Function(T) T.StartsWith("This booking has been approved and a standard 'end of stay' clean has been added"))
             Assert.Equal(1, Pending.Count)
             SyncLock Job.Store.Lock

@@ -96,6 +96,8 @@ Public Class OwnerAccountsTests
             Job.Host(Panel)
             Dim Charges As BindingSource = Member(Of BindingSource)(Panel, "bsEscrowRecurringPayments")
             Assert.Equal(0, Charges.Count)
+            ' Add property with no charge in the list does nothing.
+            Click(Panel, "btnAddProperty")
 
             Click(Panel, "btnAddRecurringPayment")
             Assert.Equal(1, Charges.Count)

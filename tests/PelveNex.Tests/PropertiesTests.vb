@@ -258,6 +258,35 @@ Public Class PropertiesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DeselectsTheDefaultAccountWhileANewItemIsUnsaved()
+        Using Job As New ServiceJob(Of MessageBoxCloser)("default-account-test", AddressOf SeedCompany)
+            SyncLock Job.Store.Lock
+                For Each D As Object() In {New Object() {1, "Electricity", 0}, New Object() {2, "Pool pump", -1}}
+                    Job.Store.Table("SecurePropertyDetails").Rows.Add(NewRow(Job.Store, "SecurePropertyDetails", New Dictionary(Of String, Object) From {
+                        {"ID", D(0)}, {"PropertyID", 10}, {"CategoryID", 0}, {"Item", D(1)}, {"ContactID", 0}, {"DefaultAccount", D(2)}}))
+                Next
+            End SyncLock
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
+            Click(Main, "btnManagementCompany")
+            ClickNav(Main, "navmcpropertydetails")
+            Job.Boxes.Captions.Clear()
+            Dim Details As panelMCSpecificPropertyDetails = GeneralValue("pnlMCPropertyDetails")
+            Dim Items As BindingSource = Member(Of BindingSource)(Details, "BSSecurePropertyDetails")
+            Dim Aircon As DataRowView = Items.AddNew()
+            Aircon("Item") = "Aircon"
+            Aircon.EndEdit()
+            Items.Position = Items.Find("ID", 2)
+            Click(Details, "btnDeselectAsDefault")
+            Assert.Empty(Job.Boxes.Captions)
+            SyncLock Job.Store.Lock
+                Dim Rows = Job.Store.Table("SecurePropertyDetails").Rows.Cast(Of DataRow).Where(Function(R) CInt(R("PropertyID")) = 10).ToList
+                Assert.Equal(3, Rows.Count)
+                Assert.Equal(0, CInt(Rows.Single(Function(R) CInt(R("ID")) = 2)("DefaultAccount")))
+            End SyncLock
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A management company (its licence long expired, as the stand-in reports for everyone), its
     ''' owner and the owner's property, with its features, class and lock-box code.

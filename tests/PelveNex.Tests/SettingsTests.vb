@@ -230,6 +230,31 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub AddsAnIPAddressAfterRemovingASavedOne()
+        Using Job As New ServiceJob(Of MessageBoxCloser)("ip-swap-test", Sub(Store) Seed(Store, False))
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
+            ClickNav(Main, "navIP")
+            Dim Panel As panelIPRestrictions = GeneralValue("pnlIPRestrictions")
+            Dim Own As String = Edit(Panel, "txtIP").Text
+            Click(Panel, "btnAdd")
+            Edit(Panel, "txtIP").EditValue = "192.0.2.7"
+            Click(Panel, "btnAdd")
+            Main.SaveAllSettings()
+            ' A saved address is removed and another added before the next save.
+            Dim BSIP As BindingSource = Member(Of BindingSource)(Panel, "bsIP")
+            BSIP.Position = BSIP.Find("IPAddress", "192.0.2.7")
+            Click(Panel, "btnRemove")
+            Edit(Panel, "txtIP").EditValue = "192.0.2.8"
+            Click(Panel, "btnAdd")
+            Main.SaveAllSettings()
+            Assert.Empty(Job.Boxes.Texts)
+            SyncLock Job.Store.Lock
+                Assert.Equal({Own, "192.0.2.8"}, Job.Store.Table("IPRestrictions").Rows.Cast(Of DataRow).Select(Function(R) CStr(R("IPAddress"))).ToArray)
+            End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RemovesACleaningFeeAddedInTheSameVisit()
         Using Job As New ServiceJob(Of MessageBoxCloser)("cleans-remove-test", Sub(Store) Seed(Store, False))
             Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)

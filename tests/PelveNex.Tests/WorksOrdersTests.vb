@@ -223,6 +223,34 @@ Public Class WorksOrdersTests
     End Sub
 
     <Fact>
+    Public Sub AddingAContactKeepsTheEditsTheServerRefused()
+        Using Job As New CompanyJob("contacts-refused-test")
+            ClickNav(Job.Main, "navcontacts")
+            Dim Panel As panelContacts = GeneralValue("pnlContacts")
+            Dim BSContacts As BindingSource = Member(Of BindingSource)(Panel, "BSContacts")
+            ' Dot's new e-mail typed, Gus's File As not yet filled in: the save is refused, so the add waits.
+            BSContacts.Position = BSContacts.Find("ID", 5)
+            BSContacts.Current("EmailAddress") = "dot@duster.example"
+            BSContacts.Position = BSContacts.Find("ID", 6)
+            BSContacts.Current("FileAs") = ""
+            Member(Of Control)(Panel, "txtFirstName").Text = "Ann"
+            Click(Panel, "btnAddContact")
+            Assert.Equal({"Error"}, Job.Boxes.Captions.ToArray)
+            BSContacts.Position = BSContacts.Find("ID", 5)
+            Assert.Equal("dot@duster.example", CStr(BSContacts.Current("EmailAddress")))
+
+            ' File As filled in, the add saves the edits and adds Ann.
+            BSContacts.Position = BSContacts.Find("ID", 6)
+            BSContacts.Current("FileAs") = "Gus General"
+            Click(Panel, "btnAddContact")
+            SyncLock Job.Store.Lock
+                Assert.Equal("dot@duster.example", CStr(Job.Store.Table("Contacts").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 5)("EmailAddress")))
+                Assert.Single(Job.Store.Table("Contacts").Rows.Cast(Of DataRow), Function(R) CStr(R("FileAs")) = "Ann")
+            End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AddsChecksAndDeletesAPropertysInventoryItems()
         Using Job As New CompanyJob("inventory-test")
             ClickNav(Job.Main, "navmcinventory")
