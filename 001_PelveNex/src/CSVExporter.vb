@@ -91,9 +91,9 @@ Public Class CSVExporter
     Private Sub CreateHeader(ByVal InputTable As DataTable, ByVal CsvBuilder As StringBuilder)
         Dim column As Integer, columns As Integer = InputTable.Columns.Count
         column = 0
-        For Each IngixColumnName As DataColumn In InputTable.Columns
+        For Each InputColumn As DataColumn In InputTable.Columns
             ' get column name
-            Dim ColumnName As String = IngixColumnName.ColumnName.ToString()
+            Dim ColumnName As String = InputColumn.ColumnName.ToString()
             ' escape quotes and add quotes if comma, delimiter, quote or line break is within name
             ColumnName = ColumnName.Replace("""", """""")
             If ColumnName.Contains(",") OrElse ColumnName.Contains(TextDelimiter.ToString()) OrElse ColumnName.Contains("""") OrElse ColumnName.Contains(vbCr) OrElse ColumnName.Contains(vbLf) Then
