@@ -257,18 +257,18 @@ namespace MelmeTro {
         InfoBuilder info = new InfoBuilder();
         // This text is returned by Info to describe the operation's inputs and outputs; it is not
         // sent to QuickBooks.
-        info.Ef("<rsb:info                     desc='Searches for an entity in QuickBooks given an objecttype, entityname, and .'>");
-        info.Ef("<input name='entityname'      desc='The name of the entity being searched for.' required='true' />");
-        info.Ef("<input name='objecttype'      desc='The type of object. For instance, KnownTransaction, KnownList, LineItem, List, Transaction, OtherCollection.' value='KnownList, KnownTransaction, LineItem, List, Transaction, OtherCollection, IPPTransaction, IPPEntity' required='true' />");
-        info.Ef("<input name='id'              desc='The id of the object if performing a get operation.' />");
-        info.Ef("<input name='linekey'         desc='The lineitem key if the objecttype requires it.' />");
-        info.Ef("<input name='querytype'       desc='The type of query to use. Required if the objecttype is List or Transaction.' />");
-        info.Ef("<input name='conn'            desc='The connection property.' />");
-        info.Ef("<input name='*'               desc='Inputs may vary for various operations.' />");
+        info.Append("<rsb:info                     desc='Searches for an entity in QuickBooks given an objecttype, entityname, and .'>");
+        info.Append("<input name='entityname'      desc='The name of the entity being searched for.' required='true' />");
+        info.Append("<input name='objecttype'      desc='The type of object. For instance, KnownTransaction, KnownList, LineItem, List, Transaction, OtherCollection.' value='KnownList, KnownTransaction, LineItem, List, Transaction, OtherCollection, IPPTransaction, IPPEntity' required='true' />");
+        info.Append("<input name='id'              desc='The id of the object if performing a get operation.' />");
+        info.Append("<input name='linekey'         desc='The lineitem key if the objecttype requires it.' />");
+        info.Append("<input name='querytype'       desc='The type of query to use. Required if the objecttype is List or Transaction.' />");
+        info.Append("<input name='conn'            desc='The connection property.' />");
+        info.Append("<input name='*'               desc='Inputs may vary for various operations.' />");
 
-        info.Ef("<output name='id'             desc='Id of the returned entity.' />");
-        info.Ef("<output name='*'              desc='Entities may be returned with many values.' />");
-        info.Ef("</rsb:info>");
+        info.Append("<output name='id'             desc='Id of the returned entity.' />");
+        info.Append("<output name='*'              desc='Entities may be returned with many values.' />");
+        info.Append("</rsb:info>");
 
         return info.Ez();
       }
@@ -297,9 +297,9 @@ namespace MelmeTro {
 
       public string Info() {
         InfoBuilder info = new InfoBuilder();
-        info.Ef("<rsb:info                     desc='Test the connection to see if we can communicate with QuickBooks.'>");
-        info.Ef("<output name='success'        desc='Whether the test was successful or not.' />");
-        info.Ef("</rsb:info>");
+        info.Append("<rsb:info                     desc='Test the connection to see if we can communicate with QuickBooks.'>");
+        info.Append("<output name='success'        desc='Whether the test was successful or not.' />");
+        info.Append("</rsb:info>");
 
         return info.Ez();
       }
@@ -371,18 +371,18 @@ namespace MelmeTro {
 
       public string Info() {
         InfoBuilder info = new InfoBuilder();
-        info.Ef("<rsb:info                     desc='Searches for an entity in QuickBooks given an objecttype, entityname, and .'>");
-        info.Ef("<input name='entityname'      desc='The name of the entity being searched for.' required='true' />");
-        info.Ef("<input name='id'              desc='The id of the object if performing a get operation.' required='true' />");
-        info.Ef("<input name='objecttype'      desc='The type of object. For instance, KnownTransaction, KnownList, LineItem, List, Transaction, OtherCollection.' value='KnownList, KnownTransaction, LineItem, List, Transaction, OtherCollection' required='true' />");
-        info.Ef("<input name='linekey'         desc='The lineitem key if the objecttype requires it.' />");
-        info.Ef("<input name='conn'            desc='The connection property.' />");
-        info.Ef("<input name='tablename'       desc='Optional input in case the tablename is different from the entityname.' />");
-        info.Ef("<input name='*'               desc='Inputs may vary for various operations.' />");
+        info.Append("<rsb:info                     desc='Searches for an entity in QuickBooks given an objecttype, entityname, and .'>");
+        info.Append("<input name='entityname'      desc='The name of the entity being searched for.' required='true' />");
+        info.Append("<input name='id'              desc='The id of the object if performing a get operation.' required='true' />");
+        info.Append("<input name='objecttype'      desc='The type of object. For instance, KnownTransaction, KnownList, LineItem, List, Transaction, OtherCollection.' value='KnownList, KnownTransaction, LineItem, List, Transaction, OtherCollection' required='true' />");
+        info.Append("<input name='linekey'         desc='The lineitem key if the objecttype requires it.' />");
+        info.Append("<input name='conn'            desc='The connection property.' />");
+        info.Append("<input name='tablename'       desc='Optional input in case the tablename is different from the entityname.' />");
+        info.Append("<input name='*'               desc='Inputs may vary for various operations.' />");
 
-        info.Ef("<output name='id'             desc='Id of the returned entity.' />");
-        info.Ef("<output name='*'              desc='Entities may be returned with many values.' />");
-        info.Ef("</rsb:info>");
+        info.Append("<output name='id'             desc='Id of the returned entity.' />");
+        info.Append("<output name='*'              desc='Entities may be returned with many values.' />");
+        info.Append("</rsb:info>");
 
         return info.Ez();
       }

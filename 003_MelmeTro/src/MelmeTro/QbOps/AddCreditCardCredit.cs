@@ -42,15 +42,15 @@ namespace MelmeTro.QbOps
         public string Info()
         {
             InfoBuilder sb = new InfoBuilder();
-            sb.Ef("<rsb:info             desc='Adds a Credit card credit in QuickBooks.'>");
-            sb.Ef(NS);
-            sb.Ef(QBBasic);
-            sb.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,expenseitem'/>");
-            sb.Ef(InWriteToFile);
-            sb.Ef(GetInCCCreditInfo());
-            sb.Ef(OutCCCreditInfo);
+            sb.Append("<rsb:info             desc='Adds a Credit card credit in QuickBooks.'>");
+            sb.Append(NS);
+            sb.Append(QBBasic);
+            sb.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,expenseitem'/>");
+            sb.Append(InWriteToFile);
+            sb.Append(GetInCCCreditInfo());
+            sb.Append(OutCCCreditInfo);
 
-            sb.Ef("</rsb:info>");
+            sb.Append("</rsb:info>");
 
             return sb.Ez();
         }

@@ -57,19 +57,19 @@ namespace MelmeTro.QbOps
 		public string Info()
 		{
 			InfoBuilder sb = new InfoBuilder();
-			sb.Ef("<rsb:info                   desc='" + "Adds a ItemReceipt in QuickBooks." + "'>");
-			sb.Ef(NS);
-			sb.Ef(QBBasic);
-			sb.Ef(InWriteToFile);
-			sb.Ef(GetInItemReceiptInfo());
-			sb.Ef(InCustomField);
-			sb.Ef(GetInExpenseLineInfo());
-			sb.Ef(GetInItemLineInfo());
-			sb.Ef(OutItemReceiptInfo);
-			sb.Ef(OutExpenseLineInfo);
-			sb.Ef(OutItemLineInfo);
-			sb.Ef(OutLinkedTxnInfo);
-			sb.Ef("</rsb:info>");
+			sb.Append("<rsb:info                   desc='" + "Adds a ItemReceipt in QuickBooks." + "'>");
+			sb.Append(NS);
+			sb.Append(QBBasic);
+			sb.Append(InWriteToFile);
+			sb.Append(GetInItemReceiptInfo());
+			sb.Append(InCustomField);
+			sb.Append(GetInExpenseLineInfo());
+			sb.Append(GetInItemLineInfo());
+			sb.Append(OutItemReceiptInfo);
+			sb.Append(OutExpenseLineInfo);
+			sb.Append(OutItemLineInfo);
+			sb.Append(OutLinkedTxnInfo);
+			sb.Append("</rsb:info>");
 
 			string info = sb.Ez();
 			return info;

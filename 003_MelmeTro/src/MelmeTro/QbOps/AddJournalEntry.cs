@@ -67,15 +67,15 @@ namespace MelmeTro.QbOps
 		public string Info()
 		{
 			InfoBuilder sb = new InfoBuilder();
-			sb.Ef("<rsb:info             desc='" + "Adds a Journal Entry in QuickBooks." + "'>");
-			sb.Ef(NS);
-			sb.Ef(QBBasic);
-			sb.Ef(InWriteToFile);
-			sb.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem'/>");
-			sb.Ef(GetInJournalEntryInfo());
-			sb.Ef(InCustomField);
-			sb.Ef(OutJournalEntryInfo);
-			sb.Ef("</rsb:info>");
+			sb.Append("<rsb:info             desc='" + "Adds a Journal Entry in QuickBooks." + "'>");
+			sb.Append(NS);
+			sb.Append(QBBasic);
+			sb.Append(InWriteToFile);
+			sb.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem'/>");
+			sb.Append(GetInJournalEntryInfo());
+			sb.Append(InCustomField);
+			sb.Append(OutJournalEntryInfo);
+			sb.Append("</rsb:info>");
 			string info = sb.Ez();
 			return info;
 		}

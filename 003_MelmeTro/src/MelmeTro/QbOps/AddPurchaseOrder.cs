@@ -34,16 +34,16 @@ namespace MelmeTro.QbOps
 		{
 			QbXml.Transactions.InfoBuilder output = new QbXml.Transactions.InfoBuilder();
 
-			output.Ef("<rsb:info                 desc='Adds a Purchase Order in QuickBooks. Not supported when using QuickBooks Online Edition.'>");
-			output.Ef(QBBase.NS);
-			output.Ef(QBBase.QBBasic);
-			output.Ef(QBBase.InWriteToFile);
-			output.Ef("<input name=referencenumber     desc='Purchase Order reference number.'/>");
-			output.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,linkedtxn'/>");
-			output.Ef(GetInPurchaseOrderInfo());
-			output.Ef(QBBase.InCustomField);
-			output.Ef(PurchaseOrderBase.OutPOInfo);
-			output.Ef("</rsb:info>");
+			output.Append("<rsb:info                 desc='Adds a Purchase Order in QuickBooks. Not supported when using QuickBooks Online Edition.'>");
+			output.Append(QBBase.NS);
+			output.Append(QBBase.QBBasic);
+			output.Append(QBBase.InWriteToFile);
+			output.Append("<input name=referencenumber     desc='Purchase Order reference number.'/>");
+			output.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,linkedtxn'/>");
+			output.Append(GetInPurchaseOrderInfo());
+			output.Append(QBBase.InCustomField);
+			output.Append(PurchaseOrderBase.OutPOInfo);
+			output.Append("</rsb:info>");
 
 			return output.Ez();
 		}

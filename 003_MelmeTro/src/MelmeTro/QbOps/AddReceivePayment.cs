@@ -15,16 +15,16 @@ namespace MelmeTro.QbOps
 		{
 			InfoBuilder sb  = new InfoBuilder();
 
-			sb.Ef("<rsb:info                   desc='Adds a ReceivePayment in QuickBooks.'>");
-			sb.Ef(QBBase.NS);
-			sb.Ef(QBBase.QBBasic);
-			sb.Ef(QBBase.InWriteToFile);
-			sb.Ef("<input name='amount'        desc='The amount of the payment received from the Customer. This property is required.' />");
-			sb.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,applyto'/>");
-			sb.Ef(GetInRecPaymentInfo());
-			sb.Ef(QBBase.InCustomField);
-			sb.Ef(ReceivePaymentBase.OutRecPaymentInfo);
-			sb.Ef("</rsb:info>");
+			sb.Append("<rsb:info                   desc='Adds a ReceivePayment in QuickBooks.'>");
+			sb.Append(QBBase.NS);
+			sb.Append(QBBase.QBBasic);
+			sb.Append(QBBase.InWriteToFile);
+			sb.Append("<input name='amount'        desc='The amount of the payment received from the Customer. This property is required.' />");
+			sb.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,applyto'/>");
+			sb.Append(GetInRecPaymentInfo());
+			sb.Append(QBBase.InCustomField);
+			sb.Append(ReceivePaymentBase.OutRecPaymentInfo);
+			sb.Append("</rsb:info>");
 
 			return sb.Ez();
 		}

@@ -70,13 +70,13 @@ namespace MelmeTro.QbOps
 		public String Info()
 		{
 			InfoBuilder sb = new InfoBuilder();
-			sb.Ef("<rsb:info                    desc='Deletes a single Purchase Order from QuickBooks. Not supported when using QuickBooks Online Edition.'>");
-			sb.Ef(NS);
-			sb.Ef(QBBasic);
-			sb.Ef("<input name=id               desc='Purchase Order ID. Purchase Order must exist in QuickBooks.' required=true/>");
-			sb.Ef("<output name=id              desc='ID of the deleted Purchase Order.' />");
-			sb.Ef("<output name=success         desc='Boolean indicating that the Purchase Order has been successfully deleted from QuickBooks.'/>");
-			sb.Ef("</rsb:info>");
+			sb.Append("<rsb:info                    desc='Deletes a single Purchase Order from QuickBooks. Not supported when using QuickBooks Online Edition.'>");
+			sb.Append(NS);
+			sb.Append(QBBasic);
+			sb.Append("<input name=id               desc='Purchase Order ID. Purchase Order must exist in QuickBooks.' required=true/>");
+			sb.Append("<output name=id              desc='ID of the deleted Purchase Order.' />");
+			sb.Append("<output name=success         desc='Boolean indicating that the Purchase Order has been successfully deleted from QuickBooks.'/>");
+			sb.Append("</rsb:info>");
 			return sb.Ez();
 		}
 	}

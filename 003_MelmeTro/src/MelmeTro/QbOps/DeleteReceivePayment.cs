@@ -14,13 +14,13 @@ namespace MelmeTro.QbOps
 		public String Info()
 		{
 			InfoBuilder sb = new InfoBuilder();
-			sb.Ef("<rsb:info                   desc='Deletes a single ReceivePayment from QuickBooks. Not supported when using QuickBooks Online Edition.'>");
-			sb.Ef(NS);
-			sb.Ef(QBBasic);
-			sb.Ef("<input name=id              desc='ReceivePayment ID. ReceivePayment must exist in QuickBooks.' required=true/>");
-			sb.Ef("<output name=id             desc='ID of the deleted ReceivePayment.' />");
-			sb.Ef("<output name=success        desc='Boolean indicating that the ReceivePayment has been successfully deleted from QuickBooks.'/>");
-			sb.Ef("</rsb:info>");
+			sb.Append("<rsb:info                   desc='Deletes a single ReceivePayment from QuickBooks. Not supported when using QuickBooks Online Edition.'>");
+			sb.Append(NS);
+			sb.Append(QBBasic);
+			sb.Append("<input name=id              desc='ReceivePayment ID. ReceivePayment must exist in QuickBooks.' required=true/>");
+			sb.Append("<output name=id             desc='ID of the deleted ReceivePayment.' />");
+			sb.Append("<output name=success        desc='Boolean indicating that the ReceivePayment has been successfully deleted from QuickBooks.'/>");
+			sb.Append("</rsb:info>");
 			return sb.Ez();
 		}
 

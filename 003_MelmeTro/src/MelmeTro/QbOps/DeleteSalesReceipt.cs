@@ -67,13 +67,13 @@ namespace MelmeTro.QbOps
 		public String Info()
 		{
 			InfoBuilder sb = new InfoBuilder();
-			sb.Ef("<rsb:info                   desc='Deletes a single Sales Receipt in QuickBooks. Not supported when using QuickBooks Online Edition.'>");
-			sb.Ef(NS);
-			sb.Ef(QBBasic);
-			sb.Ef("<input name=id              desc='Sales Receipt ID. Sales Receipt must exist in QuickBooks.' required=true/>");
-			sb.Ef("<output name=id             desc='ID of the deleted Sales Receipt.' />");
-			sb.Ef("<output name=success        desc='Boolean indicating that the Sales Receipt has been successfully deleted from QuickBooks.'/>");
-			sb.Ef("</rsb:info>");
+			sb.Append("<rsb:info                   desc='Deletes a single Sales Receipt in QuickBooks. Not supported when using QuickBooks Online Edition.'>");
+			sb.Append(NS);
+			sb.Append(QBBasic);
+			sb.Append("<input name=id              desc='Sales Receipt ID. Sales Receipt must exist in QuickBooks.' required=true/>");
+			sb.Append("<output name=id             desc='ID of the deleted Sales Receipt.' />");
+			sb.Append("<output name=success        desc='Boolean indicating that the Sales Receipt has been successfully deleted from QuickBooks.'/>");
+			sb.Append("</rsb:info>");
 			return sb.Ez();
 		}
 	}

@@ -67,13 +67,13 @@ namespace MelmeTro.QbOps
 		public String Info()
 		{
 			InfoBuilder sb = new InfoBuilder();
-			sb.Ef("<rsb:info                   desc='Deletes a single TimeTracking record from QuickBooks. Not supported when using QuickBooks Online Edition.'>");
-			sb.Ef(NS);
-			sb.Ef(QBBasic);
-			sb.Ef("<input name=id              desc='TimeTracking ID. The TimeTracking record must exist in the QuickBooks TimeTracking list.' required=true/>");
-			sb.Ef("<output name=id             desc='ID of the deleted TimeTracking record.' />");
-			sb.Ef("<output name=success        desc='Boolean indicating that the TimeTracking record has been successfully deleted from QuickBooks.'/>");
-			sb.Ef("</rsb:info>");
+			sb.Append("<rsb:info                   desc='Deletes a single TimeTracking record from QuickBooks. Not supported when using QuickBooks Online Edition.'>");
+			sb.Append(NS);
+			sb.Append(QBBasic);
+			sb.Append("<input name=id              desc='TimeTracking ID. The TimeTracking record must exist in the QuickBooks TimeTracking list.' required=true/>");
+			sb.Append("<output name=id             desc='ID of the deleted TimeTracking record.' />");
+			sb.Append("<output name=success        desc='Boolean indicating that the TimeTracking record has been successfully deleted from QuickBooks.'/>");
+			sb.Append("</rsb:info>");
 			return sb.Ez();
 		}
 	}

@@ -59,13 +59,13 @@ namespace MelmeTro.QbOps
 		public String Info()
 		{
 			InfoBuilder sb = new InfoBuilder();
-			sb.Ef("<rsb:info                   desc='Deletes a single VendorCredit from QuickBooks.'>");
-			sb.Ef(NS);
-			sb.Ef(QBBasic);
-     	sb.Ef("<input name=id              desc='VendorCredit ID. VendorCredit must exist in QuickBooks.' required=true/>");
-			sb.Ef("<output name=id             desc='ID of the deleted VendorCredit.' />");
-			sb.Ef("<output name=success        desc='Boolean indicating that the VendorCredit has been successfully deleted from QuickBooks.'/>");
-			sb.Ef("</rsb:info>");
+			sb.Append("<rsb:info                   desc='Deletes a single VendorCredit from QuickBooks.'>");
+			sb.Append(NS);
+			sb.Append(QBBasic);
+     	sb.Append("<input name=id              desc='VendorCredit ID. VendorCredit must exist in QuickBooks.' required=true/>");
+			sb.Append("<output name=id             desc='ID of the deleted VendorCredit.' />");
+			sb.Append("<output name=success        desc='Boolean indicating that the VendorCredit has been successfully deleted from QuickBooks.'/>");
+			sb.Append("</rsb:info>");
 			return sb.Ez();
 		}
 	}

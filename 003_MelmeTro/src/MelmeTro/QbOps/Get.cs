@@ -67,16 +67,16 @@ namespace MelmeTro.QbOps
 		public String Info()
 		{
 			InfoBuilder sb = new InfoBuilder();
-			sb.Ef("<rsb:info                          desc='Generic get, applicable to all objects in your Quickbooks account.'>");
-			sb.Ef(INPUT);
-			sb.Ef(NS);
-			sb.Ef(QBBasic);
-			sb.Ef("<rsb:input name=id                 desc='The id of the object to get.'/>");
-			sb.Ef("<rsb:input name=includelineitems   desc='Set it to true to include all line items in result.'/>");
-			sb.Ef("<rsb:input name=includelinkedtxns  desc='Set it to true to include all linked txns in result.'/>");
-			sb.Ef("<rsb:input  name=rawxml            desc='The raw xml to send to Quickbooks processor. If the rawxml is set, the other properties will be ignored and the output will be the unparsed response xml. ' />");
-			sb.Ef("<rsb:output name=output:*          desc='The output varies according to different objects.'/>");
-			sb.Ef("</rsb:info>");
+			sb.Append("<rsb:info                          desc='Generic get, applicable to all objects in your Quickbooks account.'>");
+			sb.Append(INPUT);
+			sb.Append(NS);
+			sb.Append(QBBasic);
+			sb.Append("<rsb:input name=id                 desc='The id of the object to get.'/>");
+			sb.Append("<rsb:input name=includelineitems   desc='Set it to true to include all line items in result.'/>");
+			sb.Append("<rsb:input name=includelinkedtxns  desc='Set it to true to include all linked txns in result.'/>");
+			sb.Append("<rsb:input  name=rawxml            desc='The raw xml to send to Quickbooks processor. If the rawxml is set, the other properties will be ignored and the output will be the unparsed response xml. ' />");
+			sb.Append("<rsb:output name=output:*          desc='The output varies according to different objects.'/>");
+			sb.Append("</rsb:info>");
 			return sb.Ez();
 		}
 	}

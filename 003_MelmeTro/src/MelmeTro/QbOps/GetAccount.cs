@@ -63,13 +63,13 @@ namespace MelmeTro.QbOps
 		public String Info()
 		{
 			InfoBuilder sb = new InfoBuilder();
-			sb.Ef("<rsb:info                   desc='Searches Accounts in QuickBooks by name.'>");
-			sb.Ef(NS);
-			sb.Ef(QBBasic);
-			sb.Ef("<input name=id      \t\tdesc='The account ID. Either id or name must be provided.' />");
-			sb.Ef("<input name=name    \t\tdesc='The account name. Either id or name must be provided.' />");
-      sb.Ef(OutAccountInfo);
-			sb.Ef("</rsb:info>");
+			sb.Append("<rsb:info                   desc='Searches Accounts in QuickBooks by name.'>");
+			sb.Append(NS);
+			sb.Append(QBBasic);
+			sb.Append("<input name=id      \t\tdesc='The account ID. Either id or name must be provided.' />");
+			sb.Append("<input name=name    \t\tdesc='The account name. Either id or name must be provided.' />");
+      sb.Append(OutAccountInfo);
+			sb.Append("</rsb:info>");
 			return sb.Ez();
 		}
 	}

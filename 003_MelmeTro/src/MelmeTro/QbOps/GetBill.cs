@@ -49,16 +49,16 @@ namespace MelmeTro.QbOps
 		public String Info()
 		{
 			InfoBuilder sb = new InfoBuilder();
-			sb.Ef("<rsb:info              desc='Searches Bills in QuickBooks by id.'>");
-			sb.Ef(NS);
-			sb.Ef(QBBasic);
-			sb.Ef("<input name=id      \t\tdesc='The bill ID.'  req='true' />");
-			sb.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,expenseitem,linkedtxn'/>");
-			sb.Ef(OutBillInfo);
-			sb.Ef(OutExpenseLineInfo);
-			sb.Ef(OutItemLineInfo);
-			sb.Ef(OutLinkedTxnInfo);
-			sb.Ef("</rsb:info>");
+			sb.Append("<rsb:info              desc='Searches Bills in QuickBooks by id.'>");
+			sb.Append(NS);
+			sb.Append(QBBasic);
+			sb.Append("<input name=id      \t\tdesc='The bill ID.'  req='true' />");
+			sb.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,expenseitem,linkedtxn'/>");
+			sb.Append(OutBillInfo);
+			sb.Append(OutExpenseLineInfo);
+			sb.Append(OutItemLineInfo);
+			sb.Append(OutLinkedTxnInfo);
+			sb.Append("</rsb:info>");
 			return sb.Ez();
 
 		}

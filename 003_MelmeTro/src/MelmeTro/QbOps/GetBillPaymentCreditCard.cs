@@ -13,13 +13,13 @@ namespace MelmeTro.QbOps
 		public String Info()
 		{
 			InfoBuilder sb = new InfoBuilder();
-			sb.Ef("<rsb:info             desc='Gets a single BillPayment in QuickBooks by ID.'>");
-			sb.Ef(NS);
-			sb.Ef(QBBasic);
-			sb.Ef("<input name=id        desc='BillPayment ID.' required=true/>");
-			sb.Ef("<input name='outputitem'           desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,applyto'/>");
-			sb.Ef(OutBillPaymentInfo);
-			sb.Ef("</rsb:info>");
+			sb.Append("<rsb:info             desc='Gets a single BillPayment in QuickBooks by ID.'>");
+			sb.Append(NS);
+			sb.Append(QBBasic);
+			sb.Append("<input name=id        desc='BillPayment ID.' required=true/>");
+			sb.Append("<input name='outputitem'           desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,applyto'/>");
+			sb.Append(OutBillPaymentInfo);
+			sb.Append("</rsb:info>");
 			return sb.Ez();
 		}
 

@@ -74,29 +74,29 @@ namespace MelmeTro.QbOps
     public String Info()
     {
       InfoBuilder sb = new InfoBuilder();
-      sb.Ef("<rsb:info               desc='Gets the company information from QuickBooks.'>");
-      sb.Ef(NS);
-      sb.Ef(QBBasic);
-      sb.Ef(GetOutputAddrInfo("", "Company"));
-      sb.Ef("<output name='name'                  desc='Company name.'/>");
-      sb.Ef("<output name='type'                  desc='The type of company.'/>");
-      sb.Ef("<output name='ein'                   desc='The EIN of the company.'/>");
-      sb.Ef("<output name='email'                 desc='Company email address.'/>");
-      sb.Ef("<output name='fax'                   desc='Company fax number.'/>");
-      sb.Ef("<output name='firstmonthfiscal'      desc='The first month in the company&apos;s fiscal year.'/>");
-      sb.Ef("<output name='firsmonthtax'          desc='The first month in the company&apos;s tax year.'/>");
-      sb.Ef("<output name='legaladdress'         desc='Full legal address of the company.'/>");
-      sb.Ef(GetOutputAddrInfo("legal", "Company", "legal "));
-      sb.Ef("<output name='legalname'            desc='Legal company name.'/>");
-      sb.Ef("<output name='phone'                 desc='Company phone number.'/>");
-      sb.Ef("<output name='services_domain#'      desc='Indicates the provider of the service that the company is (or has been) subscribed to. For example: \"Intuit\".'/>");
-      sb.Ef("<output name='services_status#'      desc='The status of the Intuit service that the company is (or has been) subscribed to.'/>");
-      sb.Ef("<output name='services_name#'        desc='The name of the Intuit service that the company is (or has been) subscribed to.'/>");
-      sb.Ef(GetOutputAddrInfo("shipping", "Company", "shipping "));
-      sb.Ef("<output name='ssn'                   desc='The SSN of the company.'/>");
-      sb.Ef("<output name='taxform'               desc='The tax form used by the company.'/>");
-      sb.Ef("<output name='website'               desc='Company website URL.'/>");
-      sb.Ef("</rsb:info>");
+      sb.Append("<rsb:info               desc='Gets the company information from QuickBooks.'>");
+      sb.Append(NS);
+      sb.Append(QBBasic);
+      sb.Append(GetOutputAddrInfo("", "Company"));
+      sb.Append("<output name='name'                  desc='Company name.'/>");
+      sb.Append("<output name='type'                  desc='The type of company.'/>");
+      sb.Append("<output name='ein'                   desc='The EIN of the company.'/>");
+      sb.Append("<output name='email'                 desc='Company email address.'/>");
+      sb.Append("<output name='fax'                   desc='Company fax number.'/>");
+      sb.Append("<output name='firstmonthfiscal'      desc='The first month in the company&apos;s fiscal year.'/>");
+      sb.Append("<output name='firsmonthtax'          desc='The first month in the company&apos;s tax year.'/>");
+      sb.Append("<output name='legaladdress'         desc='Full legal address of the company.'/>");
+      sb.Append(GetOutputAddrInfo("legal", "Company", "legal "));
+      sb.Append("<output name='legalname'            desc='Legal company name.'/>");
+      sb.Append("<output name='phone'                 desc='Company phone number.'/>");
+      sb.Append("<output name='services_domain#'      desc='Indicates the provider of the service that the company is (or has been) subscribed to. For example: \"Intuit\".'/>");
+      sb.Append("<output name='services_status#'      desc='The status of the Intuit service that the company is (or has been) subscribed to.'/>");
+      sb.Append("<output name='services_name#'        desc='The name of the Intuit service that the company is (or has been) subscribed to.'/>");
+      sb.Append(GetOutputAddrInfo("shipping", "Company", "shipping "));
+      sb.Append("<output name='ssn'                   desc='The SSN of the company.'/>");
+      sb.Append("<output name='taxform'               desc='The tax form used by the company.'/>");
+      sb.Append("<output name='website'               desc='Company website URL.'/>");
+      sb.Append("</rsb:info>");
       return sb.Ez();
     }
   }

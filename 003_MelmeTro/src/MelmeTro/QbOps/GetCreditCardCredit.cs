@@ -45,13 +45,13 @@ namespace MelmeTro.QbOps
     public String Info()
     {
       InfoBuilder sb = new InfoBuilder();
-      sb.Ef("<rsb:info              desc='Searches CCCharge in QuickBooks by id.'>");
-      sb.Ef(NS);
-      sb.Ef(QBBasic);
-      sb.Ef("<input name=id      \t\tdesc='The CCCharge ID.'  req='true' />");
-      sb.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,expenseitem'/>");
-      sb.Ef(OutCCCreditInfo);
-      sb.Ef("</rsb:info>");
+      sb.Append("<rsb:info              desc='Searches CCCharge in QuickBooks by id.'>");
+      sb.Append(NS);
+      sb.Append(QBBasic);
+      sb.Append("<input name=id      \t\tdesc='The CCCharge ID.'  req='true' />");
+      sb.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,expenseitem'/>");
+      sb.Append(OutCCCreditInfo);
+      sb.Append("</rsb:info>");
       return sb.Ez();
     }
   }

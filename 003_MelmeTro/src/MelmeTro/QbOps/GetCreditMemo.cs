@@ -60,13 +60,13 @@ namespace MelmeTro.QbOps
     public String Info()
     {
       InfoBuilder sb = new InfoBuilder();
-      sb.Ef("<rsb:info                   desc='Gets a single Credit Memo from QuickBooks.'>");
-      sb.Ef(NS);
-      sb.Ef(QBBasic);
-      sb.Ef("<input name=id              desc='The credit memo ID. The credit memo must exist in QuickBooks.' required=true/>");
-      sb.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,linkedtxn'/>");
-      sb.Ef(OutCreditMemoInfo);
-      sb.Ef("</rsb:info>");
+      sb.Append("<rsb:info                   desc='Gets a single Credit Memo from QuickBooks.'>");
+      sb.Append(NS);
+      sb.Append(QBBasic);
+      sb.Append("<input name=id              desc='The credit memo ID. The credit memo must exist in QuickBooks.' required=true/>");
+      sb.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,linkedtxn'/>");
+      sb.Append(OutCreditMemoInfo);
+      sb.Append("</rsb:info>");
       return sb.Ez();
     }
   }

@@ -62,15 +62,15 @@ namespace MelmeTro.QbOps
 		public string Info()
 		{
 			InfoBuilder sb = new InfoBuilder();
-			sb.Ef("<rsb:info                  desc='Gets a single Customer in QuickBooks.'>");
-			sb.Ef(NS);
-			sb.Ef(QBBasic);
-			sb.Ef("<input name='id'      \t\t  desc='The customer ID. Either id or name must be provided.' />");
-			sb.Ef("<input name='name'    \t\t  desc='The customer name. Either id or name must be provided.' />");
-			sb.Ef("<input name='includejobs'  desc='Whether or not to include jobs among the results.' values='TRUE, FALSE' Default='FALSE' />");
-			sb.Ef("<input name='outputitem'   desc='The type of item to output. Unless otherwise specified, each output item will be an entity.' default='entity' values='entity,shipto'/>");
-			sb.Ef(OutCustInfo);
-			sb.Ef("</rsb:info>");
+			sb.Append("<rsb:info                  desc='Gets a single Customer in QuickBooks.'>");
+			sb.Append(NS);
+			sb.Append(QBBasic);
+			sb.Append("<input name='id'      \t\t  desc='The customer ID. Either id or name must be provided.' />");
+			sb.Append("<input name='name'    \t\t  desc='The customer name. Either id or name must be provided.' />");
+			sb.Append("<input name='includejobs'  desc='Whether or not to include jobs among the results.' values='TRUE, FALSE' Default='FALSE' />");
+			sb.Append("<input name='outputitem'   desc='The type of item to output. Unless otherwise specified, each output item will be an entity.' default='entity' values='entity,shipto'/>");
+			sb.Append(OutCustInfo);
+			sb.Append("</rsb:info>");
 			return sb.Ez();
 		}
 	}

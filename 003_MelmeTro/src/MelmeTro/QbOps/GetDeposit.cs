@@ -42,17 +42,17 @@ namespace MelmeTro.QbOps
         public string Info()
         {
             InfoBuilder sb = new InfoBuilder();
-            sb.Ef("<rsb:info              desc='Searches Deposit in QuickBooks by id.'>");
-            sb.Ef(NS);
-            sb.Ef(QBBasic);
+            sb.Append("<rsb:info              desc='Searches Deposit in QuickBooks by id.'>");
+            sb.Append(NS);
+            sb.Append(QBBasic);
 
-            sb.Ef("<input name=id      		desc='The Deposit ID.'  req='true' />");
-            sb.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem'/>");
+            sb.Append("<input name=id      		desc='The Deposit ID.'  req='true' />");
+            sb.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem'/>");
             
-            sb.Ef(OutDepositInfo);
-            sb.Ef(OutItemLineInfo);
+            sb.Append(OutDepositInfo);
+            sb.Append(OutItemLineInfo);
             
-            sb.Ef("</rsb:info>");
+            sb.Append("</rsb:info>");
 
             String ss = sb.Ez();
             return ss;

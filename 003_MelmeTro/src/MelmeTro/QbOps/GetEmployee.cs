@@ -61,17 +61,17 @@ namespace MelmeTro.QbOps
         public string Info()
         {
             InfoBuilder sb = new InfoBuilder();
-            sb.Ef("<rsb:info                  desc='Gets a single Employee in QuickBooks.'>");
-            sb.Ef(NS);
-            sb.Ef(QBBasic);
+            sb.Append("<rsb:info                  desc='Gets a single Employee in QuickBooks.'>");
+            sb.Append(NS);
+            sb.Append(QBBasic);
 
-            sb.Ef("<input name=id      		desc='The Employee ID. Either id or name must be provided.' />");
-            sb.Ef("<input name=name    		desc='The Employee name. Either id or name must be provided.' />");
-            sb.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be an entity.' default='entity' values='entity,earnings'/>");
+            sb.Append("<input name=id      		desc='The Employee ID. Either id or name must be provided.' />");
+            sb.Append("<input name=name    		desc='The Employee name. Either id or name must be provided.' />");
+            sb.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be an entity.' default='entity' values='entity,earnings'/>");
 
-            sb.Ef(OutEmplInfo);
+            sb.Append(OutEmplInfo);
 
-            sb.Ef("</rsb:info>");
+            sb.Append("</rsb:info>");
 
             String ss = sb.Ez();
             return ss;

@@ -52,16 +52,16 @@ namespace MelmeTro.QbOps
         public string Info()
         {
             InfoBuilder sb = new InfoBuilder();
-            sb.Ef("<rsb:info             desc='Gets a single inventory adjustment in QuickBooks by ID.'>");
-            sb.Ef(NS);
-            sb.Ef(QBBasic);
+            sb.Append("<rsb:info             desc='Gets a single inventory adjustment in QuickBooks by ID.'>");
+            sb.Append(NS);
+            sb.Append(QBBasic);
 
-            sb.Ef("<input name=id           desc='The id of the inventory adjustment.' required=true/>");
-            sb.Ef("<input name='outputitem' desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem'/>");
+            sb.Append("<input name=id           desc='The id of the inventory adjustment.' required=true/>");
+            sb.Append("<input name='outputitem' desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem'/>");
 
-            sb.Ef(OutInventoryAdjustment);
+            sb.Append(OutInventoryAdjustment);
             
-            sb.Ef("</rsb:info>");
+            sb.Append("</rsb:info>");
 
             String ss = sb.Ez();
             return ss;

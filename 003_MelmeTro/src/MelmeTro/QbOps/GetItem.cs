@@ -60,17 +60,17 @@ namespace MelmeTro.QbOps
         public string Info()
         {
             InfoBuilder sb = new InfoBuilder();
-            sb.Ef("<rsb:info              desc='Gets a single Item in QuickBooks.'>");
-            sb.Ef(NS);
-            sb.Ef(QBBasic);
+            sb.Append("<rsb:info              desc='Gets a single Item in QuickBooks.'>");
+            sb.Append(NS);
+            sb.Append(QBBasic);
 
-            sb.Ef("<input name=id         desc='Item ID. Either id or name must be provided.' />");
-            sb.Ef("<input name=name       desc='Item name. Either id or name must be provided.' />");
-            sb.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be an entity.' default='entity' values='entity,lineitem,salestaxitem'/>");
+            sb.Append("<input name=id         desc='Item ID. Either id or name must be provided.' />");
+            sb.Append("<input name=name       desc='Item name. Either id or name must be provided.' />");
+            sb.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be an entity.' default='entity' values='entity,lineitem,salestaxitem'/>");
             
-            sb.Ef(OutItemInfo);
+            sb.Append(OutItemInfo);
             
-            sb.Ef("</rsb:info>");
+            sb.Append("</rsb:info>");
 
             String ss = sb.Ez();
             return ss;

@@ -45,20 +45,20 @@ namespace MelmeTro.QbOps
         public string Info()
         {
             InfoBuilder sb = new InfoBuilder();
-            sb.Ef("<rsb:info              desc='Searches ItemReceipt in QuickBooks by id.'>");
-            sb.Ef(NS);
-            sb.Ef(QBBasic);
+            sb.Append("<rsb:info              desc='Searches ItemReceipt in QuickBooks by id.'>");
+            sb.Append(NS);
+            sb.Append(QBBasic);
 
-            sb.Ef("<input name=id      		desc='The ItemReceipt ID.'  req='true' />");
-            sb.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,expenseitem,linkedtxn'/>");
+            sb.Append("<input name=id      		desc='The ItemReceipt ID.'  req='true' />");
+            sb.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,expenseitem,linkedtxn'/>");
             
-            sb.Ef(OutItemReceiptInfo);
+            sb.Append(OutItemReceiptInfo);
             
-            sb.Ef(OutExpenseLineInfo);
-            sb.Ef(OutItemLineInfo);
-            sb.Ef(OutLinkedTxnInfo);
+            sb.Append(OutExpenseLineInfo);
+            sb.Append(OutItemLineInfo);
+            sb.Append(OutLinkedTxnInfo);
             
-            sb.Ef("</rsb:info>");
+            sb.Append("</rsb:info>");
 
             String ss = sb.Ez();
             return ss;

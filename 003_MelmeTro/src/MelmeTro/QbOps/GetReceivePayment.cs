@@ -16,16 +16,16 @@ namespace MelmeTro.QbOps
         public string Info()
         {
             InfoBuilder sb = new InfoBuilder();
-            sb.Ef("<rsb:info             desc='Gets a single ReceivePayment in QuickBooks by ID.'>");
-            sb.Ef(NS);
-            sb.Ef(QBBasic);
+            sb.Append("<rsb:info             desc='Gets a single ReceivePayment in QuickBooks by ID.'>");
+            sb.Append(NS);
+            sb.Append(QBBasic);
 
-            sb.Ef("<input name=id        desc='ReceivePayment ID.' required=true/>");
-            sb.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,applyto'/>");
+            sb.Append("<input name=id        desc='ReceivePayment ID.' required=true/>");
+            sb.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,applyto'/>");
             
-            sb.Ef(OutRecPaymentInfo);
+            sb.Append(OutRecPaymentInfo);
  
-            sb.Ef("</rsb:info>");
+            sb.Append("</rsb:info>");
 
             String ss = sb.Ez();
             return ss;

@@ -53,16 +53,16 @@ namespace MelmeTro.QbOps
         public string Info()
         {
             InfoBuilder sb = new InfoBuilder();
-            sb.Ef("<rsb:info                   desc='Gets a single Sales Receipt in QuickBooks by ID.'>");
-            sb.Ef(NS);
-            sb.Ef(QBBasic);
+            sb.Append("<rsb:info                   desc='Gets a single Sales Receipt in QuickBooks by ID.'>");
+            sb.Append(NS);
+            sb.Append(QBBasic);
 
-            sb.Ef("<input name=id              desc='Sales Receipt ID.' required=true/>");
-            sb.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem'/>");
+            sb.Append("<input name=id              desc='Sales Receipt ID.' required=true/>");
+            sb.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem'/>");
 
-            sb.Ef(OutSalesReceiptInfo);
+            sb.Append(OutSalesReceiptInfo);
 
-            sb.Ef("</rsb:info>");
+            sb.Append("</rsb:info>");
 
             String ss = sb.Ez();
             return ss;

@@ -54,15 +54,15 @@ namespace MelmeTro.QbOps
         public string Info()
         {
             InfoBuilder sb = new InfoBuilder();
-            sb.Ef("<rsb:info              desc='Gets a single TimeTracking record in QuickBooks.'>");
-            sb.Ef(NS);
-            sb.Ef(QBBasic);
+            sb.Append("<rsb:info              desc='Gets a single TimeTracking record in QuickBooks.'>");
+            sb.Append(NS);
+            sb.Append(QBBasic);
 
-            sb.Ef("<input name=id      		desc='The TimeTracking ID.' required='true' />");
+            sb.Append("<input name=id      		desc='The TimeTracking ID.' required='true' />");
                         
-            sb.Ef(OutTimeInfo);
+            sb.Append(OutTimeInfo);
             
-            sb.Ef("</rsb:info>");
+            sb.Append("</rsb:info>");
 
             String ss = sb.Ez();
             return ss;

@@ -56,16 +56,16 @@ namespace MelmeTro.QbOps
         public string Info()
         {
             InfoBuilder sb = new InfoBuilder();
-            sb.Ef("<rsb:info             desc='Gets a single Vendor in QuickBooks by ID.'>");
-            sb.Ef(NS);
-            sb.Ef(QBBasic);
+            sb.Append("<rsb:info             desc='Gets a single Vendor in QuickBooks by ID.'>");
+            sb.Append(NS);
+            sb.Append(QBBasic);
 
-            sb.Ef("<input name=id        desc='Vendor ID. Either id or name must be provided.' />");
-            sb.Ef("<input name=name      desc='Vendor name. Either id or name must be provided.' />");
+            sb.Append("<input name=id        desc='Vendor ID. Either id or name must be provided.' />");
+            sb.Append("<input name=name      desc='Vendor name. Either id or name must be provided.' />");
 
-            sb.Ef(OutVendorInfo);
+            sb.Append(OutVendorInfo);
 
-            sb.Ef("</rsb:info>");
+            sb.Append("</rsb:info>");
 
             String ss = sb.Ez();
             return ss;

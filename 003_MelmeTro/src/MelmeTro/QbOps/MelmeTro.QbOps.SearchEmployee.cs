@@ -115,23 +115,23 @@ namespace MelmeTro.QbOps {
 
 			InfoBuilder sb = new InfoBuilder();
 
-			sb.Ef("<mirorel:info                   desc='Searches Employees in QuickBooks by name.'>");
-			sb.Ef(QBBase.NS);
-			sb.Ef(QBBase.QBBasic);
-			sb.Ef("<input name='name'               desc='Full or partial employee name.' />");
-			sb.Ef("<input name='activestatus'       desc='Whether or not the employee is active in the company file.' values='ALL, ACTIVE, INACTIVE, NA' default='ACTIVE' />");
-			sb.Ef("<input name='isactive'      \t\t  desc='Alternative method of specifying the active status. Insert true, t, 1, false, f, or 0.'/>");
-			sb.Ef("<input name='maxresults'         desc='The maximum number of results to return.' />");
-			sb.Ef("<input name='namematchtype'      desc='Type of match to perform on name.' values='EXACT, STARTSWITH, ENDSWITH, CONTAINS' default='CONTAINS' />");
-			sb.Ef("<input name='startdate'          desc='An alias for startmodifieddate. This input is deprecated and will be removed in the next version.'/>");
-			sb.Ef("<input name='enddate'            desc='An alias for endmodifieddate. This input is deprecated and will be removed in the next version.'/>");
-			sb.Ef("<input name='startmodifieddate'  desc='Earliest modified datetime to search for.'/>");
-			sb.Ef("<input name='endmodifieddate'    desc='Latest modified datetime to search for.'/>");
-			sb.Ef("<input name='minbalance'         desc='A minimum balance which returned records should have. Limits the search to records with balances greater than or equal to MinBalance.'/>");
-			sb.Ef("<input name='maxbalance'         desc='A maximum balance which returned records should have. Limits the search to records with balances less than or equal to MaxBalance.'/>");
-			sb.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be an entity.' default='entity' values='entity,earnings'/>");
-			sb.Ef(EmployeeBase.OutEmplInfo);
-			sb.Ef("</mirorel:info>");
+			sb.Append("<mirorel:info                   desc='Searches Employees in QuickBooks by name.'>");
+			sb.Append(QBBase.NS);
+			sb.Append(QBBase.QBBasic);
+			sb.Append("<input name='name'               desc='Full or partial employee name.' />");
+			sb.Append("<input name='activestatus'       desc='Whether or not the employee is active in the company file.' values='ALL, ACTIVE, INACTIVE, NA' default='ACTIVE' />");
+			sb.Append("<input name='isactive'      \t\t  desc='Alternative method of specifying the active status. Insert true, t, 1, false, f, or 0.'/>");
+			sb.Append("<input name='maxresults'         desc='The maximum number of results to return.' />");
+			sb.Append("<input name='namematchtype'      desc='Type of match to perform on name.' values='EXACT, STARTSWITH, ENDSWITH, CONTAINS' default='CONTAINS' />");
+			sb.Append("<input name='startdate'          desc='An alias for startmodifieddate. This input is deprecated and will be removed in the next version.'/>");
+			sb.Append("<input name='enddate'            desc='An alias for endmodifieddate. This input is deprecated and will be removed in the next version.'/>");
+			sb.Append("<input name='startmodifieddate'  desc='Earliest modified datetime to search for.'/>");
+			sb.Append("<input name='endmodifieddate'    desc='Latest modified datetime to search for.'/>");
+			sb.Append("<input name='minbalance'         desc='A minimum balance which returned records should have. Limits the search to records with balances greater than or equal to MinBalance.'/>");
+			sb.Append("<input name='maxbalance'         desc='A maximum balance which returned records should have. Limits the search to records with balances less than or equal to MaxBalance.'/>");
+			sb.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be an entity.' default='entity' values='entity,earnings'/>");
+			sb.Append(EmployeeBase.OutEmplInfo);
+			sb.Append("</mirorel:info>");
 
 			return sb.Ez();
 		}

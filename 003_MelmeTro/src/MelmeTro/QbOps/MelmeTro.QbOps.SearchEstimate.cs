@@ -185,28 +185,28 @@ namespace MelmeTro.QbOps {
 
 			InfoBuilder sb = new InfoBuilder();
 
-			sb.Ef("<mirorel:info                   desc='Searches Estimates in QuickBooks by ref number, transaction dates, and/or customer name. Not supported when using QuickBooks Online Edition.'>");
-			sb.Ef(QBBase.NS);
-			sb.Ef(QBBase.QBBasic);
-			sb.Ef("<input name='referencenumbermatchtype' desc='Type of match to perform on reference number.' values='EXACT, STARTSWITH, ENDSWITH, CONTAINS' default='CONTAINS' />");
-			sb.Ef("<input name='referencenumber'          desc='The Estimate reference number.' />");
-			sb.Ef("<input name='customername'       desc='Customer name Estimate(s) are recorded under.'/>");
-			sb.Ef("<input name='customerid'         desc='Customer id Estimate(s) are recorded under.'/>");
-			sb.Ef("<input name='startdate'          desc='An alias for starttxndate. This input is deprecated and will be removed in the next version.'/>");
-			sb.Ef("<input name='enddate'            desc='An alias for endtxndate. This input is deprecated and will be removed in the next version.'/>");
-			sb.Ef("<input name='starttxndate'       desc='Earliest transaction date to search for (ex: 2011-01-01).'/>");
-			sb.Ef("<input name='endtxndate'         desc='Latest transaction date to search for (ex: 2011-03-03).'/>");
-			sb.Ef("<input name='startmodifieddate'  desc='Earliest modified datetime to search for.'/>");
-			sb.Ef("<input name='endmodifieddate'    desc='Latest modified datetime to search for.'/>");
-			sb.Ef("<input name='maxresults'         desc='Maximum number of results to be returned from this search.'/>");
-			sb.Ef("<input name='includelinkedtxns'  desc='Whether or not to include linked transactions in the response. Set to either true or false.' default='true'/>");
-			sb.Ef("<input name='includelineitems'   desc='Whether or not to include line items in the response. Set to either true or false.' default='true'/>");
-			sb.Ef("<input name='pagesize'           desc='Page size used for retrieving results in multiple pages. Defaults to 0, which means results will be retrieved in one query. This requires QBXML Version 5.0 or higher to be used.' default='0'/>");
-			sb.Ef("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,linkedtxn'/>");
-			sb.Ef("<input name='rows@next'          desc='Token identifying the next set of results.'/>");
-			sb.Ef("<input name='connectionguid'     desc='A unique guid used to identify an individual connection to QuickBooks.'/>");
-			sb.Ef(EstimateBase.OutEstimateInfo);
-			sb.Ef("</mirorel:info>");
+			sb.Append("<mirorel:info                   desc='Searches Estimates in QuickBooks by ref number, transaction dates, and/or customer name. Not supported when using QuickBooks Online Edition.'>");
+			sb.Append(QBBase.NS);
+			sb.Append(QBBase.QBBasic);
+			sb.Append("<input name='referencenumbermatchtype' desc='Type of match to perform on reference number.' values='EXACT, STARTSWITH, ENDSWITH, CONTAINS' default='CONTAINS' />");
+			sb.Append("<input name='referencenumber'          desc='The Estimate reference number.' />");
+			sb.Append("<input name='customername'       desc='Customer name Estimate(s) are recorded under.'/>");
+			sb.Append("<input name='customerid'         desc='Customer id Estimate(s) are recorded under.'/>");
+			sb.Append("<input name='startdate'          desc='An alias for starttxndate. This input is deprecated and will be removed in the next version.'/>");
+			sb.Append("<input name='enddate'            desc='An alias for endtxndate. This input is deprecated and will be removed in the next version.'/>");
+			sb.Append("<input name='starttxndate'       desc='Earliest transaction date to search for (ex: 2011-01-01).'/>");
+			sb.Append("<input name='endtxndate'         desc='Latest transaction date to search for (ex: 2011-03-03).'/>");
+			sb.Append("<input name='startmodifieddate'  desc='Earliest modified datetime to search for.'/>");
+			sb.Append("<input name='endmodifieddate'    desc='Latest modified datetime to search for.'/>");
+			sb.Append("<input name='maxresults'         desc='Maximum number of results to be returned from this search.'/>");
+			sb.Append("<input name='includelinkedtxns'  desc='Whether or not to include linked transactions in the response. Set to either true or false.' default='true'/>");
+			sb.Append("<input name='includelineitems'   desc='Whether or not to include line items in the response. Set to either true or false.' default='true'/>");
+			sb.Append("<input name='pagesize'           desc='Page size used for retrieving results in multiple pages. Defaults to 0, which means results will be retrieved in one query. This requires QBXML Version 5.0 or higher to be used.' default='0'/>");
+			sb.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,linkedtxn'/>");
+			sb.Append("<input name='rows@next'          desc='Token identifying the next set of results.'/>");
+			sb.Append("<input name='connectionguid'     desc='A unique guid used to identify an individual connection to QuickBooks.'/>");
+			sb.Append(EstimateBase.OutEstimateInfo);
+			sb.Append("</mirorel:info>");
 
 			return sb.Ez();
 

@@ -11,11 +11,11 @@ namespace MelmeTro.QbOps
 	  protected virtual String GetRawXml() 
 	  {
 		  InfoBuilder sb = new InfoBuilder();
-		  sb.Ef("<?xml version=\"1.0\" ?>");
-		  sb.Ef("<?qbxml version=\"3.0\" ?>");
-		  sb.Ef("<QBXML>");
-		  sb.Ef("<QBXMLMsgsRq onError=\"stopOnError\">");
-		  sb.Ef("<" + GetReportName() + "Rq>");
+		  sb.Append("<?xml version=\"1.0\" ?>");
+		  sb.Append("<?qbxml version=\"3.0\" ?>");
+		  sb.Append("<QBXML>");
+		  sb.Append("<QBXMLMsgsRq onError=\"stopOnError\">");
+		  sb.Append("<" + GetReportName() + "Rq>");
 		  GetRawXmlCore(sb);	  
 		  if ((reportPeriod != null) && 
 			  reportPeriod.IsEnabled() && 
@@ -52,7 +52,7 @@ namespace MelmeTro.QbOps
 		  if (postingStatus != null) postingStatus.Write(sb);
 		  if (summarizeColumns != null) summarizeColumns.Write(sb);
 		  if (summarizeRows != null) summarizeRows.Write(sb);
-		  if (includeSubcolumns) sb.Ef("<IncludeSubcolumns>true</IncludeSubcolumns>");
+		  if (includeSubcolumns) sb.Append("<IncludeSubcolumns>true</IncludeSubcolumns>");
 		  if (reportCalendar != null) reportCalendar.Write(sb);
 		  if (returnRows != null) returnRows.Write(sb);
 		  if (returnColumns != null) returnColumns.Write(sb);
@@ -65,9 +65,9 @@ namespace MelmeTro.QbOps
 		  if (includeAccounts != null) includeAccounts.Write(sb);
 		  if (asOfFilter != null) asOfFilter.Write(sb);
 		  if (reportBasis != null) reportBasis.Write(sb);	
-		  sb.Ef("</" + GetReportName() + "Rq>");
-		  sb.Ef("</QBXMLMsgsRq>");
-		  sb.Ef("</QBXML>");
+		  sb.Append("</" + GetReportName() + "Rq>");
+		  sb.Append("</QBXMLMsgsRq>");
+		  sb.Append("</QBXML>");
 		  string str = sb.Ez();
 		  
 		  return str;

@@ -193,24 +193,24 @@ public void Exec(MIRORELContext ctx) {
  public String Info() {
 InfoBuilder o=new InfoBuilder();
 
-o.Ef("<mirorel:info                   desc='Searches TimeTracking in QuickBooks by name.'>");
-o.Ef(QBBase.NS);
-o.Ef(QBBase.QBBasic);
-o.Ef("<input name='maxresults'          desc='The maximum number of results returned by this search.' />");
-o.Ef("<input name='employee'            desc='The employee name the transaction is recorded under.'/>");
-o.Ef("<input name='employeeid'          desc='The employee id the transaction is recorded under.'/>");
-o.Ef("<input name='startdate'           desc='An alias for starttxndate. This input is deprecated and will be removed in the next version.'/>");
-o.Ef("<input name='enddate'             desc='An alias for endtxndate. This input is deprecated and will be removed in the next version.'/>");
-o.Ef("<input name='starttxndate'        desc='Earliest transaction date to search for (ex: 2011-01-01).'/>");
-o.Ef("<input name='endtxndate'          desc='Latest transaction date to search for (ex: 2011-03-03).'/>");
-o.Ef("<input name='startmodifieddate'   desc='Earliest modified datetime to search for.'/>");
-o.Ef("<input name='endmodifieddate'     desc='Latest modified datetime to search for.'/>");
-o.Ef("<input name='pagesize'            desc='Page size used for retrieving results in multiple pages. Defaults to 0, which means results will be retrieved in one query. This requires QBXML Version 5.0 or higher to be used.' default='0'/>");
-o.Ef("<input name='rows@next'          desc='Token identifying the next set of results.'/>");
-o.Ef("<input name='connectionguid'     desc='A unique guid used to identify an individual connection to QuickBooks.'/>");
+o.Append("<mirorel:info                   desc='Searches TimeTracking in QuickBooks by name.'>");
+o.Append(QBBase.NS);
+o.Append(QBBase.QBBasic);
+o.Append("<input name='maxresults'          desc='The maximum number of results returned by this search.' />");
+o.Append("<input name='employee'            desc='The employee name the transaction is recorded under.'/>");
+o.Append("<input name='employeeid'          desc='The employee id the transaction is recorded under.'/>");
+o.Append("<input name='startdate'           desc='An alias for starttxndate. This input is deprecated and will be removed in the next version.'/>");
+o.Append("<input name='enddate'             desc='An alias for endtxndate. This input is deprecated and will be removed in the next version.'/>");
+o.Append("<input name='starttxndate'        desc='Earliest transaction date to search for (ex: 2011-01-01).'/>");
+o.Append("<input name='endtxndate'          desc='Latest transaction date to search for (ex: 2011-03-03).'/>");
+o.Append("<input name='startmodifieddate'   desc='Earliest modified datetime to search for.'/>");
+o.Append("<input name='endmodifieddate'     desc='Latest modified datetime to search for.'/>");
+o.Append("<input name='pagesize'            desc='Page size used for retrieving results in multiple pages. Defaults to 0, which means results will be retrieved in one query. This requires QBXML Version 5.0 or higher to be used.' default='0'/>");
+o.Append("<input name='rows@next'          desc='Token identifying the next set of results.'/>");
+o.Append("<input name='connectionguid'     desc='A unique guid used to identify an individual connection to QuickBooks.'/>");
 
-o.Ef(TimeTrackingBase.OutTimeInfo);
-o.Ef("</mirorel:info>" );
+o.Append(TimeTrackingBase.OutTimeInfo);
+o.Append("</mirorel:info>" );
  String y = o.Ez();
  return y;}
 }

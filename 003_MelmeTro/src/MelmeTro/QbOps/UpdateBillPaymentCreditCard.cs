@@ -24,25 +24,25 @@ namespace MelmeTro.QbOps
             
             InfoBuilder info = new InfoBuilder();
 
-            info.Ef("<rsb:info                   desc=\'Updates a BillPaymentCreditCard in QuickBooks. Not " +
+            info.Append("<rsb:info                   desc=\'Updates a BillPaymentCreditCard in QuickBooks. Not " +
                  "supported when using QuickBooks Online Edition.\'>");
-            info.Ef(QBBase.NS);
-            info.Ef(QBBase.CONN + QBBase.InLogFile);
-            info.Ef("<input name=qbxmlversion    desc=\'The version of QBXML used. It is recommen" +
+            info.Append(QBBase.NS);
+            info.Append(QBBase.CONN + QBBase.InLogFile);
+            info.Append("<input name=qbxmlversion    desc=\'The version of QBXML used. It is recommen" +
                     "ded that you set the QBXMLVersion property to correspond to the version of Q" +
                     "uickBooks you are interacting with. The default value is 6.0.\'  def=\'6.0\' />");
-            info.Ef("<input name=\'id\'      \t\t desc=\'The BillPayment ID.\' required=\'true\' />");
-            info.Ef("<input name=deleteabsentlines     desc=\'A comma separated list of line item or o" +
+            info.Append("<input name=\'id\'      \t\t desc=\'The BillPayment ID.\' required=\'true\' />");
+            info.Append("<input name=deleteabsentlines     desc=\'A comma separated list of line item or o" +
                     "ther 1-n collections that individual line items should be deleted from if they" +
                     " are absent in the update. Valid entries include: BillPaymentChecksAppliedTo, " +
                     "BillPaymentCreditCardsAppliedTo.\' />");
-            info.Ef("<input name=\'outputitem\'           desc=\'The type of item to output. Unless oth" +
+            info.Append("<input name=\'outputitem\'           desc=\'The type of item to output. Unless oth" +
                     "erwise specified, each output item will be a transaction.\' default=\'transacti" +
                     "on\' values=\'transaction,applyto\'/>");
-            info.Ef(this.GetInBillPaymentInfo());
-            info.Ef(QBBase.InCustomField);
-            info.Ef(BillPaymentBase.OutBillPaymentInfo);
-            info.Ef("</rsb:info>");
+            info.Append(this.GetInBillPaymentInfo());
+            info.Append(QBBase.InCustomField);
+            info.Append(BillPaymentBase.OutBillPaymentInfo);
+            info.Append("</rsb:info>");
             
             string result = info.Ez();
             return result;

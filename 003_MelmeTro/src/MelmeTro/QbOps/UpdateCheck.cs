@@ -70,28 +70,28 @@ namespace MelmeTro.QbOps
          
             InfoBuilder info = new InfoBuilder();
             
-            info.Ef("<rsb:info                    desc=\'Updates a Check in QuickBooks.\'>");
-            info.Ef(QBBase.NS);
-            info.Ef(QBBase.CONN + QBBase.InLogFile);
-            info.Ef("<input name=qbxmlversion     desc=\'The version of QBXML used.  It is recommended that" +
+            info.Append("<rsb:info                    desc=\'Updates a Check in QuickBooks.\'>");
+            info.Append(QBBase.NS);
+            info.Append(QBBase.CONN + QBBase.InLogFile);
+            info.Append("<input name=qbxmlversion     desc=\'The version of QBXML used.  It is recommended that" +
                 " you set the QBXMLVersion property to correspond to the version of QuickBooks" +
                 " you are interacting with. The default value is 6.0.\'  def=\'6.0\' />");
-            info.Ef("<input name=id               desc=\'The Check ID. The Check must exist in QuickBooks.\' requ" +
+            info.Append("<input name=id               desc=\'The Check ID. The Check must exist in QuickBooks.\' requ" +
                     "ired=true/>");
-            info.Ef("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwise" +
+            info.Append("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwise" +
                     " specified, each output item will be a transaction.\' default=\'transaction\' va" +
                     "lues=\'transaction,lineitem,expenseitem\'/>");
-            info.Ef("<input name=deleteabsentlines     desc=\'A comma separated list of line item or other 1-n" +
+            info.Append("<input name=deleteabsentlines     desc=\'A comma separated list of line item or other 1-n" +
                     " collections that individual line items should be deleted from if they are absen" +
                     "t in the update. Valid entries include: CheckLineItems, CheckExpenseItems.\' />");
-             info.Ef(this.GetInCheckInfo()); 
-             info.Ef(QBBase.InCustomField); 
-             info.Ef(this.GetInExpenseLineInfo()); 
-             info.Ef(this.GetInItemLineInfo());
-             info.Ef(CheckBase.OutCheckInfo);
-             info.Ef(CheckBase.OutExpenseLineInfo);
-             info.Ef(CheckBase.OutItemLineInfo);
-             info.Ef("</rsb:info>");
+             info.Append(this.GetInCheckInfo()); 
+             info.Append(QBBase.InCustomField); 
+             info.Append(this.GetInExpenseLineInfo()); 
+             info.Append(this.GetInItemLineInfo());
+             info.Append(CheckBase.OutCheckInfo);
+             info.Append(CheckBase.OutExpenseLineInfo);
+             info.Append(CheckBase.OutItemLineInfo);
+             info.Append("</rsb:info>");
             
              string result = info.Ez();
             return result;

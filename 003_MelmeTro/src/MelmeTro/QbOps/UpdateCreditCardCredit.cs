@@ -60,21 +60,21 @@ namespace MelmeTro.QbOps
         public string Info()
         {
             InfoBuilder info = new InfoBuilder();
-            info.Ef("<rsb:info                   desc=\'Updates a Credit card credit in QuickBooks.\'>");
-            info.Ef(QBBase.NS);
-            info.Ef(QBBase.QBBasic);
-            info.Ef("<input name=id              desc=\'The CCCredit ID. The CCCredit must exist in Quic" +
+            info.Append("<rsb:info                   desc=\'Updates a Credit card credit in QuickBooks.\'>");
+            info.Append(QBBase.NS);
+            info.Append(QBBase.QBBasic);
+            info.Append("<input name=id              desc=\'The CCCredit ID. The CCCredit must exist in Quic" +
                     "kBooks.\' required=true/>");
-            info.Ef("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwise " +
+            info.Append("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwise " +
                     "specified, each output item will be a transaction.\' default=\'transaction\' values" +
                     "=\'transaction,lineitem,expenseitem\'/>");
-            info.Ef("<input name=deleteabsentlines     desc=\'A comma separated list of line item or other 1-" +
+            info.Append("<input name=deleteabsentlines     desc=\'A comma separated list of line item or other 1-" +
                     "n collections that individual line items should be deleted from if they are absen" +
                     "t in the update. Valid entries include: CreditCardCreditLineItems, CreditCardCred" +
                     "itExpenseItems.\' />");
-            info.Ef(this.GetInCCCreditInfo()); 
-            info.Ef(CCCreditBase.OutCCCreditInfo);
-            info.Ef("</rsb:info>");
+            info.Append(this.GetInCCCreditInfo()); 
+            info.Append(CCCreditBase.OutCCCreditInfo);
+            info.Append("</rsb:info>");
 
             string result = info.Ez();
             return result;

@@ -42,26 +42,26 @@ namespace MelmeTro.QbOps
         {
             InfoBuilder info = new InfoBuilder();
             
-             info.Ef("<rsb:info                 desc=\'Updates a Credit Memo from QuickBooks. Not supported " +
+             info.Append("<rsb:info                 desc=\'Updates a Credit Memo from QuickBooks. Not supported " +
                       "when using QuickBooks Online Edition.\'>"); 
-             info.Ef(QBBase.NS); 
-             info.Ef(QBBase.QBBasic);
-             info.Ef("<input name=id            desc=\'The credit memo ID. The credit memo must exist in Quic" +
+             info.Append(QBBase.NS); 
+             info.Append(QBBase.QBBasic);
+             info.Append("<input name=id            desc=\'The credit memo ID. The credit memo must exist in Quic" +
                      "kBooks.\' required=true/>");
-             info.Ef("<input name=customername  desc=\'New customer name this Credit Memo is to be recorded " +
+             info.Append("<input name=customername  desc=\'New customer name this Credit Memo is to be recorded " +
                      "under.\'/>");
-             info.Ef("<input name=customerid    desc=\'New customer id this Credit Memo is to be recorded unde" +
+             info.Append("<input name=customerid    desc=\'New customer id this Credit Memo is to be recorded unde" +
                      "r.\'/>");
-             info.Ef("<input name=deleteabsentlines     desc=\'A comma separated list of line item or other 1-n c" +
+             info.Append("<input name=deleteabsentlines     desc=\'A comma separated list of line item or other 1-n c" +
                      "ollections that individual line items should be deleted from if they are abse" +
                      "nt in the update. Valid entries include: CreditMemoLineItems.\' />");
-             info.Ef("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwise spec" +
+             info.Append("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwise spec" +
                      "ified, each output item will be a transaction.\' default=\'transaction\' values=\'" +
                      "transaction,lineitem,linkedtxn\'/>");
-             info.Ef(this.GetInCreditMemoInfo()); 
-             info.Ef(QBBase.InCustomField); 
-             info.Ef(CreditMemoBase.OutCreditMemoInfo);
-             info.Ef("</rsb:info>"); 
+             info.Append(this.GetInCreditMemoInfo()); 
+             info.Append(QBBase.InCustomField); 
+             info.Append(CreditMemoBase.OutCreditMemoInfo);
+             info.Append("</rsb:info>"); 
             
             string result = info.Ez();
             return result;

@@ -47,29 +47,29 @@ namespace MelmeTro.QbOps
         {
             InfoBuilder info = new InfoBuilder();
 
-            info.Ef("<rsb:info                   desc=\'Updates a Customer in QuickBooks.\'>");
-            info.Ef(QBBase.NS);
-            info.Ef(QBBase.QBBasic);
-            info.Ef("<input name=id              desc=\'The customer ID. The customer must exist in QuickB" +
+            info.Append("<rsb:info                   desc=\'Updates a Customer in QuickBooks.\'>");
+            info.Append(QBBase.NS);
+            info.Append(QBBase.QBBasic);
+            info.Append("<input name=id              desc=\'The customer ID. The customer must exist in QuickB" +
                      "ooks Customer list.\' required=true/>");
-            info.Ef("<input name=\'includejobs\'   desc=\'Whether or not to include jobs among the resul" +
+            info.Append("<input name=\'includejobs\'   desc=\'Whether or not to include jobs among the resul" +
                      "ts.\' values=\'FALSE,TRUE\' />");
-            info.Ef("<input name=editsequence    desc=\'Quickbooks assigned value used for versioning. If " +
+            info.Append("<input name=editsequence    desc=\'Quickbooks assigned value used for versioning. If " +
                      "set, the request will only be accepted if the editsequence is current, preve" +
                      "nting the op from overwriting data entered by another user since the editse" +
                      "quence was last obtained. If not set, changes entered here will overwrite a" +
                      "ny conflicting data.\' required=false/>");
-            info.Ef("<input name=name            desc=\'The name of the customer.\' />"); 
-            info.Ef("<input name=deleteabsentlines     desc=\'A comma separated list of line item or other 1-n" +
+            info.Append("<input name=name            desc=\'The name of the customer.\' />"); 
+            info.Append("<input name=deleteabsentlines     desc=\'A comma separated list of line item or other 1-n" +
                       " collections that individual line items should be deleted from if they are absen" +
                       "t in the update. Valid entries include: CustomerShippingAddresses.\' />"); 
-            info.Ef("<input name=\'outputitem\'    desc=\'The type of item to output. Unless otherwise speci" +
+            info.Append("<input name=\'outputitem\'    desc=\'The type of item to output. Unless otherwise speci" +
                       "fied, each output item will be an entity.\' default=\'entity\' values=\'entity,shipto" +
                       ",note\'/>");
-             info.Ef(this.InCustInfo()); 
-             info.Ef(QBBase.InCustomField); 
-             info.Ef(CustomerBase.OutCustInfo);
-             info.Ef("</rsb:info>"); 
+             info.Append(this.InCustInfo()); 
+             info.Append(QBBase.InCustomField); 
+             info.Append(CustomerBase.OutCustInfo);
+             info.Append("</rsb:info>"); 
             
              string result = info.Ez();
             return result;

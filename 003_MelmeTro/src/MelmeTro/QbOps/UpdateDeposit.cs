@@ -66,26 +66,26 @@ namespace MelmeTro.QbOps
         public string Info()
         {
             InfoBuilder info = new InfoBuilder();
-            info.Ef("<rsb:info                   desc=\'Updates a Deposit in QuickBooks.\'>");
-            info.Ef(QBBase.NS);
-            info.Ef(QBBase.CONN + QBBase.InLogFile);
-            info.Ef("<input name=qbxmlversion    desc=\'The version of QBXML used.  It is recommended that" +
+            info.Append("<rsb:info                   desc=\'Updates a Deposit in QuickBooks.\'>");
+            info.Append(QBBase.NS);
+            info.Append(QBBase.CONN + QBBase.InLogFile);
+            info.Append("<input name=qbxmlversion    desc=\'The version of QBXML used.  It is recommended that" +
                 " you set the QBXMLVersion property to correspond to the version of QuickBooks" +
                 " you are interacting with. The default value is 7.0.\'  def=\'7.0\' />");
-            info.Ef("<input name=id              desc=\'The Deposit ID. The Deposit must exist in Quick" +
+            info.Append("<input name=id              desc=\'The Deposit ID. The Deposit must exist in Quick" +
                     "Books.\' required=true/>");
-            info.Ef("<input name=deleteabsentlines     desc=\'A comma separated list of line item or other 1-" +
+            info.Append("<input name=deleteabsentlines     desc=\'A comma separated list of line item or other 1-" +
                     "n collections that individual line items should be deleted from if they are absen" +
                     "t in the update. Valid entries include: DepositLineItems.\' />");
-            info.Ef("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwise " +
+            info.Append("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwise " +
                     "specified, each output item will be a transaction.\' default=\'transaction\' values" +
                     "=\'transaction,lineitem\'/>");
-            info.Ef(this.GetInDepositInfo()); 
-            info.Ef(this.GetInItemLineInfo()); 
-            info.Ef(QBBase.InCustomField); 
-            info.Ef(DepositBase.OutDepositInfo); 
-            info.Ef(DepositBase.OutItemLineInfo);
-            info.Ef("</rsb:info>");
+            info.Append(this.GetInDepositInfo()); 
+            info.Append(this.GetInItemLineInfo()); 
+            info.Append(QBBase.InCustomField); 
+            info.Append(DepositBase.OutDepositInfo); 
+            info.Append(DepositBase.OutItemLineInfo);
+            info.Append("</rsb:info>");
 
             string result = info.Ez();
             return result;

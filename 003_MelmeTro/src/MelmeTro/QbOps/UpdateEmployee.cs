@@ -63,18 +63,18 @@ namespace MelmeTro.QbOps
         {
             InfoBuilder info = new InfoBuilder();
 
-            info.Ef("<rsb:info            desc=\'Updates a Employee in QuickBooks.\'>");
-            info.Ef(QBBase.NS);
-            info.Ef(QBBase.QBBasic);
-            info.Ef("<input name=id       desc=\'The Employee ID. The employee must exist in Quick" +
+            info.Append("<rsb:info            desc=\'Updates a Employee in QuickBooks.\'>");
+            info.Append(QBBase.NS);
+            info.Append(QBBase.QBBasic);
+            info.Append("<input name=id       desc=\'The Employee ID. The employee must exist in Quick" +
                         "Books Employee list.\' required=true/>");
-            info.Ef("<input name=\'outputitem\'         desc=\'The type of item to output. Unless othe" +
+            info.Append("<input name=\'outputitem\'         desc=\'The type of item to output. Unless othe" +
                         "rwise specified, each output item will be an entity.\' default=\'entity\' values" +
                         "=\'entity,earnings\'/>");
-             info.Ef(GetInEmplInfo()); 
-            info.Ef(QBBase.InCustomField);
-            info.Ef(EmployeeBase.OutEmplInfo);
-            info.Ef("</rsb:info>");
+             info.Append(GetInEmplInfo()); 
+            info.Append(QBBase.InCustomField);
+            info.Append(EmployeeBase.OutEmplInfo);
+            info.Append("</rsb:info>");
 
             string result = info.Ez();            
             return result;

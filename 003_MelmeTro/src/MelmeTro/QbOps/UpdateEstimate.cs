@@ -41,26 +41,26 @@ namespace MelmeTro.QbOps
         public string Info()
         {
             InfoBuilder info = new InfoBuilder();
-            info.Ef("<rsb:info                 desc=\'Updates an Estimate in QuickBooks. Not supported wh" +
+            info.Append("<rsb:info                 desc=\'Updates an Estimate in QuickBooks. Not supported wh" +
                         "en using QuickBooks Online Edition.\'>");
-            info.Ef(QBBase.NS);
-            info.Ef(QBBase.QBBasic);
-            info.Ef("<input name=id            desc=\'The estimate ID. The estimate must exist in Quick" +
+            info.Append(QBBase.NS);
+            info.Append(QBBase.QBBasic);
+            info.Append("<input name=id            desc=\'The estimate ID. The estimate must exist in Quick" +
                     "Books.\' required=true/>");
-            info.Ef("<input name=customername  desc=\'New customer name this invoice is to be recorded" +
+            info.Append("<input name=customername  desc=\'New customer name this invoice is to be recorded" +
                     " under. Customer must exist in QuickBooks (in Customer list).\'/>");
-            info.Ef("<input name=customerid    desc=\'New customer id this invoice is to be recorded und" +
+            info.Append("<input name=customerid    desc=\'New customer id this invoice is to be recorded und" +
                     "er. Customer must exist in QuickBooks (in Customer list).\'/>");
-            info.Ef("<input name=deleteabsentlines     desc=\'A comma separated list of line item or oth" +
+            info.Append("<input name=deleteabsentlines     desc=\'A comma separated list of line item or oth" +
                         "er 1-n collections that individual line items should be deleted from if they" +
                         " are absent in the update. Valid entries include: EstimateLineItems.\' />");
-            info.Ef("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwis" +
+            info.Append("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwis" +
                         "e specified, each output item will be a transaction.\' default=\'transaction\' va" +
                         "lues=\'transaction,lineitem,linkedtxn\'/>");
-             info.Ef(this.GetInEstimateInfo()); 
-             info.Ef(QBBase.InCustomField); 
-             info.Ef(EstimateBase.OutEstimateInfo);
-             info.Ef("</rsb:info>");
+             info.Append(this.GetInEstimateInfo()); 
+             info.Append(QBBase.InCustomField); 
+             info.Append(EstimateBase.OutEstimateInfo);
+             info.Append("</rsb:info>");
          
             string result = info.Ez();
             return result;

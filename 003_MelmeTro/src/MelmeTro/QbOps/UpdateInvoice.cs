@@ -49,25 +49,25 @@ namespace MelmeTro.QbOps
         {
             InfoBuilder info = new InfoBuilder();
 
-            info.Ef("<rsb:info               desc=\'Updates an Invoice in QuickBooks.\'>");
-            info.Ef(QBBase.NS);
-            info.Ef(QBBase.QBBasic);
-            info.Ef("<input name=id          desc=\'The invoice ID. The invoice must exist in QuickBook" +
+            info.Append("<rsb:info               desc=\'Updates an Invoice in QuickBooks.\'>");
+            info.Append(QBBase.NS);
+            info.Append(QBBase.QBBasic);
+            info.Append("<input name=id          desc=\'The invoice ID. The invoice must exist in QuickBook" +
                     "s.\' required=true/>");
-            info.Ef("<input name=customername  desc=\'New customer name this invoice is to be recorded" +
+            info.Append("<input name=customername  desc=\'New customer name this invoice is to be recorded" +
                     " under. Customer must exist in QuickBooks (in Customer list).\'/>");
-            info.Ef("<input name=customerid  desc=\'New customer id this invoice is to be recorded under" +
+            info.Append("<input name=customerid  desc=\'New customer id this invoice is to be recorded under" +
                     ". Customer must exist in QuickBooks (in Customer list).\'/>");
-            info.Ef("<input name=deleteabsentlines     desc=\'A comma separated list of line item or oth" +
+            info.Append("<input name=deleteabsentlines     desc=\'A comma separated list of line item or oth" +
                         "er 1-n collections that individual line items should be deleted from if they" +
                         " are absent in the update. Valid entries include: InvoiceLineItems.\' />");
-            info.Ef("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwis" +
+            info.Append("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwis" +
                         "e specified, each output item will be a transaction.\' default=\'transaction\' va" +
                         "lues=\'transaction,lineitem,linkedtxn\'/>");
-            info.Ef(this.GetInItemLineInfo());
-             info.Ef(QBBase.InCustomField); 
-             info.Ef(InvoiceBase.OutInvoiceInfo);
-            info.Ef("</rsb:info>");
+            info.Append(this.GetInItemLineInfo());
+             info.Append(QBBase.InCustomField); 
+             info.Append(InvoiceBase.OutInvoiceInfo);
+            info.Append("</rsb:info>");
             
             string result = info.Ez();
 

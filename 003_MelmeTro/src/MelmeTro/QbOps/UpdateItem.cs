@@ -78,25 +78,25 @@ namespace MelmeTro.QbOps
         {
             InfoBuilder info = new InfoBuilder();            
             
-                info.Ef("<rsb:info                      desc=\'Updates an Item in QuickBooks.\'>");
-                info.Ef(QBBase.NS);
-                info.Ef(QBBase.QBBasic);
-                info.Ef("<input name=id                 desc=\'The item ID. The item must exist in QuickBooks" +
+                info.Append("<rsb:info                      desc=\'Updates an Item in QuickBooks.\'>");
+                info.Append(QBBase.NS);
+                info.Append(QBBase.QBBasic);
+                info.Append("<input name=id                 desc=\'The item ID. The item must exist in QuickBooks" +
                             " Item list.\' required=true/>");
-                info.Ef("<input name=newname            desc=\'The new item new name if you want to change this" +
+                info.Append("<input name=newname            desc=\'The new item new name if you want to change this" +
                             " as well.\'/>");
-                info.Ef("<input name=account            desc=\'Account name this item is associated with.\'/>");
-                info.Ef("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwise" +
+                info.Append("<input name=account            desc=\'Account name this item is associated with.\'/>");
+                info.Append("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwise" +
                             " specified, each output item will be an entity.\' default=\'entity\' values=\'entity" +
                             ",lineitem,salestaxitem\'/>");
-                info.Ef(ItemBase.InItemInfo); 
-                 info.Ef(QBBase.InCustomField); 
-                 info.Ef("<input name=type               desc=\'Item type to update.\' />");
-                 info.Ef("<input name=cogsaccount        desc=\'Cost of Goods Sold account for this item.\' />");
-                 info.Ef("<input name=assetaccount       desc=\'Inventory asset account for this item (if th" +
+                info.Append(ItemBase.InItemInfo); 
+                 info.Append(QBBase.InCustomField); 
+                 info.Append("<input name=type               desc=\'Item type to update.\' />");
+                 info.Append("<input name=cogsaccount        desc=\'Cost of Goods Sold account for this item.\' />");
+                 info.Append("<input name=assetaccount       desc=\'Inventory asset account for this item (if th" +
                             "is is an inventory item).\'/>");
-                info.Ef(ItemBase.OutItemInfo);
-                 info.Ef("</rsb:info>");
+                info.Append(ItemBase.OutItemInfo);
+                 info.Append("</rsb:info>");
          
             string result = info.Ez();
             return result;

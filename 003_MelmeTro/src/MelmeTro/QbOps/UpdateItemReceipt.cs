@@ -55,27 +55,27 @@ namespace MelmeTro.QbOps
         {
         
                 InfoBuilder info = new InfoBuilder(); 
-                info.Ef("<rsb:info                   desc=\'Updates a ItemReceipt in QuickBooks.\'>");
-                info.Ef(QBBase.NS);
-                info.Ef(QBBase.QBBasic);
-                info.Ef("<input name=id              desc=\'The ItemReceipt ID. The ItemReceipt must exist " +
+                info.Append("<rsb:info                   desc=\'Updates a ItemReceipt in QuickBooks.\'>");
+                info.Append(QBBase.NS);
+                info.Append(QBBase.QBBasic);
+                info.Append("<input name=id              desc=\'The ItemReceipt ID. The ItemReceipt must exist " +
                         "in QuickBooks.\' required=true/>");
-                info.Ef("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherw" +
+                info.Append("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherw" +
                         "ise specified, each output item will be a transaction.\' default=\'transaction\' v" +
                         "alues=\'transaction,lineitem,expenseitem,linkedtxn\'/>");
-                info.Ef("<input name=deleteabsentlines     desc=\'A comma separated list of line item or ot" +
+                info.Append("<input name=deleteabsentlines     desc=\'A comma separated list of line item or ot" +
                         "her 1-n collections that individual line items should be deleted from if they" +
                         " are absent in the update. Valid entries include: ItemReceiptLineItems, ItemR" +
                         "eceiptExpenseItems.\' />");
-                info.Ef(this.GetInItemReceiptInfo());
-                 info.Ef(QBBase.InCustomField); 
-                 info.Ef(this.GetInExpenseLineInfo()); 
-                 info.Ef(this.GetInItemLineInfo());
-                 info.Ef(ItemReceiptBase.OutItemReceiptInfo);
-                 info.Ef(ItemReceiptBase.OutExpenseLineInfo);
-                 info.Ef(ItemReceiptBase.OutItemLineInfo);
-                 info.Ef(ItemReceiptBase.OutLinkedTxnInfo);
-                 info.Ef("</rsb:info>");
+                info.Append(this.GetInItemReceiptInfo());
+                 info.Append(QBBase.InCustomField); 
+                 info.Append(this.GetInExpenseLineInfo()); 
+                 info.Append(this.GetInItemLineInfo());
+                 info.Append(ItemReceiptBase.OutItemReceiptInfo);
+                 info.Append(ItemReceiptBase.OutExpenseLineInfo);
+                 info.Append(ItemReceiptBase.OutItemLineInfo);
+                 info.Append(ItemReceiptBase.OutLinkedTxnInfo);
+                 info.Append("</rsb:info>");
              
             string result = info.Ez();
             return result;

@@ -67,18 +67,18 @@ namespace MelmeTro.QbOps
         {
             InfoBuilder info = new InfoBuilder();
 
-             info.Ef("<rsb:info                     desc=\'Updates a Journal Entry in QuickBooks.\'>");
-             info.Ef(QBBase.NS);
-             info.Ef(QBBase.QBBasic);
-             info.Ef("<input name=id                desc=\'The journal entry ID. The journal entry must ex" +
+             info.Append("<rsb:info                     desc=\'Updates a Journal Entry in QuickBooks.\'>");
+             info.Append(QBBase.NS);
+             info.Append(QBBase.QBBasic);
+             info.Append("<input name=id                desc=\'The journal entry ID. The journal entry must ex" +
                      "ist in QuickBooks.\' required=true/>");
-             info.Ef("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwise" +
+             info.Append("<input name=\'outputitem\'         desc=\'The type of item to output. Unless otherwise" +
                      " specified, each output item will be a transaction.\' default=\'transaction\' values" +
                      "=\'transaction,lineitem\'/>");
-             info.Ef(this.GetInJournalEntryInfo()); 
-             info.Ef(QBBase.InCustomField); 
-             info.Ef(JournalEntryBase.OutJournalEntryInfo);
-             info.Ef("</rsb:info>");
+             info.Append(this.GetInJournalEntryInfo()); 
+             info.Append(QBBase.InCustomField); 
+             info.Append(JournalEntryBase.OutJournalEntryInfo);
+             info.Append("</rsb:info>");
             
             string result = info.Ez();
             return result;

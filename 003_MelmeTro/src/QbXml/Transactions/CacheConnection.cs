@@ -1348,7 +1348,7 @@ public AttributeList<RSBItem> GetTableItemsWithData(b kind,string pattern,bool w
 
 public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withData,bool log) {
     InfoBuilder message = new InfoBuilder();
-    message.Ef("Executed table schema query: Table Pattern: [" + pattern + "], ");
+    message.Append("Executed table schema query: Table Pattern: [" + pattern + "], ");
     long start = ClockUtil.Eq();
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
 
@@ -1495,14 +1495,14 @@ public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withDa
         }
     }
     catch (Exception ex) {
-        message.Ef("Error: "  + StringHelper.NC(ex));
+        message.Append("Error: "  + StringHelper.NC(ex));
         if (log) {
             this.WriteLog(message.Ez(),1);
         }
         throw ex;
     }
     long end = ClockUtil.Eq();
-    message.Ef("Success: " + result.NK() + " results (" + (end - start) + " ms)");
+    message.Append("Success: " + result.NK() + " results (" + (end - start) + " ms)");
     if (log) {
         this.WriteLog(message.Ez(),1);
     }
@@ -1716,7 +1716,7 @@ public AttributeList<RSBItem> GetColumnsForKind(string table,int kind) {
 
 public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.CatalogAccess access) {
     InfoBuilder message = new InfoBuilder();
-    message.Ef("Executed column schema query: [" + table + "]. ");
+    message.Append("Executed column schema query: [" + table + "]. ");
     long start = ClockUtil.Eq();
     AttributeList<RSBItem> result = null;
     AttributeList<RSBItem> cachedColumns = null;
@@ -1768,12 +1768,12 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
         }
     }
     catch (Exception ex) {
-        message.Ef("Error: " + StringHelper.NC(ex));
+        message.Append("Error: " + StringHelper.NC(ex));
         this.WriteLog(message.Ez(),1);
         throw ex;
     }
     end = ClockUtil.Eq();
-    message.Ef("Success: " + result.NK() + " results (" + (end - start) + " ms)");    
+    message.Append("Success: " + result.NK() + " results (" + (end - start) + " ms)");    
     this.WriteLog(message.Ez(),1);
     return result;
 }
@@ -1857,7 +1857,7 @@ public AttributeList<RSBItem> GetTableColumnItems(string table) {
 
 private void Disconnect() {
     InfoBuilder message = new InfoBuilder();
-    message.Ef("Executed sys_disconnect: ");
+    message.Append("Executed sys_disconnect: ");
     long start = ClockUtil.Eq();
     string scriptName = CacheKeyUtil.iO + "." + CacheKeyUtil.iD;
     if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.t(scriptName.ToUpper())) {        
@@ -1867,13 +1867,13 @@ private void Disconnect() {
             this.ExecuteCommand(scriptPath,parameters,0,D.rif);
         }
         catch (Exception ex) {
-            message.Ef(" Error: " + StringHelper.NC(ex));
+            message.Append(" Error: " + StringHelper.NC(ex));
             this.WriteLog(message.Ez(),1);            
             return;
         }                
     }
     long end = ClockUtil.Eq();
-    message.Ef("Success: (" + (end-start) + " ms)");
+    message.Append("Success: (" + (end-start) + " ms)");
     this.WriteLog(message.Ez(),1);            
     return;
 }
@@ -2233,7 +2233,7 @@ public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
     pendingQuery = result.ni;
     ResultCache = pendingQuery.td;
     InfoBuilder message = new InfoBuilder();
-    message.Ef("Executed query [" + ResultCache.u().v() + "]. NextToken: [" + pendingQuery.E + "]. ");
+    message.Append("Executed query [" + ResultCache.u().v() + "]. NextToken: [" + pendingQuery.E + "]. ");
     long start = ClockUtil.Eq();
     LineItemGroupList rows = null;
     try {
@@ -2248,12 +2248,12 @@ public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
         result.ni = pendingQuery;
     }
     catch (Exception ex) {
-        message.Ef("Error: " + StringHelper.NC(ex));
+        message.Append("Error: " + StringHelper.NC(ex));
         this.WriteLog(message.Ez(),1);
         throw ex;
     }
     long end = ClockUtil.Eq();
-    message.Ef("Success: (" + (end-start) + " ms)");
+    message.Append("Success: (" + (end-start) + " ms)");
     this.WriteLog(message.Ez(),1);
     return ItemFactory.E(rows);    
 }

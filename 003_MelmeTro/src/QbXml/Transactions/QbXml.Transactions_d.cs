@@ -345,7 +345,7 @@ namespace QbXml.Transactions
         {
             // The text is written with its declared casing, so ReportEndDate writes
             // "ReportEndDate".
-            builder.Ef(GetValue().GetText());
+            builder.Append(GetValue().GetText());
         }
     }
 

@@ -61,11 +61,11 @@ namespace QbXml.Transactions
 		private DataResult ProcessCommand(SqlCommand COMMAND)
 		{
 			InfoBuilder logger = new InfoBuilder();
-			logger.Ef("Executed query: [" + COMMAND.v() + "].");
+			logger.Append("Executed query: [" + COMMAND.v() + "].");
 
 			if (Mode == 2)
 			{
-				logger.Ef(" Mode: [Schema Only].");
+				logger.Append(" Mode: [Schema Only].");
 			}
 
 			// fix for execute syntax
@@ -141,7 +141,7 @@ namespace QbXml.Transactions
 			}
 			catch (System.Exception ex)
 			{
-				logger.Ef("Error: " + StringHelper.NC(ex));
+				logger.Append("Error: " + StringHelper.NC(ex));
 				LogMessage(logger.Ez());
 				// Rethrowing with "throw ex" resets the stack trace to this frame; the log entry
 				// is written first so failures are recorded.
@@ -150,7 +150,7 @@ namespace QbXml.Transactions
 			// Timing covers only a successful run; the failure path logs no duration.
 			long end = ClockUtil.Eq();
 
-			logger.Ef(" Success: (" + (end - start) + " ms)");
+			logger.Append(" Success: (" + (end - start) + " ms)");
 			LogMessage(logger.Ez());
 
 			return ds;

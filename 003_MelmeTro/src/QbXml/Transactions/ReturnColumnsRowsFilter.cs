@@ -19,7 +19,7 @@ namespace QbXml.Transactions
 
         protected override void WriteContent(InfoBuilder writer)
         {
-            writer.Ef(this.Rows.GetValue());
+            writer.Append(this.Rows.GetValue());
         }
 
         /// <summary>

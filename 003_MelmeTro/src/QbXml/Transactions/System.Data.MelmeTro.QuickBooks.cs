@@ -324,7 +324,7 @@ namespace QbXml.Transactions
 		{
 			// The period's own text is written unchanged, so the casing follows the declared
 			// field, such as "ThisMonthToDate", and not the text that was parsed.
-			writer.Ef(this.GetDateMacro().GetValue());
+			writer.Append(this.GetDateMacro().GetValue());
 		}
 	}
 }

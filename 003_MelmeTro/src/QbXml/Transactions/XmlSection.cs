@@ -27,21 +27,21 @@ namespace QbXml.Transactions
 
 		protected virtual void WriteOpenTag(InfoBuilder writer)
 		{
-           writer.Ef("<");
-           writer.Ef(this.tagName);
-           writer.Ef(">");
+           writer.Append("<");
+           writer.Append(this.tagName);
+           writer.Append(">");
 		}
 
 		protected virtual void WriteCloseTag(InfoBuilder writer)
 		{
-           writer.Ef("</");
-           writer.Ef(this.tagName);
-           writer.Ef(">");
+           writer.Append("</");
+           writer.Append(this.tagName);
+           writer.Append(">");
 		}
 
 		protected virtual void WriteContent(InfoBuilder writer)
 		{
-           writer.Ef(content);
+           writer.Append(content);
 		}
 
 

@@ -699,7 +699,7 @@ namespace QbXml.Transactions
         /// </summary>
         protected override void WriteContent( InfoBuilder writer)
         {
-            writer.Ef( this.summarizeBy.GetName());
+            writer.Append( this.summarizeBy.GetName());
         }
 
         /// <summary>
@@ -710,35 +710,35 @@ namespace QbXml.Transactions
         public static string GetAllNames()
         {
             InfoBuilder builder = new InfoBuilder();
-            builder.Ef( SummarizeRowsByValue.None.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Account.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.BalanceSheet.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Class.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Customer.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.CustomerType.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Day.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Employee.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.FourWeek.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.HalfMonth.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.IncomeStatement.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.ItemDetail.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.ItemType.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Month.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Payee.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.PaymentMethod.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.PayrollItemDetail.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Quarter.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.SalesRep.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.SalesTaxCode.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.ShipMethod.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.TaxLine.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Terms.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.TotalOnly.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.TwoWeek.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Vendor.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.VendorType.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Week.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Year.GetName().ToUpper());
+            builder.Append( SummarizeRowsByValue.None.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Account.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.BalanceSheet.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Class.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Customer.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.CustomerType.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Day.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Employee.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.FourWeek.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.HalfMonth.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.IncomeStatement.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.ItemDetail.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.ItemType.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Month.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Payee.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.PaymentMethod.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.PayrollItemDetail.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Quarter.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.SalesRep.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.SalesTaxCode.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.ShipMethod.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.TaxLine.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Terms.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.TotalOnly.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.TwoWeek.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Vendor.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.VendorType.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Week.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Year.GetName().ToUpper());
             return builder.Ez();
         }
 
@@ -781,7 +781,7 @@ namespace QbXml.Transactions
 
         protected override void WriteContent( InfoBuilder writer)
         {
-            writer.Ef( this.summarizeBy.GetName());
+            writer.Append( this.summarizeBy.GetName());
         }
 
         public SummarizeRowsByValue GetSummarizeBy()
@@ -796,34 +796,34 @@ namespace QbXml.Transactions
         public static string GetAllNames()
         {
             InfoBuilder builder = new InfoBuilder();
-            builder.Ef( SummarizeRowsByValue.None.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Account.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.BalanceSheet.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Class.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Customer.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.CustomerType.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Day.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Employee.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.FourWeek.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.HalfMonth.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.IncomeStatement.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.ItemDetail.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.ItemType.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Month.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Payee.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.PaymentMethod.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.PayrollItemDetail.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Quarter.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.SalesRep.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.SalesTaxCode.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.ShipMethod.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Terms.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.TotalOnly.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.TwoWeek.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Vendor.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.VendorType.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Week.GetName().ToUpper() + ", ");
-            builder.Ef( SummarizeRowsByValue.Year.GetName().ToUpper());
+            builder.Append( SummarizeRowsByValue.None.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Account.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.BalanceSheet.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Class.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Customer.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.CustomerType.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Day.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Employee.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.FourWeek.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.HalfMonth.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.IncomeStatement.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.ItemDetail.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.ItemType.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Month.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Payee.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.PaymentMethod.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.PayrollItemDetail.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Quarter.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.SalesRep.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.SalesTaxCode.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.ShipMethod.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Terms.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.TotalOnly.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.TwoWeek.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Vendor.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.VendorType.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Week.GetName().ToUpper() + ", ");
+            builder.Append( SummarizeRowsByValue.Year.GetName().ToUpper());
             return builder.Ez();
         }
 

@@ -405,8 +405,8 @@ namespace MelmeTro.oputils.oauth {
 		private String Do_Normalize(string tMethod, String tString) {
 		  //normalize signing string
 		  InfoBuilder tSB = new InfoBuilder();
-		  tSB.Ef(tMethod.ToUpper());
-		  tSB.Ef("&");
+		  tSB.Append(tMethod.ToUpper());
+		  tSB.Append("&");
 		  
 		  
 		  int tInd = tString.IndexOf("://");
@@ -422,7 +422,7 @@ namespace MelmeTro.oputils.oauth {
 		  if (!tTemp.Equals("http://") && !tTemp.Equals("https://")) {
 		    throw new ProviderException("Invalid URL.");
 		  }
-		  tSB.Ef(OAuthBase.Encode(tTemp));
+		  tSB.Append(OAuthBase.Encode(tTemp));
 	
 		  tString = StringUtil.Et(tString, tInd);
 		  
@@ -452,20 +452,20 @@ namespace MelmeTro.oputils.oauth {
 		      tHost = StringUtil.h(tHost, 0, tInd);
 		    }
 		  }
-		  tSB.Ef(OAuthBase.Encode(tHost));
+		  tSB.Append(OAuthBase.Encode(tHost));
 		  
 		  String tUrl = "";
 		  if (tString.Length > 0) {
 		    tInd = tString.IndexOf("?");
 		    if (tInd < 0) {
-		      tSB.Ef(OAuthBase.Encode(tString));
+		      tSB.Append(OAuthBase.Encode(tString));
 		    } else {
-		      tSB.Ef(OAuthBase.Encode(StringUtil.h(tString, 0, tInd)));
+		      tSB.Append(OAuthBase.Encode(StringUtil.h(tString, 0, tInd)));
 		      tUrl = StringUtil.Et(tString, tInd + 1);
 		    }
 		  }
 		  
-		  tSB.Ef("&");
+		  tSB.Append("&");
 		  LineItemGroupList tParams = new LineItemGroupList();
 		  // Only request parameters are signed. realm is excluded, as OAuth 1.0 requires.
 		  for (int i = 0; i < this.tParams.Eq(); i++) {
@@ -505,12 +505,12 @@ namespace MelmeTro.oputils.oauth {
 		    for (int i = 0; i < tParams.Eq(); i++) {
 		      // "+" becomes "%20" so that form-style spaces match the percent-encoding used in the
 		      // signature.
-		      tParamStr.Ef(StringHelper.s((string) tParams.Em(i), "+", "%20"));
+		      tParamStr.Append(StringHelper.s((string) tParams.Em(i), "+", "%20"));
 		      if (i != tParams.Eq() - 1) {
-		        tParamStr.Ef("&");
+		        tParamStr.Append("&");
 		      }
 		    }
-		    tSB.Ef(OAuthBase.Encode(tParamStr.Ez()));
+		    tSB.Append(OAuthBase.Encode(tParamStr.Ez()));
 		  }
 		  
 		  string tnorm = tSB.Ez();
@@ -563,7 +563,7 @@ namespace MelmeTro.oputils.oauth {
 		  string tSR = "=\"";
 		  string tSS = "\",";
 		  if (tAuthStringType == AUTH_HEADER) {
-		    tAuth.Ef("OAuth ");
+		    tAuth.Append("OAuth ");
 		  } else if (tAuthStringType == AUTH_URL) {
 		    tSR = "=";
 		    tSS = "&";
@@ -572,10 +572,10 @@ namespace MelmeTro.oputils.oauth {
 		  for (int i = 0; i < tParams.Eq(); i++) {
 		    OAuthParam tParam = (OAuthParam) tParams.Em(i);
 		    if (tParam.GetIsRequest()) {
-		      tAuth.Ef(tParam.GetName());
-		      tAuth.Ef(tSR);
-		      tAuth.Ef(OAuthBase.Encode(tParam.GetValue()));
-		      tAuth.Ef(tSS);
+		      tAuth.Append(tParam.GetName());
+		      tAuth.Append(tSR);
+		      tAuth.Append(OAuthBase.Encode(tParam.GetValue()));
+		      tAuth.Append(tSS);
 		    }
 		  }
 		  
@@ -755,10 +755,10 @@ namespace MelmeTro.oputils.oauth {
 		    for (int i = 0; i < tParams.Eq(); i++) {
 		      OAuthParam param = (OAuthParam) tParams.Em(i);
 		      if (param.GetIsRequest()) {
-		        tString.Ef(OAuthBase.Encode(param.GetName()));
-		        tString.Ef('=');
-		        tString.Ef(OAuthBase.Encode(param.GetValue()));
-		        tString.Ef('&');
+		        tString.Append(OAuthBase.Encode(param.GetName()));
+		        tString.Append('=');
+		        tString.Append(OAuthBase.Encode(param.GetValue()));
+		        tString.Append('&');
 		      }
 		    }
 		    if (tString.Ex() > 0) {
@@ -781,25 +781,25 @@ namespace MelmeTro.oputils.oauth {
 		public String Do_GetAuthorizationString(string method, String url) {
 		  InfoBuilder tSB = new InfoBuilder();
 		  if (authorizationStringType == AUTH_URL && !StringHelper.EL(url)) {
-		    tSB.Ef(url);
-		    tSB.Ef(url.IndexOf("?") < 0 ? '?' : '&');
+		    tSB.Append(url);
+		    tSB.Append(url.IndexOf("?") < 0 ? '?' : '&');
 		  }
 		  if (oauthVersion == OAUTHVERSION_1_0) {
-		    tSB.Ef(Do_Sign(method, url, authorizationStringType));
+		    tSB.Append(Do_Sign(method, url, authorizationStringType));
 		  } else if (oauthVersion == OAUTHVERSION_2_0) {
 		    if (authorizationStringType == AUTH_URL) {
-		      tSB.Ef("access_token=");
-		      tSB.Ef(OAuthBase.Encode(token));
+		      tSB.Append("access_token=");
+		      tSB.Append(OAuthBase.Encode(token));
 		    } else if (authorizationStringType == AUTH_HEADER ) {
 		      // encode token and TokenType
 		      if(tokenType == TOKEN_BEARER) {
 		        tSB = new InfoBuilder();
-		        tSB.Ef(TOKEN_BEARER_STR); 
+		        tSB.Append(TOKEN_BEARER_STR); 
                           // Check for whether the token has already been encoded for use with this provider
                           if(tOtheroptions != null && tOtheroptions.ToLower().Contains(USE_RAW_TOKEN)) 
-                              tSB.Ef(token);
+                              tSB.Append(token);
                           else
-		              tSB.Ef(OAuthBase.Encode(token));
+		              tSB.Append(OAuthBase.Encode(token));
 		      } else if(tokenType == TOKEN_MAC) {
 		      }
 		    }
@@ -840,14 +840,14 @@ namespace MelmeTro.oputils.oauth {
 		  }
 		  
 		  InfoBuilder tSB = new InfoBuilder();
-		  tSB.Ef(authorizationURL);
-		  tSB.Ef(authorizationURL.IndexOf("?") < 0 ? '?' : '&');
+		  tSB.Append(authorizationURL);
+		  tSB.Append(authorizationURL.IndexOf("?") < 0 ? '?' : '&');
 		  if (oauthVersion == OAUTHVERSION_1_0) {
 		    if (StringHelper.EL(token)) {
 		      throw new ProviderException("No token specified in Token property.");
 		    }
-		    tSB.Ef("oauth_token=");
-		    tSB.Ef(OAuthBase.Encode(token));
+		    tSB.Append("oauth_token=");
+		    tSB.Append(OAuthBase.Encode(token));
 		  } else if (oauthVersion == OAUTHVERSION_2_0) {
 		    if (StringHelper.EL(clientId)) {
 		      throw new ProviderException("No client id specified in ClientId property.");
@@ -869,10 +869,10 @@ namespace MelmeTro.oputils.oauth {
 		    for (int i = 0; i < tParams.Eq(); i++) {
 		      OAuthParam param = (OAuthParam) tParams.Em(i);
 		      if (param.GetIsRequest()) {
-		        tSB.Ef(OAuthBase.Encode(param.GetName()));
-		        tSB.Ef('=');
-		        tSB.Ef(OAuthBase.Encode(param.GetValue()));
-		        tSB.Ef('&');
+		        tSB.Append(OAuthBase.Encode(param.GetName()));
+		        tSB.Append('=');
+		        tSB.Append(OAuthBase.Encode(param.GetValue()));
+		        tSB.Append('&');
 		      }
 		    }
 		    return StringUtil.u(tSB, 0, tSB.Ex() - 1);

@@ -27,13 +27,13 @@ namespace QbXml.Transactions
 		public string Info()
 		{
 			InfoBuilder info = new InfoBuilder();
-			info.Ef("<rsb:info desc='Lists the tables of the QuickBooks provider.'>");
-			info.Ef("<input name='tablename' desc='Lists only this table.' />");
-			info.Ef("<output name='tablename' desc='The name of the table.' />");
-			info.Ef("<output name='description' desc='What the table holds.' />");
-			info.Ef("<output name='entityname' desc='The QuickBooks entity of the table.' />");
-			info.Ef("<output name='objecttype' desc='KnownList, KnownTransaction, LineItem, List, Transaction or OtherCollection.' />");
-			info.Ef("</rsb:info>");
+			info.Append("<rsb:info desc='Lists the tables of the QuickBooks provider.'>");
+			info.Append("<input name='tablename' desc='Lists only this table.' />");
+			info.Append("<output name='tablename' desc='The name of the table.' />");
+			info.Append("<output name='description' desc='What the table holds.' />");
+			info.Append("<output name='entityname' desc='The QuickBooks entity of the table.' />");
+			info.Append("<output name='objecttype' desc='KnownList, KnownTransaction, LineItem, List, Transaction or OtherCollection.' />");
+			info.Append("</rsb:info>");
 			return info.Ez();
 		}
 	}
@@ -66,15 +66,15 @@ namespace QbXml.Transactions
 		public string Info()
 		{
 			InfoBuilder info = new InfoBuilder();
-			info.Ef("<rsb:info desc='Lists the columns of a table of the QuickBooks provider.'>");
-			info.Ef("<input name='query:table' desc='The table.' required='true' />");
-			info.Ef("<input name='sysresults' desc='Accepted for the callers that pass it; every column is listed.' />");
-			info.Ef("<output name='columnname' desc='The name of the column.' />");
-			info.Ef("<output name='datatype' desc='string, int, decimal, double, bool, date or datetime.' />");
-			info.Ef("<output name='iskey' desc='Whether the column is the key.' />");
-			info.Ef("<output name='isreadonly' desc='Whether the column cannot be written.' />");
-			info.Ef("<output name='islist' desc='Whether the column holds one value per line.' />");
-			info.Ef("</rsb:info>");
+			info.Append("<rsb:info desc='Lists the columns of a table of the QuickBooks provider.'>");
+			info.Append("<input name='query:table' desc='The table.' required='true' />");
+			info.Append("<input name='sysresults' desc='Accepted for the callers that pass it; every column is listed.' />");
+			info.Append("<output name='columnname' desc='The name of the column.' />");
+			info.Append("<output name='datatype' desc='string, int, decimal, double, bool, date or datetime.' />");
+			info.Append("<output name='iskey' desc='Whether the column is the key.' />");
+			info.Append("<output name='isreadonly' desc='Whether the column cannot be written.' />");
+			info.Append("<output name='islist' desc='Whether the column holds one value per line.' />");
+			info.Append("</rsb:info>");
 			return info.Ez();
 		}
 	}
