@@ -1269,11 +1269,11 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
             }
             RSBContext context = engineConnection.NE();
             QbSessionScope scope = ((QbRequestContext)context).EC();
-            uu runner = new uu((string)null);
+            TableScript runner = new TableScript((string)null);
             scope.NA().akr = true;
             scope.NA().P = this.GetLocation();
-            runner.K(baseDir,scriptName,embedded,null,null);
-            runner.ER(scope);
+            runner.LoadText(baseDir,scriptName,embedded,null,null);
+            runner.Run(scope);
         }
     }
     
@@ -1658,9 +1658,9 @@ private AttributeList<RSBItem> GetScriptFiles() {
             for(;e.MoveNext();) {
                 RSBItem entry = e.get_Current();
                 string fullPath = entry.GetAttr("rsb:fullpath");
-                uu script = new uu(fullPath);
-                script.Eq();
-                uL header = script.ato.ED();
+                TableScript script = new TableScript(fullPath);
+                script.Load();
+                uL header = script.Content.GetHeader();
                 if (header != null) {
                     entry.SetAttr("rsb:methods",header.m);
                     entry.SetAttr("rsb:properties",header.t);

@@ -8,36 +8,36 @@ using System.Text.RegularExpressions;
 
 namespace QbXml.Transactions
 {
-	public class uu
+	public class TableScript
 	{
 		private readonly string path;
 		private string text;
 
 		/// <summary>The script's parsed content (its header).</summary>
-		public ScriptText ato = new ScriptText(null);
+		public ScriptText Content = new ScriptText(null);
 
 		/// <param name="path">The script file, or null for a script given as text through K.</param>
-		public uu(string path)
+		public TableScript(string path)
 		{
 			this.path = path;
 		}
 
 		/// <summary>Reads the script file.</summary>
-		public void Eq()
+		public void Load()
 		{
 			text = File.ReadAllText(path);
-			ato = new ScriptText(text);
+			Content = new ScriptText(text);
 		}
 
 		/// <summary>Takes the script as text (e.g. an embedded one) instead of from its file.</summary>
-		public void K(string baseDirectory, string scriptName, string content, object inputs, object outputs)
+		public void LoadText(string baseDirectory, string scriptName, string content, object inputs, object outputs)
 		{
 			text = content;
-			ato = new ScriptText(text);
+			Content = new ScriptText(text);
 		}
 
 		/// <summary>Would run the script in the session; this engine runs no scripts and says so.</summary>
-		public void ER(QbSessionScope scope)
+		public void Run(QbSessionScope scope)
 		{
 			throw new NotSupportedException("Table scripts are not run by this engine" + (path == null ? "." : ": " + path + "."));
 		}
@@ -56,7 +56,7 @@ namespace QbXml.Transactions
 			/// The header: the methods and properties attributes of the script's first &lt;rsb:info&gt;
 			/// element, or null when it has none.
 			/// </summary>
-			public uL ED()
+			public uL GetHeader()
 			{
 				if (text == null) return null;
 				Match info = Regex.Match(text, "<rsb:info\\b[^>]*>", RegexOptions.IgnoreCase);
