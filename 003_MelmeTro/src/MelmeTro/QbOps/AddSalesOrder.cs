@@ -28,18 +28,18 @@ namespace MelmeTro.QbOps
 		public string Info()
 		{
 			InfoBuilder b = new InfoBuilder();
-			b.append("<rsb:info               desc='Adds a Sales Order in QuickBooks. Not supported when using QuickBooks Online Edition.'>");
-			b.append(NS);
-			b.append(QBBasic);
-			b.append(InWriteToFile);
-			b.append("<input name=customername  desc='Customer name this Sales Order is to be recorded under. Customer must exist in QuickBooks (in Customer list).' />");
-			b.append("<input name=customerid  desc='Customer id this Sales Order is to be recorded under. Customer must exist in QuickBooks (in Customer list).'/>");
-			b.append("<input name=referencenumber   desc='Reference number.'/>");
-			b.append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,linkedtxn'/>");
-			b.append(GetInSalesOrderInfo());
-			b.append(InCustomField);
-			b.append(OutSalesOrderInfo);
-			b.append("</rsb:info>");
+			b.Append("<rsb:info               desc='Adds a Sales Order in QuickBooks. Not supported when using QuickBooks Online Edition.'>");
+			b.Append(NS);
+			b.Append(QBBasic);
+			b.Append(InWriteToFile);
+			b.Append("<input name=customername  desc='Customer name this Sales Order is to be recorded under. Customer must exist in QuickBooks (in Customer list).' />");
+			b.Append("<input name=customerid  desc='Customer id this Sales Order is to be recorded under. Customer must exist in QuickBooks (in Customer list).'/>");
+			b.Append("<input name=referencenumber   desc='Reference number.'/>");
+			b.Append("<input name='outputitem'         desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,lineitem,linkedtxn'/>");
+			b.Append(GetInSalesOrderInfo());
+			b.Append(InCustomField);
+			b.Append(OutSalesOrderInfo);
+			b.Append("</rsb:info>");
 			string str = b.toString();
 			return str;
 		}
