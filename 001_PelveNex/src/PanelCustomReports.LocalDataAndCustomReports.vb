@@ -279,7 +279,7 @@ Partial Public Class PanelCustomReports
         Dim designer2 As XRDesignForm = New XRDesignForm()
 
         ' The handler runs once the designer form is first shown.
-        AddHandler designer2.Shown, AddressOf cs 'Form called when report designer form has loaded
+        AddHandler designer2.Shown, AddressOf ReportDesigner_Shown 'Form called when report designer form has loaded
 
         If Not selReport Is Nothing Then
 
@@ -307,7 +307,7 @@ Partial Public Class PanelCustomReports
             General.HidePleaseWait()
         End If
 
-        RemoveHandler designer2.Shown, AddressOf cs
+        RemoveHandler designer2.Shown, AddressOf ReportDesigner_Shown
         designer2.Dispose()
 
     End Sub
@@ -319,7 +319,7 @@ Partial Public Class PanelCustomReports
 
     End Sub
 
-    Private Sub cs(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ReportDesigner_Shown(ByVal sender As Object, ByVal e As EventArgs)
         ReportDesignerLoaded()
     End Sub
 
