@@ -16,7 +16,7 @@ namespace QbXml.Transactions
 		/// <summary>The script's parsed content (its header).</summary>
 		public ScriptText Content = new ScriptText(null);
 
-		/// <param name="path">The script file, or null for a script given as text through K.</param>
+		/// <param name="path">The script file, or null for a script given as text through LoadText.</param>
 		public TableScript(string path)
 		{
 			this.path = path;
