@@ -13,19 +13,19 @@ namespace MelmeTro.QbOps
 		
 			InfoBuilder table = new InfoBuilder();
 
-			table.AddRow("<input name=vendorname             desc='Reference to the vendor for this transaction.'/>");
-			table.AddRow("<input name=vendorid               desc='Reference to the vendor for this transaction.'/>");
+			table.Append("<input name=vendorname             desc='Reference to the vendor for this transaction.'/>");
+			table.Append("<input name=vendorid               desc='Reference to the vendor for this transaction.'/>");
 			// Date is required only when adding.
-			table.AddRow("<input name=date                   desc='Date of transaction.'  " + ((GetJobType() == JobType.ADD) ? "req=true" : "") + "/>");
-			table.AddRow("<input name=referencenumber        desc='Reference number for the transaction.'/>");
-			table.AddRow("<input name=accountspayable        desc='Reference to the Accounts Payable account.'/>");
-			table.AddRow("<input name=accountspayableid      desc='Reference to the Accounts Payable account.'/>");
-			table.AddRow("<input name=includelinkedtxns      desc='Indicates whether to include linked transactions in the response.' />");
-			table.AddRow("<input name=memo                   desc='Memo of transaction.'/>");
-			table.AddRow("<input name=exchangerate           desc='Indicates the exchange rate for the transaction.'/>");
-			table.AddRow("<input name=istaxincluded           desc='Determines if tax is included in the transaction amount. Only available in international editions of QuickBooks.'/>");
+			table.Append("<input name=date                   desc='Date of transaction.'  " + ((GetJobType() == JobType.ADD) ? "req=true" : "") + "/>");
+			table.Append("<input name=referencenumber        desc='Reference number for the transaction.'/>");
+			table.Append("<input name=accountspayable        desc='Reference to the Accounts Payable account.'/>");
+			table.Append("<input name=accountspayableid      desc='Reference to the Accounts Payable account.'/>");
+			table.Append("<input name=includelinkedtxns      desc='Indicates whether to include linked transactions in the response.' />");
+			table.Append("<input name=memo                   desc='Memo of transaction.'/>");
+			table.Append("<input name=exchangerate           desc='Indicates the exchange rate for the transaction.'/>");
+			table.Append("<input name=istaxincluded           desc='Determines if tax is included in the transaction amount. Only available in international editions of QuickBooks.'/>");
 			// Linking to a purchase order is offered only on add; otherwise an empty row is added.
-			table.AddRow((GetJobType() == JobType.ADD) ? "<input name=linktotxnid  desc='An id for the purchase order that is being linked to this item receipt.' />" : "");
+			table.Append((GetJobType() == JobType.ADD) ? "<input name=linktotxnid  desc='An id for the purchase order that is being linked to this item receipt.' />" : "");
 			String data = table.GetText();
 
 			return data;

@@ -11,7 +11,6 @@ namespace QbXml.Transactions
 		private readonly StringBuilder text = new StringBuilder();
 
 		public InfoBuilder Append(object value) { text.Append(value); return this; }
-		public InfoBuilder AddRow(object value) { return Append(value); }
 
 		/// <summary>The number of characters built so far.</summary>
 		public int Ex() { return text.Length; }
