@@ -1185,7 +1185,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         }
         contexts = new RSBBasicItem[count];
         count = 0;
-        contexts[count++] = new z(this);
+        contexts[count++] = new ConnectionContext(this);
         if (this.ResultCache != null) {
             contexts[count++] = this.ResultCache;
         }

@@ -67,7 +67,7 @@ namespace QbXml.Transactions
 		{
 			foreach (RSBBasicItem c in contexts)
 			{
-				z connection = c as z;
+				ConnectionContext connection = c as ConnectionContext;
 				if (connection != null)
 				{
 					connection.Fill(session.GetRecord("_connection"));

@@ -10,11 +10,11 @@ namespace QbXml.Transactions
 	/// The connection as a request context: its settings become the session's "_connection"
 	/// record, with "_hashcode" identifying the connection.
 	/// </summary>
-	public class z : RSBBasicItem
+	public class ConnectionContext : RSBBasicItem
 	{
 		private readonly CacheConnection connection;
 
-		public z(CacheConnection connection)
+		public ConnectionContext(CacheConnection connection)
 		{
 			this.connection = connection;
 		}

@@ -20,7 +20,7 @@ namespace QbXml.Transactions
 		{
 			QbSessionScope scope = Scope(session);
 			DataRecord connection = scope.GetHashtable("_connection");
-			new z(session).Fill(connection);
+			new ConnectionContext(session).Fill(connection);
 			connection[CacheConnection.ConnectionObjectKey] = session.ConnectionKey;
 
 			DataRecord record = scope.GetRecord("_query");
