@@ -270,7 +270,7 @@ namespace MelmeTro {
         info.Append("<output name='*'              desc='Entities may be returned with many values.' />");
         info.Append("</rsb:info>");
 
-        return info.Ez();
+        return info.ToString();
       }
 
       /// <summary>
@@ -301,7 +301,7 @@ namespace MelmeTro {
         info.Append("<output name='success'        desc='Whether the test was successful or not.' />");
         info.Append("</rsb:info>");
 
-        return info.Ez();
+        return info.ToString();
       }
     }
     /// <summary>
@@ -384,7 +384,7 @@ namespace MelmeTro {
         info.Append("<output name='*'              desc='Entities may be returned with many values.' />");
         info.Append("</rsb:info>");
 
-        return info.Ez();
+        return info.ToString();
       }
 
       public void FireItem(RSBItem item) {

@@ -52,7 +52,7 @@ namespace MelmeTro.QbOps
 
             sb.Append("</rsb:info>");
 
-            return sb.Ez();
+            return sb.ToString();
         }
 
         override protected internal int GetJobType()

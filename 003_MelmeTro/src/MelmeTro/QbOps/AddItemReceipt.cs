@@ -71,7 +71,7 @@ namespace MelmeTro.QbOps
 			sb.Append(OutLinkedTxnInfo);
 			sb.Append("</rsb:info>");
 
-			string info = sb.Ez();
+			string info = sb.ToString();
 			return info;
 		}
 

@@ -76,7 +76,7 @@ namespace MelmeTro.QbOps
 			sb.Append(InCustomField);
 			sb.Append(OutJournalEntryInfo);
 			sb.Append("</rsb:info>");
-			string info = sb.Ez();
+			string info = sb.ToString();
 			return info;
 		}
 

@@ -45,7 +45,7 @@ namespace MelmeTro.QbOps
 			output.Append(PurchaseOrderBase.OutPOInfo);
 			output.Append("</rsb:info>");
 
-			return output.Ez();
+			return output.ToString();
 		}
 
 		private void AddOrder(RSBContext ctx, nsoftware.InQB.EPurchaseOrder purchaseorder)

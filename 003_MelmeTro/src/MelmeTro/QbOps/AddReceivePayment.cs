@@ -26,7 +26,7 @@ namespace MelmeTro.QbOps
 			sb.Append(ReceivePaymentBase.OutRecPaymentInfo);
 			sb.Append("</rsb:info>");
 
-			return sb.Ez();
+			return sb.ToString();
 		}
 
 		public void Exec(RSBContext ctx)

@@ -21,7 +21,7 @@ namespace MelmeTro.QbOps
 			sb.Append("<output name=id             desc='ID of the deleted ReceivePayment.' />");
 			sb.Append("<output name=success        desc='Boolean indicating that the ReceivePayment has been successfully deleted from QuickBooks.'/>");
 			sb.Append("</rsb:info>");
-			return sb.Ez();
+			return sb.ToString();
 		}
 
 		/// <summary>

@@ -73,7 +73,7 @@ namespace MelmeTro.QbOps
 			sb.Append("<output name=id             desc='ID of the deleted Sales Order.' />");
 			sb.Append("<output name=success        desc='Boolean indicating that the Sales Order has been successfully deleted from QuickBooks.'/>");
 			sb.Append("</rsb:info>");
-			return sb.Ez();
+			return sb.ToString();
 		}
 	}
 

@@ -70,7 +70,7 @@ namespace MelmeTro.QbOps
 			sb.Append("<output name=id             desc='ID of the deleted Vendor.' />");
 			sb.Append("<output name=success        desc='Boolean indicating that the Vendor has been successfully deleted from QuickBooks.'/>");
 			sb.Append("</rsb:info>");
-			return sb.Ez();
+			return sb.ToString();
 
 		}
 	}

@@ -66,7 +66,7 @@ namespace MelmeTro.QbOps
 			sb.Append("<output name=id             desc='ID of the deleted VendorCredit.' />");
 			sb.Append("<output name=success        desc='Boolean indicating that the VendorCredit has been successfully deleted from QuickBooks.'/>");
 			sb.Append("</rsb:info>");
-			return sb.Ez();
+			return sb.ToString();
 		}
 	}
 }

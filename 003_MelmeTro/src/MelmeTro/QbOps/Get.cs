@@ -77,7 +77,7 @@ namespace MelmeTro.QbOps
 			sb.Append("<rsb:input  name=rawxml            desc='The raw xml to send to Quickbooks processor. If the rawxml is set, the other properties will be ignored and the output will be the unparsed response xml. ' />");
 			sb.Append("<rsb:output name=output:*          desc='The output varies according to different objects.'/>");
 			sb.Append("</rsb:info>");
-			return sb.Ez();
+			return sb.ToString();
 		}
 	}
 }

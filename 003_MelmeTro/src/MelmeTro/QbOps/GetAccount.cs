@@ -70,7 +70,7 @@ namespace MelmeTro.QbOps
 			sb.Append("<input name=name    \t\tdesc='The account name. Either id or name must be provided.' />");
       sb.Append(OutAccountInfo);
 			sb.Append("</rsb:info>");
-			return sb.Ez();
+			return sb.ToString();
 		}
 	}
 }

@@ -59,7 +59,7 @@ namespace MelmeTro.QbOps
 			sb.Append(OutItemLineInfo);
 			sb.Append(OutLinkedTxnInfo);
 			sb.Append("</rsb:info>");
-			return sb.Ez();
+			return sb.ToString();
 
 		}
 	}

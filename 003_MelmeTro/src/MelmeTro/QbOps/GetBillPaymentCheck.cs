@@ -20,7 +20,7 @@ namespace MelmeTro.QbOps
 			sb.Append("<input name='outputitem'           desc='The type of item to output. Unless otherwise specified, each output item will be a transaction.' default='transaction' values='transaction,applyto'/>");
 			sb.Append(OutBillPaymentInfo);
 			sb.Append("</rsb:info>");
-			return sb.Ez();
+			return sb.ToString();
 
 		}
 

@@ -55,7 +55,7 @@ namespace MelmeTro.QbOps
 			sb.Append(OutExpenseLineInfo);
 			sb.Append(OutItemLineInfo);
 			sb.Append("</rsb:info>");
-			return sb.Ez();
+			return sb.ToString();
 
 		}
 	}

@@ -97,7 +97,7 @@ namespace MelmeTro.QbOps
       sb.Append("<output name='taxform'               desc='The tax form used by the company.'/>");
       sb.Append("<output name='website'               desc='Company website URL.'/>");
       sb.Append("</rsb:info>");
-      return sb.Ez();
+      return sb.ToString();
     }
   }
 }

@@ -71,7 +71,7 @@ namespace MelmeTro.QbOps
 			sb.Append("<input name='outputitem'   desc='The type of item to output. Unless otherwise specified, each output item will be an entity.' default='entity' values='entity,shipto'/>");
 			sb.Append(OutCustInfo);
 			sb.Append("</rsb:info>");
-			return sb.Ez();
+			return sb.ToString();
 		}
 	}
 }

@@ -66,7 +66,7 @@ namespace MelmeTro.QbOps
 
             sb.Append("</rsb:info>");
 
-            String ss = sb.Ez();
+            String ss = sb.ToString();
             return ss;
         }
     }

@@ -133,7 +133,7 @@ namespace MelmeTro.QbOps {
 			sb.Append(EmployeeBase.OutEmplInfo);
 			sb.Append("</mirorel:info>");
 
-			return sb.Ez();
+			return sb.ToString();
 		}
   	}
 }

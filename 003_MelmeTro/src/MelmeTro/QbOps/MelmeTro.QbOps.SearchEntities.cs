@@ -279,7 +279,7 @@ namespace MelmeTro.QbOps {
 
 			sb.Append("</mirorel:info>");
 
-			return sb.Ez();
+			return sb.ToString();
 
 		}
 

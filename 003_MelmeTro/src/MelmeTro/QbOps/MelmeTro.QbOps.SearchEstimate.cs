@@ -208,7 +208,7 @@ namespace MelmeTro.QbOps {
 			sb.Append(EstimateBase.OutEstimateInfo);
 			sb.Append("</mirorel:info>");
 
-			return sb.Ez();
+			return sb.ToString();
 
 		}
 

@@ -68,7 +68,7 @@ namespace MelmeTro.QbOps
 		  sb.Append("</" + GetReportName() + "Rq>");
 		  sb.Append("</QBXMLMsgsRq>");
 		  sb.Append("</QBXML>");
-		  string str = sb.Ez();
+		  string str = sb.ToString();
 		  
 		  return str;
 	  }

@@ -211,7 +211,7 @@ o.Append("<input name='connectionguid'     desc='A unique guid used to identify 
 
 o.Append(TimeTrackingBase.OutTimeInfo);
 o.Append("</mirorel:info>" );
- String y = o.Ez();
+ String y = o.ToString();
  return y;}
 }
 }

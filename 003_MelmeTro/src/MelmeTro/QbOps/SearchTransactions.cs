@@ -202,7 +202,7 @@ o.Append("<output name=referencenumber      \t\tdesc='The reference number (Invo
 o.Append("<output name=amount         \t\tdesc='The amount of the transaction.' />");
 o.Append("<output name=memo           \t\tdesc='The memo appearing on the transaction.' />");
 o.Append("</mirorel:info>" );
- String y = o.Ez();
+ String y = o.ToString();
  return y;}
  /// <summary>
  /// Builds Transaction{name}Filter from inputs {name} and {name}type. It returns "" when the value

@@ -44,7 +44,7 @@ namespace MelmeTro.QbOps
             info.Append(BillPaymentBase.OutBillPaymentInfo);
             info.Append("</rsb:info>");
             
-            string result = info.Ez();
+            string result = info.ToString();
             return result;
         }
         /// <summary>

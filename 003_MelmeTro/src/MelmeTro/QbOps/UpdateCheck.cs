@@ -93,7 +93,7 @@ namespace MelmeTro.QbOps
              info.Append(CheckBase.OutItemLineInfo);
              info.Append("</rsb:info>");
             
-             string result = info.Ez();
+             string result = info.ToString();
             return result;
         }
 

@@ -82,7 +82,7 @@ namespace MelmeTro.QbOps
             info.Append(CCChargeBase.OutCCChargeInfo);
             info.Append("</rsb:info>");
 
-            string result = info.Ez();
+            string result = info.ToString();
             return result;
         }
 

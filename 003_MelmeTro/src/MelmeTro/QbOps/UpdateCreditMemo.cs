@@ -63,7 +63,7 @@ namespace MelmeTro.QbOps
              info.Append(CreditMemoBase.OutCreditMemoInfo);
              info.Append("</rsb:info>"); 
             
-            string result = info.Ez();
+            string result = info.ToString();
             return result;
         }
         /// <summary>

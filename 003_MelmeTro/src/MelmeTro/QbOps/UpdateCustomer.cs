@@ -71,7 +71,7 @@ namespace MelmeTro.QbOps
              info.Append(CustomerBase.OutCustInfo);
              info.Append("</rsb:info>"); 
             
-             string result = info.Ez();
+             string result = info.ToString();
             return result;
         }
 

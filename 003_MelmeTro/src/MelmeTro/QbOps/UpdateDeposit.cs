@@ -87,7 +87,7 @@ namespace MelmeTro.QbOps
             info.Append(DepositBase.OutItemLineInfo);
             info.Append("</rsb:info>");
 
-            string result = info.Ez();
+            string result = info.ToString();
             return result;
         }
 

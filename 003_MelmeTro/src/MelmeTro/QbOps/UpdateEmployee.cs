@@ -76,7 +76,7 @@ namespace MelmeTro.QbOps
             info.Append(EmployeeBase.OutEmplInfo);
             info.Append("</rsb:info>");
 
-            string result = info.Ez();            
+            string result = info.ToString();            
             return result;
 
         }

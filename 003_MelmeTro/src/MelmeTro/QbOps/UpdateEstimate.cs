@@ -62,7 +62,7 @@ namespace MelmeTro.QbOps
              info.Append(EstimateBase.OutEstimateInfo);
              info.Append("</rsb:info>");
          
-            string result = info.Ez();
+            string result = info.ToString();
             return result;
         }
         /// <summary>

@@ -69,7 +69,7 @@ namespace MelmeTro.QbOps
              info.Append(InvoiceBase.OutInvoiceInfo);
             info.Append("</rsb:info>");
             
-            string result = info.Ez();
+            string result = info.ToString();
 
             return result;
         }

@@ -98,7 +98,7 @@ namespace MelmeTro.QbOps
                 info.Append(ItemBase.OutItemInfo);
                  info.Append("</rsb:info>");
          
-            string result = info.Ez();
+            string result = info.ToString();
             return result;
         }
 

@@ -77,7 +77,7 @@ namespace MelmeTro.QbOps
                  info.Append(ItemReceiptBase.OutLinkedTxnInfo);
                  info.Append("</rsb:info>");
              
-            string result = info.Ez();
+            string result = info.ToString();
             return result;
         }
 

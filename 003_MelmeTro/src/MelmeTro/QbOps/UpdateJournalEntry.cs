@@ -80,7 +80,7 @@ namespace MelmeTro.QbOps
              info.Append(JournalEntryBase.OutJournalEntryInfo);
              info.Append("</rsb:info>");
             
-            string result = info.Ez();
+            string result = info.ToString();
             return result;
         }
 

@@ -1497,14 +1497,14 @@ public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withDa
     catch (Exception ex) {
         message.Append("Error: "  + StringHelper.NC(ex));
         if (log) {
-            this.WriteLog(message.Ez(),1);
+            this.WriteLog(message.ToString(),1);
         }
         throw ex;
     }
     long end = ClockUtil.Eq();
     message.Append("Success: " + result.NK() + " results (" + (end - start) + " ms)");
     if (log) {
-        this.WriteLog(message.Ez(),1);
+        this.WriteLog(message.ToString(),1);
     }
     
     return result;        
@@ -1769,12 +1769,12 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
     }
     catch (Exception ex) {
         message.Append("Error: " + StringHelper.NC(ex));
-        this.WriteLog(message.Ez(),1);
+        this.WriteLog(message.ToString(),1);
         throw ex;
     }
     end = ClockUtil.Eq();
     message.Append("Success: " + result.NK() + " results (" + (end - start) + " ms)");    
-    this.WriteLog(message.Ez(),1);
+    this.WriteLog(message.ToString(),1);
     return result;
 }
 
@@ -1868,13 +1868,13 @@ private void Disconnect() {
         }
         catch (Exception ex) {
             message.Append(" Error: " + StringHelper.NC(ex));
-            this.WriteLog(message.Ez(),1);            
+            this.WriteLog(message.ToString(),1);            
             return;
         }                
     }
     long end = ClockUtil.Eq();
     message.Append("Success: (" + (end-start) + " ms)");
-    this.WriteLog(message.Ez(),1);            
+    this.WriteLog(message.ToString(),1);            
     return;
 }
 
@@ -2249,12 +2249,12 @@ public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
     }
     catch (Exception ex) {
         message.Append("Error: " + StringHelper.NC(ex));
-        this.WriteLog(message.Ez(),1);
+        this.WriteLog(message.ToString(),1);
         throw ex;
     }
     long end = ClockUtil.Eq();
     message.Append("Success: (" + (end-start) + " ms)");
-    this.WriteLog(message.Ez(),1);
+    this.WriteLog(message.ToString(),1);
     return ItemFactory.E(rows);    
 }
 

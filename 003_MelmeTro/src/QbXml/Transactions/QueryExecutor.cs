@@ -142,7 +142,7 @@ namespace QbXml.Transactions
 			catch (System.Exception ex)
 			{
 				logger.Append("Error: " + StringHelper.NC(ex));
-				LogMessage(logger.Ez());
+				LogMessage(logger.ToString());
 				// Rethrowing with "throw ex" resets the stack trace to this frame; the log entry
 				// is written first so failures are recorded.
 				throw ex;
@@ -151,7 +151,7 @@ namespace QbXml.Transactions
 			long end = ClockUtil.Eq();
 
 			logger.Append(" Success: (" + (end - start) + " ms)");
-			LogMessage(logger.Ez());
+			LogMessage(logger.ToString());
 
 			return ds;
 		}

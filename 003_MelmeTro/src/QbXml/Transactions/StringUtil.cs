@@ -25,7 +25,7 @@ namespace QbXml.Transactions
 		public static string h(string s, int start, int end) { return Substring(s, start, end); }
 		public static string ED(string s, int start, int end) { return Substring(s, start, end); }
 		/// <summary>The built text from start up to (not including) end.</summary>
-		public static string u(InfoBuilder sb, int start, int end) { return Substring(sb.Ez(), start, end); }
+		public static string u(InfoBuilder sb, int start, int end) { return Substring(sb.ToString(), start, end); }
 
 		/// <summary>The characters from start to the end of the text.</summary>
 		public static string Substring(string s, int start) { return s == null ? null : Substring(s, start, s.Length); }

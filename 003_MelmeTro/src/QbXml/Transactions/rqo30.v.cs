@@ -739,7 +739,7 @@ namespace QbXml.Transactions
             builder.Append( SummarizeRowsByValue.VendorType.GetName().ToUpper() + ", ");
             builder.Append( SummarizeRowsByValue.Week.GetName().ToUpper() + ", ");
             builder.Append( SummarizeRowsByValue.Year.GetName().ToUpper());
-            return builder.Ez();
+            return builder.ToString();
         }
 
         /// <summary>
@@ -824,7 +824,7 @@ namespace QbXml.Transactions
             builder.Append( SummarizeRowsByValue.VendorType.GetName().ToUpper() + ", ");
             builder.Append( SummarizeRowsByValue.Week.GetName().ToUpper() + ", ");
             builder.Append( SummarizeRowsByValue.Year.GetName().ToUpper());
-            return builder.Ez();
+            return builder.ToString();
         }
 
         /// <summary>

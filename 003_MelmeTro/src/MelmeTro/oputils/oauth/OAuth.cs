@@ -510,10 +510,10 @@ namespace MelmeTro.oputils.oauth {
 		        tParamStr.Append("&");
 		      }
 		    }
-		    tSB.Append(OAuthBase.Encode(tParamStr.Ez()));
+		    tSB.Append(OAuthBase.Encode(tParamStr.ToString()));
 		  }
 		  
-		  string tnorm = tSB.Ez();
+		  string tnorm = tSB.ToString();
 		  return tnorm;
 		}
  
@@ -805,7 +805,7 @@ namespace MelmeTro.oputils.oauth {
 		    }
 		  }
 
-		  String tString = tSB.Ez();
+		  String tString = tSB.ToString();
 		  return tString;
 		}
   
@@ -878,7 +878,7 @@ namespace MelmeTro.oputils.oauth {
 		    return StringUtil.u(tSB, 0, tSB.Ex() - 1);
 		  }
 
-		  return tSB.Ez();
+		  return tSB.ToString();
 		}
   
 		/// <summary>

@@ -34,7 +34,7 @@ namespace QbXml.Transactions
 			info.Append("<output name='entityname' desc='The QuickBooks entity of the table.' />");
 			info.Append("<output name='objecttype' desc='KnownList, KnownTransaction, LineItem, List, Transaction or OtherCollection.' />");
 			info.Append("</rsb:info>");
-			return info.Ez();
+			return info.ToString();
 		}
 	}
 
@@ -75,7 +75,7 @@ namespace QbXml.Transactions
 			info.Append("<output name='isreadonly' desc='Whether the column cannot be written.' />");
 			info.Append("<output name='islist' desc='Whether the column holds one value per line.' />");
 			info.Append("</rsb:info>");
-			return info.Ez();
+			return info.ToString();
 		}
 	}
 
