@@ -60,7 +60,7 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>
-		/// Hands the request its contexts. The connection's context (z) becomes the session's
+		/// Hands the request its contexts. The connection's context (ConnectionContext) becomes the session's
 		/// "_connection" record; the others carry their own data to whoever reads them.
 		/// </summary>
 		public void Ev(RSBBasicItem[] contexts)
