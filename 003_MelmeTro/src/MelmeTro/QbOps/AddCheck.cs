@@ -57,7 +57,7 @@ namespace MelmeTro.QbOps
 			objectValue.Append(OutExpenseLineInfo);
 			objectValue.Append(OutItemLineInfo);
 			objectValue.Append("</rsb:info>");
-			return objectValue.Build();
+			return objectValue.ToString();
 		}
 
 		protected internal override int GetJobType()

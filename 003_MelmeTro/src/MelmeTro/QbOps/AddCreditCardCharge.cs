@@ -56,7 +56,7 @@ namespace MelmeTro.QbOps
 			sb.Append(this.GetInCCChargeInfo());
 			sb.Append(OutCCChargeInfo);
 			sb.Append("</rsb:info>");
-			return sb.Build();
+			return sb.ToString();
 		}
 
 		protected internal override int GetJobType()

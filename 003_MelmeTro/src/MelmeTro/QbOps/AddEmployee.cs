@@ -52,7 +52,7 @@ namespace MelmeTro.QbOps
       info.Append(OutEmplInfo);
       info.Append("</rsb:info>");
 
-      return info.Build();
+      return info.ToString();
     }
 
     private void AddEmpl(RSBContext ctx, nsoftware.InQB.EEmployee employee)

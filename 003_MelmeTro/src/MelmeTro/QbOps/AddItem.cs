@@ -91,7 +91,7 @@ namespace MelmeTro.QbOps
 			resultBuf.Append(InCustomField);
 			resultBuf.Append(OutItemInfo);
 			resultBuf.Append("</rsb:info>");
-			String s = resultBuf.Build() ;
+			String s = resultBuf.ToString() ;
 			return s;
 		}
 

@@ -52,7 +52,7 @@ namespace MelmeTro.QbOps {
             info.Append(VendorCreditBase.OutItemLineInfo);
             info.Append(VendorCreditBase.OutLinkedTxnInfo);
             info.Append("</rsb:info>");
-            return info.Build();
+            return info.ToString();
         }
 
         /// <summary>

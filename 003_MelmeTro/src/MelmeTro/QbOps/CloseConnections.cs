@@ -32,7 +32,7 @@ namespace MelmeTro.QbOps {
             info.Append(QBBase.QBBasic);
             info.Append("<input name='connectionguid#'    desc='A unique guid used to identify an individual connection to QuickBooks.'/>");
             info.Append("</rsb:info>");
-            return info.Build();
+            return info.ToString();
         }
 
         public CloseConnections() {

@@ -50,7 +50,7 @@ namespace MelmeTro.QbOps {
             info.Append("<rsb:input name=id                desc='The id of the object to delete.'/>");
             info.Append("<rsb:input name=rawxml            desc='The raw xml to send to Quickbooks processor. If the rawxml is set, the other properties will be ignored and the output will be the unparsed response xml. ' />");
             info.Append("</rsb:info>");
-            return info.Build();
+            return info.ToString();
         }
 
         public Delete() {

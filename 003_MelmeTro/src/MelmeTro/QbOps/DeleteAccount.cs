@@ -53,7 +53,7 @@ namespace MelmeTro.QbOps {
             info.Append("<output name=id             desc='ID of the deleted Account.' />");
             info.Append("<output name=success        desc='Boolean indicating that the Account has been successfully deleted from QuickBooks.'/>");
             info.Append("</rsb:info>");
-            return info.Build();
+            return info.ToString();
         }
 
         public DeleteAccount() {

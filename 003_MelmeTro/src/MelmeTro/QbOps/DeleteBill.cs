@@ -46,7 +46,7 @@ namespace MelmeTro.QbOps {
             info.Append("<output name=id             desc='ID of the deleted Bill.' />");
             info.Append("<output name=success        desc='Boolean indicating that the Bill has been successfully deleted from QuickBooks.'/>");
             info.Append("</rsb:info>");
-            return info.Build();
+            return info.ToString();
         }
 
         public DeleteBill() {

@@ -20,7 +20,7 @@ namespace MelmeTro.QbOps {
             info.Append("<output name=id             desc='ID of the deleted BillPayment.' />");
             info.Append("<output name=success        desc='Boolean indicating that the BillPayment has been successfully deleted from QuickBooks.'/>");
             info.Append("</rsb:info>");
-            return info.Build();
+            return info.ToString();
         }
 
         /// <summary>

@@ -44,7 +44,7 @@ namespace MelmeTro.QbOps {
             info.Append("<output name=id             desc='ID of the deleted CCCharge.' />");
             info.Append("<output name=success        desc='Boolean indicating that the CCCharge has been successfully deleted from QuickBooks.'/>");
             info.Append("</rsb:info>");
-            return info.Build();
+            return info.ToString();
         }
 
         public DeleteCreditCardCharge() {

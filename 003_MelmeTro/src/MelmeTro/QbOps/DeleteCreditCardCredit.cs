@@ -43,7 +43,7 @@ namespace MelmeTro.QbOps {
             info.Append("<output name=id             desc='ID of the deleted CCCredit.' />");
             info.Append("<output name=success        desc='Boolean indicating that the CCCredit has been successfully deleted from QuickBooks.'/>");
             info.Append("</rsb:info>");
-            return info.Build();
+            return info.ToString();
         }
 
         public DeleteCreditCardCredit() {

@@ -49,7 +49,7 @@ namespace MelmeTro.QbOps {
             info.Append("<output name=id             desc='ID of the deleted Estimate.' />");
             info.Append("<output name=success        desc='Boolean indicating that the Estimate has been successfully deleted from QuickBooks.'/>");
             info.Append("</rsb:info>");
-            return info.Build();
+            return info.ToString();
         }
 
         public DeleteEstimate() {

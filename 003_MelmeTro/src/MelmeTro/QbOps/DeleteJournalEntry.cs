@@ -50,7 +50,7 @@ namespace MelmeTro.QbOps {
             info.Append("<output name=id             desc='ID of the deleted Journal Entry.' />");
             info.Append("<output name=success        desc='Boolean indicating that the Journal Entry has been successfully deleted from QuickBooks.'/>");
             info.Append("</rsb:info>");
-            return info.Build();
+            return info.ToString();
         }
 
         public DeleteJournalEntry() {

@@ -53,7 +53,7 @@ namespace MelmeTro.QbOps
       sb.Append("<output name=column_value#             desc='The data in this cell of the report.' />");
       sb.Append("</rsb:info>");
 
-      return sb.Build();
+      return sb.ToString();
     }
     #endregion
 

@@ -55,7 +55,7 @@ namespace MelmeTro.QbOps
       sb.Append("<output name=rowtype                   desc='The type of row being output. For example, TitleRow, TextRow, DataRow, SubtotalRow, or TotalRow.' />");
       sb.Append("<output name=column_value#             desc='The data in this cell of the report.' />");
       sb.Append("</rsb:info>");
-      return sb.Build();
+      return sb.ToString();
     }
     #endregion
 

@@ -252,7 +252,7 @@ namespace MelmeTro.QbOps
             desc.Append(" desc='The data in this cell of the report.' />");
             desc.Append("</rsb:info>");
             
-            return desc.Build();
+            return desc.ToString();
         }
 
         /// <summary>

@@ -305,7 +305,7 @@ namespace MelmeTro.QbOps
             SBReturn.Append(CustomerBase.OutCustInfo); 
             SBReturn.Append("</rsb:info>");
 
-            return SBReturn.Build();
+            return SBReturn.ToString();
         }
 	}
 }

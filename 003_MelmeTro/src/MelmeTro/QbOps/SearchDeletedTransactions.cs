@@ -31,7 +31,7 @@ namespace MelmeTro.QbOps
             SBReturn.Append("<output name='qb:*'                  desc='Output varies based upon the type of entity queried.'/>");
             SBReturn.Append("</rsb:info>");
 
-            return SBReturn.Build();
+            return SBReturn.ToString();
         }
         public void Exec(RSBContext ctx)
         {

@@ -233,7 +233,7 @@ namespace MelmeTro.QbOps
             SBReturn.Append(DepositBase.OutItemLineInfo);
             SBReturn.Append("</rsb:info>");
 
-            return SBReturn.Build();
+            return SBReturn.ToString();
         }
 	}
 }

@@ -58,7 +58,7 @@ namespace MelmeTro.QbOps
             //----------
             opInfo.Append(OutRecPaymentInfo);
             opInfo.Append("</rsb:info>");
-            return opInfo.Build();
+            return opInfo.ToString();
         }
 
         /// <summary>

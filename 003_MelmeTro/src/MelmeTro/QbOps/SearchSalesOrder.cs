@@ -304,7 +304,7 @@ namespace MelmeTro.QbOps
             //----------
             opInfo.Append(OutSalesOrderInfo);
             opInfo.Append("</rsb:info>");
-            return opInfo.Build();
+            return opInfo.ToString();
         }
     }
 }

@@ -313,7 +313,7 @@ namespace MelmeTro.QbOps
             opInfo.Append(OutSalesReceiptInfo);
 
             opInfo.Append("</rsb:info>");
-            return opInfo.Build();
+            return opInfo.ToString();
         }
     }
 }

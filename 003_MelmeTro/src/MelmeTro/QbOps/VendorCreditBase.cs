@@ -82,7 +82,7 @@ namespace MelmeTro.QbOps
             sb1.Append("<input name=exchangerate           " + "desc='Indicates the exchange rate for the transaction.'" + "/>");
             sb1.Append("<input name=memo                   " + "desc='Memo of transaction.'" + "/>");
 
-            string inInfoVendor = sb1.Build();
+            string inInfoVendor = sb1.ToString();
             return inInfoVendor;
         }
 

@@ -94,7 +94,7 @@ namespace MelmeTro.QuickbooksadoOps {
             builder.Append("<output name='*'              desc='Entities may be returned with many values.' />");
             builder.Append("</mirorel:info>");
 
-            return builder.Build();
+            return builder.ToString();
         }
 
         /// <summary>
