@@ -50,7 +50,7 @@ namespace MelmeTro.QbOps
           sb.Append(InCustomField);
           sb.Append(OutEstimateInfo);
           sb.Append("</rsb:info>");
-          String info = sb.GetResult();
+          String info = sb.ToString();
           return info;
       }
 

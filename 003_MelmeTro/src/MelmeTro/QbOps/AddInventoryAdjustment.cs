@@ -43,7 +43,7 @@ namespace MelmeTro.QbOps
           sb.Append(InInventoryAdjustment);
           sb.Append(OutInventoryAdjustment);
           sb.Append("</rsb:info>");
-          String info = sb.GetResult();
+          String info = sb.ToString();
           return info;
       }
 
