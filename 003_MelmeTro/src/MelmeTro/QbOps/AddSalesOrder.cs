@@ -40,7 +40,7 @@ namespace MelmeTro.QbOps
 			b.Append(InCustomField);
 			b.Append(OutSalesOrderInfo);
 			b.Append("</rsb:info>");
-			string str = b.toString();
+			string str = b.ToString();
 			return str;
 		}
 		

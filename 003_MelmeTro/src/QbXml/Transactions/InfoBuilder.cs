@@ -16,7 +16,6 @@ namespace QbXml.Transactions
 		public int Ex() { return text.Length; }
 
 		public override string ToString() { return text.ToString(); }
-		public string toString() { return text.ToString(); }
 		public string GetText() { return text.ToString(); }
 	}
 }
