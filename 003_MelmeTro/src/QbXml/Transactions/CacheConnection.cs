@@ -1155,7 +1155,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
     if (parameters.Contains("@info")) {
         infoRequested = true;
     }
-    L listener = new L(engineConnection.NE(),infoRequested);
+    RequestItemListener listener = new RequestItemListener(engineConnection.NE(),infoRequested);
     engineConnection.Es(listener);
 
     if (settings != null) {
@@ -1277,9 +1277,9 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         }
     }
     
-    currentItem = listener.m();
-    LineItemGroupList results = listener.h();
-    listener.u();
+    currentItem = listener.GetLastItem();
+    LineItemGroupList results = listener.GetItems();
+    listener.Clear();
     engineConnection.NK(); 
     HasMoreRows = false;
     if (RowLimit != -1 && results.Eq() > RowLimit && requestType == D.rij) {

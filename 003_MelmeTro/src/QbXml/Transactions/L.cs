@@ -7,7 +7,7 @@ using MelmeTro;
 namespace QbXml.Transactions
 {
 	/// <summary>Collects the items a request pushes, in order.</summary>
-	public class L : RSBCallback
+	public class RequestItemListener : RSBCallback
 	{
 		private readonly RSBContext context;
 		private readonly bool infoRequested;
@@ -16,7 +16,7 @@ namespace QbXml.Transactions
 
 		/// <param name="context">The request's context.</param>
 		/// <param name="infoRequested">Whether the request asks for a description (its items are collected the same way).</param>
-		public L(RSBContext context, bool infoRequested)
+		public RequestItemListener(RSBContext context, bool infoRequested)
 		{
 			this.context = context;
 			this.infoRequested = infoRequested;
@@ -29,19 +29,19 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>The last item received, or null.</summary>
-		public RSBItem m()
+		public RSBItem GetLastItem()
 		{
 			return last;
 		}
 
 		/// <summary>The items received.</summary>
-		public LineItemGroupList h()
+		public LineItemGroupList GetItems()
 		{
 			return items;
 		}
 
 		/// <summary>Lets go of the items; the listener starts empty again.</summary>
-		public void u()
+		public void Clear()
 		{
 			items = new LineItemGroupList();
 			last = null;
