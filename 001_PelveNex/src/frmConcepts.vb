@@ -19,7 +19,7 @@ Public Class frmConcepts
         e.Control = p1
     End Sub
 
-    ' Validates on close as Windows does, as the main window does (frmCylavio.2.vb): Mono's close
+    ' Validates on close as Windows does, as the main window does (frmCylavio.FormEventsAndPanels.vb): Mono's close
     ' validates every field, the templates panel's hidden, empty new-template box too.
     Public Overrides Function ValidateChildren() As Boolean
         Return If(Type.GetType("Mono.Runtime") Is Nothing, MyBase.ValidateChildren(), Validate())
