@@ -26,7 +26,7 @@ namespace MelmeTro.QbOps
 			table.Append("<input name=istaxincluded           desc='Determines if tax is included in the transaction amount. Only available in international editions of QuickBooks.'/>");
 			// Linking to a purchase order is offered only on add; otherwise an empty row is added.
 			table.Append((GetJobType() == JobType.ADD) ? "<input name=linktotxnid  desc='An id for the purchase order that is being linked to this item receipt.' />" : "");
-			String data = table.GetText();
+			String data = table.ToString();
 
 			return data;
 		}

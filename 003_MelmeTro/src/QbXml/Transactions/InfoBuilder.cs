@@ -16,6 +16,5 @@ namespace QbXml.Transactions
 		public int Ex() { return text.Length; }
 
 		public override string ToString() { return text.ToString(); }
-		public string GetText() { return text.ToString(); }
 	}
 }
