@@ -18,16 +18,16 @@ namespace QbXml.Transactions
     internal interface SessionHost : IComponentHost { }
     internal interface SourceTransaction : IComponentHost { }
     internal interface CustomerContext : IComponentHost { }
-    internal interface zD : IComponentHost { }
-    internal interface zg : IComponentHost { }
-    internal interface zy : IComponentHost { }
+    internal interface SalesReceiptHost : IComponentHost { }
+    internal interface VendorHost : IComponentHost { }
+    internal interface TimeTrackingHost : IComponentHost { }
     internal interface IBillCallbacks : BillBase { }
     internal interface IBillPaymentCallbacks : BillPaymentRet { }
 
     // Bases of the public InQB components: each component is the host of its request object.
     public abstract class ComponentBase : IComponentHost { }
-    public abstract class ComponentBase2 : IComponentHost { }
-    public abstract class ComponentBase3 : IComponentHost
+    public abstract class CreditCardChargeComponentBase : IComponentHost { }
+    public abstract class SalesOrderComponentBase : IComponentHost
     {
         /// <summary>The sales order's Other field.</summary>
         public string ut()
@@ -35,7 +35,7 @@ namespace QbXml.Transactions
             return ((nsoftware.InQB.ESalesOrder)this).LookupCode("Other");
         }
     }
-    public abstract class ComponentBase4 : IComponentHost { }
+    public abstract class DepositComponentBase : IComponentHost { }
     public abstract class InvoiceComponentBase : IComponentHost { }
     public abstract class ItemComponentBase : IComponentHost { }
     public abstract class CheckComponentBase : CheckRet { }

@@ -6,7 +6,7 @@ namespace QbXml.Transactions
     /// suffixes; line fields as "LineItems.Field[index]", index from 0), its line accessors and
     /// its actions. A line setter for an index past the last line adds lines up to it.
     /// </summary>
-    public abstract class SalesReceiptBase : zD, IRequestOwner
+    public abstract class SalesReceiptBase : SalesReceiptHost, IRequestOwner
     {
         ConnectionBase IRequestOwner.RequestObject { get; set; }
 

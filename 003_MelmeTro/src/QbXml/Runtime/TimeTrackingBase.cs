@@ -5,7 +5,7 @@ namespace QbXml.Transactions
     /// reaching it through the component's configuration (TimeTrackingEntry field names, with
     /// "Name"/"Id" suffixes for references) and actions.
     /// </summary>
-    public abstract class TimeTrackingBase : zy, IRequestOwner
+    public abstract class TimeTrackingBase : TimeTrackingHost, IRequestOwner
     {
         ConnectionBase IRequestOwner.RequestObject { get; set; }
 

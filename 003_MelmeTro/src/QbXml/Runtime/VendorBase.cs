@@ -5,7 +5,7 @@ namespace QbXml.Transactions
     /// component's configuration (VendorEntry field names, with "Name"/"Id" suffixes for
     /// references) and actions.
     /// </summary>
-    public abstract class VendorBase : zg, IRequestOwner
+    public abstract class VendorBase : VendorHost, IRequestOwner
     {
         ConnectionBase IRequestOwner.RequestObject { get; set; }
 

@@ -7,7 +7,7 @@ namespace QbXml.Transactions
     /// and its actions. The component has expense line accessors for only some fields; the others
     /// are read and set on the expense line itself, through the request object.
     /// </summary>
-    public abstract class zq : IComponentHost, IRequestOwner
+    public abstract class VendorCreditComponentBase : IComponentHost, IRequestOwner
     {
         ConnectionBase IRequestOwner.RequestObject { get; set; }
 

@@ -106,9 +106,9 @@ namespace QbXml.Transactions
     public SalesOrder(object component, object owner) : base(owner)
       {
         {
-          if (component is ComponentBase3)
+          if (component is SalesOrderComponentBase)
           
-            Listener = (ComponentBase3)component;
+            Listener = (SalesOrderComponentBase)component;
         }
         {
           ClearState();
@@ -423,9 +423,9 @@ namespace QbXml.Transactions
       }
     public SalesReceipt(object component, object owner) : base(owner)
       {
-        if (component is zD)
+        if (component is SalesReceiptHost)
         
-          Listener = (zD)component;
+          Listener = (SalesReceiptHost)component;
         ClearState();
       }
     public string QueryDataExt()

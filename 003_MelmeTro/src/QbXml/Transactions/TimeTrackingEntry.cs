@@ -107,9 +107,9 @@ namespace QbXml.Transactions
         public TimeTrackingEntry(object listener, object connection) : base(connection)
         {
             this.ClearState();
-            if (listener is zy)
+            if (listener is TimeTrackingHost)
             {
-                this.Listener = (zy) listener;
+                this.Listener = (TimeTrackingHost) listener;
             }
         }
 

@@ -69,9 +69,9 @@ namespace QbXml.Transactions
 
         public VendorCreditEntry(object listener, object connection) : base(connection)
         {
-            if (listener is zq)
+            if (listener is VendorCreditComponentBase)
             {
-                this.Listener = (zq) listener;
+                this.Listener = (VendorCreditComponentBase) listener;
             }
             this.ClearState();
         }

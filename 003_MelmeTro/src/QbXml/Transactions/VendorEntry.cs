@@ -162,9 +162,9 @@ namespace QbXml.Transactions
         /// </summary>
         public VendorEntry(object listener, object connection) : base(connection)
         {
-            if (listener is zg)
+            if (listener is VendorHost)
             {
-                this.Listener = (zg) listener;
+                this.Listener = (VendorHost) listener;
             }
             this.ClearState();
         }

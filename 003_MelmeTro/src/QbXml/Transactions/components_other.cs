@@ -1027,9 +1027,9 @@ namespace QbXml.Transactions {
 
 		public Deposit(object tableRef, object parent) : base(parent) {
 			bool condition;
-			condition = tableRef is ComponentBase4;
+			condition = tableRef is DepositComponentBase;
 			if (condition) {
-				this.Listener = (ComponentBase4)tableRef;
+				this.Listener = (DepositComponentBase)tableRef;
 			}
 
 			this.ClearState();

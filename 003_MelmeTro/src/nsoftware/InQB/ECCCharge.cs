@@ -8,7 +8,7 @@ namespace nsoftware.InQB {
 	/// and item lines (the Record accessors) as flat get/set pairs; library QbException failures
 	/// leave the public setters and methods as InQBException.
 	/// </summary>
-	public class ECCCharge : ComponentBase2, IComponentHost, IChargeSettings, IDisposable {
+	public class ECCCharge : CreditCardChargeComponentBase, IComponentHost, IChargeSettings, IDisposable {
 		/// <summary>Creates a new instance of ECCCharge.</summary>
 		public ECCCharge() : this(null) {}
 		private CreditCardCharge charge = null; 

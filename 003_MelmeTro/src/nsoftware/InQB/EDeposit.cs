@@ -5,7 +5,7 @@ namespace nsoftware.InQB {
 /// Wraps one Deposit object and exposes its settings as get/set pairs. The object is both component
 /// host and charge settings for that Deposit, because the constructor passes itself for both.
 /// </summary>
-public  class EDeposit : QbXml.Transactions.ComponentBase4, QbXml.Transactions.IComponentHost, QbXml.Transactions.IChargeSettings, System.IDisposable {
+public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transactions.IComponentHost, QbXml.Transactions.IChargeSettings, System.IDisposable {
 	/// <summary>
 	/// A component built this way has no event sink, so every On* method below returns without
 	/// forwarding anything.

@@ -3,7 +3,7 @@ using QbXml.Transactions;
 
 
 namespace nsoftware.InQB {
-	public class ESalesOrder : ComponentBase3, IComponentHost, IChargeSettings, IDisposable {
+	public class ESalesOrder : SalesOrderComponentBase, IComponentHost, IChargeSettings, IDisposable {
 
     public ESalesOrder()
       : this((IESalesOrderEvents)null)

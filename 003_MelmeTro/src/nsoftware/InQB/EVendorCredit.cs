@@ -10,7 +10,7 @@ namespace nsoftware.InQB {
 /// Wraps a VendorCreditEntry and passes itself in twice as host and settings. Each setter wraps
 /// engine errors in InQBException; getters and list edits do not.
 /// </summary>
-public class EVendorCredit : QbXml.Transactions.zq, QbXml.Transactions.IComponentHost, QbXml.Transactions.IChargeSettings, IDisposable {
+public class EVendorCredit : QbXml.Transactions.VendorCreditComponentBase, QbXml.Transactions.IComponentHost, QbXml.Transactions.IChargeSettings, IDisposable {
 	public EVendorCredit() : this(null) { }
 	private QbXml.Transactions.VendorCreditEntry entry = null;
 	private IEVendorCreditEvents events = null;
