@@ -13,7 +13,7 @@ namespace QbXml.Transactions
 		public InfoBuilder Append(object value) { text.Append(value); return this; }
 
 		/// <summary>The number of characters built so far.</summary>
-		public int Ex() { return text.Length; }
+		public int GetLength() { return text.Length; }
 
 		public override string ToString() { return text.ToString(); }
 	}
