@@ -3,8 +3,8 @@ using System.Text;
 namespace QbXml.Transactions
 {
 	/// <summary>
-	/// Builds text piece by piece (operation descriptions, requests, log lines). The appending and
-	/// reading members come under several names; each appending one adds the text as it is.
+	/// Builds text piece by piece (operation descriptions, requests, log lines). Append adds the
+	/// text as it is.
 	/// </summary>
 	public class InfoBuilder
 	{
