@@ -42,7 +42,7 @@ namespace QbXml.Transactions
         /// <summary>Last line read.</summary>
         protected internal string eae = "";
         /// <summary>Upload stream and attached file; dzf closes the stream after use.</summary>
-        protected internal Ewy eeh;
+        protected internal IUploadSource eeh;
         protected internal string eei = "";
         protected internal bool dzf;
         /// <summary>Bytes sent of the body.</summary>
@@ -346,7 +346,7 @@ namespace QbXml.Transactions
         /// <summary>Length of the upload stream or attached file.</summary>
         public long W()
         {
-            if (eeh is Etf)
+            if (eeh is ByteArrayUploadSource)
                 return 0;
             if (eei != null && eei.Length > 0 && File.Exists(eei))
                 return new FileInfo(eei).Length;

@@ -163,11 +163,11 @@ namespace QbXml.Transactions
     /// <summary>
     /// Client nonce material for digest authentication.
     /// </summary>
-    internal static class EmD
+    internal static class ClientNonce
     {
         private static readonly Random random = new Random();
 
-        public static string Pt()
+        public static string Create()
         {
             lock (random)
                 return DateTime.UtcNow.Ticks.ToString("x") + random.Next().ToString("x");
@@ -177,26 +177,26 @@ namespace QbXml.Transactions
     /// <summary>
     /// A source of upload bytes: Ef reads like Stream.Read, RA closes.
     /// </summary>
-    internal interface Ewy
+    internal interface IUploadSource
     {
-        int Ef(byte[] buffer, int offset, int count);
-        void RA();
+        int Read(byte[] buffer, int offset, int count);
+        void Close();
     }
 
     /// <summary>
     /// Upload source over a byte array.
     /// </summary>
-    internal sealed class Etf : Ewy
+    internal sealed class ByteArrayUploadSource : IUploadSource
     {
         private readonly byte[] data;
         private int position;
 
-        public Etf(byte[] data)
+        public ByteArrayUploadSource(byte[] data)
         {
             this.data = data ?? new byte[0];
         }
 
-        public int Ef(byte[] buffer, int offset, int count)
+        public int Read(byte[] buffer, int offset, int count)
         {
             int n = Math.Min(count, data.Length - position);
             Array.Copy(data, position, buffer, offset, n);
@@ -204,7 +204,7 @@ namespace QbXml.Transactions
             return n;
         }
 
-        public void RA()
+        public void Close()
         {
         }
     }
@@ -212,49 +212,49 @@ namespace QbXml.Transactions
     /// <summary>
     /// Upload source over a file.
     /// </summary>
-    internal sealed class EtK : Ewy
+    internal sealed class FileUploadSource : IUploadSource
     {
-        private readonly CertificateFile file;
+        private readonly InputFile file;
 
-        public EtK(CertificateFile file)
+        public FileUploadSource(InputFile file)
         {
             this.file = file;
         }
 
-        public int Ef(byte[] buffer, int offset, int count)
+        public int Read(byte[] buffer, int offset, int count)
         {
-            return file.Ef(buffer, offset, count);
+            return file.Read(buffer, offset, count);
         }
 
-        public void RA()
+        public void Close()
         {
-            file.RA();
+            file.Close();
         }
     }
 
     /// <summary>
     /// A local file opened for reading: Rm is its length, Ef reads, RA closes.
     /// </summary>
-    internal sealed class CertificateFile
+    internal sealed class InputFile
     {
         private readonly FileStream stream;
 
-        public CertificateFile(string path)
+        public InputFile(string path)
         {
             stream = new FileStream(path, FileMode.Open, FileAccess.Read);
         }
 
-        public int Rm()
+        public int GetLength()
         {
             return (int)stream.Length;
         }
 
-        public int Ef(byte[] buffer, int offset, int count)
+        public int Read(byte[] buffer, int offset, int count)
         {
             return stream.Read(buffer, offset, count);
         }
 
-        public void RA()
+        public void Close()
         {
             stream.Close();
         }

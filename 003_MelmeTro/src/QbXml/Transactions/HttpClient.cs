@@ -925,7 +925,7 @@ namespace QbXml.Transactions {
 					}
 
 					if(postData.Length > 0) {
-						UploadBody(new Etf(postData), @"PostData", true);
+						UploadBody(new ByteArrayUploadSource(postData), @"PostData", true);
 					}
 
 					if(eeh != null) {
@@ -935,7 +935,7 @@ namespace QbXml.Transactions {
 						}
 					} else if(null != eei && eei.Length > 0) {
 						try {
-							UploadBody(new EtK(new CertificateFile(eei)), @"AttachedFile", true);
+							UploadBody(new FileUploadSource(new InputFile(eei)), @"AttachedFile", true);
 						} catch(System.IO.IOException ex) {
 							throw new QbException(ex, 151, @"Cannot open AttachedFile: " + QbException.GetMessageOf(ex));
 						}
@@ -968,7 +968,7 @@ namespace QbXml.Transactions {
 		/// Copies a body source to the socket, framing each block as "hex size CRLF data CRLF" when
 		/// chunked. The source is closed afterwards when owned, even if the upload fails.
 		/// </summary>
-		private void UploadBody(Ewy source, string sourceName, bool closeSource) {
+		private void UploadBody(IUploadSource source, string sourceName, bool closeSource) {
 			try {
 				int read = 0;
 				byte[] buffer = null;
@@ -979,7 +979,7 @@ namespace QbXml.Transactions {
 					buffer = new byte[8192];
 				}
 
-				while( (read = source.Ef(buffer, 0, buffer.Length)) > 0) {
+				while( (read = source.Read(buffer, 0, buffer.Length)) > 0) {
 					if(useChunkedEncoding) {
 						base.iK(HttpText.PC(read) + Constants.i, 1);
 					}
@@ -995,7 +995,7 @@ namespace QbXml.Transactions {
 			} finally {
 				if(closeSource) {
 					try {
-						source.RA();
+						source.Close();
 					} catch(System.IO.IOException) {
 					}
 				}
@@ -1116,7 +1116,7 @@ namespace QbXml.Transactions {
 					postData = Constants.ddq;
 					if(dzf && eeh != null) {
 						try {
-							eeh.RA();
+							eeh.Close();
 						} catch(System.IO.IOException) {
 						}
 					}
@@ -1236,7 +1236,7 @@ namespace QbXml.Transactions {
 				// from the challenge fields plus an extra value, and the nonce count restarts at
 				// 0.
 				if(digestQop.Length > 0 && !digestCnonce.StartsWith("*")) {
-					digestCnonce = digestQop + digestAlgorithm + digestRealm + digestNonce + digestOpaque + EmD.Pt();
+					digestCnonce = digestQop + digestAlgorithm + digestRealm + digestNonce + digestOpaque + ClientNonce.Create();
 					digestCnonce = HashHex(6, digestCnonce);
 					digestNonceCount = 0;
 				}

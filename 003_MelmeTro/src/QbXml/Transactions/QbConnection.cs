@@ -326,10 +326,10 @@ namespace QbXml.Transactions
         {
             try
             {
-                CertificateFile file = new CertificateFile(fileName);
-                this.certificateBytes = new byte[file.Rm()];
-                file.Ef(this.certificateBytes, 0, this.certificateBytes.Length);
-                file.RA();
+                InputFile file = new InputFile(fileName);
+                this.certificateBytes = new byte[file.GetLength()];
+                file.Read(this.certificateBytes, 0, this.certificateBytes.Length);
+                file.Close();
             }
             catch (System.IO.IOException)
             {
