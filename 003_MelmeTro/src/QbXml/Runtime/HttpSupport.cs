@@ -175,7 +175,7 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// A source of upload bytes: Ef reads like Stream.Read, RA closes.
+    /// A source of upload bytes: Read reads like Stream.Read, Close closes.
     /// </summary>
     internal interface IUploadSource
     {
