@@ -35,7 +35,7 @@ namespace QbXml.Transactions
     /// <summary>
     /// Owner of a JSON parser (EJSONS).
     /// </summary>
-    internal interface EPs
+    internal interface IJsonEventSink
     {
     }
 

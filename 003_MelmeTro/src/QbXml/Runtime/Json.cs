@@ -7,7 +7,7 @@ namespace QbXml.Transactions
     /// <summary>
     /// Base of the JSON component (EJSONS).
     /// </summary>
-    internal abstract class Etx
+    internal abstract class JsonComponentBase
     {
     }
 
@@ -15,19 +15,19 @@ namespace QbXml.Transactions
     /// One member of the current JSON node: Pf() its name, Pt() its value as JSON text
     /// (strings keep their quotes).
     /// </summary>
-    internal sealed class Efw
+    internal sealed class JsonMember
     {
         private readonly string name;
         private readonly string value;
 
-        public Efw(string name, string value)
+        public JsonMember(string name, string value)
         {
             this.name = name;
             this.value = value;
         }
 
-        public string Pf() { return name; }
-        public string Pt() { return value; }
+        public string GetName() { return name; }
+        public string GetValue() { return value; }
     }
 
     /// <summary>
@@ -35,7 +35,7 @@ namespace QbXml.Transactions
     /// "/name" a member, "/[2]" an array element, 1-based), Pu lists the members of the current
     /// node, PP clears. The other setters store the HTTP-side options the component seeds.
     /// </summary>
-    internal sealed class Etm
+    internal sealed class JsonParser
     {
         private object root;
         private object current;
@@ -52,7 +52,7 @@ namespace QbXml.Transactions
         private string user = "";
         private string otherHeaders = "";
 
-        public Etm(object owner, object config)
+        public JsonParser(object owner, object config)
         {
         }
 
@@ -71,23 +71,23 @@ namespace QbXml.Transactions
 
         public void Dispose()
         {
-            PP();
+            Clear();
         }
 
-        public void PP()
+        public void Clear()
         {
             root = null;
             current = null;
         }
 
-        public void fL(string text)
+        public void Parse(string text)
         {
             int position = 0;
             root = ParseValue(text ?? "", ref position);
             current = root;
         }
 
-        public void PE(string path)
+        public void SelectPath(string path)
         {
             if (root == null || path == null || path.Length == 0)
                 return;
@@ -117,20 +117,20 @@ namespace QbXml.Transactions
             current = node;
         }
 
-        public ConnectionList Pu()
+        public ConnectionList GetMembers()
         {
             ConnectionList list = new ConnectionList();
             if (current is Members)
             {
                 Members members = (Members)current;
                 for (int i = 0; i < members.Names.Count; i++)
-                    list.Add(new Efw((string)members.Names[i], ToText(members.Values[i])));
+                    list.Add(new JsonMember((string)members.Names[i], ToText(members.Values[i])));
             }
             else if (current is ArrayList)
             {
                 ArrayList items = (ArrayList)current;
                 for (int i = 0; i < items.Count; i++)
-                    list.Add(new Efw("[" + (i + 1) + "]", ToText(items[i])));
+                    list.Add(new JsonMember("[" + (i + 1) + "]", ToText(items[i])));
             }
             return list;
         }

@@ -4,16 +4,16 @@ using System;
 /// Wraps an inner core object and forwards its callbacks to an optional event handler; every Raise
 /// method is a no-op when no handler was given.
 /// </summary>
-internal class EJSONS : QbXml.Transactions.Etx, QbXml.Transactions.EPs, QbXml.Transactions.IChargeSettings, IDisposable {
+internal class EJSONS : QbXml.Transactions.JsonComponentBase, QbXml.Transactions.IJsonEventSink, QbXml.Transactions.IChargeSettings, IDisposable {
    public EJSONS() : this(null) { }
-   private QbXml.Transactions.Etm core = null;
+   private QbXml.Transactions.JsonParser core = null;
    private IEJSONSEvents events = null;
 public EJSONS(IEJSONSEvents handler) {
 events = handler;
 try {
 // Any QbException thrown while building or seeding the core is swallowed, so core can stay null
 // and later calls then throw NullReferenceException.
-this.core = new QbXml.Transactions.Etm(this, this);
+this.core = new QbXml.Transactions.JsonParser(this, this);
 this.core.ff("");
 this.core.fw("");
 this.core.fR(0);
@@ -26,7 +26,7 @@ this.core.fO(0L);
 this.core.Rq("");
 this.core.fN("");
 this.core.PN("");
-this.core.PE("");
+this.core.SelectPath("");
 } catch (QbXml.Transactions.QbException ) {
 }
 }
@@ -49,37 +49,37 @@ this.core.PK(value);
 }
 }
 public int GetItemCount() {
-int count = core.Pu().Count;
+int count = core.GetMembers().Count;
 return count;
 }
 
 public string GetItemName(int index) {
 // Index is not range-checked here; an out-of-range index fails in the underlying list, not with a
 // provider error.
-string result = ((QbXml.Transactions.Efw) this.core.Pu()[index]).Pf();
+string result = ((QbXml.Transactions.JsonMember) this.core.GetMembers()[index]).GetName();
 return result;
 }
 public string GetItemValue(int index) {
-string result = ((QbXml.Transactions.Efw) this.core.Pu()[index]).Pt();
+string result = ((QbXml.Transactions.JsonMember) this.core.GetMembers()[index]).GetValue();
 return result;
 }
 public void SetPattern(string value) {
 try {
-this.core.PE(value);
+this.core.SelectPath(value);
 } catch(QbXml.Transactions.QbException ex) {
  throw new IPWorksSSLException(ex);
 }
 }
 public void SetFilter(string value) {
 try {
-this.core.fL(value);
+this.core.Parse(value);
 } catch(QbXml.Transactions.QbException ex) {
  throw new IPWorksSSLException(ex);
 }
 }
 public void ResetState() {
 try {
-core.PP();
+core.Clear();
 } catch(QbXml.Transactions.QbException ex) {
  throw new IPWorksSSLException(ex);
 }
