@@ -258,7 +258,7 @@ private List<QbXml.Transactions.ColumnInfo> BuildParameterList() {
 List<QbXml.Transactions.ColumnInfo> list = new List<QbXml.Transactions.ColumnInfo>();
 foreach (QuickBooksParameter p  in Parameters) {
 QbXml.Transactions.ColumnInfo info = new QbXml.Transactions.ColumnInfo();
-info.K = p.Pq();
+info.K = p.GetPrefixedName();
 // DBNull is passed to the executor as null.
 info.abz = p.Value == DBNull.Value ? null : p.Value;
 switch (p.Direction) {

@@ -58,7 +58,7 @@ namespace System.Data.RSSBus.QuickBooks
         public override void ResetDbType() { dbType = DbType.String; }
 
         /// <summary>The name as the command text writes it, with its '@'.</summary>
-        internal string Pq()
+        internal string GetPrefixedName()
         {
             return parameterName.StartsWith("@") ? parameterName : "@" + parameterName;
         }
