@@ -12,7 +12,7 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// One member of the current JSON node: Pf() its name, Pt() its value as JSON text
+    /// One member of the current JSON node: GetName() its name, GetValue() its value as JSON text
     /// (strings keep their quotes).
     /// </summary>
     internal sealed class JsonMember
