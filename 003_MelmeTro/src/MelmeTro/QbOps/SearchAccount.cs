@@ -12,7 +12,7 @@ namespace MelmeTro.QbOps {
   /// other match type runs a filtered list search and pushes one output item per result.
   /// </summary>
   public class SearchAccount : AccountBase, RSBOperation {
-    private static String K = "searchaccounts";
+    private static String sOpName = "searchaccounts";
 
     public void Exec(RSBContext ctx) {
       EObjSearch accountSearch = new EObjSearch();

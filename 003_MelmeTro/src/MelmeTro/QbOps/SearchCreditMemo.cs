@@ -22,7 +22,7 @@ namespace MelmeTro.QbOps {
 	/// </summary>
 	public class SearchCreditMemo : CreditMemoBase, RSBOperation
 	{
-		private static string K = "searchcreditmemos";
+		private static string sOpName = "searchcreditmemos";
 
 		public void Exec(RSBContext ctx) {
 			

@@ -11,7 +11,7 @@ namespace MelmeTro.QbOps
   /// </summary>
   public class SearchInvoice : InvoiceBase, MIRORELOperation
   {
-    static String K = "searchinvoices";
+    static String sOpName = "searchinvoices";
 
     public void Exec(MIRORELContext ctx)
     {

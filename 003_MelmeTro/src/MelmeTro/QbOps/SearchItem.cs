@@ -11,7 +11,7 @@ namespace MelmeTro.QbOps
   /// </summary>
   public class SearchItem : ItemBase, MIRORELOperation
   {
-    static String K = "searchitems";
+    static String sOpName = "searchitems";
 
     public void Exec(MIRORELContext ctx)
     {

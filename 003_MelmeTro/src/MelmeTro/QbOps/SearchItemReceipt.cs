@@ -14,7 +14,7 @@ namespace MelmeTro.QbOps
 	/// </summary>
 	public class SearchItemReceipt: ItemReceiptBase, RSBOperation
 	{
-		private static String K = "searchitemreceipt";
+		private static String sOpName = "searchitemreceipt";
 		public void Exec(RSBContext ctx)
 		{
 			int counter = 0;

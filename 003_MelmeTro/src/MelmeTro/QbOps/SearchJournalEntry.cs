@@ -13,7 +13,7 @@ namespace MelmeTro.QbOps
 	/// </summary>
 	public class SearchJournalEntry: JournalEntryBase, RSBOperation
 	{
-		private static String K = "searchjournalentries";
+		private static String sOpName = "searchjournalentries";
 		public void Exec(RSBContext ctx)
 		{
 			int counter = 0;

@@ -13,7 +13,7 @@ namespace MelmeTro.QbOps
 	/// </summary>
 	public class SearchPurchaseOrder: PurchaseOrderBase, RSBOperation
 	{
-		private static String K = "searchpos";
+		private static String sOpName = "searchpos";
 		public void Exec(RSBContext ctx)
 		{
 			int counter = 0;

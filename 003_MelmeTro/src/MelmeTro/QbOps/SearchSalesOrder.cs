@@ -10,7 +10,7 @@ namespace MelmeTro.QbOps
     /// </summary>
     public class SearchSalesOrder : SalesOrderBase, RSBOperation
     {
-        private static string K = "searchsalesorders";
+        private static string sOpName = "searchsalesorders";
 
         /// <summary>
         /// Perform the Search. 

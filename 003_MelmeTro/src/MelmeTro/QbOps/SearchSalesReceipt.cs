@@ -11,7 +11,7 @@ namespace MelmeTro.QbOps
     public class SearchSalesReceipt : SalesReceiptBase, RSBOperation
     {
 
-        private static string K = "searchsalesreceipts";
+        private static string sOpName = "searchsalesreceipts";
 
         /// <summary>
         /// Perform the Search. 

@@ -11,7 +11,7 @@ namespace MelmeTro.QbOps
     public class TestQBConnection : QBBase, RSBOperation
     {
         #region RSBOperation Members
-        private static string K = "testqbconnection";
+        private static string sOpName = "testqbconnection";
         public void Exec(RSBContext ctx)
         {
             nsoftware.InQB.EQBObject qbo = new nsoftware.InQB.EQBObject();

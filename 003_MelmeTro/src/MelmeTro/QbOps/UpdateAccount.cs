@@ -11,7 +11,7 @@ namespace MelmeTro.QbOps
     /// </summary>
     public class UpdateAccount : AccountBase, RSBOperation
     {
-        private static string K = "updateaccount";
+        private static string sOpName = "updateaccount";
 
         public void Exec(RSBContext ctx)
         {
