@@ -111,7 +111,7 @@ namespace MelmeTro.QbOps {
                 if (doSearch) {
                     //The first time through, we save this connection
                     //so we can continue to search the recordset later.
-                    connectionTable.Add(connectionGuid, bpSearch);
+                    connectionTable.Put(connectionGuid, bpSearch);
 
                     //1. Open QB Connection
                     OpenQBConnection(ctx, bpSearch, connectionGuid);

@@ -91,7 +91,7 @@ namespace MelmeTro.QbOps
                 {
                     //The first time through, we save this connection
                     //so we can continue to search the recordset later.
-                    connectionTable.Add(connectionGuid, checkSearch);
+                    connectionTable.Put(connectionGuid, checkSearch);
 
                     //1. Open QB Connection
                     OpenQBConnection(ctx, checkSearch, connectionGuid);

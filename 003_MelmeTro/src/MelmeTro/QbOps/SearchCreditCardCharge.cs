@@ -116,7 +116,7 @@ namespace MelmeTro.QbOps
                 {
                     // The search is registered before the connection opens. If opening fails, the
                     // catch block still finds a table entry to close.
-                    QBBase.connectionTable.Add(connectionGuid, search);
+                    QBBase.connectionTable.Put(connectionGuid, search);
                     OpenQBConnection(ctx, search, connectionGuid);
 
                     int xmlName = 11;

@@ -104,7 +104,7 @@ namespace MelmeTro.QbOps
                 {
                     // The search is stored before connecting so that the catch block can close it
                     // if opening fails.
-                    QBBase.connectionTable.Add(connectionGuid, search);
+                    QBBase.connectionTable.Put(connectionGuid, search);
                     OpenQBConnection(ctx, search, connectionGuid);
 
                     int xmlName = 10;

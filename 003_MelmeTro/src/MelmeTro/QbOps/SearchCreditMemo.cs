@@ -93,7 +93,7 @@ namespace MelmeTro.QbOps {
                 if (isStartSearch) {
                     // The search is registered before connecting so that a failed open can still
                     // be closed by the catch block.
-                    QBBase.connectionTable.Add(connectionGuid,search);
+                    QBBase.connectionTable.Put(connectionGuid,search);
 				    OpenQBConnection(ctx,search,connectionGuid);
 
 

@@ -115,7 +115,7 @@ namespace MelmeTro.QbOps
                     }
 
                     //standard search by QB Classic
-                    QBBase.connectionTable.Add(SConnectionGuid, vS); 
+                    QBBase.connectionTable.Put(SConnectionGuid, vS); 
                     OpenQBConnection(ctx, vS, SConnectionGuid);
 
                     vS.SetStartIndex(12);

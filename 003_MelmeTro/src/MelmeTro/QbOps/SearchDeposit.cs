@@ -76,7 +76,7 @@ namespace MelmeTro.QbOps
 
                 if(BNewQbSearch){
                     //standard search by QB Classic
-                    QBBase.connectionTable.Add(SConnectionGuid, vS); 
+                    QBBase.connectionTable.Put(SConnectionGuid, vS); 
                     OpenQBConnection(ctx, vS, SConnectionGuid);
 
                     vS.SetStartIndex(20);//deposit

@@ -163,7 +163,7 @@ namespace MelmeTro.QbOps
                 if (doSearch)
                 {
                     //add to connection table
-                    connectionTable.Add(connGUID, qbSearcher);
+                    connectionTable.Put(connGUID, qbSearcher);
                     OpenQBConnection(ctx, qbSearcher, connGUID);
 
                     // Set search type.

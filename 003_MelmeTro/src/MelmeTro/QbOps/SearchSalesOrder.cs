@@ -111,7 +111,7 @@ namespace MelmeTro.QbOps
                 if (doSearch)
                 {
                     // add to connection table
-                    connectionTable.Add(connGUID, qbSearcher);
+                    connectionTable.Put(connGUID, qbSearcher);
                     OpenQBConnection(ctx, qbSearcher, connGUID);
                     // Set the search type
                     qbSearcher.SetStartIndex(14);

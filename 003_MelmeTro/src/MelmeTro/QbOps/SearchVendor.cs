@@ -138,7 +138,7 @@ namespace MelmeTro.QbOps
 
                     // The search is registered before it runs so later calls with the same guid
                     // can pick it up; the close on the error path takes no guid.
-                    connectionTable.Add(connGuid, search);
+                    connectionTable.Put(connGuid, search);
 
                     OpenQBConnection(ctx, search, connGuid);
 

@@ -98,7 +98,7 @@ namespace MelmeTro.QbOps
                 {
                     // The search is registered before it runs so a later call with this guid can
                     // fetch the next page.
-                    connectionTable.Add(connGuid, search);
+                    connectionTable.Put(connGuid, search);
 
                     OpenQBConnection(ctx, search, connGuid);
 
