@@ -68,7 +68,7 @@ namespace MelmeTro.QbOps {
 				// connect to QB and do the search
 				if(bNew) {
 					// Store the fresh connection in our persistent connection table
-					QBBase.connectionTable.Em(connectionGuid, eobjSearch);
+					QBBase.connectionTable.Put(connectionGuid, eobjSearch);
 					OpenQBConnection(ctx,eobjSearch,connectionGuid);
 					eobjSearch.SetStartIndex(13);
 					String referenceNumber = ctx.GetInput("referencenumber");

@@ -76,7 +76,7 @@ public void Exec(MIRORELContext ctx) {
         if (newSearch) {
 		    // Registration happens before the connection opens, so a later call can find this
 		    // object by guid.
-		    QBBase.connectionTable.Em(connID, objSearch);
+		    QBBase.connectionTable.Put(connID, objSearch);
             OpenQBConnection(ctx,objSearch, connID); 
 		    nsoftware.InQB.ETimeTracking info=new nsoftware.InQB.ETimeTracking();
 
