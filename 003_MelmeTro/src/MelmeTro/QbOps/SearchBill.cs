@@ -82,7 +82,7 @@ namespace MelmeTro.QbOps {
         if (newSearch) {
           // The search is stored under the guid before the connection opens, so a later page can
           // find it. A missing guid is stored under that empty key.
-          connectionTable.SetAt(connectionId, search);
+          connectionTable.Put(connectionId, search);
           OpenQBConnection(ctx, search, connectionId);
           search.SetStartIndex(3);
 

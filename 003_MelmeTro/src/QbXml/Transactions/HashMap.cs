@@ -15,7 +15,6 @@ namespace QbXml.Transactions
 		private static object K(object key) { return key ?? NullKey; }
 
 		public void Put(object key, object value) { table[K(key)] = value; }
-		public void SetAt(object key, object value) { table[K(key)] = value; }
 
 		public object Get(object key) { return table[K(key)]; }
 		public object Ef(object key) { return table[K(key)]; }
