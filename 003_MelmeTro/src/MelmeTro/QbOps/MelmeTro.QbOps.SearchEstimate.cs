@@ -134,7 +134,7 @@ namespace MelmeTro.QbOps {
 						CloseQBConnection(ctx,eobjSearch,connectionGuid);
 					}
 				} else {
-					eobjSearch = (EObjSearch)QBBase.connectionTable.Ef(connectionGuid);
+					eobjSearch = (EObjSearch)QBBase.connectionTable.Get(connectionGuid);
 					if(pageSize > 0 && eobjSearch.GetResultCount() > 0) {
 						if(maxResults <= 0 || resultCount < maxResults) {
 							String sResultCount = ctx.GetInput("rows@next");

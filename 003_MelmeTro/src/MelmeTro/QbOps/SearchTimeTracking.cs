@@ -134,7 +134,7 @@ public void Exec(MIRORELContext ctx) {
 			CloseQBConnection(ctx,objSearch, connID);
 		}
         }else {
-         objSearch = (nsoftware.InQB.EObjSearch)QBBase.connectionTable.Ef(connID);
+         objSearch = (nsoftware.InQB.EObjSearch)QBBase.connectionTable.Get(connID);
           // A stored search with paging off or no results left has nothing more to return, so it
           // is closed.
           if (pageSize > 0 && objSearch.GetResultCount() > 0) {
