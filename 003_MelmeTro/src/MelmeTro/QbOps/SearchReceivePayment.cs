@@ -254,7 +254,7 @@ namespace MelmeTro.QbOps
                 {
                     // A continuation reuses the stored searcher, so this page comes from the same
                     // result set as the first call.
-                    qbSearcher = (EObjSearch)QBBase.connectionTable.getValue(connGUID);
+                    qbSearcher = (EObjSearch)QBBase.connectionTable.Get(connGUID);
                     if (pageSize > 0 && qbSearcher.GetResultCount() > 0)
                     {
                         if (max > 0 && searchCount >= max) CloseQBConnection(ctx, qbSearcher, connGUID); // Close unused connections!

@@ -199,7 +199,7 @@ namespace MelmeTro.QbOps
                 {
                     // The continuation uses the searcher stored under this guid, so it reads the
                     // same result set.
-                    qbSearcher = (EObjSearch)QBBase.connectionTable.getValue(connGUID);
+                    qbSearcher = (EObjSearch)QBBase.connectionTable.Get(connGUID);
                     if (pageSize > 0 && qbSearcher.GetResultCount() > 0)
                     {
                         if (max > 0 && searchCount >= max) CloseQBConnection(ctx, qbSearcher, connGUID); // Close unused connections!
