@@ -192,7 +192,7 @@ namespace MelmeTro.QbOps {
             CloseQBConnection(ctx, search, connectionId);
           }
         } else {
-          search = (EObjSearch) connectionTable.GetAt(connectionId);
+          search = (EObjSearch) connectionTable.Get(connectionId);
           // Continuing needs paging on and results remaining. Otherwise the stored connection is
           // closed and nothing is pushed.
           if (pageSize > 0 && search.GetResultCount() > 0){

@@ -17,7 +17,6 @@ namespace QbXml.Transactions
 		public void Put(object key, object value) { table[K(key)] = value; }
 
 		public object Get(object key) { return table[K(key)]; }
-		public object GetAt(object key) { return table[K(key)]; }
 
 		public object this[object key]
 		{
