@@ -12,19 +12,19 @@ namespace QbXml.Transactions
 		private static readonly object NullKey = new object();
 		private readonly Hashtable table = Hashtable.Synchronized(new Hashtable());
 
-		private static object K(object key) { return key ?? NullKey; }
+		private static object TableKey(object key) { return key ?? NullKey; }
 
-		public void Put(object key, object value) { table[K(key)] = value; }
+		public void Put(object key, object value) { table[TableKey(key)] = value; }
 
-		public object Get(object key) { return table[K(key)]; }
+		public object Get(object key) { return table[TableKey(key)]; }
 
 		public object this[object key]
 		{
-			get { return table[K(key)]; }
-			set { table[K(key)] = value; }
+			get { return table[TableKey(key)]; }
+			set { table[TableKey(key)] = value; }
 		}
 
-		public bool ContainsKey(object key) { return table.ContainsKey(K(key)); }
-		public void Remove(object key) { table.Remove(K(key)); }
+		public bool ContainsKey(object key) { return table.ContainsKey(TableKey(key)); }
+		public void Remove(object key) { table.Remove(TableKey(key)); }
 	}
 }
