@@ -1,4 +1,0 @@
-Partial Class PanelAccount
-    Inherits DevExpress.XtraEditors.XtraUserControl
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class PanelPropertyDetails
-    Inherits System.Windows.Forms.UserControl
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class frmCylavio
-    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class frmTotalBookingSummary
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class panelAccessControl
-    Inherits DevExpress.XtraEditors.XtraUserControl
-
-End Class

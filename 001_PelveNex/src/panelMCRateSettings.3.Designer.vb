@@ -1,4 +1,0 @@
-Partial Class panelMCRateSettings
-    Inherits DevExpress.XtraEditors.XtraUserControl
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class panelMCSpecificPropertyDetails
-    Inherits DevExpress.XtraEditors.XtraUserControl
-
-End Class
