@@ -10,7 +10,7 @@ namespace QbXml.Transactions
     /// </summary>
     internal abstract class EPP
     {
-        public abstract string Pt();
+        public abstract string FindChild();
         public abstract string PJ();
     }
 
@@ -94,7 +94,7 @@ namespace QbXml.Transactions
             return this.prefix;
         }
 
-        public override string Pt()
+        public override string FindChild()
         {
             return this.name;
         }
@@ -107,7 +107,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// First child element with the given name, or null.
         /// </summary>
-        public XmlElement Pt(string childName)
+        public XmlElement FindChild(string childName)
         {
             for (int i = 0; i < this.Children.Count; i++)
             {

@@ -948,7 +948,7 @@ namespace QbXml.Transactions
 					XmlElement node = null;
 					if (inputInfo != null)
 					{
-						node = inputInfo.Pt(this.Fields[index].GetTag());
+						node = inputInfo.FindChild(this.Fields[index].GetTag());
 					}
 					// A missing element or group resets that field to empty, so earlier values
 					// never survive a reload.
@@ -967,7 +967,7 @@ namespace QbXml.Transactions
 					XmlElement node = null;
 					if (resultInfo != null)
 					{
-						node = resultInfo.Pt(this.Fields[index].GetTag());
+						node = resultInfo.FindChild(this.Fields[index].GetTag());
 					}
 					if (node != null)
 					{

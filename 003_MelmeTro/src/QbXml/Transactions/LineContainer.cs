@@ -113,7 +113,7 @@ namespace QbXml.Transactions
             while (num < nodes.Rh())
             {
                 XmlElement element = (XmlElement)nodes.RP(num);
-                if (element.Pt().Equals(ItemName) || element.Pt().Equals(Quantity))
+                if (element.FindChild().Equals(ItemName) || element.FindChild().Equals(Quantity))
                 {
                     SetValue(reader.GetValue(element));
                 }
