@@ -128,10 +128,6 @@ namespace QbXml.Transactions
             return this.Text.ToString();
         }
 
-        public string GetContent()
-        {
-            return this.Text.ToString();
-        }
 
         public int Ps()
         {
