@@ -437,7 +437,7 @@ namespace QbXml.Transactions
 		private DataResult ApplyIndexer(DataResult result)
 		{
 			// attach a indexer for table and column names (uses persist)
-			wE B;
+			SelectStatement B;
 			i indexer = null;
 
 			// Indexing needs IndexLocation; when it is empty the result is returned unwrapped.
@@ -489,7 +489,7 @@ namespace QbXml.Transactions
 
 		internal DataResult ApplyAutoCache(CacheDatabase cache, DataResult result)
 		{
-			wE B;
+			SelectStatement B;
 
 			B = Command.b();
 
@@ -566,18 +566,18 @@ namespace QbXml.Transactions
 				throw new System.Exception("Cannot execute command from cache if it has not been configured.");
 			}
 
-			if (!(CMD.E is ii))
+			if (!(CMD.E is CacheStatement))
 			{
 				return new EmptyResult();
 			}
 
-			ii SELECTIR = (ii)CMD.E;
+			CacheStatement SELECTIR = (CacheStatement)CMD.E;
 
-			if (SELECTIR.t() || (SELECTIR.agc is wE))
+			if (SELECTIR.t() || (SELECTIR.agc is SelectStatement))
 			{
 				return WriteCacheUpdate(cacheDb, CMD, PARAMS, REC, true);
 			}
-			else if (SELECTIR.agc is iJ)
+			else if (SELECTIR.agc is DeleteStatement)
 			{
 				return ReadIntoCache(cacheDb, CMD, PARAMS, REC, true);
 			}
@@ -589,7 +589,7 @@ namespace QbXml.Transactions
 		{
 			REC[0] = 0;
 
-			ii SIR = (ii)CMD.E;
+			CacheStatement SIR = (CacheStatement)CMD.E;
 			SqlCommand cacheCommand = SqlCommand.m(SIR.agc);
 			string Q = SIR.afq;
 
@@ -681,7 +681,7 @@ namespace QbXml.Transactions
 		{
 			REC[0] = 0;
 
-			ii SIR = (ii)CMD.E;
+			CacheStatement SIR = (CacheStatement)CMD.E;
 
 			// A table rename is applied in the database first, and every later step then uses the
 			// new name.
@@ -945,7 +945,7 @@ namespace QbXml.Transactions
 				throw new System.Exception("Trying to execute non text command in cache.");
 			}
 
-			iN source = Command.E.t();
+			SqlStatement source = Command.E.t();
 
 			// Maps the source table name to its cache-side name.
 			source.afq = CacheKeyUtil.R(source.afq);

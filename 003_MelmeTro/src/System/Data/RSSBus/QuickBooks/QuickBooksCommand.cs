@@ -50,7 +50,7 @@ public class QuickBooksCommand : System.Data.Common.DbCommand, System.Data.IDbCo
    private bool designTimeVisible = true;
    private string commandText = "";
    private QbXml.Transactions.QueryExecutor executor = null;
-   private QbXml.Transactions.iL[] statements = null;
+   private QbXml.Transactions.CommandStatement[] statements = null;
 /// <summary>
 /// The core must exist before Connection is set, because the setter passes the connection's cache
 /// to commandCore.
@@ -349,10 +349,10 @@ private void ParseStatements() {
 // rebuilt on each call.
 if (!connection.R() && this.CommandType == CommandType.Text && string.IsNullOrEmpty(QbXml.Transactions.QuickBooksDefaults.Store.i("QueryProcessor")))  {
 if (statements == null) {
-statements  = QbXml.Transactions.iL.J(commandText);
+statements  = QbXml.Transactions.CommandStatement.J(commandText);
 }
 } else {
-statements = new QbXml.Transactions.iL[] { QbXml.Transactions.iL.h(commandText) };
+statements = new QbXml.Transactions.CommandStatement[] { QbXml.Transactions.CommandStatement.h(commandText) };
 }
 }
 private bool IsSystemStatement() {

@@ -11,7 +11,7 @@ namespace System.Data.RSSBus.QuickBooks
     /// </summary>
     public class QuickBooksDataReader : DbDataReader
     {
-        private readonly iL[] statements;
+        private readonly CommandStatement[] statements;
         private readonly QueryExecutor executor;
         private int statementIndex = -1;
         private DataResult result;
@@ -23,7 +23,7 @@ namespace System.Data.RSSBus.QuickBooks
 
         public event EventHandler Closed;
 
-        internal QuickBooksDataReader(iL[] statements, QueryExecutor executor)
+        internal QuickBooksDataReader(CommandStatement[] statements, QueryExecutor executor)
         {
             this.statements = statements;
             this.executor = executor;

@@ -393,7 +393,7 @@ namespace QbXml.Transactions
 
 		public Nv(SqlCommand command, CacheConnection session)
 		{
-			wE select = command.b();
+			SelectStatement select = command.b();
 			AllColumns = select != null && select.AllColumns;
 			if (select != null)
 			{

@@ -251,7 +251,7 @@ namespace QbXml.Transactions
 				throw new Exception("System table [" + command.b().afq + "] does not exist. Use sys_tables or sys_tablecolumns.");
 			}
 			DataTable selected = table;
-			wE select = command.b();
+			SelectStatement select = command.b();
 			if (select.afr != null)
 			{
 				selected = table.Clone();

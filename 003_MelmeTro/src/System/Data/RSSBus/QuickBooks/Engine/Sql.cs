@@ -12,7 +12,7 @@ namespace QbXml.Transactions
 	public class SqlCommand
 	{
 		/// <summary>The parsed statement; null when the text is not SQL (a bare procedure or table name).</summary>
-		public iN E;
+		public SqlStatement E;
 		protected string text = "";
 
 		public SqlCommand() { }
@@ -24,13 +24,13 @@ namespace QbXml.Transactions
 		public string ER() { return text; }
 
 		/// <summary>The SELECT, or null.</summary>
-		public wE b() { return E as wE; }
+		public SelectStatement b() { return E as SelectStatement; }
 
 		/// <summary>The EXEC, or null.</summary>
 		public ExecStatement x() { return E as ExecStatement; }
 
 		/// <summary>A CACHE statement; this engine parses none.</summary>
-		public ii g() { return E as ii; }
+		public CacheStatement g() { return E as CacheStatement; }
 
 		/// <summary>Design-time schema, internal, truncate, reset, create and updategram forms; this engine parses none of them.</summary>
 		public InternalQuery EE() { return null; }
@@ -57,7 +57,7 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>Wraps a statement tree.</summary>
-		public static SqlCommand m(iN statement)
+		public static SqlCommand m(SqlStatement statement)
 		{
 			SqlCommand c = new SqlCommand();
 			c.E = statement;
@@ -75,12 +75,12 @@ namespace QbXml.Transactions
 	/// <summary>
 	/// A statement of a command as the command holds it; the text is parsed when it is SQL.
 	/// </summary>
-	public class iL : SqlCommand
+	public class CommandStatement : SqlCommand
 	{
 		/// <summary>Splits the text at semicolons outside quotes and parses each statement.</summary>
-		public static iL[] J(string sql)
+		public static CommandStatement[] J(string sql)
 		{
-			List<iL> list = new List<iL>();
+			List<CommandStatement> list = new List<CommandStatement>();
 			foreach (string part in StatementParser.Split(sql))
 			{
 				list.Add(h(part));
@@ -90,9 +90,9 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>One statement; text that is not SQL stays unparsed (E is null).</summary>
-		public static iL h(string sql)
+		public static CommandStatement h(string sql)
 		{
-			iL c = new iL();
+			CommandStatement c = new CommandStatement();
 			c.text = sql == null ? "" : sql.Trim();
 			if (StatementParser.LooksLikeSql(c.text))
 			{
@@ -103,7 +103,7 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>Base of the statement trees: the table (afq), its criteria (afr), columns (afp) and joins (afu).</summary>
-	public class iN
+	public class SqlStatement
 	{
 		public string afq;
 		public ICriterion afr;
@@ -111,48 +111,48 @@ namespace QbXml.Transactions
 		public AttributeList<object> afu = new AttributeList<object>();
 		public string Text = "";
 
-		public iN t() { return (iN)MemberwiseClone(); }
+		public SqlStatement t() { return (SqlStatement)MemberwiseClone(); }
 
 		public string A() { return Text; }
 	}
 
 	/// <summary>SELECT columns FROM table [WHERE criteria] [ORDER BY column [ASC|DESC], ...].</summary>
-	public class wE : iN
+	public class SelectStatement : SqlStatement
 	{
 		public bool AllColumns;
 		public List<KeyValuePair<string, bool>> OrderBy = new List<KeyValuePair<string, bool>>();
 	}
 
 	/// <summary>INSERT INTO table (columns) VALUES (values).</summary>
-	public class InsertStatement : iN
+	public class InsertStatement : SqlStatement
 	{
 		public List<string> Columns = new List<string>();
 		public List<QueryValue> Values = new List<QueryValue>();
 	}
 
 	/// <summary>UPDATE table SET column = value, ... [WHERE criteria].</summary>
-	public class UpdateStatement : iN
+	public class UpdateStatement : SqlStatement
 	{
 		public List<string> Columns = new List<string>();
 		public List<QueryValue> Values = new List<QueryValue>();
 	}
 
 	/// <summary>DELETE FROM table [WHERE criteria].</summary>
-	public class iJ : iN
+	public class DeleteStatement : SqlStatement
 	{
 	}
 
 	/// <summary>EXEC[UTE] procedure [@name = value, ...]; afq holds the procedure name.</summary>
-	public class ExecStatement : iN
+	public class ExecStatement : SqlStatement
 	{
 		public List<string> Names = new List<string>();
 		public List<QueryValue> Values = new List<QueryValue>();
 	}
 
 	/// <summary>A CACHE statement (its inner statement agc, target table afq); this engine parses none.</summary>
-	public class ii : iN
+	public class CacheStatement : SqlStatement
 	{
-		public iN agc;
+		public SqlStatement agc;
 		public string agd;
 		public bool E, K, N, w, i;
 		public new bool t() { return false; }
@@ -380,10 +380,10 @@ namespace QbXml.Transactions
 			return parts;
 		}
 
-		public iN ParseStatement()
+		public SqlStatement ParseStatement()
 		{
 			string keyword = Word();
-			iN statement;
+			SqlStatement statement;
 			switch (keyword.ToUpperInvariant())
 			{
 				case "SELECT": statement = ParseSelect(); break;
@@ -402,9 +402,9 @@ namespace QbXml.Transactions
 			return statement;
 		}
 
-		private wE ParseSelect()
+		private SelectStatement ParseSelect()
 		{
-			wE s = new wE();
+			SelectStatement s = new SelectStatement();
 			if (TryWord("TOP")) Literal();
 			do
 			{
@@ -465,9 +465,9 @@ namespace QbXml.Transactions
 			return s;
 		}
 
-		private iJ ParseDelete()
+		private DeleteStatement ParseDelete()
 		{
-			iJ s = new iJ();
+			DeleteStatement s = new DeleteStatement();
 			Expect("FROM");
 			s.afq = Identifier();
 			if (TryWord("WHERE")) s.afr = ParseOr();

@@ -162,14 +162,14 @@ namespace QbXml.Transactions
 
 		public DataResult Run(int mode, int[] affected)
 		{
-			iN statement = command.E;
+			SqlStatement statement = command.E;
 			if (statement == null)
 			{
 				string name = command.v().Trim();
 				if (commandType == 512) statement = SqlCommand.t("SELECT * FROM [" + name + "]").E;
 				else statement = new ExecStatement { afq = name };
 			}
-			if (statement is wE) return Select((wE)statement, mode);
+			if (statement is SelectStatement) return Select((SelectStatement)statement, mode);
 			if (statement is ExecStatement) return Exec((ExecStatement)statement, mode);
 
 			TableDef table = TableCatalog.Get(statement.afq);
@@ -210,7 +210,7 @@ namespace QbXml.Transactions
 			return new EmptyResult(affected[0]);
 		}
 
-		private DataResult Select(wE select, int mode)
+		private DataResult Select(SelectStatement select, int mode)
 		{
 			TableDef table = TableCatalog.Get(select.afq);
 			List<ColumnDef> columns = new List<ColumnDef>();
@@ -477,14 +477,14 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>What the operations read about the statement ("_query"): its table and text.</summary>
-		private RSBItem Describe(iN statement, TableDef table)
+		private RSBItem Describe(SqlStatement statement, TableDef table)
 		{
 			RSBItem query = HostBridge.NewItem(session);
 			query.SetAttr("table", table == null ? statement.afq : table.Name);
 			query.SetAttr("tablename", table == null ? statement.afq : table.Name);
 			query.SetAttr("query", command.v());
 			query.SetAttr("_hashcode", "" + command.GetHashCode());
-			if (statement is wE)
+			if (statement is SelectStatement)
 			{
 				RSBItem tableItem = HostBridge.NewItem(session);
 				tableItem.SetAttr("tablename", table.Name);
@@ -510,7 +510,7 @@ namespace QbXml.Transactions
 			return attr.StartsWith("qb:", StringComparison.OrdinalIgnoreCase) ? attr.Substring(3) : attr;
 		}
 
-		private static DataTable NewTable(TableDef table, List<ColumnDef> columns, wE select)
+		private static DataTable NewTable(TableDef table, List<ColumnDef> columns, SelectStatement select)
 		{
 			DataTable result = new DataTable(table.Name);
 			Dictionary<string, int> seen = new Dictionary<string, int>(StringComparer.OrdinalIgnoreCase);
