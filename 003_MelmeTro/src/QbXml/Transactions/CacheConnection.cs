@@ -154,7 +154,7 @@ private string MapIgnoredType(string dataType) {
             }
         }
     }
-    if (ignoredTypes.NK() > 0) {
+    if (ignoredTypes.Count() > 0) {
         if (ignoredTypes.Contains(dataType.ToLower())) {
             type = "string";
         }
@@ -168,15 +168,15 @@ private static SchemaCache GetGlobalSchemaCache(string key,int duration) {
     }
     string lowerKey = key.ToLower();
     lock (SyncRoot) {
-        SchemaCache cache = SchemaCaches.Ef(lowerKey);
+        SchemaCache cache = SchemaCaches.Get(lowerKey);
         if (cache == null || cache.E(duration)) {
             cache = new SchemaCache();
-            SchemaCaches.Em(lowerKey,cache);
+            SchemaCaches.Put(lowerKey,cache);
         }
 
-        foreach (string k in SchemaCaches.Ez()){
-            if (SchemaCaches.Ef(k).E(duration)) {
-                SchemaCaches.EP(k);
+        foreach (string k in SchemaCaches.Keys()){
+            if (SchemaCaches.Get(k).E(duration)) {
+                SchemaCaches.Remove(k);
             }
         }
         return cache;
@@ -205,10 +205,10 @@ private AttributeList<RSBItem> GetCachedColumns(string scope,string table,Schema
         return null;
     }
     if (access == SchemaCatalog.CatalogAccess.kU) {
-        columns = cache.pj.Ef(table.ToUpper());
+        columns = cache.pj.Get(table.ToUpper());
     }
     else {
-        columns = cache.K.Ef(table.ToUpper());
+        columns = cache.K.Get(table.ToUpper());
     }
     if (columns != null) {
         columns = CacheKeyUtil.Eu(columns);
@@ -230,18 +230,18 @@ private RSBItem GetCachedTable(string scope,string table,SchemaCatalog.CatalogAc
 
     if (kind == b.aet ){
         if (access == SchemaCatalog.CatalogAccess.kT) {
-            item = cache.pk.Ef(key);
+            item = cache.pk.Get(key);
         }
         else if (access == SchemaCatalog.CatalogAccess.kU) {
-            item = cache.pl.Ef(key);
+            item = cache.pl.Get(key);
         }
     }
     else if (kind == b.aen){
         if (access == SchemaCatalog.CatalogAccess.kT) {
-            item = cache.N.Ef(key);
+            item = cache.N.Get(key);
         }
         else if (access == SchemaCatalog.CatalogAccess.kU) {
-            item = cache.i.Ef(key);
+            item = cache.i.Get(key);
         }
     }
     
@@ -256,7 +256,7 @@ private RSBItem GetCachedTable(string scope,string table,SchemaCatalog.CatalogAc
 }
 
 private void StoreCachedColumns(string scope,string table,AttributeList<RSBItem> columns,SchemaCatalog.CatalogAccess access,int duration){
-    if (columns == null || columns.NK() == 0 || table == null || table.Length == 0 || duration <= 0) {
+    if (columns == null || columns.Count() == 0 || table == null || table.Length == 0 || duration <= 0) {
         return;
     }
     lock (SyncRoot) {
@@ -265,10 +265,10 @@ private void StoreCachedColumns(string scope,string table,AttributeList<RSBItem>
             return;
         }
         if (access == SchemaCatalog.CatalogAccess.kU) {
-            cache.pj.Em(table.ToUpper(),columns);
+            cache.pj.Put(table.ToUpper(),columns);
         }
         else{
-            cache.K.Em(table.ToUpper(),columns);
+            cache.K.Put(table.ToUpper(),columns);
         }
     }
 }
@@ -285,18 +285,18 @@ private void StoreCachedTable(string scope,string table,RSBItem item,SchemaCatal
         string key = table.ToUpper();
         if (kind == b.aet ) {
             if (access == SchemaCatalog.CatalogAccess.kT) {
-                cache.pk.Em(key,item);            
+                cache.pk.Put(key,item);            
             }
             else if (access == SchemaCatalog.CatalogAccess.kU) {
-                cache.pl.Em(key,item);            
+                cache.pl.Put(key,item);            
             }
         }
         else if (kind == b.aen){
             if (access == SchemaCatalog.CatalogAccess.kT) {
-                cache.N.Em(key,item);            
+                cache.N.Put(key,item);            
             }
             else if (access == SchemaCatalog.CatalogAccess.kU) {
-                cache.i.Em(key,item);            
+                cache.i.Put(key,item);            
             }
         }
     }
@@ -441,7 +441,7 @@ private RE BuildCacheOptions() {
         }
     }
 
-    String cacheOptions = settings.Ef("cacheoptions");
+    String cacheOptions = settings.Get("cacheoptions");
     if (cacheOptions != null && cacheOptions.Length > 0) {
         cacheOptions = StringHelper.A(cacheOptions,"\\s+","");
         String[] optionList = StringUtil.Em(cacheOptions,",");
@@ -490,36 +490,36 @@ public void PutSetting(string key,string value) {
         settings = new KeyedStore<string,string>();
     }
     if (value != null) {
-        settings.Em(normalized,value);
+        settings.Put(normalized,value);
     }
 }
 
 public string GetSetting(string key){  
-    String value = settings.Ef(key.ToLower());  
+    String value = settings.Get(key.ToLower());  
     return value;
 }
 
 public void LoadDefaultSettings() {  
     if (this.settings.ContainsKey("other")) {
-        LoadSettingsString(settings.Ef("other"));
+        LoadSettingsString(settings.Get("other"));
     }
     if (this.settings.ContainsKey("applicationsettings")) {
-        LoadSettingsString(settings.Ef("applicationsettings"));
+        LoadSettingsString(settings.Get("applicationsettings"));
     }
 }
 
 public void LoadSettingsString(string text) {
     ParameterMap map = ColumnLookup.h(text);
-    EntryEnumerator keys = map.EL();
-    while (keys.Eg()) {
-        String key = (String)keys.Eq();
-        String value = (String)map.Ef(key);
+    EntryEnumerator keys = map.EnumerateKeys();
+    while (keys.MoveNext()) {
+        String key = (String)keys.Current();
+        String value = (String)map.Get(key);
         PutSetting(key,value);
     }   
 }
 
 public void LoadRuntimeSettings() {
-    String fileName = this.settings.Ef("runtimesettings");
+    String fileName = this.settings.Get("runtimesettings");
     if (fileName == null || fileName.Length <= 0) {
         return;
     }
@@ -544,10 +544,10 @@ public void LoadRuntimeSettings() {
     content = StringUtil.h(content,start,end + 1).Replace("\r\n","\n").Replace("\n",";");
     ParameterMap map = ColumnLookup.h(content);
     
-    EntryEnumerator keys = map.EL();
-    while (keys.Eg()) {
-        string key = (string)keys.Eq();
-        this.SetSetting(key,(string)map.Ef(key));
+    EntryEnumerator keys = map.EnumerateKeys();
+    while (keys.MoveNext()) {
+        string key = (string)keys.Current();
+        this.SetSetting(key,(string)map.Get(key));
     }   
 }
 
@@ -557,7 +557,7 @@ public void LoadDynamicProperties() {
         return;
     }
     AttributeList<RSBItem> inputs = this.GetInputItems();
-    using (ts<RSBItem> e = inputs.EL()) {
+    using (SnapshotEnumerator<RSBItem> e = inputs.Enumerate()) {
         while (e.MoveNext()) {
             RSBItem input = e.get_Current();
             string name = input.GetAttr("info:name");
@@ -568,7 +568,7 @@ public void LoadDynamicProperties() {
             }
             if (!settings.ContainsKey(name)) {
                 String defaultValue = input.GetAttr("info:default");
-                this.settings.Em(name, defaultValue == null ? "" : defaultValue);
+                this.settings.Put(name, defaultValue == null ? "" : defaultValue);
             }
         }
     }
@@ -579,7 +579,7 @@ public AttributeList<RSBItem> GetInputItems() {
     string scriptName = CacheKeyUtil.iA + "." + CacheKeyUtil.iD;
     if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.t(scriptName.ToUpper())) {
         AttributeList<RSBItem> items = this.LoadSchemaItems(CacheKeyUtil.iA,true);
-        using (ts<RSBItem> e = items.EL()) {
+        using (SnapshotEnumerator<RSBItem> e = items.Enumerate()) {
             while (e.MoveNext()) {
                 RSBItem item = e.get_Current();
                 String type = item.GetAttr("info:type");
@@ -693,7 +693,7 @@ private bool ToBool(string value) {
 }
 
 public bool IsCacheMetadataEnabled() {
-    string value = settings.Ef(CacheMetadataKey);
+    string value = settings.Get(CacheMetadataKey);
     if (value != null && value.Length > 0) {
         return this.ToBool(value);
     }
@@ -710,15 +710,15 @@ public bool AllowMultipleSyncs() {
 }
 
 public string GetStoresUppercaseSetting() {
-    return this.settings.Ef(StoresUppercaseKey);
+    return this.settings.Get(StoresUppercaseKey);
 }
 
 public string GetStoresLowercaseSetting() {
-    return this.settings.Ef(StoresLowercaseKey);
+    return this.settings.Get(StoresLowercaseKey);
 }
 
 public string GetEnforcePrimaryKeysSetting() {
-    return this.settings.Ef(EnforcePrimaryKeysKey);
+    return this.settings.Get(EnforcePrimaryKeysKey);
 }
 
 public bool IsOffline() {
@@ -776,9 +776,9 @@ public AttributeList<RSBItem> FilterItems(string table, AttributeList<RSBItem> i
     AttributeList<NP> properties = CacheKeyUtil.N(pattern,table);
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
     int ordinal = 0;
-    for (int index = 0; index < items.NK(); index++) {
+    for (int index = 0; index < items.Count(); index++) {
         string isList = "false"; 
-        RSBItem item = items.Ef(index);
+        RSBItem item = items.ItemAt(index);
         string type = item.GetAttr("info:type").ToUpper();
         if (type.Equals("OUTPUT")||type.Equals("DATA")) {
         }
@@ -845,7 +845,7 @@ public AttributeList<RSBItem> GetTableMetadata() {
 
 public AttributeList<RSBItem> LoadSchemaItems(string table,bool isTable) {
     ParameterMap parameters = new ParameterMap();
-    parameters.Em("@info","1");
+    parameters.Put("@info","1");
     string path = this.GetFilePath(table,isTable);
     AttributeList<RSBItem> items = ItemFactory.E(this.ExecuteCommand(path,parameters,1,D.ria));
     return items;
@@ -853,7 +853,7 @@ public AttributeList<RSBItem> LoadSchemaItems(string table,bool isTable) {
 
 public AttributeList<RSBItem> LoadSchemaItemsFromScript(string script) {
     ParameterMap parameters = new ParameterMap();
-    parameters.Em("@info","1");
+    parameters.Put("@info","1");
     AttributeList<RSBItem> items = ItemFactory.E(this.ExecuteCommand(script,parameters,1,D.ria));
     return items;
 }
@@ -884,14 +884,14 @@ public void LoadSchemaCaches(SqlCommand command) {
     }
     
     if (definitions != null) {
-        using (ts<iR> e = definitions.EL()) {
+        using (SnapshotEnumerator<iR> e = definitions.Enumerate()) {
             for (;e.MoveNext();) {
                 iR definition = e.get_Current();
                 if (definition is iv) {
-                    functions.Em((definition.N).ToUpper(),SqlFunctionExpression.Create((iv)definition,IdentityTracker));
+                    functions.Put((definition.N).ToUpper(),SqlFunctionExpression.Create((iv)definition,IdentityTracker));
                 }
                 else if (definition.K == QbXml.Transactions.iP.agd) {
-                    tableSchemas.Em((definition.N).ToUpper(),definition.agf);
+                    tableSchemas.Put((definition.N).ToUpper(),definition.agf);
                 }
             }
         }
@@ -901,7 +901,7 @@ public void LoadSchemaCaches(SqlCommand command) {
 public SqlFunctionExpression GetColumnSchema(string name) {
     string key = name.ToUpper();
     if (functions.ContainsKey(key)) {
-        return functions.Ef(key);
+        return functions.Get(key);
     } 
     return null;
 }
@@ -909,7 +909,7 @@ public SqlFunctionExpression GetColumnSchema(string name) {
 public TableSchema GetTableSchema(string name) {
     string key = name.ToUpper();
     if (tableSchemas.ContainsKey(key)) {
-        return tableSchemas.Ef(key);    
+        return tableSchemas.Get(key);    
     }
     return null;
 }
@@ -999,8 +999,8 @@ internal void WriteCacheBegin(string table,Nv schema,bool truncate) {
     item.SetAttr("tableName",table);
     item.SetAttr("transactionid", transactionId);
     item.SetAttr("truncate",truncate ? "true" : "false");
-    for (int index = 0; index < schema.aeq.NK(); index++) {
-        NJ column = schema.aeq.Ef(index);
+    for (int index = 0; index < schema.aeq.Count(); index++) {
+        NJ column = schema.aeq.ItemAt(index);
         item.SetAttr("colName",column.t(),index);
         item.SetAttr("colType",column.O(),index);
     }
@@ -1114,15 +1114,15 @@ private string GetExtension(string fileName) {
 }
 
 public string GetSettingOrDefault(string key,string defaultValue) {
-    string value = settings.Ef(key.ToLower());
+    string value = settings.Get(key.ToLower());
     return value == null ? defaultValue : value;    
 }
 
 public AttributeList<string> GetSettingNames() {
     AttributeList<string> names = new AttributeList<string>();
-    EntryEnumerator keys = settings.EL();
-    while (keys.Eg()) {
-        string key = (string)keys.Eq();
+    EntryEnumerator keys = settings.EnumerateKeys();
+    while (keys.MoveNext()) {
+        string key = (string)keys.Current();
         names.Add(key);
     }
     return names;
@@ -1162,10 +1162,10 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         if (requestType == D.rii) { 
             RSBItem input = engineConnection.Ni();
             input.CopyFrom(engineConnection.NN());
-            EntryEnumerator keys = settings.EL();
-            while (keys.Eg()) {
-                string key = (string)keys.Eq();
-                parameters.Em(key,settings.Ef(key));
+            EntryEnumerator keys = settings.EnumerateKeys();
+            while (keys.MoveNext()) {
+                string key = (string)keys.Current();
+                parameters.Put(key,settings.Get(key));
             }
         }
         RSBBasicItem[] contexts = null;
@@ -1199,19 +1199,19 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
     }
     switch (method) {
     case 0:
-        parameters.Em("@x-http-method","GET");
+        parameters.Put("@x-http-method","GET");
         break;
     case 1:
-        parameters.Em("@x-http-method","POST");
+        parameters.Put("@x-http-method","POST");
         break;
     case 2:
-        parameters.Em("@x-http-method","MERGE");
+        parameters.Put("@x-http-method","MERGE");
         break;
     case 3:
-        parameters.Em("@x-http-method","DELETE");
+        parameters.Put("@x-http-method","DELETE");
         break;
     case 4:
-        parameters.Em("@x-http-method","GETDELETED");
+        parameters.Put("@x-http-method","GETDELETED");
         break;
     }
     
@@ -1236,7 +1236,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         if (command.J() != null) {
             RSBItem output = engineConnection.NN();
             ((QbItemWrapper)output).EP(true);
-            using (ts<@if> columns = command.J().K.EL()) {
+            using (SnapshotEnumerator<@if> columns = command.J().K.Enumerate()) {
                 while (columns.MoveNext()) {
                     @if column = columns.get_Current();
                     output.SetAttr("columnname#",column.agg);
@@ -1296,15 +1296,15 @@ public void ClearPendingQuery() {
 internal string BuildConnectionString(bool includeHidden) {
     StringBuilder builder = new StringBuilder();
     LineItemGroupList keys = new LineItemGroupList();
-    EntryEnumerator e = settings.EL();
-    while (e.Eg()) {
-        string key = (string)e.Eq();
+    EntryEnumerator e = settings.EnumerateKeys();
+    while (e.MoveNext()) {
+        string key = (string)e.Current();
         keys.Add(key);
     }
     keys.Sort();
     for (int index = 0; index < keys.Eq(); index++) {
         String key = (String)keys.Eh(index);
-        string value = settings.Ef(key);
+        string value = settings.Get(key);
         if (value.Equals("") || key.Equals(ConnectionObjectKey)) {
             continue;
         }
@@ -1326,7 +1326,7 @@ public void SetPendingQuery(RSBItem item,ParameterMap parameters,string script,R
         pendingQuery = null;
     }
     else {
-        parameters.Em(C.ph,token);
+        parameters.Put(C.ph,token);
         PendingQuery query = new PendingQuery();
         query.E = token;
         query.tc = parameters;
@@ -1365,7 +1365,7 @@ public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withDa
             names.Add(pattern.ToUpper());
         }
         
-        if (tables.NK() <= 0 || metadata.NK() <= 0) {
+        if (tables.Count() <= 0 || metadata.Count() <= 0) {
             string scriptFile = "";
             string cacheTable = "";
             
@@ -1389,7 +1389,7 @@ public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withDa
             AttributeList<RSBItem> localItems = this.GetCachedTableItems(kind);
             RSBItem item = null;
             
-            using (ts<RSBItem> e = localItems.EL()) {
+            using (SnapshotEnumerator<RSBItem> e = localItems.Enumerate()) {
                 for(;e.MoveNext();) {
                     item = e.get_Current();
                     string name = item.GetAttr(CacheKeyUtil.Ny);
@@ -1407,7 +1407,7 @@ public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withDa
             if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptFile)) || CacheKeyUtil.t(scriptFile.ToUpper())) {
                 string scriptPath = StringHelper.EO(this.GetLocation(),scriptFile);
                 if (!StringHelper.EL(pattern)) {
-                    parameters.Em("TableName",pattern);
+                    parameters.Put("TableName",pattern);
                 }                
                 AttributeList<RSBItem> scriptItems = null;
                 DbConnection2 cacheConnection = null;
@@ -1421,7 +1421,7 @@ public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withDa
                             scriptItems = null;
                         }
                     }
-                    if (scriptItems == null || scriptItems.NK() < 1) {
+                    if (scriptItems == null || scriptItems.Count() < 1) {
                         LineItemGroupList rows = this.ExecuteCommand(scriptPath,parameters,0,D.ril);
                         scriptItems = ItemFactory.E(rows);
                         if (this.IsCacheMetadataEnabled()) {
@@ -1437,7 +1437,7 @@ public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withDa
                     this.CloseCacheConnection(cacheConnection);
                 }
 
-                using (ts<RSBItem> e = scriptItems.EL()) {
+                using (SnapshotEnumerator<RSBItem> e = scriptItems.Enumerate()) {
                     for (;e.MoveNext();) { 
                         item = e.get_Current();
                         string name = item.GetAttr(CacheKeyUtil.Ny);
@@ -1457,15 +1457,15 @@ public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withDa
         
         string nameAttr = CacheKeyUtil.Ny;
         foreach(String name in names) {
-            using (ts<RSBItem> e = tables.EL()) {
+            using (SnapshotEnumerator<RSBItem> e = tables.Enumerate()) {
                 for (;e.MoveNext();) {
                     RSBItem table = e.get_Current();
                     string tableName = table.GetAttr(nameAttr);
-                    if (!ColumnNameComparer.Ey(tableName,name)) {
+                    if (!ColumnNameComparer.AreEqual(tableName,name)) {
                         continue;
                     }
                     this.StoreCachedTable(connectionSignature,tableName,table,SchemaCatalog.CatalogAccess.kT,kind,SchemaCacheDuration);
-                    if (!StringHelper.EL(pattern) && !ColumnNameComparer.Ey(tableName,pattern)) {                
+                    if (!StringHelper.EL(pattern) && !ColumnNameComparer.AreEqual(tableName,pattern)) {                
                         continue;
                     }
                     if (!withData) {
@@ -1474,16 +1474,16 @@ public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withDa
                     break;
                 }
             }
-            using (ts<RSBItem> e = metadata.EL()) {
+            using (SnapshotEnumerator<RSBItem> e = metadata.Enumerate()) {
                 for (;e.MoveNext();) {
                     RSBItem table = e.get_Current();
                     string tableName = table.GetAttr(nameAttr);
-                    if (!ColumnNameComparer.Ey(tableName,name)) {
+                    if (!ColumnNameComparer.AreEqual(tableName,name)) {
                         continue;
                     }
                     this.StoreCachedTable(connectionSignature,tableName,table,SchemaCatalog.CatalogAccess.kU,kind,SchemaCacheDuration);
 
-                    if (!StringHelper.EL(pattern) && !ColumnNameComparer.Ey(tableName,pattern)) {                
+                    if (!StringHelper.EL(pattern) && !ColumnNameComparer.AreEqual(tableName,pattern)) {                
                         continue;
                     }
                     if (withData) {
@@ -1502,7 +1502,7 @@ public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withDa
         throw ex;
     }
     long end = ClockUtil.Eq();
-    message.Append("Success: " + result.NK() + " results (" + (end - start) + " ms)");
+    message.Append("Success: " + result.Count() + " results (" + (end - start) + " ms)");
     if (log) {
         this.WriteLog(message.ToString(),1);
     }
@@ -1519,8 +1519,8 @@ public AttributeList<RSBItem> GetCachedTableItems(b kind) {
         files = this.GetScriptFiles();
     }
 
-    for (int j = 0; j < files.NK(); j++) {
-        RSBItem file = files.Ef(j);
+    for (int j = 0; j < files.Count(); j++) {
+        RSBItem file = files.ItemAt(j);
         string name = this.GetScriptName(file.GetAttr("rsb:filename"));
         bool isDesign = this.IsDesignFile(file.GetAttr("rsb:filename"));
         if (isTable && isDesign) {
@@ -1543,8 +1543,8 @@ public AttributeList<RSBItem> GetCachedTableItems(b kind) {
     }
 
     AttributeList<RSBItem> embedded = this.GetEmbeddedScripts();
-    for (int j = 0; j < embedded.NK(); j++) {
-        string embeddedName = embedded.Ef(j).GetAttr("embeddedname");
+    for (int j = 0; j < embedded.Count(); j++) {
+        string embeddedName = embedded.ItemAt(j).GetAttr("embeddedname");
         if (names.Contains(this.GetScriptName(embeddedName.ToUpper()))) {
             continue;
         }
@@ -1553,11 +1553,11 @@ public AttributeList<RSBItem> GetCachedTableItems(b kind) {
         }
         if (isTable && embeddedName.EndsWith(".RSD")) {
             RSBItem item = ItemFactory.m();
-            b methods = this.ParseMethods(embedded.Ef(j).GetAttr("info:methods"));
+            b methods = this.ParseMethods(embedded.ItemAt(j).GetAttr("info:methods"));
             if (kind == methods) {
                 names.Add(this.GetScriptName(embeddedName).ToUpper());
                 item.SetAttr(CacheKeyUtil.Ny,this.GetScriptName(embeddedName));
-                item.SetAttr(CacheKeyUtil.Nb,embedded.Ef(j).GetAttr("info:properties"));
+                item.SetAttr(CacheKeyUtil.Nb,embedded.ItemAt(j).GetAttr("info:properties"));
                 result.Add(item);
             }
         }
@@ -1565,7 +1565,7 @@ public AttributeList<RSBItem> GetCachedTableItems(b kind) {
             RSBItem item = ItemFactory.m();
             names.Add(this.GetScriptName(embeddedName).ToUpper());
             item.SetAttr(CacheKeyUtil.Ny,this.GetScriptName(embeddedName));
-            item.SetAttr(CacheKeyUtil.Nb,embedded.Ef(j).GetAttr("info:properties"));
+            item.SetAttr(CacheKeyUtil.Nb,embedded.ItemAt(j).GetAttr("info:properties"));
             result.Add(item);
         }
     }
@@ -1575,7 +1575,7 @@ public AttributeList<RSBItem> GetCachedTableItems(b kind) {
 private AttributeList<RSBItem> GetEmbeddedScripts() {
     ParameterMap parameters = new ParameterMap();
     string[] names = PairHolder.Pq();
-    parameters.Em("@info","1");
+    parameters.Put("@info","1");
     AttributeList<RSBItem> scripts = new AttributeList<RSBItem>();
     for (int i = 0; i < names.Length; i++) {
         string name = names[i];
@@ -1654,7 +1654,7 @@ private AttributeList<RSBItem> GetScriptFiles() {
             }
         }
 
-        using (ts<RSBItem> e = files.EL()) {
+        using (SnapshotEnumerator<RSBItem> e = files.Enumerate()) {
             for(;e.MoveNext();) {
                 RSBItem entry = e.get_Current();
                 string fullPath = entry.GetAttr("rsb:fullpath");
@@ -1681,7 +1681,7 @@ public AttributeList<RSBItem> GetSchemaColumnItems(string table) {
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
     if (tableType == Nh.anq) {
         AttributeList<RSBItem> items = this.GetFilteredItems(table,"*=*");
-        using (ts<RSBItem> e = items.EL()) {
+        using (SnapshotEnumerator<RSBItem> e = items.Enumerate()) {
             while (e.MoveNext()) {
                 RSBItem item = e.get_Current();
                 string type = item.GetAttr("info:type");
@@ -1728,8 +1728,8 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
         cachedMetadata = this.GetCachedColumns(connectionSignature,table,SchemaCatalog.CatalogAccess.kU,SchemaCacheDuration);
         if (cachedColumns != null && cachedMetadata != null) {
             if (ResultCache != null) {
-                ResultCache.ue.Em(table.ToLower(),cachedMetadata);
-                ResultCache.E.Em(table.ToLower(),cachedColumns); 
+                ResultCache.ue.Put(table.ToLower(),cachedMetadata);
+                ResultCache.E.Put(table.ToLower(),cachedColumns); 
             }
             if (access == SchemaCatalog.CatalogAccess.kT) {
                 result = cachedColumns;
@@ -1751,8 +1751,8 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
                 metadata = columns;
             }
             if (ResultCache != null) {
-                ResultCache.ue.Em(table.ToLower(),metadata);
-                ResultCache.E.Em(table.ToLower(),columns);
+                ResultCache.ue.Put(table.ToLower(),metadata);
+                ResultCache.E.Put(table.ToLower(),columns);
             }
             this.StoreCachedColumns(connectionSignature,table,columns,SchemaCatalog.CatalogAccess.kT,SchemaCacheDuration);
             this.StoreCachedColumns(connectionSignature,table,metadata,SchemaCatalog.CatalogAccess.kU,SchemaCacheDuration);
@@ -1763,7 +1763,7 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
                 result = columns;
             }
         }
-        if (result.NK() <= 0) {
+        if (result.Count() <= 0) {
             throw new Exception("Unable to retrieve columns for table [" + table + "].");
         }
     }
@@ -1773,7 +1773,7 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
         throw ex;
     }
     end = ClockUtil.Eq();
-    message.Append("Success: " + result.NK() + " results (" + (end - start) + " ms)");    
+    message.Append("Success: " + result.Count() + " results (" + (end - start) + " ms)");    
     this.WriteLog(message.ToString(),1);
     return result;
 }
@@ -1781,8 +1781,8 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
 public AttributeList<RSBItem> BuildColumnItems(string table,AttributeList<RSBItem> metadata) {
     AttributeList<RSBItem> columns = new AttributeList<RSBItem>();
     int ordinal = 0;
-    for (int index = 0; index < metadata.NK(); index++) {
-        RSBItem item = metadata.Ef(index);
+    for (int index = 0; index < metadata.Count(); index++) {
+        RSBItem item = metadata.ItemAt(index);
         string dataType = item.GetAttr(CacheKeyUtil.ED);
         dataType = this.MapIgnoredType(dataType);
         string scale = item.GetAttr(CacheKeyUtil.acp);
@@ -1820,7 +1820,7 @@ public AttributeList<RSBItem> GetTableColumnItems(string table) {
     string scriptName = CacheKeyUtil.it + "." + CacheKeyUtil.iD;
     string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
     ParameterMap parameters = new ParameterMap();
-    parameters.Em("TableName",table); 
+    parameters.Put("TableName",table); 
     DbConnection2 cacheConnection = null;
     try {
         if (this.IsCacheMetadataEnabled()) {
@@ -1831,11 +1831,11 @@ public AttributeList<RSBItem> GetTableColumnItems(string table) {
             catch (Exception) {
             }
         }
-        if (columns.NK() == 0 && !this.IsOffline()) {
+        if (columns.Count() == 0 && !this.IsOffline()) {
             LineItemGroupList rows = this.ExecuteCommand(scriptPath,parameters,0, D.ril);
             columns = ItemFactory.E(rows);
             if (this.IsCacheMetadataEnabled()) {
-                using (ts<RSBItem> e = columns.EL()) {
+                using (SnapshotEnumerator<RSBItem> e = columns.Enumerate()) {
                     for (;e.MoveNext();) {
                         RSBItem column = e.get_Current();
                         column.SetAttr("tablename",table);
@@ -1887,7 +1887,7 @@ private void CloseCacheConnection(DbConnection2 connection) {
 
 protected internal bool ReplaceTableRows(DbConnection2 connection, string table, AttributeList<RSBItem> rows,string tableName) {
     bool success = false;
-    if (connection == null || rows == null || rows.NK() == 0 || table == null || table.Equals("")) {
+    if (connection == null || rows == null || rows.Count() == 0 || table == null || table.Equals("")) {
         return success;
     }
     String sql;
@@ -1913,7 +1913,7 @@ private bool InsertCachedRows(DbConnection2 connection, string table, AttributeL
     bool success = false;
     string paramPrefix = connection.NK();
     int paramIndex = 1;
-    if (connection == null || rows == null || rows.NK() == 0 || table == null || table.Equals("")) {
+    if (connection == null || rows == null || rows.Count() == 0 || table == null || table.Equals("")) {
         return success;
     }
     try {
@@ -1921,7 +1921,7 @@ private bool InsertCachedRows(DbConnection2 connection, string table, AttributeL
         string columnNames = "";
         string paramNames = "";
         LineItemGroupList attrNames = new LineItemGroupList();
-        String[] attrs = rows.Ef(0).ListAttrs();
+        String[] attrs = rows.ItemAt(0).ListAttrs();
         for (int index = 0; index < attrs.Length; index++) {
             string attr = attrs[index];
             if (!columnNames.Equals("")) {
@@ -1939,7 +1939,7 @@ private bool InsertCachedRows(DbConnection2 connection, string table, AttributeL
         if (!DbOperations.m(connection,table)) {
             DbOperations.A(connection,createSql);
         }
-        using (ts<RSBItem> e = rows.EL()) {
+        using (SnapshotEnumerator<RSBItem> e = rows.Enumerate()) {
             while (e.MoveNext()) {
                 RSBItem row = e.get_Current();
                 LineItemGroupList values = new LineItemGroupList(); 
@@ -2081,12 +2081,12 @@ public void InitializeConnection() {
     }
 
     if (this.settings.ContainsKey("emptyvaluemode")){
-        EmptyValueMode = ValueMode.E(settings.Ef("emptyvaluemode"));
+        EmptyValueMode = ValueMode.E(settings.Get("emptyvaluemode"));
     }
     if (this.settings.ContainsKey("nullvaluemode")){
-        NullValueMode = ValueMode.N(settings.Ef("nullvaluemode"));
+        NullValueMode = ValueMode.N(settings.Get("nullvaluemode"));
     }
-    string maxconnections = settings.Ef("maxconnections");
+    string maxconnections = settings.Get("maxconnections");
     if (maxconnections != null && maxconnections.Length > 0){
         try {            
             int numconnections = Int32.Parse(maxconnections);
@@ -2102,7 +2102,7 @@ public void InitializeConnection() {
 }
 
 private wu GetCacheDbType() {
-    string dbType = settings.Ef("cachedbtype");
+    string dbType = settings.Get("cachedbtype");
     wu defaultType = wu.adl;
     if (dbType == null || dbType.Length <= 0) {
         return defaultType;
@@ -2316,13 +2316,13 @@ internal  void RefreshDesignTimeCache() {
         DesignTimeStore.Eb();
         AttributeList<string> names = new AttributeList<string>();
         AttributeList<RSBItem> items = this.GetTableItems(null);
-        using (ts<RSBItem> e = items.EL()) {
+        using (SnapshotEnumerator<RSBItem> e = items.Enumerate()) {
             for(;e.MoveNext();) {
                 RSBItem item = e.get_Current();
                 names.Add(CacheKeyUtil.O(item));
             }
         }
-        using (ts<string> e = names.EL()) {
+        using (SnapshotEnumerator<string> e = names.Enumerate()) {
             for(;e.MoveNext();) {
                 string name = e.get_Current();
                 AttributeList<RSBItem> columns = this.GetSchemaItems(name);
@@ -2331,13 +2331,13 @@ internal  void RefreshDesignTimeCache() {
         }
         names = new AttributeList<string>();
         items = this.GetProcedureItems(null);
-        using (ts<RSBItem> e = items.EL()) {
+        using (SnapshotEnumerator<RSBItem> e = items.Enumerate()) {
             for(;e.MoveNext();) {
                 RSBItem item = e.get_Current();
                 names.Add(CacheKeyUtil.O(item));
             }
         }
-        using (ts<string> e = names.EL()) {
+        using (SnapshotEnumerator<string> e = names.Enumerate()) {
             for(;e.MoveNext();) {
                 string name = e.get_Current();
                 AttributeList<RSBItem> columns = this.GetSchemaItems(name);
@@ -2346,7 +2346,7 @@ internal  void RefreshDesignTimeCache() {
         }
 
         AttributeList<RSBItem> tables = this.GetTableMetadata();
-        using (ts<RSBItem> e = tables.EL()) {
+        using (SnapshotEnumerator<RSBItem> e = tables.Enumerate()) {
             for(;e.MoveNext();) {
                 RSBItem table = e.get_Current();
                 string name = table.GetAttr(CacheKeyUtil.Ny);
@@ -2368,8 +2368,8 @@ public bool IsStreaming() {
 public AttributeList<RSBItem> GetTablesMatching(string pattern) {
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
     AttributeList<RSBItem> tables = this.GetCachedTableItems(b.aeo);
-    for (int index = 0; index < tables.NK(); index++) {
-        string name = tables.Ef(index).GetAttr(CacheKeyUtil.Ny);
+    for (int index = 0; index < tables.Count(); index++) {
+        string name = tables.ItemAt(index).GetAttr(CacheKeyUtil.Ny);
         if (!StringHelper.EL(pattern) && !StringUtil.EA(pattern,name)) {
             continue;
         }
@@ -2384,8 +2384,8 @@ public AttributeList<RSBItem> GetTableInputItems(string table) {
     AttributeList<RSBItem> items = null;
     items = this.GetTableItemsForName(table);
     int ordinal = 0;
-    for (int index = 0; index < items.NK(); index++) {
-        RSBItem item = items.Ef(index);
+    for (int index = 0; index < items.Count(); index++) {
+        RSBItem item = items.ItemAt(index);
         string type = item.GetAttr("info:type").ToUpper();
         if (!type.Equals("INPUT")) {
             continue;
@@ -2416,8 +2416,8 @@ public AttributeList<RSBItem> GetTableInputItems(string table) {
 public AttributeList<RSBItem> GetTableItemsForName(string table) {
     AttributeList<RSBItem> tables = this.GetCachedTableItems(b.aeo);
     AttributeList<string> names = new AttributeList<string>();
-    for (int i = 0; i < tables.NK(); i++) {
-        names.Add(tables.Ef(i).GetAttr(CacheKeyUtil.Ny).ToUpper());
+    for (int i = 0; i < tables.Count(); i++) {
+        names.Add(tables.ItemAt(i).GetAttr(CacheKeyUtil.Ny).ToUpper());
     } 
     if (names.Contains(table.ToUpper())) {
         return this.LoadSchemaItems(table,false);

@@ -216,7 +216,7 @@ namespace QbXml.Transactions
 		private void Challenge(SqlCommand COMMAND)
 		{
 			// Commands with a join are refused unless the IsJoinSupport default is enabled.
-			if ((COMMAND.b() != null) && (COMMAND.b().afu.NK() > 0) && (!QuickBooksDefaults.Store.E("IsJoinSupport")))
+			if ((COMMAND.b() != null) && (COMMAND.b().afu.Count() > 0) && (!QuickBooksDefaults.Store.E("IsJoinSupport")))
 			{
 				throw QbXml.Transactions.A.E(402);
 			}
@@ -384,7 +384,7 @@ namespace QbXml.Transactions
 					// The query cache is used only online, outside schema-only mode, and for reads
 					// without joins.
 					if (queryCache != null && !Session.IsOffline() && (MODE & 2) == 0 &&
-						Command.b() != null && Command.b().afu.NK() <= 0)
+						Command.b() != null && Command.b().afu.Count() <= 0)
 					{
 						ds = queryCache.R(this);
 					}

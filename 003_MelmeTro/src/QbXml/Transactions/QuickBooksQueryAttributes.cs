@@ -340,7 +340,7 @@ namespace QbXml.Transactions
                     // ComparisonCriterion, so another ICriterion type would throw
                     // InvalidCastException.
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "timemodified"))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "timemodified"))
                     {
                         if (comparison.ago.Equals(">") || comparison.ago.Equals(">="))
                         {
@@ -352,10 +352,10 @@ namespace QbXml.Transactions
                             if (comparison.agp.J() && parameters != null)
                             {
                                 ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
-                                if (parameter != null && parameter.abz != null)
+                                if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
-                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                    value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
                             builder.Append(value.agy);
@@ -384,7 +384,7 @@ namespace QbXml.Transactions
             else
             {
                 ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                if (ColumnNameComparer.Ey(comparison.agn.agy, "timemodified"))
+                if (ColumnNameComparer.AreEqual(comparison.agn.agy, "timemodified"))
                 {
                     if (comparison.ago.Equals("<") || comparison.ago.Equals("<="))
                     {
@@ -392,10 +392,10 @@ namespace QbXml.Transactions
                         if (comparison.agp.J() && parameters != null)
                         {
                             ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
-                            if (parameter != null && parameter.abz != null)
+                            if (parameter != null && parameter.Value != null)
                             {
                                 ValueKind kind = ValueKind.String;
-                                value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                value = new QueryValue(System.String.Concat(parameter.Value), kind);
                             }
                         }
                         builder.Append(value.agy);
@@ -421,7 +421,7 @@ namespace QbXml.Transactions
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "date") || ColumnNameComparer.Ey(comparison.agn.agy, "txndate"))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "date") || ColumnNameComparer.AreEqual(comparison.agn.agy, "txndate"))
                     {
                         if (comparison.ago.Equals(">") || comparison.ago.Equals(">="))
                         {
@@ -429,10 +429,10 @@ namespace QbXml.Transactions
                             if (comparison.agp.J() && parameters != null)
                             {
                                 ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
-                                if (parameter != null && parameter.abz != null)
+                                if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
-                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                    value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
                             builder.Append(value.agy);
@@ -459,7 +459,7 @@ namespace QbXml.Transactions
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "date") || ColumnNameComparer.Ey(comparison.agn.agy, "txndate"))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "date") || ColumnNameComparer.AreEqual(comparison.agn.agy, "txndate"))
                     {
                         if (comparison.ago.Equals("<") || comparison.ago.Equals("<="))
                         {
@@ -467,10 +467,10 @@ namespace QbXml.Transactions
                             if (comparison.agp.J() && parameters != null)
                             {
                                 ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
-                                if (parameter != null && parameter.abz != null)
+                                if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
-                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                    value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
                             builder.Append(value.agy);
@@ -500,28 +500,28 @@ namespace QbXml.Transactions
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "name") || ColumnNameComparer.Ey(comparison.agn.agy, "fullname") || ColumnNameComparer.Ey(comparison.agn.agy, "parentname"))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "name") || ColumnNameComparer.AreEqual(comparison.agn.agy, "fullname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname"))
                     {
                         // Any operator other than = or LIKE on these three columns throws, so this
                         // method also validates the Name filter. AppendName, by contrast, skips
                         // such comparisons without throwing.
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                         {
                             QueryValue value = comparison.agp;
                             if (comparison.agp.J() && parameters != null)
                             {
                                 ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
-                                if (parameter != null && parameter.abz != null)
+                                if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
-                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                    value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
                             String result = value.agy;
                             // The parentname check comes first so it wins over "=". This keeps it
                             // consistent with AppendName, which appends a trailing ":" to
                             // parentname values.
-                            if (ColumnNameComparer.Ey(comparison.agn.agy, "parentname"))
+                            if (ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname"))
                             {
                                 builder.Append("STARTSWITH");
                             }
@@ -573,20 +573,20 @@ namespace QbXml.Transactions
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "referencenumber") || ColumnNameComparer.Ey(comparison.agn.agy, "refnumber"))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "referencenumber") || ColumnNameComparer.AreEqual(comparison.agn.agy, "refnumber"))
                     {
                         // Operators other than = and LIKE on the reference-number columns throw
                         // here.
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                         {
                             QueryValue value = comparison.agp;
                             if (comparison.agp.J() && parameters != null)
                             {
                                 ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
-                                if (parameter != null && parameter.abz != null)
+                                if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
-                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                    value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
                             String result = value.agy;
@@ -637,7 +637,7 @@ namespace QbXml.Transactions
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "balance"))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "balance"))
                     {
                         if (comparison.ago.Equals(">") || comparison.ago.Equals(">="))
                         {
@@ -645,10 +645,10 @@ namespace QbXml.Transactions
                             if (comparison.agp.J() && parameters != null)
                             {
                                 ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
-                                if (parameter != null && parameter.abz != null)
+                                if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
-                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                    value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
                             builder.Append(value.agy);
@@ -676,7 +676,7 @@ namespace QbXml.Transactions
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "balance"))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "balance"))
                     {
                         if (comparison.ago.Equals("<") || comparison.ago.Equals("<="))
                         {
@@ -684,10 +684,10 @@ namespace QbXml.Transactions
                             if (comparison.agp.J() && parameters != null)
                             {
                                 ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
-                                if (parameter != null && parameter.abz != null)
+                                if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
-                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                    value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
                             builder.Append(value.agy);
@@ -716,18 +716,18 @@ namespace QbXml.Transactions
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "name") || ColumnNameComparer.Ey(comparison.agn.agy, "fullname") || ColumnNameComparer.Ey(comparison.agn.agy, "parentname"))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "name") || ColumnNameComparer.AreEqual(comparison.agn.agy, "fullname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname"))
                     {
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                         {
                             QueryValue value = comparison.agp;
                             if (comparison.agp.J() && parameters != null)
                             {
                                 ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
-                                if (parameter != null && parameter.abz != null)
+                                if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
-                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                    value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
                             String result = value.agy;
@@ -747,7 +747,7 @@ namespace QbXml.Transactions
                             }
                             // The ":" is added after the % trimming, so 'Acme%' ends as 'Acme:'
                             // rather than 'Acme%:'.
-                            if (ColumnNameComparer.Ey(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
+                            if (ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
                             {
                                 result += ":";
                             }
@@ -775,18 +775,18 @@ namespace QbXml.Transactions
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "referencenumber") || ColumnNameComparer.Ey(comparison.agn.agy, "refnumber"))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "referencenumber") || ColumnNameComparer.AreEqual(comparison.agn.agy, "refnumber"))
                     {
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                         {
                             QueryValue value = comparison.agp;
                             if (comparison.agp.J() && parameters != null)
                             {
                                 ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
-                                if (parameter != null && parameter.abz != null)
+                                if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
-                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                    value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
                             String result = value.agy;
@@ -822,18 +822,18 @@ namespace QbXml.Transactions
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "entity") || ColumnNameComparer.Ey(comparison.agn.agy, "entityid"))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "entity") || ColumnNameComparer.AreEqual(comparison.agn.agy, "entityid"))
                     {
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                         {
                             QueryValue value = comparison.agp;
                             if (comparison.agp.J() && parameters != null)
                             {
                                 ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
-                                if (parameter != null && parameter.abz != null)
+                                if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
-                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                    value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
                             String result = value.agy;
@@ -845,7 +845,7 @@ namespace QbXml.Transactions
                             {
                                 result = StringUtil.h(result, 1, result.Length);
                             }
-                            if (ColumnNameComparer.Ey(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
+                            if (ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
                             {
                                 result += ":";
                             }
@@ -873,18 +873,18 @@ namespace QbXml.Transactions
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "itemname") || ColumnNameComparer.Ey(comparison.agn.agy, "itemid"))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "itemname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "itemid"))
                     {
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                         {
                             QueryValue value = comparison.agp;
                             if (comparison.agp.J() && parameters != null)
                             {
                                 ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
-                                if (parameter != null && parameter.abz != null)
+                                if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
-                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                    value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
                             String result = value.agy;
@@ -896,7 +896,7 @@ namespace QbXml.Transactions
                             {
                                 result = StringUtil.h(result, 1, result.Length);
                             }
-                            if (ColumnNameComparer.Ey(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
+                            if (ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
                             {
                                 result += ":";
                             }
@@ -923,18 +923,18 @@ namespace QbXml.Transactions
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "accountname") || ColumnNameComparer.Ey(comparison.agn.agy, "accountid"))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "accountname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "accountid"))
                     {
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                         {
                             QueryValue value = comparison.agp;
                             if (comparison.agp.J() && parameters != null)
                             {
                                 ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
-                                if (parameter != null && parameter.abz != null)
+                                if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
-                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                    value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
                             String result = value.agy;
@@ -946,7 +946,7 @@ namespace QbXml.Transactions
                             {
                                 result = StringUtil.h(result, 1, result.Length);
                             }
-                            if (ColumnNameComparer.Ey(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
+                            if (ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
                             {
                                 result += ":";
                             }
@@ -973,18 +973,18 @@ namespace QbXml.Transactions
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "classname") || ColumnNameComparer.Ey(comparison.agn.agy, "classid"))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "classname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "classid"))
                     {
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                         {
                             QueryValue value = comparison.agp;
                             if (comparison.agp.J() && parameters != null)
                             {
                                 ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
-                                if (parameter != null && parameter.abz != null)
+                                if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
-                                    value = new QueryValue(System.String.Concat(parameter.abz), kind);
+                                    value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
                             String result = value.agy;
@@ -996,7 +996,7 @@ namespace QbXml.Transactions
                             {
                                 result = StringUtil.h(result, 1, result.Length);
                             }
-                            if (ColumnNameComparer.Ey(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
+                            if (ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
                             {
                                 result += ":";
                             }
@@ -1027,19 +1027,19 @@ namespace QbXml.Transactions
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
                     // LIKE selects a WithChildren form whether or not the value holds any %. The %
                     // trimming is done separately, in AppendEntity.
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "entity") && comparison.ago.Equals("="))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "entity") && comparison.ago.Equals("="))
                     {
                         builder.Append("Name");
                     }
-                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "entity") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "entity") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                     {
                         builder.Append("NameWithChildren");
                     }
-                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "entityid") && comparison.ago.Equals("="))
+                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "entityid") && comparison.ago.Equals("="))
                     {
                         builder.Append("ID");
                     }
-                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "entityid") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "entityid") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                     {
                         builder.Append("IDWithChildren");
                     }
@@ -1064,19 +1064,19 @@ namespace QbXml.Transactions
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "accountname") && comparison.ago.Equals("="))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "accountname") && comparison.ago.Equals("="))
                     {
                         builder.Append("Name");
                     }
-                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "accountname") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "accountname") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                     {
                         builder.Append("NameWithChildren");
                     }
-                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "accountid") && comparison.ago.Equals("="))
+                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "accountid") && comparison.ago.Equals("="))
                     {
                         builder.Append("ID");
                     }
-                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "accountid") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "accountid") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                     {
                         builder.Append("IDWithChildren");
                     }
@@ -1100,19 +1100,19 @@ namespace QbXml.Transactions
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "itemname") && comparison.ago.Equals("="))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "itemname") && comparison.ago.Equals("="))
                     {
                         builder.Append("Name");
                     }
-                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "itemname") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "itemname") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                     {
                         builder.Append("NameWithChildren");
                     }
-                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "itemid") && comparison.ago.Equals("="))
+                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "itemid") && comparison.ago.Equals("="))
                     {
                         builder.Append("ID");
                     }
-                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "itemid") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "itemid") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                     {
                         builder.Append("IDWithChildren");
                     }
@@ -1136,19 +1136,19 @@ namespace QbXml.Transactions
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.Ey(comparison.agn.agy, "classname") && comparison.ago.Equals("="))
+                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "classname") && comparison.ago.Equals("="))
                     {
                         builder.Append("Name");
                     }
-                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "classname") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "classname") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                     {
                         builder.Append("NameWithChildren");
                     }
-                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "classid") && comparison.ago.Equals("="))
+                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "classid") && comparison.ago.Equals("="))
                     {
                         builder.Append("ID");
                     }
-                    else if (ColumnNameComparer.Ey(comparison.agn.agy, "classid") && ColumnNameComparer.Ey(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "classid") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
                     {
                         builder.Append("IDWithChildren");
                     }
@@ -1176,7 +1176,7 @@ namespace QbXml.Transactions
                 // Columns are matched through ColumnNameComparer.Ey, as in the other methods.
                 // Supporting a new filter column means adding it here as well as to the matching
                 // Append method, or the validate pass rejects it.
-                if (ColumnNameComparer.Ey(comparison.agn.agy, "account") || ColumnNameComparer.Ey(comparison.agn.agy, "accountid") || ColumnNameComparer.Ey(comparison.agn.agy, "accountname") || ColumnNameComparer.Ey(comparison.agn.agy, "accountspayable") || ColumnNameComparer.Ey(comparison.agn.agy, "accountspayableid") || ColumnNameComparer.Ey(comparison.agn.agy, "accountsreceivable") || ColumnNameComparer.Ey(comparison.agn.agy, "accountsreceivableid") || ColumnNameComparer.Ey(comparison.agn.agy, "activestatus") || ColumnNameComparer.Ey(comparison.agn.agy, "balance") || ColumnNameComparer.Ey(comparison.agn.agy, "billid") || ColumnNameComparer.Ey(comparison.agn.agy, "billpaymentid") || ColumnNameComparer.Ey(comparison.agn.agy, "buildassemblyid") || ColumnNameComparer.Ey(comparison.agn.agy, "ccchargeid") || ColumnNameComparer.Ey(comparison.agn.agy, "cccreditid") || ColumnNameComparer.Ey(comparison.agn.agy, "checkid") || ColumnNameComparer.Ey(comparison.agn.agy, "class") || ColumnNameComparer.Ey(comparison.agn.agy, "classid") || ColumnNameComparer.Ey(comparison.agn.agy, "classname") || ColumnNameComparer.Ey(comparison.agn.agy, "creditmemoid") || ColumnNameComparer.Ey(comparison.agn.agy, "customerid") || ColumnNameComparer.Ey(comparison.agn.agy, "customername") || ColumnNameComparer.Ey(comparison.agn.agy, "date") || ColumnNameComparer.Ey(comparison.agn.agy, "depositid") || ColumnNameComparer.Ey(comparison.agn.agy, "deposittoaccount") || ColumnNameComparer.Ey(comparison.agn.agy, "deposittoaccountid") || ColumnNameComparer.Ey(comparison.agn.agy, "deposittoaccountname") || ColumnNameComparer.Ey(comparison.agn.agy, "employeename") || ColumnNameComparer.Ey(comparison.agn.agy, "employeeid") || ColumnNameComparer.Ey(comparison.agn.agy, "endmodifieddate") || ColumnNameComparer.Ey(comparison.agn.agy, "endtxndate") || ColumnNameComparer.Ey(comparison.agn.agy, "entity") || ColumnNameComparer.Ey(comparison.agn.agy, "entityid") || ColumnNameComparer.Ey(comparison.agn.agy, "estimateid") || ColumnNameComparer.Ey(comparison.agn.agy, "fullname") || ColumnNameComparer.Ey(comparison.agn.agy, "id") || ColumnNameComparer.Ey(comparison.agn.agy, "includejobs") || ColumnNameComparer.Ey(comparison.agn.agy, "inventoryadjustmentid") || ColumnNameComparer.Ey(comparison.agn.agy, "invoiceid") || ColumnNameComparer.Ey(comparison.agn.agy, "isactive") || ColumnNameComparer.Ey(comparison.agn.agy, "ispaid") || ColumnNameComparer.Ey(comparison.agn.agy, "itemid") || ColumnNameComparer.Ey(comparison.agn.agy, "itemname") || ColumnNameComparer.Ey(comparison.agn.agy, "itemreceiptid") || ColumnNameComparer.Ey(comparison.agn.agy, "lineaccount") || ColumnNameComparer.Ey(comparison.agn.agy, "lineaccountid") || ColumnNameComparer.Ey(comparison.agn.agy, "lineentityname") || ColumnNameComparer.Ey(comparison.agn.agy, "lineentityid") || ColumnNameComparer.Ey(comparison.agn.agy, "journalentryid") || ColumnNameComparer.Ey(comparison.agn.agy, "maxbalance") || ColumnNameComparer.Ey(comparison.agn.agy, "minbalance") || ColumnNameComparer.Ey(comparison.agn.agy, "name") || ColumnNameComparer.Ey(comparison.agn.agy, "namematch") || ColumnNameComparer.Ey(comparison.agn.agy, "namematchtype") || ColumnNameComparer.Ey(comparison.agn.agy, "parentname") || ColumnNameComparer.Ey(comparison.agn.agy, "payee") || ColumnNameComparer.Ey(comparison.agn.agy, "payeeid") || ColumnNameComparer.Ey(comparison.agn.agy, "payeename") || ColumnNameComparer.Ey(comparison.agn.agy, "payeestatus") || ColumnNameComparer.Ey(comparison.agn.agy, "postingstatus") || ColumnNameComparer.Ey(comparison.agn.agy, "purchaseorderid") || ColumnNameComparer.Ey(comparison.agn.agy, "receivepaymentid") || ColumnNameComparer.Ey(comparison.agn.agy, "referencenumber") || ColumnNameComparer.Ey(comparison.agn.agy, "refnumber") || ColumnNameComparer.Ey(comparison.agn.agy, "salesorderid") || ColumnNameComparer.Ey(comparison.agn.agy, "salesreceiptid") || ColumnNameComparer.Ey(comparison.agn.agy, "startmodifieddate") || ColumnNameComparer.Ey(comparison.agn.agy, "starttxndate") || ColumnNameComparer.Ey(comparison.agn.agy, "timemodified") || ColumnNameComparer.Ey(comparison.agn.agy, "transferinventoryid") || ColumnNameComparer.Ey(comparison.agn.agy, "type") || ColumnNameComparer.Ey(comparison.agn.agy, "vendorcreditid") || ColumnNameComparer.Ey(comparison.agn.agy, "vendorid") || ColumnNameComparer.Ey(comparison.agn.agy, "vendorname"))
+                if (ColumnNameComparer.AreEqual(comparison.agn.agy, "account") || ColumnNameComparer.AreEqual(comparison.agn.agy, "accountid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "accountname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "accountspayable") || ColumnNameComparer.AreEqual(comparison.agn.agy, "accountspayableid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "accountsreceivable") || ColumnNameComparer.AreEqual(comparison.agn.agy, "accountsreceivableid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "activestatus") || ColumnNameComparer.AreEqual(comparison.agn.agy, "balance") || ColumnNameComparer.AreEqual(comparison.agn.agy, "billid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "billpaymentid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "buildassemblyid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "ccchargeid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "cccreditid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "checkid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "class") || ColumnNameComparer.AreEqual(comparison.agn.agy, "classid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "classname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "creditmemoid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "customerid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "customername") || ColumnNameComparer.AreEqual(comparison.agn.agy, "date") || ColumnNameComparer.AreEqual(comparison.agn.agy, "depositid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "deposittoaccount") || ColumnNameComparer.AreEqual(comparison.agn.agy, "deposittoaccountid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "deposittoaccountname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "employeename") || ColumnNameComparer.AreEqual(comparison.agn.agy, "employeeid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "endmodifieddate") || ColumnNameComparer.AreEqual(comparison.agn.agy, "endtxndate") || ColumnNameComparer.AreEqual(comparison.agn.agy, "entity") || ColumnNameComparer.AreEqual(comparison.agn.agy, "entityid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "estimateid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "fullname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "id") || ColumnNameComparer.AreEqual(comparison.agn.agy, "includejobs") || ColumnNameComparer.AreEqual(comparison.agn.agy, "inventoryadjustmentid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "invoiceid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "isactive") || ColumnNameComparer.AreEqual(comparison.agn.agy, "ispaid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "itemid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "itemname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "itemreceiptid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "lineaccount") || ColumnNameComparer.AreEqual(comparison.agn.agy, "lineaccountid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "lineentityname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "lineentityid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "journalentryid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "maxbalance") || ColumnNameComparer.AreEqual(comparison.agn.agy, "minbalance") || ColumnNameComparer.AreEqual(comparison.agn.agy, "name") || ColumnNameComparer.AreEqual(comparison.agn.agy, "namematch") || ColumnNameComparer.AreEqual(comparison.agn.agy, "namematchtype") || ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "payee") || ColumnNameComparer.AreEqual(comparison.agn.agy, "payeeid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "payeename") || ColumnNameComparer.AreEqual(comparison.agn.agy, "payeestatus") || ColumnNameComparer.AreEqual(comparison.agn.agy, "postingstatus") || ColumnNameComparer.AreEqual(comparison.agn.agy, "purchaseorderid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "receivepaymentid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "referencenumber") || ColumnNameComparer.AreEqual(comparison.agn.agy, "refnumber") || ColumnNameComparer.AreEqual(comparison.agn.agy, "salesorderid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "salesreceiptid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "startmodifieddate") || ColumnNameComparer.AreEqual(comparison.agn.agy, "starttxndate") || ColumnNameComparer.AreEqual(comparison.agn.agy, "timemodified") || ColumnNameComparer.AreEqual(comparison.agn.agy, "transferinventoryid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "type") || ColumnNameComparer.AreEqual(comparison.agn.agy, "vendorcreditid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "vendorid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "vendorname"))
                 {
                 }
                 else

@@ -91,7 +91,7 @@ namespace QbXml.Transactions
 			}
 
 			// no arguments
-			if (args.NK() == 0)
+			if (args.Count() == 0)
 			{
 				string[] none = null;
 				// The first array holds the first argument and the second array holds the rest,
@@ -102,22 +102,22 @@ namespace QbXml.Transactions
 			// expression
 			if (definition.K.Equals("EXPR"))
 			{
-				return definition.E(ITEM, func, null, args.Eu(typeof(string)));
+				return definition.E(ITEM, func, null, args.ToArray(typeof(string)));
 			}
 
 			// single argument
-			if (args.NK() == 1)
+			if (args.Count() == 1)
 			{
-				return definition.E(ITEM, func, args.Eu(typeof(string)), new string[] { });
+				return definition.E(ITEM, func, args.ToArray(typeof(string)), new string[] { });
 			}
 			else
 			{
 				// first argument
-				string[] first = new string[] { args.Ef(0) };
+				string[] first = new string[] { args.ItemAt(0) };
 
 				// additional arguments
-				string[] rest = new string[args.NK() - 1];
-				ClockUtil.K(args.Eu(typeof(string)), 1, rest, 0, rest.Length);
+				string[] rest = new string[args.Count() - 1];
+				ClockUtil.K(args.ToArray(typeof(string)), 1, rest, 0, rest.Length);
 
 				return definition.E(ITEM, func, first, rest);
 			}

@@ -258,20 +258,20 @@ private List<QbXml.Transactions.ColumnInfo> BuildParameterList() {
 List<QbXml.Transactions.ColumnInfo> list = new List<QbXml.Transactions.ColumnInfo>();
 foreach (QuickBooksParameter p  in Parameters) {
 QbXml.Transactions.ColumnInfo info = new QbXml.Transactions.ColumnInfo();
-info.K = p.GetPrefixedName();
+info.Name = p.GetPrefixedName();
 // DBNull is passed to the executor as null.
-info.abz = p.Value == DBNull.Value ? null : p.Value;
+info.Value = p.Value == DBNull.Value ? null : p.Value;
 switch (p.Direction) {
 case ParameterDirection.Input: {
-info.aca = 0; break;}
+info.Direction = 0; break;}
 case ParameterDirection.InputOutput: {
-info.aca = 2; break;}
+info.Direction = 2; break;}
 // Output and any unknown direction share code 1; Input is 0 and InputOutput is 2.
 case ParameterDirection.Output:
 default: {
-info.aca = 1; break;}
+info.Direction = 1; break;}
 }
-info.E = QbXml.Transactions.ColumnLookup.i(p.DbType);
+info.DbType = QbXml.Transactions.ColumnLookup.i(p.DbType);
 list.Add(info);
 }
 List<QbXml.Transactions.ColumnInfo> result = list;

@@ -288,8 +288,8 @@ namespace QbXml.Transactions
 	{
 		private static readonly KeyedStore<string, QueryCacheManager> managers = new KeyedStore<string, QueryCacheManager>();
 
-		public static QueryCacheManager E(string key) { lock (managers) return managers.Ef(key); }
-		public static QueryCacheManager N(string key) { lock (managers) { QueryCacheManager m = new QueryCacheManager(); managers.Em(key, m); return m; } }
+		public static QueryCacheManager E(string key) { lock (managers) return managers.Get(key); }
+		public static QueryCacheManager N(string key) { lock (managers) { QueryCacheManager m = new QueryCacheManager(); managers.Put(key, m); return m; } }
 		public DataResult R(QueryExecutor executor) { return null; }
 	}
 
@@ -305,12 +305,12 @@ namespace QbXml.Transactions
 
 		public void E(string key, CacheConnection connection)
 		{
-			lock (open) open.Em(key, connection);
+			lock (open) open.Put(key, connection);
 		}
 
 		public void N(string key)
 		{
-			lock (open) open.EP(key);
+			lock (open) open.Remove(key);
 		}
 	}
 
@@ -343,8 +343,8 @@ namespace QbXml.Transactions
 		private readonly bool allowCustom;
 
 		public IdentityTracker(bool allowCustom) { this.allowCustom = allowCustom; }
-		public void E(string name, Ev definition) { functions.Em(name.ToUpperInvariant(), definition); }
-		public Ev N(iv function) { return functions.Ef((function.E ?? "").ToUpperInvariant()); }
+		public void E(string name, Ev definition) { functions.Put(name.ToUpperInvariant(), definition); }
+		public Ev N(iv function) { return functions.Get((function.E ?? "").ToUpperInvariant()); }
 	}
 
 	/// <summary>A SQL function: its kind (K), argument bounds (abq..abp) and its value (E).</summary>

@@ -17,24 +17,24 @@ namespace QbXml.Transactions
 		public static explicit operator AttributeList<T>(List<T> list) { return new AttributeList<T>(list); }
 
 		public void Add(T item) { items.Add(item); }
-		public int NK() { return items.Count; }
-		public T Ef(int index) { return items[index]; }
+		public int Count() { return items.Count; }
+		public T ItemAt(int index) { return items[index]; }
 		public bool Contains(T item) { return items.Contains(item); }
 		public void Clear() { items.Clear(); }
-		public ts<T> EL() { return new ts<T>(items); }
-		public T[] Eu(Type type) { return items.ToArray(); }
+		public SnapshotEnumerator<T> Enumerate() { return new SnapshotEnumerator<T>(items); }
+		public T[] ToArray(Type type) { return items.ToArray(); }
 
 		public IEnumerator<T> GetEnumerator() { return items.GetEnumerator(); }
 		IEnumerator IEnumerable.GetEnumerator() { return items.GetEnumerator(); }
 	}
 
 	/// <summary>An enumerator over a snapshot of a list: MoveNext, get_Current.</summary>
-	public class ts<T> : IDisposable
+	public class SnapshotEnumerator<T> : IDisposable
 	{
 		private readonly T[] items;
 		private int index = -1;
 
-		public ts(IEnumerable<T> source) { items = new List<T>(source).ToArray(); }
+		public SnapshotEnumerator(IEnumerable<T> source) { items = new List<T>(source).ToArray(); }
 		public bool MoveNext() { return ++index < items.Length; }
 		public T get_Current() { return items[index]; }
 		public void Dispose() { }
@@ -45,17 +45,17 @@ namespace QbXml.Transactions
 	{
 		private readonly Dictionary<K, V> map = new Dictionary<K, V>();
 
-		public V Ef(K key)
+		public V Get(K key)
 		{
 			V value;
 			return key != null && map.TryGetValue(key, out value) ? value : default(V);
 		}
-		public void Em(K key, V value) { map[key] = value; }
+		public void Put(K key, V value) { map[key] = value; }
 		public bool ContainsKey(K key) { return key != null && map.ContainsKey(key); }
-		public void EP(K key) { map.Remove(key); }
+		public void Remove(K key) { map.Remove(key); }
 		public void Clear() { map.Clear(); }
-		public List<K> Ez() { return new List<K>(map.Keys); }
-		public EntryEnumerator EL() { return new EntryEnumerator(new List<K>(map.Keys)); }
+		public List<K> Keys() { return new List<K>(map.Keys); }
+		public EntryEnumerator EnumerateKeys() { return new EntryEnumerator(new List<K>(map.Keys)); }
 	}
 
 	/// <summary>Walks keys: Eg (move next), Eq (current).</summary>
@@ -65,26 +65,26 @@ namespace QbXml.Transactions
 		private int index = -1;
 
 		public EntryEnumerator(IList keys) { this.keys = keys; }
-		public bool Eg() { return ++index < keys.Count; }
-		public object Eq() { return keys[index]; }
+		public bool MoveNext() { return ++index < keys.Count; }
+		public object Current() { return keys[index]; }
 	}
 
 	/// <summary>Named values handed to a script or an operation.</summary>
 	public class ParameterMap : Hashtable
 	{
 		public ParameterMap() : base(StringComparer.OrdinalIgnoreCase) { }
-		public void Em(string key, object value) { this[key] = value; }
-		public object Ef(string key) { return this[key]; }
-		public EntryEnumerator EL() { return new EntryEnumerator(new ArrayList(Keys)); }
+		public void Put(string key, object value) { this[key] = value; }
+		public object Get(string key) { return this[key]; }
+		public EntryEnumerator EnumerateKeys() { return new EntryEnumerator(new ArrayList(Keys)); }
 	}
 
 	/// <summary>A command parameter as the engine sees it: name K, value abz, direction aca (0 in, 1 out, 2 both), type E.</summary>
 	public class ColumnInfo
 	{
-		public string K;
-		public object abz;
-		public int aca;
-		public int E;
+		public string Name;
+		public object Value;
+		public int Direction;
+		public int DbType;
 	}
 
 	/// <summary>Conversions between the provider's and the engine's codes.</summary>
@@ -95,10 +95,10 @@ namespace QbXml.Transactions
 		{
 			if (parameters == null || name == null) return null;
 			string bare = name.TrimStart('@');
-			for (int i = 0; i < parameters.NK(); i++)
+			for (int i = 0; i < parameters.Count(); i++)
 			{
-				ColumnInfo p = parameters.Ef(i);
-				if (p.K != null && string.Equals(p.K.TrimStart('@'), bare, StringComparison.OrdinalIgnoreCase)) return p;
+				ColumnInfo p = parameters.ItemAt(i);
+				if (p.Name != null && string.Equals(p.Name.TrimStart('@'), bare, StringComparison.OrdinalIgnoreCase)) return p;
 			}
 			return null;
 		}
@@ -143,7 +143,7 @@ namespace QbXml.Transactions
 			b.ConnectionString = text;
 			foreach (string key in b.Keys)
 			{
-				map.Em(key, Convert.ToString(b[key]));
+				map.Put(key, Convert.ToString(b[key]));
 			}
 			return map;
 		}
@@ -152,7 +152,7 @@ namespace QbXml.Transactions
 	/// <summary>Column-name equality, ignoring case.</summary>
 	internal static class ColumnNameComparer
 	{
-		public static bool Ey(string a, string b)
+		public static bool AreEqual(string a, string b)
 		{
 			return string.Equals(a, b, StringComparison.OrdinalIgnoreCase);
 		}

@@ -15,7 +15,7 @@ namespace QbXml.Transactions
 			string only = ctx.GetInput("tablename");
 			foreach (TableDef table in TableCatalog.Tables)
 			{
-				if (!StringHelper.EL(only) && !ColumnNameComparer.Ey(only, table.Name)) continue;
+				if (!StringHelper.EL(only) && !ColumnNameComparer.AreEqual(only, table.Name)) continue;
 				ctx.SetOutput("tablename", table.Name);
 				ctx.SetOutput("description", table.Description);
 				ctx.SetOutput("entityname", table.Entity);

@@ -96,7 +96,7 @@ namespace QbXml.Transactions
 				tables.Columns.Add("DESCRIPTION", typeof(string));
 				foreach (TableDef t in TableCatalog.Tables)
 				{
-					if (tableName != null && !ColumnNameComparer.Ey(tableName, t.Name)) continue;
+					if (tableName != null && !ColumnNameComparer.AreEqual(tableName, t.Name)) continue;
 					tables.Rows.Add(t.Name, "TABLE", t.Description);
 				}
 				return tables;
@@ -114,7 +114,7 @@ namespace QbXml.Transactions
 				columns.Columns.Add("DESCRIPTION", typeof(string));
 				foreach (TableDef t in TableCatalog.Tables)
 				{
-					if (tableName != null && !ColumnNameComparer.Ey(tableName, t.Name)) continue;
+					if (tableName != null && !ColumnNameComparer.AreEqual(tableName, t.Name)) continue;
 					for (int i = 0; i < t.Columns.Count; i++)
 					{
 						ColumnDef c = t.Columns[i];
@@ -260,10 +260,10 @@ namespace QbXml.Transactions
 					if (select.afr.Matches(c => table.Columns.Contains(c) ? Convert.ToString(row[c]) : null, parameters)) selected.ImportRow(row);
 				}
 			}
-			if (!select.AllColumns && select.afp.NK() > 0)
+			if (!select.AllColumns && select.afp.Count() > 0)
 			{
-				string[] names = new string[select.afp.NK()];
-				for (int k = 0; k < names.Length; k++) names[k] = selected.Columns[select.afp.Ef(k).E].ColumnName;
+				string[] names = new string[select.afp.Count()];
+				for (int k = 0; k < names.Length; k++) names[k] = selected.Columns[select.afp.ItemAt(k).E].ColumnName;
 				selected = new DataView(selected).ToTable(name, false, names);
 			}
 			return new TableResult(selected);
@@ -282,7 +282,7 @@ namespace QbXml.Transactions
 				{
 					using (StreamReader reader = new StreamReader(stream))
 					{
-						Entries.Em(TableCatalog.FileName.ToUpperInvariant(), reader.ReadToEnd());
+						Entries.Put(TableCatalog.FileName.ToUpperInvariant(), reader.ReadToEnd());
 					}
 				}
 			}
@@ -291,13 +291,13 @@ namespace QbXml.Transactions
 		/// <summary>The shipped file of that (upper-case) name, or null.</summary>
 		internal static string mR(string name)
 		{
-			return Entries.Ef(name);
+			return Entries.Get(name);
 		}
 
 		/// <summary>The names of the shipped files.</summary>
 		internal static string[] Pq()
 		{
-			return Entries.Ez().ToArray();
+			return Entries.Keys().ToArray();
 		}
 	}
 }

@@ -272,7 +272,7 @@ namespace QbXml.Transactions
 			{
 				ColumnInfo p = parameters == null ? null : ColumnLookup.E(parameters, agy);
 				if (p == null) throw new Exception("No value was given for the parameter " + agy + ".");
-				return p.abz == null ? null : Convert.ToString(p.abz, CultureInfo.InvariantCulture);
+				return p.Value == null ? null : Convert.ToString(p.Value, CultureInfo.InvariantCulture);
 			}
 			return agy;
 		}

@@ -214,7 +214,7 @@ namespace QbXml.Transactions
 		{
 			TableDef table = TableCatalog.Get(select.afq);
 			List<ColumnDef> columns = new List<ColumnDef>();
-			if (select.AllColumns || select.afp.NK() == 0) columns.AddRange(table.Columns);
+			if (select.AllColumns || select.afp.Count() == 0) columns.AddRange(table.Columns);
 			foreach (iR r in select.afp)
 			{
 				ColumnDef c = table.Column(r.E);
@@ -256,8 +256,8 @@ namespace QbXml.Transactions
 			{
 				foreach (ColumnInfo p in parameters)
 				{
-					if (p.K != null && input.GetAttr(p.K.TrimStart('@')) == null && p.abz != null)
-						input.SetAttr(p.K.TrimStart('@'), Convert.ToString(p.abz, CultureInfo.InvariantCulture));
+					if (p.Name != null && input.GetAttr(p.Name.TrimStart('@')) == null && p.Value != null)
+						input.SetAttr(p.Name.TrimStart('@'), Convert.ToString(p.Value, CultureInfo.InvariantCulture));
 				}
 			}
 			List<RSBItem> items = (mode & 2) != 0 ? new List<RSBItem>() : HostBridge.Call(session, bridge, input, Describe(exec, null));
@@ -401,7 +401,7 @@ namespace QbXml.Transactions
 			ComparisonCriterion c = criteria as ComparisonCriterion;
 			if (c != null)
 			{
-				if (c.ago == "=" && ColumnNameComparer.Ey(c.agn.agy, "ID") && c.agp.Kind != ValueKind.Column) return c.agp.Resolve(parameters);
+				if (c.ago == "=" && ColumnNameComparer.AreEqual(c.agn.agy, "ID") && c.agp.Kind != ValueKind.Column) return c.agp.Resolve(parameters);
 				return null;
 			}
 			CompoundCriterion compound = criteria as CompoundCriterion;
