@@ -10,7 +10,7 @@ namespace QbXml.Transactions
     /// </summary>
     internal abstract class EPP
     {
-        public abstract string FindChild();
+        public abstract string GetNodeName();
         public abstract string PJ();
     }
 
@@ -94,7 +94,7 @@ namespace QbXml.Transactions
             return this.prefix;
         }
 
-        public override string FindChild()
+        public override string GetNodeName()
         {
             return this.name;
         }

@@ -113,7 +113,7 @@ namespace QbXml.Transactions
             while (num < nodes.Rh())
             {
                 XmlElement element = (XmlElement)nodes.RP(num);
-                if (element.FindChild().Equals(ItemName) || element.FindChild().Equals(Quantity))
+                if (element.GetNodeName().Equals(ItemName) || element.GetNodeName().Equals(Quantity))
                 {
                     SetValue(reader.GetValue(element));
                 }

@@ -60,7 +60,7 @@ return count;
 }
 
 public string GetAttributeName(int index) {
-string result = ((QbXml.Transactions.EPP) this.core.ws()[index]).FindChild();
+string result = ((QbXml.Transactions.EPP) this.core.ws()[index]).GetNodeName();
 return result;
 }
 public string GetAttributeValue(int index) {
