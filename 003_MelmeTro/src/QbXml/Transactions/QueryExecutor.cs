@@ -156,23 +156,23 @@ namespace QbXml.Transactions
 			return ds;
 		}
 
-		private DataResult ProcessUpdategram(wf UPDATEGRAM)
+		private DataResult ProcessUpdategram(Updategram UPDATEGRAM)
 		{
 			// A block holding no statements is skipped; more than one statement counts as a
 			// transaction and is refused.
-			Nx parser = new Nx(UPDATEGRAM.v());
+			UpdategramParser parser = new UpdategramParser(UPDATEGRAM.v());
 
 			System.Text.StringBuilder errBuffer = new System.Text.StringBuilder();
 
 			int updateCount = 1;
 
-			NL[] myNLs = parser.m();
+			SyncBlock[] myNLs = parser.m();
 			// With the setting off, the whole updategram is refused before any block runs.
 			if ((myNLs.Length > 1) && (!Session.AllowMultipleSyncs()))
 			{
 				throw new System.Exception("Multiple sync blocks were detected but EnableMultipleSyncs setting was false.");
 			}
-			foreach (NL myNL in myNLs)
+			foreach (SyncBlock myNL in myNLs)
 			{
 				try
 				{
@@ -222,7 +222,7 @@ namespace QbXml.Transactions
 			}
 		}
 
-		private void ResetCache(wK RESET)
+		private void ResetCache(ResetCacheQuery RESET)
 		{
 			// A full reset clears the static schema caches, which affects every connection in the
 			// process.

@@ -36,9 +36,9 @@ namespace QbXml.Transactions
 		public InternalQuery EE() { return null; }
 		public InternalQuery EN() { return null; }
 		public InternalQuery Ei() { return null; }
-		public wK L() { return null; }
+		public ResetCacheQuery L() { return null; }
 		public CreateQuery J() { return null; }
-		public wf Ew() { return null; }
+		public Updategram Ew() { return null; }
 		public object z() { return null; }
 		public object y() { return null; }
 
@@ -172,33 +172,33 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>A RESET CACHE: all (K) or a count (agw).</summary>
-	public class wK
+	public class ResetCacheQuery
 	{
 		public bool K;
 		public int agw;
 	}
 
 	/// <summary>An updategram's text.</summary>
-	public class wf
+	public class Updategram
 	{
 		private string text;
-		public wf(string t) { text = t; }
+		public Updategram(string t) { text = t; }
 		public string v() { return text; }
 	}
 
 	/// <summary>The sync blocks of an updategram.</summary>
-	public class Nx
+	public class UpdategramParser
 	{
 		private string text;
-		public Nx(string t) { text = t; }
-		public NL[] m() { return new NL[] { new NL(text) }; }
+		public UpdategramParser(string t) { text = t; }
+		public SyncBlock[] m() { return new SyncBlock[] { new SyncBlock(text) }; }
 	}
 
 	/// <summary>One sync block: its statements.</summary>
-	public class NL
+	public class SyncBlock
 	{
 		private List<string> statements = new List<string>();
-		public NL(string text) { statements.AddRange(StatementParser.Split(text)); }
+		public SyncBlock(string text) { statements.AddRange(StatementParser.Split(text)); }
 		public int m() { return statements.Count; }
 		public Sync P(int index) { return new Sync(statements[index]); }
 
