@@ -46,13 +46,13 @@ namespace QbXml.Transactions
 					while (inner < serviceDetail.GetCount())
 					{
 						XmlElement forElement = (XmlElement)serviceDetail.GetItem(inner);
-						if (forElement.GetName() == "Name")
+						if (forElement.GetNodeName() == "Name")
 							name = forElement.GetText();
 						else
-							if (forElement.GetName() == "Domain")
+							if (forElement.GetNodeName() == "Domain")
 							domain = forElement.GetText();
 						else
-								if (forElement.GetName() == "ServiceStatus")
+								if (forElement.GetNodeName() == "ServiceStatus")
 							status = forElement.GetText();
 						inner++;
 					}
