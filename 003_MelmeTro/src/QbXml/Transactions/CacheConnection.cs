@@ -55,7 +55,7 @@ internal AuthorizationGuard connectionGuard;
 bool hasQueryCriteria = false;
 internal int QueryCacheCount = -1;
 
-public static string DefaultCacheProvider = ws.K;
+public static string DefaultCacheProvider = CacheProviders.SQLite;
 internal int SchemaCacheDuration = (60 * 60);
 public static string FeedSettingKey = "feed";
 public static string FolderSettingKey = "rsbfolder";
@@ -1677,9 +1677,9 @@ public AttributeList<RSBItem> GetCommandItems(string table) {
 }
 
 public AttributeList<RSBItem> GetSchemaColumnItems(string table) {
-    Nh tableType = CacheKeyUtil.i(this.GetLocation(),table);
+    TableKind tableType = CacheKeyUtil.i(this.GetLocation(),table);
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
-    if (tableType == Nh.anq) {
+    if (tableType == TableKind.Generic) {
         AttributeList<RSBItem> items = this.GetFilteredItems(table,"*=*");
         using (SnapshotEnumerator<RSBItem> e = items.Enumerate()) {
             while (e.MoveNext()) {
@@ -1691,7 +1691,7 @@ public AttributeList<RSBItem> GetSchemaColumnItems(string table) {
             }
         }
     }
-    else if (tableType == Nh.anr) {
+    else if (tableType == TableKind.anr) {
         string pseudoColumns = QuickBooksDefaults.Store.i("PseudoColumns");
         string[] names = StringHelper.O(pseudoColumns,true,",");
         for(int r = 0;r < names.Length;r++) {
@@ -1721,7 +1721,7 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
     AttributeList<RSBItem> result = null;
     AttributeList<RSBItem> cachedColumns = null;
     AttributeList<RSBItem> cachedMetadata = null;
-    Nh tableType;
+    TableKind tableType;
     long end;
     try {
         cachedColumns = this.GetCachedColumns(connectionSignature,table,SchemaCatalog.CatalogAccess.kT,SchemaCacheDuration);
@@ -1742,11 +1742,11 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
             AttributeList<RSBItem> columns = new AttributeList<RSBItem>();
             AttributeList<RSBItem> metadata = new AttributeList<RSBItem>();
             tableType = CacheKeyUtil.i(this.GetLocation(),table);
-            if (tableType == Nh.anr) {
+            if (tableType == TableKind.anr) {
                 metadata = this.GetTableColumnItems(table);
                 columns = this.BuildColumnItems(table,metadata);
             }
-            else if (tableType == Nh.anq) {
+            else if (tableType == TableKind.Generic) {
                 columns = this.GetPatternItems(table);
                 metadata = columns;
             }
@@ -2101,26 +2101,26 @@ public void InitializeConnection() {
     isOpen =  true;
 }
 
-private wu GetCacheDbType() {
+private CacheDbType GetCacheDbType() {
     string dbType = settings.Get("cachedbtype");
-    wu defaultType = wu.adl;
+    CacheDbType defaultType = CacheDbType.MySql;
     if (dbType == null || dbType.Length <= 0) {
         return defaultType;
     }
     if (StringUtil.EA(dbType,"MySQL")) {
-        return wu.adf;
+        return CacheDbType.Oracle;
     }
     else if (StringUtil.EA(dbType,"SQLServer")) {
-        return wu.ade;
+        return CacheDbType.ade;
     }
     else if (StringUtil.EA(dbType,"Oracle")) {
-        return wu.adh;
+        return CacheDbType.PostgreSql;
     }
     else if (StringUtil.EA(dbType,"PostgreSQL")) {
-        return wu.adi;
+        return CacheDbType.adi;
     }
     else if (StringUtil.EA(dbType,"Generic")) {
-        return wu.adl;
+        return CacheDbType.MySql;
     }
     throw new Exception("Unrecognized 'Cache DB Type' value encountered: [" + dbType + "]. Possible values are: 'MySQL', 'SQLServer', 'Oracle' and 'Generic'.");
 }
@@ -2131,7 +2131,7 @@ internal  CacheDatabase CreateTempDatabase() {
         if (path == null || path.Length <= 0) {
             path = ":memory:";
         }
-        TempDatabase = new CacheDatabase(ws.K,"data source=file:" + path);
+        TempDatabase = new CacheDatabase(CacheProviders.SQLite,"data source=file:" + path);
         TempDatabase.t(this.BuildCacheOptions());
         TempDatabase.Em();
     } catch (Exception ex){
@@ -2303,7 +2303,7 @@ internal void EnsureDesignTimeCache() {
         }
     }    
     if (DesignTimeStore == null){
-        DesignTimeStore = new CacheDatabase(wh.ahh.Eu(),"data source=file:" + cachePath);
+        DesignTimeStore = new CacheDatabase(CacheProviderName.SQLite.GetName(),"data source=file:" + cachePath);
     }
     cacheFile = new FileInfo(cachePath);
     if (cacheFile.Exists) {

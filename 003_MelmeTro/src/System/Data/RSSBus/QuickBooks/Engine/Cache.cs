@@ -19,9 +19,9 @@ namespace QbXml.Transactions
 		internal CacheConnection aiq;
 		internal bool aip = true;
 
-		public CacheDatabase(string provider, string connectionString) : this(provider, connectionString, wu.adl) { }
+		public CacheDatabase(string provider, string connectionString) : this(provider, connectionString, CacheDbType.MySql) { }
 
-		public CacheDatabase(string provider, string connectionString, wu kind)
+		public CacheDatabase(string provider, string connectionString, CacheDbType kind)
 		{
 			this.provider = provider;
 			this.connectionString = connectionString;
@@ -146,7 +146,7 @@ namespace QbXml.Transactions
 		public static string R(string table) { return "cache_" + table; }
 
 		/// <summary>Tables are defined by the provider's table file, so every table is of the script kind.</summary>
-		public static Nh i(string location, string table) { return Nh.anq; }
+		public static TableKind i(string location, string table) { return TableKind.Generic; }
 
 		public static bool m(string location) { return false; }
 
@@ -237,24 +237,24 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>Table kinds: defined by a script (anq) or by the generic script's column list (anr).</summary>
-	internal enum Nh { anq, anr }
+	internal enum TableKind { Generic, anr }
 
 	/// <summary>Cache database kinds.</summary>
-	internal enum wu { adl, adf, ade, adh, adi }
+	internal enum CacheDbType { MySql, Oracle, ade, PostgreSql, adi }
 
 	/// <summary>The default cache provider.</summary>
-	internal static class ws
+	internal static class CacheProviders
 	{
-		public static string K = "System.Data.SQLite";
+		public static string SQLite = "System.Data.SQLite";
 	}
 
 	/// <summary>Provider names of the cache kinds.</summary>
-	internal class wh
+	internal class CacheProviderName
 	{
-		public static wh ahh = new wh("System.Data.SQLite");
+		public static CacheProviderName SQLite = new CacheProviderName("System.Data.SQLite");
 		private readonly string name;
-		private wh(string name) { this.name = name; }
-		public string Eu() { return name; }
+		private CacheProviderName(string name) { this.name = name; }
+		public string GetName() { return name; }
 	}
 
 	/// <summary>A connection to a cache database; see CacheDatabase.</summary>
