@@ -875,7 +875,7 @@ public void LoadSchemaCaches(SqlCommand command) {
     functions.Clear();
     tableSchemas.Clear();
 
-    AttributeList<iR> definitions = null;
+    AttributeList<SelectColumn> definitions = null;
     if (command.b() != null) {
         definitions = command.b().afp;
     }
@@ -884,13 +884,13 @@ public void LoadSchemaCaches(SqlCommand command) {
     }
     
     if (definitions != null) {
-        using (SnapshotEnumerator<iR> e = definitions.Enumerate()) {
+        using (SnapshotEnumerator<SelectColumn> e = definitions.Enumerate()) {
             for (;e.MoveNext();) {
-                iR definition = e.get_Current();
-                if (definition is iv) {
-                    functions.Put((definition.N).ToUpper(),SqlFunctionExpression.Create((iv)definition,IdentityTracker));
+                SelectColumn definition = e.get_Current();
+                if (definition is SelectFunction) {
+                    functions.Put((definition.N).ToUpper(),SqlFunctionExpression.Create((SelectFunction)definition,IdentityTracker));
                 }
-                else if (definition.K == QbXml.Transactions.iP.agd) {
+                else if (definition.K == QbXml.Transactions.SelectColumnKind.agd) {
                     tableSchemas.Put((definition.N).ToUpper(),definition.agf);
                 }
             }

@@ -4,7 +4,7 @@ namespace QbXml.Transactions
 {
 	public class SqlFunctionExpression
 	{
-		protected internal iv Function;
+		protected internal SelectFunction Function;
 		protected internal IdentityTracker FunctionRegistry;
 		protected internal Ev Definition;
 
@@ -14,7 +14,7 @@ namespace QbXml.Transactions
 		/// Creation fails for an unknown function or a wrong argument count, so every instance has
 		/// a definition.
 		/// </summary>
-		public static SqlFunctionExpression Create(iv FUNCTION, IdentityTracker REGISTRY)
+		public static SqlFunctionExpression Create(SelectFunction FUNCTION, IdentityTracker REGISTRY)
 		{
 			SqlFunctionExpression F = new SqlFunctionExpression();
 			F.FunctionRegistry = REGISTRY;
@@ -59,7 +59,7 @@ namespace QbXml.Transactions
 				return null;
 
 			// inspect all the terms
-			iv func = EXPR.Function;
+			SelectFunction func = EXPR.Function;
 
 			Ev definition = EXPR.Definition;
 			if (definition == null)
@@ -69,15 +69,15 @@ namespace QbXml.Transactions
 			for (int i = 0; i < func.K.Eq(); i++)
 			{
 				object x = func.K.Em(i);
-				if (x is iv)
+				if (x is SelectFunction)
 				{
 					// Nested functions are validated and built recursively with the same registry
 					// and item.
-					args.Add(Build(SqlFunctionExpression.Create((iv)x, EXPR.FunctionRegistry), ITEM));
+					args.Add(Build(SqlFunctionExpression.Create((SelectFunction)x, EXPR.FunctionRegistry), ITEM));
 				}
-				else if (x is iR)
+				else if (x is SelectColumn)
 				{
-					args.Add(ITEM.GetAttr(((iR)x).E));
+					args.Add(ITEM.GetAttr(((SelectColumn)x).E));
 				}
 				else if (x is QueryValue)
 				{

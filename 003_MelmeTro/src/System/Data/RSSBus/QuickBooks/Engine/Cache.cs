@@ -344,7 +344,7 @@ namespace QbXml.Transactions
 
 		public IdentityTracker(bool allowCustom) { this.allowCustom = allowCustom; }
 		public void E(string name, Ev definition) { functions.Put(name.ToUpperInvariant(), definition); }
-		public Ev N(iv function) { return functions.Get((function.E ?? "").ToUpperInvariant()); }
+		public Ev N(SelectFunction function) { return functions.Get((function.E ?? "").ToUpperInvariant()); }
 	}
 
 	/// <summary>A SQL function: its kind (K), argument bounds (abq..abp) and its value (E).</summary>
@@ -353,7 +353,7 @@ namespace QbXml.Transactions
 		public string K = "FUNCTION";
 		public int abp;
 		public int abq;
-		public abstract string E(RSBItem item, iv function, string[] first, string[] rest);
+		public abstract string E(RSBItem item, SelectFunction function, string[] first, string[] rest);
 	}
 
 	/// <summary>SCOPE_IDENTITY(): the id of the last record the connection wrote.</summary>
@@ -361,7 +361,7 @@ namespace QbXml.Transactions
 	{
 		private readonly CacheConnection connection;
 		public ED(CacheConnection connection) { this.connection = connection; abp = 0; abq = 0; }
-		public override string E(RSBItem item, iv function, string[] first, string[] rest)
+		public override string E(RSBItem item, SelectFunction function, string[] first, string[] rest)
 		{
 			ProviderSession session = connection as ProviderSession;
 			return session == null || session.LastResult == null ? null : (string)session.LastResult["id"];
@@ -397,7 +397,7 @@ namespace QbXml.Transactions
 			AllColumns = select != null && select.AllColumns;
 			if (select != null)
 			{
-				foreach (iR column in select.afp) aeq.Add(new NJ(column.N, "string"));
+				foreach (SelectColumn column in select.afp) aeq.Add(new NJ(column.N, "string"));
 			}
 		}
 	}

@@ -107,7 +107,7 @@ namespace QbXml.Transactions
 	{
 		public string afq;
 		public ICriterion afr;
-		public AttributeList<iR> afp = new AttributeList<iR>();
+		public AttributeList<SelectColumn> afp = new AttributeList<SelectColumn>();
 		public AttributeList<object> afu = new AttributeList<object>();
 		public string Text = "";
 
@@ -211,19 +211,19 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>Kinds of column definitions.</summary>
-	public enum iP { Column, agd }
+	public enum SelectColumnKind { Column, agd }
 
 	/// <summary>A selected column: its name (E), alias (N), kind (K) and table schema (agf).</summary>
-	public class iR
+	public class SelectColumn
 	{
 		public string E;
 		public string N;
-		public iP K = iP.Column;
+		public SelectColumnKind K = SelectColumnKind.Column;
 		public TableSchema agf;
 	}
 
 	/// <summary>A function in a select list: its name (E) and arguments (K: iR, iv or QueryValue).</summary>
-	public class iv : iR
+	public class SelectFunction : SelectColumn
 	{
 		public new LineItemGroupList K = new LineItemGroupList();
 	}
@@ -411,7 +411,7 @@ namespace QbXml.Transactions
 				SkipSpace();
 				if (Peek() == '*') { pos++; s.AllColumns = true; continue; }
 				string name = Identifier();
-				iR column = new iR();
+				SelectColumn column = new SelectColumn();
 				column.E = name;
 				column.N = name;
 				if (TryWord("AS")) column.N = Identifier();

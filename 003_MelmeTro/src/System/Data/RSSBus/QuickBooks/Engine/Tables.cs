@@ -215,7 +215,7 @@ namespace QbXml.Transactions
 			TableDef table = TableCatalog.Get(select.afq);
 			List<ColumnDef> columns = new List<ColumnDef>();
 			if (select.AllColumns || select.afp.Count() == 0) columns.AddRange(table.Columns);
-			foreach (iR r in select.afp)
+			foreach (SelectColumn r in select.afp)
 			{
 				ColumnDef c = table.Column(r.E);
 				if (c == null) throw new Exception("Column [" + r.E + "] does not exist in table [" + table.Name + "].");
