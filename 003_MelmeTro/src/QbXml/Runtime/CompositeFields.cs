@@ -110,16 +110,16 @@ namespace QbXml.Transactions
             codec.SelectPath("/[1]");
             XmlElement root = codec.Current;
             ConnectionList children = root.GetChildren();
-            if (children.Count == 1 && this.FindField(((XmlElement)children[0]).GetNodeName()) == null && ((XmlElement)children[0]).GetSize() > 0)
+            if (children.Count == 1 && this.FindField(((XmlElement)children[0]).GetName()) == null && ((XmlElement)children[0]).GetSize() > 0)
             {
                 root = (XmlElement)children[0];
-                this.OnElementLoaded(root.GetNodeName());
+                this.OnElementLoaded(root.GetName());
                 children = root.GetChildren();
             }
             for (int i = 0; i < children.Count; i++)
             {
                 XmlElement child = (XmlElement)children[i];
-                DataField field = this.FindField(child.GetNodeName());
+                DataField field = this.FindField(child.GetName());
                 if (field == null)
                     continue;
                 if (child.GetSize() == 0)

@@ -10,7 +10,7 @@ namespace QbXml.Transactions
     /// </summary>
     internal abstract class EPP
     {
-        public abstract string GetNodeName();
+        public abstract string GetName();
         public abstract string PJ();
     }
 
@@ -94,7 +94,7 @@ namespace QbXml.Transactions
             return this.prefix;
         }
 
-        public override string GetNodeName()
+        public override string GetName()
         {
             return this.name;
         }
@@ -354,11 +354,11 @@ namespace QbXml.Transactions
                                 current.Content.Add(element);
                                 this.CurrentElement = element;
                                 if (this.handler != null)
-                                    this.handler.OnStartElement(element.GetPrefix(), element.GetNodeName(), reader.Name, empty);
+                                    this.handler.OnStartElement(element.GetPrefix(), element.GetName(), reader.Name, empty);
                                 if (empty)
                                 {
                                     if (this.handler != null)
-                                        this.handler.OnEndElement(element.GetPrefix(), element.GetNodeName(), reader.Name, true);
+                                        this.handler.OnEndElement(element.GetPrefix(), element.GetName(), reader.Name, true);
                                 }
                                 else
                                 {
@@ -393,7 +393,7 @@ namespace QbXml.Transactions
                 throw new QbStatusException(901, "XML parse error: " + ex.Message);
             }
             this.CurrentElement = document.Children.Count > 0 ? (XmlElement)document.Children[0] : null;
-            this.currentPath = this.CurrentElement == null ? "" : "/" + this.CurrentElement.GetNodeName();
+            this.currentPath = this.CurrentElement == null ? "" : "/" + this.CurrentElement.GetName();
         }
 
         /// <summary>
@@ -417,7 +417,7 @@ namespace QbXml.Transactions
                     if (this.w.Children.Count == 0)
                         return null;
                     XmlElement top = (XmlElement)this.w.Children[0];
-                    resolvedPath = "/" + top.GetNodeName();
+                    resolvedPath = "/" + top.GetName();
                     return top;
                 }
             }
@@ -462,7 +462,7 @@ namespace QbXml.Transactions
                 for (int i = 0; i < node.Children.Count; i++)
                 {
                     XmlElement child = (XmlElement)node.Children[i];
-                    if (childName.Length == 0 || childName.Equals("*") || child.GetNodeName().Equals(childName))
+                    if (childName.Length == 0 || childName.Equals("*") || child.GetName().Equals(childName))
                     {
                         seen++;
                         last = child;
@@ -565,7 +565,7 @@ namespace QbXml.Transactions
         /// <summary>Name of the current element.</summary>
         public string wb()
         {
-            return this.Cursor().GetNodeName();
+            return this.Cursor().GetName();
         }
 
         /// <summary>XML of the current element.</summary>

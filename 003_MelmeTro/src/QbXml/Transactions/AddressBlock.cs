@@ -327,7 +327,7 @@ namespace QbXml.Transactions
                 for (int index = 0; index < count; index++)
                 {
                     XmlElement element = (XmlElement)nodes.RP(index);
-                    string tag = element.GetNodeName();
+                    string tag = element.GetName();
                     if (tag.Equals("Addr1"))
                     {
                         addr1 = element.PJ();

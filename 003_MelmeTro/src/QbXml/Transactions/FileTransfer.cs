@@ -46,13 +46,13 @@ namespace QbXml.Transactions
 					while (inner < serviceDetail.GetCount())
 					{
 						XmlElement forElement = (XmlElement)serviceDetail.GetItem(inner);
-						if (forElement.GetNodeName() == "Name")
+						if (forElement.GetName() == "Name")
 							name = forElement.GetText();
 						else
-							if (forElement.GetNodeName() == "Domain")
+							if (forElement.GetName() == "Domain")
 							domain = forElement.GetText();
 						else
-								if (forElement.GetNodeName() == "ServiceStatus")
+								if (forElement.GetName() == "ServiceStatus")
 							status = forElement.GetText();
 						inner++;
 					}

@@ -299,14 +299,14 @@ namespace QbXml.Transactions
             // Moves to the first top-level element before reading its children.
             reader.SelectPath("/[1]");
             XmlElement root = reader.Current;
-            string rootName = root.GetNodeName();
+            string rootName = root.GetName();
             ConnectionList children = root.GetChildren();
 
             // Unrecognized child elements are ignored.
             for (int index = 0; index < children.GetCount(); ++index)
             {
                 XmlElement child = (XmlElement)children.GetAt(index);
-                string name = child.GetNodeName();
+                string name = child.GetName();
                 if (name.Equals("TxnLineID"))
                 {
                     this.NotifyStatusText(child.GetText());

@@ -113,7 +113,7 @@ namespace QbXml.Transactions
             while (num < nodes.Rh())
             {
                 XmlElement element = (XmlElement)nodes.RP(num);
-                if (element.GetNodeName().Equals(ItemName) || element.GetNodeName().Equals(Quantity))
+                if (element.GetName().Equals(ItemName) || element.GetName().Equals(Quantity))
                 {
                     SetValue(reader.GetValue(element));
                 }

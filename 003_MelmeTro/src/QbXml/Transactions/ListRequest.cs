@@ -188,7 +188,7 @@ namespace QbXml.Transactions
                 for (int i = 0; i < elements.Rh(); i++)
                 {
                     XmlElement element = (XmlElement)elements.RP(i);
-                    string text = element.GetNodeName();
+                    string text = element.GetName();
                     string value = "";
                     // Leaf elements supply their own text; elements with children supply the value
                     // found through GetAltValue.
@@ -436,7 +436,7 @@ namespace QbXml.Transactions
                 for (int i = 0; i < elements.Rh(); i++)
                 {
                     XmlElement element = (XmlElement)elements.RP(i);
-                    string objectType = GetObjectType(element.GetNodeName());
+                    string objectType = GetObjectType(element.GetName());
                     string text2 = base.Document.FindValueByName(element, "statusCode");
                     flag = text2.Length == 0;
                     if (flag)
@@ -458,7 +458,7 @@ namespace QbXml.Transactions
                     QbException ex = MapStatusException(num, statusMessage, -1);
                     // A delete reply holds loose fields rather than one object, so its reply
                     // element is kept whole.
-                    string text3 = element.GetNodeName().Equals("ListDelRs") || element.GetNodeName().Equals("TxnDelRs") ? base.Document.GetValue(element) : base.Document.GetAltValue(element);
+                    string text3 = element.GetName().Equals("ListDelRs") || element.GetName().Equals("TxnDelRs") ? base.Document.GetValue(element) : base.Document.GetAltValue(element);
                     // A nonzero error code either throws or, in lenient mode, replaces the entry's
                     // XML with the failed message wrapped in its own QBXML envelope.
                     flag = ex != null && ex.ReadErrorCode() != 0;

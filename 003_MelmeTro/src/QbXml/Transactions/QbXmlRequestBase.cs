@@ -386,7 +386,7 @@ namespace QbXml.Transactions
 				for (int i=0; i<elements.GetCount(); i++)
 				{
 					XmlElement e = (XmlElement)elements.ItemAt(i);
-					string type = e.GetNodeName();
+					string type = e.GetName();
 					if (type.Equals("SenderName"))
 						senderName = e.PJ();
 					else if (type.Equals("SenderAddress"))
@@ -479,7 +479,7 @@ namespace QbXml.Transactions
 			for (int i=0; i<n; ++i)
 			{
 			    XmlElement el = (XmlElement)e.ItemAt(i);
-			    qbnames[i] = el.GetNodeName();
+			    qbnames[i] = el.GetName();
 			    // An element with no children keeps its text content. An element with children
 			    // keeps the value returned by GetAltValue, so nested aggregates such as references
 			    // are passed on as a whole.

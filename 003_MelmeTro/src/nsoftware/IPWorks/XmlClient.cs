@@ -60,7 +60,7 @@ return count;
 }
 
 public string GetAttributeName(int index) {
-string result = ((QbXml.Transactions.EPP) this.core.ws()[index]).GetNodeName();
+string result = ((QbXml.Transactions.EPP) this.core.ws()[index]).GetName();
 return result;
 }
 public string GetAttributeValue(int index) {
