@@ -388,7 +388,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.wK(code, (string)description);
+                eventSink.Error(code, (string)description);
             }
         }
 
@@ -399,7 +399,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.t((byte[])data, (string)text, (string)name, (string)value, (bool[])handled);
+                eventSink.SSLServerAuthentication((byte[])data, (string)text, (string)name, (string)value, (bool[])handled);
             }
         }
 
@@ -407,7 +407,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.uK(message);
+                eventSink.SSLStatus(message);
             }
         }
 
@@ -415,7 +415,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.uE(message);
+                eventSink.Status(message);
             }
         }
 
@@ -423,7 +423,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.wE(code, (string)description);
+                eventSink.Warning(code, (string)description);
             }
         }
 

@@ -454,7 +454,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.wi(code, (string)description);
+                eventSink.Error(code, (string)description);
             }
         }
 
@@ -465,7 +465,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.A((byte[])data, (string)text, (string)name, (string)value, (bool[])handled);
+                eventSink.SSLServerAuthentication((byte[])data, (string)text, (string)name, (string)value, (bool[])handled);
             }
         }
 
@@ -473,7 +473,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.uN(message);
+                eventSink.SSLStatus(message);
             }
         }
 
@@ -481,7 +481,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.ui(message);
+                eventSink.Status(message);
             }
         }
 
@@ -489,7 +489,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.ww(code, (string)description);
+                eventSink.Warning(code, (string)description);
             }
         }
 

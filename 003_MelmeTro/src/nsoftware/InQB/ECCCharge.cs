@@ -619,7 +619,7 @@ namespace nsoftware.InQB {
 		/* events */
 		public virtual void OnErrorInfo(int StatusCode, string Description) { 
 			if (eventSink != null) { 
-				eventSink.wh(StatusCode, Description); 
+				eventSink.Error(StatusCode, Description); 
 			} 
 		}
 		/// <summary>
@@ -628,22 +628,22 @@ namespace nsoftware.InQB {
 		/// </summary>
 		public virtual void OnDataReceived(byte[] Request, string RequestType, string Version, string Id, bool[] Valid) { 
 			if (eventSink != null) { 
-				eventSink.v(Request, RequestType, Version, Id, Valid); 
+				eventSink.SSLServerAuthentication(Request, RequestType, Version, Id, Valid); 
 			} 
 		}
 		public virtual void OnTrace(string Response) { 
 			if (eventSink != null) { 
-				eventSink.uu(Response); 
+				eventSink.SSLStatus(Response); 
 			} 
 		}
 		public virtual void OnMessage(string ResponseXML) { 
 			if (eventSink != null) { 
-				eventSink.uh(ResponseXML); 
+				eventSink.Status(ResponseXML); 
 			} 
 		}
 		public virtual void OnProgress(int ErrorCode, string Message) { 
 			if (eventSink != null) { 
-				eventSink.wm(ErrorCode, Message); 
+				eventSink.Warning(ErrorCode, Message); 
 			} 
 		}
 	}

@@ -533,7 +533,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	/// </summary>
 	public virtual void OnProgress(int EDepositOptionCode, string Description) {
 		if (externalEvents != null) {
-			externalEvents.wq(EDepositOptionCode, Description);
+			externalEvents.Error(EDepositOptionCode, Description);
 		}
 	}
 	/// <summary>
@@ -542,22 +542,22 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	/// </summary>
 	public virtual void OnDataReceived(byte[] Info, string FullFileName, string MIMEType, string LocalFile, bool[] Done) {
 		if (externalEvents != null) {
-			externalEvents.q(Info, FullFileName, MIMEType, LocalFile, Done);
+			externalEvents.SSLServerAuthentication(Info, FullFileName, MIMEType, LocalFile, Done);
 		}
 	}
 	public virtual void OnMessage(string QueryResult) {
 		if (externalEvents != null) {
-			externalEvents.uy(QueryResult);
+			externalEvents.SSLStatus(QueryResult);
 		}
 	}
 	public virtual void OnWarning(string QueryResult) {
 		if (externalEvents != null) {
-			externalEvents.uq(QueryResult);
+			externalEvents.Status(QueryResult);
 		}
 	}
 	public virtual void OnItemChanged(int EDepositOptionCode, string Description) {
 		if (externalEvents != null) {
-			externalEvents.wg(EDepositOptionCode, Description);
+			externalEvents.Warning(EDepositOptionCode, Description);
 		}
 	}
 }

@@ -711,7 +711,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	/// </summary>
 	public virtual void OnProgress(int EEmployeeOptionCode, string Description) {
 		if (externalEvents != null) {
-			externalEvents.wx(EEmployeeOptionCode, Description);
+			externalEvents.Error(EEmployeeOptionCode, Description);
 		}
 	}
 	/// <summary>
@@ -720,22 +720,22 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	/// </summary>
 	public virtual void OnDataReceived(byte[] Info, string FullFileName, string MIMEType, string LocalFile, bool[] Done) {
 		if (externalEvents != null) {
-			externalEvents.g(Info, FullFileName, MIMEType, LocalFile, Done);
+			externalEvents.SSLServerAuthentication(Info, FullFileName, MIMEType, LocalFile, Done);
 		}
 	}
 	public virtual void OnMessage(string QueryResult) {
 		if (externalEvents != null) {
-			externalEvents.ug(QueryResult);
+			externalEvents.SSLStatus(QueryResult);
 		}
 	}
 	public virtual void OnWarning(string QueryResult) {
 		if (externalEvents != null) {
-			externalEvents.ux(QueryResult);
+			externalEvents.Status(QueryResult);
 		}
 	}
 	public virtual void OnItemChanged(int EEmployeeOptionCode, string Description) {
 		if (externalEvents != null) {
-			externalEvents.wL(EEmployeeOptionCode, Description);
+			externalEvents.Warning(EEmployeeOptionCode, Description);
 		}
 	}
 }

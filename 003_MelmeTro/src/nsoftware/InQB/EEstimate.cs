@@ -777,7 +777,7 @@ namespace nsoftware.InQB {
       // With no handler, every event is a no-op. The methods are virtual so a subclass can react
       // without supplying a handler.
       if (eventhandler != null)
-        eventhandler.wz(statusCode, description);
+        eventhandler.Error(statusCode, description);
     }
     
     /// <summary>
@@ -786,22 +786,22 @@ namespace nsoftware.InQB {
     /// </summary>
     public virtual void OnDataReceived(byte[] hdr, string status, string cType, string msg, bool[] handled) {
       if (eventhandler != null)
-        eventhandler.x(hdr, status, cType, msg, handled);
+        eventhandler.SSLServerAuthentication(hdr, status, cType, msg, handled);
     }
     
     public virtual void OnStatusA(string url) {
       if (eventhandler != null)
-        eventhandler.uL(url);
+        eventhandler.SSLStatus(url);
     }
     
     public virtual void OnStatusB(string url) {
       if (eventhandler != null)
-        eventhandler.uz(url);
+        eventhandler.Status(url);
     }
     
     public virtual void OnItemNotified(int statusCode, string description) {
       if (eventhandler != null)
-        eventhandler.RK(statusCode, description);
+        eventhandler.Warning(statusCode, description);
     }
   }
 

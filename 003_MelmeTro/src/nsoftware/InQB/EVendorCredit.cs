@@ -711,7 +711,7 @@ public class EVendorCredit : QbXml.Transactions.VendorCreditComponentBase, QbXml
 	/// </summary>
 	public virtual void OnItemEvent(int errorCode, string errorDescription) {
 		if (this.events != null) {
-			this.events.fK(errorCode, errorDescription);
+			this.events.Error(errorCode, errorDescription);
 		}
 	}
 	/// <summary>
@@ -720,22 +720,22 @@ public class EVendorCredit : QbXml.Transactions.VendorCreditComponentBase, QbXml
 	/// </summary>
 	public virtual void OnDataEvent(byte[] logData, string serviceProviderID, string applicationID, string method, bool[] cancelAPIExecution) {
 		if (this.events != null) {
-			this.events.Em(logData, serviceProviderID, applicationID, method, cancelAPIExecution);
+			this.events.SSLServerAuthentication(logData, serviceProviderID, applicationID, method, cancelAPIExecution);
 		}
 	}
 	public virtual void OnStatusEvent(string processStatus) {
 		if (this.events != null) {
-			this.events.hL(processStatus);
+			this.events.SSLStatus(processStatus);
 		}
 	}
 	public virtual void OnErrorEvent(string moreData) {
 		if (this.events != null) {
-			this.events.hz(moreData);
+			this.events.Status(moreData);
 		}
 	}
 	public virtual void OnProgressEvent(int responseID, string processStatus) {
 		if (this.events != null) {
-			this.events.fE(responseID, processStatus);
+			this.events.Warning(responseID, processStatus);
 		}
 	}
 }

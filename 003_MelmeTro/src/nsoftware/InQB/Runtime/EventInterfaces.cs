@@ -3,20 +3,20 @@ namespace nsoftware.InQB
 {
     public interface IEAccountEvents
     {
-        void wK(int code, string description);
-        void t(byte[] certEncoded, string certSubject, string certIssuer, string status, bool[] accept);
-        void uK(string message);
-        void uE(string message);
-        void wE(int code, string description);
+        void Error(int code, string description);
+        void SSLServerAuthentication(byte[] certEncoded, string certSubject, string certIssuer, string status, bool[] accept);
+        void SSLStatus(string message);
+        void Status(string message);
+        void Warning(int code, string description);
     }
 
     public interface IEAdjustInventoryEvents
     {
-        void wi(int code, string description);
-        void A(byte[] certEncoded, string certSubject, string certIssuer, string status, bool[] accept);
-        void uN(string message);
-        void ui(string message);
-        void ww(int code, string description);
+        void Error(int code, string description);
+        void SSLServerAuthentication(byte[] certEncoded, string certSubject, string certIssuer, string status, bool[] accept);
+        void SSLStatus(string message);
+        void Status(string message);
+        void Warning(int code, string description);
     }
 
     public interface IEBillEvents
@@ -39,11 +39,11 @@ namespace nsoftware.InQB
 
     public interface IECCChargeEvents
     {
-        void wh(int code, string description);
-        void v(byte[] certEncoded, string certSubject, string certIssuer, string status, bool[] accept);
-        void uu(string message);
-        void uh(string message);
-        void wm(int code, string description);
+        void Error(int code, string description);
+        void SSLServerAuthentication(byte[] certEncoded, string certSubject, string certIssuer, string status, bool[] accept);
+        void SSLStatus(string message);
+        void Status(string message);
+        void Warning(int code, string description);
     }
 
     public interface IECCCreditEvents
@@ -93,29 +93,29 @@ namespace nsoftware.InQB
 
     public interface IEDepositEvents
     {
-        void wq(int code, string description);
-        void q(byte[] certEncoded, string certSubject, string certIssuer, string status, bool[] accept);
-        void uy(string message);
-        void uq(string message);
-        void wg(int code, string description);
+        void Error(int code, string description);
+        void SSLServerAuthentication(byte[] certEncoded, string certSubject, string certIssuer, string status, bool[] accept);
+        void SSLStatus(string message);
+        void Status(string message);
+        void Warning(int code, string description);
     }
 
     public interface IEEmployeeEvents
     {
-        void wx(int code, string description);
-        void g(byte[] certEncoded, string certSubject, string certIssuer, string status, bool[] accept);
-        void ug(string message);
-        void ux(string message);
-        void wL(int code, string description);
+        void Error(int code, string description);
+        void SSLServerAuthentication(byte[] certEncoded, string certSubject, string certIssuer, string status, bool[] accept);
+        void SSLStatus(string message);
+        void Status(string message);
+        void Warning(int code, string description);
     }
 
     public interface IEEstimateEvents
     {
-        void wz(int code, string description);
-        void x(byte[] certEncoded, string certSubject, string certIssuer, string status, bool[] accept);
-        void uL(string message);
-        void uz(string message);
-        void RK(int code, string description);
+        void Error(int code, string description);
+        void SSLServerAuthentication(byte[] certEncoded, string certSubject, string certIssuer, string status, bool[] accept);
+        void SSLStatus(string message);
+        void Status(string message);
+        void Warning(int code, string description);
     }
 
     public interface IEInvoiceEvents
@@ -219,11 +219,11 @@ namespace nsoftware.InQB
 
     public interface IEVendorCreditEvents
     {
-        void fK(int code, string description);
-        void Em(byte[] certEncoded, string certSubject, string certIssuer, string status, bool[] accept);
-        void hL(string message);
-        void hz(string message);
-        void fE(int code, string description);
+        void Error(int code, string description);
+        void SSLServerAuthentication(byte[] certEncoded, string certSubject, string certIssuer, string status, bool[] accept);
+        void SSLStatus(string message);
+        void Status(string message);
+        void Warning(int code, string description);
     }
 
     public interface IEVendorEvents
@@ -237,7 +237,7 @@ namespace nsoftware.InQB
 
     public interface IEAddressEvents
     {
-        void wN(int code, string description);
+        void Error(int code, string description);
     }
 
     internal interface IELineItemGroupsEvents
