@@ -218,7 +218,7 @@ namespace QbXml.Transactions
 			// Commands with a join are refused unless the IsJoinSupport default is enabled.
 			if ((COMMAND.b() != null) && (COMMAND.b().afu.Count() > 0) && (!QuickBooksDefaults.Store.E("IsJoinSupport")))
 			{
-				throw QbXml.Transactions.A.E(402);
+				throw QbXml.Transactions.EngineErrors.FromCode(402);
 			}
 		}
 
@@ -357,7 +357,7 @@ namespace QbXml.Transactions
 						// Without a cache, only reads can be served offline.
 						if (!HasResultSet(Command))
 						{
-							throw QbXml.Transactions.A.E(450);
+							throw QbXml.Transactions.EngineErrors.FromCode(450);
 						}
 
 						SqlCommand cacheCommand = this.ToCacheCommand(Command);
@@ -420,7 +420,7 @@ namespace QbXml.Transactions
 
 				if (this.IsOffline())
 				{
-					throw QbXml.Transactions.A.E(450);
+					throw QbXml.Transactions.EngineErrors.FromCode(450);
 				}
 
 				return this.ReadFromSource(MODE, P, REC);
@@ -529,7 +529,7 @@ namespace QbXml.Transactions
 				{
 					// Projections without CachePartial are refused rather than cached with missing
 					// columns.
-					throw QbXml.Transactions.A.K(500, "The auto-cache can only be used for queries that cache all columns (not a projection). To cache partially, please also set CachePartial=True.");
+					throw QbXml.Transactions.EngineErrors.WithMessage(500, "The auto-cache can only be used for queries that cache all columns (not a projection). To cache partially, please also set CachePartial=True.");
 				}
 
 				// local methods
@@ -929,7 +929,7 @@ namespace QbXml.Transactions
 				// flush db
 				DB.Et();
 
-				throw QbXml.Transactions.A.i(E_);
+				throw QbXml.Transactions.EngineErrors.Wrap(E_);
 			}
 		}
 
@@ -1020,7 +1020,7 @@ namespace QbXml.Transactions
 			catch (System.Exception E_)
 			{
 				cacheDb.Et();
-				throw QbXml.Transactions.A.i(E_);
+				throw QbXml.Transactions.EngineErrors.Wrap(E_);
 			}
 		}
 
@@ -1071,7 +1071,7 @@ namespace QbXml.Transactions
 
 				cacheDb.Et();
 
-				throw QbXml.Transactions.A.i(E_);
+				throw QbXml.Transactions.EngineErrors.Wrap(E_);
 			}
 
 			return new EmptyResult();

@@ -237,9 +237,9 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>The engine's errors by code.</summary>
-	internal static class A
+	internal static class EngineErrors
 	{
-		public static Exception E(int code)
+		public static Exception FromCode(int code)
 		{
 			switch (code)
 			{
@@ -249,8 +249,8 @@ namespace QbXml.Transactions
 			return ErrorFactory.CreateException(code);
 		}
 
-		public static Exception K(int code, string message) { return ErrorFactory.CreateExceptionWithMessage(code, message); }
+		public static Exception WithMessage(int code, string message) { return ErrorFactory.CreateExceptionWithMessage(code, message); }
 
-		public static Exception i(Exception inner) { return ErrorFactory.WrapException(500, inner.Message, inner); }
+		public static Exception Wrap(Exception inner) { return ErrorFactory.WrapException(500, inner.Message, inner); }
 	}
 }
