@@ -1321,12 +1321,12 @@ internal string BuildConnectionString(bool includeHidden) {
 }
 
 public void SetPendingQuery(RSBItem item,ParameterMap parameters,string script,ResultCache2 cache) {
-    string token = item.GetAttr(C.ph);
+    string token = item.GetAttr(CommandCore.NextPageAttribute);
     if (token == null || token.Equals("") || pendingQuery != null && token.Equals(pendingQuery.E)) {
         pendingQuery = null;
     }
     else {
-        parameters.Put(C.ph,token);
+        parameters.Put(CommandCore.NextPageAttribute,token);
         PendingQuery query = new PendingQuery();
         query.E = token;
         query.tc = parameters;

@@ -10,7 +10,7 @@ using QbXml.Transactions;
 [Designer("System.Data.RSSBus.QuickBooks.QuickBooksCommandDesigner, System.Data.RSSBus.QuickBooks.Designer, Version=3.0.0.0, Culture=neutral, PublicKeyToken=cdc168f89cffe9cf")]
 public class QuickBooksCommand : System.Data.Common.DbCommand, System.Data.IDbCommand, IDisposable, ICloneable {
    private QuickBooksConnection connection;
-   internal QbXml.Transactions.C commandCore;
+   internal QbXml.Transactions.CommandCore commandCore;
    [Editor(typeof(AboutQuickBooksConnectionTypeEditor), typeof(System.Drawing.Design.UITypeEditor))]
    [Description("Information about the component. Click to visit the product web page.")]
    [DefaultValue("RSSBus ADO.NET Provider for QuickBooks V3 - www.provider.example")]
@@ -95,20 +95,20 @@ AttachConnection();
 }
 public override int CommandTimeout {
 get {
-int result = commandCore.h();
+int result = commandCore.GetTimeout();
 return result;
 }
 set {
-commandCore.i(value);
+commandCore.SetTimeout(value);
 }
 }
 public override CommandType CommandType {
 get {
-CommandType result = ToCommandType(commandCore.u());
+CommandType result = ToCommandType(commandCore.GetCommandType());
 return result;
 }
 set {
-commandCore.N(ToCoreCommandType(value));
+commandCore.SetCommandType(ToCoreCommandType(value));
 }
 }
 protected override System.Data.Common.DbParameterCollection DbParameterCollection {
@@ -285,7 +285,7 @@ QbXml.Transactions.CacheConnection cache = null;
 if (connection != null) {
 cache = connection.mk;
 }
-commandCore.w(cache);
+commandCore.SetConnection(cache);
 }
    object ICloneable.Clone() {
       object result = new QuickBooksCommand(this);
@@ -293,7 +293,7 @@ commandCore.w(cache);
    }
 
 private void InitializeCore() {
-commandCore = new QbXml.Transactions.C();
+commandCore = new QbXml.Transactions.CommandCore();
 }
 private void EnsureConnection() {
 // Code 240 when no connection is set; a closed connection is opened automatically, and the license

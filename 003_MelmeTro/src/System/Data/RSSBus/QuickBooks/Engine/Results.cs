@@ -182,8 +182,8 @@ namespace QbXml.Transactions
 		internal DataResult K(int mode, AttributeList<ColumnInfo> parameters, int[] affected)
 		{
 			if (session == null) throw new Exception("The command has no open connection.");
-			C core = this as C;
-			return new TableRouter(session, command, parameters, core == null ? 1 : core.u()).Run(mode, affected);
+			CommandCore core = this as CommandCore;
+			return new TableRouter(session, command, parameters, core == null ? 1 : core.GetCommandType()).Run(mode, affected);
 		}
 	}
 
@@ -191,19 +191,19 @@ namespace QbXml.Transactions
 	/// A command's core: its timeout (h/i), command type (u/N: 1 text, 4 procedure, 512 table) and the
 	/// connection engine it runs on (w).
 	/// </summary>
-	public class C : ResultCache
+	public class CommandCore : ResultCache
 	{
 		/// <summary>The output attribute naming the next page of a paged read.</summary>
-		public static string ph = "rows@next";
+		public static string NextPageAttribute = "rows@next";
 
 		private int timeout = 30;
 		private int commandType = 1;
 
-		public int h() { return timeout; }
-		public void i(int value) { timeout = value; }
-		public int u() { return commandType; }
-		public void N(int value) { commandType = value; }
-		public void w(CacheConnection connection) { session = connection; }
+		public int GetTimeout() { return timeout; }
+		public void SetTimeout(int value) { timeout = value; }
+		public int GetCommandType() { return commandType; }
+		public void SetCommandType(int value) { commandType = value; }
+		public void SetConnection(CacheConnection connection) { session = connection; }
 	}
 
 	/// <summary>The statement being run, handed to the engine as the "_query" context.</summary>
