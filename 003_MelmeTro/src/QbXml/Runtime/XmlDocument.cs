@@ -119,10 +119,6 @@ namespace QbXml.Transactions
             return this.Text.ToString();
         }
 
-        public string GetText()
-        {
-            return this.Text.ToString();
-        }
 
 
         public int Ps()
@@ -588,7 +584,7 @@ namespace QbXml.Transactions
         /// <summary>Text of the current element.</summary>
         public string wy()
         {
-            return this.Cursor().GetText();
+            return this.Cursor().PJ();
         }
 
         public string GetText()

@@ -47,13 +47,13 @@ namespace QbXml.Transactions
 					{
 						XmlElement forElement = (XmlElement)serviceDetail.GetItem(inner);
 						if (forElement.GetName() == "Name")
-							name = forElement.GetText();
+							name = forElement.PJ();
 						else
 							if (forElement.GetName() == "Domain")
-							domain = forElement.GetText();
+							domain = forElement.PJ();
 						else
 								if (forElement.GetName() == "ServiceStatus")
-							status = forElement.GetText();
+							status = forElement.PJ();
 						inner++;
 					}
 					mReqData.Add((System.Object)new SubscribedService(name, domain, status));

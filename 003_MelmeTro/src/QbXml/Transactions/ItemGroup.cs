@@ -309,23 +309,23 @@ namespace QbXml.Transactions
                 string name = child.GetName();
                 if (name.Equals("TxnLineID"))
                 {
-                    this.NotifyStatusText(child.GetText());
+                    this.NotifyStatusText(child.PJ());
                 }
                 else if (name.Equals("Quantity"))
                 {
-                    Quantity.SetValue(child.GetText());
+                    Quantity.SetValue(child.PJ());
                 }
                 else if (name.Equals("UnitOfMeasure"))
                 {
-                    this.UnitOfMeasure = child.GetText();
+                    this.UnitOfMeasure = child.PJ();
                 }
                 else if (name.Equals("TotalAmount"))
                 {
-                    this.TotalAmount = child.GetText();
+                    this.TotalAmount = child.PJ();
                 }
                 else if (name.Equals("Desc"))
                 {
-                    this.SendRequest(child.GetText());
+                    this.SendRequest(child.PJ());
                 }
                 else if (name.Equals("ItemGroupRef"))
                 {
