@@ -50,7 +50,7 @@ private KeyedStore<string, TableSchema> tableSchemas = new KeyedStore<string, Ta
 internal IdentityTracker IdentityTracker = null;
 internal ValueMode EmptyValueMode = ValueMode.vo;
 internal ValueMode NullValueMode = ValueMode.vn;
-internal string ConnectionKey = Ei.u();
+internal string ConnectionKey = ConnectionKeys.NewKey();
 internal AuthorizationGuard connectionGuard;
 bool hasQueryCriteria = false;
 internal int QueryCacheCount = -1;
@@ -2090,14 +2090,14 @@ public void InitializeConnection() {
     if (maxconnections != null && maxconnections.Length > 0){
         try {            
             int numconnections = Int32.Parse(maxconnections);
-            Eu.i(numconnections);
+            ConnectionRegistry.SetMaxConnections(numconnections);
         } catch (Exception){
             throw new Exception("You must provide an integer value for MaxConnections.");
         }                    
     }
     
     this.CreateIdentityTracker();
-    Eu.u().E(ConnectionKey,this);              
+    ConnectionRegistry.Instance().Add(ConnectionKey,this);              
     isOpen =  true;
 }
 
@@ -2153,7 +2153,7 @@ public void ReleaseConnection() {
         this.ResetState();
     }
     finally{
-        Eu.u().N(ConnectionKey);
+        ConnectionRegistry.Instance().Remove(ConnectionKey);
         isOpen = false;
     }
 }

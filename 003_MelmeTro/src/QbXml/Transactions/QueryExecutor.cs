@@ -237,7 +237,7 @@ namespace QbXml.Transactions
 				if (RESET.agw > 0)
 				{
 					// delete the records from client side cache
-					Eu.i(RESET.agw);
+					ConnectionRegistry.SetMaxConnections(RESET.agw);
 				}
 			}
 		}

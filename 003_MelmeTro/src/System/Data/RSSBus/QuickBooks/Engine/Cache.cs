@@ -294,30 +294,30 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>The open connections by key (u), and the limit on them (i).</summary>
-	internal class Eu
+	internal class ConnectionRegistry
 	{
-		private static readonly Eu registry = new Eu();
+		private static readonly ConnectionRegistry registry = new ConnectionRegistry();
 		private static int maxConnections;
 		private readonly KeyedStore<string, CacheConnection> open = new KeyedStore<string, CacheConnection>();
 
-		public static Eu u() { return registry; }
-		public static void i(int max) { maxConnections = max; }
+		public static ConnectionRegistry Instance() { return registry; }
+		public static void SetMaxConnections(int max) { maxConnections = max; }
 
-		public void E(string key, CacheConnection connection)
+		public void Add(string key, CacheConnection connection)
 		{
 			lock (open) open.Put(key, connection);
 		}
 
-		public void N(string key)
+		public void Remove(string key)
 		{
 			lock (open) open.Remove(key);
 		}
 	}
 
 	/// <summary>New connection keys.</summary>
-	internal static class Ei
+	internal static class ConnectionKeys
 	{
-		public static string u() { return Guid.NewGuid().ToString("N"); }
+		public static string NewKey() { return Guid.NewGuid().ToString("N"); }
 	}
 
 	/// <summary>Query processors by name; this build has none (QueryProcessor is never set).</summary>
