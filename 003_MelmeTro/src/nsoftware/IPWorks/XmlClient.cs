@@ -117,62 +117,62 @@ this.core.wN(path);
 }
 public virtual void RaiseData(byte[] data) {
 if (events != null) {
-  events.Ev(data);
+  events.Data(data);
 }
 }
 public virtual void RaiseError(string text) {
 if (events != null) {
-  events.EJ(text);
+  events.Error(text);
 }
 }
 public virtual void RaiseStartElement(string name , string prefix , string uri , bool flag) {
 if (events != null) {
-  events.R(name, prefix, uri, flag);
+  events.StartElement(name, prefix, uri, flag);
 }
 }
 public virtual void RaiseEndElement(string name) {
 if (events != null) {
-  events.EC(name);
+  events.EndElement(name);
 }
 }
 public virtual void RaiseAttribute(int index , string text) {
 if (events != null) {
-  events.EC(index, text);
+  events.EndElement(index, text);
 }
 }
 public virtual void RaiseChildren(string name , string[] values) {
 if (events != null) {
-  events.Eb(name, values);
+  events.Children(name, values);
 }
 }
 public virtual void RaiseText(string text) {
 if (events != null) {
-  events.Eb(text);
+  events.Children(text);
 }
 }
 public virtual void RaiseComment(string text) {
 if (events != null) {
-  events.ED(text);
+  events.Comment(text);
 }
 }
 public virtual void RaiseProcessing(string text) {
 if (events != null) {
-  events.Ey(text);
+  events.Processing(text);
 }
 }
 public virtual void RaiseNamed(string name , string text) {
 if (events != null) {
-  events.ED(name, text);
+  events.Comment(name, text);
 }
 }
 public virtual void RaiseNode(string name , string prefix , string uri , bool flag) {
 if (events != null) {
-  events.f(name, prefix, uri, flag);
+  events.Node(name, prefix, uri, flag);
 }
 }
 public virtual void RaiseValue(string name , string text) {
 if (events != null) {
-  events.Ey(name, text);
+  events.Processing(name, text);
 }
 }
 }

@@ -243,17 +243,17 @@ namespace nsoftware.IPWorksSSL {
 		/// </summary>
 		public virtual void fireConnectionStatus(int connectionEvent, string description) {
 			if (this.events != null) {
-				this.events.Et(connectionEvent, description);
+				this.events.ConnectionStatus(connectionEvent, description);
 			}
 		}
 		public virtual void OnHeaderEvent(string url, int statusCode, string description) {
 			if (this.events != null) {
-				this.events.m(url, statusCode, description);
+				this.events.HeaderEvent(url, statusCode, description);
 			}
 		}
 		public virtual void fireEndTransfer(int direction, string text) {
 			if (this.events != null) {
-				this.events.EA(direction, text);
+				this.events.EndTransfer(direction, text);
 			}
 		}
 		/// <summary>
@@ -262,17 +262,17 @@ namespace nsoftware.IPWorksSSL {
 		/// </summary>
 		public virtual void fireError(int errorCode) {
 			if (this.events != null) {
-				this.events.Et(errorCode);
+				this.events.ConnectionStatus(errorCode);
 			}
 		}
 		public virtual void fireHeader(int index, string value) {
 			if (this.events != null) {
-				this.events.EO(index, value);
+				this.events.Header(index, value);
 			}
 		}
 		public virtual void fireHeaders(string field, string value) {
 			if (this.events != null) {
-				this.events.Es(field, value);
+				this.events.Headers(field, value);
 			}
 		}
 		/// <summary>
@@ -280,12 +280,12 @@ namespace nsoftware.IPWorksSSL {
 		/// </summary>
 		public virtual void fireRedirect(string location, bool[] doRedirect) {
 			if (this.events != null) {
-				this.events.Ev(location, doRedirect);
+				this.events.Redirect(location, doRedirect);
 			}
 		}
 		public virtual void fireResponse(string version, string statusCode, string description, string reason, string statusLine, bool done) {
 			if (this.events != null) {
-				this.events.K(version, statusCode, description, reason, statusLine, done);
+				this.events.Response(version, statusCode, description, reason, statusLine, done);
 			}
 		}
 		/// <summary>
@@ -293,27 +293,27 @@ namespace nsoftware.IPWorksSSL {
 		/// </summary>
 		public virtual void fireTransfer(byte[] bytes, string direction, string contentType, string transferId, bool[] done) {
 			if (this.events != null) {
-				this.events.K(bytes, direction, contentType, transferId, done);
+				this.events.Response(bytes, direction, contentType, transferId, done);
 			}
 		}
 		public virtual void fireEndTransfer(string text) {
 			if (this.events != null) {
-				this.events.EA(text);
+				this.events.EndTransfer(text);
 			}
 		}
 		public virtual void fireStartTransfer(int direction) {
 			if (this.events != null) {
-				this.events.EO(direction);
+				this.events.Header(direction);
 			}
 		}
 		public virtual void fireStatus(string url, int statusCode, string description) {
 			if (this.events != null) {
-				this.events.t(url, statusCode, description);
+				this.events.Status(url, statusCode, description);
 			}
 		}
 		public virtual void OnTransferEvent(int direction, long byteswritten, int bytestotal, byte[] text) {
 			if (this.events != null) {
-				this.events.w(direction, byteswritten, bytestotal, text);
+				this.events.TransferEvent(direction, byteswritten, bytestotal, text);
 			}
 		}
 	}

@@ -134,7 +134,7 @@ namespace nsoftware.IPWorksSSL {
 		/// </summary>
 		public virtual void OnConnectedEvent(string remoteAddress, int remotePort, string text) {
 			if (this.events != null) {
-				this.events.A(remoteAddress, remotePort, text);
+				this.events.ConnectedEvent(remoteAddress, remotePort, text);
 			}
 		}
 		/// <summary>
@@ -143,27 +143,27 @@ namespace nsoftware.IPWorksSSL {
 		/// </summary>
 		public virtual void OnDataReceivedEvent(string remoteAddress, int remotePort, bool[] accept) {
 			if (this.events != null) {
-				this.events.O(remoteAddress, remotePort, accept);
+				this.events.DataReceivedEvent(remoteAddress, remotePort, accept);
 			}
 		}
 		public virtual void fireDataIn(string connId, byte[] text, bool EOL) {
 			if (this.events != null) {
-				this.events.s(connId, text, EOL);
+				this.events.DataIn(connId, text, EOL);
 			}
 		}
 		public virtual void fireDisconnected(string connId, int statusCode, string description) {
 			if (this.events != null) {
-				this.events.v(connId, statusCode, description);
+				this.events.Disconnected(connId, statusCode, description);
 			}
 		}
 		public virtual void fireError(string connId, int errorCode, string description) {
 			if (this.events != null) {
-				this.events.J(connId, errorCode, description);
+				this.events.Error(connId, errorCode, description);
 			}
 		}
 		public virtual void OnDisconnectedEvent(string message) {
 			if (this.events != null) {
-				this.events.Es(message);
+				this.events.DisconnectedEvent(message);
 			}
 		}
 		/// <summary>
@@ -172,12 +172,12 @@ namespace nsoftware.IPWorksSSL {
 		/// </summary>
 		public virtual void fireTransfer(string connId, byte[] text, string remoteHost, string remotePort, string message, bool[] done) {
 			if (this.events != null) {
-				this.events.E(connId, text, remoteHost, remotePort, message, done);
+				this.events.Transfer(connId, text, remoteHost, remotePort, message, done);
 			}
 		}
 		public virtual void fireStatusText(string connId, string message) {
 			if (this.events != null) {
-				this.events.EJ(connId, message);
+				this.events.StatusText(connId, message);
 			}
 		}
 	}

@@ -86,72 +86,72 @@ core.Clear();
 }
 public virtual void RaiseData(byte[] data) {
 if (events != null) {
-  events.mK(data);
+  events.Data(data);
 }
 }
 public virtual void RaiseHeader(int index , string text) {
 if (events != null) {
-  events.fN(index, text);
+  events.Header(index, text);
 }
 }
 public virtual void RaiseStatus(string name , int code , string text) {
 if (events != null) {
-  events.NN(name, code, text);
+  events.Status(name, code, text);
 }
 }
 public virtual void RaiseField(int index , string text) {
 if (events != null) {
-  events.fi(index, text);
+  events.Field(index, text);
 }
 }
 public virtual void RaiseMessage(string text) {
 if (events != null) {
-  events.mE(text);
+  events.Message(text);
 }
 }
 public virtual void RaiseAttribute(int index , string text) {
 if (events != null) {
-  events.fw(index, text);
+  events.Attribute(index, text);
 }
 }
 public virtual void RaiseTag(string name , string text) {
 if (events != null) {
-  events.fR(name, text);
+  events.Tag(name, text);
 }
 }
 public virtual void RaiseName(string name) {
 if (events != null) {
-  events.mN(name);
+  events.Name(name);
 }
 }
 public virtual void RaiseFlags(string name , bool[] flags) {
 if (events != null) {
-  events.ff(name, flags);
+  events.Flags(name, flags);
 }
 }
 public virtual void RaiseElement(string name , string value , string path , string type , string text , bool flag) {
 if (events != null) {
-  events.P(name, value, path, type, text, flag);
+  events.Element(name, value, path, type, text, flag);
 }
 }
 public virtual void RaiseBlock(byte[] data , string name , string path , string type , bool[] flags) {
 if (events != null) {
-  events.Et(data, name, path, type, flags);
+  events.Block(data, name, path, type, flags);
 }
 }
 public virtual void RaiseText(string text) {
 if (events != null) {
-  events.mi(text);
+  events.Text(text);
 }
 }
 public virtual void RaiseNotice(string text) {
 if (events != null) {
-  events.mw(text);
+  events.Notice(text);
 }
 }
 public virtual void RaiseProgress(string name , int value , string text) {
 if (events != null) {
-  events.Ni(name, value, text);
+  events.Progress(name, value, text);
 }
 }
 }

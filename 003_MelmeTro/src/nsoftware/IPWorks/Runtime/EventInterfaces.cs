@@ -3,17 +3,17 @@ namespace nsoftware.IPWorks
 {
     public interface IEXMLpEvents
     {
-        void Ev(byte[] data);
-        void EJ(string text);
-        void R(string name, string prefix, string uri, bool flag);
-        void EC(string name);
-        void EC(int index, string text);
-        void Eb(string name, string[] values);
-        void Eb(string text);
-        void ED(string text);
-        void Ey(string text);
-        void ED(string name, string text);
-        void f(string name, string prefix, string uri, bool flag);
-        void Ey(string name, string text);
+        void Data(byte[] data);
+        void Error(string text);
+        void StartElement(string name, string prefix, string uri, bool flag);
+        void EndElement(string name);
+        void EndElement(int index, string text);
+        void Children(string name, string[] values);
+        void Children(string text);
+        void Comment(string text);
+        void Processing(string text);
+        void Comment(string name, string text);
+        void Node(string name, string prefix, string uri, bool flag);
+        void Processing(string name, string text);
     }
 }
