@@ -847,14 +847,14 @@ public AttributeList<RSBItem> LoadSchemaItems(string table,bool isTable) {
     ParameterMap parameters = new ParameterMap();
     parameters.Put("@info","1");
     string path = this.GetFilePath(table,isTable);
-    AttributeList<RSBItem> items = ItemFactory.E(this.ExecuteCommand(path,parameters,1,D.ria));
+    AttributeList<RSBItem> items = ItemFactory.E(this.ExecuteCommand(path,parameters,1,RequestType.Info));
     return items;
 }
 
 public AttributeList<RSBItem> LoadSchemaItemsFromScript(string script) {
     ParameterMap parameters = new ParameterMap();
     parameters.Put("@info","1");
-    AttributeList<RSBItem> items = ItemFactory.E(this.ExecuteCommand(script,parameters,1,D.ria));
+    AttributeList<RSBItem> items = ItemFactory.E(this.ExecuteCommand(script,parameters,1,RequestType.Info));
     return items;
 }
 
@@ -1089,7 +1089,7 @@ public void TestConnection() {
     string scriptName = CacheKeyUtil.iA + "." + CacheKeyUtil.iD;
     if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.t(scriptName.ToUpper())) {
         string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
-        this.ExecuteCommand(scriptPath,null,0, D.rii);
+        this.ExecuteCommand(scriptPath,null,0, RequestType.Test);
     }
     else {
         throw new Exception("This provider does not support testing connections.");
@@ -1128,10 +1128,10 @@ public AttributeList<string> GetSettingNames() {
     return names;
 }
 
-public LineItemGroupList ExecuteCommand(string script,ParameterMap parameters, int method, D requestType) {
+public LineItemGroupList ExecuteCommand(string script,ParameterMap parameters, int method, RequestType requestType) {
     bool useOAuthForSchema = QuickBooksDefaults.Store.E("UseOAuthForSchemaQuery");
-    bool isSchemaRequest = requestType == D.ril;
-    bool isOfflineRequest = requestType == D.ria;
+    bool isSchemaRequest = requestType == RequestType.Schema;
+    bool isOfflineRequest = requestType == RequestType.Info;
     bool tryExecuteOffline = isOfflineRequest || isSchemaRequest && !useOAuthForSchema;
     
     bool guardInactive = this.connectionGuard == null || !this.connectionGuard.h();
@@ -1141,7 +1141,7 @@ public LineItemGroupList ExecuteCommand(string script,ParameterMap parameters, i
     return this.ExecuteQuery(script,parameters,method,requestType);  
 }
 
-internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, int method, D requestType) { 
+internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, int method, RequestType requestType) { 
     if (parameters == null) {
         parameters = new ParameterMap();
     }
@@ -1159,7 +1159,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
     engineConnection.Es(listener);
 
     if (settings != null) {
-        if (requestType == D.rii) { 
+        if (requestType == RequestType.Test) { 
             RSBItem input = engineConnection.Ni();
             input.CopyFrom(engineConnection.NN());
             EntryEnumerator keys = settings.EnumerateKeys();
@@ -1216,7 +1216,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
     }
     
     engineConnection.EA((Hashtable)parameters);
-    if (requestType == D.rij && this.ResultCache != null) {
+    if (requestType == RequestType.Data && this.ResultCache != null) {
         SqlCommand command = this.ResultCache.u();
         
         if (command.b() != null && command.b().afr != null){
@@ -1252,7 +1252,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         }
     }
 
-    if (requestType == D.rig || new SettingsFile(script).Ex()) {
+    if (requestType == RequestType.ScriptPath || new SettingsFile(script).Ex()) {
         engineConnection.EJ(script);                        
     }
     else {
@@ -1282,7 +1282,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
     listener.Clear();
     engineConnection.NK(); 
     HasMoreRows = false;
-    if (RowLimit != -1 && results.Eq() > RowLimit && requestType == D.rij) {
+    if (RowLimit != -1 && results.Eq() > RowLimit && requestType == RequestType.Data) {
         HasMoreRows = true;
     }
     
@@ -1422,7 +1422,7 @@ public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withDa
                         }
                     }
                     if (scriptItems == null || scriptItems.Count() < 1) {
-                        LineItemGroupList rows = this.ExecuteCommand(scriptPath,parameters,0,D.ril);
+                        LineItemGroupList rows = this.ExecuteCommand(scriptPath,parameters,0,RequestType.Schema);
                         scriptItems = ItemFactory.E(rows);
                         if (this.IsCacheMetadataEnabled()) {
                             try {
@@ -1582,7 +1582,7 @@ private AttributeList<RSBItem> GetEmbeddedScripts() {
         if (!name.EndsWith(".RSD") && !name.EndsWith(".RSB")) {
             continue;
         }
-        LineItemGroupList rows = this.ExecuteCommand(name,parameters,1,D.ria);
+        LineItemGroupList rows = this.ExecuteCommand(name,parameters,1,RequestType.Info);
         RSBItem info = (RSBItem)rows.Em(0);
         string displayName = info.GetAttr("info:name");
         displayName = displayName.Replace(" ","");
@@ -1832,7 +1832,7 @@ public AttributeList<RSBItem> GetTableColumnItems(string table) {
             }
         }
         if (columns.Count() == 0 && !this.IsOffline()) {
-            LineItemGroupList rows = this.ExecuteCommand(scriptPath,parameters,0, D.ril);
+            LineItemGroupList rows = this.ExecuteCommand(scriptPath,parameters,0, RequestType.Schema);
             columns = ItemFactory.E(rows);
             if (this.IsCacheMetadataEnabled()) {
                 using (SnapshotEnumerator<RSBItem> e = columns.Enumerate()) {
@@ -1864,7 +1864,7 @@ private void Disconnect() {
         string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
         ParameterMap parameters = new ParameterMap();
         try {
-            this.ExecuteCommand(scriptPath,parameters,0,D.rif);
+            this.ExecuteCommand(scriptPath,parameters,0,RequestType.Disconnect);
         }
         catch (Exception ex) {
             message.Append(" Error: " + StringHelper.NC(ex));
@@ -2237,7 +2237,7 @@ public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
     long start = ClockUtil.Eq();
     LineItemGroupList rows = null;
     try {
-        rows = this.ExecuteCommand(pendingQuery.K,pendingQuery.tc,0,D.rij);
+        rows = this.ExecuteCommand(pendingQuery.K,pendingQuery.tc,0,RequestType.Data);
         if (rows.Eq() > 0) {
             RSBItem last = (RSBItem)rows.Em(rows.Eq() - 1);
             this.SetPendingQuery(last,pendingQuery.tc,pendingQuery.K,pendingQuery.td);

@@ -270,7 +270,7 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>How a script is run: offline info (ria), schema (ril), data (rij), test (rii), given path (rig), disconnect (rif).</summary>
-	public enum D { ria, ril, rij, rii, rig, rif }
+	public enum RequestType { Info, Schema, Data, Test, ScriptPath, Disconnect }
 
 	/// <summary>Kinds of schema entries: tables (aet), read-only tables and procedures (aen), table metadata (aeo).</summary>
 	public enum b { aet, aen, aeo }
