@@ -123,7 +123,7 @@ namespace QbXml.Transactions
                 if (field == null)
                     continue;
                 if (child.GetSize() == 0)
-                    field.SetValue(child.PJ());
+                    field.SetValue(child.GetText());
                 else
                     field.SetValue(codec.GetAltValue(child));
             }

@@ -11,7 +11,7 @@ namespace QbXml.Transactions
     internal abstract class EPP
     {
         public abstract string GetName();
-        public abstract string PJ();
+        public abstract string GetText();
     }
 
     /// <summary>
@@ -114,7 +114,7 @@ namespace QbXml.Transactions
             return null;
         }
 
-        public override string PJ()
+        public override string GetText()
         {
             return this.Text.ToString();
         }
@@ -584,7 +584,7 @@ namespace QbXml.Transactions
         /// <summary>Text of the current element.</summary>
         public string wy()
         {
-            return this.Cursor().PJ();
+            return this.Cursor().GetText();
         }
 
         public string GetText()

@@ -330,61 +330,61 @@ namespace QbXml.Transactions
                     string tag = element.GetName();
                     if (tag.Equals("Addr1"))
                     {
-                        addr1 = element.PJ();
+                        addr1 = element.GetText();
                     }
                     else if (tag.Equals("Addr2"))
                     {
-                        addr2 = element.PJ();
+                        addr2 = element.GetText();
                     }
                     else if (tag.Equals("Addr3"))
                     {
-                        addr3 = element.PJ();
+                        addr3 = element.GetText();
                     }
                     else if (tag.Equals("Addr4"))
                     {
-                        addr4 = element.PJ();
+                        addr4 = element.GetText();
                     }
                     else if (tag.Equals("Addr5"))
                     {
-                        addr5 = element.PJ();
+                        addr5 = element.GetText();
                     }
                     else if (tag.Equals("Note"))
                     {
-                        note = element.PJ();
+                        note = element.GetText();
                     }
                     else if (tag.Equals("City"))
                     {
-                        city = element.PJ();
+                        city = element.GetText();
                     }
                     else if (tag.Equals("State"))
                     {
-                        region = element.PJ();
+                        region = element.GetText();
                     }
                     else if (tag.Equals("Province"))
                     {
-                        region = element.PJ();
+                        region = element.GetText();
                     }
                     else if (tag.Equals("County"))
                     {
-                        region = element.PJ();
+                        region = element.GetText();
                     }
                     else if (tag.Equals("PostalCode"))
                     {
-                        postalCode = element.PJ();
+                        postalCode = element.GetText();
                     }
                     else if (tag.Equals("Country"))
                     {
-                        country = element.PJ();
+                        country = element.GetText();
                     }
                     else if (tag.Equals("Name"))
                     {
-                        SetName(element.PJ());
+                        SetName(element.GetText());
                     }
                     else if (tag.Equals("DefaultShipTo"))
                     {
                         // Only the text "true", in any case, counts as true; any other value sets
                         // the flag to false.
-                        SetDefaultShipTo(element.PJ().ToLower().Equals("true"));
+                        SetDefaultShipTo(element.GetText().ToLower().Equals("true"));
                     }
                 }
             }

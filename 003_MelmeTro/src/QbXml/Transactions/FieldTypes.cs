@@ -954,7 +954,7 @@ namespace QbXml.Transactions
 					// never survive a reload.
 					if (node != null)
 					{
-						this.Fields[index].SetValue(node.PJ());
+						this.Fields[index].SetValue(node.GetText());
 					}
 					else
 					{
@@ -971,7 +971,7 @@ namespace QbXml.Transactions
 					}
 					if (node != null)
 					{
-						this.Fields[index].SetValue(node.PJ());
+						this.Fields[index].SetValue(node.GetText());
 					}
 					else
 					{

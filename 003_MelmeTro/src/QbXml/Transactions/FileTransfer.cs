@@ -47,13 +47,13 @@ namespace QbXml.Transactions
 					{
 						XmlElement forElement = (XmlElement)serviceDetail.GetItem(inner);
 						if (forElement.GetName() == "Name")
-							name = forElement.PJ();
+							name = forElement.GetText();
 						else
 							if (forElement.GetName() == "Domain")
-							domain = forElement.PJ();
+							domain = forElement.GetText();
 						else
 								if (forElement.GetName() == "ServiceStatus")
-							status = forElement.PJ();
+							status = forElement.GetText();
 						inner++;
 					}
 					mReqData.Add((System.Object)new SubscribedService(name, domain, status));

@@ -309,23 +309,23 @@ namespace QbXml.Transactions
                 string name = child.GetName();
                 if (name.Equals("TxnLineID"))
                 {
-                    this.NotifyStatusText(child.PJ());
+                    this.NotifyStatusText(child.GetText());
                 }
                 else if (name.Equals("Quantity"))
                 {
-                    Quantity.SetValue(child.PJ());
+                    Quantity.SetValue(child.GetText());
                 }
                 else if (name.Equals("UnitOfMeasure"))
                 {
-                    this.UnitOfMeasure = child.PJ();
+                    this.UnitOfMeasure = child.GetText();
                 }
                 else if (name.Equals("TotalAmount"))
                 {
-                    this.TotalAmount = child.PJ();
+                    this.TotalAmount = child.GetText();
                 }
                 else if (name.Equals("Desc"))
                 {
-                    this.SendRequest(child.PJ());
+                    this.SendRequest(child.GetText());
                 }
                 else if (name.Equals("ItemGroupRef"))
                 {

@@ -195,7 +195,7 @@ namespace QbXml.Transactions
                     bool flag = element.Ps() == 0;
                     if (flag)
                     {
-                        value = element.PJ();
+                        value = element.GetText();
                     }
                     else
                     {

@@ -388,7 +388,7 @@ namespace QbXml.Transactions
 					XmlElement e = (XmlElement)elements.ItemAt(i);
 					string type = e.GetName();
 					if (type.Equals("SenderName"))
-						senderName = e.PJ();
+						senderName = e.GetText();
 					else if (type.Equals("SenderAddress"))
 						senderAddress = myParser.GetAltValue(e);
 					else if (IsObjectName(type))
@@ -484,7 +484,7 @@ namespace QbXml.Transactions
 			    // keeps the value returned by GetAltValue, so nested aggregates such as references
 			    // are passed on as a whole.
 			    if (el.GetSize() == 0)
-				qbvalues[i] = el.PJ();
+				qbvalues[i] = el.GetText();
 			    else
 				qbvalues[i] = xml.GetAltValue(el);
 			}

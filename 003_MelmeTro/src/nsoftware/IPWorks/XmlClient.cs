@@ -64,7 +64,7 @@ string result = ((QbXml.Transactions.EPP) this.core.ws()[index]).GetName();
 return result;
 }
 public string GetAttributeValue(int index) {
-string result = ((QbXml.Transactions.EPP) this.core.ws()[index]).PJ();
+string result = ((QbXml.Transactions.EPP) this.core.ws()[index]).GetText();
 return result;
 }
 public string GetOutput() {
