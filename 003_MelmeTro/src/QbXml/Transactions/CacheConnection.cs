@@ -2145,7 +2145,7 @@ internal  CacheDatabase CreateTempDatabase() {
 
 private void CreateIdentityTracker() {
     IdentityTracker = new IdentityTracker(RSBUtils.GetAsBool(this.GetSetting(AllowCustomFunctionsKey)));
-    IdentityTracker.E("SCOPE_IDENTITY",new ED(this));
+    IdentityTracker.Register("SCOPE_IDENTITY",new ScopeIdentityFunction(this));
 }
 
 public void ReleaseConnection() {

@@ -6,7 +6,7 @@ namespace QbXml.Transactions
 	{
 		protected internal SelectFunction Function;
 		protected internal IdentityTracker FunctionRegistry;
-		protected internal Ev Definition;
+		protected internal SqlFunctionDefinition Definition;
 
 		private SqlFunctionExpression() { }
 
@@ -19,7 +19,7 @@ namespace QbXml.Transactions
 			SqlFunctionExpression F = new SqlFunctionExpression();
 			F.FunctionRegistry = REGISTRY;
 			F.Function = FUNCTION;
-			F.Definition = REGISTRY.N(FUNCTION);
+			F.Definition = REGISTRY.Find(FUNCTION);
 			F.Validate();
 
 			return F;
@@ -28,21 +28,21 @@ namespace QbXml.Transactions
 		// Challenge the function definition and the argument count
 		private void Validate()
 		{
-			Ev definition = Definition;
+			SqlFunctionDefinition definition = Definition;
 			if (definition == null)
 				throw new MelmeTro.RSBException("sql:function", "Unknown function encountered. Function: '" + Function.E + "'.");
 
 			// The argument count must lie in [abq, abp]; both ends are inclusive.
-			if (Function.K.Eq() > definition.abp)
-				throw new MelmeTro.RSBException("sql:function", "Function '" + Function.E + "' accepts at most " + definition.abp + " arguments.");
+			if (Function.K.Eq() > definition.MaxArgs)
+				throw new MelmeTro.RSBException("sql:function", "Function '" + Function.E + "' accepts at most " + definition.MaxArgs + " arguments.");
 
-			if (Function.K.Eq() < definition.abq)
-				throw new MelmeTro.RSBException("sql:function", "Function '" + Function.E + "' accepts at least " + definition.abq + " arguments.");
+			if (Function.K.Eq() < definition.MinArgs)
+				throw new MelmeTro.RSBException("sql:function", "Function '" + Function.E + "' accepts at least " + definition.MinArgs + " arguments.");
 		}
 
-		public Ev GetDefinition()
+		public SqlFunctionDefinition GetDefinition()
 		{
-			Ev definition = Definition;
+			SqlFunctionDefinition definition = Definition;
 			return definition;
 		}
 
@@ -61,7 +61,7 @@ namespace QbXml.Transactions
 			// inspect all the terms
 			SelectFunction func = EXPR.Function;
 
-			Ev definition = EXPR.Definition;
+			SqlFunctionDefinition definition = EXPR.Definition;
 			if (definition == null)
 				return null;
 
@@ -83,7 +83,7 @@ namespace QbXml.Transactions
 				{
 					// EXPR definitions drop literal values and keep only columns and nested
 					// results.
-					if (definition.K.Equals("EXPR"))
+					if (definition.Kind.Equals("EXPR"))
 						continue;
 
 					args.Add(((QueryValue)x).agy);
@@ -96,19 +96,19 @@ namespace QbXml.Transactions
 				string[] none = null;
 				// The first array holds the first argument and the second array holds the rest,
 				// e.g. (a,b,c) gives [a] and [b,c].
-				return definition.E(ITEM, func, none, new string[] { });
+				return definition.Evaluate(ITEM, func, none, new string[] { });
 			}
 
 			// expression
-			if (definition.K.Equals("EXPR"))
+			if (definition.Kind.Equals("EXPR"))
 			{
-				return definition.E(ITEM, func, null, args.ToArray(typeof(string)));
+				return definition.Evaluate(ITEM, func, null, args.ToArray(typeof(string)));
 			}
 
 			// single argument
 			if (args.Count() == 1)
 			{
-				return definition.E(ITEM, func, args.ToArray(typeof(string)), new string[] { });
+				return definition.Evaluate(ITEM, func, args.ToArray(typeof(string)), new string[] { });
 			}
 			else
 			{
@@ -119,7 +119,7 @@ namespace QbXml.Transactions
 				string[] rest = new string[args.Count() - 1];
 				ClockUtil.K(args.ToArray(typeof(string)), 1, rest, 0, rest.Length);
 
-				return definition.E(ITEM, func, first, rest);
+				return definition.Evaluate(ITEM, func, first, rest);
 			}
 		}
 	}

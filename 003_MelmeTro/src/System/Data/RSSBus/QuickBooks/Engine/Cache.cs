@@ -339,29 +339,29 @@ namespace QbXml.Transactions
 	/// <summary>The SQL functions a select list may use (SCOPE_IDENTITY).</summary>
 	public class IdentityTracker
 	{
-		private readonly KeyedStore<string, Ev> functions = new KeyedStore<string, Ev>();
+		private readonly KeyedStore<string, SqlFunctionDefinition> functions = new KeyedStore<string, SqlFunctionDefinition>();
 		private readonly bool allowCustom;
 
 		public IdentityTracker(bool allowCustom) { this.allowCustom = allowCustom; }
-		public void E(string name, Ev definition) { functions.Put(name.ToUpperInvariant(), definition); }
-		public Ev N(SelectFunction function) { return functions.Get((function.E ?? "").ToUpperInvariant()); }
+		public void Register(string name, SqlFunctionDefinition definition) { functions.Put(name.ToUpperInvariant(), definition); }
+		public SqlFunctionDefinition Find(SelectFunction function) { return functions.Get((function.E ?? "").ToUpperInvariant()); }
 	}
 
 	/// <summary>A SQL function: its kind (K), argument bounds (abq..abp) and its value (E).</summary>
-	public abstract class Ev
+	public abstract class SqlFunctionDefinition
 	{
-		public string K = "FUNCTION";
-		public int abp;
-		public int abq;
-		public abstract string E(RSBItem item, SelectFunction function, string[] first, string[] rest);
+		public string Kind = "FUNCTION";
+		public int MaxArgs;
+		public int MinArgs;
+		public abstract string Evaluate(RSBItem item, SelectFunction function, string[] first, string[] rest);
 	}
 
 	/// <summary>SCOPE_IDENTITY(): the id of the last record the connection wrote.</summary>
-	public class ED : Ev
+	public class ScopeIdentityFunction : SqlFunctionDefinition
 	{
 		private readonly CacheConnection connection;
-		public ED(CacheConnection connection) { this.connection = connection; abp = 0; abq = 0; }
-		public override string E(RSBItem item, SelectFunction function, string[] first, string[] rest)
+		public ScopeIdentityFunction(CacheConnection connection) { this.connection = connection; MaxArgs = 0; MinArgs = 0; }
+		public override string Evaluate(RSBItem item, SelectFunction function, string[] first, string[] rest)
 		{
 			ProviderSession session = connection as ProviderSession;
 			return session == null || session.LastResult == null ? null : (string)session.LastResult["id"];
