@@ -137,7 +137,7 @@ if (events != null) {
 }
 public virtual void RaiseAttribute(int index , string text) {
 if (events != null) {
-  events.EndElement(index, text);
+  events.Attribute(index, text);
 }
 }
 public virtual void RaiseChildren(string name , string[] values) {

@@ -262,7 +262,7 @@ namespace nsoftware.IPWorksSSL {
 		/// </summary>
 		public virtual void fireError(int errorCode) {
 			if (this.events != null) {
-				this.events.ConnectionStatus(errorCode);
+				this.events.Error(errorCode);
 			}
 		}
 		public virtual void fireHeader(int index, string value) {

@@ -7,7 +7,7 @@ namespace nsoftware.IPWorks
         void Error(string text);
         void StartElement(string name, string prefix, string uri, bool flag);
         void EndElement(string name);
-        void EndElement(int index, string text);
+        void Attribute(int index, string text);
         void Children(string name, string[] values);
         void Children(string text);
         void Comment(string text);

@@ -6,7 +6,7 @@ namespace nsoftware.IPWorksSSL
         void ConnectionStatus(int connectionEvent, string description);
         void HeaderEvent(string url, int statusCode, string description);
         void EndTransfer(int direction, string text);
-        void ConnectionStatus(int errorCode);
+        void Error(int errorCode);
         void Header(int index, string value);
         void Headers(string field, string value);
         void Redirect(string location, bool[] doRedirect);
