@@ -216,7 +216,7 @@ private AttributeList<RSBItem> GetCachedColumns(string scope,string table,Schema
     return columns;
 }
 
-private RSBItem GetCachedTable(string scope,string table,SchemaCatalog.CatalogAccess access,b kind,int duration){
+private RSBItem GetCachedTable(string scope,string table,SchemaCatalog.CatalogAccess access,SchemaKind kind,int duration){
     if (table == null || table.Length <= 0) {
         return null;
     }
@@ -228,7 +228,7 @@ private RSBItem GetCachedTable(string scope,string table,SchemaCatalog.CatalogAc
     string key = table.ToUpper();
     RSBItem item = null;
 
-    if (kind == b.aet ){
+    if (kind == SchemaKind.Table ){
         if (access == SchemaCatalog.CatalogAccess.kT) {
             item = cache.pk.Get(key);
         }
@@ -236,7 +236,7 @@ private RSBItem GetCachedTable(string scope,string table,SchemaCatalog.CatalogAc
             item = cache.pl.Get(key);
         }
     }
-    else if (kind == b.aen){
+    else if (kind == SchemaKind.View){
         if (access == SchemaCatalog.CatalogAccess.kT) {
             item = cache.N.Get(key);
         }
@@ -273,7 +273,7 @@ private void StoreCachedColumns(string scope,string table,AttributeList<RSBItem>
     }
 }
 
-private void StoreCachedTable(string scope,string table,RSBItem item,SchemaCatalog.CatalogAccess access,b kind,int duration){
+private void StoreCachedTable(string scope,string table,RSBItem item,SchemaCatalog.CatalogAccess access,SchemaKind kind,int duration){
     if (item == null || table.Length == 0  || duration <= 0) {
         return;
     }
@@ -283,7 +283,7 @@ private void StoreCachedTable(string scope,string table,RSBItem item,SchemaCatal
     }
     lock (cache) {
         string key = table.ToUpper();
-        if (kind == b.aet ) {
+        if (kind == SchemaKind.Table ) {
             if (access == SchemaCatalog.CatalogAccess.kT) {
                 cache.pk.Put(key,item);            
             }
@@ -291,7 +291,7 @@ private void StoreCachedTable(string scope,string table,RSBItem item,SchemaCatal
                 cache.pl.Put(key,item);            
             }
         }
-        else if (kind == b.aen){
+        else if (kind == SchemaKind.View){
             if (access == SchemaCatalog.CatalogAccess.kT) {
                 cache.N.Put(key,item);            
             }
@@ -839,7 +839,7 @@ public AttributeList<RSBItem> FilterItems(string table, AttributeList<RSBItem> i
 }
 
 public AttributeList<RSBItem> GetTableMetadata() {
-    AttributeList<RSBItem> items = this.GetCachedTableItems(b.aeo);
+    AttributeList<RSBItem> items = this.GetCachedTableItems(SchemaKind.Procedure);
     return items;   
 }
 
@@ -1073,12 +1073,12 @@ protected internal bool IsDesignFile(string fileName) {
 }
 
 public AttributeList<RSBItem> GetProcedureItems(string pattern) {
-    AttributeList<RSBItem> items = this.GetTableItemsWithData(b.aen,pattern,false);
+    AttributeList<RSBItem> items = this.GetTableItemsWithData(SchemaKind.View,pattern,false);
     return items;
 }
 
 public AttributeList<RSBItem> GetTableItems(string pattern) {
-    AttributeList<RSBItem> items = this.GetTableItemsWithData(b.aet,pattern,false);
+    AttributeList<RSBItem> items = this.GetTableItemsWithData(SchemaKind.Table,pattern,false);
     return items;
 }
 
@@ -1336,17 +1336,17 @@ public void SetPendingQuery(RSBItem item,ParameterMap parameters,string script,R
     }
 }
 
-public AttributeList<RSBItem> GetTableItemsByType(b kind,string pattern) {
+public AttributeList<RSBItem> GetTableItemsByType(SchemaKind kind,string pattern) {
     AttributeList<RSBItem> items = this.GetTableItemsWithData(kind,pattern,false);
     return items;
 }
 
-public AttributeList<RSBItem> GetTableItemsWithData(b kind,string pattern,bool withData) {
+public AttributeList<RSBItem> GetTableItemsWithData(SchemaKind kind,string pattern,bool withData) {
     AttributeList<RSBItem> items = this.QueryTableSchema(kind,pattern,withData,true);
     return items;
 }
 
-public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withData,bool log) {
+public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bool withData,bool log) {
     InfoBuilder message = new InfoBuilder();
     message.Append("Executed table schema query: Table Pattern: [" + pattern + "], ");
     long start = ClockUtil.Eq();
@@ -1370,14 +1370,14 @@ public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withDa
             string cacheTable = "";
             
             switch (kind) {
-            case b.aen:
+            case SchemaKind.View:
                 {
                     scriptFile = "" + CacheKeyUtil.iJ + "." + CacheKeyUtil.iD;
                     cacheTable = CacheKeyUtil.iJ;
                     break;
                 }
             
-            case b.aet:
+            case SchemaKind.Table:
             default:
                 {
                     scriptFile = "" + CacheKeyUtil.@is + "." + CacheKeyUtil.iD;
@@ -1510,8 +1510,8 @@ public AttributeList<RSBItem> QueryTableSchema(b kind,string pattern,bool withDa
     return result;        
 }
 
-public AttributeList<RSBItem> GetCachedTableItems(b kind) {
-    bool isTable = (kind != b.aeo);
+public AttributeList<RSBItem> GetCachedTableItems(SchemaKind kind) {
+    bool isTable = (kind != SchemaKind.Procedure);
     AttributeList<string> names = new AttributeList<string>();
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
     AttributeList<RSBItem> files = new AttributeList<RSBItem>();
@@ -1524,7 +1524,7 @@ public AttributeList<RSBItem> GetCachedTableItems(b kind) {
         string name = this.GetScriptName(file.GetAttr("rsb:filename"));
         bool isDesign = this.IsDesignFile(file.GetAttr("rsb:filename"));
         if (isTable && isDesign) {
-            b methods = this.ParseMethods(file.GetAttr("rsb:methods"));
+            SchemaKind methods = this.ParseMethods(file.GetAttr("rsb:methods"));
             RSBItem item = ItemFactory.m();
             if (kind == methods) {
                 names.Add(name.ToUpper());
@@ -1553,7 +1553,7 @@ public AttributeList<RSBItem> GetCachedTableItems(b kind) {
         }
         if (isTable && embeddedName.EndsWith(".RSD")) {
             RSBItem item = ItemFactory.m();
-            b methods = this.ParseMethods(embedded.ItemAt(j).GetAttr("info:methods"));
+            SchemaKind methods = this.ParseMethods(embedded.ItemAt(j).GetAttr("info:methods"));
             if (kind == methods) {
                 names.Add(this.GetScriptName(embeddedName).ToUpper());
                 item.SetAttr(CacheKeyUtil.Ny,this.GetScriptName(embeddedName));
@@ -1602,10 +1602,10 @@ private string GetScriptName(string fileName) {
     return name;
 }
 
-private b ParseMethods(string methods) {
+private SchemaKind ParseMethods(string methods) {
     LineItemGroupList list = new LineItemGroupList();
     if (methods == null || methods == "") {
-        return b.aen;
+        return SchemaKind.View;
     }
     else {
         if (methods.Contains(",")) {
@@ -1616,10 +1616,10 @@ private b ParseMethods(string methods) {
             }
             if (list.Contains("GET")) {
                 if (list.Eq() > 1) {
-                    return b.aet;
+                    return SchemaKind.Table;
                 }
                 else {
-                    return b.aen;
+                    return SchemaKind.View;
                 }
             }
             else {
@@ -1628,7 +1628,7 @@ private b ParseMethods(string methods) {
         }
         else {
             if (StringUtil.EA(methods,"GET")) {
-                return b.aen;
+                return SchemaKind.View;
             }
             else {
                 throw new RSBException("","Illegal method " + methods + " found in script.");
@@ -2367,7 +2367,7 @@ public bool IsStreaming() {
 
 public AttributeList<RSBItem> GetTablesMatching(string pattern) {
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
-    AttributeList<RSBItem> tables = this.GetCachedTableItems(b.aeo);
+    AttributeList<RSBItem> tables = this.GetCachedTableItems(SchemaKind.Procedure);
     for (int index = 0; index < tables.Count(); index++) {
         string name = tables.ItemAt(index).GetAttr(CacheKeyUtil.Ny);
         if (!StringHelper.EL(pattern) && !StringUtil.EA(pattern,name)) {
@@ -2414,7 +2414,7 @@ public AttributeList<RSBItem> GetTableInputItems(string table) {
 }
 
 public AttributeList<RSBItem> GetTableItemsForName(string table) {
-    AttributeList<RSBItem> tables = this.GetCachedTableItems(b.aeo);
+    AttributeList<RSBItem> tables = this.GetCachedTableItems(SchemaKind.Procedure);
     AttributeList<string> names = new AttributeList<string>();
     for (int i = 0; i < tables.Count(); i++) {
         names.Add(tables.ItemAt(i).GetAttr(CacheKeyUtil.Ny).ToUpper());

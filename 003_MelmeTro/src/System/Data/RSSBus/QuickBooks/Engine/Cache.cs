@@ -213,16 +213,16 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>A table item.</summary>
-		public static RSBItem K(string table, b kind, string description)
+		public static RSBItem K(string table, SchemaKind kind, string description)
 		{
 			RSBItem item = ItemFactory.m();
 			item.SetAttr(Ny, table);
 			item.SetAttr(Nb, description ?? "");
-			item.SetAttr("TableType", kind == b.aet ? "TABLE" : "VIEW");
+			item.SetAttr("TableType", kind == SchemaKind.Table ? "TABLE" : "VIEW");
 			return item;
 		}
 
-		public static RSBItem E(string table) { return K(table, b.aet, ""); }
+		public static RSBItem E(string table) { return K(table, SchemaKind.Table, ""); }
 
 		public static string O(RSBItem table) { return table.GetAttr(Ny); }
 
