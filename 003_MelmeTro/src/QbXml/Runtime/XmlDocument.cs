@@ -121,10 +121,6 @@ namespace QbXml.Transactions
 
 
 
-        public int Ps()
-        {
-            return this.Children.Count;
-        }
 
         public int GetSize()
         {

@@ -192,7 +192,7 @@ namespace QbXml.Transactions
                     string value = "";
                     // Leaf elements supply their own text; elements with children supply the value
                     // found through GetAltValue.
-                    bool flag = element.Ps() == 0;
+                    bool flag = element.GetSize() == 0;
                     if (flag)
                     {
                         value = element.GetText();
