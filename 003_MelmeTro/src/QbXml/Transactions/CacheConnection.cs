@@ -773,7 +773,7 @@ public AttributeList<RSBItem> GetFilteredItems(string table,string pattern) {
 }
 
 public AttributeList<RSBItem> FilterItems(string table, AttributeList<RSBItem> items, string pattern) {
-    AttributeList<NP> properties = CacheKeyUtil.N(pattern,table);
+    AttributeList<PseudoColumn> properties = CacheKeyUtil.N(pattern,table);
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
     int ordinal = 0;
     for (int index = 0; index < items.Count(); index++) {
@@ -989,7 +989,7 @@ internal string ResolveFlagOption(ConfigurationText option) {
     return "";
 }
 
-internal void WriteCacheBegin(string table,Nv schema,bool truncate) {
+internal void WriteCacheBegin(string table,CacheSchema schema,bool truncate) {
     transactionId = DateTime.Now.ToString("yyyy_MM_dd_HHmmss");
     string script = this.GetFilePath("cache_begin.rsb",false);
     if (!StringHelper.Et(script)) {
@@ -999,10 +999,10 @@ internal void WriteCacheBegin(string table,Nv schema,bool truncate) {
     item.SetAttr("tableName",table);
     item.SetAttr("transactionid", transactionId);
     item.SetAttr("truncate",truncate ? "true" : "false");
-    for (int index = 0; index < schema.aeq.Count(); index++) {
-        NJ column = schema.aeq.ItemAt(index);
-        item.SetAttr("colName",column.t(),index);
-        item.SetAttr("colType",column.O(),index);
+    for (int index = 0; index < schema.Columns.Count(); index++) {
+        CacheColumn column = schema.Columns.ItemAt(index);
+        item.SetAttr("colName",column.GetName(),index);
+        item.SetAttr("colType",column.GetDataType(),index);
     }
     CacheWriter.N(item);
     CacheWriter.E(script);

@@ -449,7 +449,7 @@ namespace QbXml.Transactions
 				bool save = false;
 
 				string tableName = CacheKeyUtil.f(B.afq);
-				Nv listener = new Nv(Command, Session);
+				CacheSchema listener = new CacheSchema(Command, Session);
 
 				save = CacheKeyUtil.u(listener);
 
@@ -496,7 +496,7 @@ namespace QbXml.Transactions
 			if ((cache != null) && (B != null))
 			{
 				string tableName = CacheKeyUtil.f(B.afq);
-				Nv listener = new Nv(Command, Session);
+				CacheSchema listener = new CacheSchema(Command, Session);
 				bool save = CacheKeyUtil.u(listener);
 
 				bool _myPreCache = MelmeTro.RSBUtils.GetAsBool(Session.GetSetting(CacheConnection.CachePartialSettingKey));
@@ -616,7 +616,7 @@ namespace QbXml.Transactions
 					return new EmptyResult();
 				}
 
-				Nv B = new Nv(cacheCommand, Session);
+				CacheSchema B = new CacheSchema(cacheCommand, Session);
 				bool _1 = SIR.i || DB.Eu().Em();
 				bool _2 = SIR.w || DB.Eu().Et();
 				DB.w(Q, B, _1, _2);
@@ -715,7 +715,7 @@ namespace QbXml.Transactions
 			}
 			DataResult rows = ResultCache.K(tt, PARAMS, REC);
 
-			Nv B = new Nv(cacheCommand, Session);
+			CacheSchema B = new CacheSchema(cacheCommand, Session);
 			bool _1 = SIR.K || DB.Eu().EA();
 			bool _2 = SIR.N || DB.Eu().EO();
 			bool _3 = SIR.w || DB.Eu().Et();

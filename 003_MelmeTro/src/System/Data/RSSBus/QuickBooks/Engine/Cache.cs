@@ -48,7 +48,7 @@ namespace QbXml.Transactions
 		public string q(SqlCommand command) { throw NotAvailable(); }
 		public bool v(string table) { return false; }
 		public void J(string table) { throw NotAvailable(); }
-		public void w(string table, Nv schema, bool alterSchema, bool autoCommit) { throw NotAvailable(); }
+		public void w(string table, CacheSchema schema, bool alterSchema, bool autoCommit) { throw NotAvailable(); }
 		public void g(CacheRow row) { throw NotAvailable(); }
 		public void C(CacheRow row) { throw NotAvailable(); }
 		public void b(CacheRow row) { throw NotAvailable(); }
@@ -139,7 +139,7 @@ namespace QbXml.Transactions
 		public static string f(string table) { return table; }
 
 		/// <summary>Whether the statement reads every column.</summary>
-		public static bool u(Nv schema) { return schema.AllColumns; }
+		public static bool u(CacheSchema schema) { return schema.AllColumns; }
 
 		public static bool N(string table) { return table != null && table.StartsWith("cache_", StringComparison.OrdinalIgnoreCase); }
 		public static bool i(string table) { return table != null && table.StartsWith("#"); }
@@ -151,9 +151,9 @@ namespace QbXml.Transactions
 		public static bool m(string location) { return false; }
 
 		/// <summary>The pseudo columns a pattern such as "Table.Col=Value,*=*" allows.</summary>
-		public static AttributeList<QbXml.Transactions.NP> N(string pattern, string table)
+		public static AttributeList<QbXml.Transactions.PseudoColumn> N(string pattern, string table)
 		{
-			AttributeList<QbXml.Transactions.NP> list = new AttributeList<QbXml.Transactions.NP>();
+			AttributeList<QbXml.Transactions.PseudoColumn> list = new AttributeList<QbXml.Transactions.PseudoColumn>();
 			foreach (string part in (pattern ?? "").Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries))
 			{
 				string p = part.Trim();
@@ -162,15 +162,15 @@ namespace QbXml.Transactions
 				int dot = name.IndexOf('.');
 				string forTable = dot < 0 ? "*" : name.Substring(0, dot);
 				if (dot >= 0) name = name.Substring(dot + 1);
-				if (forTable == "*" || string.Equals(forTable, table, StringComparison.OrdinalIgnoreCase)) list.Add(new QbXml.Transactions.NP(name));
+				if (forTable == "*" || string.Equals(forTable, table, StringComparison.OrdinalIgnoreCase)) list.Add(new QbXml.Transactions.PseudoColumn(name));
 			}
 			return list;
 		}
 
-		public static bool w(AttributeList<QbXml.Transactions.NP> properties, RSBItem item)
+		public static bool w(AttributeList<QbXml.Transactions.PseudoColumn> properties, RSBItem item)
 		{
 			string name = item.GetAttr("info:name");
-			foreach (QbXml.Transactions.NP p in properties)
+			foreach (QbXml.Transactions.PseudoColumn p in properties)
 			{
 				if (p.Name == "*" || string.Equals(p.Name, name, StringComparison.OrdinalIgnoreCase)) return true;
 			}
@@ -230,10 +230,10 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>A pseudo column a pattern allows.</summary>
-	internal class NP
+	internal class PseudoColumn
 	{
 		public string Name;
-		public NP(string name) { Name = name; }
+		public PseudoColumn(string name) { Name = name; }
 	}
 
 	/// <summary>Table kinds: defined by a script (anq) or by the generic script's column list (anr).</summary>
@@ -386,36 +386,36 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>The column list of a statement for the cache: aeq holds its columns.</summary>
-	internal class Nv
+	internal class CacheSchema
 	{
-		public AttributeList<NJ> aeq = new AttributeList<NJ>();
+		public AttributeList<CacheColumn> Columns = new AttributeList<CacheColumn>();
 		public bool AllColumns;
 
-		public Nv(SqlCommand command, CacheConnection session)
+		public CacheSchema(SqlCommand command, CacheConnection session)
 		{
 			SelectStatement select = command.b();
 			AllColumns = select != null && select.AllColumns;
 			if (select != null)
 			{
-				foreach (SelectColumn column in select.afp) aeq.Add(new NJ(column.N, "string"));
+				foreach (SelectColumn column in select.afp) Columns.Add(new CacheColumn(column.N, "string"));
 			}
 		}
 	}
 
 	/// <summary>A column for the cache: name t(), type O().</summary>
-	internal class NJ
+	internal class CacheColumn
 	{
 		private readonly string name, type;
-		public NJ(string name, string type) { this.name = name; this.type = type; }
-		public string t() { return name; }
-		public string O() { return type; }
+		public CacheColumn(string name, string type) { this.name = name; this.type = type; }
+		public string GetName() { return name; }
+		public string GetDataType() { return type; }
 	}
 
 	/// <summary>The index files of AutoIndex (IndexLocation); not kept by this build.</summary>
 	internal class i
 	{
 		public i(string indexLocation, string location) { throw new NotSupportedException("AutoIndex is not available in this build of the provider."); }
-		public void K(string table, Nv schema) { }
+		public void K(string table, CacheSchema schema) { }
 		public void K(bool success) { }
 		public void E(CacheRow row, object writer) { }
 	}
