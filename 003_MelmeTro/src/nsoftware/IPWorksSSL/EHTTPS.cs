@@ -256,10 +256,6 @@ namespace nsoftware.IPWorksSSL {
 				this.events.EndTransfer(direction, text);
 			}
 		}
-		/// <summary>
-		/// Shares the listener member name Et with fireConnectionStatus; the overload is chosen by
-		/// the argument list.
-		/// </summary>
 		public virtual void fireError(int errorCode) {
 			if (this.events != null) {
 				this.events.Error(errorCode);
