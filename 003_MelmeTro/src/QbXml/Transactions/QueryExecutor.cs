@@ -324,11 +324,11 @@ namespace QbXml.Transactions
 
 							if (bAutoCache && (newCommand != null))
 							{
-								return new u(cacheDb, reader, Session.ps.K(newCommand, reader, P));
+								return new ReaderResult(cacheDb, reader, Session.ps.K(newCommand, reader, P));
 							}
 							else
 							{
-								return new u(cacheDb, reader);
+								return new ReaderResult(cacheDb, reader);
 							}
 						}
 						else
@@ -415,7 +415,7 @@ namespace QbXml.Transactions
 				{
 					CommandBehavior eVb = ColumnLookup.f(MODE) | CommandBehavior.KeyInfo;
 					System.Data.IDataReader reader = Session.ps.N(Command.v(), eVb, P);
-					return new u((CacheDatabase)Session.ps, reader);
+					return new ReaderResult((CacheDatabase)Session.ps, reader);
 				}
 
 				if (this.IsOffline())
@@ -464,7 +464,7 @@ namespace QbXml.Transactions
 					{
 						// The wrapper calls OnRow for each row and OnComplete when reading ends,
 						// so the index is finished only once the caller has read the result.
-						result = new h(result, OnRow, OnComplete);
+						result = new CallbackResult(result, OnRow, OnComplete);
 					}
 					catch (System.Exception _ex)
 					{
@@ -517,7 +517,7 @@ namespace QbXml.Transactions
 
 					try
 					{
-						result = new h(result, OnRowCached, OnCompleteCached);
+						result = new CallbackResult(result, OnRowCached, OnCompleteCached);
 					}
 					catch (System.Exception _ex)
 					{
@@ -910,7 +910,7 @@ namespace QbXml.Transactions
 				{
 					CommandBehavior eVT = ColumnLookup.f(MODE) | CommandBehavior.KeyInfo;
 					System.Data.IDataReader reader = DB.K(sQuery, eVT, PARAMS);
-					DataResult ds = new u(DB, reader);
+					DataResult ds = new ReaderResult(DB, reader);
 					return ds;
 				}
 
@@ -1015,7 +1015,7 @@ namespace QbXml.Transactions
 				{
 				}
 
-				return new u(cacheDb, reader);
+				return new ReaderResult(cacheDb, reader);
 			}
 			catch (System.Exception E_)
 			{
@@ -1048,8 +1048,8 @@ namespace QbXml.Transactions
 				{
 					IDataReader reader = cacheDb.K(Command.EE().K, CommandBehavior.Default, Parameters);
 
-					u result = new u(cacheDb, reader);
-					result.i(false);
+					ReaderResult result = new ReaderResult(cacheDb, reader);
+					result.SetCloseDatabase(false);
 					return result;
 				}
 			}

@@ -67,16 +67,16 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>Rows of a cache database reader.</summary>
-	public class u : DataResult
+	public class ReaderResult : DataResult
 	{
 		private readonly CacheDatabase database;
 		private readonly IDataReader reader;
 		private bool closeDatabase = true;
 
-		internal u(CacheDatabase database, IDataReader reader) { this.database = database; this.reader = reader; }
-		internal u(CacheDatabase database, IDataReader reader, object writer) : this(database, reader) { }
+		internal ReaderResult(CacheDatabase database, IDataReader reader) { this.database = database; this.reader = reader; }
+		internal ReaderResult(CacheDatabase database, IDataReader reader, object writer) : this(database, reader) { }
 
-		public void i(bool close) { closeDatabase = close; }
+		public void SetCloseDatabase(bool close) { closeDatabase = close; }
 		public override DataTable N() { return reader.GetSchemaTable(); }
 		public override object K(int ordinal) { object v = reader.GetValue(ordinal); return v == DBNull.Value ? null : v; }
 		public override bool w() { return reader.Read(); }
@@ -88,14 +88,14 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>Passes rows of another result through, calling back for each row and at the end.</summary>
-	public class h : DataResult
+	public class CallbackResult : DataResult
 	{
 		private readonly DataResult inner;
 		private readonly Action<CacheRow> onRow;
 		private readonly Action<bool> onComplete;
 		private bool completed;
 
-		public h(DataResult inner, Action<CacheRow> onRow, Action<bool> onComplete)
+		public CallbackResult(DataResult inner, Action<CacheRow> onRow, Action<bool> onComplete)
 		{
 			this.inner = inner;
 			this.onRow = onRow;
