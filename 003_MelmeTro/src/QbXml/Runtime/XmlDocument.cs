@@ -8,7 +8,7 @@ namespace QbXml.Transactions
     /// <summary>
     /// A node with a name and a text (XmlClient reads child elements through this view).
     /// </summary>
-    internal abstract class EPP
+    internal abstract class XmlNodeView
     {
         public abstract string GetName();
         public abstract string GetText();
@@ -17,32 +17,32 @@ namespace QbXml.Transactions
     /// <summary>
     /// A name/value pair (XmlClient reads attributes through this view).
     /// </summary>
-    internal abstract class EPf
+    internal abstract class XmlAttributeView
     {
-        public abstract string Pt();
-        public abstract string PO();
+        public abstract string GetName();
+        public abstract string GetValue();
     }
 
     /// <summary>
     /// An attribute: Pt() is its name, PO() its (unescaped) value.
     /// </summary>
-    internal sealed class XmlChild : EPf
+    internal sealed class XmlAttribute : XmlAttributeView
     {
         private readonly string name;
         private readonly string value;
 
-        public XmlChild(string name, string value)
+        public XmlAttribute(string name, string value)
         {
             this.name = name;
             this.value = value;
         }
 
-        public override string Pt()
+        public override string GetName()
         {
             return this.name;
         }
 
-        public override string PO()
+        public override string GetValue()
         {
             return this.value;
         }
@@ -52,7 +52,7 @@ namespace QbXml.Transactions
     /// One parsed element. epb holds its attributes; epd/epe name the value holding its whole
     /// XML and epf/epg the one holding its content XML (see XmlTextCodec.GetValue/GetAltValue).
     /// </summary>
-    internal sealed class XmlElement : EPP
+    internal sealed class XmlElement : XmlNodeView
     {
         private readonly string name;
         private readonly string prefix;
@@ -84,8 +84,8 @@ namespace QbXml.Transactions
         private XmlElement ValueHolder()
         {
             XmlElement holder = new XmlElement("#values", "");
-            holder.epb.Add(new XmlChild("outer", this.GetOuterXml()));
-            holder.epb.Add(new XmlChild("inner", this.GetInnerXml()));
+            holder.epb.Add(new XmlAttribute("outer", this.GetOuterXml()));
+            holder.epb.Add(new XmlAttribute("inner", this.GetInnerXml()));
             return holder;
         }
 
@@ -138,9 +138,9 @@ namespace QbXml.Transactions
         {
             for (int i = 0; i < this.epb.Count; i++)
             {
-                XmlChild a = (XmlChild)this.epb[i];
-                if (a.Pt().Equals(attributeName))
-                    return a.PO();
+                XmlAttribute a = (XmlAttribute)this.epb[i];
+                if (a.GetName().Equals(attributeName))
+                    return a.GetValue();
             }
             return null;
         }
@@ -172,8 +172,8 @@ namespace QbXml.Transactions
             sb.Append('<').Append(qualified);
             for (int i = 0; i < this.epb.Count; i++)
             {
-                XmlChild a = (XmlChild)this.epb[i];
-                sb.Append(' ').Append(a.Pt()).Append("=\"").Append(XmlTextCodec.Escape(a.PO())).Append('"');
+                XmlAttribute a = (XmlAttribute)this.epb[i];
+                sb.Append(' ').Append(a.GetName()).Append("=\"").Append(XmlTextCodec.Escape(a.GetValue())).Append('"');
             }
             if (this.Content.Count == 0)
             {
@@ -338,7 +338,7 @@ namespace QbXml.Transactions
                                     for (int i = 0; i < reader.AttributeCount; i++)
                                     {
                                         reader.MoveToAttribute(i);
-                                        element.epb.Add(new XmlChild(reader.Name, reader.Value));
+                                        element.epb.Add(new XmlAttribute(reader.Name, reader.Value));
                                     }
                                     reader.MoveToElement();
                                 }
@@ -639,7 +639,7 @@ namespace QbXml.Transactions
 
         public string iL(int index)
         {
-            return ((XmlChild)this.wO()[index]).Pt();
+            return ((XmlAttribute)this.wO()[index]).GetName();
         }
 
         public string GetAttributeName(int index)
@@ -649,7 +649,7 @@ namespace QbXml.Transactions
 
         public string iz(int index)
         {
-            return ((XmlChild)this.wO()[index]).PO();
+            return ((XmlAttribute)this.wO()[index]).GetValue();
         }
 
         public string GetAttributeValue(int index)

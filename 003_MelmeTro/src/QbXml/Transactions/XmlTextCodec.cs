@@ -286,11 +286,11 @@ namespace QbXml.Transactions
             {
                 for (int i = 0; i < element.epb.Rh(); i++)
                 {
-                    XmlChild child = (XmlChild)element.epb.Rf(i);
-                    flag = child.Pt().Equals(name);
+                    XmlAttribute child = (XmlAttribute)element.epb.Rf(i);
+                    flag = child.GetName().Equals(name);
                     if (flag)
                     {
-                        result = child.PO();
+                        result = child.GetValue();
                         return result;
                     }
                 }

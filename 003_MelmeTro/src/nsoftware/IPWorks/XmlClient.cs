@@ -47,11 +47,11 @@ return count;
 public string GetItemName(int index) {
 // The element cast assumes the list holds only EPf entries; anything else throws
 // InvalidCastException.
-string result = ((QbXml.Transactions.EPf) this.core.wO()[index]).Pt();
+string result = ((QbXml.Transactions.XmlAttributeView) this.core.wO()[index]).GetName();
 return result;
 }
 public string GetItemValue(int index) {
-string result = ((QbXml.Transactions.EPf) this.core.wO()[index]).PO();
+string result = ((QbXml.Transactions.XmlAttributeView) this.core.wO()[index]).GetValue();
 return result;
 }
 public int GetAttributeCount() {
@@ -60,11 +60,11 @@ return count;
 }
 
 public string GetAttributeName(int index) {
-string result = ((QbXml.Transactions.EPP) this.core.ws()[index]).GetName();
+string result = ((QbXml.Transactions.XmlNodeView) this.core.ws()[index]).GetName();
 return result;
 }
 public string GetAttributeValue(int index) {
-string result = ((QbXml.Transactions.EPP) this.core.ws()[index]).GetText();
+string result = ((QbXml.Transactions.XmlNodeView) this.core.ws()[index]).GetText();
 return result;
 }
 public string GetOutput() {
