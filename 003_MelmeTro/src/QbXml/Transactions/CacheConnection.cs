@@ -418,26 +418,26 @@ internal string ResolveFilePath(string path,bool checkExists) {
     return null;
 }
 
-private RE BuildCacheOptions() {
-    RE options = new RE();
+private CacheOptions BuildCacheOptions() {
+    CacheOptions options = new CacheOptions();
     string value = this.GetStoresUppercaseSetting();
     if (value != null && value.Length > 0) {
-        options.A(this.ToBool(value));
+        options.SetStoresUppercase(this.ToBool(value));
     }
     
     value = this.GetStoresLowercaseSetting();
     if (value != null && value.Length > 0) {
-        options.O(this.ToBool(value));
+        options.SetStoresLowercase(this.ToBool(value));
     }
     
     value = this.GetEnforcePrimaryKeysSetting();
     if (value != null && value.Length > 0) {
-        options.D(this.ToBool(value));
+        options.SetEnforcePrimaryKeys(this.ToBool(value));
     }
     else {
         value = QuickBooksDefaults.Store.i("EnforcePrimaryKeys");
         if (value != null && value.Length > 0) {
-            options.D(this.ToBool(value));
+            options.SetEnforcePrimaryKeys(this.ToBool(value));
         }
     }
 
@@ -447,28 +447,28 @@ private RE BuildCacheOptions() {
         String[] optionList = StringUtil.Em(cacheOptions,",");
         foreach(String option in optionList) {
             if (StringUtil.EA(option,"AutoCommit")) {
-                options.v(true);
+                options.SetAutoCommit(true);
             }
             else if (StringUtil.EA(option,"AlterSchema")) {
-                options.s(true);
+                options.SetAlterSchema(true);
             }
             else if (StringUtil.EA(option,"WithTruncate")) {
-                options.J(true);
+                options.SetTruncate(true);
             }
             else if (StringUtil.EA(option,"DropExisting")) {
-                options.C(true);
+                options.SetDropExisting(true);
             }
             else if (StringUtil.EA(option,"EnforcePrimaryKeys")) {
-                options.D(true);
+                options.SetEnforcePrimaryKeys(true);
             }
             else if (StringUtil.EA(option,"ReplaceInvalidDatesWithNull")) {
-                options.b(true);
+                options.SetReplaceDates(true);
             }
             else if (StringUtil.EA(option,"StoresUppercaseIdentifiers")) {
-                options.A(true);
+                options.SetStoresUppercase(true);
             }
             else if (StringUtil.EA(option,"StoresLowercaseIdentifiers")) {
-                options.O(true);
+                options.SetStoresLowercase(true);
             }
         }            
     }
@@ -2041,7 +2041,7 @@ public void InitializeConnection() {
     }
     if (!StringHelper.EL(connection)) {
         CacheStore = new CacheDatabase(provider,connection,this.GetCacheDbType());
-        RE options = this.BuildCacheOptions();
+        CacheOptions options = this.BuildCacheOptions();
         CacheStore.t(options); 
         CacheStore.aiq = this;
     }

@@ -505,15 +505,15 @@ namespace QbXml.Transactions
 				{
 					// Cache begin is logged before any delete, so the cache log records the full
 					// sequence.
-					Session.WriteCacheBegin(tableName, listener, cache.Eu().EA());
+					Session.WriteCacheBegin(tableName, listener, cache.Eu().DropExisting());
 
 					// delete data from tables
-					if (cache.Eu().EO())
+					if (cache.Eu().Truncate())
 					{
 						cache.J(tableName);
 					}
 
-					cache.w(tableName, listener, cache.Eu().Em(), cache.Eu().Et());
+					cache.w(tableName, listener, cache.Eu().AlterSchema(), cache.Eu().AutoCommit());
 
 					try
 					{
@@ -617,8 +617,8 @@ namespace QbXml.Transactions
 				}
 
 				CacheSchema B = new CacheSchema(cacheCommand, Session);
-				bool _1 = SIR.i || DB.Eu().Em();
-				bool _2 = SIR.w || DB.Eu().Et();
+				bool _1 = SIR.i || DB.Eu().AlterSchema();
+				bool _2 = SIR.w || DB.Eu().AutoCommit();
 				DB.w(Q, B, _1, _2);
 
 				// new schema cached?
@@ -716,10 +716,10 @@ namespace QbXml.Transactions
 			DataResult rows = ResultCache.K(tt, PARAMS, REC);
 
 			CacheSchema B = new CacheSchema(cacheCommand, Session);
-			bool _1 = SIR.K || DB.Eu().EA();
-			bool _2 = SIR.N || DB.Eu().EO();
-			bool _3 = SIR.w || DB.Eu().Et();
-			bool _4 = SIR.i || DB.Eu().Em();
+			bool _1 = SIR.K || DB.Eu().DropExisting();
+			bool _2 = SIR.N || DB.Eu().Truncate();
+			bool _3 = SIR.w || DB.Eu().AutoCommit();
+			bool _4 = SIR.i || DB.Eu().AlterSchema();
 
 			int nCount = 0;
 

@@ -15,7 +15,7 @@ namespace QbXml.Transactions
 	{
 		private readonly string provider;
 		private readonly string connectionString;
-		private RE options = new RE();
+		private CacheOptions options = new CacheOptions();
 		internal CacheConnection aiq;
 		internal bool aip = true;
 
@@ -27,9 +27,9 @@ namespace QbXml.Transactions
 			this.connectionString = connectionString;
 		}
 
-		public void t(RE options) { this.options = options; }
+		public void t(CacheOptions options) { this.options = options; }
 		public void t(CacheConnection connection) { aiq = connection; }
-		public RE Eu() { return options; }
+		public CacheOptions Eu() { return options; }
 
 		/// <summary>Opens, flushes and closes; with nothing held these have nothing to do.</summary>
 		public void Em() { }
@@ -63,23 +63,23 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>Cache options: set with A, O, D, v, s, J, C, b; read with EA (index first), EO (truncate), Em (alter schema), Et (auto commit).</summary>
-	internal class RE
+	internal class CacheOptions
 	{
 		private bool upper, lower, primaryKeys, autoCommit, alterSchema, truncate, dropExisting, replaceDates;
 
-		public void A(bool v) { upper = v; }
-		public void O(bool v) { lower = v; }
-		public void D(bool v) { primaryKeys = v; }
-		public void v(bool v) { autoCommit = v; }
-		public void s(bool v) { alterSchema = v; }
-		public void J(bool v) { truncate = v; }
-		public void C(bool v) { dropExisting = v; }
-		public void b(bool v) { replaceDates = v; }
+		public void SetStoresUppercase(bool v) { upper = v; }
+		public void SetStoresLowercase(bool v) { lower = v; }
+		public void SetEnforcePrimaryKeys(bool v) { primaryKeys = v; }
+		public void SetAutoCommit(bool v) { autoCommit = v; }
+		public void SetAlterSchema(bool v) { alterSchema = v; }
+		public void SetTruncate(bool v) { truncate = v; }
+		public void SetDropExisting(bool v) { dropExisting = v; }
+		public void SetReplaceDates(bool v) { replaceDates = v; }
 
-		public bool EA() { return dropExisting; }
-		public bool EO() { return truncate; }
-		public bool Em() { return alterSchema; }
-		public bool Et() { return autoCommit; }
+		public bool DropExisting() { return dropExisting; }
+		public bool Truncate() { return truncate; }
+		public bool AlterSchema() { return alterSchema; }
+		public bool AutoCommit() { return autoCommit; }
 	}
 
 	/// <summary>Runs the cache log scripts (cache_begin.rsb ...) with an item describing the change.</summary>
