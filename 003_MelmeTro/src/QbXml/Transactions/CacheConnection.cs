@@ -1030,12 +1030,12 @@ internal void WriteCacheInsert(string table, CacheRow row) {
     RSBItem item = CacheWriter.m();
     item.SetAttr("tableName",table);
     item.SetAttr("transactionid", transactionId);
-    System.Data.DataTable schemaTable = row.N();
+    System.Data.DataTable schemaTable = row.GetSchemaTable();
     for (int index = 0; index < schemaTable.Rows.Count; index++) {
         System.Data.DataRow column = schemaTable.Rows[index];
         item.SetAttr("colName",column[CacheKeyUtil.adi] as string,index);
         item.SetAttr("colType",ColumnLookup.w(column[CacheKeyUtil.ED] as Type),index);
-        Object value = row.K(index);
+        Object value = row.GetValue(index);
         item.SetAttr("colValue","" + value,index);
         item.SetAttr("colIsNull","" + (value == null),index);
     }
@@ -1051,11 +1051,11 @@ internal void WriteCacheDelete(string table, CacheRow row) {
     RSBItem item = CacheWriter.m();
     item.SetAttr("tableName",table);
     item.SetAttr("transactionid", transactionId);
-    for (int index = 0; index < row.N().Rows.Count; index++) {
-        System.Data.DataRow column = row.N().Rows[index];
+    for (int index = 0; index < row.GetSchemaTable().Rows.Count; index++) {
+        System.Data.DataRow column = row.GetSchemaTable().Rows[index];
         item.SetAttr("colName",column["ColumnName"].ToString());
         item.SetAttr("colType",ColumnLookup.w((Type)column["SystemDataType"]));
-        object value = row.K(index);
+        object value = row.GetValue(index);
         item.SetAttr("colValue",value == null?"":value.ToString());
     }
     CacheWriter.N(item);
@@ -2180,7 +2180,7 @@ protected internal virtual void ResetState() {
 
 protected internal void ReleaseResources() {
     if (statusListener != null) {
-        statusListener.R();
+        statusListener.Close();
     }
     if (MetadataStore != null) {
         MetadataStore.EA();    
@@ -2227,10 +2227,10 @@ public void SetCachedItems(string key,AttributeList<RSBItem> items) {
 
 public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
     AttributeList<RSBItem> items = new AttributeList<RSBItem>();
-    if (result.ni == null) {
+    if (result.NextPage == null) {
         return items;
     }
-    pendingQuery = result.ni;
+    pendingQuery = result.NextPage;
     ResultCache = pendingQuery.td;
     InfoBuilder message = new InfoBuilder();
     message.Append("Executed query [" + ResultCache.u().v() + "]. NextToken: [" + pendingQuery.E + "]. ");
@@ -2245,7 +2245,7 @@ public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
         else {
             this.ClearPendingQuery();
         }
-        result.ni = pendingQuery;
+        result.NextPage = pendingQuery;
     }
     catch (Exception ex) {
         message.Append("Error: " + StringHelper.NC(ex));

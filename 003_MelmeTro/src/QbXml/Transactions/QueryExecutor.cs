@@ -132,7 +132,7 @@ namespace QbXml.Transactions
 				{
 					// The result from ExecuteCore is released before it is replaced, keeping only
 					// its affected-row count.
-					ds.R();
+					ds.Close();
 					ds = new EmptyResult(RowsAffected[0]);
 				}
 
@@ -627,7 +627,7 @@ namespace QbXml.Transactions
 					Session.WriteCacheBegin(Q, B, false);
 				}
 
-				while (rows.w())
+				while (rows.Read())
 				{
 					DB.b((CacheRow)rows);
 					// Only rows whose removal affected records are counted and logged.
@@ -669,7 +669,7 @@ namespace QbXml.Transactions
 
 				if (rows != null)
 				{
-					rows.R();
+					rows.Close();
 				}
 			}
 
@@ -745,7 +745,7 @@ namespace QbXml.Transactions
 					DB.Ev();
 				}
 
-				while (rows.w())
+				while (rows.Read())
 				{
 					if (bSave)
 					{
@@ -797,7 +797,7 @@ namespace QbXml.Transactions
 				Session.ResultCache = oldN;
 
 				// The reader is closed even on failure.
-				rows.R();
+				rows.Close();
 			}
 
 			return new EmptyResult();

@@ -33,16 +33,16 @@ namespace System.Data.RSSBus.QuickBooks
         public override bool NextResult()
         {
             if (closed) throw ErrorFactory.CreateException(300);
-            if (result != null) result.R();
+            if (result != null) result.Close();
             result = null;
             onRow = false;
             hasPendingRow = false;
             if (++statementIndex >= statements.Length) return false;
             result = executor.Execute(statements[statementIndex]);
-            schema = result.N();
+            schema = result.GetSchemaTable();
             int affected = result.RecordsAffected >= 0 ? result.RecordsAffected : executor.RowsAffected[0];
             if (affected >= 0 && !(result is TableResult)) recordsAffected = (recordsAffected < 0 ? 0 : recordsAffected) + affected;
-            hasPendingRow = result.w();
+            hasPendingRow = result.Read();
             return true;
         }
 
@@ -57,7 +57,7 @@ namespace System.Data.RSSBus.QuickBooks
                 return true;
             }
             if (!onRow) return false;
-            onRow = result.w();
+            onRow = result.Read();
             return onRow;
         }
 
@@ -65,7 +65,7 @@ namespace System.Data.RSSBus.QuickBooks
         {
             if (closed) return;
             closed = true;
-            if (result != null) result.R();
+            if (result != null) result.Close();
             result = null;
             EventHandler handler = Closed;
             if (handler != null) handler(this, EventArgs.Empty);
@@ -98,7 +98,7 @@ namespace System.Data.RSSBus.QuickBooks
         {
             if (closed) throw ErrorFactory.CreateException(300);
             if (!onRow) throw ErrorFactory.CreateException(301);
-            object value = result.K(ordinal);
+            object value = result.GetValue(ordinal);
             return value ?? DBNull.Value;
         }
 

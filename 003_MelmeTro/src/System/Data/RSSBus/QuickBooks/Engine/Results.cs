@@ -8,8 +8,8 @@ namespace QbXml.Transactions
 	/// <summary>The current row of a result: N (schema table), K (value at ordinal).</summary>
 	public abstract class CacheRow
 	{
-		public abstract DataTable N();
-		public abstract object K(int ordinal);
+		public abstract DataTable GetSchemaTable();
+		public abstract object GetValue(int ordinal);
 	}
 
 	/// <summary>
@@ -18,9 +18,9 @@ namespace QbXml.Transactions
 	/// </summary>
 	public abstract class DataResult : CacheRow
 	{
-		internal PendingQuery ni;
-		public abstract bool w();
-		public virtual void R() { }
+		internal PendingQuery NextPage;
+		public abstract bool Read();
+		public virtual void Close() { }
 		public virtual int RecordsAffected { get { return -1; } }
 	}
 
@@ -32,9 +32,9 @@ namespace QbXml.Transactions
 		public EmptyResult() : this(-1) { }
 		public EmptyResult(int affected) { this.affected = affected; }
 
-		public override DataTable N() { return SchemaBuilder.Create(); }
-		public override object K(int ordinal) { throw new IndexOutOfRangeException(); }
-		public override bool w() { return false; }
+		public override DataTable GetSchemaTable() { return SchemaBuilder.Create(); }
+		public override object GetValue(int ordinal) { throw new IndexOutOfRangeException(); }
+		public override bool Read() { return false; }
 		public override int RecordsAffected { get { return affected; } }
 	}
 
@@ -55,15 +55,15 @@ namespace QbXml.Transactions
 			}
 		}
 
-		public override DataTable N() { return schema; }
+		public override DataTable GetSchemaTable() { return schema; }
 
-		public override object K(int ordinal)
+		public override object GetValue(int ordinal)
 		{
 			object value = table.Rows[index][ordinal];
 			return value == DBNull.Value ? null : value;
 		}
 
-		public override bool w() { return ++index < table.Rows.Count; }
+		public override bool Read() { return ++index < table.Rows.Count; }
 	}
 
 	/// <summary>Rows of a cache database reader.</summary>
@@ -77,10 +77,10 @@ namespace QbXml.Transactions
 		internal ReaderResult(CacheDatabase database, IDataReader reader, object writer) : this(database, reader) { }
 
 		public void SetCloseDatabase(bool close) { closeDatabase = close; }
-		public override DataTable N() { return reader.GetSchemaTable(); }
-		public override object K(int ordinal) { object v = reader.GetValue(ordinal); return v == DBNull.Value ? null : v; }
-		public override bool w() { return reader.Read(); }
-		public override void R()
+		public override DataTable GetSchemaTable() { return reader.GetSchemaTable(); }
+		public override object GetValue(int ordinal) { object v = reader.GetValue(ordinal); return v == DBNull.Value ? null : v; }
+		public override bool Read() { return reader.Read(); }
+		public override void Close()
 		{
 			reader.Close();
 			if (closeDatabase && database != null) database.Et();
@@ -100,23 +100,23 @@ namespace QbXml.Transactions
 			this.inner = inner;
 			this.onRow = onRow;
 			this.onComplete = onComplete;
-			ni = inner.ni;
+			NextPage = inner.NextPage;
 		}
 
-		public override DataTable N() { return inner.N(); }
-		public override object K(int ordinal) { return inner.K(ordinal); }
+		public override DataTable GetSchemaTable() { return inner.GetSchemaTable(); }
+		public override object GetValue(int ordinal) { return inner.GetValue(ordinal); }
 
-		public override bool w()
+		public override bool Read()
 		{
 			bool more;
-			try { more = inner.w(); }
+			try { more = inner.Read(); }
 			catch { Complete(false); throw; }
 			if (more) onRow(inner);
 			else Complete(true);
 			return more;
 		}
 
-		public override void R() { Complete(false); inner.R(); }
+		public override void Close() { Complete(false); inner.Close(); }
 
 		private void Complete(bool success)
 		{
