@@ -3,7 +3,7 @@ using System;
 
 namespace MelmeTro.QbOps
 {
-  using S = QbXml.Transactions.StringHelper;
+  using StringHelper = QbXml.Transactions.StringHelper;
 
   /// <summary>
   /// Operation that records an estimate for a customer already in the customer list, either sending
@@ -67,7 +67,7 @@ namespace MelmeTro.QbOps
 
               // Only customername is checked here; customerid is listed as an input but is not
               // read in this method.
-              if (S.IsEmpty(ctx.GetInput("customername")))
+              if (StringHelper.IsEmpty(ctx.GetInput("customername")))
                   throw new QbXml.Transactions.ProviderException("Customer name is missing.");
               // Loads the customer so its stored billing and shipping addresses can serve as the
               // base that InputAddress combines with the request inputs.
@@ -85,7 +85,7 @@ namespace MelmeTro.QbOps
               // Logging happens before the send-or-write decision, so a logged request appears for
               // both paths.
               LogRequest(ctx, estimate);
-              if (S.IsEmpty(ctx.GetInput("writetofile")))
+              if (StringHelper.IsEmpty(ctx.GetInput("writetofile")))
               {
                   // Reset comes after the request was built and logged and before custom fields
                   // are applied and the estimate is pushed; moving it changes what is sent.

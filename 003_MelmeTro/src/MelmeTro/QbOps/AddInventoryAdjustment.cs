@@ -3,7 +3,7 @@ using System;
 
 namespace MelmeTro.QbOps
 {
-    using S = QbXml.Transactions.StringHelper;
+    using StringHelper = QbXml.Transactions.StringHelper;
     /// <summary>
     /// Operation that adds an inventory adjustment against an account given by name or id, sending
     /// it or writing the request to a file.
@@ -83,7 +83,7 @@ namespace MelmeTro.QbOps
               // With writetofile empty the adjustment is committed and its outputs pushed;
               // otherwise FullRequest is set and the request text is written to the file without
               // committing.
-              if (S.IsEmpty(ctx.GetInput("writetofile")))
+              if (StringHelper.IsEmpty(ctx.GetInput("writetofile")))
               {
                   inventoryAdjust.Commit();
                   PushInventoryAdjustment(ctx, inventoryAdjust);

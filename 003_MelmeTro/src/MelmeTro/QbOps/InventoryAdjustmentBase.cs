@@ -3,7 +3,7 @@ using System;
 
 namespace MelmeTro.QbOps
 {
-  using S = QbXml.Transactions.StringHelper;
+  using StringHelper = QbXml.Transactions.StringHelper;
   /// <summary>
   /// Shared input/output listings and request, output and logging helpers for inventory adjustment
   /// operations.
@@ -126,27 +126,27 @@ namespace MelmeTro.QbOps
               // A line is added before the fields are set so that index i refers to it; empty
               // values are skipped, leaving that field unset rather than blank.
               inventoryAdjust.AddLine();
-              if (!S.IsEmpty(itemName))
+              if (!StringHelper.IsEmpty(itemName))
               {
                   inventoryAdjust.SetLineDescription(i, itemName);
               }
-              if (!S.IsEmpty(itemId))
+              if (!StringHelper.IsEmpty(itemId))
               {
                   inventoryAdjust.SetLineCode(i, itemId);
               }
-              if (!S.IsEmpty(itemQuantity))
+              if (!StringHelper.IsEmpty(itemQuantity))
               {
                   inventoryAdjust.SetLineUnitCost(i, itemQuantity);
               }
-              if (!S.IsEmpty(itemNewValue))
+              if (!StringHelper.IsEmpty(itemNewValue))
               {
                   inventoryAdjust.SetLineWarehouse(i, itemNewValue);
               }
-              if (!S.IsEmpty(itemQuantityDiff))
+              if (!StringHelper.IsEmpty(itemQuantityDiff))
               {
                   inventoryAdjust.SetLineLot(i, itemQuantityDiff);
               }
-              if (!S.IsEmpty(itemLotNumber))
+              if (!StringHelper.IsEmpty(itemLotNumber))
               {
                   // Lot number uses an indexed configuration string, so i must match the position
                   // of the line just added.
@@ -170,18 +170,18 @@ namespace MelmeTro.QbOps
           ctx.SetOutput("customername", retObject.GetWarehouse());
           ctx.SetOutput("customerid", retObject.GetAdjustmentType());
           ctx.SetOutput("memo", retObject.GetAccount());
-          if (!S.IsEmpty(retObject.GetBatch()))
+          if (!StringHelper.IsEmpty(retObject.GetBatch()))
           {
               ctx.SetOutput("date", retObject.GetBatch());
           }
           ctx.SetOutput("inventorysite", retObject.ExecuteCommand("InventorySiteName"));
           ctx.SetOutput("inventorysiteid", retObject.ExecuteCommand("InventorySiteId"));
 
-          if (!S.IsEmpty(retObject.ExecuteCommand("TimeCreated")))
+          if (!StringHelper.IsEmpty(retObject.ExecuteCommand("TimeCreated")))
           {
               ctx.SetOutput("timecreated", retObject.ExecuteCommand("TimeCreated"));
           }
-          if (!S.IsEmpty(retObject.ExecuteCommand("TimeModified")))
+          if (!StringHelper.IsEmpty(retObject.ExecuteCommand("TimeModified")))
           {
               ctx.SetOutput("timemodified", retObject.ExecuteCommand("TimeModified"));
           }
@@ -240,7 +240,7 @@ namespace MelmeTro.QbOps
               LogResponse(ctx, inventoryAdjust);
 
               String outputType = ctx.GetInput("outputitem");
-              if (!S.IsEmpty(outputType) && outputType.Equals("lineitem"))
+              if (!StringHelper.IsEmpty(outputType) && outputType.Equals("lineitem"))
               {
                   PopulateLineItemOutputs(ctx, inventoryAdjust, true, outCounter);
               }
@@ -266,21 +266,21 @@ namespace MelmeTro.QbOps
       {
           String filename = ctx.GetInput("logfile");
 
-          if (!S.IsEmpty(filename))
+          if (!StringHelper.IsEmpty(filename))
           {
               String loglevel = ctx.GetInput("verbosity");
-              if (S.IsEmpty(loglevel)) loglevel = "2";
+              if (StringHelper.IsEmpty(loglevel)) loglevel = "2";
 
-              String timestamp = S.FormatDate(S.GetNow(), S.TimestampFormat);
+              String timestamp = StringHelper.FormatDate(StringHelper.GetNow(), StringHelper.TimestampFormat);
               String logbuf = "\r\n" + timestamp + "\t" + loglevel + "\t";
 
               // Job type 0 logs the request body; any other type logs only the class name.
               if (GetJobType() == 0)
                   logbuf += "Add request:\r\n" + eobj.GetLocation() + "\r\n";
               else
-                  logbuf += S.GetClassName(this) + " request sent\r\n";
+                  logbuf += StringHelper.GetClassName(this) + " request sent\r\n";
 
-              S.WriteLog(ctx, logbuf, filename);
+              StringHelper.WriteLog(ctx, logbuf, filename);
           }
       }
 
@@ -291,14 +291,14 @@ namespace MelmeTro.QbOps
       {
           String filename = ctx.GetInput("logfile");
 
-          if (!S.IsEmpty(filename))
+          if (!StringHelper.IsEmpty(filename))
           {
               String loglevel = ctx.GetInput("verbosity");
-              if (S.IsEmpty(loglevel)) loglevel = "2";
+              if (StringHelper.IsEmpty(loglevel)) loglevel = "2";
 
-              String timestamp = S.FormatDate(S.GetNow(), S.TimestampFormat);
+              String timestamp = StringHelper.FormatDate(StringHelper.GetNow(), StringHelper.TimestampFormat);
 
-              S.WriteLog(ctx, "\r\n" + timestamp + "\t" + loglevel + "\tResponse:\r\n" + eobj.GetOwner() + "\r\n", filename);
+              StringHelper.WriteLog(ctx, "\r\n" + timestamp + "\t" + loglevel + "\tResponse:\r\n" + eobj.GetOwner() + "\r\n", filename);
           }
       }
 
@@ -308,7 +308,7 @@ namespace MelmeTro.QbOps
       protected internal void CheckRecordToFile(RSBContext ctx, EAdjustInventory eobj)
       {
           String recfname = ctx.GetInput("recordtofile");
-          if (!S.IsEmpty(recfname))
+          if (!StringHelper.IsEmpty(recfname))
           {
               eobj.ExecuteCommand("RecordToFile=\"" + recfname + "\"");
           }
