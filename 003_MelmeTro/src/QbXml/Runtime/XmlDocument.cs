@@ -76,10 +76,6 @@ namespace QbXml.Transactions
             get { return this.ValueHolder(); }
         }
 
-        public XmlElement epf
-        {
-            get { return this.ValueHolder(); }
-        }
 
         private XmlElement ValueHolder()
         {

@@ -265,7 +265,7 @@ namespace QbXml.Transactions
             }
             else
             {
-                result = FindValueByName(element.epf, element.epg);
+                result = FindValueByName(element.epd, element.epg);
             }
             return result;
         }
