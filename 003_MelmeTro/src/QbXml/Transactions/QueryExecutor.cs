@@ -438,11 +438,11 @@ namespace QbXml.Transactions
 		{
 			// attach a indexer for table and column names (uses persist)
 			SelectStatement B;
-			i indexer = null;
+			AutoIndexer indexer = null;
 
 			// Indexing needs IndexLocation; when it is empty the result is returned unwrapped.
 			if (!StringHelper.EL(Session.GetSetting("IndexLocation")))
-				indexer = new i(Session.GetSetting("IndexLocation"), Session.GetSetting("Location"));
+				indexer = new AutoIndexer(Session.GetSetting("IndexLocation"), Session.GetSetting("Location"));
 			B = Command.b();
 			if ((indexer != null) && (B != null))
 			{
@@ -478,7 +478,7 @@ namespace QbXml.Transactions
 			// local methods
 			void OnRow(CacheRow row)
 			{
-				indexer.E(row, Session.CacheWriter.t());
+				indexer.AddRow(row, Session.CacheWriter.t());
 			}
 
 			void OnComplete(bool success)

@@ -412,12 +412,12 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>The index files of AutoIndex (IndexLocation); not kept by this build.</summary>
-	internal class i
+	internal class AutoIndexer
 	{
-		public i(string indexLocation, string location) { throw new NotSupportedException("AutoIndex is not available in this build of the provider."); }
+		public AutoIndexer(string indexLocation, string location) { throw new NotSupportedException("AutoIndex is not available in this build of the provider."); }
 		public void K(string table, CacheSchema schema) { }
 		public void K(bool success) { }
-		public void E(CacheRow row, object writer) { }
+		public void AddRow(CacheRow row, object writer) { }
 	}
 
 	/// <summary>The header of a script file: its methods (m) and properties (t).</summary>
