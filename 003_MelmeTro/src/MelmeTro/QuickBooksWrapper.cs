@@ -23,13 +23,13 @@ namespace MelmeTro {
         // A non-empty id turns the lookup into a get of that one record; without an id the search
         // variant runs instead.
         if (objectType.Equals("KnownList") || objectType.Equals("KnownTransaction")) {//These types are simple to work with. Only use qbGet if an id exists
-          if (StringHelper.EL(ctx.GetInput("id"))) {
+          if (StringHelper.IsNullOrEmpty(ctx.GetInput("id"))) {
             cb = "qbSearch" + objectName;
           } else {
             cb = "qbGet" + objectName;
           }
         } else if (objectType.Equals("List") || objectType.Equals("Transaction")) {//These types require a little handling.
-          if (StringHelper.EL(ctx.GetInput("id"))) {
+          if (StringHelper.IsNullOrEmpty(ctx.GetInput("id"))) {
             cb = "qbSearchEntities";
           } else {
             cb = "qbGet";
@@ -47,7 +47,7 @@ namespace MelmeTro {
           _input.SetAttr("objectname", objectName);//Set the objectname to the specified entity name for validation
 
           //QuickBooks requires that the query type be specified for non-KnownTransaction and non-KnownList objecttypes.
-          if (StringHelper.EL(_ctx.GetInput("querytype"))) {//Make sure the specified query type isn't empty for objecttype List or Transaction.
+          if (StringHelper.IsNullOrEmpty(_ctx.GetInput("querytype"))) {//Make sure the specified query type isn't empty for objecttype List or Transaction.
             throw new ProviderException("A querytype must be specified if the objecttype is " + objectType + ".");
           }
           _input.SetAttr("querytype", _ctx.GetInput("querytype"));
@@ -57,7 +57,7 @@ namespace MelmeTro {
           // prefix plus "id", is the fallback source of the record id.
           string parentPrefix = GetParentName();
           //If an id is specified, this is probably an initial get operation.
-          if (!StringHelper.EL(ctx.GetInput("id"))) {
+          if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id"))) {
             cb = "qbGet" + objectName;
             // An id such as "ABC-1|7" gives info[0] = "ABC-1" for the record and info[1] = "7" for
             // the line; an id with no bar leaves lineId unset.
@@ -67,7 +67,7 @@ namespace MelmeTro {
             if (info.Length > 1) {//If there is an appropriate lineid, set it. Otherwise, we'll query them all.
               lineId = info[1];
             }
-          } else if (!StringHelper.EL(ctx.GetInput(parentPrefix + "id"))) {//If the id is not specified, use the parent's id.
+          } else if (!StringHelper.IsNullOrEmpty(ctx.GetInput(parentPrefix + "id"))) {//If the id is not specified, use the parent's id.
             cb = "qbGet" + objectName;
             _input.SetAttr("id", ctx.GetInput(parentPrefix + "id"));
           }
@@ -78,7 +78,7 @@ namespace MelmeTro {
           _input.SetAttr("objectname", objectName);//Set the objectname to the specified entity name for validation
 
           //QuickBooks requires that the query type be specified for non-KnownTransaction and non-KnownList objecttypes.
-          if (StringHelper.EL(_ctx.GetInput("querytype"))) {//Make sure the specified query type isn't empty.
+          if (StringHelper.IsNullOrEmpty(_ctx.GetInput("querytype"))) {//Make sure the specified query type isn't empty.
             throw new ProviderException("A querytype must be specified if the objecttype is " + objectType + ".");
           }
           _input.SetAttr("querytype", _ctx.GetInput("querytype")); 
@@ -88,7 +88,7 @@ namespace MelmeTro {
 
           string parentPrefix = GetParentName();
           //If an id is specified, look for the main transaction that this is querying. Send rawxml. We can't create a predictable querying mechanism under other circumstances.
-          if (!StringHelper.EL(ctx.GetInput("id"))) {
+          if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id"))) {
             cb = "qbGet";
             string[] info = StringHelper.Eg(ctx.GetInput("id"), "|");//The id for a lineitem in QBXML is entityid|lineid. Split it
             _input.SetAttr("id", info[0]);//Set the id.
@@ -104,7 +104,7 @@ namespace MelmeTro {
             // break the raw XML; objectName is put into the element names as it is.
             string rawXml = "<?xml version=\"1.0\" ?><?qbxml version=\"" + qbxmlVersion + "\"?><QBXML><QBXMLMsgsRq onError=\"stopOnError\"><" + objectName + "QueryRq><TxnID>" + SecurityElement.Escape(info[0]) + "</TxnID><IncludeLineItems>true</IncludeLineItems></" + objectName + "QueryRq></QBXMLMsgsRq></QBXML>";
             _input.SetAttr("rawxml", rawXml);
-          } else if (!StringHelper.EL(ctx.GetInput(parentPrefix + "id"))) {//If the id is not specified, use the parent's id.
+          } else if (!StringHelper.IsNullOrEmpty(ctx.GetInput(parentPrefix + "id"))) {//If the id is not specified, use the parent's id.
             cb = "qbGet";
             _input.SetAttr("id", ctx.GetInput(parentPrefix + "id"));
           }
@@ -112,7 +112,7 @@ namespace MelmeTro {
 
         //PaidStatus Specified
         _input.SetAttr("PaidStatus", "ALL");
-        if (!StringHelper.EL(ctx.GetInput("ispaid"))) {
+        if (!StringHelper.IsNullOrEmpty(ctx.GetInput("ispaid"))) {
           string ispaid = ctx.GetInput("ispaid").ToLower();
           // Only 1, t and true (any case, after ToLower) mean paid, and only 0, f and false mean
           // unpaid; other values keep ALL.
@@ -125,7 +125,7 @@ namespace MelmeTro {
 
         //IsActive Specified
         _input.SetAttr("ActiveStatus", "ALL");
-        if (!StringHelper.EL(ctx.GetInput("isactive"))) {
+        if (!StringHelper.IsNullOrEmpty(ctx.GetInput("isactive"))) {
           string isactive = ctx.GetInput("isactive").ToLower();
           if (isactive.Equals("1") || isactive.Equals("t") || isactive.Equals("true")) {
             _input.SetAttr("ActiveStatus", "ACTIVE");
@@ -142,71 +142,71 @@ namespace MelmeTro {
         //Handling the querying capabilities that require xml to be conditionally generated.
         pseudoCols.Eh("QBValidateQuery");
 
-        if (!StringHelper.EL(pseudoCols.Eh("QBStartModifiedDate"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBStartModifiedDate"))) {
           _input.SetAttr("startmodifieddate", pseudoCols.Eh("QBStartModifiedDate"));
         }
-        if (!StringHelper.EL(pseudoCols.Eh("QBEndModifiedDate"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBEndModifiedDate"))) {
           _input.SetAttr("endmodifieddate", pseudoCols.Eh("QBEndModifiedDate"));
         }
-        if (!StringHelper.EL(pseudoCols.Eh("QBStartTxnDate"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBStartTxnDate"))) {
           _input.SetAttr("starttxndate", pseudoCols.Eh("QBStartTxnDate"));
         }
-        if (!StringHelper.EL(pseudoCols.Eh("QBEndTxnDate"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBEndTxnDate"))) {
           _input.SetAttr("endtxndate", pseudoCols.Eh("QBEndTxnDate"));
         }
-        if (!StringHelper.EL(pseudoCols.Eh("QBNameMatchType"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBNameMatchType"))) {
           _input.SetAttr("namematchtype", pseudoCols.Eh("QBNameMatchType"));
         }
-        if (!StringHelper.EL(pseudoCols.Eh("QBReferenceNumberMatchType"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBReferenceNumberMatchType"))) {
           _input.SetAttr("referencenumbermatchtype", pseudoCols.Eh("QBReferenceNumberMatchType"));
         }
-        if (!StringHelper.EL(pseudoCols.Eh("QBReferenceNumber"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBReferenceNumber"))) {
           _input.SetAttr("referencenumber", pseudoCols.Eh("QBReferenceNumber"));
         }
         // When both bounds are given, only the maximum balance is sent and the minimum is dropped.
-        if (!StringHelper.EL(pseudoCols.Eh("QBMaxBalance"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBMaxBalance"))) {
           _input.SetAttr("maxbalance", pseudoCols.Eh("QBMaxBalance"));
-        } else if (!StringHelper.EL(pseudoCols.Eh("QBMinBalance"))) {
+        } else if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBMinBalance"))) {
           _input.SetAttr("minbalance", pseudoCols.Eh("QBMinBalance"));
         }
-        if (!StringHelper.EL(pseudoCols.Eh("QBName"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBName"))) {
           _input.SetAttr("name", pseudoCols.Eh("QBName"));
         }
-        if (!StringHelper.EL(pseudoCols.Eh("QBEntity"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBEntity"))) {
           _input.SetAttr("entity", pseudoCols.Eh("QBEntity"));
         }
-        if (!StringHelper.EL(pseudoCols.Eh("QBItem"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBItem"))) {
           _input.SetAttr("item", pseudoCols.Eh("QBItem"));
         }
-        if (!StringHelper.EL(pseudoCols.Eh("QBAccount"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBAccount"))) {
           _input.SetAttr("account", pseudoCols.Eh("QBAccount"));
         }
-        if (!StringHelper.EL(pseudoCols.Eh("QBClass"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBClass"))) {
           _input.SetAttr("class", pseudoCols.Eh("QBClass"));
         }
-        if (!StringHelper.EL(pseudoCols.Eh("QBEntityMatchType"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBEntityMatchType"))) {
           _input.SetAttr("entitytype", pseudoCols.Eh("QBEntityMatchType"));
         }
-        if (!StringHelper.EL(pseudoCols.Eh("QBAccountMatchType"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBAccountMatchType"))) {
           _input.SetAttr("accounttype", pseudoCols.Eh("QBAccountMatchType"));
         }
-        if (!StringHelper.EL(pseudoCols.Eh("QBClassMatchType"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBClassMatchType"))) {
           _input.SetAttr("classtype", pseudoCols.Eh("QBClassMatchType"));
         }
-        if (!StringHelper.EL(pseudoCols.Eh("QBItemMatchType"))) {
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBItemMatchType"))) {
           _input.SetAttr("itemtype", pseudoCols.Eh("QBItemMatchType"));
         }
 
         // This check runs after all the filter setup above, so an unknown objecttype still reads
         // the session record before it fails.
-        if (StringHelper.EL(cb)) {
+        if (StringHelper.IsNullOrEmpty(cb)) {
           throw new ProviderException("The ObjectType must be KnownList, KnownTransaction, LineItem, List, or Transaction.");
         }
 
         BackwardsCompatibility(_input);
         pseudoColumns = _ctx.CreateItem();
         // Pseudo columns are loaded only when the pseudocolumns input contains a '*'.
-        if (!StringHelper.EL(ctx.GetInput("pseudocolumns")) && ctx.GetInput("pseudocolumns").IndexOf('*') != -1) {
+        if (!StringHelper.IsNullOrEmpty(ctx.GetInput("pseudocolumns")) && ctx.GetInput("pseudocolumns").IndexOf('*') != -1) {
           Connection.GetPseudoColumns(pseudoColumns, _ctx);
         }
         BuildAggregateCollections(this);
@@ -227,7 +227,7 @@ namespace MelmeTro {
 
         // The line key gets a "qb:" prefix and is lowercased after the call; for example
         // "InvoiceLine" becomes "qb:invoiceline".
-        if (!StringHelper.EL(_lineKey)) {
+        if (!StringHelper.IsNullOrEmpty(_lineKey)) {
           _lineKey = "qb:" + _lineKey.ToLower();
         }
 
@@ -242,7 +242,7 @@ namespace MelmeTro {
           // PushLineItem returns the marker for the next page; each loop sets it as rows@next,
           // clears results and calls again until the marker is empty.
           string nextrowSet = PushLineItem(_lineKey, false);
-          while (!StringHelper.EL(nextrowSet)) {
+          while (!StringHelper.IsNullOrEmpty(nextrowSet)) {
             _input.SetAttr("rows@next", nextrowSet);
             results.Clear();
             ctx.Call(cb, _input, this);
@@ -311,7 +311,7 @@ namespace MelmeTro {
     public class Update : Core, RSBOperation, RSBCallback {
       public void Exec(RSBContext ctx) {
         // This check comes before CommonSetup, so a missing id fails before any setup is done.
-        if (StringHelper.EL(ctx.GetInput("id"))) {
+        if (StringHelper.IsNullOrEmpty(ctx.GetInput("id"))) {
           throw new ProviderException("The Id must be specified to perform an insert.");
         }
         CommonSetup(ctx);
@@ -334,12 +334,12 @@ namespace MelmeTro {
         }
 
         // An unknown objecttype leaves fName empty and fails here, before any callback is called.
-        if (StringHelper.EL(fName)) {
+        if (StringHelper.IsNullOrEmpty(fName)) {
           throw new ProviderException("The ObjectType must be KnownList, KnownTransaction, LineItem, List, or Transaction.");
         }
 
         pseudoColumns = _ctx.CreateItem();
-        if (!StringHelper.EL(ctx.GetInput("pseudocolumns")) && ctx.GetInput("pseudocolumns").IndexOf('*') != -1) {
+        if (!StringHelper.IsNullOrEmpty(ctx.GetInput("pseudocolumns")) && ctx.GetInput("pseudocolumns").IndexOf('*') != -1) {
           Connection.GetPseudoColumns(pseudoColumns, _ctx);
         }
 
@@ -351,7 +351,7 @@ namespace MelmeTro {
         results.Clear();
         ctx.Call(fName, _input, this);
 
-        if (!StringHelper.EL(_lineKey)) {
+        if (!StringHelper.IsNullOrEmpty(_lineKey)) {
           _lineKey = "qb:" + _lineKey.ToLower();
         }
 

@@ -19,7 +19,7 @@ namespace MelmeTro.QbOps
                                
                 // The credit is pushed only when StringHelper.EL accepts the "writetofile" input.
                 // Otherwise the full request is produced and written to a file.
-                if (StringHelper.EL(ctx.GetInput("writetofile")))
+                if (StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
                 {
                     cccredit.Authorize();
                     UpdateCustomFields(ctx,cccredit);

@@ -27,7 +27,7 @@ namespace MelmeTro.QbOps
 
 				// An empty or missing writetofile input means the request is sent now; any value
 				// switches to building the request only and writing it out.
-				if (StringHelper.EL(ctx.GetInput("writetofile")))
+				if (StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 				{
 					itemreceipt.Submit();
 					UpdateCustomFields(ctx, itemreceipt);

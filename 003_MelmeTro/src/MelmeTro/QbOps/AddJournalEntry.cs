@@ -32,7 +32,7 @@ namespace MelmeTro.QbOps
 				GetLineData(ctx, journalentry);
 				LogRequest(ctx, journalentry); // for logging
 
-				if (StringHelper.EL(ctx.GetInput("writetofile")))
+				if (StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 				{
 					// Custom fields are applied only after Post, because they are linked to the
 					// entry reference set by the post.

@@ -56,13 +56,13 @@ namespace MelmeTro.QbOps
 				OpenQBConnection(ctx, vendor);
 				// At least one of vendorname or vendorid is required; when both are given,
 				// vendorname wins.
-				if(QbXml.Transactions.StringHelper.EL(ctx.GetInput("vendorname")) && QbXml.Transactions.StringHelper.EL(ctx.GetInput("vendorid")))
+				if(QbXml.Transactions.StringHelper.IsNullOrEmpty(ctx.GetInput("vendorname")) && QbXml.Transactions.StringHelper.IsNullOrEmpty(ctx.GetInput("vendorid")))
 				{
 					throw new QbXml.Transactions.ProviderException("Vendor name is missing.");
 				}
 
 				//Setting vendor level
-				if(!QbXml.Transactions.StringHelper.EL(ctx.GetInput("vendorname")))
+				if(!QbXml.Transactions.StringHelper.IsNullOrEmpty(ctx.GetInput("vendorname")))
 				{
 					vendor.mx(ctx.GetInput("vendorname"));
 					purchaseorder.SetShipMethod(ctx.GetInput("vendorname"));
@@ -83,7 +83,7 @@ namespace MelmeTro.QbOps
 
 				// With no writetofile input the order is saved and echoed back; otherwise only the
 				// full request text is built and written out.
-				if(QbXml.Transactions.StringHelper.EL(ctx.GetInput("writetofile")))
+				if(QbXml.Transactions.StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 				{
 					// Custom fields are set only after Save, so they are never applied in
 					// write-to-file mode.

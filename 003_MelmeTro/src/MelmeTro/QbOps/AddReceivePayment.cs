@@ -40,7 +40,7 @@ namespace MelmeTro.QbOps
 
 				// Without writetofile the payment is sent and custom fields are set after it; with
 				// writetofile only the full request is written out.
-				if(StringHelper.EL(ctx.GetInput("writetofile")))
+				if(StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 				{
 					recpayment.Finish() ;
 					this.UpdateCustomFields(ctx, recpayment);

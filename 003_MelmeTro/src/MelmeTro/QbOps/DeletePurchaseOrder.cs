@@ -30,7 +30,7 @@ namespace MelmeTro.QbOps
 				OpenQBConnection(ctx, qbPurchaseOrder);
   
 				// Prepare the query
-				if (!StringHelper.EL(ctx.GetInput("id")))
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
 				{
 					qbPurchaseOrder.SetLinkedNote(ctx.GetInput("id"));
 				}

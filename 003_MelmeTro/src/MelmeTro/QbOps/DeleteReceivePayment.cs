@@ -41,7 +41,7 @@ namespace MelmeTro.QbOps
 
 				// The connection is already open at this point, so a missing id still costs a
 				// connection open and close.
-				if (!StringHelper.EL(ctx.GetInput("id")))
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
 				{
 					qbReceivePayment.SetFilter(ctx.GetInput("id"));
 				}

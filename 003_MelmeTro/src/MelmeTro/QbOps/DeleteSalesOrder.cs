@@ -29,7 +29,7 @@ namespace MelmeTro.QbOps
 				OpenQBConnection(ctx, qbSalesOrder);
 
 				// Prepare the query
-				if (!StringHelper.EL(ctx.GetInput("id")))
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
 				{
 					qbSalesOrder.SetRemarks(ctx.GetInput("id"));
 				}

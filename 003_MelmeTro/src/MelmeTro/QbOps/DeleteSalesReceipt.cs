@@ -30,7 +30,7 @@ namespace MelmeTro.QbOps
 				OpenQBConnection(ctx, qbSalesReceipt);
 
 				// Prepare the query
-				if (!StringHelper.EL(ctx.GetInput("id")))
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
 				{
 					qbSalesReceipt.tJ(ctx.GetInput("id"));
 				}

@@ -28,7 +28,7 @@ namespace MelmeTro.QbOps
 				OpenQBConnection(ctx, qbTimeTracking);
 
 				// Prepare the query
-				if (!StringHelper.EL(ctx.GetInput("id")))
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
 				{
 					qbTimeTracking.mA(ctx.GetInput("id"));
 				}

@@ -27,7 +27,7 @@ namespace MelmeTro.QbOps
 				OpenQBConnection(ctx, qbVendor);
 
 				// Prepare the query
-				if (!StringHelper.EL(ctx.GetInput("id")))
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
 				{
 					qbVendor.mg(ctx.GetInput("id"));
 				}

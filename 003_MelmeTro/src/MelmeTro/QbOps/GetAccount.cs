@@ -30,11 +30,11 @@ namespace MelmeTro.QbOps
 
 				// Set the condition to retrieve the appropriate Account. If a id is
 				// specified then it will take precedence over an name.
-				if (!StringHelper.EL(ctx.GetInput("id")))
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
 				{
 					qbAccount.SetStatus(ctx.GetInput("id"));
 				}
-				else if (!StringHelper.EL(ctx.GetInput("name")))
+				else if (!StringHelper.IsNullOrEmpty(ctx.GetInput("name")))
 				{
 					qbAccount.SetOwner(ctx.GetInput("name"));
 				}

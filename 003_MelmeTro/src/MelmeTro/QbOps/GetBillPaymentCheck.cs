@@ -39,7 +39,7 @@ namespace MelmeTro.QbOps
 				OpenQBConnection(ctx, qbBillPayment);
 
 				// Prepare the query
-				if (!StringHelper.EL(ctx.GetInput("id")))
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
 				{
 					// Logging happens only in the valid-id branch, so rejected requests leave no
 					// log entry.

@@ -38,7 +38,7 @@ namespace MelmeTro.QbOps
 			{
 				OpenQBConnection(ctx, qbBillPayment);
 
-				if (!StringHelper.EL(ctx.GetInput("id")))
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
 				{
 					// Logged only once an id is known to be present.
 					LogRequest(ctx, qbBillPayment);

@@ -26,7 +26,7 @@ namespace MelmeTro.QbOps
 
         // The certificate setting is applied before the connection is opened, so that it can take
         // effect when the connection is made.
-        if (!StringHelper.EL(sslservercert))
+        if (!StringHelper.IsNullOrEmpty(sslservercert))
           qbCompanyInfo.GetConfigValue("SSLAcceptServerCert=" + sslservercert);
 
         // Nothing in this method closes the connection. There is no finally block here.

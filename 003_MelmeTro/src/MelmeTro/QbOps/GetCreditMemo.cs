@@ -29,7 +29,7 @@ namespace MelmeTro.QbOps
         qbCreditMemo.hK(true);
 
         // Prepare the query
-        if (!StringHelper.EL(ctx.GetInput("id")))
+        if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
         {
           // Logged only when an id is present.
           LogRequest(ctx, qbCreditMemo);

@@ -29,13 +29,13 @@ namespace MelmeTro.QbOps
 				LogRequest(ctx, qbItem);
 				// Set the condition to retrieve the appropriate customer. If an ID is specified, it
 				// will take precedence over name.
-				if (!StringHelper.EL(ctx.GetInput("id")))
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
 				{
 					// The id is checked first, so when both inputs are given, name is ignored.
 					qbItem.mR(ctx.GetInput("id"));
 					PushCustomer(ctx, qbItem);
 				}
-				else if (!StringHelper.EL(ctx.GetInput("name")))
+				else if (!StringHelper.IsNullOrEmpty(ctx.GetInput("name")))
 				{
 					qbItem.mf(ctx.GetInput("name"));
 					PushCustomer(ctx, qbItem);

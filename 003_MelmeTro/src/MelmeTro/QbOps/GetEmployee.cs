@@ -24,12 +24,12 @@ namespace MelmeTro.QbOps
                 LogRequest(ctx, cust);
 
                 // id takes precedence: when both id and name are given, name is ignored.
-                if (!StringHelper.EL(ctx.GetInput("id")))
+                if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
                 {
                     cust.SetLocale(ctx.GetInput("id"));
                     PushEmployee(ctx, cust);
                 }
-                else if (!StringHelper.EL(ctx.GetInput("name")))
+                else if (!StringHelper.IsNullOrEmpty(ctx.GetInput("name")))
                 {
                     cust.SetTimeZone(ctx.GetInput("name"));
                     PushEmployee(ctx, cust);

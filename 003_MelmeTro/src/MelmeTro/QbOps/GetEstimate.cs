@@ -21,7 +21,7 @@ namespace MelmeTro.QbOps
                 OpenQBConnection(ctx, estim);
 
                 // LogRequest runs only once an id is present, so rejected calls are not logged.
-                if (!StringHelper.EL(ctx.GetInput("id")))
+                if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
                 {
                     LogRequest(ctx, estim);
                     estim.WriteIK(ctx.GetInput("id"));

@@ -21,7 +21,7 @@ namespace MelmeTro.QbOps
 
                 // An empty or missing id falls to the else branch; logging happens only after the
                 // id check passes.
-                if (!StringHelper.EL(ctx.GetInput("id")))
+                if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
                 {
                     LogRequest(ctx, ia);
                     ia.SetPostingDate(ctx.GetInput("id"));

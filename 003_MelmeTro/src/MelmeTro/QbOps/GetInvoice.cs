@@ -24,7 +24,7 @@ namespace MelmeTro.QbOps
 
                 // A missing id throws, and the catch below rewraps it since it is not a not-found
                 // error.
-                if (!StringHelper.EL(ctx.GetInput("id")))
+                if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
                 {
                     LogRequest(ctx, inv);
                     inv.ApplyTemplate(ctx.GetInput("id"));

@@ -24,12 +24,12 @@ namespace MelmeTro.QbOps
                 // logged.
                 LogRequest(ctx, item);
 
-                if (!StringHelper.EL(ctx.GetInput("id")))
+                if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
                 {
                     item.ApplyTemplate(ctx.GetInput("id"));
                     PushItem(ctx, item);
                 }
-                else if (!StringHelper.EL(ctx.GetInput("name")))
+                else if (!StringHelper.IsNullOrEmpty(ctx.GetInput("name")))
                 {
                     // Name lookup uses a different setter than the id path; keep the two branches
                     // distinct.

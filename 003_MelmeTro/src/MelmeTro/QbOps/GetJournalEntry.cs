@@ -22,7 +22,7 @@ namespace MelmeTro.QbOps
 
                 // With no id this does nothing and throws nothing, so the call quietly returns no
                 // output, even though Info marks id as required.
-                if (!StringHelper.EL(ctx.GetInput("id")))
+                if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
                 {
                     LogRequest(ctx, je);
                     je.SetEntryFilter(ctx.GetInput("id"));

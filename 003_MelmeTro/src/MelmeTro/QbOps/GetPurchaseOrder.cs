@@ -25,7 +25,7 @@ namespace MelmeTro.QbOps
                 // lookup.
                 po.SetIsClosed(true);
 
-                if (!StringHelper.EL(ctx.GetInput("id")))
+                if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
                 {
                     LogRequest(ctx, po);
                     po.SetLinkedNote(ctx.GetInput("id"));

@@ -39,7 +39,7 @@ namespace MelmeTro.QbOps
                 OpenQBConnection(ctx, cust);
 
                 // The lookup passes a fixed success message to PushReceivePayment.
-                if (!StringHelper.EL(ctx.GetInput("id")))
+                if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
                 {
                     LogRequest(ctx, cust);
                     cust.SetFilter(ctx.GetInput("id"));

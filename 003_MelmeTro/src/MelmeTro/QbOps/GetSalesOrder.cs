@@ -25,7 +25,7 @@ namespace MelmeTro.QbOps
 
                 // Logging happens only when an id is present; a missing id goes straight to the
                 // exception.
-                if (!StringHelper.EL(ctx.GetInput("id")))
+                if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
                 {
                     LogRequest(ctx, so);
                     so.SetRemarks(ctx.GetInput("id"));

@@ -22,7 +22,7 @@ namespace MelmeTro.QbOps
                 OpenQBConnection(ctx, cred);
 
                 // A missing or empty id throws below and is not logged.
-                if (!StringHelper.EL(ctx.GetInput("id")))
+                if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
                 {
                     LogRequest(ctx, cred);
                     cred.tJ(ctx.GetInput("id"));

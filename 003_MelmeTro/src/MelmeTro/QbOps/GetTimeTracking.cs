@@ -24,7 +24,7 @@ namespace MelmeTro.QbOps
 
                 // Only id is accepted; there is no name fallback even though this message reads
                 // "Either".
-                if (!StringHelper.EL(ctx.GetInput("id")))
+                if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
                 {
                     LogRequest(ctx, timeVar);
                     timeVar.mA(ctx.GetInput("id"));

@@ -23,12 +23,12 @@ namespace MelmeTro.QbOps
                 // Logged before validation, so a call with neither id nor name is still logged.
                 LogRequest(ctx, cust);
 
-                if (!StringHelper.EL(ctx.GetInput("id")))
+                if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id")))
                 {
                     cust.mg(ctx.GetInput("id"));
                     PushVendor(ctx, cust);
                 }
-                else if (!StringHelper.EL(ctx.GetInput("name")))
+                else if (!StringHelper.IsNullOrEmpty(ctx.GetInput("name")))
                 {
                     cust.mx(ctx.GetInput("name"));
                     PushVendor(ctx, cust);

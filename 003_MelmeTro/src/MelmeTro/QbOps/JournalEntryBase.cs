@@ -141,7 +141,7 @@ namespace MelmeTro.QbOps
 					// if Add, it does not use the Id
 					if (ctx.GetInput("linebehavior", i).ToUpper().Equals("ADD"))
 					{
-						if (StringHelper.EL(ctx.GetInput("linetype", i)))
+						if (StringHelper.IsNullOrEmpty(ctx.GetInput("linetype", i)))
 						{
 							throw new ProviderException("The linetype must be specified to Add line items.");
 						}
@@ -153,7 +153,7 @@ namespace MelmeTro.QbOps
 					{
 						// if Update or Delete, it uses the id
 						string temp_Id = ctx.GetInput("lineid", i);
-						if (StringHelper.EL(temp_Id))
+						if (StringHelper.IsNullOrEmpty(temp_Id))
 						{
 							throw new ProviderException("The lineid must be specified to Update/Delete line items.");
 						}
@@ -197,12 +197,12 @@ namespace MelmeTro.QbOps
 				while (k < count)
 				{
 					// linetype and account must be specified for all line items
-					if (StringHelper.EL(ctx.GetInput("linetype", k)))
+					if (StringHelper.IsNullOrEmpty(ctx.GetInput("linetype", k)))
 					{
 						throw new ProviderException("The linetype must be specified to Add line items.");
 					}
 					linePositions[count2++] = k;
-					if (StringHelper.EL(ctx.GetInput("lineaccount", k)) && StringHelper.EL(ctx.GetInput("lineaccountid", k)))
+					if (StringHelper.IsNullOrEmpty(ctx.GetInput("lineaccount", k)) && StringHelper.IsNullOrEmpty(ctx.GetInput("lineaccountid", k)))
 					{
 						throw new ProviderException("Either the lineaccount or the lineaccountid must be provided.");
 					}
@@ -224,7 +224,7 @@ namespace MelmeTro.QbOps
 				// Defaults to 0 (debit); any type other than Debit or Credit, in any case, also
 				// stays a debit.
 				int linetype_intvalue = 0;
-				if (!StringHelper.EL(ctx.GetInput("linetype", linePositions[n])))
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("linetype", linePositions[n])))
 				{
 					linetype_boolvalue = ctx.GetInput("linetype", linePositions[n]);
 					if (linetype_boolvalue.ToLower().Equals("debit"))
@@ -266,7 +266,7 @@ namespace MelmeTro.QbOps
 					else 
 					{
 						// find the position of the lineid to update
-						if (!StringHelper.EL(lineid))
+						if (!StringHelper.IsNullOrEmpty(lineid))
 						{
 							int l = 0;
 							while (l < journalentry.GetEntryLineCount())
@@ -301,18 +301,18 @@ namespace MelmeTro.QbOps
 					journalentry.AddEntryLine();
 				}
 
-				if (!StringHelper.EL(lineaccount))
+				if (!StringHelper.IsNullOrEmpty(lineaccount))
 				{
 					journalentry.SetLineDebit(updatePosition,lineaccount);
 				}
-				if (!StringHelper.EL(lineaccountid))
+				if (!StringHelper.IsNullOrEmpty(lineaccountid))
 				{
 					journalentry.SetLineAccount(updatePosition,lineaccountid);
 				}
 				if (IsPresent(linememo)) {
 					journalentry.SetLineUnit(updatePosition,linememo);
 				}
-				if (!StringHelper.EL(lineamount))
+				if (!StringHelper.IsNullOrEmpty(lineamount))
 				{
 					// Pads the amount to at least two decimals: "5" becomes "5.00" and "5.1"
 					// becomes "5.10"; "5.125" is left as it is.
@@ -329,7 +329,7 @@ namespace MelmeTro.QbOps
 					}
 					journalentry.SetLineCredit(updatePosition,lineamount);
 				}
-				if (!StringHelper.EL(linestatus))
+				if (!StringHelper.IsNullOrEmpty(linestatus))
 				{
 					journalentry.SetLineSequence(updatePosition, BillableStatusMapper.ParseBillableStatus(linestatus));
 				}
@@ -360,7 +360,7 @@ namespace MelmeTro.QbOps
 
 				// 0 is a debit and 1 is a credit, matching GetLineType and the line counts in
 				// BuildJournalEntryOutput.
-				if (!StringHelper.EL(ctx.GetInput("linetype", linePositions[n])))
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("linetype", linePositions[n])))
 				{
 					journalentry.SetLineQuantity(updatePosition,linetype_intvalue);
 				}
@@ -389,7 +389,7 @@ namespace MelmeTro.QbOps
 			for (int i = 0; i < count; i++)
 			{
 				string customfieldname = ctx.GetInput("customfield_name", i);
-				if (!StringHelper.EL(customfieldname))
+				if (!StringHelper.IsNullOrEmpty(customfieldname))
 				{
 					string customfieldvalue = ctx.GetInput("customfield_value", i);
 					// A missing value is sent as an empty string, so a name given without a value
@@ -426,7 +426,7 @@ namespace MelmeTro.QbOps
 				string outputItem = ctx.GetInput("outputitem");
 				// Only outputitem=lineitem gives one row per line; empty or any other value gives
 				// one transaction row.
-				if (!(StringHelper.EL(outputItem) || !outputItem.Equals("lineitem")))
+				if (!(StringHelper.IsNullOrEmpty(outputItem) || !outputItem.Equals("lineitem")))
 				{
 					WriteOutput(ctx, journalentry, true, outCounter);
 				}
@@ -463,7 +463,7 @@ namespace MelmeTro.QbOps
 		{
 			/* set the transaction output */
 			ctx.SetOutput("id", journalentry.GetEntryReference());
-			if (!StringHelper.EL(journalentry.GetEntryCurrency()))
+			if (!StringHelper.IsNullOrEmpty(journalentry.GetEntryCurrency()))
 			{
 				ctx.SetOutput("date", journalentry.GetEntryCurrency());
 			}
@@ -502,11 +502,11 @@ namespace MelmeTro.QbOps
 			ctx.SetOutput("creditlinecount", string.Concat(creditlineCount));
 			ctx.SetOutput("debitlinecount", string.Concat(debitlineCount));
 			ctx.SetOutput("editsequence", journalentry.LookupEntry("EditSequence"));
-			if (!StringHelper.EL(journalentry.LookupEntry("TimeCreated")))
+			if (!StringHelper.IsNullOrEmpty(journalentry.LookupEntry("TimeCreated")))
 			{
 				ctx.SetOutput("timecreated", journalentry.LookupEntry("TimeCreated"));
 			}
-			if (!StringHelper.EL(journalentry.LookupEntry("TimeModified")))
+			if (!StringHelper.IsNullOrEmpty(journalentry.LookupEntry("TimeModified")))
 			{
 				ctx.SetOutput("timemodified", journalentry.LookupEntry("TimeModified"));
 			}
@@ -575,10 +575,10 @@ namespace MelmeTro.QbOps
 		protected internal void LogRequest(RSBContext ctx, EJournalEntry eobj)
 		{
 			string log = ctx.GetInput("logfile");
-			if (!StringHelper.EL(log))
+			if (!StringHelper.IsNullOrEmpty(log))
 			{
 				string verbosity = ctx.GetInput("verbosity");
-				if (StringHelper.EL(verbosity))
+				if (StringHelper.IsNullOrEmpty(verbosity))
 				{
 					// Verbosity defaults to "2" when not given.
 					verbosity = "2";
@@ -608,10 +608,10 @@ namespace MelmeTro.QbOps
 		protected internal void LogResponse(RSBContext ctx, EJournalEntry eobj)
 		{
 			string log = ctx.GetInput("logfile");
-			if (!StringHelper.EL(log))
+			if (!StringHelper.IsNullOrEmpty(log))
 			{
 				string verbosity = ctx.GetInput("verbosity");
-				if (StringHelper.EL(verbosity))
+				if (StringHelper.IsNullOrEmpty(verbosity))
 				{
 					verbosity = "2";
 				}
@@ -623,7 +623,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EJournalEntry eobj)
 		{
 			string ctxload = ctx.GetInput("recordtofile");
-			if (!StringHelper.EL(ctxload))
+			if (!StringHelper.IsNullOrEmpty(ctxload))
 			{
 				// The path is wrapped in double quotes before it is passed as the setting value.
 				eobj.LookupEntry("RecordToFile=\"" + ctxload + "\"");

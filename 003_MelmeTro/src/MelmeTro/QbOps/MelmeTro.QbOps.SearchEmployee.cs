@@ -22,7 +22,7 @@ namespace MelmeTro.QbOps {
 			if(nameMatchType.Equals("EXACT")) {
 				// Retrieve employee name from context
 				String sEmployeeName = ctx.GetInput("name");
-				if(StringHelper.EL(sEmployeeName)) {
+				if(StringHelper.IsNullOrEmpty(sEmployeeName)) {
 					throw new ProviderException("Please enter the vendor's fullname to search for in QuickBooks.");
 				}
 				try {
@@ -59,17 +59,17 @@ namespace MelmeTro.QbOps {
 
 					// The modified-date inputs take precedence over the older startdate/enddate
 					// aliases when both are given.
-					if(!StringHelper.EL(ctx.GetInput("startmodifieddate"))) {
+					if(!StringHelper.IsNullOrEmpty(ctx.GetInput("startmodifieddate"))) {
 						startDate = NormalizeDateTime(ctx,ctx.GetInput("startmodifieddate"));
 					}
-					if(!StringHelper.EL(ctx.GetInput("endmodifieddate"))) {
+					if(!StringHelper.IsNullOrEmpty(ctx.GetInput("endmodifieddate"))) {
 						endDate = NormalizeDateTime(ctx,ctx.GetInput("endmodifieddate"));
 					}
 
-					if (!StringHelper.EL(maxBalance)) {
+					if (!StringHelper.IsNullOrEmpty(maxBalance)) {
 						eobjSearch.SetFilterGroup(maxBalance);
 					}
-					if (!StringHelper.EL(minBalance)) {
+					if (!StringHelper.IsNullOrEmpty(minBalance)) {
 						eobjSearch.SetFilterNote(minBalance);
 					}
 					SearchEntities(ctx,eobjSearch,startDate,
@@ -79,7 +79,7 @@ namespace MelmeTro.QbOps {
 					int resultCount = 0;
 
 					// A maxresults of 0 or less, or none at all, leaves the loop unlimited.
-					if(!StringHelper.EL(maxResults)) {
+					if(!StringHelper.IsNullOrEmpty(maxResults)) {
 						maximumResults = (int) MIRORELUtils.GetAsLong(maxResults);
 					}
 

@@ -27,7 +27,7 @@ namespace MelmeTro.QbOps {
 			try {
 				#region Parse Inputs
                 // Any value other than "false" (case-insensitive) turns this option on.
-                if(!StringHelper.EL(ctx.GetInput("includelineitems"))) {
+                if(!StringHelper.IsNullOrEmpty(ctx.GetInput("includelineitems"))) {
                     if (!ctx.GetInput("includelineitems").ToLower().Equals(@"false")) {
                         eobjSearch.SetCaseSensitive(true);
                     } else {
@@ -37,7 +37,7 @@ namespace MelmeTro.QbOps {
 
                 // An unrecognized activestatus such as "NA" leaves the filter unchanged.
                 String activeStatus = ctx.GetInput("activestatus");
-                if(!(StringHelper.EL(activeStatus))) {
+                if(!(StringHelper.IsNullOrEmpty(activeStatus))) {
                     if(activeStatus.Equals("ALL")) {
                         eobjSearch.SetFilterLimit(All);
                     } else if(activeStatus.Equals("ACTIVE")) {
@@ -51,7 +51,7 @@ namespace MelmeTro.QbOps {
                 // Checked after activestatus, so a recognized isactive value overrides it; other
                 // values are ignored.
                 String isActive = ctx.GetInput("isactive");
-                if(!(StringHelper.EL(isActive))) {
+                if(!(StringHelper.IsNullOrEmpty(isActive))) {
                     isActive = isActive.ToLower();
                     if(isActive.Equals("true") || isActive.Equals("t") || isActive.Equals("1")) {
                         eobjSearch.SetFilterLimit(ActiveOnly);
@@ -61,10 +61,10 @@ namespace MelmeTro.QbOps {
                 }
 
                 String referenceNumber = ctx.GetInput("referencenumber");
-                if(!StringHelper.EL(referenceNumber)) {
+                if(!StringHelper.IsNullOrEmpty(referenceNumber)) {
                     String referenceNumberMatchType = ctx.GetInput("referencenumbermatchtype");
                     // Only set the ReferenceNumberMatchType if it has been specified.
-                    if(!StringHelper.EL(referenceNumberMatchType)) {
+                    if(!StringHelper.IsNullOrEmpty(referenceNumberMatchType)) {
                         referenceNumberMatchType = referenceNumberMatchType.ToUpper();
                         if(referenceNumberMatchType.Equals("EXACT")) {
                             eobjSearch.SetFilterFormat(referenceNumber);
@@ -94,7 +94,7 @@ namespace MelmeTro.QbOps {
 
 				String maxResultsInput = ctx.GetInput("maxresults");
 				// An empty maxresults means 0, which the loops below treat as unlimited.
-				if(StringHelper.EL(maxResultsInput)) {
+				if(StringHelper.IsNullOrEmpty(maxResultsInput)) {
 					maxResults = 0;
 				} else {
 					try {
@@ -106,7 +106,7 @@ namespace MelmeTro.QbOps {
 				eobjSearch.SetMaxResults(maxResults);
 
 				String queryType = ctx.GetInput("querytype");
-				if(!StringHelper.EL(queryType)) {
+				if(!StringHelper.IsNullOrEmpty(queryType)) {
 					int qtIndex = ResolveQueryType(queryType);
 					eobjSearch.SetStartIndex(qtIndex);
 				}
@@ -123,40 +123,40 @@ namespace MelmeTro.QbOps {
 
                 String sSpecialQueryType = ctx.GetInput("specialquerytype");
 
-                if(!StringHelper.EL(sToModifiedDate)) {
+                if(!StringHelper.IsNullOrEmpty(sToModifiedDate)) {
                     eobjSearch.SetFilterTitle(sToModifiedDate);
                 }
 
-                if(!StringHelper.EL(sFromModifiedDate)) {
+                if(!StringHelper.IsNullOrEmpty(sFromModifiedDate)) {
                     eobjSearch.SetFilterPattern(sFromModifiedDate);
                 }
 
-                if(!StringHelper.EL(sFromTxnDate)) {
+                if(!StringHelper.IsNullOrEmpty(sFromTxnDate)) {
                     eobjSearch.SetFilterSize(sFromTxnDate);
                 }
 
-                if(!StringHelper.EL(sToTxnDate)) {
+                if(!StringHelper.IsNullOrEmpty(sToTxnDate)) {
                     eobjSearch.SetFilterColor(sToTxnDate);
                 }
 
-                if(!StringHelper.EL(sTotalBalanceMaximum)) {
+                if(!StringHelper.IsNullOrEmpty(sTotalBalanceMaximum)) {
                     eobjSearch.SetFilterGroup(sTotalBalanceMaximum);
                 }
 
-                if(!StringHelper.EL(sTotalBalanceMinimum)) {
+                if(!StringHelper.IsNullOrEmpty(sTotalBalanceMinimum)) {
                     eobjSearch.SetFilterNote(sTotalBalanceMinimum);
                 }
 
                 SetEntityMatch(ctx,eobjSearch);
 
-                if(!StringHelper.EL(sSpecialQueryType)) {
+                if(!StringHelper.IsNullOrEmpty(sSpecialQueryType)) {
                     eobjSearch.SetSearchFolder(sSpecialQueryType);
                 }
 
                 // Reads the same input as sSpecialQueryType, this time lower-cased for the
                 // comparisons.
                 String specialQueryType = ctx.GetInput("specialquerytype");
-                if(!StringHelper.EL(specialQueryType)) {
+                if(!StringHelper.IsNullOrEmpty(specialQueryType)) {
 					specialQueryType = specialQueryType.ToLower();
                     // Every query type named in this list turns off the hidden-item option.
                     if((specialQueryType.Equals("account") || specialQueryType.Equals("accounttaxlineinfo") ||
@@ -179,7 +179,7 @@ namespace MelmeTro.QbOps {
                     // setting.
                     if(specialQueryType.Equals("buildassembly")) {
                         eobjSearch.SetCaseSensitive(false);
-                        if(!StringHelper.EL(ctx.GetInput("includelineitems"))) {
+                        if(!StringHelper.IsNullOrEmpty(ctx.GetInput("includelineitems"))) {
                             if (ctx.GetInput("includelineitems").ToLower().Equals(@"false")) {
                                 eobjSearch.ExecuteSearch("IncludeComponentLineItems=False");
                             } else if (ctx.GetInput("includelineitems").ToLower().Equals(@"true")) {
@@ -196,7 +196,7 @@ namespace MelmeTro.QbOps {
 				int maximumResults = 0;
 				int resultCount = 0;
 				String pageSize = ctx.GetInput("pagesize");
-				if(!StringHelper.EL(pageSize)) {
+				if(!StringHelper.IsNullOrEmpty(pageSize)) {
 					try {
 						maximumResults = (int) MIRORELUtils.GetAsLong(pageSize);
 					} catch(System.Exception) {

@@ -26,7 +26,7 @@ namespace MelmeTro.QbOps {
 				String qbxmlVersion = ctx.GetInput("qbxmlversion");
 				String maximumResults = ctx.GetInput("maxresults");
 				String pageSizeVal = ctx.GetInput("pagesize");
-				if(!StringHelper.EL(pageSizeVal)) {
+				if(!StringHelper.IsNullOrEmpty(pageSizeVal)) {
 					try {
 						pageSize = (int) MIRORELUtils.GetAsLong(pageSizeVal);
 					} catch(System.Exception) {
@@ -38,7 +38,7 @@ namespace MelmeTro.QbOps {
 				// everything comes back in one query.
 				if(dQbxmlversion < 5.0) pageSize = 0;
 				if(pageSize > 0) {
-					if(!StringHelper.EL(maximumResults)) {
+					if(!StringHelper.IsNullOrEmpty(maximumResults)) {
 						maxResults = (int) MIRORELUtils.GetAsLong(maximumResults);
 					}
 					// Page size is the request limit unless maxresults is positive and fits within
@@ -51,16 +51,16 @@ namespace MelmeTro.QbOps {
 				bool bNew = true;
 				// A continuation needs both rows@next and a guid that is still open; any other
 				// combination starts a new search.
-				if(!StringHelper.EL(next) && !StringHelper.EL(connectionGuid) && QBBase.connectionTable.ContainsKey(connectionGuid)) {
+				if(!StringHelper.IsNullOrEmpty(next) && !StringHelper.IsNullOrEmpty(connectionGuid) && QBBase.connectionTable.ContainsKey(connectionGuid)) {
 					bNew = false;
 				} else {
 					// rows@next with no live connection means the connection was already closed.
-					if(!StringHelper.EL(next)) {
+					if(!StringHelper.IsNullOrEmpty(next)) {
 						throw new MIRORELException("500","Unable to retrieve next page of results from a closed connection.");
 					}
 					// A live guid without rows@next would start over on a connection already in
 					// use.
-					if(!StringHelper.EL(connectionGuid) && QBBase.connectionTable.ContainsKey(connectionGuid)) {
+					if(!StringHelper.IsNullOrEmpty(connectionGuid) && QBBase.connectionTable.ContainsKey(connectionGuid)) {
 						throw new MIRORELException("500","Attempted to retrieve next page of results without a starting point.");
 					}
 				}
@@ -80,10 +80,10 @@ namespace MelmeTro.QbOps {
 					string startDate = NormalizeDate(ctx.GetInput("startdate"));
 					string endDate = NormalizeDate(ctx.GetInput("enddate"));
 
-					if(!StringHelper.EL(ctx.GetInput("starttxndate"))) {
+					if(!StringHelper.IsNullOrEmpty(ctx.GetInput("starttxndate"))) {
 						startDate = NormalizeDate(ctx.GetInput("starttxndate"));
 					}
-					if(!StringHelper.EL(ctx.GetInput("endtxndate"))) {
+					if(!StringHelper.IsNullOrEmpty(ctx.GetInput("endtxndate"))) {
 						endDate = NormalizeDate(ctx.GetInput("endtxndate"));
 					}
 

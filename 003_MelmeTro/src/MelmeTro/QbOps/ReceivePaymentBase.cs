@@ -109,7 +109,7 @@ namespace MelmeTro.QbOps
 
                 if (this.GetJobType() == 1)
                 {
-                    if (StringHelper.EL(appliedtoBehavior))
+                    if (StringHelper.IsNullOrEmpty(appliedtoBehavior))
                     {
                         throw new ProviderException("The appliedto_behavior must be specified for Update items.");
                     }
@@ -159,7 +159,7 @@ namespace MelmeTro.QbOps
                 {
                     // Applied-to rows cannot be combined with autoapply ExistingTransactions on an
                     // add; the row is rejected before any line is added.
-                    if (!StringHelper.EL(ctx.GetInput("autoapply")) && ctx.GetInput("autoapply").Equals("ExistingTransactions"))
+                    if (!StringHelper.IsNullOrEmpty(ctx.GetInput("autoapply")) && ctx.GetInput("autoapply").Equals("ExistingTransactions"))
                     {
                         throw new ProviderException("AutoApply must be set to either Custom or FutureTransactions if ApplyTo level details are specified when inserting a ReceivePayment!");
                     }
@@ -208,7 +208,7 @@ namespace MelmeTro.QbOps
 
 
             //Deal with the deleteabsentlines stuff.
-            if (this.GetJobType() == 1 && !StringHelper.EL(ctx.GetInput("deleteabsentlines")))
+            if (this.GetJobType() == 1 && !StringHelper.IsNullOrEmpty(ctx.GetInput("deleteabsentlines")))
             {
                 // The check is a case-insensitive substring match, so a list with several names
                 // also works.
@@ -270,7 +270,7 @@ namespace MelmeTro.QbOps
 			string autoapply = ctx.GetInput("autoapply");
 			// Autoapply values are matched case-sensitively; an unknown value is silently ignored.
 			// Codes 2, 1 and 3 are read back in PopulateRecPaymentData.
-			if(!StringHelper.EL(autoapply))
+			if(!StringHelper.IsNullOrEmpty(autoapply))
 			{
 				if(autoapply.Equals("ExistingTransactions"))
 					recpayment.SetDiscountPercent(2);
@@ -354,7 +354,7 @@ namespace MelmeTro.QbOps
 			for(int i=0;i<count;i++)
 			{
 				string custom_name = ctx.GetInput("customfield_name", i);
-				if(!StringHelper.EL(custom_name))
+				if(!StringHelper.IsNullOrEmpty(custom_name))
 				{
 					string custom_value = ctx.GetInput("customfield_value", i);
 					// A name with no value is written with an empty value rather than null.
@@ -389,7 +389,7 @@ namespace MelmeTro.QbOps
 
 			// Any outputitem other than applyto, including none, gives one item per payment with
 			// its lines in # outputs; applyto gives one item per line.
-			if(StringHelper.EL(outputItem) || !outputItem.Equals("applyto"))
+			if(StringHelper.IsNullOrEmpty(outputItem) || !outputItem.Equals("applyto"))
 			{
 				PopulateRecPaymentData(ctx, recpayment);
 
@@ -434,12 +434,12 @@ namespace MelmeTro.QbOps
 			ctx.SetOutput("txnnumber", recpayment.ResolveName("TransactionNumber"));
 			// Timestamps and the date are output only when not empty, so absent values do not
 			// yield empty outputs.
-			if(!StringHelper.EL(recpayment.ResolveName("TimeCreated")))
+			if(!StringHelper.IsNullOrEmpty(recpayment.ResolveName("TimeCreated")))
 			{
 				ctx.SetOutput("timecreated", recpayment.ResolveName("TimeCreated"));
 			}
 
-			if(!StringHelper.EL(recpayment.ResolveName("TimeModified")))
+			if(!StringHelper.IsNullOrEmpty(recpayment.ResolveName("TimeModified")))
 			{
 				ctx.SetOutput("timemodified", recpayment.ResolveName("TimeModified"));
 			}
@@ -448,7 +448,7 @@ namespace MelmeTro.QbOps
 			ctx.SetOutput("paymentmethodid", recpayment.GetDueDate());
 			ctx.SetOutput("paymentmethodname", recpayment.GetTerms());
 			ctx.SetOutput("memo", recpayment.GetNote());
-			if(!StringHelper.EL(recpayment.GetBankName()))
+			if(!StringHelper.IsNullOrEmpty(recpayment.GetBankName()))
 			{
 				ctx.SetOutput("date", recpayment.GetBankName());
 			}
@@ -475,7 +475,7 @@ namespace MelmeTro.QbOps
 				ctx.SetOutput("appliedtopaymentamount#", recapy.GetLineCode(i));
 				ctx.SetOutput("appliedtorefid#", recapy.GetLineId(i));
 				ctx.SetOutput("appliedtoreferencenumber#", recapy.GetLineKind(i));
-				if(!StringHelper.EL(recapy.GetLineAccount(i)))
+				if(!StringHelper.IsNullOrEmpty(recapy.GetLineAccount(i)))
 				{
 					ctx.SetOutput("appliedtotxndate#", recapy.GetLineAccount(i));
 				}
@@ -493,12 +493,12 @@ namespace MelmeTro.QbOps
 		protected internal void LogRequest(RSBContext ctx, nsoftware.InQB.EReceivePayment eobj)
 		{
 			string logfile = ctx.GetInput("logfile");
-			if(!StringHelper.EL(logfile))
+			if(!StringHelper.IsNullOrEmpty(logfile))
 			{
 				string verbosity = ctx.GetInput("verbosity");
 				// Verbosity defaults to "2" when not given; it is written into the log entry only,
 				// not used as a filter.
-				if(StringHelper.EL(verbosity))
+				if(StringHelper.IsNullOrEmpty(verbosity))
 				{
 					verbosity = "2";
 				}
@@ -530,10 +530,10 @@ namespace MelmeTro.QbOps
 		protected internal void LogResponse(RSBContext ctx, nsoftware.InQB.EReceivePayment eobj)
 		{
 			string logfile = ctx.GetInput("logfile");
-			if(!StringHelper.EL(logfile))
+			if(!StringHelper.IsNullOrEmpty(logfile))
 			{
 				string verbosity = ctx.GetInput("verbosity");
-				if(StringHelper.EL(verbosity))
+				if(StringHelper.IsNullOrEmpty(verbosity))
 				{
 					verbosity = "2";
 				}

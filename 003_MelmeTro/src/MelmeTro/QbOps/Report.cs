@@ -92,13 +92,13 @@ namespace MelmeTro.QbOps
 		  EQBObject qb_object = new EQBObject();
 		  string connection_string = ctx.GetInput("conn");
 		  
-		  if(!StringHelper.EL(connection_string))
+		  if(!StringHelper.IsNullOrEmpty(connection_string))
 		  {
 			  qb_object.SetCode(connection_string);
 		  }
 		  
 		  string recordtofile = ctx.GetInput("recordtofile");
-		  if(!StringHelper.EL(recordtofile))
+		  if(!StringHelper.IsNullOrEmpty(recordtofile))
 		  {
 			  qb_object.GetResolvedName("RecordToFile=\"" + recordtofile + "\"");
 		  }
@@ -146,37 +146,37 @@ namespace MelmeTro.QbOps
 	  protected internal void ProcessInputs(RSBContext ctx) 
 	  {		
 		string reportperiod = ctx.GetInput("reportperiod");
-		if(!StringHelper.EL(reportperiod))
+		if(!StringHelper.IsNullOrEmpty(reportperiod))
 		{
 			reportPeriod = new DateRangeFilter("ReportPeriod", "FromReportDate", "ToReportDate");
 			reportPeriod.ParseRange(reportperiod);
 		}
 		string modifieddaterange = ctx.GetInput("modifieddaterange");
-		if(!StringHelper.EL(modifieddaterange))
+		if(!StringHelper.IsNullOrEmpty(modifieddaterange))
 		{
 			modifiedDateRange = new DateRangeFilter("ReportModifiedDateRangeFilter", "FromReportModifiedDate", "ToReportModifiedDate");
 			modifiedDateRange.ParseRange(modifieddaterange);                          
 		}
 		string reportdaterangemacro = ctx.GetInput("reportdaterangemacro");
-		if(!StringHelper.EL(reportdaterangemacro))
+		if(!StringHelper.IsNullOrEmpty(reportdaterangemacro))
 		{
 			reportDateMacro = new DateMacroFilter(DateMacroType.All, "ReportDateMacro");
 			reportDateMacro.SetDateMacro(DateMacroType.Parse(reportdaterangemacro));
 		}
 		string modifieddaterangemacro = ctx.GetInput("modifieddaterangemacro");
-		if(!StringHelper.EL(modifieddaterangemacro))
+		if(!StringHelper.IsNullOrEmpty(modifieddaterangemacro))
 		{
 			modifiedDateMacro = new DateMacroFilter(DateMacroType.All, "ReportModifiedDateRangeMacro");
 			modifiedDateMacro.SetDateMacro(DateMacroType.Parse(modifieddaterangemacro));
 		}
 		string accounttype = ctx.GetInput("accounttype");
-		if(!StringHelper.EL(accounttype))
+		if(!StringHelper.IsNullOrEmpty(accounttype))
 		{
 			accountFilter = new ReportAccountFilter();
 			accountFilter.SetAccountType(AccountTypeFilterType.Parse(accounttype));
 		}
 		string accountlists = ctx.GetInput("accountlists");
-		if(!StringHelper.EL(accountlists))
+		if(!StringHelper.IsNullOrEmpty(accountlists))
 		{
 			string accountlisttype = ctx.GetInput("accountlisttype");
 			accountFilter = new ReportAccountFilter();
@@ -184,13 +184,13 @@ namespace MelmeTro.QbOps
 			accountFilter.AddFromText(accountlists);
 		}
 		string entitytype = ctx.GetInput("entitytype");
-		if(!StringHelper.EL(entitytype))
+		if(!StringHelper.IsNullOrEmpty(entitytype))
 		{
 			entityFilter = new ReportEntityFilter();
 			entityFilter.SetEntityType(EntityTypeFilterType.Parse(entitytype));
 		}
 		string entitylists = ctx.GetInput("entitylists");
-		if(!StringHelper.EL(entitylists))
+		if(!StringHelper.IsNullOrEmpty(entitylists))
 		{
 			string entitylisttype = ctx.GetInput("entitylisttype");
 			entityFilter = new ReportEntityFilter();
@@ -198,13 +198,13 @@ namespace MelmeTro.QbOps
 			entityFilter.AddFromText(entitylists);
 		}
 		string itemtype = ctx.GetInput("itemtype");
-		if(!StringHelper.EL(itemtype))
+		if(!StringHelper.IsNullOrEmpty(itemtype))
 		{
 			itemFilter = new ReportItemFilter();
 			itemFilter.SetItemType(ItemTypeFilterValue.Parse(itemtype));
 		}
 		string itemlists = ctx.GetInput("itemlists");
-		if(!StringHelper.EL(itemlists))
+		if(!StringHelper.IsNullOrEmpty(itemlists))
 		{
 			string itemlisttype = ctx.GetInput("itemlisttype");
 			itemFilter = new ReportItemFilter();
@@ -212,7 +212,7 @@ namespace MelmeTro.QbOps
 			itemFilter.AddFromText(itemlists);
 		}
 		string classlists = ctx.GetInput("classlists");
-		if(!StringHelper.EL(classlists))
+		if(!StringHelper.IsNullOrEmpty(classlists))
 		{
 			string classlisttype = ctx.GetInput("classlisttype");;
 			classFilter = new ListFilter("ReportClassFilter");
@@ -225,7 +225,7 @@ namespace MelmeTro.QbOps
 			for(int i = 0; i < transactiontypes_cnt; ++i)
 			{
 				string transactiontypes = ctx.GetInput("transactiontypes#" + (i+1));
-				if(!StringHelper.EL(transactiontypes))
+				if(!StringHelper.IsNullOrEmpty(transactiontypes))
 				{
 					if (txnTypeFilter == null) txnTypeFilter = new ReportTxnTypeFilterList();
 					txnTypeFilter.AddType(TxnTypeFilterValue.Parse(transactiontypes));
@@ -238,7 +238,7 @@ namespace MelmeTro.QbOps
 			for(int i = 0; i < includecolumn_cnt; ++i)
 			{
 				string includecolumn = ctx.GetInput("includecolumn#" + (i+1));
-				if(!StringHelper.EL(includecolumn))
+				if(!StringHelper.IsNullOrEmpty(includecolumn))
 				{
 					IncludeColumn _enum = IncludeColumn.Eg(includecolumn);
 					if (!includeColumns.Contains(_enum))
@@ -247,59 +247,59 @@ namespace MelmeTro.QbOps
 			}
 		}
 		string detaillevel = ctx.GetInput("detaillevel");
-		if(!StringHelper.EL(detaillevel))
+		if(!StringHelper.IsNullOrEmpty(detaillevel))
 		{
 			detailLevel = ReportDetailLevelFilterValue.Parse(detaillevel);
 		}
 		string postingstatus = ctx.GetInput("postingstatus");
-		if(!StringHelper.EL(postingstatus))
+		if(!StringHelper.IsNullOrEmpty(postingstatus))
 		{
 			postingStatus = ReportPostingStatusFilterValue.Parse(postingstatus);
 		}
 		string summarizerowsby = ctx.GetInput("summarizerowsby");
-		if(!StringHelper.EL(summarizerowsby))
+		if(!StringHelper.IsNullOrEmpty(summarizerowsby))
 		{
 			summarizeRows = SummarizeRowsFilter.Parse(summarizerowsby);
 		}
 		string summarizecolumnsby = ctx.GetInput("summarizecolumnsby");
-		if(!StringHelper.EL(summarizecolumnsby))
+		if(!StringHelper.IsNullOrEmpty(summarizecolumnsby))
 		{
 			summarizeColumns = SummarizeColumnsFilter.Parse(summarizecolumnsby);
 		}
 		string includesubcolumns = ctx.GetInput("includesubcolumns");
-		if(!StringHelper.EL(includesubcolumns))
+		if(!StringHelper.IsNullOrEmpty(includesubcolumns))
 		{
 			includeSubcolumns = RSBUtils.GetAsBool(includesubcolumns);
 		}
 		string reportcalendar = ctx.GetInput("reportcalendar");
-		if(!StringHelper.EL(reportcalendar))
+		if(!StringHelper.IsNullOrEmpty(reportcalendar))
 		{
 			reportCalendar = ReportCalendar.Parse(reportcalendar);
 		}
 		string returnrows = ctx.GetInput("returnrows");
-		if(!StringHelper.EL(returnrows))
+		if(!StringHelper.IsNullOrEmpty(returnrows))
 		{
 			returnRows = new ReturnColumnsRowsFilter("ReturnRows");
 			returnRows.SetRows(ReturnColumnsRowsType.Parse(returnrows));
 		}
 		string returncolumns = ctx.GetInput("returncolumns");
-		if(!StringHelper.EL(returncolumns))
+		if(!StringHelper.IsNullOrEmpty(returncolumns))
 		{
 			returnColumns = new ReturnColumnsRowsFilter("ReturnColumns");
 			returnColumns.SetRows(ReturnColumnsRowsType.Parse(returncolumns));
 		}
 		string includeaccounts = ctx.GetInput("includeaccounts");
-		if(!StringHelper.EL(includeaccounts))
+		if(!StringHelper.IsNullOrEmpty(includeaccounts))
 		{
 			includeAccounts = IncludeAccounts.Eg(includeaccounts);
 		}
 		string reportbasis = ctx.GetInput("reportbasis");
-		if(!StringHelper.EL(reportbasis))
+		if(!StringHelper.IsNullOrEmpty(reportbasis))
 		{
 			reportBasis = ReportBasis.Eg(reportbasis);
 		}
 		string reportasof = ctx.GetInput("reportasof");
-		if(!StringHelper.EL(reportasof) && (asOfFilter != null))
+		if(!StringHelper.IsNullOrEmpty(reportasof) && (asOfFilter != null))
 		{
 			asOfFilter.Eg(AsOfDate.Eg(reportasof));
 		}

@@ -28,7 +28,7 @@ public void Exec(MIRORELContext ctx) {
 
         // An empty pagesize leaves pageSize at 0, so results come back in one query. A non-integer
         // value is rejected rather than treated as 0.
-        if(!(StringHelper.EL(pageSizeStr))) {
+        if(!(StringHelper.IsNullOrEmpty(pageSizeStr))) {
            try {
            pageSize = (int)MIRORELUtils.GetAsLong(pageSizeStr);
            } catch (Exception e) {
@@ -43,7 +43,7 @@ public void Exec(MIRORELContext ctx) {
         }
 
         if(pageSize > 0) {
-           if (!(StringHelper.EL(maxResultsStr))) {
+           if (!(StringHelper.IsNullOrEmpty(maxResultsStr))) {
               maxResults = (int) MIRORELUtils.GetAsLong(maxResultsStr);
            }
 
@@ -58,17 +58,17 @@ public void Exec(MIRORELContext ctx) {
         bool newSearch = true;
         // Resuming requires a rows@next token, a guid, and that guid still present in the table.
         // If any of the three is missing, a new search starts.
-        if (!(StringHelper.EL(nextOut) || StringHelper.EL(connID) || !QBBase.connectionTable.ContainsKey((Object)connID))) {
+        if (!(StringHelper.IsNullOrEmpty(nextOut) || StringHelper.IsNullOrEmpty(connID) || !QBBase.connectionTable.ContainsKey((Object)connID))) {
             newSearch = false;
         } else {
             // A token whose guid is no longer in the table means the earlier search was already
             // closed, so the next page cannot be served.
-            if (!StringHelper.EL(nextOut)) {
+            if (!StringHelper.IsNullOrEmpty(nextOut)) {
                 throw new MIRORELException("500", "Unable to retrieve next page of results from a closed connection.");
             }
             // A guid that is still registered without a token would restart over a live search, so
             // it is refused.
-            if (!(StringHelper.EL(connID) || !QBBase.connectionTable.ContainsKey((Object)connID))) {
+            if (!(StringHelper.IsNullOrEmpty(connID) || !QBBase.connectionTable.ContainsKey((Object)connID))) {
                 throw new MIRORELException("500", "Attempted to retrieve next page of results without a starting point.");
             }
         }
@@ -87,9 +87,9 @@ public void Exec(MIRORELContext ctx) {
             String endDate=NormalizeDate(ctx.GetInput("enddate"));
             // starttxndate and endtxndate take precedence over the older startdate and enddate
             // aliases when both are given.
-            if (!StringHelper.EL(ctx.GetInput("starttxndate"))) 
+            if (!StringHelper.IsNullOrEmpty(ctx.GetInput("starttxndate"))) 
                    startDate = NormalizeDate(ctx.GetInput("starttxndate"));
-            if (!StringHelper.EL(ctx.GetInput("endtxndate"))) 
+            if (!StringHelper.IsNullOrEmpty(ctx.GetInput("endtxndate"))) 
                    endDate = NormalizeDate(ctx.GetInput("endtxndate"));
             String startMod = NormalizeDateTime(ctx,ctx.GetInput("startmodifieddate"));
             String endMod = NormalizeDateTime(ctx,ctx.GetInput("endmodifieddate"));

@@ -23,22 +23,22 @@ public void Exec(MIRORELContext ctx) {
          OpenQBConnection(ctx,objReqproc);
          String id= ctx.GetInput("id");
          // A non-empty id overrides every other filter, so the request carries only TxnID.
-         if(!StringHelper.EL(id)) {
+         if(!StringHelper.IsNullOrEmpty(id)) {
              request+=XmlField("TxnID", id);
          } else {
 
 
          String maxResults = ctx.GetInput("maxresults");
-         if(!StringHelper.EL(maxResults)) {
+         if(!StringHelper.IsNullOrEmpty(maxResults)) {
              request+=XmlField("MaxReturned", maxResults);
          }
 
          String reference = ctx.GetInput("referencenumber");
          // referencenumber is used only when referencenumbermatchtype is also given. Without a
          // match type, no reference filter is added.
-         if(!StringHelper.EL(reference)) {
+         if(!StringHelper.IsNullOrEmpty(reference)) {
              String matchType = ctx.GetInput("referencenumbermatchtype");
-             if(!StringHelper.EL(matchType)) {
+             if(!StringHelper.IsNullOrEmpty(matchType)) {
                  matchType=matchType.ToUpper();
                  // Match types compare case-insensitively after ToUpper, so "exact" and "Exact"
                  // both work.
@@ -71,13 +71,13 @@ public void Exec(MIRORELContext ctx) {
          String endMod = NormalizeDateTime(ctx,ctx.GetInput("endmodifieddate"));
          // Explicit modified dates are used only when modifieddatemacro is empty or "All". Any
          // other macro value overrides them.
-         if (!(StringHelper.EL(startMod) && StringHelper.EL(endMod) || !(StringUtil.EA(modifiedMacro, "All")))) {
+         if (!(StringHelper.IsNullOrEmpty(startMod) && StringHelper.IsNullOrEmpty(endMod) || !(StringUtil.EA(modifiedMacro, "All")))) {
             // When both ends are given they go in one filter. Otherwise an open-ended filter is
             // built from whichever end is present.
-            if (!(StringHelper.EL(startMod) || StringHelper.EL(endMod))) {
+            if (!(StringHelper.IsNullOrEmpty(startMod) || StringHelper.IsNullOrEmpty(endMod))) {
                request+=XmlField("TransactionModifiedDateRangeFilter", XmlField("FromModifiedDate", startMod), XmlField("ToModifiedDate", endMod));
             }else {
-               if (!(StringHelper.EL(startMod))) {
+               if (!(StringHelper.IsNullOrEmpty(startMod))) {
                     request+=XmlField("TransactionModifiedDateRangeFilter", XmlField("FromModifiedDate", startMod));
                }else {
                     request+=XmlField("TransactionModifiedDateRangeFilter", XmlField("ToModifiedDate", endMod));
@@ -97,7 +97,7 @@ public void Exec(MIRORELContext ctx) {
          String range = (startDate==null?"":startDate) +":"+ (endDate==null?"":endDate);
          // A non-"All" transactiondatemacro overrides explicit dates. A bare ":" also falls to the
          // macro branch.
-         if (!(StringHelper.EL(range) || range.Equals(":") || !(StringUtil.EA(macro, "All")))) {
+         if (!(StringHelper.IsNullOrEmpty(range) || range.Equals(":") || !(StringUtil.EA(macro, "All")))) {
                     try {
                         // An empty side stays as an empty string, so an open end yields an empty
                         // FromTxnDate or ToTxnDate element.
@@ -119,17 +119,17 @@ public void Exec(MIRORELContext ctx) {
          request+= BuildTransactionFilter(ctx, "Class");
 
          String type = ctx.GetInput("type");
-         if(!StringHelper.EL(type)) {
+         if(!StringHelper.IsNullOrEmpty(type)) {
              request+=XmlField("TransactionTypeFilter",XmlField("TxnTypeFilter", type));
          }
 
          String postingStatus = ctx.GetInput("postingstatus");
-         if(!StringHelper.EL(postingStatus)) {
+         if(!StringHelper.IsNullOrEmpty(postingStatus)) {
              request+=XmlField("TransactionPostingStatusFilter", postingStatus);
          }
 
          String paidStatus = ctx.GetInput("paidstatus");
-         if(!StringHelper.EL(paidStatus)) {
+         if(!StringHelper.IsNullOrEmpty(paidStatus)) {
              // paidstatus maps as ALL to Either, PAID to Closed, and UNPAID to Open. Any other
              // value adds no filter and raises no error.
              if(paidStatus.ToUpper().Equals("ALL")) {
@@ -211,11 +211,11 @@ o.Append("</mirorel:info>" );
  internal String BuildTransactionFilter(MIRORELContext ctx,String name){
  String value = ctx.GetInput(name.ToLower());
  String filter = "";
-if (!(StringHelper.EL(value))) {
+if (!(StringHelper.IsNullOrEmpty(value))) {
 value=StringHelper.Ni(value);
 
          String entityType = ctx.GetInput(name.ToLower()+"type");
-         if(!StringHelper.EL(entityType)) {
+         if(!StringHelper.IsNullOrEmpty(entityType)) {
                entityType = entityType.ToUpper();
                if(entityType.Equals("ID")) {
                    filter=XmlField("Transaction"+name+"Filter",XmlField("ListID",value));

@@ -69,7 +69,7 @@ namespace MelmeTro.QbOps
                 this.OpenQBConnection(ctx, bp);
 
                 // A missing or empty ID fails here, before any field is applied.
-                bool f = StringHelper.EL(ctx.GetInput("id"));
+                bool f = StringHelper.IsNullOrEmpty(ctx.GetInput("id"));
                 if (!f )
                 {
                     bp.ExecutePaymentOperationSix(ctx.GetInput("id"));

@@ -73,7 +73,7 @@ namespace MelmeTro.QbOps
         internal void ApplyCreditMemoChanges(RSBContext ctx, ECreditMemo creditMemo)
         {
             // An empty or absent ID throws before any field is read.
-            bool missingId = StringHelper.EL(ctx.GetInput("id"));
+            bool missingId = StringHelper.IsNullOrEmpty(ctx.GetInput("id"));
             if (!missingId)
             {
                 creditMemo.mx(ctx.GetInput("id"));

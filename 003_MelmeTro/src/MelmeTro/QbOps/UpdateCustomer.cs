@@ -89,7 +89,7 @@ namespace MelmeTro.QbOps
 
                 string id = ctx.GetInput("id");
                 // A missing or empty ID throws before the customer record is touched.
-                bool hasId = !StringHelper.EL(id);
+                bool hasId = !StringHelper.IsNullOrEmpty(id);
                 if (!hasId)
                 {
                     throw new ProviderException("Please enter the ID of the Customer you want to update.");

@@ -27,7 +27,7 @@ namespace MelmeTro.QbOps
                 this.OpenQBConnection(ctx, Employee);
 
                 // An empty or absent ID throws before GetData runs.
-                bool f = StringHelper.EL(ctx.GetInput("id"));
+                bool f = StringHelper.IsNullOrEmpty(ctx.GetInput("id"));
                 if (!f)
                 {
                     Employee.SetLocale(ctx.GetInput("id"));

@@ -80,7 +80,7 @@ namespace MelmeTro.QbOps
                 this.OpenQBConnection(ctx, customer);
 
                 string billingAddress, shippingAddress;
-                bool missing = StringHelper.EL(ctx.GetInput("id"));
+                bool missing = StringHelper.IsNullOrEmpty(ctx.GetInput("id"));
                 if (!missing)
                 {
                     estimate.WriteIK(ctx.GetInput("id"));
@@ -92,7 +92,7 @@ namespace MelmeTro.QbOps
 
                 // Only customername is checked here, so a customerid on its own does not change
                 // the address base.
-                missing = StringHelper.EL(ctx.GetInput("customername"));
+                missing = StringHelper.IsNullOrEmpty(ctx.GetInput("customername"));
                 if (!missing)
                 {
                     estimate.WriteIa(ctx.GetInput("customername"));

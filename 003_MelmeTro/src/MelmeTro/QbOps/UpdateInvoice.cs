@@ -86,7 +86,7 @@ namespace MelmeTro.QbOps
                 this.OpenQBConnection(ctx, customer);
 
                 string billingAddress, shippingAddress;
-                bool missing = StringHelper.EL(ctx.GetInput("id"));
+                bool missing = StringHelper.IsNullOrEmpty(ctx.GetInput("id"));
                 if (!missing)
                 {
                     invoice.ApplyTemplate(ctx.GetInput("id"));
@@ -97,11 +97,11 @@ namespace MelmeTro.QbOps
                 }
 
                 // True only when both customername and customerid are absent or empty.
-                missing = StringHelper.EL(ctx.GetInput("customername")) && StringHelper.EL(ctx.GetInput("customerid"));
+                missing = StringHelper.IsNullOrEmpty(ctx.GetInput("customername")) && StringHelper.IsNullOrEmpty(ctx.GetInput("customerid"));
                 if (!missing)
                 {
                     // When both are given, customername wins and customerid is ignored.
-                    missing = StringHelper.EL(ctx.GetInput("customername"));
+                    missing = StringHelper.IsNullOrEmpty(ctx.GetInput("customername"));
                     if (!missing)
                     {
                         customer.mf(ctx.GetInput("customername"));
@@ -124,7 +124,7 @@ namespace MelmeTro.QbOps
                 }
 
                 // The template is changed only when the input is non-empty.
-                missing = StringHelper.EL(ctx.GetInput("template"));
+                missing = StringHelper.IsNullOrEmpty(ctx.GetInput("template"));
                 if (!missing)
                 {
                     invoice.SetProfile(ctx.GetInput("template"));

@@ -29,7 +29,7 @@ namespace MelmeTro.QbOps
             {
                 this.OpenQBConnection(ctx, item);
 
-                bool f = StringHelper.EL(ctx.GetInput("id"));
+                bool f = StringHelper.IsNullOrEmpty(ctx.GetInput("id"));
                 if (!f)
                 {
                     item.ApplyTemplate(ctx.GetInput("id"));

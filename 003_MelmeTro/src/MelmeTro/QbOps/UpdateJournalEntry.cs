@@ -27,7 +27,7 @@ namespace MelmeTro.QbOps
                 this.OpenQBConnection(ctx, entry);
 
                 // A missing or empty ID throws before any data is read.
-                bool f = StringHelper.EL(ctx.GetInput("id"));
+                bool f = StringHelper.IsNullOrEmpty(ctx.GetInput("id"));
                 if (!f)
                 {
                     entry.SetEntryFilter(ctx.GetInput("id"));

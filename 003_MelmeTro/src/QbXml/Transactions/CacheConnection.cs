@@ -395,7 +395,7 @@ internal string GetBaseDirectory() {
 
 internal string ResolveFilePath(string path,bool checkExists) {
     try {
-    if (StringHelper.EL(path)) {
+    if (StringHelper.IsNullOrEmpty(path)) {
         return path;
     }
     else if (StringHelper.EJ(path)) {
@@ -601,9 +601,9 @@ public string GetCacheProvider() {
 
 public string GetCacheConnectionString() {
     string connection = GetSetting("cacheconnection");
-    if (StringHelper.EL(connection) && this.GetCacheProvider().ToLower().Equals(DefaultCacheProvider.ToLower())) {
+    if (StringHelper.IsNullOrEmpty(connection) && this.GetCacheProvider().ToLower().Equals(DefaultCacheProvider.ToLower())) {
         connection = GetCacheLocation();
-        if (StringHelper.EL(connection)) {
+        if (StringHelper.IsNullOrEmpty(connection)) {
             usesDefaultCacheLocation = true;
             connection = this.GetCacheFilePath();
             PutSetting("cachelocation",connection);
@@ -618,7 +618,7 @@ public string GetCacheConnectionString() {
 
 private void ValidateLocation() {
     string location = this.GetLocation();
-    if (!StringHelper.EL(location)) {
+    if (!StringHelper.IsNullOrEmpty(location)) {
         string directory = StringHelper.Es(location);
         if (!StringHelper.Et(directory)) {
             throw new Exception("The file or the folder provided in the connection string does not exist. Location = " + location);
@@ -632,8 +632,8 @@ internal string GetCacheFilePath() {
     string location = this.GetLocation();
     string directory = StringHelper.Es(location);
     string resolved = this.ResolveFilePath(this.GetLocation(),false);
-    if (StringHelper.EL(directory)) {
-        if (!StringHelper.EL(resolved)) {
+    if (StringHelper.IsNullOrEmpty(directory)) {
+        if (!StringHelper.IsNullOrEmpty(resolved)) {
             StringHelper.EO(resolved,cacheFileName);
         } 
         string fileName = "cache.db";
@@ -932,7 +932,7 @@ public static string CombinePath(string directory, string name) {
         return directory + name;
     }
     else {
-        if (!StringHelper.EL(directory)) {
+        if (!StringHelper.IsNullOrEmpty(directory)) {
             return directory + "/" + name;
         }
         else {
@@ -945,7 +945,7 @@ internal void ResolveSchemaDirectory() {
     string assemblyDir = null;
     try {
         string schemaDir = StringHelper.Es(this.GetLocation());
-        if (!StringHelper.EL(schemaDir)) {
+        if (!StringHelper.IsNullOrEmpty(schemaDir)) {
             string binDir = StringHelper.EO(schemaDir,"bin");
             if (StringHelper.Es(schemaDir,"*.dll").Length != 0) {
                 assemblyDir = schemaDir;
@@ -1264,7 +1264,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         }
         else {
             string embedded = PairHolder.mR(scriptName.ToUpper());
-            if (StringHelper.EL(embedded)) {
+            if (StringHelper.IsNullOrEmpty(embedded)) {
                 throw new Exception(StringHelper.Ez("Script {0} not found.",scriptName));
             }
             RSBContext context = engineConnection.NE();
@@ -1406,7 +1406,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
             }
             if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptFile)) || CacheKeyUtil.t(scriptFile.ToUpper())) {
                 string scriptPath = StringHelper.EO(this.GetLocation(),scriptFile);
-                if (!StringHelper.EL(pattern)) {
+                if (!StringHelper.IsNullOrEmpty(pattern)) {
                     parameters.Put("TableName",pattern);
                 }                
                 AttributeList<RSBItem> scriptItems = null;
@@ -1465,7 +1465,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
                         continue;
                     }
                     this.StoreCachedTable(connectionSignature,tableName,table,SchemaCatalog.CatalogAccess.kT,kind,SchemaCacheDuration);
-                    if (!StringHelper.EL(pattern) && !ColumnNameComparer.AreEqual(tableName,pattern)) {                
+                    if (!StringHelper.IsNullOrEmpty(pattern) && !ColumnNameComparer.AreEqual(tableName,pattern)) {                
                         continue;
                     }
                     if (!withData) {
@@ -1483,7 +1483,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
                     }
                     this.StoreCachedTable(connectionSignature,tableName,table,SchemaCatalog.CatalogAccess.kU,kind,SchemaCacheDuration);
 
-                    if (!StringHelper.EL(pattern) && !ColumnNameComparer.AreEqual(tableName,pattern)) {                
+                    if (!StringHelper.IsNullOrEmpty(pattern) && !ColumnNameComparer.AreEqual(tableName,pattern)) {                
                         continue;
                     }
                     if (withData) {
@@ -2036,10 +2036,10 @@ public void InitializeConnection() {
     int verbosity = this.GetVerbosity();
     string provider = this.GetCacheProvider();
     string connection = this.GetCacheConnectionString();
-    if (!StringUtil.EA(provider,DefaultCacheProvider) && StringHelper.EL(connection)) {
+    if (!StringUtil.EA(provider,DefaultCacheProvider) && StringHelper.IsNullOrEmpty(connection)) {
         throw new Exception("You must provide the cache connection.");
     }
-    if (!StringHelper.EL(connection)) {
+    if (!StringHelper.IsNullOrEmpty(connection)) {
         CacheStore = new CacheDatabase(provider,connection,this.GetCacheDbType());
         CacheOptions options = this.BuildCacheOptions();
         CacheStore.t(options); 
@@ -2210,7 +2210,7 @@ public void SetStatusListener(DataResult listener) {
 }
 
 public AttributeList<RSBItem> GetCachedItemsFor(string key) {
-    if (!StringHelper.EL(CachedKey) && key != null && !key.Equals("") && !StringUtil.EA(key,CachedKey)) {
+    if (!StringHelper.IsNullOrEmpty(CachedKey) && key != null && !key.Equals("") && !StringUtil.EA(key,CachedKey)) {
         return new AttributeList<RSBItem>();
     }
     return  cachedItems;
@@ -2370,7 +2370,7 @@ public AttributeList<RSBItem> GetTablesMatching(string pattern) {
     AttributeList<RSBItem> tables = this.GetCachedTableItems(SchemaKind.Procedure);
     for (int index = 0; index < tables.Count(); index++) {
         string name = tables.ItemAt(index).GetAttr(CacheKeyUtil.Ny);
-        if (!StringHelper.EL(pattern) && !StringUtil.EA(pattern,name)) {
+        if (!StringHelper.IsNullOrEmpty(pattern) && !StringUtil.EA(pattern,name)) {
             continue;
         }
         RSBItem item = CacheKeyUtil.E(name);

@@ -441,7 +441,7 @@ namespace QbXml.Transactions
 			AutoIndexer indexer = null;
 
 			// Indexing needs IndexLocation; when it is empty the result is returned unwrapped.
-			if (!StringHelper.EL(Session.GetSetting("IndexLocation")))
+			if (!StringHelper.IsNullOrEmpty(Session.GetSetting("IndexLocation")))
 				indexer = new AutoIndexer(Session.GetSetting("IndexLocation"), Session.GetSetting("Location"));
 			B = Command.b();
 			if ((indexer != null) && (B != null))

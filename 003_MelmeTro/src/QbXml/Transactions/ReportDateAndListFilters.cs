@@ -493,13 +493,13 @@ namespace QbXml.Transactions
 
 			// Ends that are left blank are not cleared. Whatever value that end held before stays
 			// in place.
-			check = StringHelper.EL(parts[0]);
+			check = StringHelper.IsNullOrEmpty(parts[0]);
 			if (!check)
 			{
 				this.SetFromDateText(parts[0]);
 			}
 
-			check = StringHelper.EL(parts[1]);
+			check = StringHelper.IsNullOrEmpty(parts[1]);
 			if (!check)
 			{
 				this.SetToDateText(parts[1]);
@@ -673,14 +673,14 @@ namespace QbXml.Transactions
 				}
 				else
 				{
-					check = !StringHelper.EL(this.listIdWithChildren);
+					check = !StringHelper.IsNullOrEmpty(this.listIdWithChildren);
 					if (check)
 					{
 						(new XmlSection("ListIDWithChildren", this.listIdWithChildren)).Write(writer);
 					}
 					else
 					{
-						check = !StringHelper.EL(this.fullNameWithChildren);
+						check = !StringHelper.IsNullOrEmpty(this.fullNameWithChildren);
 						if (check)
 						{
 							(new XmlSection("FullNameWithChildren", this.fullNameWithChildren)).Write(writer);
@@ -696,7 +696,7 @@ namespace QbXml.Transactions
 		/// </summary>
 		public override bool IsEnabled()
 		{
-			bool enabled = (this.listIds.Eq() > 0 || this.fullNames.Eq() > 0 || !StringHelper.EL(this.listIdWithChildren) || !StringHelper.EL(this.fullNameWithChildren)) ? true : false;
+			bool enabled = (this.listIds.Eq() > 0 || this.fullNames.Eq() > 0 || !StringHelper.IsNullOrEmpty(this.listIdWithChildren) || !StringHelper.IsNullOrEmpty(this.fullNameWithChildren)) ? true : false;
 
 			bool result = enabled;
 			return result;

@@ -354,7 +354,7 @@ namespace MelmeTro.oputils.oauth {
 		/// value set earlier, for example through Do_AddParam, is kept rather than overwritten.
 		/// </summary>
 		private void setParam(string name, string value) {
-		  if (findParam(name, true) < 0 && !StringHelper.EL(value)) {
+		  if (findParam(name, true) < 0 && !StringHelper.IsNullOrEmpty(value)) {
 		    tParams.Add(new OAuthParam(name, value));
 		  }
 		}
@@ -605,7 +605,7 @@ namespace MelmeTro.oputils.oauth {
 
 		private string trimQuotes(string tString) {
 		  string ret;
-		  if (!StringHelper.EL(tString) && tString.StartsWith("\"") && tString.EndsWith("\"")) {
+		  if (!StringHelper.IsNullOrEmpty(tString) && tString.StartsWith("\"") && tString.EndsWith("\"")) {
 		    ret = StringUtil.h(tString, 1, tString.Length - 1);
 		  } else {
 		    ret = tString;
@@ -620,7 +620,7 @@ namespace MelmeTro.oputils.oauth {
 		private void Do_Parse(IPWorksSSLException tIPPE) {
 		  string body = StringHelper.NE(tHTTP.GetResponseBody(), "utf-8");
 	
-		  if (tIPPE!=null && StringHelper.EL(body)) {
+		  if (tIPPE!=null && StringHelper.IsNullOrEmpty(body)) {
 			throw tIPPE;
 		  }
 
@@ -701,17 +701,17 @@ namespace MelmeTro.oputils.oauth {
 		/// request.
 		/// </summary>
 		public void Do_GetAccessToken(string accessTokenURL, string verifier, string refreshToken) {
-		  if (StringHelper.EL(accessTokenURL)) {
+		  if (StringHelper.IsNullOrEmpty(accessTokenURL)) {
 		    throw new ProviderException("No access token URL specified.");
 		  }
 		  if (oauthVersion == OAUTHVERSION_1_0) {
-		    if (!StringHelper.EL(verifier)) {
+		    if (!StringHelper.IsNullOrEmpty(verifier)) {
 		      setParam("oauth_verifier", verifier);
 		    }
-		    if (StringHelper.EL(clientId)) {
+		    if (StringHelper.IsNullOrEmpty(clientId)) {
 		      throw new ProviderException("No client id specified in ClientId property.");
 		    }
-		    if (StringHelper.EL(clientSecret)) {
+		    if (StringHelper.IsNullOrEmpty(clientSecret)) {
 		      throw new ProviderException("No client secret specified in ClientSecret property.");
 		    }
 		  } else if (oauthVersion == OAUTHVERSION_2_0) {
@@ -724,14 +724,14 @@ namespace MelmeTro.oputils.oauth {
 		    setParam("client_secret", clientSecret);
 			if(grantType != GRANT_REFRESH) {
 			  setParam("code", verifier);
-			  if (StringHelper.EL(callbackURL)) {
+			  if (StringHelper.IsNullOrEmpty(callbackURL)) {
 				// With no callback set, the out-of-band redirect value is sent.
 				setParam("redirect_uri", "urn:ietf:wg:oauth:2.0:oob");
 			  } else {
 				setParam("redirect_uri", callbackURL);
 			  }
 		    } else if(grantType == GRANT_REFRESH) {
-		      if (StringHelper.EL(refreshToken)) {
+		      if (StringHelper.IsNullOrEmpty(refreshToken)) {
 			    throw new ProviderException("RefreshToken is required to refresh the access token.");
 		      }
 		      setParam("refresh_token", refreshToken);
@@ -780,7 +780,7 @@ namespace MelmeTro.oputils.oauth {
 		/// </summary>
 		public String Do_GetAuthorizationString(string method, String url) {
 		  InfoBuilder tSB = new InfoBuilder();
-		  if (authorizationStringType == AUTH_URL && !StringHelper.EL(url)) {
+		  if (authorizationStringType == AUTH_URL && !StringHelper.IsNullOrEmpty(url)) {
 		    tSB.Append(url);
 		    tSB.Append(url.IndexOf("?") < 0 ? '?' : '&');
 		  }
@@ -813,16 +813,16 @@ namespace MelmeTro.oputils.oauth {
 		/// The callback defaults to "oob" when none is set.
 		/// </summary>
 		public void Do_GetRequestToken(string requestTokenURL) {
-		  if (StringHelper.EL(clientId)) {
+		  if (StringHelper.IsNullOrEmpty(clientId)) {
 		    throw new ProviderException("No client id specified in ClientId property.");
 		  }
-		  if (StringHelper.EL(clientSecret)) {
+		  if (StringHelper.IsNullOrEmpty(clientSecret)) {
 		    throw new ProviderException("No client secret specified in ClientSecret property.");
 		  }
-		  if (StringHelper.EL(requestTokenURL)) {
+		  if (StringHelper.IsNullOrEmpty(requestTokenURL)) {
 		    throw new ProviderException("No request token URL specified.");
 		  }
-		  if (StringHelper.EL(callbackURL)) {
+		  if (StringHelper.IsNullOrEmpty(callbackURL)) {
 		    setParam("oauth_callback", "oob");
 		  } else {
 		    setParam("oauth_callback", callbackURL);
@@ -835,7 +835,7 @@ namespace MelmeTro.oputils.oauth {
 		/// removes the trailing "&amp;".
 		/// </summary>
 		public string Do_GetUserAuthorizationURL(string authorizationURL) {
-		  if (StringHelper.EL(authorizationURL)) {
+		  if (StringHelper.IsNullOrEmpty(authorizationURL)) {
 		    throw new ProviderException("No authorization URL specified.");
 		  }
 		  
@@ -843,13 +843,13 @@ namespace MelmeTro.oputils.oauth {
 		  tSB.Append(authorizationURL);
 		  tSB.Append(authorizationURL.IndexOf("?") < 0 ? '?' : '&');
 		  if (oauthVersion == OAUTHVERSION_1_0) {
-		    if (StringHelper.EL(token)) {
+		    if (StringHelper.IsNullOrEmpty(token)) {
 		      throw new ProviderException("No token specified in Token property.");
 		    }
 		    tSB.Append("oauth_token=");
 		    tSB.Append(OAuthBase.Encode(token));
 		  } else if (oauthVersion == OAUTHVERSION_2_0) {
-		    if (StringHelper.EL(clientId)) {
+		    if (StringHelper.IsNullOrEmpty(clientId)) {
 		      throw new ProviderException("No client id specified in ClientId property.");
 		    }
 		    if (grantType != GRANT_CODE && grantType != GRANT_IMPLICIT) {
@@ -858,7 +858,7 @@ namespace MelmeTro.oputils.oauth {
 
 		    setParam("client_id", clientId);
 		    setParam("response_type", grantType==GRANT_CODE?"code":"token");
-		    if (StringHelper.EL(callbackURL)) {
+		    if (StringHelper.IsNullOrEmpty(callbackURL)) {
 		      setParam("redirect_uri", "urn:ietf:wg:oauth:2.0:oob");
 		    } else {
 		      setParam("redirect_uri", callbackURL);

@@ -15,7 +15,7 @@ namespace QbXml.Transactions
 			string only = ctx.GetInput("tablename");
 			foreach (TableDef table in TableCatalog.Tables)
 			{
-				if (!StringHelper.EL(only) && !ColumnNameComparer.AreEqual(only, table.Name)) continue;
+				if (!StringHelper.IsNullOrEmpty(only) && !ColumnNameComparer.AreEqual(only, table.Name)) continue;
 				ctx.SetOutput("tablename", table.Name);
 				ctx.SetOutput("description", table.Description);
 				ctx.SetOutput("entityname", table.Entity);
@@ -47,8 +47,8 @@ namespace QbXml.Transactions
 		public void Exec(RSBContext ctx)
 		{
 			string name = ctx.GetInput("query:table");
-			if (StringHelper.EL(name)) name = ctx.GetInput("tablename");
-			if (StringHelper.EL(name)) throw new ProviderException("The table must be given as query:table.");
+			if (StringHelper.IsNullOrEmpty(name)) name = ctx.GetInput("tablename");
+			if (StringHelper.IsNullOrEmpty(name)) throw new ProviderException("The table must be given as query:table.");
 			TableDef table = TableCatalog.Get(name);
 			foreach (ColumnDef column in table.Columns)
 			{
