@@ -1171,7 +1171,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         RSBBasicItem[] contexts = null;
         int count = 1;
         if (this.ResultCache != null) {
-            SqlCommand command = this.ResultCache.u();
+            SqlCommand command = this.ResultCache.GetCommand();
             if (command.EE() != null) {
                 this.hasQueryCriteria = true;
             }
@@ -1217,7 +1217,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
     
     engineConnection.EA((Hashtable)parameters);
     if (requestType == RequestType.Data && this.ResultCache != null) {
-        SqlCommand command = this.ResultCache.u();
+        SqlCommand command = this.ResultCache.GetCommand();
         
         if (command.b() != null && command.b().afr != null){
             Object result = command.b().afr.s();
@@ -1728,8 +1728,8 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
         cachedMetadata = this.GetCachedColumns(connectionSignature,table,SchemaCatalog.CatalogAccess.kU,SchemaCacheDuration);
         if (cachedColumns != null && cachedMetadata != null) {
             if (ResultCache != null) {
-                ResultCache.ue.Put(table.ToLower(),cachedMetadata);
-                ResultCache.E.Put(table.ToLower(),cachedColumns); 
+                ResultCache.MetadataByTable.Put(table.ToLower(),cachedMetadata);
+                ResultCache.ColumnsByTable.Put(table.ToLower(),cachedColumns); 
             }
             if (access == SchemaCatalog.CatalogAccess.kT) {
                 result = cachedColumns;
@@ -1751,8 +1751,8 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
                 metadata = columns;
             }
             if (ResultCache != null) {
-                ResultCache.ue.Put(table.ToLower(),metadata);
-                ResultCache.E.Put(table.ToLower(),columns);
+                ResultCache.MetadataByTable.Put(table.ToLower(),metadata);
+                ResultCache.ColumnsByTable.Put(table.ToLower(),columns);
             }
             this.StoreCachedColumns(connectionSignature,table,columns,SchemaCatalog.CatalogAccess.kT,SchemaCacheDuration);
             this.StoreCachedColumns(connectionSignature,table,metadata,SchemaCatalog.CatalogAccess.kU,SchemaCacheDuration);
@@ -2233,7 +2233,7 @@ public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
     pendingQuery = result.NextPage;
     ResultCache = pendingQuery.td;
     InfoBuilder message = new InfoBuilder();
-    message.Append("Executed query [" + ResultCache.u().v() + "]. NextToken: [" + pendingQuery.E + "]. ");
+    message.Append("Executed query [" + ResultCache.GetCommand().v() + "]. NextToken: [" + pendingQuery.E + "]. ");
     long start = ClockUtil.Eq();
     LineItemGroupList rows = null;
     try {

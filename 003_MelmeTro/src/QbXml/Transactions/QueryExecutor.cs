@@ -109,7 +109,7 @@ namespace QbXml.Transactions
 				Command = COMMAND;
 				// The result cache must see the final command before the session helpers are
 				// rebuilt from it.
-				ResultCache.E(Command);
+				ResultCache.SetCommand(Command);
 
 				// initialize RecordsAffected value
 				RowsAffected[0] = -1;
@@ -430,7 +430,7 @@ namespace QbXml.Transactions
 
 		private DataResult ReadFromSource(int MODE, AttributeList<ColumnInfo> PARAMS, int[] REC)
 		{
-			DataResult ds = ResultCache.K(MODE, PARAMS, REC);
+			DataResult ds = ResultCache.Execute(MODE, PARAMS, REC);
 			return ds;
 		}
 
@@ -595,7 +595,7 @@ namespace QbXml.Transactions
 
 			// The session's result helper is swapped for the inner read and restored in finally,
 			// so the outer command's state survives a failure.
-			ResultCache.E(cacheCommand);
+			ResultCache.SetCommand(cacheCommand);
 
 			// convert to internal data design
 			ResultCache2 newN = new ResultCache2(cacheCommand, PARAMS, Session);
@@ -608,7 +608,7 @@ namespace QbXml.Transactions
 				int nCount = 0;
 
 				int tt = 0;
-				rows = ResultCache.K(tt, PARAMS, REC);
+				rows = ResultCache.Execute(tt, PARAMS, REC);
 
 				// A missing target table makes this a no-op that reports 0 rows.
 				if (!DB.v(Q))
@@ -700,7 +700,7 @@ namespace QbXml.Transactions
 
 			string Q = SIR.afq;
 
-			ResultCache.E(cacheCommand);
+			ResultCache.SetCommand(cacheCommand);
 
 			// convert to internal data design
 			ResultCache2 newN = new ResultCache2(cacheCommand, PARAMS, Session);
@@ -713,7 +713,7 @@ namespace QbXml.Transactions
 				// SIR.E selects schema-only fetching (mode 2), so no rows are read.
 				tt = 2;
 			}
-			DataResult rows = ResultCache.K(tt, PARAMS, REC);
+			DataResult rows = ResultCache.Execute(tt, PARAMS, REC);
 
 			CacheSchema B = new CacheSchema(cacheCommand, Session);
 			bool _1 = SIR.K || DB.Eu().DropExisting();

@@ -177,9 +177,9 @@ namespace QbXml.Transactions
 		protected SqlCommand command;
 		protected CacheConnection session;
 
-		public void E(SqlCommand command) { this.command = command; }
+		public void SetCommand(SqlCommand command) { this.command = command; }
 
-		internal DataResult K(int mode, AttributeList<ColumnInfo> parameters, int[] affected)
+		internal DataResult Execute(int mode, AttributeList<ColumnInfo> parameters, int[] affected)
 		{
 			if (session == null) throw new Exception("The command has no open connection.");
 			CommandCore core = this as CommandCore;
@@ -212,8 +212,8 @@ namespace QbXml.Transactions
 		private readonly SqlCommand command;
 		internal readonly AttributeList<ColumnInfo> Parameters;
 		internal readonly CacheConnection Session;
-		public KeyedStore<string, AttributeList<RSBItem>> ue = new KeyedStore<string, AttributeList<RSBItem>>();
-		public KeyedStore<string, AttributeList<RSBItem>> E = new KeyedStore<string, AttributeList<RSBItem>>();
+		public KeyedStore<string, AttributeList<RSBItem>> MetadataByTable = new KeyedStore<string, AttributeList<RSBItem>>();
+		public KeyedStore<string, AttributeList<RSBItem>> ColumnsByTable = new KeyedStore<string, AttributeList<RSBItem>>();
 
 		internal ResultCache2(SqlCommand command, AttributeList<ColumnInfo> parameters, CacheConnection session)
 		{
@@ -222,7 +222,7 @@ namespace QbXml.Transactions
 			Session = session;
 		}
 
-		internal SqlCommand u() { return command; }
+		internal SqlCommand GetCommand() { return command; }
 	}
 
 	/// <summary>The request of the statement being run (its parameters), handed to the engine as a context.</summary>
