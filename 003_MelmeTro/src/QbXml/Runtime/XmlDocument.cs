@@ -61,9 +61,9 @@ namespace QbXml.Transactions
         internal readonly StringBuilder Text = new StringBuilder();
         /// <summary>Content in document order: XmlElement children and string text parts.</summary>
         internal readonly ConnectionList Content = new ConnectionList();
-        public ConnectionList epb = new ConnectionList();
-        public readonly string epe = "outer";
-        public readonly string epg = "inner";
+        public ConnectionList Attributes = new ConnectionList();
+        public readonly string OuterValueName = "outer";
+        public readonly string InnerValueName = "inner";
 
         public XmlElement(string name, string prefix)
         {
@@ -71,7 +71,7 @@ namespace QbXml.Transactions
             this.prefix = prefix == null ? "" : prefix;
         }
 
-        public XmlElement epd
+        public XmlElement Values
         {
             get { return this.ValueHolder(); }
         }
@@ -80,8 +80,8 @@ namespace QbXml.Transactions
         private XmlElement ValueHolder()
         {
             XmlElement holder = new XmlElement("#values", "");
-            holder.epb.Add(new XmlAttribute("outer", this.GetOuterXml()));
-            holder.epb.Add(new XmlAttribute("inner", this.GetInnerXml()));
+            holder.Attributes.Add(new XmlAttribute("outer", this.GetOuterXml()));
+            holder.Attributes.Add(new XmlAttribute("inner", this.GetInnerXml()));
             return holder;
         }
 
@@ -132,9 +132,9 @@ namespace QbXml.Transactions
 
         public string GetAttribute(string attributeName)
         {
-            for (int i = 0; i < this.epb.Count; i++)
+            for (int i = 0; i < this.Attributes.Count; i++)
             {
-                XmlAttribute a = (XmlAttribute)this.epb[i];
+                XmlAttribute a = (XmlAttribute)this.Attributes[i];
                 if (a.GetName().Equals(attributeName))
                     return a.GetValue();
             }
@@ -166,9 +166,9 @@ namespace QbXml.Transactions
         {
             string qualified = this.prefix.Length > 0 ? this.prefix + ":" + this.name : this.name;
             sb.Append('<').Append(qualified);
-            for (int i = 0; i < this.epb.Count; i++)
+            for (int i = 0; i < this.Attributes.Count; i++)
             {
-                XmlAttribute a = (XmlAttribute)this.epb[i];
+                XmlAttribute a = (XmlAttribute)this.Attributes[i];
                 sb.Append(' ').Append(a.GetName()).Append("=\"").Append(XmlTextCodec.Escape(a.GetValue())).Append('"');
             }
             if (this.Content.Count == 0)
@@ -334,7 +334,7 @@ namespace QbXml.Transactions
                                     for (int i = 0; i < reader.AttributeCount; i++)
                                     {
                                         reader.MoveToAttribute(i);
-                                        element.epb.Add(new XmlAttribute(reader.Name, reader.Value));
+                                        element.Attributes.Add(new XmlAttribute(reader.Name, reader.Value));
                                     }
                                     reader.MoveToElement();
                                 }
@@ -619,7 +619,7 @@ namespace QbXml.Transactions
         {
             if (this.CurrentElement == null)
                 return new ConnectionList();
-            return this.CurrentElement.epb;
+            return this.CurrentElement.Attributes;
         }
 
         /// <summary>Number of attributes of the current element.</summary>

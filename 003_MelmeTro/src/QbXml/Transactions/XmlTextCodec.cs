@@ -247,7 +247,7 @@ namespace QbXml.Transactions
             }
             else
             {
-                result = FindValueByName(element.epd, element.epe);
+                result = FindValueByName(element.Values, element.OuterValueName);
             }
             return result;
         }
@@ -265,7 +265,7 @@ namespace QbXml.Transactions
             }
             else
             {
-                result = FindValueByName(element.epd, element.epg);
+                result = FindValueByName(element.Values, element.InnerValueName);
             }
             return result;
         }
@@ -276,7 +276,7 @@ namespace QbXml.Transactions
         /// </summary>
         public string FindValueByName(XmlElement element, string name)
         {
-            bool flag = element == null || element.epb == null;
+            bool flag = element == null || element.Attributes == null;
             string result;
             if (flag)
             {
@@ -284,9 +284,9 @@ namespace QbXml.Transactions
             }
             else
             {
-                for (int i = 0; i < element.epb.Rh(); i++)
+                for (int i = 0; i < element.Attributes.Rh(); i++)
                 {
-                    XmlAttribute child = (XmlAttribute)element.epb.Rf(i);
+                    XmlAttribute child = (XmlAttribute)element.Attributes.Rf(i);
                     flag = child.GetName().Equals(name);
                     if (flag)
                     {
