@@ -1660,10 +1660,10 @@ private AttributeList<RSBItem> GetScriptFiles() {
                 string fullPath = entry.GetAttr("rsb:fullpath");
                 TableScript script = new TableScript(fullPath);
                 script.Load();
-                uL header = script.Content.GetHeader();
+                ScriptHeader header = script.Content.GetHeader();
                 if (header != null) {
-                    entry.SetAttr("rsb:methods",header.m);
-                    entry.SetAttr("rsb:properties",header.t);
+                    entry.SetAttr("rsb:methods",header.Methods);
+                    entry.SetAttr("rsb:properties",header.Properties);
                 }
             }
         }

@@ -56,14 +56,14 @@ namespace QbXml.Transactions
 			/// The header: the methods and properties attributes of the script's first &lt;rsb:info&gt;
 			/// element, or null when it has none.
 			/// </summary>
-			public uL GetHeader()
+			public ScriptHeader GetHeader()
 			{
 				if (text == null) return null;
 				Match info = Regex.Match(text, "<rsb:info\\b[^>]*>", RegexOptions.IgnoreCase);
 				if (!info.Success) return null;
-				uL header = new uL();
-				header.m = Attribute(info.Value, "methods");
-				header.t = Attribute(info.Value, "properties");
+				ScriptHeader header = new ScriptHeader();
+				header.Methods = Attribute(info.Value, "methods");
+				header.Properties = Attribute(info.Value, "properties");
 				return header;
 			}
 

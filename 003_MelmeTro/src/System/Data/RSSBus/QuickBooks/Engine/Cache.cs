@@ -421,10 +421,10 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>The header of a script file: its methods (m) and properties (t).</summary>
-	public class uL
+	public class ScriptHeader
 	{
-		public string m;
-		public string t;
+		public string Methods;
+		public string Properties;
 	}
 
 	/// <summary>A table's definition as given by the statement (CREATE or a table-valued definition).</summary>
