@@ -1148,20 +1148,20 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
     if (engineConnection == null) {
         this.InitializeConnection();
     }
-    engineConnection.NK();
-    ((QbRequestContext)engineConnection.NE()).EC().avv.aks = true;
-    ((QbRequestContext)engineConnection.NE()).EC().avv.akt = true;
+    engineConnection.StartRequest();
+    ((QbRequestContext)engineConnection.GetContext()).EC().avv.aks = true;
+    ((QbRequestContext)engineConnection.GetContext()).EC().avv.akt = true;
     bool infoRequested = false;
     if (parameters.Contains("@info")) {
         infoRequested = true;
     }
-    RequestItemListener listener = new RequestItemListener(engineConnection.NE(),infoRequested);
-    engineConnection.Es(listener);
+    RequestItemListener listener = new RequestItemListener(engineConnection.GetContext(),infoRequested);
+    engineConnection.SetCallback(listener);
 
     if (settings != null) {
         if (requestType == RequestType.Test) { 
-            RSBItem input = engineConnection.Ni();
-            input.CopyFrom(engineConnection.NN());
+            RSBItem input = engineConnection.GetInputItem();
+            input.CopyFrom(engineConnection.GetOutputItem());
             EntryEnumerator keys = settings.EnumerateKeys();
             while (keys.MoveNext()) {
                 string key = (string)keys.Current();
@@ -1195,7 +1195,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         if (this.TransactionContext != null) {
             contexts[count++] = this.TransactionContext;
         }
-        engineConnection.Ev(contexts);
+        engineConnection.SetContexts(contexts);
     }
     switch (method) {
     case 0:
@@ -1215,7 +1215,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         break;
     }
     
-    engineConnection.EA((Hashtable)parameters);
+    engineConnection.SetParameters((Hashtable)parameters);
     if (requestType == RequestType.Data && this.ResultCache != null) {
         SqlCommand command = this.ResultCache.GetCommand();
         
@@ -1234,7 +1234,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         }
         
         if (command.J() != null) {
-            RSBItem output = engineConnection.NN();
+            RSBItem output = engineConnection.GetOutputItem();
             ((QbItemWrapper)output).EP(true);
             using (SnapshotEnumerator<@if> columns = command.J().K.Enumerate()) {
                 while (columns.MoveNext()) {
@@ -1253,21 +1253,21 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
     }
 
     if (requestType == RequestType.ScriptPath || new SettingsFile(script).Ex()) {
-        engineConnection.EJ(script);                        
+        engineConnection.RunScript(script);                        
     }
     else {
         string baseDir = this.ResolveFilePath(this.GetLocation(),false);
-        string scriptName = StringHelper.Et(engineConnection.NE(),script);
+        string scriptName = StringHelper.Et(engineConnection.GetContext(),script);
         string scriptPath = StringHelper.EO(baseDir,scriptName);
         if (StringHelper.Et(scriptPath)) {
-            engineConnection.EJ(scriptPath);
+            engineConnection.RunScript(scriptPath);
         }
         else {
             string embedded = PairHolder.mR(scriptName.ToUpper());
             if (StringHelper.IsNullOrEmpty(embedded)) {
                 throw new Exception(StringHelper.Ez("Script {0} not found.",scriptName));
             }
-            RSBContext context = engineConnection.NE();
+            RSBContext context = engineConnection.GetContext();
             QbSessionScope scope = ((QbRequestContext)context).EC();
             TableScript runner = new TableScript((string)null);
             scope.NA().akr = true;
@@ -1280,7 +1280,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
     currentItem = listener.GetLastItem();
     LineItemGroupList results = listener.GetItems();
     listener.Clear();
-    engineConnection.NK(); 
+    engineConnection.StartRequest(); 
     HasMoreRows = false;
     if (RowLimit != -1 && results.Eq() > RowLimit && requestType == RequestType.Data) {
         HasMoreRows = true;

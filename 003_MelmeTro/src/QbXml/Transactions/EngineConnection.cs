@@ -26,35 +26,35 @@ namespace QbXml.Transactions
 		{
 			this.settingsFile = settingsFile;
 			this.assemblyDirectory = assemblyDirectory;
-			NK();
+			StartRequest();
 		}
 
 		/// <summary>Starts a new request: empty input and output, no listener; the session stays.</summary>
-		public void NK()
+		public void StartRequest()
 		{
 			context = new QbRequestContext(new QbItemWrapper(), null, session, null);
 		}
 
 		/// <summary>The current request's context.</summary>
-		public RSBContext NE()
+		public RSBContext GetContext()
 		{
 			return context;
 		}
 
 		/// <summary>The current request's input item.</summary>
-		public RSBItem Ni()
+		public RSBItem GetInputItem()
 		{
 			return context.GetInputItem();
 		}
 
 		/// <summary>The current request's output item.</summary>
-		public RSBItem NN()
+		public RSBItem GetOutputItem()
 		{
 			return context.GetOutputItem();
 		}
 
 		/// <summary>Sets the listener that receives the items the request pushes.</summary>
-		public void Es(RSBCallback listener)
+		public void SetCallback(RSBCallback listener)
 		{
 			context.SetCallback(listener);
 		}
@@ -63,7 +63,7 @@ namespace QbXml.Transactions
 		/// Hands the request its contexts. The connection's context (ConnectionContext) becomes the session's
 		/// "_connection" record; the others carry their own data to whoever reads them.
 		/// </summary>
-		public void Ev(RSBBasicItem[] contexts)
+		public void SetContexts(RSBBasicItem[] contexts)
 		{
 			foreach (RSBBasicItem c in contexts)
 			{
@@ -76,7 +76,7 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>Sets the request's inputs from the table: a string value as one value, a string[] as several.</summary>
-		public void EA(Hashtable parameters)
+		public void SetParameters(Hashtable parameters)
 		{
 			RSBItem input = context.GetInputItem();
 			foreach (DictionaryEntry e in parameters)
@@ -96,7 +96,7 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>Would run a table script; this engine runs no scripts and says so.</summary>
-		public void EJ(string script)
+		public void RunScript(string script)
 		{
 			throw new NotSupportedException("Table scripts are not run by this engine: " + script + ".");
 		}
@@ -104,7 +104,7 @@ namespace QbXml.Transactions
 		public void Dispose()
 		{
 			session = new QbSessionScope();
-			NK();
+			StartRequest();
 		}
 	}
 }
