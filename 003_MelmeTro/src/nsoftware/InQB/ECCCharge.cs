@@ -50,7 +50,7 @@ namespace nsoftware.InQB {
 		}
 
 		/* property accessors */
-		public string GetBody() {string hd = charge.GetXChildCount(); return hd; }
+		public string GetBody() {return charge.GetXChildCount(); }
 		/// <summary>
 		/// Forwards to the charge's status-text setter; GetBody reads a different member, so a
 		/// value set here need not come back unchanged.
@@ -63,7 +63,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetHeader() {string hd = charge.GetXPathText(); return hd; }
+		public string GetHeader() {return charge.GetXPathText(); }
 		/// <summary>
 		/// Header writes go to the charge's unprefixed BuildGetXml, which the constructor also
 		/// reset; SetTitleText writes the base-class form instead.
@@ -79,7 +79,7 @@ namespace nsoftware.InQB {
 		/// <summary>
 		/// Read-only; no setter is offered for this value.
 		/// </summary>
-		public string GetUrl() {string hd = charge.GetXElement(); return hd; }
+		public string GetUrl() {return charge.GetXElement(); }
 		/// <param name='expenseLineDetailIdx'>The index of the item to be removed.</param>
 		public void RemoveItemAt(int expenseLineDetailIdx) {
 			((TransactionLineBase)charge).IsIncludeLinkedTxns().RemoveAt(expenseLineDetailIdx);
@@ -106,15 +106,14 @@ namespace nsoftware.InQB {
 		/// InQBException.
 		/// </summary>
 		public int GetItemCount() {
-			int retVal = ((TransactionLineBase)charge).IsIncludeLinkedTxns().Count;
-			return retVal;
+			return ((TransactionLineBase)charge).IsIncludeLinkedTxns().Count;
 		}
 
 		/// <summary>
 		/// Every Item accessor casts the stored line to ExpenseLine, so the list must only ever
 		/// hold ExpenseLine entries; AddItem is the only place here that adds to it.
 		/// </summary>
-		public string GetItemName(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).OwnerHasKey(); return hd; }
+		public string GetItemName(int expenseLineDetailIdx) {return ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).OwnerHasKey(); }
 		public void SetItemName(int expenseLineDetailIdx, string value) {
 			try {
 				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetTypeName(value);
@@ -123,7 +122,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetItemValue(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).OwnerLacksValue(); return hd; }
+		public string GetItemValue(int expenseLineDetailIdx) {return ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).OwnerLacksValue(); }
 		public void SetItemValue(int expenseLineDetailIdx, string value) {
 			try {
 				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetModTag(value);
@@ -132,7 +131,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetItemType(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).GetOrdinal(); return hd; }
+		public string GetItemType(int expenseLineDetailIdx) {return ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).GetOrdinal(); }
 		public void SetItemType(int expenseLineDetailIdx, string value) {
 			try {
 				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetEntityTypeName(value);
@@ -145,7 +144,7 @@ namespace nsoftware.InQB {
 		/// Amount is carried as an int, not a decimal, so the caller must supply any scaling, for
 		/// example 1250 for a value of 12.50 if the charge counts cents.
 		/// </summary>
-		public int GetItemAmount(int expenseLineDetailIdx) {int retVal = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).GetFieldName(); return retVal; }
+		public int GetItemAmount(int expenseLineDetailIdx) {return ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).GetFieldName(); }
 		public void SetItemAmount(int expenseLineDetailIdx, int value) {
 			try {
 				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).BuildAt(value);
@@ -154,7 +153,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetItemCurrency(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).IsForced(); return hd; }
+		public string GetItemCurrency(int expenseLineDetailIdx) {return ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).IsForced(); }
 		public void SetItemCurrency(int expenseLineDetailIdx, string value) {
 			try {
 				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetRequiredVersion(value);
@@ -163,7 +162,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetItemDescription(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).GetPresence(); return hd; }
+		public string GetItemDescription(int expenseLineDetailIdx) {return ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).GetPresence(); }
 		public void SetItemDescription(int expenseLineDetailIdx, string value) {
 			try {
 				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetExtraTag(value);
@@ -172,7 +171,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetItemCode(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).IsModified(); return hd; }
+		public string GetItemCode(int expenseLineDetailIdx) {return ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).IsModified(); }
 		public void SetItemCode(int expenseLineDetailIdx, string value) {
 			try {
 				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetOtherText(value);
@@ -181,7 +180,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetItemTag(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).MarkForced(); return hd; }
+		public string GetItemTag(int expenseLineDetailIdx) {return ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).MarkForced(); }
 		public void SetItemTag(int expenseLineDetailIdx, string value) {
 			try {
 				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetCustomerName(value);
@@ -195,7 +194,7 @@ namespace nsoftware.InQB {
 		/// write member with SetItemLabel, so setting one of these can change what the others
 		/// return.
 		/// </summary>
-		public string GetItemNote(int expenseLineDetailIdx) {string hd = ((AddModField)(ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).OwnerLacksValue(); return hd; }
+		public string GetItemNote(int expenseLineDetailIdx) {return ((AddModField)(ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).OwnerLacksValue(); }
 		public void SetItemNote(int expenseLineDetailIdx, string value) {
 			try {
 				((AddModField)(ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetValueText(value);
@@ -204,7 +203,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetItemLabel(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).MarkModified(); return hd; }
+		public string GetItemLabel(int expenseLineDetailIdx) {return ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).MarkModified(); }
 		public void SetItemLabel(int expenseLineDetailIdx, string value) {
 			try {
 				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetValueText(value);
@@ -213,7 +212,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetItemUnit(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).GetSalesTaxCode(); return hd; }
+		public string GetItemUnit(int expenseLineDetailIdx) {return ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).GetSalesTaxCode(); }
 		public void SetItemUnit(int expenseLineDetailIdx, string value) {
 			try {
 				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetTagPath(value);
@@ -222,7 +221,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetItemDate(int expenseLineDetailIdx) {string hd = ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).GetTaxCodeName(); return hd; }
+		public string GetItemDate(int expenseLineDetailIdx) {return ((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).GetTaxCodeName(); }
 		public void SetItemDate(int expenseLineDetailIdx, string value) {
 			try {
 				((ExpenseLine)((TransactionLineBase)charge).IsIncludeLinkedTxns()[expenseLineDetailIdx]).SetSalesTaxCodeId(value);
@@ -255,15 +254,14 @@ namespace nsoftware.InQB {
 		/// the list indexer, and that exception is not wrapped.
 		/// </summary>
 		public int GetRecordCount() {
-			int retVal = charge.GetLineItems().Count;
-			return retVal;
+			return charge.GetLineItems().Count;
 		}
 
 		/// <summary>
 		/// Record accessors cast each stored entry to StandardLineItem, so the line-item list must
 		/// only hold that type; AddRecord is the only place here that adds to it.
 		/// </summary>
-		public string GetRecordTitle(int lineItemListIdx) {string hd = ((AddModField)(StandardLineItem)charge.GetLineItems()[lineItemListIdx]).OwnerLacksValue(); return hd; }
+		public string GetRecordTitle(int lineItemListIdx) {return ((AddModField)(StandardLineItem)charge.GetLineItems()[lineItemListIdx]).OwnerLacksValue(); }
 		public void SetRecordTitle(int lineItemListIdx, string value) {
 			try {
 				((AddModField)(StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetValueText(value);
@@ -276,7 +274,7 @@ namespace nsoftware.InQB {
 		/// Kind reaches the same StandardLineItem members as Owner, only through the OptionalField
 		/// cast, so it may read and write the same underlying value.
 		/// </summary>
-		public string GetRecordKind(int lineItemListIdx) {string hd = ((OptionalField)(StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetOwner(); return hd; }
+		public string GetRecordKind(int lineItemListIdx) {return ((OptionalField)(StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetOwner(); }
 		public void SetRecordKind(int lineItemListIdx, string value) {
 			try {
 				((OptionalField)(StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetFieldValue(value);
@@ -285,7 +283,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordOwner(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetOwner(); return hd; }
+		public string GetRecordOwner(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetOwner(); }
 		public void SetRecordOwner(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetFieldValue(value);
@@ -298,7 +296,7 @@ namespace nsoftware.InQB {
 		/// For most record fields the getter and setter call differently named members, so writing
 		/// then reading a field is not shown to give back the written text.
 		/// </summary>
-		public string GetRecordLevel(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).OwnerHasId(); return hd; }
+		public string GetRecordLevel(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).OwnerHasId(); }
 		public void SetRecordLevel(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetTypeName(value);
@@ -307,7 +305,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordRegion(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).OwnerHasName(); return hd; }
+		public string GetRecordRegion(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).OwnerHasName(); }
 		public void SetRecordRegion(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetModTag(value);
@@ -316,7 +314,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordChannel(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).OwnerHasKey(); return hd; }
+		public string GetRecordChannel(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).OwnerHasKey(); }
 		public void SetRecordChannel(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetEntityTypeName(value);
@@ -325,7 +323,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordSource(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).OwnerLacksValue(); return hd; }
+		public string GetRecordSource(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).OwnerLacksValue(); }
 		public void SetRecordSource(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetValueText(value);
@@ -334,7 +332,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordTarget(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetCost(); return hd; }
+		public string GetRecordTarget(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetCost(); }
 		public void SetRecordTarget(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetCost(value);
@@ -343,7 +341,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordStatus(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).IsModified(); return hd; }
+		public string GetRecordStatus(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).IsModified(); }
 		public void SetRecordStatus(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetRequiredVersion(value);
@@ -352,7 +350,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordReason(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetCustomerName(); return hd; }
+		public string GetRecordReason(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetCustomerName(); }
 		public void SetRecordReason(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetCustomerRef(value);
@@ -361,7 +359,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordCategory(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetCustomerRef(); return hd; }
+		public string GetRecordCategory(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetCustomerRef(); }
 		public void SetRecordCategory(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetCustomerName(value);
@@ -370,7 +368,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordPriority(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetOrdinal(); return hd; }
+		public string GetRecordPriority(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetOrdinal(); }
 		public void SetRecordPriority(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetOtherText(value);
@@ -379,7 +377,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordDetail(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).MarkModified(); return hd; }
+		public string GetRecordDetail(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).MarkModified(); }
 		public void SetRecordDetail(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetClassName(value);
@@ -388,7 +386,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordComment(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).MarkForced(); return hd; }
+		public string GetRecordComment(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).MarkForced(); }
 		public void SetRecordComment(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetExtraTag(value);
@@ -397,7 +395,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordSerial(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).IsForced(); return hd; }
+		public string GetRecordSerial(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).IsForced(); }
 		public void SetRecordSerial(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetTagPath(value);
@@ -410,7 +408,7 @@ namespace nsoftware.InQB {
 		/// Weight is an int passed straight through as the billable status; the range it accepts is
 		/// decided by the charge.
 		/// </summary>
-		public int GetRecordWeight(int lineItemListIdx) {int retVal = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetBillableStatus(); return retVal; }
+		public int GetRecordWeight(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetBillableStatus(); }
 		public void SetRecordWeight(int lineItemListIdx, int value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetBillableStatus(value);
@@ -419,7 +417,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordReference(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetPresence(); return hd; }
+		public string GetRecordReference(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetPresence(); }
 		public void SetRecordReference(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetOverrideAccountRef(value);
@@ -428,7 +426,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordHash(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetFieldName(); return hd; }
+		public string GetRecordHash(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetFieldName(); }
 		public void SetRecordHash(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetOverrideAccountName(value);
@@ -437,7 +435,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordVersion(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetItemGroupRef(); return hd; }
+		public string GetRecordVersion(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetItemGroupRef(); }
 		public void SetRecordVersion(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetItemGroupName(value);
@@ -446,7 +444,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetRecordSuffix(int lineItemListIdx) {string hd = ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetItemGroupName(); return hd; }
+		public string GetRecordSuffix(int lineItemListIdx) {return ((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).GetItemGroupName(); }
 		public void SetRecordSuffix(int lineItemListIdx, string value) {
 			try {
 				((StandardLineItem)charge.GetLineItems()[lineItemListIdx]).SetItemGroupRef(value);
@@ -459,7 +457,7 @@ namespace nsoftware.InQB {
 		/// Primary text writes the base-class message set id, and Secondary text writes the
 		/// CreditCardCharge form, which GetExtraText also reads.
 		/// </summary>
-		public string GetPrimaryText() {string hd = ((TransactionWithLines)charge).GetXPathText(); return hd; }
+		public string GetPrimaryText() {return ((TransactionWithLines)charge).GetXPathText(); }
 		public void SetPrimaryText(string value) {
 			try {
 				((TransactionWithLines)charge).SetMessageSetId(value);
@@ -468,7 +466,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetSecondaryText() {string hd = charge.QueryDataExt(); return hd; }
+		public string GetSecondaryText() {return charge.QueryDataExt(); }
 		public void SetSecondaryText(string value) {
 			try {
 				charge.SetMessageSetId(value);
@@ -477,7 +475,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetTertiaryText() {string hd = charge.IsIncludeLinkedTxns(); return hd; }
+		public string GetTertiaryText() {return charge.IsIncludeLinkedTxns(); }
 		public void SetTertiaryText(string value) {
 			try {
 				charge.SetConnectionString(value);
@@ -498,8 +496,8 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetExtraText() {string hd = charge.GetMessageSetId(); return hd; }
-		public string GetTrailerText() {string hd = charge.GetConnectionMode(); return hd; }
+		public string GetExtraText() {return charge.GetMessageSetId(); }
+		public string GetTrailerText() {return charge.GetConnectionMode(); }
 		public void SetTrailerText(string value) {
 			try {
 				// Despite the property name, setting this value hands the string to the charge's
@@ -510,7 +508,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetFooterText() {string hd = ((QbConnection)charge).GetQbxmlVersion(); return hd; }
+		public string GetFooterText() {return ((QbConnection)charge).GetQbxmlVersion(); }
 		public void SetFooterText(string value) {
 			try {
 				charge.SetQbxmlVersion(value);
@@ -519,12 +517,12 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetHeaderText() {string hd = ((TransactionWithLines)charge).IsIncludeLinkedTxns(); return hd; }
+		public string GetHeaderText() {return ((TransactionWithLines)charge).IsIncludeLinkedTxns(); }
 		/// <summary>
 		/// Title text uses the base-class BuildGetXml, while SetHeader uses the CreditCardCharge
 		/// form; the two are set separately.
 		/// </summary>
-		public string GetTitleText() {string hd = ((TransactionWithLines)charge).GetXChildCount(); return hd; }
+		public string GetTitleText() {return ((TransactionWithLines)charge).GetXChildCount(); }
 		public void SetTitleText(string value) {
 			try {
 				((TransactionWithLines)charge).BuildGetXml(value);
@@ -533,7 +531,7 @@ namespace nsoftware.InQB {
 				throw new InQBException(ex);
 			}
 		}
-		public string GetNoteText() {string hd = ((TransactionWithLines)charge).QueryDataExt(); return hd; }
+		public string GetNoteText() {return ((TransactionWithLines)charge).QueryDataExt(); }
 		public void SetNoteText(string value) {
 			try {
 				((TransactionWithLines)charge).SetConnectionString(value);
