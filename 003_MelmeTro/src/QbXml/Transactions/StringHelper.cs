@@ -160,7 +160,6 @@ namespace QbXml.Transactions
 
 		/// <summary>The class name of the object, used as an error code and in log lines ("X request sent").</summary>
 		public static string Ng(object o) { return o.GetType().Name; }
-		public static string GetTypeName(object o) { return Ng(o); }
 		public static string GetClassName(object o) { return Ng(o); }
 		public static string GetObjectName(object o) { return Ng(o); }
 		public static string getOpName(object o) { return Ng(o); }
