@@ -1322,16 +1322,16 @@ internal string BuildConnectionString(bool includeHidden) {
 
 public void SetPendingQuery(RSBItem item,ParameterMap parameters,string script,ResultCache2 cache) {
     string token = item.GetAttr(CommandCore.NextPageAttribute);
-    if (token == null || token.Equals("") || pendingQuery != null && token.Equals(pendingQuery.E)) {
+    if (token == null || token.Equals("") || pendingQuery != null && token.Equals(pendingQuery.Token)) {
         pendingQuery = null;
     }
     else {
         parameters.Put(CommandCore.NextPageAttribute,token);
         PendingQuery query = new PendingQuery();
-        query.E = token;
-        query.tc = parameters;
-        query.td = cache;
-        query.K = script;
+        query.Token = token;
+        query.Parameters = parameters;
+        query.ResultCache = cache;
+        query.Script = script;
         pendingQuery = query;
     }
 }
@@ -2231,16 +2231,16 @@ public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
         return items;
     }
     pendingQuery = result.NextPage;
-    ResultCache = pendingQuery.td;
+    ResultCache = pendingQuery.ResultCache;
     InfoBuilder message = new InfoBuilder();
-    message.Append("Executed query [" + ResultCache.GetCommand().v() + "]. NextToken: [" + pendingQuery.E + "]. ");
+    message.Append("Executed query [" + ResultCache.GetCommand().v() + "]. NextToken: [" + pendingQuery.Token + "]. ");
     long start = ClockUtil.Eq();
     LineItemGroupList rows = null;
     try {
-        rows = this.ExecuteCommand(pendingQuery.K,pendingQuery.tc,0,RequestType.Data);
+        rows = this.ExecuteCommand(pendingQuery.Script,pendingQuery.Parameters,0,RequestType.Data);
         if (rows.Eq() > 0) {
             RSBItem last = (RSBItem)rows.Em(rows.Eq() - 1);
-            this.SetPendingQuery(last,pendingQuery.tc,pendingQuery.K,pendingQuery.td);
+            this.SetPendingQuery(last,pendingQuery.Parameters,pendingQuery.Script,pendingQuery.ResultCache);
         }
         else {
             this.ClearPendingQuery();

@@ -96,7 +96,7 @@ namespace QbXml.Transactions
             // MIRORELException with code "500", so callers see a single exception type.
             try
             {
-                result = context.N(true).GetAttr("tablename");
+                result = context.GetTable(true).GetAttr("tablename");
             }
             catch (System.Exception ex)
             {
@@ -112,13 +112,13 @@ namespace QbXml.Transactions
                 {
                     // Criteria are read from K.b() when present. For modified dates only, K.x() is
                     // tried as a second source when K.b() has no afr.
-                    if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                    if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                     {
-                        AppendStartModifiedDate(context.K.b().afr, builder, context.ov);
+                        AppendStartModifiedDate(context.Command.b().afr, builder, context.Parameters);
                     }
-                    else if (context.K != null && context.K.x() != null && context.K.x().afr != null)
+                    else if (context.Command != null && context.Command.x() != null && context.Command.x().afr != null)
                     {
-                        AppendStartModifiedDate(context.K.x().afr, builder, context.ov);
+                        AppendStartModifiedDate(context.Command.x().afr, builder, context.Parameters);
                     }
                 }
                 retVal = builder.ToString();
@@ -128,13 +128,13 @@ namespace QbXml.Transactions
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (!result.Equals("Templates"))
                 {
-                    if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                    if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                     {
-                        AppendEndModifiedDate(context.K.b().afr, builder, context.ov);
+                        AppendEndModifiedDate(context.Command.b().afr, builder, context.Parameters);
                     }
-                    else if (context.K != null && context.K.x() != null && context.K.x().afr != null)
+                    else if (context.Command != null && context.Command.x() != null && context.Command.x().afr != null)
                     {
-                        AppendEndModifiedDate(context.K.x().afr, builder, context.ov);
+                        AppendEndModifiedDate(context.Command.x().afr, builder, context.Parameters);
                     }
                 }
                 retVal = builder.ToString();
@@ -144,18 +144,18 @@ namespace QbXml.Transactions
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 // The transaction-date, balance, reference, entity, item, account and class
                 // attributes read only K.b(). They apply to Templates as well.
-                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                 {
-                    AppendStartTxnDate(context.K.b().afr, builder, context.ov);
+                    AppendStartTxnDate(context.Command.b().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EndTxnDateAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                 {
-                    AppendEndTxnDate(context.K.b().afr, builder, context.ov);
+                    AppendEndTxnDate(context.Command.b().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
@@ -164,9 +164,9 @@ namespace QbXml.Transactions
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (!result.Equals("Templates"))
                 {
-                    if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                    if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                     {
-                        AppendNameMatchType(context.K.b().afr, builder, context.ov);
+                        AppendNameMatchType(context.Command.b().afr, builder, context.Parameters);
                     }
                 }
                 retVal = builder.ToString();
@@ -174,27 +174,27 @@ namespace QbXml.Transactions
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ReferenceNumberMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                 {
-                    AppendReferenceNumberMatchType(context.K.b().afr, builder, context.ov);
+                    AppendReferenceNumberMatchType(context.Command.b().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.MaxBalanceAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                 {
-                    AppendMaxBalance(context.K.b().afr, builder, context.ov);
+                    AppendMaxBalance(context.Command.b().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.MinBalanceAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                 {
-                    AppendMinBalance(context.K.b().afr, builder, context.ov);
+                    AppendMinBalance(context.Command.b().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
@@ -203,9 +203,9 @@ namespace QbXml.Transactions
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (!result.Equals("Templates"))
                 {
-                    if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                    if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                     {
-                        AppendName(context.K.b().afr, builder, context.ov);
+                        AppendName(context.Command.b().afr, builder, context.Parameters);
                     }
                 }
                 retVal = builder.ToString();
@@ -213,81 +213,81 @@ namespace QbXml.Transactions
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EntityAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                 {
-                    AppendEntity(context.K.b().afr, builder, context.ov);
+                    AppendEntity(context.Command.b().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ItemAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                 {
-                    AppendItem(context.K.b().afr, builder, context.ov);
+                    AppendItem(context.Command.b().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.AccountAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                 {
-                    AppendAccount(context.K.b().afr, builder, context.ov);
+                    AppendAccount(context.Command.b().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ClassAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                 {
-                    AppendClass(context.K.b().afr, builder, context.ov);
+                    AppendClass(context.Command.b().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ReferenceNumberAttr))
             {
                 System.Text.StringBuilder builder2 = new System.Text.StringBuilder();
-                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                 {
-                    AppendReferenceNumber(context.K.b().afr, builder2, context.ov);
+                    AppendReferenceNumber(context.Command.b().afr, builder2, context.Parameters);
                 }
                 retVal = builder2.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.AccountMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                 {
-                    AppendAccountMatchType(context.K.b().afr, builder, context.ov);
+                    AppendAccountMatchType(context.Command.b().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EntityMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                 {
-                    AppendEntityMatchType(context.K.b().afr, builder, context.ov);
+                    AppendEntityMatchType(context.Command.b().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ItemMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                 {
-                    AppendItemMatchType(context.K.b().afr, builder, context.ov);
+                    AppendItemMatchType(context.Command.b().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ClassMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                 {
-                    AppendClassMatchType(context.K.b().afr, builder, context.ov);
+                    AppendClassMatchType(context.Command.b().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
@@ -295,9 +295,9 @@ namespace QbXml.Transactions
             {
                 // Validation runs only for this attribute and always yields an empty string. A
                 // rejected column therefore surfaces as an exception from GetAttr.
-                if (context.K != null && context.K.b() != null && context.K.b().afr != null)
+                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
                 {
-                    ValidateCriteria(context.K.b().afr, context.ov);
+                    ValidateCriteria(context.Command.b().afr, context.Parameters);
                 }
                 retVal = "";
             }

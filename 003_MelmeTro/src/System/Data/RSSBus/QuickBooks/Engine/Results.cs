@@ -245,28 +245,28 @@ namespace QbXml.Transactions
 	/// <summary>The next page of a paged read: its token (E), parameters (tc), statement (td) and script (K).</summary>
 	internal class PendingQuery
 	{
-		public string E;
-		public ParameterMap tc;
-		public ResultCache2 td;
-		public string K;
+		public string Token;
+		public ParameterMap Parameters;
+		public ResultCache2 ResultCache;
+		public string Script;
 	}
 
 	/// <summary>What a query attribute is computed from: the statement (K), its parameters (ov) and the table item.</summary>
 	public class QueryContext
 	{
-		internal SqlCommand K;
-		internal AttributeList<ColumnInfo> ov;
+		internal SqlCommand Command;
+		internal AttributeList<ColumnInfo> Parameters;
 		private readonly RSBItem table;
 
 		internal QueryContext(SqlCommand command, AttributeList<ColumnInfo> parameters, RSBItem table)
 		{
-			K = command;
-			ov = parameters;
+			Command = command;
+			Parameters = parameters;
 			this.table = table;
 		}
 
 		/// <summary>The item describing the table ("tablename").</summary>
-		internal RSBItem N(bool required) { return table; }
+		internal RSBItem GetTable(bool required) { return table; }
 	}
 
 	/// <summary>How a script is run: offline info (ria), schema (ril), data (rij), test (rii), given path (rig), disconnect (rif).</summary>
