@@ -24,7 +24,7 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// An attribute: Pt() is its name, PO() its (unescaped) value.
+    /// An attribute: GetName() is its name, GetValue() its (unescaped) value.
     /// </summary>
     internal sealed class XmlAttribute : XmlAttributeView
     {
