@@ -2049,7 +2049,7 @@ public void InitializeConnection() {
     
     string processor = QuickBooksDefaults.Store.i("QueryProcessor");
     if (!processor.Equals("")) {
-        ps = RK.Eu().t(settings);
+        ps = QueryProcessors.Create().CreateDatabase(settings);
         ps.t(this);
         ps.aiq = this;
         ps.Em();

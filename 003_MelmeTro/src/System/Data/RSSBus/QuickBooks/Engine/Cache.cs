@@ -321,10 +321,10 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>Query processors by name; this build has none (QueryProcessor is never set).</summary>
-	internal class RK
+	internal class QueryProcessors
 	{
-		public static RK Eu() { return new RK(); }
-		public CacheDatabase t(KeyedStore<string, string> settings) { throw new NotSupportedException("No query processor is available."); }
+		public static QueryProcessors Create() { return new QueryProcessors(); }
+		public CacheDatabase CreateDatabase(KeyedStore<string, string> settings) { throw new NotSupportedException("No query processor is available."); }
 	}
 
 	/// <summary>Checks made before a command reaches the source; QuickBooks needs none.</summary>
