@@ -247,8 +247,8 @@ private RSBItem GetCachedTable(string scope,string table,SchemaCatalog.CatalogAc
     
     if (item != null) {
         RSBItem copy = ItemFactory.m();
-        ParameterMap attributes = ((QbItemWrapper)item).Ey().Ex();
-        ((QbItemWrapper)copy).Ey().EA(attributes);
+        ParameterMap attributes = ((QbItemWrapper)item).Ey().ToParameterMap();
+        ((QbItemWrapper)copy).Ey().SetFromParameterMap(attributes);
         item = copy;
     }
     
@@ -524,7 +524,7 @@ public void LoadRuntimeSettings() {
         return;
     }
     SettingsFile file = new SettingsFile(fileName);
-    if (!file.Ex()) {
+    if (!file.Exists()) {
         throw new Exception("Loading runtime settings failed. The file specified does not exist. File: " + fileName + ".");
     }
     String content = StringHelper.Em(fileName);
@@ -861,7 +861,7 @@ public AttributeList<RSBItem> LoadSchemaItemsFromScript(string script) {
 public string ResolveSchemaScript(string table,bool isTable,bool[] usesGenericScript) { 
     string scriptName = table + "." + CacheKeyUtil.iD;
     string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
-    if (new SettingsFile(scriptPath).Ex() || CacheKeyUtil.t(scriptName) || !isTable || !CacheKeyUtil.m(this.GetLocation())) {
+    if (new SettingsFile(scriptPath).Exists() || CacheKeyUtil.t(scriptName) || !isTable || !CacheKeyUtil.m(this.GetLocation())) {
         usesGenericScript[0] = false;
         return this.GetFilePath(table,isTable);
     }
@@ -1149,8 +1149,8 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         this.InitializeConnection();
     }
     engineConnection.StartRequest();
-    ((QbRequestContext)engineConnection.GetContext()).EC().avv.aks = true;
-    ((QbRequestContext)engineConnection.GetContext()).EC().avv.akt = true;
+    ((QbRequestContext)engineConnection.GetContext()).EC().Flags.aks = true;
+    ((QbRequestContext)engineConnection.GetContext()).EC().Flags.akt = true;
     bool infoRequested = false;
     if (parameters.Contains("@info")) {
         infoRequested = true;
@@ -1235,7 +1235,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         
         if (command.J() != null) {
             RSBItem output = engineConnection.GetOutputItem();
-            ((QbItemWrapper)output).EP(true);
+            ((QbItemWrapper)output).SetEngineItem(true);
             using (SnapshotEnumerator<@if> columns = command.J().K.Enumerate()) {
                 while (columns.MoveNext()) {
                     @if column = columns.get_Current();
@@ -1252,7 +1252,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         }
     }
 
-    if (requestType == RequestType.ScriptPath || new SettingsFile(script).Ex()) {
+    if (requestType == RequestType.ScriptPath || new SettingsFile(script).Exists()) {
         engineConnection.RunScript(script);                        
     }
     else {
@@ -1270,8 +1270,8 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
             RSBContext context = engineConnection.GetContext();
             QbSessionScope scope = ((QbRequestContext)context).EC();
             TableScript runner = new TableScript((string)null);
-            scope.NA().akr = true;
-            scope.NA().P = this.GetLocation();
+            scope.GetScriptOptions().Embedded = true;
+            scope.GetScriptOptions().Location = this.GetLocation();
             runner.LoadText(baseDir,scriptName,embedded,null,null);
             runner.Run(scope);
         }
@@ -1978,7 +1978,7 @@ private AttributeList<RSBItem> ReadCachedRows(DbConnection2 connection,string ta
             while(connection.Ex()) {
                 DataRecord record = new DataRecord();
                 QbItemWrapper wrapper = new QbItemWrapper(record);
-                wrapper.EP(true);
+                wrapper.SetEngineItem(true);
                 RSBItem row = wrapper;
                 int count = connection.Eq();
                 for (int index = 0; index < count; index++) {

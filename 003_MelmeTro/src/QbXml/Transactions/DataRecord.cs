@@ -212,7 +212,7 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>The attributes as a parameter table: one string per single value, a string[] for several.</summary>
-		public ParameterMap Ex()
+		public ParameterMap ToParameterMap()
 		{
 			ParameterMap map = new ParameterMap();
 			Hashtable table = map;
@@ -225,7 +225,7 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>Sets the attributes of a parameter table (as made by Ex), replacing those of the same name.</summary>
-		public void EA(ParameterMap map)
+		public void SetFromParameterMap(ParameterMap map)
 		{
 			foreach (DictionaryEntry e in (Hashtable)map)
 			{

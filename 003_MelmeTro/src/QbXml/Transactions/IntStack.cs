@@ -27,7 +27,7 @@ namespace QbXml.Transactions {
 		}
 
 		public int Peek() {
-			int R = ( int ) this.items.Eg();
+			int R = ( int ) this.items.GetLast();
 			return ( int ) R;
 		}
 

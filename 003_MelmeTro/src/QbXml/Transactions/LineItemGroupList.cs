@@ -23,10 +23,10 @@ namespace QbXml.Transactions
 		public object Index(int index) { return this[index]; }
 
 		/// <summary>The last entry.</summary>
-		public object Eg() { return this[Count - 1]; }
+		public object GetLast() { return this[Count - 1]; }
 
 		/// <summary>Replaces the entry at the position.</summary>
-		public void EO(object value, int index) { this[index] = value; }
+		public void SetAt(object value, int index) { this[index] = value; }
 
 		/// <summary>Removes the entry at the position.</summary>
 		public void EA(int index) { RemoveAt(index); }

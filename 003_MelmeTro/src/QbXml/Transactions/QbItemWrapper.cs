@@ -37,7 +37,7 @@ namespace QbXml.Transactions
 		/// pushed by an operation: such an item reaches a caller as it is, without the operation's
 		/// namespace prefix.
 		/// </summary>
-		public void EP(bool value) { engineItem = value; }
+		public void SetEngineItem(bool value) { engineItem = value; }
 		internal bool IsEngineItem() { return engineItem; }
 
 		public void SetAttr(string name, string value)

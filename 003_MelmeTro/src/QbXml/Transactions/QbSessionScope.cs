@@ -20,7 +20,7 @@ namespace QbXml.Transactions
 		private readonly ScriptOptions scriptOptions = new ScriptOptions();
 
 		/// <summary>Request flags the ADO engine sets before each query.</summary>
-		public RequestFlags avv = new RequestFlags();
+		public RequestFlags Flags = new RequestFlags();
 
 		public DataRecord GetRecord(string name)
 		{
@@ -45,13 +45,13 @@ namespace QbXml.Transactions
 		public DataRecord Em(string name) { return GetRecord(name); }
 
 		/// <summary>The options of the table script the session runs.</summary>
-		public ScriptOptions NA() { return scriptOptions; }
+		public ScriptOptions GetScriptOptions() { return scriptOptions; }
 
 		/// <summary>Options of the table script run: whether it is an embedded script, and the schema location.</summary>
 		public class ScriptOptions
 		{
-			public bool akr;
-			public string P;
+			public bool Embedded;
+			public string Location;
 		}
 
 		/// <summary>Flags of the current request, set by the ADO engine.</summary>

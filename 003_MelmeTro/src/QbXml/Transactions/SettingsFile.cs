@@ -16,7 +16,7 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>True when the file exists.</summary>
-		public bool Ex()
+		public bool Exists()
 		{
 			return !string.IsNullOrEmpty(path) && File.Exists(path);
 		}

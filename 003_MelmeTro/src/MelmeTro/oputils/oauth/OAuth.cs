@@ -386,8 +386,8 @@ namespace MelmeTro.oputils.oauth {
 		      string a = (string) tParams.Em(j - 1);
 		      string b = (string) tParams.Em(j);
 		      if (StringComparer.Ordinal.Compare(a, b) > 0) {
-		        tParams.EO(b, j - 1);
-		        tParams.EO(a, j);
+		        tParams.SetAt(b, j - 1);
+		        tParams.SetAt(a, j);
 		      }
 		    }
 		  }
