@@ -79,8 +79,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetPrimaryName() {
-	string s = instance.GetXChildCount();
-	return s;
+	return instance.GetXChildCount();
     }
 
     public void  SetPrimaryName(string val) {
@@ -92,8 +91,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetSecondaryName() {
-	string s = instance.GetXPathText();
-	return s;
+	return instance.GetXPathText();
     }
 
     public void  SetSecondaryName(string val) {
@@ -105,8 +103,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetTertiaryName() {
-	string s = instance.GetXElement();
-	return s;
+	return instance.GetXElement();
     }
 
     /// <summary>
@@ -131,8 +128,7 @@ namespace nsoftware.InQB {
     }
 
     public int GetEntryCount() {
-		int count = ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns().Count;
-		return count;
+		return ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns().Count;
     }
 
     /// <summary>
@@ -140,8 +136,7 @@ namespace nsoftware.InQB {
     /// list would make the cast throw InvalidCastException.
     /// </summary>
     public string GetEntryValue(int index) {
-		string data = ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).OwnerHasKey();
-		return data;
+		return ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).OwnerHasKey();
     }
 
     public void SetEntryValue(int index, string val) {
@@ -153,8 +148,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetEntryCode(int index) {
-		string data = ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).OwnerLacksValue();
-		return data;
+		return ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).OwnerLacksValue();
     }
 
     public void SetEntryCode(int index, string val) {
@@ -166,8 +160,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetEntryLabel(int index) {
-		string data = ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).GetOrdinal();
-		return data;
+		return ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).GetOrdinal();
     }
 
     public void SetEntryLabel(int index, string val) {
@@ -179,8 +172,7 @@ namespace nsoftware.InQB {
     }
 
     public int GetEntryLength(int index) {
-		int data = ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).GetFieldName();
-		return data;
+		return ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).GetFieldName();
     }
 
     public void SetEntryLength(int index, int val) {
@@ -192,8 +184,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetEntryFormat(int index) {
-		string data = ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).IsForced();
-		return data;
+		return ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).IsForced();
     }
 
     public void SetEntryFormat(int index, string val) {
@@ -205,8 +196,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetEntryPrefix(int index) {
-		string data = ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).GetPresence();
-		return data;
+		return ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).GetPresence();
     }
 
     public void SetEntryPrefix(int index, string val) {
@@ -218,8 +208,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetEntrySuffix(int index) {
-		string data = ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).IsModified();
-		return data;
+		return ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).IsModified();
     }
 
     public void SetEntrySuffix(int index, string val) {
@@ -231,8 +220,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetEntryNote(int index) {
-		string data = ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).MarkForced();
-		return data;
+		return ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).MarkForced();
     }
 
     public void SetEntryNote(int index, string val) {
@@ -248,8 +236,7 @@ namespace nsoftware.InQB {
     /// name as the one GetEntryCode uses, but it is reached through a different type.
     /// </summary>
     public string GetEntryTag(int index) {
-		string data = ((QbXml.Transactions.AddModField)((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index])).OwnerLacksValue();
-		return data;
+		return ((QbXml.Transactions.AddModField)((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index])).OwnerLacksValue();
     }
 
     public void SetEntryTag(int index, string val) {
@@ -265,8 +252,7 @@ namespace nsoftware.InQB {
     /// so the two may not touch separate fields.
     /// </summary>
     public string GetEntryTitle(int index) {
-		string data = ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).MarkModified();
-		return data;
+		return ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).MarkModified();
     }
 
     public void SetEntryTitle(int index, string val) {
@@ -278,8 +264,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetEntryOwner(int index) {
-		string data = ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).GetSalesTaxCode();
-		return data;
+		return ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).GetSalesTaxCode();
     }
 
     public void SetEntryOwner(int index, string val) {
@@ -295,8 +280,7 @@ namespace nsoftware.InQB {
     /// item lines, even though its name says "Record".
     /// </summary>
     public string GetRecordValue(int index) {
-		string data = ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).GetTaxCodeName();
-		return data;
+		return ((QbXml.Transactions.ExpenseLine) ((QbXml.Transactions.TransactionLineBase) instance).IsIncludeLinkedTxns()[index]).GetTaxCodeName();
     }
 
     public void SetRecordValue(int index, string val) {
@@ -325,12 +309,10 @@ namespace nsoftware.InQB {
 		instance.GetLineItems().Add(new QbXml.Transactions.StandardLineItem());
     }
     public int GetRecordCount() {
-		int count = instance.GetLineItems().Count;
-		return count;
+		return instance.GetLineItems().Count;
     }
     public string GetRecordTag(int index) {
-		string data = ((QbXml.Transactions.AddModField)((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index])).OwnerLacksValue();
-		return data;
+		return ((QbXml.Transactions.AddModField)((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index])).OwnerLacksValue();
     }
     public void SetRecordTag(int index, string val) {
 		try {
@@ -345,8 +327,7 @@ namespace nsoftware.InQB {
     /// change which field is read or written.
     /// </summary>
     public string GetRecordKey(int index) {
-		string data = ((QbXml.Transactions.OptionalField)((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index])).GetOwner();
-		return data;
+		return ((QbXml.Transactions.OptionalField)((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index])).GetOwner();
     }
     public void SetRecordKey(int index, string val) {
 		try {
@@ -356,8 +337,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordAmount(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetOwner();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetOwner();
     }
     public void SetRecordAmount(int index, string val) {
 		try {
@@ -367,8 +347,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordDate(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).OwnerHasId();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).OwnerHasId();
     }
     public void SetRecordDate(int index, string val) {
 		try {
@@ -378,8 +357,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordTime(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).OwnerHasName();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).OwnerHasName();
     }
     public void SetRecordTime(int index, string val) {
 		try {
@@ -389,8 +367,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordNumber(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).OwnerHasKey();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).OwnerHasKey();
     }
     public void SetRecordNumber(int index, string val) {
 		try {
@@ -400,8 +377,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordHolder(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).OwnerLacksValue();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).OwnerLacksValue();
     }
     public void SetRecordHolder(int index, string val) {
 		try {
@@ -411,8 +387,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordCode(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetCost();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetCost();
     }
     public void SetRecordCode(int index, string val) {
 		try {
@@ -422,8 +397,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordMemo(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).IsModified();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).IsModified();
     }
     public void SetRecordMemo(int index, string val) {
 		try {
@@ -433,8 +407,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordStatus(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetCustomerName();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetCustomerName();
     }
     public void SetRecordStatus(int index, string val) {
 		try {
@@ -444,8 +417,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordReference(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetCustomerRef();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetCustomerRef();
     }
     public void SetRecordReference(int index, string val) {
 		try {
@@ -455,8 +427,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordDescription(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetOrdinal();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetOrdinal();
     }
     public void SetRecordDescription(int index, string val) {
 		try {
@@ -466,8 +437,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordCurrency(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).MarkModified();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).MarkModified();
     }
     public void SetRecordCurrency(int index, string val) {
 		try {
@@ -477,8 +447,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordChannel(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).MarkForced();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).MarkForced();
     }
     public void SetRecordChannel(int index, string val) {
 		try {
@@ -488,8 +457,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordSource(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).IsForced();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).IsForced();
     }
     public void SetRecordSource(int index, string val) {
 		try {
@@ -503,8 +471,7 @@ namespace nsoftware.InQB {
     /// item.
     /// </summary>
     public int GetRecordQuantity(int index) {
-		int data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetBillableStatus();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetBillableStatus();
     }
     public void SetRecordQuantity(int index, int val) {
 		try {
@@ -514,8 +481,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordCategory(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetPresence();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetPresence();
     }
     public void SetRecordCategory(int index, string val) {
 		try {
@@ -525,8 +491,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordRegion(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetFieldName();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetFieldName();
     }
     public void SetRecordRegion(int index, string val) {
 		try {
@@ -536,8 +501,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordVendor(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetItemGroupRef();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetItemGroupRef();
     }
     public void SetRecordVendor(int index, string val) {
 		try {
@@ -547,8 +511,7 @@ namespace nsoftware.InQB {
 		}
     }
     public string GetRecordProduct(int index) {
-		string data = ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetItemGroupName();
-		return data;
+		return ((QbXml.Transactions.StandardLineItem) instance.GetLineItems()[index]).GetItemGroupName();
     }
     public void SetRecordProduct(int index, string val) {
 		try {
@@ -564,8 +527,7 @@ namespace nsoftware.InQB {
     /// the method names match.
     /// </summary>
     public string GetCardNumber() {
-	string s = ((QbXml.Transactions.TransactionWithLines) instance).GetXPathText();
-	return s;
+	return ((QbXml.Transactions.TransactionWithLines) instance).GetXPathText();
     }
 
     public void  SetCardNumber(string val) {
@@ -577,8 +539,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetCardHolder() {
-	string s = instance.QueryDataExt();
-	return s;
+	return instance.QueryDataExt();
     }
 
     public void  SetCardHolder(string val) {
@@ -590,8 +551,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetCardExpiry() {
-	string s = instance.IsIncludeLinkedTxns();
-	return s;
+	return instance.IsIncludeLinkedTxns();
     }
 
     public void  SetCardExpiry(string val) {
@@ -614,13 +574,11 @@ namespace nsoftware.InQB {
     }
 
     public string GetCardType() {
-	string s = instance.GetMessageSetId();
-	return s;
+	return instance.GetMessageSetId();
     }
 
     public string GetCardIssuer() {
-	string s = instance.GetConnectionMode();
-	return s;
+	return instance.GetConnectionMode();
     }
 
     /// <summary>
@@ -636,8 +594,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetCardCountry() {
-	string s = ((QbXml.Transactions.QbConnection) instance).GetQbxmlVersion();
-	return s;
+	return ((QbXml.Transactions.QbConnection) instance).GetQbxmlVersion();
     }
 
     public void  SetCardPostalCode(string val) {
@@ -649,13 +606,11 @@ namespace nsoftware.InQB {
     }
 
     public string GetCardMask() {
-	string s = ((QbXml.Transactions.TransactionWithLines) instance).IsIncludeLinkedTxns();
-	return s;
+	return ((QbXml.Transactions.TransactionWithLines) instance).IsIncludeLinkedTxns();
     }
 
     public string GetCardAlias() {
-	string s = ((QbXml.Transactions.TransactionWithLines) instance).GetXChildCount();
-	return s;
+	return ((QbXml.Transactions.TransactionWithLines) instance).GetXChildCount();
     }
 
     public void  SetCardAlias(string val) {
@@ -667,8 +622,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetCardDigest() {
-	string s = ((QbXml.Transactions.TransactionWithLines) instance).QueryDataExt();
-	return s;
+	return ((QbXml.Transactions.TransactionWithLines) instance).QueryDataExt();
     }
 
     public void  SetCardDigest(string val) {
