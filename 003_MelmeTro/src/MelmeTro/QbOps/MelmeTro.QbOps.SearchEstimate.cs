@@ -176,7 +176,7 @@ namespace MelmeTro.QbOps {
 				// closed; other exceptions propagate without closing it.
 				if(exception != null) {
 					CloseQBConnection(ctx,eobjSearch);
-					throw new ProviderException(StringHelper.NC(exception));
+					throw new ProviderException(StringHelper.GetMessage(exception));
 				}
 			}
 		}

@@ -181,7 +181,7 @@ public void Exec(MIRORELContext ctx) {
        } finally {
            if (opException != null) {
                CloseQBConnection(ctx,objSearch);
-               throw new ProviderException(StringHelper.NC(opException));
+               throw new ProviderException(StringHelper.GetMessage(opException));
            }
        }
 }

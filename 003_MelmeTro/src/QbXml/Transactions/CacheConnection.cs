@@ -1495,7 +1495,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
         }
     }
     catch (Exception ex) {
-        message.Append("Error: "  + StringHelper.NC(ex));
+        message.Append("Error: "  + StringHelper.GetMessage(ex));
         if (log) {
             this.WriteLog(message.ToString(),1);
         }
@@ -1768,7 +1768,7 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
         }
     }
     catch (Exception ex) {
-        message.Append("Error: " + StringHelper.NC(ex));
+        message.Append("Error: " + StringHelper.GetMessage(ex));
         this.WriteLog(message.ToString(),1);
         throw ex;
     }
@@ -1867,7 +1867,7 @@ private void Disconnect() {
             this.ExecuteCommand(scriptPath,parameters,0,RequestType.Disconnect);
         }
         catch (Exception ex) {
-            message.Append(" Error: " + StringHelper.NC(ex));
+            message.Append(" Error: " + StringHelper.GetMessage(ex));
             this.WriteLog(message.ToString(),1);            
             return;
         }                
@@ -2135,7 +2135,7 @@ internal  CacheDatabase CreateTempDatabase() {
         TempDatabase.t(this.BuildCacheOptions());
         TempDatabase.Em();
     } catch (Exception ex){
-        String error = "Temp database creation failed. Error: " + StringHelper.NC(ex);
+        String error = "Temp database creation failed. Error: " + StringHelper.GetMessage(ex);
         this.WriteLog(error,3);
         throw new Exception(error);
     }
@@ -2192,7 +2192,7 @@ protected internal void ReleaseResources() {
         try {
             TempDatabase.EA();
         } catch (Exception ex) {
-            String error = "Temp database failed to close. Error: " + StringHelper.NC(ex);
+            String error = "Temp database failed to close. Error: " + StringHelper.GetMessage(ex);
             this.WriteLog(error,3);
             throw new Exception(error);
         }
@@ -2248,7 +2248,7 @@ public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
         result.NextPage = pendingQuery;
     }
     catch (Exception ex) {
-        message.Append("Error: " + StringHelper.NC(ex));
+        message.Append("Error: " + StringHelper.GetMessage(ex));
         this.WriteLog(message.ToString(),1);
         throw ex;
     }

@@ -141,7 +141,7 @@ namespace QbXml.Transactions
 			}
 			catch (System.Exception ex)
 			{
-				logger.Append("Error: " + StringHelper.NC(ex));
+				logger.Append("Error: " + StringHelper.GetMessage(ex));
 				LogMessage(logger.ToString());
 				// Rethrowing with "throw ex" resets the stack trace to this frame; the log entry
 				// is written first so failures are recorded.
@@ -193,7 +193,7 @@ namespace QbXml.Transactions
 					{
 						errBuffer.Append(System.Environment.NewLine);
 					}
-					errBuffer.Append("Sync[" + updateCount + "]: " + StringHelper.NC(_ex));
+					errBuffer.Append("Sync[" + updateCount + "]: " + StringHelper.GetMessage(_ex));
 				}
 
 				updateCount++;
@@ -785,10 +785,10 @@ namespace QbXml.Transactions
 				// A partial update is reported in the error, e.g. "... Cache update affected: 42."
 				if ((nCount > 0) && (SIR.w))
 				{
-					E_ = new System.Exception(StringHelper.NC(E_) + " Cache update affected: " + nCount + ".");
+					E_ = new System.Exception(StringHelper.GetMessage(E_) + " Cache update affected: " + nCount + ".");
 				}
 
-				Session.WriteLog("Cache failed: " + StringHelper.NC(E_), 1);
+				Session.WriteLog("Cache failed: " + StringHelper.GetMessage(E_), 1);
 
 				throw (E_);
 			}
@@ -897,9 +897,9 @@ namespace QbXml.Transactions
 							catch (System.Exception _ex)
 							{
 								Session.WriteLog("Executed query: " + sSchemaQuery + ". ", 1);
-								Session.WriteLog("Temp database failed: " + StringHelper.NC(_ex) + ".", 1);
+								Session.WriteLog("Temp database failed: " + StringHelper.GetMessage(_ex) + ".", 1);
 
-								throw new System.Exception("Unable to create the table in temp database. Detail: " + StringHelper.NC(_ex));
+								throw new System.Exception("Unable to create the table in temp database. Detail: " + StringHelper.GetMessage(_ex));
 							}
 						}
 					}
@@ -924,7 +924,7 @@ namespace QbXml.Transactions
 			{
 				Session.WriteLog("Executed query: " + sQuery + ". ", 1);
 				String sType = bTempCache ? "Temp database failed: " : "Cache failed: ";
-				Session.WriteLog(sType + StringHelper.NC(E_) + ".", 1);
+				Session.WriteLog(sType + StringHelper.GetMessage(E_) + ".", 1);
 
 				// flush db
 				DB.Et();

@@ -100,7 +100,7 @@ namespace QbXml.Transactions
             }
             catch (System.Exception ex)
             {
-                throw new MelmeTro.MIRORELException("500", StringHelper.NC(ex));
+                throw new MelmeTro.MIRORELException("500", StringHelper.GetMessage(ex));
             }
             System.String retVal;
             if (StringUtil.EA(attrName, QuickBooksQueryAttributes.StartModifiedDateAttr))

@@ -172,9 +172,6 @@ namespace QbXml.Transactions
 		public static string GetBaseName(object o) { return Ng(o); }
 		public static string GetMethodName(object o) { return Ng(o); }
 		public static string UpperCaseFirstChar(object o) { return Ng(o); }
-
-		/// <summary>The exception's message, the text a wrapping ProviderException carries on.</summary>
-		public static string NC(Exception e) { return e.Message; }
 		public static string GetMessage(Exception e) { return e.Message; }
 		public static string ToString(Exception e) { return e.Message; }
 		public static string ThrowableToString(Exception e) { return e.Message; }
