@@ -876,11 +876,11 @@ public void LoadSchemaCaches(SqlCommand command) {
     tableSchemas.Clear();
 
     AttributeList<SelectColumn> definitions = null;
-    if (command.b() != null) {
-        definitions = command.b().afp;
+    if (command.GetSelect() != null) {
+        definitions = command.GetSelect().afp;
     }
-    else if (command.g() != null && command.g().agc != null) {
-        definitions = command.g().agc.afp;
+    else if (command.GetCache() != null && command.GetCache().agc != null) {
+        definitions = command.GetCache().agc.afp;
     }
     
     if (definitions != null) {
@@ -1172,7 +1172,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         int count = 1;
         if (this.ResultCache != null) {
             SqlCommand command = this.ResultCache.GetCommand();
-            if (command.EE() != null) {
+            if (command.GetDesignTimeSchemaQuery() != null) {
                 this.hasQueryCriteria = true;
             }
             count++;
@@ -1219,24 +1219,24 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
     if (requestType == RequestType.Data && this.ResultCache != null) {
         SqlCommand command = this.ResultCache.GetCommand();
         
-        if (command.b() != null && command.b().afr != null){
-            Object result = command.b().afr.s();
+        if (command.GetSelect() != null && command.GetSelect().afr != null){
+            Object result = command.GetSelect().afr.s();
             if (result.Equals(false)){
                 LineItemGroupList empty = new LineItemGroupList();
                 return empty;
             }
             if (result.Equals(true)) {
-                command.b().afr = null;
+                command.GetSelect().afr = null;
             }
             else {
-                command.b().afr = (ICriterion)result;
+                command.GetSelect().afr = (ICriterion)result;
             } 
         }
         
-        if (command.J() != null) {
+        if (command.GetCreate() != null) {
             RSBItem output = engineConnection.GetOutputItem();
             ((QbItemWrapper)output).SetEngineItem(true);
-            using (SnapshotEnumerator<@if> columns = command.J().K.Enumerate()) {
+            using (SnapshotEnumerator<@if> columns = command.GetCreate().K.Enumerate()) {
                 while (columns.MoveNext()) {
                     @if column = columns.get_Current();
                     output.SetAttr("columnname#",column.agg);
@@ -2233,7 +2233,7 @@ public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
     pendingQuery = result.NextPage;
     ResultCache = pendingQuery.ResultCache;
     InfoBuilder message = new InfoBuilder();
-    message.Append("Executed query [" + ResultCache.GetCommand().v() + "]. NextToken: [" + pendingQuery.Token + "]. ");
+    message.Append("Executed query [" + ResultCache.GetCommand().GetText() + "]. NextToken: [" + pendingQuery.Token + "]. ");
     long start = ClockUtil.Eq();
     LineItemGroupList rows = null;
     try {

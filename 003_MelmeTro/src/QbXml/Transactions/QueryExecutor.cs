@@ -47,9 +47,9 @@ namespace QbXml.Transactions
 		public DataResult Execute(SqlCommand COMMAND)
 		{
 			// support for updategram execution
-			if (COMMAND.Ew() != null)
+			if (COMMAND.GetUpdategram() != null)
 			{
-				return ProcessUpdategram(COMMAND.Ew());
+				return ProcessUpdategram(COMMAND.GetUpdategram());
 			}
 			else
 			{
@@ -61,7 +61,7 @@ namespace QbXml.Transactions
 		private DataResult ProcessCommand(SqlCommand COMMAND)
 		{
 			InfoBuilder logger = new InfoBuilder();
-			logger.Append("Executed query: [" + COMMAND.v() + "].");
+			logger.Append("Executed query: [" + COMMAND.GetText() + "].");
 
 			if (Mode == 2)
 			{
@@ -69,16 +69,16 @@ namespace QbXml.Transactions
 			}
 
 			// fix for execute syntax
-			if (COMMAND.E == null)
+			if (COMMAND.Statement == null)
 			{
 				// Upper-cased despite the name, so "exec" and "Exec" match too; "EXECUTE" already
 				// starts with "EXEC", so the second test never adds a match.
-				string sLowerCase = COMMAND.v().ToUpper();
+				string sLowerCase = COMMAND.GetText().ToUpper();
 				if (sLowerCase.StartsWith("EXEC") || sLowerCase.StartsWith("EXECUTE"))
 				{
 					// Rebuilding the command from its text gives it a parsed form for the checks
 					// that follow.
-					COMMAND = SqlCommand.t(COMMAND.v());
+					COMMAND = SqlCommand.Parse(COMMAND.GetText());
 				}
 			}
 
@@ -96,13 +96,13 @@ namespace QbXml.Transactions
 				{
 					// Commands that fail the SqlCommand.u test are reparsed rather than
 					// auto-cached.
-					if (SqlCommand.u(COMMAND.v()))
+					if (SqlCommand.ReturnsRows(COMMAND.GetText()))
 					{
 						bAutoCache = true;
 					}
 					else
 					{
-						COMMAND = SqlCommand.t(COMMAND.v());
+						COMMAND = SqlCommand.Parse(COMMAND.GetText());
 					}
 				}
 
@@ -182,7 +182,7 @@ namespace QbXml.Transactions
 						{
 							throw new System.Exception("Transaction is not supported.");
 						}
-						ProcessCommand(SqlCommand.t(myNL.P(0).m()));
+						ProcessCommand(SqlCommand.Parse(myNL.P(0).m()));
 					}
 				}
 				catch (System.Exception _ex)
@@ -216,7 +216,7 @@ namespace QbXml.Transactions
 		private void Challenge(SqlCommand COMMAND)
 		{
 			// Commands with a join are refused unless the IsJoinSupport default is enabled.
-			if ((COMMAND.b() != null) && (COMMAND.b().afu.Count() > 0) && (!QuickBooksDefaults.Store.E("IsJoinSupport")))
+			if ((COMMAND.GetSelect() != null) && (COMMAND.GetSelect().afu.Count() > 0) && (!QuickBooksDefaults.Store.E("IsJoinSupport")))
 			{
 				throw QbXml.Transactions.EngineErrors.FromCode(402);
 			}
@@ -257,15 +257,15 @@ namespace QbXml.Transactions
 			// finally the source.
 			if (Phase == 1 && Command.z() == null)
 			{
-				if (Command.EE() != null)
+				if (Command.GetDesignTimeSchemaQuery() != null)
 				{
 					return this.ReadDesignTimeSchema();
 				}
-				else if (Command.EN() != null)
+				else if (Command.GetInternalQuery() != null)
 				{
 					return this.ReadInternalQuery(MODE, P, REC);
 				}
-				else if (Command.Ei() != null)
+				else if (Command.GetTruncateQuery() != null)
 				{
 					// Truncation is skipped while offline and returns an empty result instead of
 					// failing.
@@ -276,9 +276,9 @@ namespace QbXml.Transactions
 
 					return this.TruncateCache();
 				}
-				else if (Command.L() != null)
+				else if (Command.GetResetCache() != null)
 				{
-					ResetCache(Command.L());
+					ResetCache(Command.GetResetCache());
 					REC[0] = 0;
 					return new EmptyResult();
 				}
@@ -298,7 +298,7 @@ namespace QbXml.Transactions
 					{
 						cacheDb.Em();
 
-						string newCmdText = Command.v();
+						string newCmdText = Command.GetText();
 
 						// create a new command with updated table name
 						SqlCommand newCommand = null;
@@ -308,7 +308,7 @@ namespace QbXml.Transactions
 						{
 							try
 							{
-								newCommand = SqlCommand.P(newCmdText, true);
+								newCommand = SqlCommand.Parse(newCmdText, true);
 								newCmdText = cacheDb.q(newCommand);
 							}
 							catch (System.Exception _ex)
@@ -316,7 +316,7 @@ namespace QbXml.Transactions
 							}
 						}
 
-						if (SqlCommand.u(Command.v()))
+						if (SqlCommand.ReturnsRows(Command.GetText()))
 						{
 							CommandBehavior eVb = ColumnLookup.f(MODE) | CommandBehavior.KeyInfo;
 
@@ -334,7 +334,7 @@ namespace QbXml.Transactions
 						else
 						{
 							// The non-query branch runs against the unnormalized text.
-							REC[0] = cacheDb.h(Command.v(), P);
+							REC[0] = cacheDb.h(Command.GetText(), P);
 
 							// flush db
 
@@ -348,7 +348,7 @@ namespace QbXml.Transactions
 					{
 						// Offline with the cache off: cache statements have no effect and succeed
 						// with 0 rows.
-						if (Command.g() != null)
+						if (Command.GetCache() != null)
 						{
 							REC[0] = 0;
 							return new EmptyResult();
@@ -372,7 +372,7 @@ namespace QbXml.Transactions
 				{
 					return this.ReadFromTempCache(Command, MODE, P, REC);
 				}
-				else if (Command.g() != null)
+				else if (Command.GetCache() != null)
 				{
 					return this.ExecuteCacheStatement(Command, P, REC);
 				}
@@ -384,7 +384,7 @@ namespace QbXml.Transactions
 					// The query cache is used only online, outside schema-only mode, and for reads
 					// without joins.
 					if (queryCache != null && !Session.IsOffline() && (MODE & 2) == 0 &&
-						Command.b() != null && Command.b().afu.Count() <= 0)
+						Command.GetSelect() != null && Command.GetSelect().afu.Count() <= 0)
 					{
 						ds = queryCache.R(this);
 					}
@@ -414,7 +414,7 @@ namespace QbXml.Transactions
 				if (Session.ps != null)
 				{
 					CommandBehavior eVb = ColumnLookup.f(MODE) | CommandBehavior.KeyInfo;
-					System.Data.IDataReader reader = Session.ps.N(Command.v(), eVb, P);
+					System.Data.IDataReader reader = Session.ps.N(Command.GetText(), eVb, P);
 					return new ReaderResult((CacheDatabase)Session.ps, reader);
 				}
 
@@ -443,7 +443,7 @@ namespace QbXml.Transactions
 			// Indexing needs IndexLocation; when it is empty the result is returned unwrapped.
 			if (!StringHelper.IsNullOrEmpty(Session.GetSetting("IndexLocation")))
 				indexer = new AutoIndexer(Session.GetSetting("IndexLocation"), Session.GetSetting("Location"));
-			B = Command.b();
+			B = Command.GetSelect();
 			if ((indexer != null) && (B != null))
 			{
 				bool save = false;
@@ -491,7 +491,7 @@ namespace QbXml.Transactions
 		{
 			SelectStatement B;
 
-			B = Command.b();
+			B = Command.GetSelect();
 
 			if ((cache != null) && (B != null))
 			{
@@ -566,12 +566,12 @@ namespace QbXml.Transactions
 				throw new System.Exception("Cannot execute command from cache if it has not been configured.");
 			}
 
-			if (!(CMD.E is CacheStatement))
+			if (!(CMD.Statement is CacheStatement))
 			{
 				return new EmptyResult();
 			}
 
-			CacheStatement SELECTIR = (CacheStatement)CMD.E;
+			CacheStatement SELECTIR = (CacheStatement)CMD.Statement;
 
 			if (SELECTIR.t() || (SELECTIR.agc is SelectStatement))
 			{
@@ -589,8 +589,8 @@ namespace QbXml.Transactions
 		{
 			REC[0] = 0;
 
-			CacheStatement SIR = (CacheStatement)CMD.E;
-			SqlCommand cacheCommand = SqlCommand.m(SIR.agc);
+			CacheStatement SIR = (CacheStatement)CMD.Statement;
+			SqlCommand cacheCommand = SqlCommand.FromStatement(SIR.agc);
 			string Q = SIR.afq;
 
 			// The session's result helper is swapped for the inner read and restored in finally,
@@ -681,7 +681,7 @@ namespace QbXml.Transactions
 		{
 			REC[0] = 0;
 
-			CacheStatement SIR = (CacheStatement)CMD.E;
+			CacheStatement SIR = (CacheStatement)CMD.Statement;
 
 			// A table rename is applied in the database first, and every later step then uses the
 			// new name.
@@ -696,7 +696,7 @@ namespace QbXml.Transactions
 				return new EmptyResult();
 			}
 
-			SqlCommand cacheCommand = SqlCommand.m(SIR.agc);
+			SqlCommand cacheCommand = SqlCommand.FromStatement(SIR.agc);
 
 			string Q = SIR.afq;
 
@@ -805,11 +805,11 @@ namespace QbXml.Transactions
 
 		private bool IsCacheTable(SqlCommand CMD)
 		{
-			if (CMD.E == null)
+			if (CMD.Statement == null)
 			{
 				return false;
 			}
-			string Q = CMD.E.afq;
+			string Q = CMD.Statement.afq;
 			return CacheKeyUtil.N(Q);
 		}
 
@@ -817,11 +817,11 @@ namespace QbXml.Transactions
 
 		private bool IsTempTable(SqlCommand CMD)
 		{
-			if (CMD.E == null)
+			if (CMD.Statement == null)
 			{
 				return false;
 			}
-			string tableName = CMD.E.afq;
+			string tableName = CMD.Statement.afq;
 			return CacheKeyUtil.i(tableName);
 		}
 
@@ -865,10 +865,10 @@ namespace QbXml.Transactions
 			REC[0] = 0;
 
 			// The name is normalized on the command itself, so the caller's command is changed.
-			string Q = this.NormalizeTableName(CMD.E.afq);
+			string Q = this.NormalizeTableName(CMD.Statement.afq);
 
 			// reset the table name
-			CMD.E.afq = Q;
+			CMD.Statement.afq = Q;
 
 			// query final statement and the temp / actual table name might be different. 
 			// ex: its possible that the server returns same data with "one" and "ONE" as tablenames..
@@ -891,7 +891,7 @@ namespace QbXml.Transactions
 							string sSchemaQuery = "CACHE SCHEMA ONLY SELECT * FROM [" + Q + "]";
 							try
 							{
-								this.WriteCacheUpdate(DB, SqlCommand.t(sSchemaQuery), new AttributeList<ColumnInfo>(), new int[1], false);
+								this.WriteCacheUpdate(DB, SqlCommand.Parse(sSchemaQuery), new AttributeList<ColumnInfo>(), new int[1], false);
 
 							}
 							catch (System.Exception _ex)
@@ -940,17 +940,17 @@ namespace QbXml.Transactions
 				return CMD;
 			}
 
-			if (Command.E == null)
+			if (Command.Statement == null)
 			{
 				throw new System.Exception("Trying to execute non text command in cache.");
 			}
 
-			SqlStatement source = Command.E.t();
+			SqlStatement source = Command.Statement.t();
 
 			// Maps the source table name to its cache-side name.
 			source.afq = CacheKeyUtil.R(source.afq);
 
-			SqlCommand COMMANDRef = SqlCommand.m(source);
+			SqlCommand COMMANDRef = SqlCommand.FromStatement(source);
 			return COMMANDRef;
 		}
 
@@ -974,7 +974,7 @@ namespace QbXml.Transactions
 
 			Session.MetadataStore = cacheDb;
 
-			SqlCommand B = SqlCommand.t("CACHE WITH TRUNCATE " + Command.Ei().K);
+			SqlCommand B = SqlCommand.Parse("CACHE WITH TRUNCATE " + Command.GetTruncateQuery().K);
 
 			int[] nRecords = new int[1];
 			DataResult select = this.WriteCacheUpdate(cacheDb, B, Parameters != null ? Parameters : new AttributeList<ColumnInfo>(), nRecords, false);
@@ -998,10 +998,10 @@ namespace QbXml.Transactions
 			{
 				cacheDb.Em();
 
-				string sTableName = Command.EN().afq;
+				string sTableName = Command.GetInternalQuery().afq;
 
 				// execute the final..
-				IDataReader reader = cacheDb.K(Command.EN().K, CommandBehavior.KeyInfo, Parameters);
+				IDataReader reader = cacheDb.K(Command.GetInternalQuery().K, CommandBehavior.KeyInfo, Parameters);
 
 				//get columninfo of this table
 
@@ -1046,7 +1046,7 @@ namespace QbXml.Transactions
 				// reaches the cleanup below.
 				if (cacheDb != null)
 				{
-					IDataReader reader = cacheDb.K(Command.EE().K, CommandBehavior.Default, Parameters);
+					IDataReader reader = cacheDb.K(Command.GetDesignTimeSchemaQuery().K, CommandBehavior.Default, Parameters);
 
 					ReaderResult result = new ReaderResult(cacheDb, reader);
 					result.SetCloseDatabase(false);
@@ -1079,7 +1079,7 @@ namespace QbXml.Transactions
 
 		private bool HasResultSet(SqlCommand CMD)
 		{
-			return ((CMD.b() != null) || (CMD.x() != null) || (CMD.EE() != null) || (CMD.EN() != null));
+			return ((CMD.GetSelect() != null) || (CMD.GetExec() != null) || (CMD.GetDesignTimeSchemaQuery() != null) || (CMD.GetInternalQuery() != null));
 		}
 
 		private string NormalizeTableName(string NAME)
@@ -1101,10 +1101,10 @@ namespace QbXml.Transactions
 
 		public static bool IsSystemTable(SqlCommand CMD)
 		{
-			if (CMD.b() == null) return false;
+			if (CMD.GetSelect() == null) return false;
 
 			// support capital case sys_ tables..
-			string sMyTableName = CMD.b().afq.ToLower();
+			string sMyTableName = CMD.GetSelect().afq.ToLower();
 			// The match is case-insensitive, e.g. "SYS_Tables" counts as a system table.
 			return sMyTableName.StartsWith("sys_");
 		}

@@ -112,13 +112,13 @@ namespace QbXml.Transactions
                 {
                     // Criteria are read from K.b() when present. For modified dates only, K.x() is
                     // tried as a second source when K.b() has no afr.
-                    if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                    if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                     {
-                        AppendStartModifiedDate(context.Command.b().afr, builder, context.Parameters);
+                        AppendStartModifiedDate(context.Command.GetSelect().afr, builder, context.Parameters);
                     }
-                    else if (context.Command != null && context.Command.x() != null && context.Command.x().afr != null)
+                    else if (context.Command != null && context.Command.GetExec() != null && context.Command.GetExec().afr != null)
                     {
-                        AppendStartModifiedDate(context.Command.x().afr, builder, context.Parameters);
+                        AppendStartModifiedDate(context.Command.GetExec().afr, builder, context.Parameters);
                     }
                 }
                 retVal = builder.ToString();
@@ -128,13 +128,13 @@ namespace QbXml.Transactions
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (!result.Equals("Templates"))
                 {
-                    if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                    if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                     {
-                        AppendEndModifiedDate(context.Command.b().afr, builder, context.Parameters);
+                        AppendEndModifiedDate(context.Command.GetSelect().afr, builder, context.Parameters);
                     }
-                    else if (context.Command != null && context.Command.x() != null && context.Command.x().afr != null)
+                    else if (context.Command != null && context.Command.GetExec() != null && context.Command.GetExec().afr != null)
                     {
-                        AppendEndModifiedDate(context.Command.x().afr, builder, context.Parameters);
+                        AppendEndModifiedDate(context.Command.GetExec().afr, builder, context.Parameters);
                     }
                 }
                 retVal = builder.ToString();
@@ -144,18 +144,18 @@ namespace QbXml.Transactions
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 // The transaction-date, balance, reference, entity, item, account and class
                 // attributes read only K.b(). They apply to Templates as well.
-                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                 {
-                    AppendStartTxnDate(context.Command.b().afr, builder, context.Parameters);
+                    AppendStartTxnDate(context.Command.GetSelect().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EndTxnDateAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                 {
-                    AppendEndTxnDate(context.Command.b().afr, builder, context.Parameters);
+                    AppendEndTxnDate(context.Command.GetSelect().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
@@ -164,9 +164,9 @@ namespace QbXml.Transactions
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (!result.Equals("Templates"))
                 {
-                    if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                    if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                     {
-                        AppendNameMatchType(context.Command.b().afr, builder, context.Parameters);
+                        AppendNameMatchType(context.Command.GetSelect().afr, builder, context.Parameters);
                     }
                 }
                 retVal = builder.ToString();
@@ -174,27 +174,27 @@ namespace QbXml.Transactions
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ReferenceNumberMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                 {
-                    AppendReferenceNumberMatchType(context.Command.b().afr, builder, context.Parameters);
+                    AppendReferenceNumberMatchType(context.Command.GetSelect().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.MaxBalanceAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                 {
-                    AppendMaxBalance(context.Command.b().afr, builder, context.Parameters);
+                    AppendMaxBalance(context.Command.GetSelect().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.MinBalanceAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                 {
-                    AppendMinBalance(context.Command.b().afr, builder, context.Parameters);
+                    AppendMinBalance(context.Command.GetSelect().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
@@ -203,9 +203,9 @@ namespace QbXml.Transactions
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (!result.Equals("Templates"))
                 {
-                    if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                    if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                     {
-                        AppendName(context.Command.b().afr, builder, context.Parameters);
+                        AppendName(context.Command.GetSelect().afr, builder, context.Parameters);
                     }
                 }
                 retVal = builder.ToString();
@@ -213,81 +213,81 @@ namespace QbXml.Transactions
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EntityAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                 {
-                    AppendEntity(context.Command.b().afr, builder, context.Parameters);
+                    AppendEntity(context.Command.GetSelect().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ItemAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                 {
-                    AppendItem(context.Command.b().afr, builder, context.Parameters);
+                    AppendItem(context.Command.GetSelect().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.AccountAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                 {
-                    AppendAccount(context.Command.b().afr, builder, context.Parameters);
+                    AppendAccount(context.Command.GetSelect().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ClassAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                 {
-                    AppendClass(context.Command.b().afr, builder, context.Parameters);
+                    AppendClass(context.Command.GetSelect().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ReferenceNumberAttr))
             {
                 System.Text.StringBuilder builder2 = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                 {
-                    AppendReferenceNumber(context.Command.b().afr, builder2, context.Parameters);
+                    AppendReferenceNumber(context.Command.GetSelect().afr, builder2, context.Parameters);
                 }
                 retVal = builder2.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.AccountMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                 {
-                    AppendAccountMatchType(context.Command.b().afr, builder, context.Parameters);
+                    AppendAccountMatchType(context.Command.GetSelect().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EntityMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                 {
-                    AppendEntityMatchType(context.Command.b().afr, builder, context.Parameters);
+                    AppendEntityMatchType(context.Command.GetSelect().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ItemMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                 {
-                    AppendItemMatchType(context.Command.b().afr, builder, context.Parameters);
+                    AppendItemMatchType(context.Command.GetSelect().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ClassMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                 {
-                    AppendClassMatchType(context.Command.b().afr, builder, context.Parameters);
+                    AppendClassMatchType(context.Command.GetSelect().afr, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
@@ -295,9 +295,9 @@ namespace QbXml.Transactions
             {
                 // Validation runs only for this attribute and always yields an empty string. A
                 // rejected column therefore surfaces as an exception from GetAttr.
-                if (context.Command != null && context.Command.b() != null && context.Command.b().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
                 {
-                    ValidateCriteria(context.Command.b().afr, context.Parameters);
+                    ValidateCriteria(context.Command.GetSelect().afr, context.Parameters);
                 }
                 retVal = "";
             }

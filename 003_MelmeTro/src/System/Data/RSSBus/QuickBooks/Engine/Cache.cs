@@ -393,7 +393,7 @@ namespace QbXml.Transactions
 
 		public CacheSchema(SqlCommand command, CacheConnection session)
 		{
-			SelectStatement select = command.b();
+			SelectStatement select = command.GetSelect();
 			AllColumns = select != null && select.AllColumns;
 			if (select != null)
 			{

@@ -225,7 +225,7 @@ namespace QbXml.Transactions
 
 		internal DataResult i(SqlCommand command, AttributeList<ColumnInfo> parameters)
 		{
-			string name = command.b().afq.ToLowerInvariant();
+			string name = command.GetSelect().afq.ToLowerInvariant();
 			DataTable table = new DataTable(name);
 			if (name == "sys_tables")
 			{
@@ -248,10 +248,10 @@ namespace QbXml.Transactions
 			}
 			else
 			{
-				throw new Exception("System table [" + command.b().afq + "] does not exist. Use sys_tables or sys_tablecolumns.");
+				throw new Exception("System table [" + command.GetSelect().afq + "] does not exist. Use sys_tables or sys_tablecolumns.");
 			}
 			DataTable selected = table;
-			SelectStatement select = command.b();
+			SelectStatement select = command.GetSelect();
 			if (select.afr != null)
 			{
 				selected = table.Clone();

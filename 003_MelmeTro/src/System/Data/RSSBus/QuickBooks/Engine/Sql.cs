@@ -12,61 +12,61 @@ namespace QbXml.Transactions
 	public class SqlCommand
 	{
 		/// <summary>The parsed statement; null when the text is not SQL (a bare procedure or table name).</summary>
-		public SqlStatement E;
+		public SqlStatement Statement;
 		protected string text = "";
 
 		public SqlCommand() { }
 
 		/// <summary>The command text as given.</summary>
-		public string v() { return text; }
+		public string GetText() { return text; }
 
 		/// <summary>The text the temp database runs.</summary>
 		public string ER() { return text; }
 
 		/// <summary>The SELECT, or null.</summary>
-		public SelectStatement b() { return E as SelectStatement; }
+		public SelectStatement GetSelect() { return Statement as SelectStatement; }
 
 		/// <summary>The EXEC, or null.</summary>
-		public ExecStatement x() { return E as ExecStatement; }
+		public ExecStatement GetExec() { return Statement as ExecStatement; }
 
 		/// <summary>A CACHE statement; this engine parses none.</summary>
-		public CacheStatement g() { return E as CacheStatement; }
+		public CacheStatement GetCache() { return Statement as CacheStatement; }
 
 		/// <summary>Design-time schema, internal, truncate, reset, create and updategram forms; this engine parses none of them.</summary>
-		public InternalQuery EE() { return null; }
-		public InternalQuery EN() { return null; }
-		public InternalQuery Ei() { return null; }
-		public ResetCacheQuery L() { return null; }
-		public CreateQuery J() { return null; }
-		public Updategram Ew() { return null; }
+		public InternalQuery GetDesignTimeSchemaQuery() { return null; }
+		public InternalQuery GetInternalQuery() { return null; }
+		public InternalQuery GetTruncateQuery() { return null; }
+		public ResetCacheQuery GetResetCache() { return null; }
+		public CreateQuery GetCreate() { return null; }
+		public Updategram GetUpdategram() { return null; }
 		public object z() { return null; }
 		public object y() { return null; }
 
 		/// <summary>Parses one statement.</summary>
-		public static SqlCommand t(string sql)
+		public static SqlCommand Parse(string sql)
 		{
 			SqlCommand c = new SqlCommand();
 			c.text = sql == null ? "" : sql.Trim();
-			c.E = new StatementParser(c.text).ParseStatement();
+			c.Statement = new StatementParser(c.text).ParseStatement();
 			return c;
 		}
 
-		public static SqlCommand P(string sql, bool normalize)
+		public static SqlCommand Parse(string sql, bool normalize)
 		{
-			return t(sql);
+			return Parse(sql);
 		}
 
 		/// <summary>Wraps a statement tree.</summary>
-		public static SqlCommand m(SqlStatement statement)
+		public static SqlCommand FromStatement(SqlStatement statement)
 		{
 			SqlCommand c = new SqlCommand();
-			c.E = statement;
+			c.Statement = statement;
 			c.text = statement.A();
 			return c;
 		}
 
 		/// <summary>Whether the text is a query that returns rows.</summary>
-		public static bool u(string sql)
+		public static bool ReturnsRows(string sql)
 		{
 			return sql != null && sql.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase);
 		}
@@ -96,7 +96,7 @@ namespace QbXml.Transactions
 			c.text = sql == null ? "" : sql.Trim();
 			if (StatementParser.LooksLikeSql(c.text))
 			{
-				c.E = new StatementParser(c.text).ParseStatement();
+				c.Statement = new StatementParser(c.text).ParseStatement();
 			}
 			return c;
 		}

@@ -162,11 +162,11 @@ namespace QbXml.Transactions
 
 		public DataResult Run(int mode, int[] affected)
 		{
-			SqlStatement statement = command.E;
+			SqlStatement statement = command.Statement;
 			if (statement == null)
 			{
-				string name = command.v().Trim();
-				if (commandType == 512) statement = SqlCommand.t("SELECT * FROM [" + name + "]").E;
+				string name = command.GetText().Trim();
+				if (commandType == 512) statement = SqlCommand.Parse("SELECT * FROM [" + name + "]").Statement;
 				else statement = new ExecStatement { afq = name };
 			}
 			if (statement is SelectStatement) return Select((SelectStatement)statement, mode);
@@ -292,7 +292,7 @@ namespace QbXml.Transactions
 			if (id != null && table.IsLineItem && id.IndexOf('|') >= 0) id = id.Substring(0, id.IndexOf('|'));
 			if (id != null) input.SetAttr("id", id);
 			if (withAggregates) SetAggregateInputs(table, input);
-			List<RSBItem> items = HostBridge.Call(session, "quickbooksadoSearch", input, Describe(command.E, table));
+			List<RSBItem> items = HostBridge.Call(session, "quickbooksadoSearch", input, Describe(command.Statement, table));
 			List<Dictionary<string, string>> rows = new List<Dictionary<string, string>>();
 			foreach (RSBItem item in items)
 			{
@@ -482,7 +482,7 @@ namespace QbXml.Transactions
 			RSBItem query = HostBridge.NewItem(session);
 			query.SetAttr("table", table == null ? statement.afq : table.Name);
 			query.SetAttr("tablename", table == null ? statement.afq : table.Name);
-			query.SetAttr("query", command.v());
+			query.SetAttr("query", command.GetText());
 			query.SetAttr("_hashcode", "" + command.GetHashCode());
 			if (statement is SelectStatement)
 			{
