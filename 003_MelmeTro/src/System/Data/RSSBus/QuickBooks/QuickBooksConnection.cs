@@ -310,52 +310,52 @@ namespace System.Data.RSSBus.QuickBooks {
       try {
         // Every option is handed to the engine by name before it is started; a new connection
         // option must be added here too or Open will not pass it on.
-        mk.R("ApplicationId", ConnectionOptions.ApplicationId);
-        mk.R("ApplicationName", ConnectionOptions.ApplicationName);
-        mk.R("AutoCache", ConnectionOptions.AutoCache.ToString());
-        mk.R("CacheConnection", ConnectionOptions.CacheConnection);
-        mk.R("CacheLocation", ConnectionOptions.CacheLocation);
-        mk.R("CacheMetadata", ConnectionOptions.CacheMetadata.ToString());
-        mk.R("CacheProvider", ConnectionOptions.CacheProvider);
-        mk.R("CompanyFile", ConnectionOptions.CompanyFile);
-        mk.R("ConnectionTicket", ConnectionOptions.ConnectionTicket);
-        mk.R("DelayAfterClose", ConnectionOptions.DelayAfterClose);
-        mk.R("FirewallPassword", ConnectionOptions.FirewallPassword);
-        mk.R("FirewallPort", ConnectionOptions.FirewallPort);
-        mk.R("FirewallServer", ConnectionOptions.FirewallServer);
-        mk.R("FirewallType", ConnectionOptions.FirewallType);
-        mk.R("FirewallUser", ConnectionOptions.FirewallUser);
-        mk.R("IncludeLineItems", ConnectionOptions.IncludeLineItems);
-        mk.R("IncludeLinkedTxns", ConnectionOptions.IncludeLinkedTxns);
-        mk.R("Location", ConnectionOptions.Location);
-        mk.R("Logfile", ConnectionOptions.Logfile);
-        mk.R("Offline", ConnectionOptions.Offline.ToString());
-        mk.R("OnlineLogin", ConnectionOptions.OnlineLogin);
-        mk.R("Other", ConnectionOptions.Other);
-        mk.R("Password", ConnectionOptions.Password);
-        mk.R("ProxyAuthScheme", ConnectionOptions.ProxyAuthScheme);
-        mk.R("ProxyAutoDetect", ConnectionOptions.ProxyAutoDetect.ToString());
-        mk.R("ProxyPassword", ConnectionOptions.ProxyPassword);
-        mk.R("ProxyPort", ConnectionOptions.ProxyPort);
-        mk.R("ProxyServer", ConnectionOptions.ProxyServer);
-        mk.R("ProxySSLType", ConnectionOptions.ProxySSLType);
-        mk.R("ProxyUser", ConnectionOptions.ProxyUser);
-        mk.R("PseudoColumns", ConnectionOptions.PseudoColumns);
-        mk.R("QBXMLVersion", ConnectionOptions.QBXMLVersion);
-        mk.R("QueryCache", ConnectionOptions.QueryCache);
-        mk.R("RTK", ConnectionOptions.RTK);
-        mk.R("SessionTicket", ConnectionOptions.SessionTicket);
-        mk.R("SSLAcceptServerCert", ConnectionOptions.SSLAcceptServerCert);
-        mk.R("SSLCert", ConnectionOptions.SSLCert);
-        mk.R("Tables", ConnectionOptions.Tables);
-        mk.R("Timeout", ConnectionOptions.Timeout);
-        mk.R("URL", ConnectionOptions.URL);
-        mk.R("User", ConnectionOptions.User);
-        mk.R("Verbosity", ConnectionOptions.Verbosity);
+        mk.PutSetting("ApplicationId", ConnectionOptions.ApplicationId);
+        mk.PutSetting("ApplicationName", ConnectionOptions.ApplicationName);
+        mk.PutSetting("AutoCache", ConnectionOptions.AutoCache.ToString());
+        mk.PutSetting("CacheConnection", ConnectionOptions.CacheConnection);
+        mk.PutSetting("CacheLocation", ConnectionOptions.CacheLocation);
+        mk.PutSetting("CacheMetadata", ConnectionOptions.CacheMetadata.ToString());
+        mk.PutSetting("CacheProvider", ConnectionOptions.CacheProvider);
+        mk.PutSetting("CompanyFile", ConnectionOptions.CompanyFile);
+        mk.PutSetting("ConnectionTicket", ConnectionOptions.ConnectionTicket);
+        mk.PutSetting("DelayAfterClose", ConnectionOptions.DelayAfterClose);
+        mk.PutSetting("FirewallPassword", ConnectionOptions.FirewallPassword);
+        mk.PutSetting("FirewallPort", ConnectionOptions.FirewallPort);
+        mk.PutSetting("FirewallServer", ConnectionOptions.FirewallServer);
+        mk.PutSetting("FirewallType", ConnectionOptions.FirewallType);
+        mk.PutSetting("FirewallUser", ConnectionOptions.FirewallUser);
+        mk.PutSetting("IncludeLineItems", ConnectionOptions.IncludeLineItems);
+        mk.PutSetting("IncludeLinkedTxns", ConnectionOptions.IncludeLinkedTxns);
+        mk.PutSetting("Location", ConnectionOptions.Location);
+        mk.PutSetting("Logfile", ConnectionOptions.Logfile);
+        mk.PutSetting("Offline", ConnectionOptions.Offline.ToString());
+        mk.PutSetting("OnlineLogin", ConnectionOptions.OnlineLogin);
+        mk.PutSetting("Other", ConnectionOptions.Other);
+        mk.PutSetting("Password", ConnectionOptions.Password);
+        mk.PutSetting("ProxyAuthScheme", ConnectionOptions.ProxyAuthScheme);
+        mk.PutSetting("ProxyAutoDetect", ConnectionOptions.ProxyAutoDetect.ToString());
+        mk.PutSetting("ProxyPassword", ConnectionOptions.ProxyPassword);
+        mk.PutSetting("ProxyPort", ConnectionOptions.ProxyPort);
+        mk.PutSetting("ProxyServer", ConnectionOptions.ProxyServer);
+        mk.PutSetting("ProxySSLType", ConnectionOptions.ProxySSLType);
+        mk.PutSetting("ProxyUser", ConnectionOptions.ProxyUser);
+        mk.PutSetting("PseudoColumns", ConnectionOptions.PseudoColumns);
+        mk.PutSetting("QBXMLVersion", ConnectionOptions.QBXMLVersion);
+        mk.PutSetting("QueryCache", ConnectionOptions.QueryCache);
+        mk.PutSetting("RTK", ConnectionOptions.RTK);
+        mk.PutSetting("SessionTicket", ConnectionOptions.SessionTicket);
+        mk.PutSetting("SSLAcceptServerCert", ConnectionOptions.SSLAcceptServerCert);
+        mk.PutSetting("SSLCert", ConnectionOptions.SSLCert);
+        mk.PutSetting("Tables", ConnectionOptions.Tables);
+        mk.PutSetting("Timeout", ConnectionOptions.Timeout);
+        mk.PutSetting("URL", ConnectionOptions.URL);
+        mk.PutSetting("User", ConnectionOptions.User);
+        mk.PutSetting("Verbosity", ConnectionOptions.Verbosity);
         // Extra properties are applied after the named options, so an extra key that repeats a
         // named one is sent to the engine a second time, after the first.
         foreach(KeyValuePair<string,string> kvp in ConnectionOptions.GetExtraProperties()){
-          mk.R(kvp.Key, kvp.Value);
+          mk.PutSetting(kvp.Key, kvp.Value);
         }
         // State is captured before Es runs so that StateChange fires only when opening actually
         // changes the state.

@@ -139,12 +139,6 @@ namespace QbXml.Transactions
 		/// <summary>Set by the connection's licence check; see QuickBooksConnection.EnsureLicense.</summary>
 		internal int rt;
 
-		/// <summary>Sets a connection option by name.</summary>
-		public void R(string name, string value)
-		{
-			PutSetting(name, value);
-		}
-
 		/// <summary>Opens the engine with the options set.</summary>
 		public void Es()
 		{
