@@ -83,8 +83,7 @@ namespace nsoftware.InQB {
     /// translation, so a QbException from it reaches the caller unwrapped.
     /// </summary>
     public string GetQueryDataExt() {
-      string s = creditMemo.QueryDataExt();
-      return s;
+      return creditMemo.QueryDataExt();
     }
 
     public void SetMessageSetId(string value) {
@@ -99,8 +98,7 @@ namespace nsoftware.InQB {
     /// Returns the text form of the flag; IsIncludeLinkedTxns gives the bool form.
     /// </summary>
     public string GetIncludeLinkedTxnsText() {
-      string s = creditMemo.IsIncludeLinkedTxns();
-      return s;
+      return creditMemo.IsIncludeLinkedTxns();
     }
 
     public void SetConnectionString(string value) {
@@ -112,8 +110,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetSupportedVersions() {
-      string s = creditMemo.GetSupportedVersions();
-      return s;
+      return creditMemo.GetSupportedVersions();
     }
 
     public void SetBillAddress(string value) {
@@ -125,8 +122,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetBaseXPathText() {
-      string s = ((TransactionBase)creditMemo).GetXPathText();
-      return s;
+      return ((TransactionBase)creditMemo).GetXPathText();
     }
 
     /// <summary>
@@ -142,8 +138,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetCustomerMessageListId() {
-      string s = creditMemo.GetCustomerMessageListId();
-      return s;
+      return creditMemo.GetCustomerMessageListId();
     }
 
     public void SetCustomerMessageFullName(string value) {
@@ -155,8 +150,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetCustomerMessageFullName() {
-      string s = creditMemo.GetCustomerMessageFullName();
-      return s;
+      return creditMemo.GetCustomerMessageFullName();
     }
 
     public void SetCustomerMessageListId(string value) {
@@ -168,8 +162,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetBaseQueryDataExt() {
-      string s = ((TransactionBase)creditMemo).QueryDataExt();
-      return s;
+      return ((TransactionBase)creditMemo).QueryDataExt();
     }
 
     public void SetBaseConnectionString(string value) {
@@ -181,8 +174,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetCompanyFileName() {
-      string s = creditMemo.GetCompanyFileName();
-      return s;
+      return creditMemo.GetCompanyFileName();
     }
 
     public void SetDueDate(string value) {
@@ -198,8 +190,7 @@ namespace nsoftware.InQB {
     /// used by GetIncludeLinkedTxnsText.
     /// </summary>
     public bool IsIncludeLinkedTxns() {
-      bool b = ((TransactionQuery)creditMemo).IsIncludeLinkedTxns();
-      return b;
+      return ((TransactionQuery)creditMemo).IsIncludeLinkedTxns();
     }
 
     public void SetIncludeLinkedTxns(bool value) {
@@ -211,8 +202,7 @@ namespace nsoftware.InQB {
     }
 
     public bool GetXTextFlag() {
-      bool b = creditMemo.GetXText();
-      return b;
+      return creditMemo.GetXText();
     }
 
     public void SetIsPending(bool value) {
@@ -224,8 +214,7 @@ namespace nsoftware.InQB {
     }
 
     public bool GetIsToBePrinted() {
-      bool b = creditMemo.GetIsToBePrinted();
-      return b;
+      return creditMemo.GetIsToBePrinted();
     }
 
     public void SetIsToBePrinted(bool value) {
@@ -258,8 +247,7 @@ namespace nsoftware.InQB {
     }
 
     public int GetLineItemCount() {
-      int n = creditMemo.GetLineItems().Count;
-      return n;
+      return creditMemo.GetLineItems().Count;
     }
 
     /// <summary>
@@ -268,8 +256,7 @@ namespace nsoftware.InQB {
     /// required type. Neither this nor an index error is turned into InQBException.
     /// </summary>
     public string GetLineFieldOwnerLacksValue(int index) {
-      string s = ((AddModField)creditMemo.GetLineItems()[index]).OwnerLacksValue();
-      return s;
+      return ((AddModField)creditMemo.GetLineItems()[index]).OwnerLacksValue();
     }
 
     public void SetLineFieldValueText(int index, string value) {
@@ -281,8 +268,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineOptionalOwner(int index) {
-      string s = ((OptionalField)creditMemo.GetLineItems()[index]).GetOwner();
-      return s;
+      return ((OptionalField)creditMemo.GetLineItems()[index]).GetOwner();
     }
 
     /// <summary>
@@ -298,8 +284,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineStandardOwner(int index) {
-      string s = ((StandardLineItem)creditMemo.GetLineItems()[index]).GetOwner();
-      return s;
+      return ((StandardLineItem)creditMemo.GetLineItems()[index]).GetOwner();
     }
 
     public void SetLineStandardFieldValue(int index, string value) {
@@ -311,13 +296,11 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineStandardOwnerHasId(int index) {
-      string s = ((StandardLineItem)creditMemo.GetLineItems()[index]).OwnerHasId();
-      return s;
+      return ((StandardLineItem)creditMemo.GetLineItems()[index]).OwnerHasId();
     }
 
     public string GetLineStandardOwnerHasName(int index) {
-      string s = ((StandardLineItem)creditMemo.GetLineItems()[index]).OwnerHasName();
-      return s;
+      return ((StandardLineItem)creditMemo.GetLineItems()[index]).OwnerHasName();
     }
 
     public void SetLineStandardModTag(int index, string value) {
@@ -329,8 +312,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineStandardOwnerHasKey(int index) {
-      string s = ((StandardLineItem)creditMemo.GetLineItems()[index]).OwnerHasKey();
-      return s;
+      return ((StandardLineItem)creditMemo.GetLineItems()[index]).OwnerHasKey();
     }
 
     public void SetLineStandardEntityTypeName(int index, string value) {
@@ -342,8 +324,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineStandardOwnerLacksValue(int index) {
-      string s = ((StandardLineItem)creditMemo.GetLineItems()[index]).OwnerLacksValue();
-      return s;
+      return ((StandardLineItem)creditMemo.GetLineItems()[index]).OwnerLacksValue();
     }
 
     public void SetLineStandardValueText(int index, string value) {
@@ -355,8 +336,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineOwner(int index) {
-      string s = ((CreditMemoLine)creditMemo.GetLineItems()[index]).GetOwner();
-      return s;
+      return ((CreditMemoLine)creditMemo.GetLineItems()[index]).GetOwner();
     }
 
     public void SetLineRate(int index, string value) {
@@ -368,8 +348,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineOwnerHasId(int index) {
-      string s = ((CreditMemoLine)creditMemo.GetLineItems()[index]).OwnerHasId();
-      return s;
+      return ((CreditMemoLine)creditMemo.GetLineItems()[index]).OwnerHasId();
     }
 
     public void SetLineRatePercent(int index, string value) {
@@ -397,8 +376,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineOrdinal(int index) {
-      string s = ((StandardLineItem)creditMemo.GetLineItems()[index]).GetOrdinal();
-      return s;
+      return ((StandardLineItem)creditMemo.GetLineItems()[index]).GetOrdinal();
     }
 
     public void SetLineOtherText(int index, string value) {
@@ -410,8 +388,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineMarkModified(int index) {
-      string s = ((StandardLineItem)creditMemo.GetLineItems()[index]).MarkModified();
-      return s;
+      return ((StandardLineItem)creditMemo.GetLineItems()[index]).MarkModified();
     }
 
     public void SetLineClassName(int index, string value) {
@@ -423,8 +400,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineIsModified(int index) {
-      string s = ((StandardLineItem)creditMemo.GetLineItems()[index]).IsModified();
-      return s;
+      return ((StandardLineItem)creditMemo.GetLineItems()[index]).IsModified();
     }
 
     public void SetLineRequiredVersion(int index, string value) {
@@ -436,8 +412,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineOwnerHasName(int index) {
-      string s = ((CreditMemoLine)creditMemo.GetLineItems()[index]).OwnerHasName();
-      return s;
+      return ((CreditMemoLine)creditMemo.GetLineItems()[index]).OwnerHasName();
     }
 
     public void SetLineFieldValue(int index, string value) {
@@ -449,8 +424,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineMarkForced(int index) {
-      string s = ((StandardLineItem)creditMemo.GetLineItems()[index]).MarkForced();
-      return s;
+      return ((StandardLineItem)creditMemo.GetLineItems()[index]).MarkForced();
     }
 
     public void SetLineExtraTag(int index, string value) {
@@ -462,8 +436,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineIsForced(int index) {
-      string s = ((CreditMemoLine)creditMemo.GetLineItems()[index]).IsForced();
-      return s;
+      return ((CreditMemoLine)creditMemo.GetLineItems()[index]).IsForced();
     }
 
     public void SetLineTagPath(int index, string value) {
@@ -475,8 +448,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLinePresence(int index) {
-      string s = ((CreditMemoLine)creditMemo.GetLineItems()[index]).GetPresence();
-      return s;
+      return ((CreditMemoLine)creditMemo.GetLineItems()[index]).GetPresence();
     }
 
     public void SetLineOverrideAccountRef(int index, string value) {
@@ -488,8 +460,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineFieldName(int index) {
-      string s = ((CreditMemoLine)creditMemo.GetLineItems()[index]).GetFieldName();
-      return s;
+      return ((CreditMemoLine)creditMemo.GetLineItems()[index]).GetFieldName();
     }
 
     public void SetLineOverrideAccountName(int index, string value) {
@@ -501,8 +472,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineOwnerHasKey(int index) {
-      string s = ((CreditMemoLine)creditMemo.GetLineItems()[index]).OwnerHasKey();
-      return s;
+      return ((CreditMemoLine)creditMemo.GetLineItems()[index]).OwnerHasKey();
     }
 
     public void SetLineTypeName(int index, string value) {
@@ -514,8 +484,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineOwnerLacksValue(int index) {
-      string s = ((CreditMemoLine)creditMemo.GetLineItems()[index]).OwnerLacksValue();
-      return s;
+      return ((CreditMemoLine)creditMemo.GetLineItems()[index]).OwnerLacksValue();
     }
 
     public void SetLineModTag(int index, string value) {
@@ -527,8 +496,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineItemGroupName(int index) {
-      string s = ((CreditMemoLine)creditMemo.GetLineItems()[index]).GetItemGroupName();
-      return s;
+      return ((CreditMemoLine)creditMemo.GetLineItems()[index]).GetItemGroupName();
     }
 
     public void SetLineItemGroupRef(int index, string value) {
@@ -540,8 +508,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetLineItemGroupRef(int index) {
-      string s = ((CreditMemoLine)creditMemo.GetLineItems()[index]).GetItemGroupRef();
-      return s;
+      return ((CreditMemoLine)creditMemo.GetLineItems()[index]).GetItemGroupRef();
     }
 
     /// <summary>
@@ -549,43 +516,35 @@ namespace nsoftware.InQB {
     /// Each index must be between 0 and count minus 1, and every item must be a LinkedTransaction2.
     /// </summary>
     public int GetLinkedTxnCount() {
-      int n = creditMemo.GetLinkedTxns().Count;
-      return n;
+      return creditMemo.GetLinkedTxns().Count;
     }
 
     public string GetLinkedTxnMarkForced(int index) {
-      string s = ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).MarkForced();
-      return s;
+      return ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).MarkForced();
     }
 
     public string GetLinkedTxnOrdinal(int index) {
-      string s = ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).GetOrdinal();
-      return s;
+      return ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).GetOrdinal();
     }
 
     public string GetLinkedTxnIsModified(int index) {
-      string s = ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).IsModified();
-      return s;
+      return ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).IsModified();
     }
 
     public string GetLinkedTxnMarkModified(int index) {
-      string s = ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).MarkModified();
-      return s;
+      return ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).MarkModified();
     }
 
     public string GetLinkedTxnOwnerHasKey(int index) {
-      string s = ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).OwnerHasKey();
-      return s;
+      return ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).OwnerHasKey();
     }
 
     public string GetLinkedTxnOwnerLacksValue(int index) {
-      string s = ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).OwnerLacksValue();
-      return s;
+      return ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).OwnerLacksValue();
     }
 
     public string GetMemo() {
-      string s = creditMemo.GetMemo();
-      return s;
+      return creditMemo.GetMemo();
     }
 
     public void SetMemo(string value) {
@@ -597,8 +556,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetXPathText() {
-      string s = creditMemo.GetXPathText();
-      return s;
+      return creditMemo.GetXPathText();
     }
 
     public void BuildGetXml(string value) {
@@ -622,13 +580,11 @@ namespace nsoftware.InQB {
     }
 
     public string GetMessageSetId() {
-      string s = creditMemo.GetMessageSetId();
-      return s;
+      return creditMemo.GetMessageSetId();
     }
 
     public string GetConnectionMode() {
-      string s = creditMemo.GetConnectionMode();
-      return s;
+      return creditMemo.GetConnectionMode();
     }
 
     public void ProcessXmlResponse(string value) {
@@ -640,8 +596,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetQbxmlVersion() {
-      string s = ((QbConnection)creditMemo).GetQbxmlVersion();
-      return s;
+      return ((QbConnection)creditMemo).GetQbxmlVersion();
     }
 
     public void SetQbxmlVersion(string value) {
@@ -653,13 +608,11 @@ namespace nsoftware.InQB {
     }
 
     public string GetBaseIncludeLinkedTxnsText() {
-      string s = ((TransactionBase)creditMemo).IsIncludeLinkedTxns();
-      return s;
+      return ((TransactionBase)creditMemo).IsIncludeLinkedTxns();
     }
 
     public string GetBaseXChildCount() {
-      string s = ((TransactionBase)creditMemo).GetXChildCount();
-      return s;
+      return ((TransactionBase)creditMemo).GetXChildCount();
     }
 
     public void BuildBaseGetXml(string value) {
@@ -671,8 +624,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetSalesRepListId() {
-      string s = creditMemo.GetSalesRepListId();
-      return s;
+      return creditMemo.GetSalesRepListId();
     }
 
     public void SetSalesRepFullName(string value) {
@@ -684,8 +636,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetSalesRepFullName() {
-      string s = creditMemo.GetSalesRepFullName();
-      return s;
+      return creditMemo.GetSalesRepFullName();
     }
 
     public void SetSalesRepListId(string value) {
@@ -697,13 +648,11 @@ namespace nsoftware.InQB {
     }
 
     public string GetSalesTaxTotal() {
-      string s = creditMemo.GetSalesTaxTotal();
-      return s;
+      return creditMemo.GetSalesTaxTotal();
     }
 
     public string GetBaseXText() {
-      string s = ((TransactionBase)creditMemo).GetXText();
-      return s;
+      return ((TransactionBase)creditMemo).GetXText();
     }
 
     public void SendBaseRequest(string value) {
@@ -715,8 +664,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetShipMethodListId() {
-      string s = creditMemo.GetShipMethodListId();
-      return s;
+      return creditMemo.GetShipMethodListId();
     }
 
     public void SetShipMethodFullName(string value) {
@@ -728,8 +676,7 @@ namespace nsoftware.InQB {
     }
 
     public string ResetMessageSetId() {
-      string s = creditMemo.ResetMessageSetId();
-      return s;
+      return creditMemo.ResetMessageSetId();
     }
 
     public void SetShipMethodListId(string value) {
@@ -741,8 +688,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetDllVersion() {
-      string s = creditMemo.GetDllVersion();
-      return s;
+      return creditMemo.GetDllVersion();
     }
 
     public void SetShipAddress(string value) {
@@ -759,13 +705,11 @@ namespace nsoftware.InQB {
     /// versions instead.
     /// </summary>
     public string EstablishBaseSession() {
-      string s = creditMemo.EstablishSession();
-      return s;
+      return creditMemo.EstablishSession();
     }
 
     public string GetTaxItemListId() {
-      string s = creditMemo.GetTaxItemListId();
-      return s;
+      return creditMemo.GetTaxItemListId();
     }
 
     public void SetTaxItemFullName(string value) {
@@ -777,8 +721,7 @@ namespace nsoftware.InQB {
     }
 
     public string CloseBaseSession() {
-      string s = creditMemo.CloseSession();
-      return s;
+      return creditMemo.CloseSession();
     }
 
     public void SetTaxItemListId(string value) {
@@ -790,8 +733,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetXChildCount() {
-      string s = creditMemo.GetXChildCount();
-      return s;
+      return creditMemo.GetXChildCount();
     }
 
     public void NotifyStatusText(string value) {
@@ -803,8 +745,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetXElement() {
-      string s = creditMemo.GetXElement();
-      return s;
+      return creditMemo.GetXElement();
     }
 
     public void SendRequest(string value) {
@@ -816,13 +757,11 @@ namespace nsoftware.InQB {
     }
 
     public string GetTotalAmountListId() {
-      string s = creditMemo.GetTotalAmountListId();
-      return s;
+      return creditMemo.GetTotalAmountListId();
     }
 
     public string GetBaseXElement() {
-      string s = ((TransactionBase)creditMemo).GetXElement();
-      return s;
+      return ((TransactionBase)creditMemo).GetXElement();
     }
 
     public void NotifyBaseStatusText(string value) {
