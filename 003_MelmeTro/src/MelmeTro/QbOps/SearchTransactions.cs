@@ -212,7 +212,7 @@ o.Append("</mirorel:info>" );
  String value = ctx.GetInput(name.ToLower());
  String filter = "";
 if (!(StringHelper.IsNullOrEmpty(value))) {
-value=StringHelper.Ni(value);
+value=StringHelper.EscapeXml(value);
 
          String entityType = ctx.GetInput(name.ToLower()+"type");
          if(!StringHelper.IsNullOrEmpty(entityType)) {

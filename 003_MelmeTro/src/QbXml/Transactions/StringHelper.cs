@@ -102,7 +102,6 @@ namespace QbXml.Transactions
 
 		/// <summary>Escapes &amp;, &lt;, &gt;, quotes and apostrophes for XML text; null gives "".</summary>
 		public static string EscapeXml(string s) { return s == null ? "" : SecurityElement.Escape(s); }
-		public static string Ni(string s) { return EscapeXml(s); }
 
 		public static string UnescapeXml(string s)
 		{
