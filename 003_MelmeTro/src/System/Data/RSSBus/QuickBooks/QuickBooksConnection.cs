@@ -360,7 +360,7 @@ namespace System.Data.RSSBus.QuickBooks {
         // State is captured before Es runs so that StateChange fires only when opening actually
         // changes the state.
         ConnectionState cs = State;
-        mk.Es();
+        mk.Open();
         if (cs != State) OnStateChange(new StateChangeEventArgs(cs, State));
         ProviderState.E = mk.A();
         ProviderState.abx = ConnectionOptions.Logfile;

@@ -139,12 +139,6 @@ namespace QbXml.Transactions
 		/// <summary>Set by the connection's licence check; see QuickBooksConnection.EnsureLicense.</summary>
 		internal int rt;
 
-		/// <summary>Opens the engine with the options set.</summary>
-		public void Es()
-		{
-			Open();
-		}
-
 		public bool NR()
 		{
 			return IsOpen();
