@@ -68,8 +68,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetAccountNumber() {
-      string s = customer.GetAccountNumber();
-      return s;
+      return customer.GetAccountNumber();
     }
 
     public void SetAccountNumber(string value) {
@@ -81,8 +80,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetCompanyFileName() {
-      string s = customer.GetCompanyFileName();
-      return s;
+      return customer.GetCompanyFileName();
     }
 
     public void SetAltContact(string value) {
@@ -98,8 +96,7 @@ namespace nsoftware.InQB {
     /// below wraps the QbConnection version instead.
     /// </summary>
     public string CloseCustomerSession() {
-      string s = customer.CloseSession();
-      return s;
+      return customer.CloseSession();
     }
 
     public void SetAltPhone(string value) {
@@ -111,13 +108,11 @@ namespace nsoftware.InQB {
     }
 
     public string GetTotalBalance() {
-      string s = customer.GetTotalBalance();
-      return s;
+      return customer.GetTotalBalance();
     }
 
     public string GetDllVersion() {
-      string s = customer.GetDllVersion();
-      return s;
+      return customer.GetDllVersion();
     }
 
     public void SetBillingAddress(string value) {
@@ -129,8 +124,7 @@ namespace nsoftware.InQB {
     }
 
     public string ResetMessageSetId() {
-      string s = customer.ResetMessageSetId();
-      return s;
+      return customer.ResetMessageSetId();
     }
 
     public void SendRequest(string value) {
@@ -142,8 +136,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetNameBlock() {
-      string s = customer.GetNameBlock();
-      return s;
+      return customer.GetNameBlock();
     }
 
     public void SetNameBlock(string value) {
@@ -159,8 +152,7 @@ namespace nsoftware.InQB {
     /// returns null, the call throws NullReferenceException, which is not wrapped.
     /// </summary>
     public string GetJobLabel() {
-      string s = customer.GetJobs().GetLabel();
-      return s;
+      return customer.GetJobs().GetLabel();
     }
 
     public void SetJobLabel(string value) {
@@ -172,8 +164,7 @@ namespace nsoftware.InQB {
     }
 
     public int GetJobFirstNumber() {
-      int n = customer.GetJobs().GetFirstNumber();
-      return n;
+      return customer.GetJobs().GetFirstNumber();
     }
 
     public void SetJobFirstNumber(int value) {
@@ -185,8 +176,7 @@ namespace nsoftware.InQB {
     }
 
     public int GetJobSecondNumber() {
-      int n = customer.GetJobs().GetSecondNumber();
-      return n;
+      return customer.GetJobs().GetSecondNumber();
     }
 
     public void SetJobSecondNumber(int value) {
@@ -198,8 +188,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetJobDetail() {
-      string s = customer.GetJobs().GetDetail();
-      return s;
+      return customer.GetJobs().GetDetail();
     }
 
     public void SetJobDetail(string value) {
@@ -211,8 +200,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetJobNote() {
-      string s = customer.GetJobs().GetNote();
-      return s;
+      return customer.GetJobs().GetNote();
     }
 
     public void SetJobNote(string value) {
@@ -224,8 +212,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetJobExtra() {
-      string s = customer.GetJobs().GetExtra();
-      return s;
+      return customer.GetJobs().GetExtra();
     }
 
     public void SetJobExtra(string value) {
@@ -237,8 +224,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetCreditLimit() {
-      string s = customer.GetCreditLimit();
-      return s;
+      return customer.GetCreditLimit();
     }
 
     public void SetCreditLimit(string value) {
@@ -250,8 +236,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetXPathText() {
-      string s = customer.GetXPathText();
-      return s;
+      return customer.GetXPathText();
     }
 
     public void SetConnectionString(string value) {
@@ -263,8 +248,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetCustomerTypeListId() {
-      string s = customer.GetCustomerTypeListId();
-      return s;
+      return customer.GetCustomerTypeListId();
     }
 
     public void SetCustomerTypeListId(string value) {
@@ -276,8 +260,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetCustomerTypeName() {
-      string s = customer.GetCustomerTypeName();
-      return s;
+      return customer.GetCustomerTypeName();
     }
 
     public void SetCustomerTypeName(string value) {
@@ -289,8 +272,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetEmail() {
-      string s = customer.GetEmail();
-      return s;
+      return customer.GetEmail();
     }
 
     public void SetEmail(string value) {
@@ -302,8 +284,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetFax() {
-      string s = customer.GetFax();
-      return s;
+      return customer.GetFax();
     }
 
     public void SetFax(string value) {
@@ -319,8 +300,7 @@ namespace nsoftware.InQB {
     /// ECreditMemo.
     /// </summary>
     public bool GetXChildCount() {
-      bool b = customer.GetXChildCount();
-      return b;
+      return customer.GetXChildCount();
     }
 
     public void SetIsActive(bool value) {
@@ -332,8 +312,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetNotes() {
-      string s = customer.GetNotes();
-      return s;
+      return customer.GetNotes();
     }
 
     public void SetNotes(string value) {
@@ -345,8 +324,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetXText() {
-      string s = customer.GetXText();
-      return s;
+      return customer.GetXText();
     }
 
     public void NotifyStatusText(string value) {
@@ -358,8 +336,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetXElement() {
-      string s = customer.GetXElement();
-      return s;
+      return customer.GetXElement();
     }
 
     public void BuildGetXml(string value) {
@@ -374,8 +351,7 @@ namespace nsoftware.InQB {
     /// This is not wrapped, so a QbException reaches the caller as it is.
     /// </summary>
     public string EstablishCustomerSession() {
-      string s = customer.EstablishSession();
-      return s;
+      return customer.EstablishSession();
     }
 
     public void SetPhone(string value) {
@@ -391,8 +367,7 @@ namespace nsoftware.InQB {
     /// it the same way.
     /// </summary>
     public string GetConnectionString() {
-      string s = ((QbConnection)customer).GetConnectionString();
-      return s;
+      return ((QbConnection)customer).GetConnectionString();
     }
 
     public void SetSessionConnectionString(string value) {
@@ -404,13 +379,11 @@ namespace nsoftware.InQB {
     }
 
     public string GetMessageSetId() {
-      string s = customer.GetMessageSetId();
-      return s;
+      return customer.GetMessageSetId();
     }
 
     public string GetConnectionMode() {
-      string s = customer.GetConnectionMode();
-      return s;
+      return customer.GetConnectionMode();
     }
 
     public void ProcessXmlResponse(string value) {
@@ -433,13 +406,11 @@ namespace nsoftware.InQB {
     /// This returning overload is not wrapped, while the void QueryDataExt below is.
     /// </summary>
     public string GetQueryDataExt() {
-      string s = customer.QueryDataExt();
-      return s;
+      return customer.QueryDataExt();
     }
 
     public string GetResaleNumber() {
-      string s = customer.GetResaleNumber();
-      return s;
+      return customer.GetResaleNumber();
     }
 
     public void SetResaleNumber(string value) {
@@ -451,8 +422,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetSalesRepListId() {
-      string s = customer.GetSalesRepListId();
-      return s;
+      return customer.GetSalesRepListId();
     }
 
     public void SetSalesRepListId(string value) {
@@ -464,8 +434,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetSalesRepName() {
-      string s = customer.GetSalesRepName();
-      return s;
+      return customer.GetSalesRepName();
     }
 
     public void SetSalesRepName(string value) {
@@ -477,8 +446,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetSupportedVersions() {
-      string s = customer.GetSupportedVersions();
-      return s;
+      return customer.GetSupportedVersions();
     }
 
     public void SetShippingAddress(string value) {
@@ -490,8 +458,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetSalesTaxCodeListId() {
-      string s = customer.GetSalesTaxCodeListId();
-      return s;
+      return customer.GetSalesTaxCodeListId();
     }
 
     public void SetSalesTaxCodeListId(string value) {
@@ -503,8 +470,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetSalesTaxCodeName() {
-      string s = customer.GetSalesTaxCodeName();
-      return s;
+      return customer.GetSalesTaxCodeName();
     }
 
     public void SetSalesTaxCodeName(string value) {
@@ -516,8 +482,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetItemSalesTaxListId() {
-      string s = customer.GetItemSalesTaxListId();
-      return s;
+      return customer.GetItemSalesTaxListId();
     }
 
     public void SetItemSalesTaxListId(string value) {
@@ -529,8 +494,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetItemSalesTaxName() {
-      string s = customer.GetItemSalesTaxName();
-      return s;
+      return customer.GetItemSalesTaxName();
     }
 
     public void SetItemSalesTaxName(string value) {
@@ -542,8 +506,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetTermsListId() {
-      string s = customer.GetTermsListId();
-      return s;
+      return customer.GetTermsListId();
     }
 
     public void SetTermsListId(string value) {
@@ -555,8 +518,7 @@ namespace nsoftware.InQB {
     }
 
     public string GetTermsName() {
-      string s = customer.GetTermsName();
-      return s;
+      return customer.GetTermsName();
     }
 
     public void SetTermsName(string value) {
