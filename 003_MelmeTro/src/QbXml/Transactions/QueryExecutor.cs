@@ -872,7 +872,7 @@ namespace QbXml.Transactions
 
 			// query final statement and the temp / actual table name might be different. 
 			// ex: its possible that the server returns same data with "one" and "ONE" as tablenames..
-			string sQuery = bTempCache ? CMD.ER() : DB.q(CMD);
+			string sQuery = bTempCache ? CMD.GetText() : DB.q(CMD);
 
 			// access only the required cache..
 			DB.Em();

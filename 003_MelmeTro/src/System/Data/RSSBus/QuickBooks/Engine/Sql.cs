@@ -20,9 +20,6 @@ namespace QbXml.Transactions
 		/// <summary>The command text as given.</summary>
 		public string GetText() { return text; }
 
-		/// <summary>The text the temp database runs.</summary>
-		public string ER() { return text; }
-
 		/// <summary>The SELECT, or null.</summary>
 		public SelectStatement GetSelect() { return Statement as SelectStatement; }
 
