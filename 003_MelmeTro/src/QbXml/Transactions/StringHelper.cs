@@ -221,7 +221,6 @@ namespace QbXml.Transactions
 		public static string FormatTime(DateTime t, string format) { return FormatDate(t, format); }
 		public static string FormatTimestamp(DateTime t, string format) { return FormatDate(t, format); }
 		public static string GetAsTimeStampTZ(DateTime t, string format) { return FormatDate(t, format); }
-		public static string Ni(DateTime t, string format) { return FormatDate(t, format); }
 		public static string CurrDateTimeStr(DateTime t, string format) { return FormatDate(t, format); }
 		public static string GetAsUserTimeFormat(DateTime t, string format) { return FormatDate(t, format); }
 		public static string GetFormattedDateTime(DateTime t, string format) { return FormatDate(t, format); }
