@@ -255,7 +255,7 @@ namespace System.Data.RSSBus.QuickBooks {
     /// <summary>
     /// Indicates the state of the connection.
     /// </summary>
-    public override ConnectionState State { get { return (ConnectionState)(mk.NR() ? 1 : 0); } }
+    public override ConnectionState State { get { return (ConnectionState)(mk.IsOpen() ? 1 : 0); } }
 
     protected override DbTransaction BeginDbTransaction(IsolationLevel isolationLevel) { return BeginTransaction(isolationLevel); }
 

@@ -48,7 +48,7 @@ namespace QbXml.Transactions
 		/// <summary>Before the connection string changes: an open engine is closed.</summary>
 		internal void N()
 		{
-			if (mk.NR()) mk.Ey();
+			if (mk.IsOpen()) mk.Ey();
 		}
 
 		/// <summary>The attributes of the last item a statement returned (the id of what was written).</summary>
@@ -60,7 +60,7 @@ namespace QbXml.Transactions
 		/// <summary>Opens the connection if needed and asks QuickBooks through the TestConnection bridge operation.</summary>
 		internal void i()
 		{
-			bool wasOpen = mk.NR();
+			bool wasOpen = mk.IsOpen();
 			if (!wasOpen) Open();
 			try
 			{
@@ -139,10 +139,6 @@ namespace QbXml.Transactions
 		/// <summary>Set by the connection's licence check; see QuickBooksConnection.EnsureLicense.</summary>
 		internal int rt;
 
-		public bool NR()
-		{
-			return IsOpen();
-		}
 
 		public void Ey()
 		{
