@@ -60,8 +60,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	/// caller unwrapped. Only setters and actions wrap it in InQBException.
 	/// </summary>
 	public string GetServerAddress() {
-		string obj = _EDeposit.GetCompanyFileName(); 
-		return obj;
+		return _EDeposit.GetCompanyFileName();
 	}
 
 	/// <summary>
@@ -77,8 +76,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetUserName() {
-		string obj = _EDeposit.GetCashBackAccountName(); 
-		return obj;
+		return _EDeposit.GetCashBackAccountName();
 	}
 
 	public void SetUserName(string val) {
@@ -90,8 +88,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetPassword() {
-		string obj = _EDeposit.GetSupportedVersions(); 
-		return obj;
+		return _EDeposit.GetSupportedVersions();
 	}
 
 	public void SetPassword(string val) {
@@ -103,13 +100,11 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetApiKey() {
-		string obj = _EDeposit.ResetMessageSetId(); 
-		return obj;
+		return _EDeposit.ResetMessageSetId();
 	}
 
 	public string GetClientId() {
-		string obj = _EDeposit.GetDllVersion(); 
-		return obj;
+		return _EDeposit.GetDllVersion();
 	}
 
 	public void SetApiKey(string val) {
@@ -140,8 +135,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public int GetItemCount() {
-		int obj = _EDeposit.EstablishSession().Count; 
-		return obj;
+		return _EDeposit.EstablishSession().Count;
 	}
 
 	/// <summary>
@@ -150,8 +144,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	/// index 1.
 	/// </summary>
 	public string GetItemName(int DepositLineItemIndex) {
-		string obj = ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).IsModified(); 
-		return obj;
+		return ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).IsModified();
 	}
 
 	public void SetItemName(int DepositLineItemIndex, string val) {
@@ -163,8 +156,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetItemCode(int DepositLineItemIndex) {
-		string obj = ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).MarkForced(); 
-		return obj;
+		return ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).MarkForced();
 	}
 
 	public void SetItemCode(int DepositLineItemIndex, string val) {
@@ -176,8 +168,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetItemLabel(int DepositLineItemIndex) {
-		string obj = ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetAmount(); 
-		return obj;
+		return ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetAmount();
 	}
 
 	public void SetItemLabel(int DepositLineItemIndex, string val) {
@@ -189,8 +180,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetItemNote(int DepositLineItemIndex) {
-		string obj = ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetPresence(); 
-		return obj;
+		return ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetPresence();
 	}
 
 	public void SetItemNote(int DepositLineItemIndex, string val) {
@@ -202,8 +192,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetItemStatus(int DepositLineItemIndex) {
-		string obj = ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetClassId(); 
-		return obj;
+		return ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetClassId();
 	}
 
 	public void SetItemStatus(int DepositLineItemIndex, string val) {
@@ -215,8 +204,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetItemDate(int DepositLineItemIndex) {
-		string obj = ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetClassName(); 
-		return obj;
+		return ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetClassName();
 	}
 
 	public void SetItemDate(int DepositLineItemIndex, string val) {
@@ -228,8 +216,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetItemAmount(int DepositLineItemIndex) {
-		string obj = ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetOrdinal(); 
-		return obj;
+		return ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetOrdinal();
 	}
 
 	public void SetItemAmount(int DepositLineItemIndex, string val) {
@@ -241,8 +228,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetItemType(int DepositLineItemIndex) {
-		string obj = ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).MarkModified(); 
-		return obj;
+		return ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).MarkModified();
 	}
 
 	public void SetItemType(int DepositLineItemIndex, string val) {
@@ -258,8 +244,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	/// which calls the same method on the line directly.
 	/// </summary>
 	public string GetItemReference(int DepositLineItemIndex) {
-		string obj = ((QbXml.Transactions.AddModField)((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex])).OwnerLacksValue(); 
-		return obj;
+		return ((QbXml.Transactions.AddModField)((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex])).OwnerLacksValue();
 	}
 
 	/// <summary>
@@ -275,8 +260,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetItemOwner(int DepositLineItemIndex) {
-		string obj = ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).IsForced(); 
-		return obj;
+		return ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).IsForced();
 	}
 
 	public void SetItemOwner(int DepositLineItemIndex, string val) {
@@ -288,8 +272,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetItemCategory(int DepositLineItemIndex) {
-		string obj = ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetPaymentTxnId(); 
-		return obj;
+		return ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetPaymentTxnId();
 	}
 
 	public void SetItemCategory(int DepositLineItemIndex, string val) {
@@ -301,8 +284,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetItemFlag(int DepositLineItemIndex) {
-		string obj = ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetPaymentTxnLineId(); 
-		return obj;
+		return ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetPaymentTxnLineId();
 	}
 
 	public void SetItemFlag(int DepositLineItemIndex, string val) {
@@ -314,8 +296,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetItemSource(int DepositLineItemIndex) {
-		string obj = ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetFieldName(); 
-		return obj;
+		return ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetFieldName();
 	}
 
 	public void SetItemSource(int DepositLineItemIndex, string val) {
@@ -327,8 +308,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetItemTarget(int DepositLineItemIndex) {
-		string obj = ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetPaymentMethodName(); 
-		return obj;
+		return ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).GetPaymentMethodName();
 	}
 
 	public void SetItemTarget(int DepositLineItemIndex, string val) {
@@ -343,13 +323,11 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	/// Read-only. No SetItemExtra exists.
 	/// </summary>
 	public string GetItemExtra(int DepositLineItemIndex) {
-		string obj = ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).OwnerLacksValue(); 
-		return obj;
+		return ((QbXml.Transactions.DepositLine)_EDeposit.EstablishSession()[DepositLineItemIndex]).OwnerLacksValue();
 	}
 
 	public string GetMemo() {
-		string obj = _EDeposit.GetXText(); 
-		return obj;
+		return _EDeposit.GetXText();
 	}
 
 	public void SetMemo(string val) {
@@ -361,8 +339,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetBankCode() {
-		string obj = _EDeposit.GetXElement(); 
-		return obj;
+		return _EDeposit.GetXElement();
 	}
 
 	public void SetBankCode(string val) {
@@ -374,8 +351,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetBranchCode() {
-		string obj = _EDeposit.QueryDataExt(); 
-		return obj;
+		return _EDeposit.QueryDataExt();
 	}
 
 	public void SetBranchCode(string val) {
@@ -399,13 +375,11 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetRoutingNumber() {
-		string obj = _EDeposit.GetMessageSetId(); 
-		return obj;
+		return _EDeposit.GetMessageSetId();
 	}
 
 	public string GetTransitCode() {
-		string obj = _EDeposit.GetConnectionMode(); 
-		return obj;
+		return _EDeposit.GetConnectionMode();
 	}
 
 	public void SetTransitCode(string val) {
@@ -425,18 +399,15 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	}
 
 	public string GetCustomerName() {
-		string obj = _EDeposit.IsIncludeLinkedTxns(); 
-		return obj;
+		return _EDeposit.IsIncludeLinkedTxns();
 	}
 
 	public string GetAccountType() {
-		string obj = _EDeposit.GetXChildCount(); 
-		return obj;
+		return _EDeposit.GetXChildCount();
 	}
 
 	public string GetCompanyName() {
-		string obj = _EDeposit.GetXPathText(); 
-		return obj;
+		return _EDeposit.GetXPathText();
 	}
 
 	public void SetAccountType(string val) {
