@@ -877,10 +877,10 @@ public void LoadSchemaCaches(SqlCommand command) {
 
     AttributeList<SelectColumn> definitions = null;
     if (command.GetSelect() != null) {
-        definitions = command.GetSelect().afp;
+        definitions = command.GetSelect().SelectColumns;
     }
     else if (command.GetCache() != null && command.GetCache().agc != null) {
-        definitions = command.GetCache().agc.afp;
+        definitions = command.GetCache().agc.SelectColumns;
     }
     
     if (definitions != null) {
@@ -1219,17 +1219,17 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
     if (requestType == RequestType.Data && this.ResultCache != null) {
         SqlCommand command = this.ResultCache.GetCommand();
         
-        if (command.GetSelect() != null && command.GetSelect().afr != null){
-            Object result = command.GetSelect().afr.s();
+        if (command.GetSelect() != null && command.GetSelect().Criteria != null){
+            Object result = command.GetSelect().Criteria.s();
             if (result.Equals(false)){
                 LineItemGroupList empty = new LineItemGroupList();
                 return empty;
             }
             if (result.Equals(true)) {
-                command.GetSelect().afr = null;
+                command.GetSelect().Criteria = null;
             }
             else {
-                command.GetSelect().afr = (ICriterion)result;
+                command.GetSelect().Criteria = (ICriterion)result;
             } 
         }
         

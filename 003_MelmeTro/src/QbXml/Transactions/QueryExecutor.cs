@@ -216,7 +216,7 @@ namespace QbXml.Transactions
 		private void Challenge(SqlCommand COMMAND)
 		{
 			// Commands with a join are refused unless the IsJoinSupport default is enabled.
-			if ((COMMAND.GetSelect() != null) && (COMMAND.GetSelect().afu.Count() > 0) && (!QuickBooksDefaults.Store.E("IsJoinSupport")))
+			if ((COMMAND.GetSelect() != null) && (COMMAND.GetSelect().Joins.Count() > 0) && (!QuickBooksDefaults.Store.E("IsJoinSupport")))
 			{
 				throw QbXml.Transactions.EngineErrors.FromCode(402);
 			}
@@ -384,7 +384,7 @@ namespace QbXml.Transactions
 					// The query cache is used only online, outside schema-only mode, and for reads
 					// without joins.
 					if (queryCache != null && !Session.IsOffline() && (MODE & 2) == 0 &&
-						Command.GetSelect() != null && Command.GetSelect().afu.Count() <= 0)
+						Command.GetSelect() != null && Command.GetSelect().Joins.Count() <= 0)
 					{
 						ds = queryCache.R(this);
 					}
@@ -448,7 +448,7 @@ namespace QbXml.Transactions
 			{
 				bool save = false;
 
-				string tableName = CacheKeyUtil.f(B.afq);
+				string tableName = CacheKeyUtil.f(B.Table);
 				CacheSchema listener = new CacheSchema(Command, Session);
 
 				save = CacheKeyUtil.u(listener);
@@ -495,7 +495,7 @@ namespace QbXml.Transactions
 
 			if ((cache != null) && (B != null))
 			{
-				string tableName = CacheKeyUtil.f(B.afq);
+				string tableName = CacheKeyUtil.f(B.Table);
 				CacheSchema listener = new CacheSchema(Command, Session);
 				bool save = CacheKeyUtil.u(listener);
 
@@ -582,7 +582,7 @@ namespace QbXml.Transactions
 				return ReadIntoCache(cacheDb, CMD, PARAMS, REC, true);
 			}
 
-			throw new System.Exception("Not supported cache query: " + SELECTIR.agc.A());
+			throw new System.Exception("Not supported cache query: " + SELECTIR.agc.GetText());
 		}
 
 		public DataResult ReadIntoCache(CacheDatabase DB, SqlCommand CMD, AttributeList<ColumnInfo> PARAMS, int[] REC, bool bSave)
@@ -591,7 +591,7 @@ namespace QbXml.Transactions
 
 			CacheStatement SIR = (CacheStatement)CMD.Statement;
 			SqlCommand cacheCommand = SqlCommand.FromStatement(SIR.agc);
-			string Q = SIR.afq;
+			string Q = SIR.Table;
 
 			// The session's result helper is swapped for the inner read and restored in finally,
 			// so the outer command's state survives a failure.
@@ -687,8 +687,8 @@ namespace QbXml.Transactions
 			// new name.
 			if (SIR.agd != null && SIR.agd.Length > 0)
 			{
-				DB.s(SIR.afq, SIR.agd);
-				SIR.afq = SIR.agd;
+				DB.s(SIR.Table, SIR.agd);
+				SIR.Table = SIR.agd;
 			}
 
 			if (SIR.agc == null)
@@ -698,7 +698,7 @@ namespace QbXml.Transactions
 
 			SqlCommand cacheCommand = SqlCommand.FromStatement(SIR.agc);
 
-			string Q = SIR.afq;
+			string Q = SIR.Table;
 
 			ResultCache.SetCommand(cacheCommand);
 
@@ -809,7 +809,7 @@ namespace QbXml.Transactions
 			{
 				return false;
 			}
-			string Q = CMD.Statement.afq;
+			string Q = CMD.Statement.Table;
 			return CacheKeyUtil.N(Q);
 		}
 
@@ -821,7 +821,7 @@ namespace QbXml.Transactions
 			{
 				return false;
 			}
-			string tableName = CMD.Statement.afq;
+			string tableName = CMD.Statement.Table;
 			return CacheKeyUtil.i(tableName);
 		}
 
@@ -865,10 +865,10 @@ namespace QbXml.Transactions
 			REC[0] = 0;
 
 			// The name is normalized on the command itself, so the caller's command is changed.
-			string Q = this.NormalizeTableName(CMD.Statement.afq);
+			string Q = this.NormalizeTableName(CMD.Statement.Table);
 
 			// reset the table name
-			CMD.Statement.afq = Q;
+			CMD.Statement.Table = Q;
 
 			// query final statement and the temp / actual table name might be different. 
 			// ex: its possible that the server returns same data with "one" and "ONE" as tablenames..
@@ -945,10 +945,10 @@ namespace QbXml.Transactions
 				throw new System.Exception("Trying to execute non text command in cache.");
 			}
 
-			SqlStatement source = Command.Statement.t();
+			SqlStatement source = Command.Statement.Clone();
 
 			// Maps the source table name to its cache-side name.
-			source.afq = CacheKeyUtil.R(source.afq);
+			source.Table = CacheKeyUtil.R(source.Table);
 
 			SqlCommand COMMANDRef = SqlCommand.FromStatement(source);
 			return COMMANDRef;
@@ -1104,7 +1104,7 @@ namespace QbXml.Transactions
 			if (CMD.GetSelect() == null) return false;
 
 			// support capital case sys_ tables..
-			string sMyTableName = CMD.GetSelect().afq.ToLower();
+			string sMyTableName = CMD.GetSelect().Table.ToLower();
 			// The match is case-insensitive, e.g. "SYS_Tables" counts as a system table.
 			return sMyTableName.StartsWith("sys_");
 		}

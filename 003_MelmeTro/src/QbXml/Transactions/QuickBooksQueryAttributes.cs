@@ -112,13 +112,13 @@ namespace QbXml.Transactions
                 {
                     // Criteria are read from K.b() when present. For modified dates only, K.x() is
                     // tried as a second source when K.b() has no afr.
-                    if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                    if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                     {
-                        AppendStartModifiedDate(context.Command.GetSelect().afr, builder, context.Parameters);
+                        AppendStartModifiedDate(context.Command.GetSelect().Criteria, builder, context.Parameters);
                     }
-                    else if (context.Command != null && context.Command.GetExec() != null && context.Command.GetExec().afr != null)
+                    else if (context.Command != null && context.Command.GetExec() != null && context.Command.GetExec().Criteria != null)
                     {
-                        AppendStartModifiedDate(context.Command.GetExec().afr, builder, context.Parameters);
+                        AppendStartModifiedDate(context.Command.GetExec().Criteria, builder, context.Parameters);
                     }
                 }
                 retVal = builder.ToString();
@@ -128,13 +128,13 @@ namespace QbXml.Transactions
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (!result.Equals("Templates"))
                 {
-                    if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                    if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                     {
-                        AppendEndModifiedDate(context.Command.GetSelect().afr, builder, context.Parameters);
+                        AppendEndModifiedDate(context.Command.GetSelect().Criteria, builder, context.Parameters);
                     }
-                    else if (context.Command != null && context.Command.GetExec() != null && context.Command.GetExec().afr != null)
+                    else if (context.Command != null && context.Command.GetExec() != null && context.Command.GetExec().Criteria != null)
                     {
-                        AppendEndModifiedDate(context.Command.GetExec().afr, builder, context.Parameters);
+                        AppendEndModifiedDate(context.Command.GetExec().Criteria, builder, context.Parameters);
                     }
                 }
                 retVal = builder.ToString();
@@ -144,18 +144,18 @@ namespace QbXml.Transactions
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 // The transaction-date, balance, reference, entity, item, account and class
                 // attributes read only K.b(). They apply to Templates as well.
-                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                 {
-                    AppendStartTxnDate(context.Command.GetSelect().afr, builder, context.Parameters);
+                    AppendStartTxnDate(context.Command.GetSelect().Criteria, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EndTxnDateAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                 {
-                    AppendEndTxnDate(context.Command.GetSelect().afr, builder, context.Parameters);
+                    AppendEndTxnDate(context.Command.GetSelect().Criteria, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
@@ -164,9 +164,9 @@ namespace QbXml.Transactions
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (!result.Equals("Templates"))
                 {
-                    if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                    if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                     {
-                        AppendNameMatchType(context.Command.GetSelect().afr, builder, context.Parameters);
+                        AppendNameMatchType(context.Command.GetSelect().Criteria, builder, context.Parameters);
                     }
                 }
                 retVal = builder.ToString();
@@ -174,27 +174,27 @@ namespace QbXml.Transactions
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ReferenceNumberMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                 {
-                    AppendReferenceNumberMatchType(context.Command.GetSelect().afr, builder, context.Parameters);
+                    AppendReferenceNumberMatchType(context.Command.GetSelect().Criteria, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.MaxBalanceAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                 {
-                    AppendMaxBalance(context.Command.GetSelect().afr, builder, context.Parameters);
+                    AppendMaxBalance(context.Command.GetSelect().Criteria, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.MinBalanceAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                 {
-                    AppendMinBalance(context.Command.GetSelect().afr, builder, context.Parameters);
+                    AppendMinBalance(context.Command.GetSelect().Criteria, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
@@ -203,9 +203,9 @@ namespace QbXml.Transactions
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (!result.Equals("Templates"))
                 {
-                    if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                    if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                     {
-                        AppendName(context.Command.GetSelect().afr, builder, context.Parameters);
+                        AppendName(context.Command.GetSelect().Criteria, builder, context.Parameters);
                     }
                 }
                 retVal = builder.ToString();
@@ -213,81 +213,81 @@ namespace QbXml.Transactions
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EntityAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                 {
-                    AppendEntity(context.Command.GetSelect().afr, builder, context.Parameters);
+                    AppendEntity(context.Command.GetSelect().Criteria, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ItemAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                 {
-                    AppendItem(context.Command.GetSelect().afr, builder, context.Parameters);
+                    AppendItem(context.Command.GetSelect().Criteria, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.AccountAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                 {
-                    AppendAccount(context.Command.GetSelect().afr, builder, context.Parameters);
+                    AppendAccount(context.Command.GetSelect().Criteria, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ClassAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                 {
-                    AppendClass(context.Command.GetSelect().afr, builder, context.Parameters);
+                    AppendClass(context.Command.GetSelect().Criteria, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ReferenceNumberAttr))
             {
                 System.Text.StringBuilder builder2 = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                 {
-                    AppendReferenceNumber(context.Command.GetSelect().afr, builder2, context.Parameters);
+                    AppendReferenceNumber(context.Command.GetSelect().Criteria, builder2, context.Parameters);
                 }
                 retVal = builder2.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.AccountMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                 {
-                    AppendAccountMatchType(context.Command.GetSelect().afr, builder, context.Parameters);
+                    AppendAccountMatchType(context.Command.GetSelect().Criteria, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EntityMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                 {
-                    AppendEntityMatchType(context.Command.GetSelect().afr, builder, context.Parameters);
+                    AppendEntityMatchType(context.Command.GetSelect().Criteria, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ItemMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                 {
-                    AppendItemMatchType(context.Command.GetSelect().afr, builder, context.Parameters);
+                    AppendItemMatchType(context.Command.GetSelect().Criteria, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
             else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ClassMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
-                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                 {
-                    AppendClassMatchType(context.Command.GetSelect().afr, builder, context.Parameters);
+                    AppendClassMatchType(context.Command.GetSelect().Criteria, builder, context.Parameters);
                 }
                 retVal = builder.ToString();
             }
@@ -295,9 +295,9 @@ namespace QbXml.Transactions
             {
                 // Validation runs only for this attribute and always yields an empty string. A
                 // rejected column therefore surfaces as an exception from GetAttr.
-                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().afr != null)
+                if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
                 {
-                    ValidateCriteria(context.Command.GetSelect().afr, context.Parameters);
+                    ValidateCriteria(context.Command.GetSelect().Criteria, context.Parameters);
                 }
                 retVal = "";
             }

@@ -349,10 +349,10 @@ private void ParseStatements() {
 // rebuilt on each call.
 if (!connection.R() && this.CommandType == CommandType.Text && string.IsNullOrEmpty(QbXml.Transactions.QuickBooksDefaults.Store.i("QueryProcessor")))  {
 if (statements == null) {
-statements  = QbXml.Transactions.CommandStatement.J(commandText);
+statements  = QbXml.Transactions.CommandStatement.Split(commandText);
 }
 } else {
-statements = new QbXml.Transactions.CommandStatement[] { QbXml.Transactions.CommandStatement.h(commandText) };
+statements = new QbXml.Transactions.CommandStatement[] { QbXml.Transactions.CommandStatement.FromText(commandText) };
 }
 }
 private bool IsSystemStatement() {

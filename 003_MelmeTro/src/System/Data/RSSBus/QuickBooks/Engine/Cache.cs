@@ -397,7 +397,7 @@ namespace QbXml.Transactions
 			AllColumns = select != null && select.AllColumns;
 			if (select != null)
 			{
-				foreach (SelectColumn column in select.afp) Columns.Add(new CacheColumn(column.N, "string"));
+				foreach (SelectColumn column in select.SelectColumns) Columns.Add(new CacheColumn(column.N, "string"));
 			}
 		}
 	}

@@ -209,7 +209,7 @@ namespace QbXml.Transactions
 
 		internal DataResult i(SqlCommand command, AttributeList<ColumnInfo> parameters)
 		{
-			string name = command.GetSelect().afq.ToLowerInvariant();
+			string name = command.GetSelect().Table.ToLowerInvariant();
 			DataTable table = new DataTable(name);
 			if (name == "sys_tables")
 			{
@@ -232,22 +232,22 @@ namespace QbXml.Transactions
 			}
 			else
 			{
-				throw new Exception("System table [" + command.GetSelect().afq + "] does not exist. Use sys_tables or sys_tablecolumns.");
+				throw new Exception("System table [" + command.GetSelect().Table + "] does not exist. Use sys_tables or sys_tablecolumns.");
 			}
 			DataTable selected = table;
 			SelectStatement select = command.GetSelect();
-			if (select.afr != null)
+			if (select.Criteria != null)
 			{
 				selected = table.Clone();
 				foreach (DataRow row in table.Rows)
 				{
-					if (select.afr.Matches(c => table.Columns.Contains(c) ? Convert.ToString(row[c]) : null, parameters)) selected.ImportRow(row);
+					if (select.Criteria.Matches(c => table.Columns.Contains(c) ? Convert.ToString(row[c]) : null, parameters)) selected.ImportRow(row);
 				}
 			}
-			if (!select.AllColumns && select.afp.Count() > 0)
+			if (!select.AllColumns && select.SelectColumns.Count() > 0)
 			{
-				string[] names = new string[select.afp.Count()];
-				for (int k = 0; k < names.Length; k++) names[k] = selected.Columns[select.afp.ItemAt(k).E].ColumnName;
+				string[] names = new string[select.SelectColumns.Count()];
+				for (int k = 0; k < names.Length; k++) names[k] = selected.Columns[select.SelectColumns.ItemAt(k).E].ColumnName;
 				selected = new DataView(selected).ToTable(name, false, names);
 			}
 			return new TableResult(selected);

@@ -58,7 +58,7 @@ namespace QbXml.Transactions
 		{
 			SqlCommand c = new SqlCommand();
 			c.Statement = statement;
-			c.text = statement.A();
+			c.text = statement.GetText();
 			return c;
 		}
 
@@ -75,19 +75,19 @@ namespace QbXml.Transactions
 	public class CommandStatement : SqlCommand
 	{
 		/// <summary>Splits the text at semicolons outside quotes and parses each statement.</summary>
-		public static CommandStatement[] J(string sql)
+		public static CommandStatement[] Split(string sql)
 		{
 			List<CommandStatement> list = new List<CommandStatement>();
 			foreach (string part in StatementParser.Split(sql))
 			{
-				list.Add(h(part));
+				list.Add(FromText(part));
 			}
-			if (list.Count == 0) list.Add(h(""));
+			if (list.Count == 0) list.Add(FromText(""));
 			return list.ToArray();
 		}
 
 		/// <summary>One statement; text that is not SQL stays unparsed (E is null).</summary>
-		public static CommandStatement h(string sql)
+		public static CommandStatement FromText(string sql)
 		{
 			CommandStatement c = new CommandStatement();
 			c.text = sql == null ? "" : sql.Trim();
@@ -102,15 +102,15 @@ namespace QbXml.Transactions
 	/// <summary>Base of the statement trees: the table (afq), its criteria (afr), columns (afp) and joins (afu).</summary>
 	public class SqlStatement
 	{
-		public string afq;
-		public ICriterion afr;
-		public AttributeList<SelectColumn> afp = new AttributeList<SelectColumn>();
-		public AttributeList<object> afu = new AttributeList<object>();
+		public string Table;
+		public ICriterion Criteria;
+		public AttributeList<SelectColumn> SelectColumns = new AttributeList<SelectColumn>();
+		public AttributeList<object> Joins = new AttributeList<object>();
 		public string Text = "";
 
-		public SqlStatement t() { return (SqlStatement)MemberwiseClone(); }
+		public SqlStatement Clone() { return (SqlStatement)MemberwiseClone(); }
 
-		public string A() { return Text; }
+		public string GetText() { return Text; }
 	}
 
 	/// <summary>SELECT columns FROM table [WHERE criteria] [ORDER BY column [ASC|DESC], ...].</summary>
@@ -412,11 +412,11 @@ namespace QbXml.Transactions
 				column.E = name;
 				column.N = name;
 				if (TryWord("AS")) column.N = Identifier();
-				s.afp.Add(column);
+				s.SelectColumns.Add(column);
 			} while (TrySymbol(","));
 			Expect("FROM");
-			s.afq = Identifier();
-			if (TryWord("WHERE")) s.afr = ParseOr();
+			s.Table = Identifier();
+			if (TryWord("WHERE")) s.Criteria = ParseOr();
 			if (TryWord("ORDER"))
 			{
 				Expect("BY");
@@ -435,7 +435,7 @@ namespace QbXml.Transactions
 		{
 			InsertStatement s = new InsertStatement();
 			Expect("INTO");
-			s.afq = Identifier();
+			s.Table = Identifier();
 			ExpectSymbol("(");
 			do { s.Columns.Add(Identifier()); } while (TrySymbol(","));
 			ExpectSymbol(")");
@@ -450,7 +450,7 @@ namespace QbXml.Transactions
 		private UpdateStatement ParseUpdate()
 		{
 			UpdateStatement s = new UpdateStatement();
-			s.afq = Identifier();
+			s.Table = Identifier();
 			Expect("SET");
 			do
 			{
@@ -458,7 +458,7 @@ namespace QbXml.Transactions
 				ExpectSymbol("=");
 				s.Values.Add(Literal());
 			} while (TrySymbol(","));
-			if (TryWord("WHERE")) s.afr = ParseOr();
+			if (TryWord("WHERE")) s.Criteria = ParseOr();
 			return s;
 		}
 
@@ -466,15 +466,15 @@ namespace QbXml.Transactions
 		{
 			DeleteStatement s = new DeleteStatement();
 			Expect("FROM");
-			s.afq = Identifier();
-			if (TryWord("WHERE")) s.afr = ParseOr();
+			s.Table = Identifier();
+			if (TryWord("WHERE")) s.Criteria = ParseOr();
 			return s;
 		}
 
 		private ExecStatement ParseExec()
 		{
 			ExecStatement s = new ExecStatement();
-			s.afq = Identifier();
+			s.Table = Identifier();
 			SkipSpace();
 			if (pos >= sql.Length || sql[pos] == ';') return s;
 			do

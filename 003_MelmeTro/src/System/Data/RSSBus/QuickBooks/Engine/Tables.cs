@@ -167,12 +167,12 @@ namespace QbXml.Transactions
 			{
 				string name = command.GetText().Trim();
 				if (commandType == 512) statement = SqlCommand.Parse("SELECT * FROM [" + name + "]").Statement;
-				else statement = new ExecStatement { afq = name };
+				else statement = new ExecStatement { Table = name };
 			}
 			if (statement is SelectStatement) return Select((SelectStatement)statement, mode);
 			if (statement is ExecStatement) return Exec((ExecStatement)statement, mode);
 
-			TableDef table = TableCatalog.Get(statement.afq);
+			TableDef table = TableCatalog.Get(statement.Table);
 			List<RSBItem> results;
 			if (statement is InsertStatement)
 			{
@@ -186,7 +186,7 @@ namespace QbXml.Transactions
 			{
 				UpdateStatement update = (UpdateStatement)statement;
 				results = new List<RSBItem>();
-				foreach (string id in MatchingIds(table, update.afr))
+				foreach (string id in MatchingIds(table, update.Criteria))
 				{
 					RSBItem input = TableInput(table);
 					SetValues(table, input, update.Columns, update.Values, false);
@@ -198,7 +198,7 @@ namespace QbXml.Transactions
 			else
 			{
 				results = new List<RSBItem>();
-				foreach (string id in MatchingIds(table, statement.afr))
+				foreach (string id in MatchingIds(table, statement.Criteria))
 				{
 					RSBItem input = TableInput(table);
 					input.SetAttr("id", id);
@@ -212,10 +212,10 @@ namespace QbXml.Transactions
 
 		private DataResult Select(SelectStatement select, int mode)
 		{
-			TableDef table = TableCatalog.Get(select.afq);
+			TableDef table = TableCatalog.Get(select.Table);
 			List<ColumnDef> columns = new List<ColumnDef>();
-			if (select.AllColumns || select.afp.Count() == 0) columns.AddRange(table.Columns);
-			foreach (SelectColumn r in select.afp)
+			if (select.AllColumns || select.SelectColumns.Count() == 0) columns.AddRange(table.Columns);
+			foreach (SelectColumn r in select.SelectColumns)
 			{
 				ColumnDef c = table.Column(r.E);
 				if (c == null) throw new Exception("Column [" + r.E + "] does not exist in table [" + table.Name + "].");
@@ -224,7 +224,7 @@ namespace QbXml.Transactions
 			DataTable result = NewTable(table, columns, select);
 			if ((mode & 2) != 0) return new TableResult(result);
 
-			List<Dictionary<string, string>> rows = ReadRows(table, select.afr, columns.Exists(c => IsAggregate(table, c.Name)));
+			List<Dictionary<string, string>> rows = ReadRows(table, select.Criteria, columns.Exists(c => IsAggregate(table, c.Name)));
 			if (select.OrderBy.Count > 0) rows.Sort((x, y) => CompareRows(x, y, select.OrderBy));
 			foreach (Dictionary<string, string> row in rows)
 			{
@@ -242,7 +242,7 @@ namespace QbXml.Transactions
 
 		private DataResult Exec(ExecStatement exec, int mode)
 		{
-			string name = exec.afq;
+			string name = exec.Table;
 			string operation = name.StartsWith("qb", StringComparison.OrdinalIgnoreCase) ? name : "qb" + name;
 			string bridge = name.IndexOf("Report", StringComparison.OrdinalIgnoreCase) >= 0 ? "quickbooksadoExecuteReport" : "quickbooksadoExecuteStoredProcedure";
 			RSBItem input = HostBridge.NewItem(session);
@@ -480,8 +480,8 @@ namespace QbXml.Transactions
 		private RSBItem Describe(SqlStatement statement, TableDef table)
 		{
 			RSBItem query = HostBridge.NewItem(session);
-			query.SetAttr("table", table == null ? statement.afq : table.Name);
-			query.SetAttr("tablename", table == null ? statement.afq : table.Name);
+			query.SetAttr("table", table == null ? statement.Table : table.Name);
+			query.SetAttr("tablename", table == null ? statement.Table : table.Name);
 			query.SetAttr("query", command.GetText());
 			query.SetAttr("_hashcode", "" + command.GetHashCode());
 			if (statement is SelectStatement)
