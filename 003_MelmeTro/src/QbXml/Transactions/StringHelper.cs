@@ -205,7 +205,6 @@ namespace QbXml.Transactions
 		public static DateTime LocalNow() { return DateTime.Now; }
 		public static DateTime CurrDateTime() { return DateTime.Now; }
 		public static DateTime GetCurrentDateTime() { return DateTime.Now; }
-		public static DateTime Ez() { return DateTime.Now; }
 		public static DateTime GetTabs() { return DateTime.Now; }
 		public static DateTime GetUtcDateTime() { return DateTime.UtcNow; }
 		/// <summary>Now, in milliseconds since 1970-01-01 UTC.</summary>
