@@ -238,7 +238,7 @@ namespace System.Data.RSSBus.QuickBooks {
       }
     }
 
-    public override int ConnectionTimeout { get { return mk.u(); } }
+    public override int ConnectionTimeout { get { return mk.GetTimeoutSeconds(); } }
     
     public override string Database { get { return ""; } }
 

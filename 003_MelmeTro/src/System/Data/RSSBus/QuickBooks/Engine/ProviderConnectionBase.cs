@@ -160,10 +160,6 @@ namespace QbXml.Transactions
 			return "";
 		}
 
-		public int u()
-		{
-			return GetTimeoutSeconds();
-		}
 
 		/// <summary>Finalizer cleanup: an engine still open is released.</summary>
 		public void EP()
