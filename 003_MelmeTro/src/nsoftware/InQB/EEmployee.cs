@@ -65,8 +65,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	/// Getters do not wrap QbException. Setters and actions rethrow it as InQBException.
 	/// </summary>
 	public string GetFirstName() {
-		string obj = _EEmployee.GetAccountNumber(); 
-		return obj;
+		return _EEmployee.GetAccountNumber();
 	}
 
 	public void SetFirstName(string val) {
@@ -78,8 +77,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetLastName() {
-		string obj = _EEmployee.GetXElement(); 
-		return obj;
+		return _EEmployee.GetXElement();
 	}
 
 	public void SetLastName(string val) {
@@ -91,8 +89,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetMiddleName() {
-		string obj = _EEmployee.ResetMessageSetId(); 
-		return obj;
+		return _EEmployee.ResetMessageSetId();
 	}
 
 	public void SetMiddleName(string val) {
@@ -122,8 +119,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public int GetItemCount() {
-		int obj = _EEmployee.GetEarnings().Count; 
-		return obj;
+		return _EEmployee.GetEarnings().Count;
 	}
 
 	/// <summary>
@@ -131,8 +127,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	/// every row after it.
 	/// </summary>
 	public string GetEntryName(int EmployeePartyModRowIndex) {
-		string obj = ((QbXml.Transactions.Earnings)_EEmployee.GetEarnings()[EmployeePartyModRowIndex]).GetOrdinal(); 
-		return obj;
+		return ((QbXml.Transactions.Earnings)_EEmployee.GetEarnings()[EmployeePartyModRowIndex]).GetOrdinal();
 	}
 
 	public void SetEntryName(int EmployeePartyModRowIndex, string val) {
@@ -144,8 +139,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetEntryCode(int EmployeePartyModRowIndex) {
-		string obj = ((QbXml.Transactions.Earnings)_EEmployee.GetEarnings()[EmployeePartyModRowIndex]).MarkModified(); 
-		return obj;
+		return ((QbXml.Transactions.Earnings)_EEmployee.GetEarnings()[EmployeePartyModRowIndex]).MarkModified();
 	}
 
 	public void SetEntryCode(int EmployeePartyModRowIndex, string val) {
@@ -157,8 +151,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetEntryNote(int EmployeePartyModRowIndex) {
-		string obj = ((QbXml.Transactions.Earnings)_EEmployee.GetEarnings()[EmployeePartyModRowIndex]).OwnerLacksValue(); 
-		return obj;
+		return ((QbXml.Transactions.Earnings)_EEmployee.GetEarnings()[EmployeePartyModRowIndex]).OwnerLacksValue();
 	}
 
 	public void SetEntryNote(int EmployeePartyModRowIndex, string val) {
@@ -170,8 +163,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetEntryDate(int EmployeePartyModRowIndex) {
-		string obj = ((QbXml.Transactions.Earnings)_EEmployee.GetEarnings()[EmployeePartyModRowIndex]).OwnerHasKey(); 
-		return obj;
+		return ((QbXml.Transactions.Earnings)_EEmployee.GetEarnings()[EmployeePartyModRowIndex]).OwnerHasKey();
 	}
 
 	public void SetEntryDate(int EmployeePartyModRowIndex, string val) {
@@ -183,8 +175,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetDepartment() {
-		string obj = _EEmployee.GetCompanyFileName(); 
-		return obj;
+		return _EEmployee.GetCompanyFileName();
 	}
 
 	public void SetDepartment(string val) {
@@ -196,8 +187,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetTitle() {
-		string obj = _EEmployee.GetXChildCount(); 
-		return obj;
+		return _EEmployee.GetXChildCount();
 	}
 
 	public void SetTitle(string val) {
@@ -213,8 +203,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	/// the constructor's starting value.
 	/// </summary>
 	public int GetYearsOfService() {
-		int obj = _EEmployee.GetDllVersion(); 
-		return obj;
+		return _EEmployee.GetDllVersion();
 	}
 
 	public void SetYearsOfService(int val) {
@@ -226,8 +215,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public int GetHoursWorked() {
-		int obj = _EEmployee.GetSupportedVersions(); 
-		return obj;
+		return _EEmployee.GetSupportedVersions();
 	}
 
 	public void SetHoursWorked(int val) {
@@ -242,8 +230,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	/// Reading this value calls EstablishSession on the Employee, so it is not a plain field read.
 	/// </summary>
 	public string GetLocation() {
-		string obj = _EEmployee.EstablishSession(); 
-		return obj;
+		return _EEmployee.EstablishSession();
 	}
 
 	public void SetLocation(string val) {
@@ -259,8 +246,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	/// constructor sets true.
 	/// </summary>
 	public bool GetIsActive() {
-		bool obj = _EEmployee.QueryDataExt(); 
-		return obj;
+		return _EEmployee.QueryDataExt();
 	}
 
 	public void SetIsActive(bool val) {
@@ -272,8 +258,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetManager() {
-		string obj = _EEmployee.GetXPathText(); 
-		return obj;
+		return _EEmployee.GetXPathText();
 	}
 
 	/// <summary>
@@ -288,8 +273,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public int GetDependentCount() {
-		int obj = _EEmployee.GetPayPeriod(); 
-		return obj;
+		return _EEmployee.GetPayPeriod();
 	}
 
 	public void SetDependentCount(int val) {
@@ -301,8 +285,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetGrade() {
-		string obj = _EEmployee.GetPayrollClassId(); 
-		return obj;
+		return _EEmployee.GetPayrollClassId();
 	}
 
 	public void SetGrade(string val) {
@@ -314,8 +297,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetSupervisor() {
-		string obj = _EEmployee.GetPayrollClassName(); 
-		return obj;
+		return _EEmployee.GetPayrollClassName();
 	}
 
 	public void SetSupervisor(string val) {
@@ -327,8 +309,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetBranch() {
-		string obj = _EEmployee.GetXText(); 
-		return obj;
+		return _EEmployee.GetXText();
 	}
 
 	public void SetBranch(string val) {
@@ -352,13 +333,11 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetCostCenter() {
-		string obj = _EEmployee.GetMessageSetId(); 
-		return obj;
+		return _EEmployee.GetMessageSetId();
 	}
 
 	public string GetDivision() {
-		string obj = _EEmployee.GetConnectionMode(); 
-		return obj;
+		return _EEmployee.GetConnectionMode();
 	}
 
 	public void SetDivision(string val) {
@@ -378,16 +357,14 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetRegion() {
-		string obj = _EEmployee.GetListId(); 
-		return obj;
+		return _EEmployee.GetListId();
 	}
 
 	/// <summary>
 	/// Reading this value calls CloseSession on the Employee, not a stored field.
 	/// </summary>
 	public string GetShift() {
-		string obj = _EEmployee.CloseSession(); 
-		return obj;
+		return _EEmployee.CloseSession();
 	}
 
 	public void SetShift(string val) {
@@ -403,8 +380,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	/// whatever object it returns at that moment.
 	/// </summary>
 	public int GetAddressNumber() {
-		int obj = _EEmployee.GetSickHours().wf(); 
-		return obj;
+		return _EEmployee.GetSickHours().wf();
 	}
 
 	public void SetAddressNumber(int val) {
@@ -416,8 +392,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetAddressStreet() {
-		string obj = _EEmployee.GetSickHours().wP(); 
-		return obj;
+		return _EEmployee.GetSickHours().wP();
 	}
 
 	public void SetAddressStreet(string val) {
@@ -429,8 +404,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetAddressCity() {
-		string obj = _EEmployee.GetSickHours().wu(); 
-		return obj;
+		return _EEmployee.GetSickHours().wu();
 	}
 
 	public void SetAddressCity(string val) {
@@ -442,8 +416,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetAddressState() {
-		string obj = _EEmployee.GetSickHours().wh(); 
-		return obj;
+		return _EEmployee.GetSickHours().wh();
 	}
 
 	public void SetAddressState(string val) {
@@ -455,8 +428,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetAddressCountry() {
-		string obj = _EEmployee.GetSickHours().wm(); 
-		return obj;
+		return _EEmployee.GetSickHours().wm();
 	}
 
 	public void SetAddressCountry(string val) {
@@ -468,8 +440,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public bool GetAddressVerified() {
-		bool obj = _EEmployee.GetSickHours().wt(); 
-		return obj;
+		return _EEmployee.GetSickHours().wt();
 	}
 
 	public void SetAddressVerified(bool val) {
@@ -481,8 +452,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetAddressNotes() {
-		string obj = _EEmployee.GetSickHours().wA(); 
-		return obj;
+		return _EEmployee.GetSickHours().wA();
 	}
 
 	public void SetAddressNotes(string val) {
@@ -494,8 +464,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetPaymentMethod() {
-		string obj = _EEmployee.GetSsn(); 
-		return obj;
+		return _EEmployee.GetSsn();
 	}
 
 	public void SetPaymentMethod(string val) {
@@ -507,8 +476,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public int GetPayPeriod() {
-		int obj = _EEmployee.GetUseTimeData(); 
-		return obj;
+		return _EEmployee.GetUseTimeData();
 	}
 
 	public void SetPayPeriod(int val) {
@@ -524,8 +492,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	/// GetVacationHours, one call per access.
 	/// </summary>
 	public int GetReferenceNumber() {
-		int obj = _EEmployee.GetVacationHours().wf(); 
-		return obj;
+		return _EEmployee.GetVacationHours().wf();
 	}
 
 	public void SetReferenceNumber(int val) {
@@ -537,8 +504,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetReferenceCode() {
-		string obj = _EEmployee.GetVacationHours().wP(); 
-		return obj;
+		return _EEmployee.GetVacationHours().wP();
 	}
 
 	public void SetReferenceCode(string val) {
@@ -550,8 +516,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetReferenceLabel() {
-		string obj = _EEmployee.GetVacationHours().wu(); 
-		return obj;
+		return _EEmployee.GetVacationHours().wu();
 	}
 
 	public void SetReferenceLabel(string val) {
@@ -563,8 +528,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetReferenceType() {
-		string obj = _EEmployee.GetVacationHours().wh(); 
-		return obj;
+		return _EEmployee.GetVacationHours().wh();
 	}
 
 	public void SetReferenceType(string val) {
@@ -576,8 +540,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetReferenceOwner() {
-		string obj = _EEmployee.GetVacationHours().wm(); 
-		return obj;
+		return _EEmployee.GetVacationHours().wm();
 	}
 
 	public void SetReferenceOwner(string val) {
@@ -589,8 +552,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public bool GetReferenceActive() {
-		bool obj = _EEmployee.GetVacationHours().wt(); 
-		return obj;
+		return _EEmployee.GetVacationHours().wt();
 	}
 
 	public void SetReferenceActive(bool val) {
@@ -602,8 +564,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	}
 
 	public string GetReferenceText() {
-		string obj = _EEmployee.GetVacationHours().wA(); 
-		return obj;
+		return _EEmployee.GetVacationHours().wA();
 	}
 
 	public void SetReferenceText(string val) {
