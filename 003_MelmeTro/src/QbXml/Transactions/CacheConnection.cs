@@ -879,8 +879,8 @@ public void LoadSchemaCaches(SqlCommand command) {
     if (command.GetSelect() != null) {
         definitions = command.GetSelect().SelectColumns;
     }
-    else if (command.GetCache() != null && command.GetCache().agc != null) {
-        definitions = command.GetCache().agc.SelectColumns;
+    else if (command.GetCache() != null && command.GetCache().Inner != null) {
+        definitions = command.GetCache().Inner.SelectColumns;
     }
     
     if (definitions != null) {
@@ -1236,7 +1236,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         if (command.GetCreate() != null) {
             RSBItem output = engineConnection.GetOutputItem();
             ((QbItemWrapper)output).SetEngineItem(true);
-            using (SnapshotEnumerator<@if> columns = command.GetCreate().K.Enumerate()) {
+            using (SnapshotEnumerator<@if> columns = command.GetCreate().Columns.Enumerate()) {
                 while (columns.MoveNext()) {
                     @if column = columns.get_Current();
                     output.SetAttr("columnname#",column.agg);

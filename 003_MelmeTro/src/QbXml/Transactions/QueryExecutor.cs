@@ -160,13 +160,13 @@ namespace QbXml.Transactions
 		{
 			// A block holding no statements is skipped; more than one statement counts as a
 			// transaction and is refused.
-			UpdategramParser parser = new UpdategramParser(UPDATEGRAM.v());
+			UpdategramParser parser = new UpdategramParser(UPDATEGRAM.GetText());
 
 			System.Text.StringBuilder errBuffer = new System.Text.StringBuilder();
 
 			int updateCount = 1;
 
-			SyncBlock[] myNLs = parser.m();
+			SyncBlock[] myNLs = parser.GetSyncBlocks();
 			// With the setting off, the whole updategram is refused before any block runs.
 			if ((myNLs.Length > 1) && (!Session.AllowMultipleSyncs()))
 			{
@@ -176,13 +176,13 @@ namespace QbXml.Transactions
 			{
 				try
 				{
-					if (myNL.m() > 0)
+					if (myNL.Count() > 0)
 					{
-						if (myNL.m() > 1)
+						if (myNL.Count() > 1)
 						{
 							throw new System.Exception("Transaction is not supported.");
 						}
-						ProcessCommand(SqlCommand.Parse(myNL.P(0).m()));
+						ProcessCommand(SqlCommand.Parse(myNL.GetSync(0).GetText()));
 					}
 				}
 				catch (System.Exception _ex)
@@ -226,7 +226,7 @@ namespace QbXml.Transactions
 		{
 			// A full reset clears the static schema caches, which affects every connection in the
 			// process.
-			if (RESET.K)
+			if (RESET.All)
 			{
 				// remove all from caches and delete all from client db
 				CacheConnection.SchemaCaches.Clear();
@@ -573,16 +573,16 @@ namespace QbXml.Transactions
 
 			CacheStatement SELECTIR = (CacheStatement)CMD.Statement;
 
-			if (SELECTIR.t() || (SELECTIR.agc is SelectStatement))
+			if (SELECTIR.t() || (SELECTIR.Inner is SelectStatement))
 			{
 				return WriteCacheUpdate(cacheDb, CMD, PARAMS, REC, true);
 			}
-			else if (SELECTIR.agc is DeleteStatement)
+			else if (SELECTIR.Inner is DeleteStatement)
 			{
 				return ReadIntoCache(cacheDb, CMD, PARAMS, REC, true);
 			}
 
-			throw new System.Exception("Not supported cache query: " + SELECTIR.agc.GetText());
+			throw new System.Exception("Not supported cache query: " + SELECTIR.Inner.GetText());
 		}
 
 		public DataResult ReadIntoCache(CacheDatabase DB, SqlCommand CMD, AttributeList<ColumnInfo> PARAMS, int[] REC, bool bSave)
@@ -590,7 +590,7 @@ namespace QbXml.Transactions
 			REC[0] = 0;
 
 			CacheStatement SIR = (CacheStatement)CMD.Statement;
-			SqlCommand cacheCommand = SqlCommand.FromStatement(SIR.agc);
+			SqlCommand cacheCommand = SqlCommand.FromStatement(SIR.Inner);
 			string Q = SIR.Table;
 
 			// The session's result helper is swapped for the inner read and restored in finally,
@@ -691,12 +691,12 @@ namespace QbXml.Transactions
 				SIR.Table = SIR.agd;
 			}
 
-			if (SIR.agc == null)
+			if (SIR.Inner == null)
 			{
 				return new EmptyResult();
 			}
 
-			SqlCommand cacheCommand = SqlCommand.FromStatement(SIR.agc);
+			SqlCommand cacheCommand = SqlCommand.FromStatement(SIR.Inner);
 
 			string Q = SIR.Table;
 
@@ -974,7 +974,7 @@ namespace QbXml.Transactions
 
 			Session.MetadataStore = cacheDb;
 
-			SqlCommand B = SqlCommand.Parse("CACHE WITH TRUNCATE " + Command.GetTruncateQuery().K);
+			SqlCommand B = SqlCommand.Parse("CACHE WITH TRUNCATE " + Command.GetTruncateQuery().Sql);
 
 			int[] nRecords = new int[1];
 			DataResult select = this.WriteCacheUpdate(cacheDb, B, Parameters != null ? Parameters : new AttributeList<ColumnInfo>(), nRecords, false);
@@ -998,10 +998,10 @@ namespace QbXml.Transactions
 			{
 				cacheDb.Em();
 
-				string sTableName = Command.GetInternalQuery().afq;
+				string sTableName = Command.GetInternalQuery().Table;
 
 				// execute the final..
-				IDataReader reader = cacheDb.K(Command.GetInternalQuery().K, CommandBehavior.KeyInfo, Parameters);
+				IDataReader reader = cacheDb.K(Command.GetInternalQuery().Sql, CommandBehavior.KeyInfo, Parameters);
 
 				//get columninfo of this table
 
@@ -1046,7 +1046,7 @@ namespace QbXml.Transactions
 				// reaches the cleanup below.
 				if (cacheDb != null)
 				{
-					IDataReader reader = cacheDb.K(Command.GetDesignTimeSchemaQuery().K, CommandBehavior.Default, Parameters);
+					IDataReader reader = cacheDb.K(Command.GetDesignTimeSchemaQuery().Sql, CommandBehavior.Default, Parameters);
 
 					ReaderResult result = new ReaderResult(cacheDb, reader);
 					result.SetCloseDatabase(false);

@@ -149,7 +149,7 @@ namespace QbXml.Transactions
 	/// <summary>A CACHE statement (its inner statement agc, target table afq); this engine parses none.</summary>
 	public class CacheStatement : SqlStatement
 	{
-		public SqlStatement agc;
+		public SqlStatement Inner;
 		public string agd;
 		public bool E, K, N, w, i;
 		public new bool t() { return false; }
@@ -158,20 +158,20 @@ namespace QbXml.Transactions
 	/// <summary>An internal query: its table and SQL text.</summary>
 	public class InternalQuery
 	{
-		public string afq;
-		public string K;
+		public string Table;
+		public string Sql;
 	}
 
 	/// <summary>A CREATE TABLE: its columns.</summary>
 	public class CreateQuery
 	{
-		public AttributeList<@if> K = new AttributeList<@if>();
+		public AttributeList<@if> Columns = new AttributeList<@if>();
 	}
 
 	/// <summary>A RESET CACHE: all (K) or a count (agw).</summary>
 	public class ResetCacheQuery
 	{
-		public bool K;
+		public bool All;
 		public int agw;
 	}
 
@@ -180,7 +180,7 @@ namespace QbXml.Transactions
 	{
 		private string text;
 		public Updategram(string t) { text = t; }
-		public string v() { return text; }
+		public string GetText() { return text; }
 	}
 
 	/// <summary>The sync blocks of an updategram.</summary>
@@ -188,7 +188,7 @@ namespace QbXml.Transactions
 	{
 		private string text;
 		public UpdategramParser(string t) { text = t; }
-		public SyncBlock[] m() { return new SyncBlock[] { new SyncBlock(text) }; }
+		public SyncBlock[] GetSyncBlocks() { return new SyncBlock[] { new SyncBlock(text) }; }
 	}
 
 	/// <summary>One sync block: its statements.</summary>
@@ -196,14 +196,14 @@ namespace QbXml.Transactions
 	{
 		private List<string> statements = new List<string>();
 		public SyncBlock(string text) { statements.AddRange(StatementParser.Split(text)); }
-		public int m() { return statements.Count; }
-		public Sync P(int index) { return new Sync(statements[index]); }
+		public int Count() { return statements.Count; }
+		public Sync GetSync(int index) { return new Sync(statements[index]); }
 
 		public class Sync
 		{
 			private string text;
 			public Sync(string t) { text = t; }
-			public string m() { return text; }
+			public string GetText() { return text; }
 		}
 	}
 
