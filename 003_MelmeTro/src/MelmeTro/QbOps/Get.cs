@@ -43,12 +43,12 @@ namespace MelmeTro.QbOps
 
 	 		  // The option string is only passed when the input reads as true. Absent input
 	 		  // defaults to false.
-	 		  if(StringHelper.Eb(rsbContext.GetInput("includelineitems"),false)) 
+	 		  if(StringHelper.GetAsBool(rsbContext.GetInput("includelineitems"),false)) 
    		  {
    		    qbo.GetResolvedName("IncludeLineItems=True");
    		  }
 
-  			if(StringHelper.Eb(rsbContext.GetInput("includelinkedtxns"),false)) 
+  			if(StringHelper.GetAsBool(rsbContext.GetInput("includelinkedtxns"),false)) 
    			{
    		    qbo.GetResolvedName("IncludeLinkedTxns=True");
    			}

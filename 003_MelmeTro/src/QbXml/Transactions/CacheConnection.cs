@@ -800,8 +800,8 @@ public AttributeList<RSBItem> FilterItems(string table, AttributeList<RSBItem> i
             dataType = "string";
         }
         dataType = this.MapIgnoredType(dataType);
-        bool isKey = StringHelper.Eb(item.GetAttr("info:iskey"),false);
-        bool isReadOnly = StringHelper.Eb(item.GetAttr("info:isreadonly"),false);
+        bool isKey = StringHelper.GetAsBool(item.GetAttr("info:iskey"),false);
+        bool isReadOnly = StringHelper.GetAsBool(item.GetAttr("info:isreadonly"),false);
         string isNullable = item.GetAttr("info:isnullable");
         string description = item.GetAttr("info:description");
         if (description == null || description.Length <= 0) {
@@ -1803,8 +1803,8 @@ public AttributeList<RSBItem> BuildColumnItems(string table,AttributeList<RSBIte
                           columnSize,
                           ordinal++,
                           dataType,
-                          StringHelper.Eb(item.GetAttr(CacheKeyUtil.EC),false),
-                          StringHelper.Eb(item.GetAttr(CacheKeyUtil.EL),false),
+                          StringHelper.GetAsBool(item.GetAttr(CacheKeyUtil.EC),false),
+                          StringHelper.GetAsBool(item.GetAttr(CacheKeyUtil.EL),false),
                           isNullable,
                           item.GetAttr(CacheKeyUtil.Ez),
                           item.GetAttr(CacheKeyUtil.NP),

@@ -44,7 +44,6 @@ namespace QbXml.Transactions
 			return v == "true" || v == "yes" || v == "on" || v == "1";
 		}
 
-		public static bool Eb(string s, bool defaultValue) { return GetAsBool(s, defaultValue); }
 		public static bool ToBool(string s, bool defaultValue) { return GetAsBool(s, defaultValue); }
 		public static bool ParseBool(string s, bool defaultValue) { return GetAsBool(s, defaultValue); }
 		public static bool IsNull(string s, bool defaultValue) { return GetAsBool(s, defaultValue); }
