@@ -63,8 +63,7 @@ namespace nsoftware.InQB {
     }
 
     public string ReadWa() {
-      string ret = m_object.ResetMessageSetId();
-      return ret;
+      return m_object.ResetMessageSetId();
     }
 
     /// <summary>
@@ -81,13 +80,11 @@ namespace nsoftware.InQB {
     }
 
     public string ReadWu() {
-      string ret = m_object.GetXPathText();
-      return ret;
+      return m_object.GetXPathText();
     }
 
     public string ReadWy() {
-      string ret = m_object.GetCustomerMessageId();
-      return ret;
+      return m_object.GetCustomerMessageId();
     }
 
     public void WriteIx(string chRef) {
@@ -99,8 +96,7 @@ namespace nsoftware.InQB {
     }
 
     public string ReadWd() {
-      string ret = m_object.GetCustomerMessageName();
-      return ret;
+      return m_object.GetCustomerMessageName();
     }
 
     public void WriteIg(string cRef) {
@@ -112,8 +108,7 @@ namespace nsoftware.InQB {
     }
 
     public string ReadWp() {
-      string ret = m_object.QueryDataExt();
-      return ret;
+      return m_object.QueryDataExt();
     }
 
     public void WriteIa(string tStamp) {
@@ -125,8 +120,7 @@ namespace nsoftware.InQB {
     }
 
     public string ReadWt() {
-      string ret = m_object.GetXText();
-      return ret;
+      return m_object.GetXText();
     }
 
     public void WriteIj(string temRef) {
@@ -138,8 +132,7 @@ namespace nsoftware.InQB {
     }
 
     public bool ReadRn() {
-      bool ret = m_object.IsActive();
-      return ret;
+      return m_object.IsActive();
     }
 
     public void WriteWi(bool isActive) {
@@ -173,8 +166,7 @@ namespace nsoftware.InQB {
     }
   
     public int ItemCount() {
-      int ret = m_object.GetLineItems().Count;
-      return ret;
+      return m_object.GetLineItems().Count;
     }
   
     public string ReadItemWp(int idx) {
@@ -227,8 +219,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemNodeWw(int idx) {
-      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerHasId();
-      return ret;
+      return ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerHasId();
     }
     public void WriteItemNodeIa(int idx, string gexCustomerRef) {
       try {
@@ -239,8 +230,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemNodeWr(int idx) {
-      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerHasName();
-      return ret;
+      return ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerHasName();
     }
     public void WriteItemNodeIo(int idx, string gexDescription) {
       try {
@@ -251,8 +241,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemNodeWf(int idx) {
-      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerHasKey();
-      return ret;
+      return ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerHasKey();
     }
     public void WriteItemNodeIs(int idx, string gexDate) {
       try {
@@ -263,8 +252,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemNodeWpAlt(int idx) {
-      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerLacksValue();
-      return ret;
+      return ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerLacksValue();
     }
     public void WriteItemNodeIvAlt(int idx, string gexLinkTxnID) {
       try {
@@ -275,8 +263,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemWi(int idx) {
-      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetOwner();
-      return ret;
+      return ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetOwner();
     }
     public void WriteItemIp(int idx, string gexItemServiceDeliveredDate) {
       try {
@@ -287,8 +274,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemWw(int idx) {
-      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).OwnerHasId();
-      return ret;
+      return ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).OwnerHasId();
     }
     public void WriteItemIu(int idx, string gexCustomerTypeRef) {
       try {
@@ -299,8 +285,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemNodeWu(int idx) {
-      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).GetOrdinal();
-      return ret;
+      return ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).GetOrdinal();
     }
     public void WriteItemNodeIJ(int idx, string gexLineType) {
       try {
@@ -311,8 +296,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemNodeWh(int idx) {
-      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).MarkModified();
-      return ret;
+      return ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).MarkModified();
     }
     public void WriteItemNodeIC(int idx, string gexTxnID) {
       try {
@@ -323,8 +307,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemNodeWm(int idx) {
-      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).IsModified();
-      return ret;
+      return ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).IsModified();
     }
     public void WriteItemIb(int idx, string gexCurrencyRef) {
       try {
@@ -335,8 +318,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemWr(int idx) {
-      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).OwnerHasName();
-      return ret;
+      return ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).OwnerHasName();
     }
     public void WriteItemIt(int idx, string gexTaxRateRef) {
       try {
@@ -347,8 +329,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemNodeWt(int idx) {
-      string ret = ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).MarkForced();
-      return ret;
+      return ((QbXml.Transactions.StandardLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).MarkForced();
     }
     public void WriteItemID(int idx, string gexItemAccountRef) {
       try {
@@ -359,8 +340,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemWA(int idx) {
-      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).IsForced();
-      return ret;
+      return ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).IsForced();
     }
     public void WriteItemIy(int idx, string gexLOBRef) {
       try {
@@ -371,8 +351,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemWO(int idx) {
-      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetPresence();
-      return ret;
+      return ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetPresence();
     }
     public void WriteItemIq(int idx, string gexCustomerMsgRef) {
       try {
@@ -383,8 +362,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemWs(int idx) {
-      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetFieldName();
-      return ret;
+      return ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetFieldName();
     }
     public void WriteItemIgAlt(int idx, string gexLocationRef) {
       try {
@@ -409,8 +387,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemDWp(int idx) {
-      string ret = ((QbXml.Transactions.ItemLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerLacksValue();
-      return ret;
+      return ((QbXml.Transactions.ItemLineItem) ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx])).OwnerLacksValue();
     }
     public void WriteItemDIo(int idx, string gexRate) {
       try {
@@ -421,8 +398,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemWv(int idx) {
-      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetItemGroupName();
-      return ret;
+      return ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetItemGroupName();
     }
     public void WriteItemIx(int idx, string gexClassRef) {
       try {
@@ -433,8 +409,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemWJ(int idx) {
-      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetItemGroupRef();
-      return ret;
+      return ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).GetItemGroupRef();
     }
     public void WriteItemIL(int idx, string gexSalesTaxCodeRef) {
       try {
@@ -445,8 +420,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemWfAlt(int idx) {
-      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).OwnerHasKey();
-      return ret;
+      return ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).OwnerHasKey();
     }
     public void WriteItemIaAlt(int idx, string gexQuantity) {
       try {
@@ -457,8 +431,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadItemWpAlt(int idx) {
-      string ret = ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).OwnerLacksValue();
-      return ret;
+      return ((QbXml.Transactions.MarkupGroupLine) m_object.GetLineItems()[idx]).OwnerLacksValue();
     }
     public void WriteItemIoAlt(int idx, string gexRate) {
       try {
@@ -483,33 +456,27 @@ namespace nsoftware.InQB {
     }
   
     public string ReadEntryWu(int idx) {
-      string ret = ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).GetOrdinal();
-      return ret;
+      return ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).GetOrdinal();
     }
   
     public string ReadEntryWm(int idx) {
-      string ret = ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).IsModified();
-      return ret;
+      return ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).IsModified();
     }
   
     public string ReadEntryWh(int idx) {
-      string ret = ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).MarkModified();
-      return ret;
+      return ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).MarkModified();
     }
   
     public string ReadEntryWf(int idx) {
-      string ret = ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).OwnerHasKey();
-      return ret;
+      return ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).OwnerHasKey();
     }
   
     public string ReadEntryWp(int idx) {
-      string ret = ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).OwnerLacksValue();
-      return ret;
+      return ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).OwnerLacksValue();
     }
 
     public string ReadWb() {
-      string ret = m_object.CloseSession();
-      return ret;
+      return m_object.CloseSession();
     }
 
     public void WriteIq(string cMemo) {
@@ -521,8 +488,7 @@ namespace nsoftware.InQB {
     }
 
     public string ReadWx() {
-      string ret = m_object.GetPoNumber();
-      return ret;
+      return m_object.GetPoNumber();
     }
 
     public void WriteWK(string expirationDate) {
@@ -542,13 +508,11 @@ namespace nsoftware.InQB {
     }
 
     public string ReadWE() {
-      string ret = m_object.GetMessageSetId();
-      return ret;
+      return m_object.GetMessageSetId();
     }
 
     public string ReadWN() {
-      string ret = m_object.GetConnectionMode();
-      return ret;
+      return m_object.GetConnectionMode();
     }
 
     public void WriteNz(string department) {
@@ -577,13 +541,11 @@ namespace nsoftware.InQB {
     }
 
     public string ReadWf() {
-      string ret = m_object.IsIncludeLinkedTxns();
-      return ret;
+      return m_object.IsIncludeLinkedTxns();
     }
 
     public string ReadWh() {
-      string ret = m_object.GetXChildCount();
-      return ret;
+      return m_object.GetXChildCount();
     }
 
     public void WriteIs(string fOB) {
@@ -595,8 +557,7 @@ namespace nsoftware.InQB {
     }
 
     public string ReadWg() {
-      string ret = m_object.GetSalesRepId();
-      return ret;
+      return m_object.GetSalesRepId();
     }
 
     public void WriteIz(string isPending) {
@@ -608,8 +569,7 @@ namespace nsoftware.InQB {
     }
 
     public string ReadWq() {
-      string ret = m_object.GetSalesRepName();
-      return ret;
+      return m_object.GetSalesRepName();
     }
 
     public void WriteIL(string accepted) {
@@ -621,18 +581,15 @@ namespace nsoftware.InQB {
     }
 
     public string ReadWC() {
-      string ret = m_object.EstablishSession();
-      return ret;
+      return m_object.EstablishSession();
     }
 
     public string ReadWs() {
-      string ret = m_object.GetCompanyFileName();
-      return ret;
+      return m_object.GetCompanyFileName();
     }
 
     public string ReadWJ() {
-      string ret = m_object.GetSupportedVersions();
-      return ret;
+      return m_object.GetSupportedVersions();
     }
 
     public void WriteIy(string poNumber) {
@@ -644,8 +601,7 @@ namespace nsoftware.InQB {
     }
 
     public string ReadWv() {
-      string ret = m_object.GetDllVersion();
-      return ret;
+      return m_object.GetDllVersion();
     }
 
     public void WriteID(string termsRef) {
@@ -657,8 +613,7 @@ namespace nsoftware.InQB {
     }
 
     public string ReadWL() {
-      string ret = m_object.GetTermsId();
-      return ret;
+      return m_object.GetTermsId();
     }
 
     public void WriteWE(string custom2) {
@@ -670,8 +625,7 @@ namespace nsoftware.InQB {
     }
 
     public string ReadWz() {
-      string ret = m_object.GetTermsName();
-      return ret;
+      return m_object.GetTermsName();
     }
 
     public void WriteWN(string custom4) {
@@ -683,8 +637,7 @@ namespace nsoftware.InQB {
     }
 
     public string ReadWm() {
-      string ret = m_object.GetXElement();
-      return ret;
+      return m_object.GetXElement();
     }
 
     public void WriteIv(string salesRepRef) {
