@@ -122,7 +122,7 @@ namespace System.Data.RSSBus.QuickBooks {
     ~QuickBooksConnection() {
 			// The finalizer calls EP directly, so it also runs for instances that were never
 			// disposed.
-			mk.EP();
+			mk.ReleaseIfOpen();
     }
 
     
@@ -233,7 +233,7 @@ namespace System.Data.RSSBus.QuickBooks {
       get { return ConnectionOptions.ConnectionString; }
       set {
         // N runs before the new string is applied, so it still sees the previous options.
-        N();
+        CloseEngine();
         ConnectionOptions.ConnectionString = value;
       }
     }
@@ -278,7 +278,7 @@ namespace System.Data.RSSBus.QuickBooks {
         // State is captured before Ey so that StateChange fires only when closing actually changes
         // it; closing an already closed connection raises no event.
         ConnectionState cs = State;
-        mk.Ey();
+        mk.CloseIfOpen();
         if (cs != this.State)
           OnStateChange(new StateChangeEventArgs(cs, State));
       }
@@ -362,7 +362,7 @@ namespace System.Data.RSSBus.QuickBooks {
         ConnectionState cs = State;
         mk.Open();
         if (cs != State) OnStateChange(new StateChangeEventArgs(cs, State));
-        ProviderState.E = mk.A();
+        ProviderState.E = mk.GetConnectionKey();
         ProviderState.abx = ConnectionOptions.Logfile;
         int verb = 1;
         // A Verbosity that does not parse as an integer falls back to 1, as does an empty or null
@@ -397,12 +397,12 @@ namespace System.Data.RSSBus.QuickBooks {
     /// Returns additional information after a query is executed.
     /// </summary>
     /// <returns>A Hashtable of information returned from the server.</returns>
-    public Hashtable GetLastResult() { return E(); }
+    public Hashtable GetLastResult() { return CopyLastResult(); }
 
     /// <summary>
     /// Tests the connection without leaving it open.
     /// </summary>
-    public void TestConnection() { i(); }
+    public void TestConnection() { RunConnectionTest(); }
     
     /// <summary>
     /// Returns schema information for the data source of this QuickBooksConnection.
@@ -423,7 +423,7 @@ namespace System.Data.RSSBus.QuickBooks {
     public override DataTable GetSchema(string collection, string[] restrictions) {
       // Schema queries need an open connection; on a closed one they throw before reaching K.
       if (State == ConnectionState.Closed) throw ErrorFactory.CreateException(201);
-      try { return K(collection, restrictions); } 
+      try { return GetSchemaCollection(collection, restrictions); } 
       catch (DbException) { throw;
       } catch (Exception ex) { throw ErrorFactory.FromException(ex); }
     }
@@ -448,7 +448,7 @@ namespace System.Data.RSSBus.QuickBooks {
     public string Config(string config) {
         // The text is wrapped as ConfigurationText and the engine's reply is returned unchanged.
         ConfigurationText cr = new ConfigurationText(config);
-        return mk.v(cr);
+        return mk.Config(cr);
     }        
 
     /// <summary>

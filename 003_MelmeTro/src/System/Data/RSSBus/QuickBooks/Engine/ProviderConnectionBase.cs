@@ -43,22 +43,22 @@ namespace QbXml.Transactions
 		internal abstract DataTable FillSchemaTable(string query, string paraKey, string paraVal, DataTable table);
 
 		/// <summary>Whether every command runs as one statement (a query processor is set); never in this build.</summary>
-		internal bool R() { return false; }
+		internal bool UsesQueryProcessor() { return false; }
 
 		/// <summary>Before the connection string changes: an open engine is closed.</summary>
-		internal void N()
+		internal void CloseEngine()
 		{
-			if (mk.IsOpen()) mk.Ey();
+			if (mk.IsOpen()) mk.CloseIfOpen();
 		}
 
 		/// <summary>The attributes of the last item a statement returned (the id of what was written).</summary>
-		internal Hashtable E()
+		internal Hashtable CopyLastResult()
 		{
 			return mk.LastResult == null ? new Hashtable(StringComparer.OrdinalIgnoreCase) : (Hashtable)mk.LastResult.Clone();
 		}
 
 		/// <summary>Opens the connection if needed and asks QuickBooks through the TestConnection bridge operation.</summary>
-		internal void i()
+		internal void RunConnectionTest()
 		{
 			bool wasOpen = mk.IsOpen();
 			if (!wasOpen) Open();
@@ -73,7 +73,7 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>GetSchema: MetaDataCollections/DataSourceInformation, Tables, Columns (restricted by table name).</summary>
-		internal DataTable K(string collection, string[] restrictions)
+		internal DataTable GetSchemaCollection(string collection, string[] restrictions)
 		{
 			string tableName = null;
 			if (restrictions != null)
@@ -140,19 +140,19 @@ namespace QbXml.Transactions
 		internal int rt;
 
 
-		public void Ey()
+		public void CloseIfOpen()
 		{
 			if (IsOpen()) Close();
 		}
 
 		/// <summary>The connection's key.</summary>
-		public string A()
+		public string GetConnectionKey()
 		{
 			return ConnectionKey;
 		}
 
 		/// <summary>Config("name") reads a setting; Config("name=value") sets it.</summary>
-		public string v(ConfigurationText option)
+		public string Config(ConfigurationText option)
 		{
 			if (option.Em("Timeout") || option.Em("FlatProcedureResults")) return ResolveFlagOption(option);
 			if (option.Ex()) return GetSetting(option.Name) ?? "";
@@ -162,7 +162,7 @@ namespace QbXml.Transactions
 
 
 		/// <summary>Finalizer cleanup: an engine still open is released.</summary>
-		public void EP()
+		public void ReleaseIfOpen()
 		{
 			try
 			{
