@@ -888,10 +888,10 @@ public void LoadSchemaCaches(SqlCommand command) {
             for (;e.MoveNext();) {
                 SelectColumn definition = e.get_Current();
                 if (definition is SelectFunction) {
-                    functions.Put((definition.N).ToUpper(),SqlFunctionExpression.Create((SelectFunction)definition,IdentityTracker));
+                    functions.Put((definition.Alias).ToUpper(),SqlFunctionExpression.Create((SelectFunction)definition,IdentityTracker));
                 }
-                else if (definition.K == QbXml.Transactions.SelectColumnKind.agd) {
-                    tableSchemas.Put((definition.N).ToUpper(),definition.agf);
+                else if (definition.Kind == QbXml.Transactions.SelectColumnKind.TableSchema) {
+                    tableSchemas.Put((definition.Alias).ToUpper(),definition.TableSchema);
                 }
             }
         }

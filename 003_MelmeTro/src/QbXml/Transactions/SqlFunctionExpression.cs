@@ -30,14 +30,14 @@ namespace QbXml.Transactions
 		{
 			SqlFunctionDefinition definition = Definition;
 			if (definition == null)
-				throw new MelmeTro.RSBException("sql:function", "Unknown function encountered. Function: '" + Function.E + "'.");
+				throw new MelmeTro.RSBException("sql:function", "Unknown function encountered. Function: '" + Function.Name + "'.");
 
 			// The argument count must lie in [abq, abp]; both ends are inclusive.
-			if (Function.K.Eq() > definition.MaxArgs)
-				throw new MelmeTro.RSBException("sql:function", "Function '" + Function.E + "' accepts at most " + definition.MaxArgs + " arguments.");
+			if (Function.Arguments.Eq() > definition.MaxArgs)
+				throw new MelmeTro.RSBException("sql:function", "Function '" + Function.Name + "' accepts at most " + definition.MaxArgs + " arguments.");
 
-			if (Function.K.Eq() < definition.MinArgs)
-				throw new MelmeTro.RSBException("sql:function", "Function '" + Function.E + "' accepts at least " + definition.MinArgs + " arguments.");
+			if (Function.Arguments.Eq() < definition.MinArgs)
+				throw new MelmeTro.RSBException("sql:function", "Function '" + Function.Name + "' accepts at least " + definition.MinArgs + " arguments.");
 		}
 
 		public SqlFunctionDefinition GetDefinition()
@@ -66,9 +66,9 @@ namespace QbXml.Transactions
 				return null;
 
 			AttributeList<string> args = new AttributeList<string>();
-			for (int i = 0; i < func.K.Eq(); i++)
+			for (int i = 0; i < func.Arguments.Eq(); i++)
 			{
-				object x = func.K.Em(i);
+				object x = func.Arguments.Em(i);
 				if (x is SelectFunction)
 				{
 					// Nested functions are validated and built recursively with the same registry
@@ -77,7 +77,7 @@ namespace QbXml.Transactions
 				}
 				else if (x is SelectColumn)
 				{
-					args.Add(ITEM.GetAttr(((SelectColumn)x).E));
+					args.Add(ITEM.GetAttr(((SelectColumn)x).Name));
 				}
 				else if (x is QueryValue)
 				{

@@ -344,7 +344,7 @@ namespace QbXml.Transactions
 
 		public IdentityTracker(bool allowCustom) { this.allowCustom = allowCustom; }
 		public void Register(string name, SqlFunctionDefinition definition) { functions.Put(name.ToUpperInvariant(), definition); }
-		public SqlFunctionDefinition Find(SelectFunction function) { return functions.Get((function.E ?? "").ToUpperInvariant()); }
+		public SqlFunctionDefinition Find(SelectFunction function) { return functions.Get((function.Name ?? "").ToUpperInvariant()); }
 	}
 
 	/// <summary>A SQL function: its kind (K), argument bounds (abq..abp) and its value (E).</summary>
@@ -397,7 +397,7 @@ namespace QbXml.Transactions
 			AllColumns = select != null && select.AllColumns;
 			if (select != null)
 			{
-				foreach (SelectColumn column in select.SelectColumns) Columns.Add(new CacheColumn(column.N, "string"));
+				foreach (SelectColumn column in select.SelectColumns) Columns.Add(new CacheColumn(column.Alias, "string"));
 			}
 		}
 	}

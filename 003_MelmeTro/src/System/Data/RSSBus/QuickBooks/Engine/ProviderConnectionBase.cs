@@ -243,7 +243,7 @@ namespace QbXml.Transactions
 			if (!select.AllColumns && select.SelectColumns.Count() > 0)
 			{
 				string[] names = new string[select.SelectColumns.Count()];
-				for (int k = 0; k < names.Length; k++) names[k] = selected.Columns[select.SelectColumns.ItemAt(k).E].ColumnName;
+				for (int k = 0; k < names.Length; k++) names[k] = selected.Columns[select.SelectColumns.ItemAt(k).Name].ColumnName;
 				selected = new DataView(selected).ToTable(name, false, names);
 			}
 			return new TableResult(selected);

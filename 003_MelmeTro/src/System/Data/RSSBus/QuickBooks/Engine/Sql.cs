@@ -208,21 +208,21 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>Kinds of column definitions.</summary>
-	public enum SelectColumnKind { Column, agd }
+	public enum SelectColumnKind { Column, TableSchema }
 
 	/// <summary>A selected column: its name (E), alias (N), kind (K) and table schema (agf).</summary>
 	public class SelectColumn
 	{
-		public string E;
-		public string N;
-		public SelectColumnKind K = SelectColumnKind.Column;
-		public TableSchema agf;
+		public string Name;
+		public string Alias;
+		public SelectColumnKind Kind = SelectColumnKind.Column;
+		public TableSchema TableSchema;
 	}
 
 	/// <summary>A function in a select list: its name (E) and arguments (K: iR, iv or QueryValue).</summary>
 	public class SelectFunction : SelectColumn
 	{
-		public new LineItemGroupList K = new LineItemGroupList();
+		public new LineItemGroupList Arguments = new LineItemGroupList();
 	}
 
 	/// <summary>A column of a CREATE TABLE.</summary>
@@ -409,9 +409,9 @@ namespace QbXml.Transactions
 				if (Peek() == '*') { pos++; s.AllColumns = true; continue; }
 				string name = Identifier();
 				SelectColumn column = new SelectColumn();
-				column.E = name;
-				column.N = name;
-				if (TryWord("AS")) column.N = Identifier();
+				column.Name = name;
+				column.Alias = name;
+				if (TryWord("AS")) column.Alias = Identifier();
 				s.SelectColumns.Add(column);
 			} while (TrySymbol(","));
 			Expect("FROM");

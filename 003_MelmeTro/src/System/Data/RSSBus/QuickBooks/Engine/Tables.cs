@@ -217,8 +217,8 @@ namespace QbXml.Transactions
 			if (select.AllColumns || select.SelectColumns.Count() == 0) columns.AddRange(table.Columns);
 			foreach (SelectColumn r in select.SelectColumns)
 			{
-				ColumnDef c = table.Column(r.E);
-				if (c == null) throw new Exception("Column [" + r.E + "] does not exist in table [" + table.Name + "].");
+				ColumnDef c = table.Column(r.Name);
+				if (c == null) throw new Exception("Column [" + r.Name + "] does not exist in table [" + table.Name + "].");
 				columns.Add(c);
 			}
 			DataTable result = NewTable(table, columns, select);
