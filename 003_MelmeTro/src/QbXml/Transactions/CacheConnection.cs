@@ -736,7 +736,7 @@ public int GetVerbosity() {
     try {
         string v = GetSetting("verbosity");
         if (v != null && !v.Equals("")) {
-            i = StringHelper.EJ(GetSetting("verbosity"), 1);
+            i = StringHelper.ToInt(GetSetting("verbosity"), 1);
         }
     }
     catch (RSBException) {

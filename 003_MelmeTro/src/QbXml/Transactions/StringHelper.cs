@@ -66,7 +66,6 @@ namespace QbXml.Transactions
 			return s != null && int.TryParse(s.Trim(), NumberStyles.Integer, CultureInfo.InvariantCulture, out i) ? i : defaultValue;
 		}
 
-		public static int EJ(string s, int defaultValue) { return ToInt(s, defaultValue); }
 		/// <summary>The whole number in the text; 0 when there is none (e.g. an unset count).</summary>
 		public static int ParseInt(string s) { return ToInt(s, 0); }
 		public static int ConvertToInt(string s) { return ToInt(s, 0); }
