@@ -40,8 +40,7 @@ this.core.wR(value);
 }
 public int GetItemCount() {
 // Count and item getters carry no try/catch, so errors from the core escape unwrapped.
-int count = core.wO().Count;
-return count;
+return core.wO().Count;
 }
 
 public string GetItemName(int index) {
@@ -51,29 +50,23 @@ string result = ((QbXml.Transactions.XmlAttributeView) this.core.wO()[index]).Ge
 return result;
 }
 public string GetItemValue(int index) {
-string result = ((QbXml.Transactions.XmlAttributeView) this.core.wO()[index]).GetValue();
-return result;
+return ((QbXml.Transactions.XmlAttributeView) this.core.wO()[index]).GetValue();
 }
 public int GetAttributeCount() {
-int count = core.ws().Count;
-return count;
+return core.ws().Count;
 }
 
 public string GetAttributeName(int index) {
-string result = ((QbXml.Transactions.XmlNodeView) this.core.ws()[index]).GetName();
-return result;
+return ((QbXml.Transactions.XmlNodeView) this.core.ws()[index]).GetName();
 }
 public string GetAttributeValue(int index) {
-string result = ((QbXml.Transactions.XmlNodeView) this.core.ws()[index]).GetText();
-return result;
+return ((QbXml.Transactions.XmlNodeView) this.core.ws()[index]).GetText();
 }
 public string GetOutput() {
-string result = core.wb();
-return result;
+return core.wb();
 }
 public string GetInput() {
-string result = core.wq();
-return result;
+return core.wq();
 }
 public void SetSource(string value) {
 try {
@@ -83,12 +76,10 @@ this.core.wm(value);
 }
 }
 public string GetStatus() {
-string result = core.wJ();
-return result;
+return core.wJ();
 }
 public string GetVersion() {
-string result = core.wy();
-return result;
+return core.wy();
 }
 /// <summary>
 /// The query and navigate calls translate core failures into IPWorksException so callers see one
