@@ -111,7 +111,7 @@ private string AdjustColumnSize(string size,string dataType) {
             val = Int32.Parse(adjusted);
         }
         if (val <= 0 && StringUtil.EA(dataType,"string")) {
-            adjusted = CacheKeyUtil.acg;
+            adjusted = CacheKeyUtil.DefaultStringColumnSize;
         }
     }
     catch (Exception) {}
@@ -576,9 +576,9 @@ public void LoadDynamicProperties() {
 
 public AttributeList<RSBItem> GetInputItems() {
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
-    string scriptName = CacheKeyUtil.iA + "." + CacheKeyUtil.iD;
+    string scriptName = CacheKeyUtil.SysConnection + "." + CacheKeyUtil.ScriptExtension;
     if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.t(scriptName.ToUpper())) {
-        AttributeList<RSBItem> items = this.LoadSchemaItems(CacheKeyUtil.iA,true);
+        AttributeList<RSBItem> items = this.LoadSchemaItems(CacheKeyUtil.SysConnection,true);
         using (SnapshotEnumerator<RSBItem> e = items.Enumerate()) {
             while (e.MoveNext()) {
                 RSBItem item = e.get_Current();
@@ -859,7 +859,7 @@ public AttributeList<RSBItem> LoadSchemaItemsFromScript(string script) {
 }
 
 public string ResolveSchemaScript(string table,bool isTable,bool[] usesGenericScript) { 
-    string scriptName = table + "." + CacheKeyUtil.iD;
+    string scriptName = table + "." + CacheKeyUtil.ScriptExtension;
     string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
     if (new SettingsFile(scriptPath).Exists() || CacheKeyUtil.t(scriptName) || !isTable || !CacheKeyUtil.m(this.GetLocation())) {
         usesGenericScript[0] = false;
@@ -867,7 +867,7 @@ public string ResolveSchemaScript(string table,bool isTable,bool[] usesGenericSc
     }
     else {
         usesGenericScript[0] = true;
-        return StringHelper.EO(this.GetLocation(),CacheKeyUtil.iC + "." + CacheKeyUtil.iD);
+        return StringHelper.EO(this.GetLocation(),CacheKeyUtil.SysGeneric + "." + CacheKeyUtil.ScriptExtension);
     }
 }
 
@@ -1033,8 +1033,8 @@ internal void WriteCacheInsert(string table, CacheRow row) {
     System.Data.DataTable schemaTable = row.GetSchemaTable();
     for (int index = 0; index < schemaTable.Rows.Count; index++) {
         System.Data.DataRow column = schemaTable.Rows[index];
-        item.SetAttr("colName",column[CacheKeyUtil.adi] as string,index);
-        item.SetAttr("colType",ColumnLookup.w(column[CacheKeyUtil.ED] as Type),index);
+        item.SetAttr("colName",column[CacheKeyUtil.ColumnNameAttr] as string,index);
+        item.SetAttr("colType",ColumnLookup.w(column[CacheKeyUtil.DataTypeAttr] as Type),index);
         Object value = row.GetValue(index);
         item.SetAttr("colValue","" + value,index);
         item.SetAttr("colIsNull","" + (value == null),index);
@@ -1086,7 +1086,7 @@ public void TestConnection() {
     if (ps != null) {
         return;
     }
-    string scriptName = CacheKeyUtil.iA + "." + CacheKeyUtil.iD;
+    string scriptName = CacheKeyUtil.SysConnection + "." + CacheKeyUtil.ScriptExtension;
     if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.t(scriptName.ToUpper())) {
         string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
         this.ExecuteCommand(scriptPath,null,0, RequestType.Test);
@@ -1372,16 +1372,16 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
             switch (kind) {
             case SchemaKind.View:
                 {
-                    scriptFile = "" + CacheKeyUtil.iJ + "." + CacheKeyUtil.iD;
-                    cacheTable = CacheKeyUtil.iJ;
+                    scriptFile = "" + CacheKeyUtil.SysProcedures + "." + CacheKeyUtil.ScriptExtension;
+                    cacheTable = CacheKeyUtil.SysProcedures;
                     break;
                 }
             
             case SchemaKind.Table:
             default:
                 {
-                    scriptFile = "" + CacheKeyUtil.@is + "." + CacheKeyUtil.iD;
-                    cacheTable = CacheKeyUtil.@is;
+                    scriptFile = "" + CacheKeyUtil.SysTables + "." + CacheKeyUtil.ScriptExtension;
+                    cacheTable = CacheKeyUtil.SysTables;
                     break;
                 }
             }
@@ -1392,12 +1392,12 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
             using (SnapshotEnumerator<RSBItem> e = localItems.Enumerate()) {
                 for(;e.MoveNext();) {
                     item = e.get_Current();
-                    string name = item.GetAttr(CacheKeyUtil.Ny);
+                    string name = item.GetAttr(CacheKeyUtil.TableNameAttr);
                     if (name == null || name.Length <= 0) {                    
                         continue;
                     }
 
-                    RSBItem table = CacheKeyUtil.K(item.GetAttr(CacheKeyUtil.Ny),kind,item.GetAttr(CacheKeyUtil.Nb));
+                    RSBItem table = CacheKeyUtil.K(item.GetAttr(CacheKeyUtil.TableNameAttr),kind,item.GetAttr(CacheKeyUtil.DescriptionAttr));
 
                     tables.Add(table);
                     metadata.Add(item);
@@ -1440,12 +1440,12 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
                 using (SnapshotEnumerator<RSBItem> e = scriptItems.Enumerate()) {
                     for (;e.MoveNext();) { 
                         item = e.get_Current();
-                        string name = item.GetAttr(CacheKeyUtil.Ny);
+                        string name = item.GetAttr(CacheKeyUtil.TableNameAttr);
                         if (name == null || name.Length <= 0 || names.Contains(name.ToUpper())) {
                             continue;
                         }
-                        string tableName = item.GetAttr(CacheKeyUtil.Ny); 
-                        RSBItem table = CacheKeyUtil.K(tableName,kind,item.GetAttr(CacheKeyUtil.Nb));
+                        string tableName = item.GetAttr(CacheKeyUtil.TableNameAttr); 
+                        RSBItem table = CacheKeyUtil.K(tableName,kind,item.GetAttr(CacheKeyUtil.DescriptionAttr));
                         names.Add(tableName);
                         tables.Add(table);
                         metadata.Add(item);
@@ -1455,7 +1455,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
         }
         names.Sort();
         
-        string nameAttr = CacheKeyUtil.Ny;
+        string nameAttr = CacheKeyUtil.TableNameAttr;
         foreach(String name in names) {
             using (SnapshotEnumerator<RSBItem> e = tables.Enumerate()) {
                 for (;e.MoveNext();) {
@@ -1528,16 +1528,16 @@ public AttributeList<RSBItem> GetCachedTableItems(SchemaKind kind) {
             RSBItem item = ItemFactory.m();
             if (kind == methods) {
                 names.Add(name.ToUpper());
-                item.SetAttr(CacheKeyUtil.Ny,name); 
-                item.SetAttr(CacheKeyUtil.Nb,file.GetAttr("rsb:properties"));
+                item.SetAttr(CacheKeyUtil.TableNameAttr,name); 
+                item.SetAttr(CacheKeyUtil.DescriptionAttr,file.GetAttr("rsb:properties"));
                 result.Add(item);
             }
         }
         else if (!isTable && !isDesign) {
             RSBItem item = ItemFactory.m();
             names.Add(name.ToUpper());
-            item.SetAttr(CacheKeyUtil.Ny,name);
-            item.SetAttr(CacheKeyUtil.Nb,file.GetAttr("rsb:properties"));
+            item.SetAttr(CacheKeyUtil.TableNameAttr,name);
+            item.SetAttr(CacheKeyUtil.DescriptionAttr,file.GetAttr("rsb:properties"));
             result.Add(item);
         }
     }
@@ -1556,16 +1556,16 @@ public AttributeList<RSBItem> GetCachedTableItems(SchemaKind kind) {
             SchemaKind methods = this.ParseMethods(embedded.ItemAt(j).GetAttr("info:methods"));
             if (kind == methods) {
                 names.Add(this.GetScriptName(embeddedName).ToUpper());
-                item.SetAttr(CacheKeyUtil.Ny,this.GetScriptName(embeddedName));
-                item.SetAttr(CacheKeyUtil.Nb,embedded.ItemAt(j).GetAttr("info:properties"));
+                item.SetAttr(CacheKeyUtil.TableNameAttr,this.GetScriptName(embeddedName));
+                item.SetAttr(CacheKeyUtil.DescriptionAttr,embedded.ItemAt(j).GetAttr("info:properties"));
                 result.Add(item);
             }
         }
         else if (!isTable && !embeddedName.EndsWith(".RSD")) {
             RSBItem item = ItemFactory.m();
             names.Add(this.GetScriptName(embeddedName).ToUpper());
-            item.SetAttr(CacheKeyUtil.Ny,this.GetScriptName(embeddedName));
-            item.SetAttr(CacheKeyUtil.Nb,embedded.ItemAt(j).GetAttr("info:properties"));
+            item.SetAttr(CacheKeyUtil.TableNameAttr,this.GetScriptName(embeddedName));
+            item.SetAttr(CacheKeyUtil.DescriptionAttr,embedded.ItemAt(j).GetAttr("info:properties"));
             result.Add(item);
         }
     }
@@ -1646,7 +1646,7 @@ private AttributeList<RSBItem> GetScriptFiles() {
         for (int i = 0; i < entries.Length; i++) {
             FileInfo fileInfo = entries[i];
             string name = fileInfo.Name.ToLower();
-            if((name.EndsWith(".rsb") || name.EndsWith(".rsd")) && !name.StartsWith(CacheKeyUtil.ib)) {
+            if((name.EndsWith(".rsb") || name.EndsWith(".rsd")) && !name.StartsWith(CacheKeyUtil.SysPrefix)) {
                 RSBItem file = ItemFactory.m();
                 file.SetAttr("rsb:fullpath",fileInfo.FullName);
                 file.SetAttr("rsb:filename",fileInfo.Name);
@@ -1783,31 +1783,31 @@ public AttributeList<RSBItem> BuildColumnItems(string table,AttributeList<RSBIte
     int ordinal = 0;
     for (int index = 0; index < metadata.Count(); index++) {
         RSBItem item = metadata.ItemAt(index);
-        string dataType = item.GetAttr(CacheKeyUtil.ED);
+        string dataType = item.GetAttr(CacheKeyUtil.DataTypeAttr);
         dataType = this.MapIgnoredType(dataType);
-        string scale = item.GetAttr(CacheKeyUtil.acp);
+        string scale = item.GetAttr(CacheKeyUtil.NumericScaleAttr);
         if (scale == null) {
-            scale = item.GetAttr(CacheKeyUtil.NR);
+            scale = item.GetAttr(CacheKeyUtil.ScaleAttr);
         }
         if (scale == null) {
             scale = item.GetAttr("scale");
         }
-        string columnSize = item.GetAttr(CacheKeyUtil.Ev);
+        string columnSize = item.GetAttr(CacheKeyUtil.ColumnSizeAttr);
         columnSize = this.AdjustColumnSize(columnSize,dataType);
         scale = this.AdjustScale(columnSize,scale,dataType);
-        string isNullable = item.GetAttr(CacheKeyUtil.Eq);
+        string isNullable = item.GetAttr(CacheKeyUtil.IsNullableAttr);
         if (isNullable == null) {
-            isNullable = item.GetAttr(CacheKeyUtil.ada);
+            isNullable = item.GetAttr(CacheKeyUtil.AllowDBNullAttr);
         }
-        RSBItem column = CacheKeyUtil.K(table,item.GetAttr(CacheKeyUtil.adi),
+        RSBItem column = CacheKeyUtil.K(table,item.GetAttr(CacheKeyUtil.ColumnNameAttr),
                           columnSize,
                           ordinal++,
                           dataType,
-                          StringHelper.GetAsBool(item.GetAttr(CacheKeyUtil.EC),false),
-                          StringHelper.GetAsBool(item.GetAttr(CacheKeyUtil.EL),false),
+                          StringHelper.GetAsBool(item.GetAttr(CacheKeyUtil.IsKeyAttr),false),
+                          StringHelper.GetAsBool(item.GetAttr(CacheKeyUtil.IsReadOnlyAttr),false),
                           isNullable,
-                          item.GetAttr(CacheKeyUtil.Ez),
-                          item.GetAttr(CacheKeyUtil.NP),
+                          item.GetAttr(CacheKeyUtil.ColumnDescriptionAttr),
+                          item.GetAttr(CacheKeyUtil.PropertiesAttr),
                           scale);
                           
         columns.Add(column);
@@ -1817,7 +1817,7 @@ public AttributeList<RSBItem> BuildColumnItems(string table,AttributeList<RSBIte
 
 public AttributeList<RSBItem> GetTableColumnItems(string table) {
     AttributeList<RSBItem> columns = new AttributeList<RSBItem>();
-    string scriptName = CacheKeyUtil.it + "." + CacheKeyUtil.iD;
+    string scriptName = CacheKeyUtil.SysTableColumns + "." + CacheKeyUtil.ScriptExtension;
     string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
     ParameterMap parameters = new ParameterMap();
     parameters.Put("TableName",table); 
@@ -1826,7 +1826,7 @@ public AttributeList<RSBItem> GetTableColumnItems(string table) {
         if (this.IsCacheMetadataEnabled()) {
             cacheConnection = this.OpenCacheConnection(this.GetCacheProvider(),this.GetCacheConnectionString());
             try {
-                columns = this.ReadCachedRows(cacheConnection,CacheKeyUtil.it,table);
+                columns = this.ReadCachedRows(cacheConnection,CacheKeyUtil.SysTableColumns,table);
             }
             catch (Exception) {
             }
@@ -1842,7 +1842,7 @@ public AttributeList<RSBItem> GetTableColumnItems(string table) {
                     }
                 }
                 try {
-                    this.ReplaceTableRows(cacheConnection,CacheKeyUtil.it,columns,table);
+                    this.ReplaceTableRows(cacheConnection,CacheKeyUtil.SysTableColumns,columns,table);
                 }
                 catch (Exception) {
                 }                            
@@ -1859,7 +1859,7 @@ private void Disconnect() {
     InfoBuilder message = new InfoBuilder();
     message.Append("Executed sys_disconnect: ");
     long start = ClockUtil.Eq();
-    string scriptName = CacheKeyUtil.iO + "." + CacheKeyUtil.iD;
+    string scriptName = CacheKeyUtil.SysDisconnect + "." + CacheKeyUtil.ScriptExtension;
     if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.t(scriptName.ToUpper())) {        
         string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
         ParameterMap parameters = new ParameterMap();
@@ -2349,7 +2349,7 @@ internal  void RefreshDesignTimeCache() {
         using (SnapshotEnumerator<RSBItem> e = tables.Enumerate()) {
             for(;e.MoveNext();) {
                 RSBItem table = e.get_Current();
-                string name = table.GetAttr(CacheKeyUtil.Ny);
+                string name = table.GetAttr(CacheKeyUtil.TableNameAttr);
                 AttributeList<RSBItem> inputs = this.GetTableInputItems(name);
                 DesignTimeStore.b(name,inputs);
             }
@@ -2369,7 +2369,7 @@ public AttributeList<RSBItem> GetTablesMatching(string pattern) {
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
     AttributeList<RSBItem> tables = this.GetCachedTableItems(SchemaKind.Procedure);
     for (int index = 0; index < tables.Count(); index++) {
-        string name = tables.ItemAt(index).GetAttr(CacheKeyUtil.Ny);
+        string name = tables.ItemAt(index).GetAttr(CacheKeyUtil.TableNameAttr);
         if (!StringHelper.IsNullOrEmpty(pattern) && !StringUtil.EA(pattern,name)) {
             continue;
         }
@@ -2397,15 +2397,15 @@ public AttributeList<RSBItem> GetTableInputItems(string table) {
         string xsType = item.GetAttr("xs:type");
         if (name != null) {
             RSBItem column = ItemFactory.m();
-            column.SetAttr(CacheKeyUtil.iN,"[" + table + "][@" + name + "]");
-            column.SetAttr(CacheKeyUtil.ii,table);
-            column.SetAttr(CacheKeyUtil.iw,"@" + name);
-            column.SetAttr(CacheKeyUtil.@if,(xsType == null || xsType.Equals("")) ? "string" : xsType);
-            column.SetAttr(CacheKeyUtil.ED,(xsType == null || xsType.Equals("")) ? "string" : xsType);
-            column.SetAttr(CacheKeyUtil.iu,item.GetAttr("info:description"));
-            column.SetAttr(CacheKeyUtil.ih,CacheKeyUtil.iy);
-            column.SetAttr(CacheKeyUtil.iR,"" + (ordinal++));
-            column.SetAttr(CacheKeyUtil.im,""+CacheKeyUtil.EP(column));
+            column.SetAttr(CacheKeyUtil.ParamFullNameAttr,"[" + table + "][@" + name + "]");
+            column.SetAttr(CacheKeyUtil.ParamTableNameAttr,table);
+            column.SetAttr(CacheKeyUtil.ParamColumnNameAttr,"@" + name);
+            column.SetAttr(CacheKeyUtil.ParamTypeNameAttr,(xsType == null || xsType.Equals("")) ? "string" : xsType);
+            column.SetAttr(CacheKeyUtil.DataTypeAttr,(xsType == null || xsType.Equals("")) ? "string" : xsType);
+            column.SetAttr(CacheKeyUtil.ParamDescriptionAttr,item.GetAttr("info:description"));
+            column.SetAttr(CacheKeyUtil.ParamColumnKindAttr,CacheKeyUtil.InputKind);
+            column.SetAttr(CacheKeyUtil.ParamOrdinalAttr,"" + (ordinal++));
+            column.SetAttr(CacheKeyUtil.ParamKeyAttr,""+CacheKeyUtil.EP(column));
             
             result.Add(column);
         }
@@ -2417,7 +2417,7 @@ public AttributeList<RSBItem> GetTableItemsForName(string table) {
     AttributeList<RSBItem> tables = this.GetCachedTableItems(SchemaKind.Procedure);
     AttributeList<string> names = new AttributeList<string>();
     for (int i = 0; i < tables.Count(); i++) {
-        names.Add(tables.ItemAt(i).GetAttr(CacheKeyUtil.Ny).ToUpper());
+        names.Add(tables.ItemAt(i).GetAttr(CacheKeyUtil.TableNameAttr).ToUpper());
     } 
     if (names.Contains(table.ToUpper())) {
         return this.LoadSchemaItems(table,false);

@@ -100,40 +100,40 @@ namespace QbXml.Transactions
 	/// <summary>Names and helpers of the schema items the engine passes around.</summary>
 	internal static class CacheKeyUtil
 	{
-		public static string iD = "rsd";
-		public static string iA = "sys_connection";
-		public static string iJ = "sys_procedures";
-		public static string @is = "sys_tables";
-		public static string it = "sys_tablecolumns";
-		public static string iO = "sys_disconnect";
-		public static string iC = "sys_generic";
-		public static string ib = "sys_";
-		public static string Ny = "TableName";
-		public static string Nb = "Description";
-		public static string acg = "2000";
-		public static string adi = "ColumnName";
-		public static string ED = "DataType";
-		public static string acp = "NumericScale";
-		public static string NR = "Scale";
-		public static string Ev = "ColumnSize";
-		public static string Eq = "IsNullable";
-		public static string ada = "AllowDBNull";
-		public static string EC = "IsKey";
-		public static string EL = "IsReadOnly";
-		public static string Ez = "Description";
-		public static string NP = "Properties";
-		public static string iN = "FullName";
-		public static string ii = "TableName";
-		public static string iw = "ColumnName";
-		public static string @if = "TypeName";
-		public static string iu = "Description";
-		public static string ih = "ColumnKind";
-		public static string iy = "Input";
-		public static string iR = "Ordinal";
-		public static string im = "Key";
+		public static string ScriptExtension = "rsd";
+		public static string SysConnection = "sys_connection";
+		public static string SysProcedures = "sys_procedures";
+		public static string SysTables = "sys_tables";
+		public static string SysTableColumns = "sys_tablecolumns";
+		public static string SysDisconnect = "sys_disconnect";
+		public static string SysGeneric = "sys_generic";
+		public static string SysPrefix = "sys_";
+		public static string TableNameAttr = "TableName";
+		public static string DescriptionAttr = "Description";
+		public static string DefaultStringColumnSize = "2000";
+		public static string ColumnNameAttr = "ColumnName";
+		public static string DataTypeAttr = "DataType";
+		public static string NumericScaleAttr = "NumericScale";
+		public static string ScaleAttr = "Scale";
+		public static string ColumnSizeAttr = "ColumnSize";
+		public static string IsNullableAttr = "IsNullable";
+		public static string AllowDBNullAttr = "AllowDBNull";
+		public static string IsKeyAttr = "IsKey";
+		public static string IsReadOnlyAttr = "IsReadOnly";
+		public static string ColumnDescriptionAttr = "Description";
+		public static string PropertiesAttr = "Properties";
+		public static string ParamFullNameAttr = "FullName";
+		public static string ParamTableNameAttr = "TableName";
+		public static string ParamColumnNameAttr = "ColumnName";
+		public static string ParamTypeNameAttr = "TypeName";
+		public static string ParamDescriptionAttr = "Description";
+		public static string ParamColumnKindAttr = "ColumnKind";
+		public static string InputKind = "Input";
+		public static string ParamOrdinalAttr = "Ordinal";
+		public static string ParamKeyAttr = "Key";
 
 		/// <summary>Whether a script of that name is shipped with the provider.</summary>
-		public static bool t(string scriptName) { return PairHolder.mR(scriptName.ToUpperInvariant()) != null && scriptName.EndsWith("." + iD, StringComparison.OrdinalIgnoreCase); }
+		public static bool t(string scriptName) { return PairHolder.mR(scriptName.ToUpperInvariant()) != null && scriptName.EndsWith("." + ScriptExtension, StringComparison.OrdinalIgnoreCase); }
 
 		/// <summary>A table name as the engine keys it.</summary>
 		public static string f(string table) { return table; }
@@ -193,17 +193,17 @@ namespace QbXml.Transactions
 		public static RSBItem K(string table, string name, string columnSize, int ordinal, string dataType, bool isKey, bool isReadOnly, string isNullable, string description, string properties, string scale)
 		{
 			RSBItem item = ItemFactory.m();
-			item.SetAttr(Ny, table);
-			item.SetAttr(adi, name);
-			item.SetAttr(Ev, columnSize ?? "");
+			item.SetAttr(TableNameAttr, table);
+			item.SetAttr(ColumnNameAttr, name);
+			item.SetAttr(ColumnSizeAttr, columnSize ?? "");
 			item.SetAttr("Ordinal", "" + ordinal);
-			item.SetAttr(ED, dataType);
-			item.SetAttr(EC, isKey ? "true" : "false");
-			item.SetAttr(EL, isReadOnly ? "true" : "false");
-			item.SetAttr(Eq, string.IsNullOrEmpty(isNullable) ? "true" : isNullable);
-			item.SetAttr(Ez, description ?? name);
-			item.SetAttr(NP, properties ?? "");
-			item.SetAttr(acp, scale ?? "");
+			item.SetAttr(DataTypeAttr, dataType);
+			item.SetAttr(IsKeyAttr, isKey ? "true" : "false");
+			item.SetAttr(IsReadOnlyAttr, isReadOnly ? "true" : "false");
+			item.SetAttr(IsNullableAttr, string.IsNullOrEmpty(isNullable) ? "true" : isNullable);
+			item.SetAttr(ColumnDescriptionAttr, description ?? name);
+			item.SetAttr(PropertiesAttr, properties ?? "");
+			item.SetAttr(NumericScaleAttr, scale ?? "");
 			return item;
 		}
 
@@ -216,17 +216,17 @@ namespace QbXml.Transactions
 		public static RSBItem K(string table, SchemaKind kind, string description)
 		{
 			RSBItem item = ItemFactory.m();
-			item.SetAttr(Ny, table);
-			item.SetAttr(Nb, description ?? "");
+			item.SetAttr(TableNameAttr, table);
+			item.SetAttr(DescriptionAttr, description ?? "");
 			item.SetAttr("TableType", kind == SchemaKind.Table ? "TABLE" : "VIEW");
 			return item;
 		}
 
 		public static RSBItem E(string table) { return K(table, SchemaKind.Table, ""); }
 
-		public static string O(RSBItem table) { return table.GetAttr(Ny); }
+		public static string O(RSBItem table) { return table.GetAttr(TableNameAttr); }
 
-		public static string EP(RSBItem column) { return column.GetAttr(ii) + "." + column.GetAttr(iw); }
+		public static string EP(RSBItem column) { return column.GetAttr(ParamTableNameAttr) + "." + column.GetAttr(ParamColumnNameAttr); }
 	}
 
 	/// <summary>A pseudo column a pattern allows.</summary>
