@@ -90,7 +90,6 @@ namespace QbXml.Transactions
 		public static string Trim(string s) { return s == null ? null : s.Trim(); }
 
 		public static string Replace(string s, string oldValue, string newValue) { return s == null ? null : s.Replace(oldValue, newValue); }
-		public static string s(string s, string oldValue, string newValue) { return Replace(s, oldValue, newValue); }
 
 		/// <summary>Replaces every match of the regular expression.</summary>
 		public static string A(string s, string pattern, string replacement) { return s == null ? null : Regex.Replace(s, pattern, replacement); }

@@ -505,7 +505,7 @@ namespace MelmeTro.oputils.oauth {
 		    for (int i = 0; i < tParams.Eq(); i++) {
 		      // "+" becomes "%20" so that form-style spaces match the percent-encoding used in the
 		      // signature.
-		      tParamStr.Append(StringHelper.s((string) tParams.Em(i), "+", "%20"));
+		      tParamStr.Append(StringHelper.Replace((string) tParams.Em(i), "+", "%20"));
 		      if (i != tParams.Eq() - 1) {
 		        tParamStr.Append("&");
 		      }
