@@ -155,7 +155,7 @@ namespace QbXml.Transactions
     /// <summary>
     /// The invoice's lines: a reply's lines are read as InvoiceLine, the type EInvoice adds and reads.
     /// </summary>
-    internal sealed class InvoiceLineList : TextListField2
+    internal sealed class InvoiceLineList : ItemLineItemList
     {
         internal InvoiceLineList(object passedParent, string addParentName, string addLocalName, string outParentName, string outLocalName, int ieReq, int ieOut, int modeRequestDetail) :
             base(passedParent, addParentName, addLocalName, outParentName, outLocalName, ieReq, ieOut, modeRequestDetail)

@@ -2,7 +2,7 @@ using System;
 
 namespace QbXml.Transactions
 {
-		internal sealed class CreditCardCharge : CreditCardTransaction2
+		internal sealed class CreditCardCharge : CreditCardTransactionBase
 		{
 		  #region private methods
 			internal override string ObjectName()

@@ -2,7 +2,7 @@ using System;
 
 namespace QbXml.Transactions
 {
-		internal sealed class CreditCardCredit : CreditCardTransaction2
+		internal sealed class CreditCardCredit : CreditCardTransactionBase
 		{
 		  #region private methods
 			internal override string ObjectName()

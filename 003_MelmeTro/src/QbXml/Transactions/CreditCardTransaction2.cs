@@ -2,7 +2,7 @@ using System;
 
 namespace QbXml.Transactions
 {
-	internal abstract class CreditCardTransaction2 : TransactionWithLines
+	internal abstract class CreditCardTransactionBase : TransactionWithLines
 	{
 		internal ListReferenceField payee;
 		internal ListReferenceField account;
@@ -50,7 +50,7 @@ namespace QbXml.Transactions
 			Fields[21] = CurrencyCode;
 			Fields[14] = ExchangeRate;
 		}
-		public CreditCardTransaction2(System.Object passedQBSessionMgr) :
+		public CreditCardTransactionBase(System.Object passedQBSessionMgr) :
 			base(passedQBSessionMgr)
 		{
 			ClearState();

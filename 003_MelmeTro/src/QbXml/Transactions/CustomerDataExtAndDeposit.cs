@@ -901,8 +901,8 @@ namespace QbXml.Transactions {
 	/// <summary>
 	/// Turns each raw line string into a DepositLine when it is added.
 	/// </summary>
-	internal sealed class DepositLine2 : LineContainer  {
-		internal DepositLine2(object owner, string name, string tag, string retTag, string lineTag, int presence, int access, int mode) : base(owner, name, tag, retTag, lineTag, presence, access, mode) {
+	internal sealed class DepositLineList : LineContainer  {
+		internal DepositLineList(object owner, string name, string tag, string retTag, string lineTag, int presence, int access, int mode) : base(owner, name, tag, retTag, lineTag, presence, access, mode) {
 		}
 		public override void AddLine(string line) {
 			this.Lines.Add(new DepositLine(line));
@@ -1012,7 +1012,7 @@ namespace QbXml.Transactions {
 		private IntField TransactionNumber;
 		private DateField TransactionDate;
         private TextField Memo;
-		private DepositLine2 DepositLines;
+		private DepositLineList DepositLines;
 		private ListReferenceField DepositToAccount;
 		private CashBackInfo CashBack;
 		private DollarAmount DepositTotal;
@@ -1053,7 +1053,7 @@ namespace QbXml.Transactions {
 			this.DepositTotal = new DollarAmount(this, "", "DepositTotal", "DepositTotal", 2, 2, 0);
 			this.DepositToAccount = new ListReferenceField(this, "", "DepositToAccount", "DepositToAccountRef", 0, 1, 2);
 			this.CashBack = new CashBackInfo(this, "CashBackInfo", "CashBackInfoRet", 1, 1, 2);
-			this.DepositLines = new DepositLine2(this, "DepositLine", "", "DepositLineRet", "", 1, 1, 2);
+			this.DepositLines = new DepositLineList(this, "DepositLine", "", "DepositLineRet", "", 1, 1, 2);
 			// ExchangeRate is not declared in this class; it is set here and given slot 11 like
 			// the others.
 			this.ExchangeRate = new NumericTextField(this, "", "ExchangeRate", "ExchangeRate", 1, 1, 2);

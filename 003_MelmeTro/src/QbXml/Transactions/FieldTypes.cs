@@ -993,7 +993,7 @@ namespace QbXml.Transactions
 			{
 				this.Lines = new ConnectionList();
 			}
-			this.Lines.Add(new LinkedTransaction2(text));
+			this.Lines.Add(new LinkedTransaction(text));
 		}
 	}
 	internal sealed class ValueListField : LineContainer

@@ -264,17 +264,17 @@ namespace QbXml.Transactions
                         xml += salesOrderLines.SerializeAt(1);
                         break;
                     case 6:
-                        TextListField2 salesReceiptLines = new TextListField2(this, "SalesReceiptLine", "", "SalesReceiptLineMod", "", 1, 1, 2);
+                        ItemLineItemList salesReceiptLines = new ItemLineItemList(this, "SalesReceiptLine", "", "SalesReceiptLineMod", "", 1, 1, 2);
                         salesReceiptLines.ParseLines(codec);
                         xml = xml + salesReceiptLines.SerializeAt(1);
                         break;
                     case 3:
-                        TextListField2 invoiceLines= new TextListField2(this, "InvoiceLine","", "InvoiceLineMod", "", 1, 1, 2);
+                        ItemLineItemList invoiceLines= new ItemLineItemList(this, "InvoiceLine","", "InvoiceLineMod", "", 1, 1, 2);
                         invoiceLines.ParseLines(codec);
                         xml = xml + invoiceLines.SerializeAt(1);
                         break;
                     case 1:
-                        TextListField2 creditMemoLines= new TextListField2(this, "CreditMemoLine", "", "CreditMemoLineMod", "", 1, 1, 2);
+                        ItemLineItemList creditMemoLines= new ItemLineItemList(this, "CreditMemoLine", "", "CreditMemoLineMod", "", 1, 1, 2);
                         creditMemoLines.ParseLines(codec);
                         xml = xml + creditMemoLines.SerializeAt(1);
                         break;

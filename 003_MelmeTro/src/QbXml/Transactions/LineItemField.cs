@@ -1,6 +1,6 @@
 namespace QbXml.Transactions
 {
-    internal sealed class LineItemField : TextListField2
+    internal sealed class LineItemField : ItemLineItemList
     {
         internal LineItemField(object owner, string fieldName, string groupName, string tagName, string groupTagName, int readMode, int writeMode, int queryMode)
             : base(owner, fieldName, groupName, tagName, groupTagName, readMode, writeMode, queryMode)

@@ -2,9 +2,9 @@ using System;
 
 namespace QbXml.Transactions
 {
-	internal class TextListField2 : LineContainer
+	internal class ItemLineItemList : LineContainer
 	{
-		internal TextListField2(object passedParent, string addParentName, string addLocalName, string outParentName, string outLocalName, int ieReq, int ieOut, int modeRequestDetail) :
+		internal ItemLineItemList(object passedParent, string addParentName, string addLocalName, string outParentName, string outLocalName, int ieReq, int ieOut, int modeRequestDetail) :
 			base(passedParent, addParentName, addLocalName, outParentName, outLocalName, ieReq, ieOut, modeRequestDetail)
 		{
 		}
@@ -19,7 +19,7 @@ namespace QbXml.Transactions
 			((AddModField)Lines.GetLast()).SetEntityTypeName(Quantity);
 		}
 	}
-	internal sealed class TextListItemField : TextListField2
+	internal sealed class TextListItemField : ItemLineItemList
 	{
 		internal TextListItemField(object passedParent, string addParentName, string addLocalName, string outParentName, string outLocalName, int ieReq, int ieOut, int modeRequestDetail) :
 			base(passedParent, addParentName, addLocalName, outParentName, outLocalName, ieReq, ieOut, modeRequestDetail)

@@ -3,7 +3,7 @@ using System;
 namespace QbXml.Transactions
 {
     ///LinkedTxn
-    sealed class LinkedTransaction2 : AddModField, ICloneable
+    sealed class LinkedTransaction : AddModField, ICloneable
     {
         ///XML:TxnID
         internal TextField TxnId = null;
@@ -18,7 +18,7 @@ namespace QbXml.Transactions
         ///XML:Amount
         internal DollarAmount Amount = null;
 
-        public LinkedTransaction2() : base()
+        public LinkedTransaction() : base()
         {
             Initialize("LinkedTxn", 1, 1, 2);
         }
@@ -26,7 +26,7 @@ namespace QbXml.Transactions
         /// Calls Initialize directly rather than chaining to the parameterless constructor; both
         /// must keep doing the same setup.
         /// </summary>
-        public LinkedTransaction2(string xml) : base()
+        public LinkedTransaction(string xml) : base()
         {
             Initialize("LinkedTxn", 1, 1, 2);
             SetValue(xml);

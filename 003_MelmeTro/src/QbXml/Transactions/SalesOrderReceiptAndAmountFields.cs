@@ -317,7 +317,7 @@ namespace QbXml.Transactions
           isManuallyClosed.SetValue(value);
         }
     }
-  internal sealed class SalesReceiptLineList : TextListField2
+  internal sealed class SalesReceiptLineList : ItemLineItemList
   {
     internal SalesReceiptLineList(object owner, string lineTag, string groupTag, string lineRetTag, string groupRetTag, int addLevel,
                 int modLevel, int queryLevel) : base(owner,lineTag,groupTag,lineRetTag,groupRetTag,addLevel,modLevel,queryLevel)

@@ -3,7 +3,7 @@ namespace QbXml.Transactions
     /// <summary>
     /// Text list in which every line added becomes a SalesOrderLine.
     /// </summary>
-    internal sealed class StringCollection : TextListField2
+    internal sealed class StringCollection : ItemLineItemList
     {
         // Constructor
         internal StringCollection(object owner, string fieldName, string addTag, string retTag, string modTag, int addLevel, int modLevel, int queryLevel) : base(owner, fieldName, addTag, retTag, modTag, addLevel, modLevel, queryLevel)

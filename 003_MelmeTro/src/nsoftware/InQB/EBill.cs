@@ -169,12 +169,12 @@ public class EBill : IBillCallbacks, IComponentHost, IChargeSettings, System.IDi
   /// LinkedTransaction2, so an entry of any other type makes a read throw InvalidCastException.
   /// </summary>
   public int GetThirdListCount()  {  return bill.GetXText().Count;  }
-  public String ReadThirdItemOne(int index)  {  return ((LinkedTransaction2)this.bill.GetXText()[index]).MarkForced();  }
-  public String ReadThirdItemTwo(int index)  {  return ((LinkedTransaction2)this.bill.GetXText()[index]).GetOrdinal();  }
-  public String ReadThirdItemThree(int index)  {  return ((LinkedTransaction2)this.bill.GetXText()[index]).IsModified();  }
-  public String ReadThirdItemFour(int index)  {  return ((LinkedTransaction2)this.bill.GetXText()[index]).MarkModified();  }
-  public String ReadThirdItemFive(int index)  {  return ((LinkedTransaction2)this.bill.GetXText()[index]).OwnerHasKey();  }
-  public String ReadThirdItemSix(int index)  {  return ((LinkedTransaction2)this.bill.GetXText()[index]).OwnerLacksValue();  }
+  public String ReadThirdItemOne(int index)  {  return ((LinkedTransaction)this.bill.GetXText()[index]).MarkForced();  }
+  public String ReadThirdItemTwo(int index)  {  return ((LinkedTransaction)this.bill.GetXText()[index]).GetOrdinal();  }
+  public String ReadThirdItemThree(int index)  {  return ((LinkedTransaction)this.bill.GetXText()[index]).IsModified();  }
+  public String ReadThirdItemFour(int index)  {  return ((LinkedTransaction)this.bill.GetXText()[index]).MarkModified();  }
+  public String ReadThirdItemFive(int index)  {  return ((LinkedTransaction)this.bill.GetXText()[index]).OwnerHasKey();  }
+  public String ReadThirdItemSix(int index)  {  return ((LinkedTransaction)this.bill.GetXText()[index]).OwnerLacksValue();  }
   /// <summary>
   /// The text properties from here down come in read and write pairs. The two halves of a pair may
   /// call unrelated members, and some pairs cast to a base type on one side only, so a written

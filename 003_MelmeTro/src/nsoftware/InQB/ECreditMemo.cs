@@ -520,27 +520,27 @@ namespace nsoftware.InQB {
     }
 
     public string GetLinkedTxnMarkForced(int index) {
-      return ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).MarkForced();
+      return ((LinkedTransaction)creditMemo.GetLinkedTxns()[index]).MarkForced();
     }
 
     public string GetLinkedTxnOrdinal(int index) {
-      return ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).GetOrdinal();
+      return ((LinkedTransaction)creditMemo.GetLinkedTxns()[index]).GetOrdinal();
     }
 
     public string GetLinkedTxnIsModified(int index) {
-      return ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).IsModified();
+      return ((LinkedTransaction)creditMemo.GetLinkedTxns()[index]).IsModified();
     }
 
     public string GetLinkedTxnMarkModified(int index) {
-      return ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).MarkModified();
+      return ((LinkedTransaction)creditMemo.GetLinkedTxns()[index]).MarkModified();
     }
 
     public string GetLinkedTxnOwnerHasKey(int index) {
-      return ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).OwnerHasKey();
+      return ((LinkedTransaction)creditMemo.GetLinkedTxns()[index]).OwnerHasKey();
     }
 
     public string GetLinkedTxnOwnerLacksValue(int index) {
-      return ((LinkedTransaction2)creditMemo.GetLinkedTxns()[index]).OwnerLacksValue();
+      return ((LinkedTransaction)creditMemo.GetLinkedTxns()[index]).OwnerLacksValue();
     }
 
     public string GetMemo() {

@@ -451,28 +451,28 @@ namespace nsoftware.InQB {
     public string ReadEntryWt(int idx) {
       // Each entry is cast to LinkedTransaction2. An entry of any other type throws
       // InvalidCastException.
-      string ret = ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).MarkForced();
+      string ret = ((QbXml.Transactions.LinkedTransaction) m_object.GetLinkedTxnList()[idx]).MarkForced();
       return ret;
     }
   
     public string ReadEntryWu(int idx) {
-      return ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).GetOrdinal();
+      return ((QbXml.Transactions.LinkedTransaction) m_object.GetLinkedTxnList()[idx]).GetOrdinal();
     }
   
     public string ReadEntryWm(int idx) {
-      return ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).IsModified();
+      return ((QbXml.Transactions.LinkedTransaction) m_object.GetLinkedTxnList()[idx]).IsModified();
     }
   
     public string ReadEntryWh(int idx) {
-      return ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).MarkModified();
+      return ((QbXml.Transactions.LinkedTransaction) m_object.GetLinkedTxnList()[idx]).MarkModified();
     }
   
     public string ReadEntryWf(int idx) {
-      return ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).OwnerHasKey();
+      return ((QbXml.Transactions.LinkedTransaction) m_object.GetLinkedTxnList()[idx]).OwnerHasKey();
     }
   
     public string ReadEntryWp(int idx) {
-      return ((QbXml.Transactions.LinkedTransaction2) m_object.GetLinkedTxnList()[idx]).OwnerLacksValue();
+      return ((QbXml.Transactions.LinkedTransaction) m_object.GetLinkedTxnList()[idx]).OwnerLacksValue();
     }
 
     public string ReadWb() {

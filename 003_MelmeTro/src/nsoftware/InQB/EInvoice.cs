@@ -654,32 +654,32 @@ public class EInvoice : InvoiceComponentBase, IComponentHost, IChargeSettings, I
   public String /*string*/ GetTaxCategory(int /*int*/ j) {
     // Each entry is cast to LinkedTransaction2. An index outside 0 to GetTaxCount() minus 1 throws
     // the list's own out-of-range exception, unwrapped.
-    String ret = ((LinkedTransaction2) transaction.GetShipMethodListId()[j]).MarkForced();
+    String ret = ((LinkedTransaction) transaction.GetShipMethodListId()[j]).MarkForced();
     return ret;
     
   }
   public String /*string*/ GetTaxType(int /*int*/ j) {
-    String ret = ((LinkedTransaction2) transaction.GetShipMethodListId()[j]).GetOrdinal();
+    String ret = ((LinkedTransaction) transaction.GetShipMethodListId()[j]).GetOrdinal();
     return ret;
     
   }
   public String /*string*/ GetTaxRegion(int /*int*/ j) {
-    String ret = ((LinkedTransaction2) transaction.GetShipMethodListId()[j]).IsModified();
+    String ret = ((LinkedTransaction) transaction.GetShipMethodListId()[j]).IsModified();
     return ret;
     
   }
   public String /*string*/ GetTaxDate(int /*int*/ j) {
-    String ret = ((LinkedTransaction2) transaction.GetShipMethodListId()[j]).MarkModified();
+    String ret = ((LinkedTransaction) transaction.GetShipMethodListId()[j]).MarkModified();
     return ret;
     
   }
   public String /*string*/ GetTaxValue(int /*int*/ j) {
-    String ret = ((LinkedTransaction2) transaction.GetShipMethodListId()[j]).OwnerHasKey();
+    String ret = ((LinkedTransaction) transaction.GetShipMethodListId()[j]).OwnerHasKey();
     return ret;
     
   }
   public String /*string*/ GetTaxNote(int /*int*/ j) {
-    String ret = ((LinkedTransaction2) transaction.GetShipMethodListId()[j]).OwnerLacksValue();
+    String ret = ((LinkedTransaction) transaction.GetShipMethodListId()[j]).OwnerLacksValue();
     return ret;
     
   }

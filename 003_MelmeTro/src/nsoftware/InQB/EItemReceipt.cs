@@ -659,32 +659,32 @@ namespace nsoftware.InQB {
 		public string GetTaxLineName(int index) {
             // Each entry is cast to LinkedTransaction2, so an entry of any other type throws
             // InvalidCastException here.
-            string result = ((LinkedTransaction2)field.IsIncludeLinkedTxns()[index]).MarkForced();
+            string result = ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).MarkForced();
 			return result;
 		}
 
 		public string GetTaxLineRate(int index) {
-            string result = ((LinkedTransaction2)field.IsIncludeLinkedTxns()[index]).GetOrdinal();
+            string result = ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).GetOrdinal();
 			return result;
 		}
 
 		public string GetTaxLineAmount(int index) {
-            string result = ((LinkedTransaction2)field.IsIncludeLinkedTxns()[index]).IsModified();
+            string result = ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).IsModified();
 			return result;
 		}
 
 		public string GetTaxLineCode(int index) {
-            string result = ((LinkedTransaction2)field.IsIncludeLinkedTxns()[index]).MarkModified();
+            string result = ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).MarkModified();
 			return result;
 		}
 
 		public string GetTaxLineType(int index) {
-            string result = ((LinkedTransaction2)field.IsIncludeLinkedTxns()[index]).OwnerHasKey();
+            string result = ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).OwnerHasKey();
 			return result;
 		}
 
 		public string GetTaxLineLabel(int index) {
-            string result = ((LinkedTransaction2)field.IsIncludeLinkedTxns()[index]).OwnerLacksValue();
+            string result = ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).OwnerLacksValue();
 			return result;
 		}
 

@@ -630,37 +630,37 @@ namespace nsoftware.InQB
         {
             // Entries are cast to LinkedTransaction2. An entry of any other type throws
             // InvalidCastException, which is not wrapped.
-            string result = ((QbXml.Transactions.LinkedTransaction2)this.purchaseOrder.GetLinkedTxns()[index]).MarkForced();
+            string result = ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).MarkForced();
             return result;
         }
 
         public string GetExtraValue(int index)
         {
-            string result = ((QbXml.Transactions.LinkedTransaction2)this.purchaseOrder.GetLinkedTxns()[index]).GetOrdinal();
+            string result = ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).GetOrdinal();
             return result;
         }
 
         public string GetExtraType(int index)
         {
-            string result = ((QbXml.Transactions.LinkedTransaction2)this.purchaseOrder.GetLinkedTxns()[index]).IsModified();
+            string result = ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).IsModified();
             return result;
         }
 
         public string GetExtraKind(int index)
         {
-            string result = ((QbXml.Transactions.LinkedTransaction2)this.purchaseOrder.GetLinkedTxns()[index]).MarkModified();
+            string result = ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).MarkModified();
             return result;
         }
 
         public string GetExtraGroup(int index)
         {
-            string result = ((QbXml.Transactions.LinkedTransaction2)this.purchaseOrder.GetLinkedTxns()[index]).OwnerHasKey();
+            string result = ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).OwnerHasKey();
             return result;
         }
 
         public string GetExtraOwner(int index)
         {
-            string result = ((QbXml.Transactions.LinkedTransaction2)this.purchaseOrder.GetLinkedTxns()[index]).OwnerLacksValue();
+            string result = ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).OwnerLacksValue();
             return result;
         }
 

@@ -492,32 +492,32 @@ namespace nsoftware.InQB {
 		public string GetChargeType(int index) {
 			// Charge entries are cast to LinkedTransaction2. Charges are read-only here; no setter
 			// or add/remove exists for them.
-			string R = ((LinkedTransaction2)m_ESalesOrder.GetShipMethodListId()[index]).MarkForced();
+			string R = ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).MarkForced();
 			return R;
 		}
 
 		public string GetChargeCode(int index) {
-			string R = ((LinkedTransaction2)m_ESalesOrder.GetShipMethodListId()[index]).GetOrdinal();
+			string R = ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).GetOrdinal();
 			return R;
 		}
 
 		public string GetChargeLabel(int index) {
-			string R = ((LinkedTransaction2)m_ESalesOrder.GetShipMethodListId()[index]).IsModified();
+			string R = ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).IsModified();
 			return R;
 		}
 
 		public string GetChargeNote(int index) {
-			string R = ((LinkedTransaction2)m_ESalesOrder.GetShipMethodListId()[index]).MarkModified();
+			string R = ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).MarkModified();
 			return R;
 		}
 
 		public string GetChargeRate(int index) {
-			string R = ((LinkedTransaction2)m_ESalesOrder.GetShipMethodListId()[index]).OwnerHasKey();
+			string R = ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).OwnerHasKey();
 			return R;
 		}
 
 		public string GetChargeAmount(int index) {
-			string R = ((LinkedTransaction2)m_ESalesOrder.GetShipMethodListId()[index]).OwnerLacksValue();
+			string R = ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).OwnerLacksValue();
 			return R;
 		}
 

@@ -519,27 +519,27 @@ public class EVendorCredit : QbXml.Transactions.VendorCreditComponentBase, QbXml
 	/// another type throws InvalidCastException.
 	/// </summary>
 	public string get_LinkedTxnCreateDates(int linkedTxnIndex) {
-		string ret = ((QbXml.Transactions.LinkedTransaction2) this.entry.QueryDataExt()[linkedTxnIndex]).MarkForced();
+		string ret = ((QbXml.Transactions.LinkedTransaction) this.entry.QueryDataExt()[linkedTxnIndex]).MarkForced();
 		return (ret);
 	}
 	public string get_LinkedTxnCreateTimes(int linkedTxnIndex) {
-		string ret = ((QbXml.Transactions.LinkedTransaction2) this.entry.QueryDataExt()[linkedTxnIndex]).GetOrdinal();
+		string ret = ((QbXml.Transactions.LinkedTransaction) this.entry.QueryDataExt()[linkedTxnIndex]).GetOrdinal();
 		return (ret);
 	}
 	public string get_LinkedTxnLinkTypes(int linkedTxnIndex) {
-		string ret = ((QbXml.Transactions.LinkedTransaction2) this.entry.QueryDataExt()[linkedTxnIndex]).IsModified();
+		string ret = ((QbXml.Transactions.LinkedTransaction) this.entry.QueryDataExt()[linkedTxnIndex]).IsModified();
 		return (ret);
 	}
 	public string get_LinkedTxnModifyDates(int linkedTxnIndex) {
-		string ret = ((QbXml.Transactions.LinkedTransaction2) this.entry.QueryDataExt()[linkedTxnIndex]).MarkModified();
+		string ret = ((QbXml.Transactions.LinkedTransaction) this.entry.QueryDataExt()[linkedTxnIndex]).MarkModified();
 		return (ret);
 	}
 	public string get_LinkedTxnModifyTimes(int linkedTxnIndex) {
-		string ret = ((QbXml.Transactions.LinkedTransaction2) this.entry.QueryDataExt()[linkedTxnIndex]).OwnerHasKey();
+		string ret = ((QbXml.Transactions.LinkedTransaction) this.entry.QueryDataExt()[linkedTxnIndex]).OwnerHasKey();
 		return (ret);
 	}
 	public string get_LinkedTxnTxnIds(int linkedTxnIndex) {
-		string ret = ((QbXml.Transactions.LinkedTransaction2) this.entry.QueryDataExt()[linkedTxnIndex]).OwnerLacksValue();
+		string ret = ((QbXml.Transactions.LinkedTransaction) this.entry.QueryDataExt()[linkedTxnIndex]).OwnerLacksValue();
 		return (ret);
 	}
 	/// <summary>
