@@ -49,8 +49,7 @@ this.core.PK(value);
 }
 }
 public int GetItemCount() {
-int count = core.GetMembers().Count;
-return count;
+return core.GetMembers().Count;
 }
 
 public string GetItemName(int index) {
@@ -60,8 +59,7 @@ string result = ((QbXml.Transactions.JsonMember) this.core.GetMembers()[index]).
 return result;
 }
 public string GetItemValue(int index) {
-string result = ((QbXml.Transactions.JsonMember) this.core.GetMembers()[index]).GetValue();
-return result;
+return ((QbXml.Transactions.JsonMember) this.core.GetMembers()[index]).GetValue();
 }
 public void SetPattern(string value) {
 try {
