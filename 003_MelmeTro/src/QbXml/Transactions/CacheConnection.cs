@@ -1236,17 +1236,17 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         if (command.GetCreate() != null) {
             RSBItem output = engineConnection.GetOutputItem();
             ((QbItemWrapper)output).SetEngineItem(true);
-            using (SnapshotEnumerator<@if> columns = command.GetCreate().Columns.Enumerate()) {
+            using (SnapshotEnumerator<ColumnDefinition> columns = command.GetCreate().Columns.Enumerate()) {
                 while (columns.MoveNext()) {
-                    @if column = columns.get_Current();
-                    output.SetAttr("columnname#",column.agg);
-                    output.SetAttr("datatype#",column.N);
+                    ColumnDefinition column = columns.get_Current();
+                    output.SetAttr("columnname#",column.Name);
+                    output.SetAttr("datatype#",column.DataType);
                     output.SetAttr("rsbdatatype#", column.A());
-                    output.SetAttr("iskey#",""+column.agi);
-                    output.SetAttr("columnsize#",column.E ?? "");
-                    output.SetAttr("isnullable#",""+column.agh);
-                    output.SetAttr("columndefault#", column.i ?? "");
-                    output.SetAttr("autoincrement#",""+column.agj);
+                    output.SetAttr("iskey#",""+column.IsKey);
+                    output.SetAttr("columnsize#",column.ColumnSize ?? "");
+                    output.SetAttr("isnullable#",""+column.IsNullable);
+                    output.SetAttr("columndefault#", column.DefaultValue ?? "");
+                    output.SetAttr("autoincrement#",""+column.AutoIncrement);
                 }
             }
         }

@@ -165,7 +165,7 @@ namespace QbXml.Transactions
 	/// <summary>A CREATE TABLE: its columns.</summary>
 	public class CreateQuery
 	{
-		public AttributeList<@if> Columns = new AttributeList<@if>();
+		public AttributeList<ColumnDefinition> Columns = new AttributeList<ColumnDefinition>();
 	}
 
 	/// <summary>A RESET CACHE: all (K) or a count (agw).</summary>
@@ -226,16 +226,16 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>A column of a CREATE TABLE.</summary>
-	public class @if
+	public class ColumnDefinition
 	{
-		public string agg;
-		public string N;
-		public bool agi;
-		public string E;
-		public bool agh;
-		public string i;
-		public bool agj;
-		public string A() { return N; }
+		public string Name;
+		public string DataType;
+		public bool IsKey;
+		public string ColumnSize;
+		public bool IsNullable;
+		public string DefaultValue;
+		public bool AutoIncrement;
+		public string A() { return DataType; }
 	}
 
 	/// <summary>A WHERE condition.</summary>
