@@ -61,7 +61,7 @@ namespace MelmeTro {
             cb = "qbGet" + objectName;
             // An id such as "ABC-1|7" gives info[0] = "ABC-1" for the record and info[1] = "7" for
             // the line; an id with no bar leaves lineId unset.
-            string[] info = StringHelper.Eg(ctx.GetInput("id"), "|");//The id for a lineitem in QBXML is entityid|lineid. Split it
+            string[] info = StringHelper.Split(ctx.GetInput("id"), "|");//The id for a lineitem in QBXML is entityid|lineid. Split it
             _input.SetAttr("id", info[0]);//Set the id.
 
             if (info.Length > 1) {//If there is an appropriate lineid, set it. Otherwise, we'll query them all.
@@ -90,7 +90,7 @@ namespace MelmeTro {
           //If an id is specified, look for the main transaction that this is querying. Send rawxml. We can't create a predictable querying mechanism under other circumstances.
           if (!StringHelper.IsNullOrEmpty(ctx.GetInput("id"))) {
             cb = "qbGet";
-            string[] info = StringHelper.Eg(ctx.GetInput("id"), "|");//The id for a lineitem in QBXML is entityid|lineid. Split it
+            string[] info = StringHelper.Split(ctx.GetInput("id"), "|");//The id for a lineitem in QBXML is entityid|lineid. Split it
             _input.SetAttr("id", info[0]);//Set the id.
 
             if (info.Length > 1) {//If there is an appropriate lineid, set it. Otherwise, we'll query them all.

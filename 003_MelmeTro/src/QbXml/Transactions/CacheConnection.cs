@@ -144,7 +144,7 @@ private string MapIgnoredType(string dataType) {
         if (ignore != null && !ignore.Equals("")) {
             ignore = ignore.ToLower();
             try {
-                string[] st = StringHelper.Eg(ignore, ",");
+                string[] st = StringHelper.Split(ignore, ",");
                 for (int i = 0; i < st.Length; i++) {
                     ignoredTypes.Add(st[i]);
                 }

@@ -113,7 +113,6 @@ namespace QbXml.Transactions
 			return s.Split(new string[] { delimiter }, StringSplitOptions.None);
 		}
 
-		public static string[] Eg(string s, string delimiter) { return Split(s, delimiter); }
 
 		/// <summary>
 		/// Splits on any of the delimiter characters; with trim set, parts are trimmed and empty

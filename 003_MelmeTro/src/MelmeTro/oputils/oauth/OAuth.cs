@@ -394,7 +394,7 @@ namespace MelmeTro.oputils.oauth {
 		}
  
 		private void Do_Split(string tString, string delim, LineItemGroupList tArr) {
-		  string[] tArr2 = StringHelper.Eg(tString, delim);
+		  string[] tArr2 = StringHelper.Split(tString, delim);
 		  if (tArr2 != null) {
 		    for (int i = 0; i < tArr2.Length; i++) {
 		      tArr.Add(tArr2[i]);
