@@ -211,7 +211,7 @@ private AttributeList<RSBItem> GetCachedColumns(string scope,string table,Schema
         columns = cache.K.Get(table.ToUpper());
     }
     if (columns != null) {
-        columns = CacheKeyUtil.Eu(columns);
+        columns = CacheKeyUtil.CopyItems(columns);
     }
     return columns;
 }
@@ -577,7 +577,7 @@ public void LoadDynamicProperties() {
 public AttributeList<RSBItem> GetInputItems() {
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
     string scriptName = CacheKeyUtil.SysConnection + "." + CacheKeyUtil.ScriptExtension;
-    if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.t(scriptName.ToUpper())) {
+    if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {
         AttributeList<RSBItem> items = this.LoadSchemaItems(CacheKeyUtil.SysConnection,true);
         using (SnapshotEnumerator<RSBItem> e = items.Enumerate()) {
             while (e.MoveNext()) {
@@ -782,7 +782,7 @@ public AttributeList<RSBItem> FilterItems(string table, AttributeList<RSBItem> i
         string type = item.GetAttr("info:type").ToUpper();
         if (type.Equals("OUTPUT")||type.Equals("DATA")) {
         }
-        else if (type.Equals("INPUT") && CacheKeyUtil.w(properties,item)) {
+        else if (type.Equals("INPUT") && CacheKeyUtil.IsAllowed(properties,item)) {
         }
         else {
             continue;
@@ -861,7 +861,7 @@ public AttributeList<RSBItem> LoadSchemaItemsFromScript(string script) {
 public string ResolveSchemaScript(string table,bool isTable,bool[] usesGenericScript) { 
     string scriptName = table + "." + CacheKeyUtil.ScriptExtension;
     string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
-    if (new SettingsFile(scriptPath).Exists() || CacheKeyUtil.t(scriptName) || !isTable || !CacheKeyUtil.m(this.GetLocation())) {
+    if (new SettingsFile(scriptPath).Exists() || CacheKeyUtil.IsShippedScript(scriptName) || !isTable || !CacheKeyUtil.m(this.GetLocation())) {
         usesGenericScript[0] = false;
         return this.GetFilePath(table,isTable);
     }
@@ -1087,7 +1087,7 @@ public void TestConnection() {
         return;
     }
     string scriptName = CacheKeyUtil.SysConnection + "." + CacheKeyUtil.ScriptExtension;
-    if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.t(scriptName.ToUpper())) {
+    if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {
         string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
         this.ExecuteCommand(scriptPath,null,0, RequestType.Test);
     }
@@ -1404,7 +1404,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
                     names.Add(name.ToUpper());                
                 }
             }
-            if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptFile)) || CacheKeyUtil.t(scriptFile.ToUpper())) {
+            if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptFile)) || CacheKeyUtil.IsShippedScript(scriptFile.ToUpper())) {
                 string scriptPath = StringHelper.EO(this.GetLocation(),scriptFile);
                 if (!StringHelper.IsNullOrEmpty(pattern)) {
                     parameters.Put("TableName",pattern);
@@ -1860,7 +1860,7 @@ private void Disconnect() {
     message.Append("Executed sys_disconnect: ");
     long start = ClockUtil.Eq();
     string scriptName = CacheKeyUtil.SysDisconnect + "." + CacheKeyUtil.ScriptExtension;
-    if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.t(scriptName.ToUpper())) {        
+    if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {        
         string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
         ParameterMap parameters = new ParameterMap();
         try {
@@ -2319,7 +2319,7 @@ internal  void RefreshDesignTimeCache() {
         using (SnapshotEnumerator<RSBItem> e = items.Enumerate()) {
             for(;e.MoveNext();) {
                 RSBItem item = e.get_Current();
-                names.Add(CacheKeyUtil.O(item));
+                names.Add(CacheKeyUtil.GetTableName(item));
             }
         }
         using (SnapshotEnumerator<string> e = names.Enumerate()) {
@@ -2334,7 +2334,7 @@ internal  void RefreshDesignTimeCache() {
         using (SnapshotEnumerator<RSBItem> e = items.Enumerate()) {
             for(;e.MoveNext();) {
                 RSBItem item = e.get_Current();
-                names.Add(CacheKeyUtil.O(item));
+                names.Add(CacheKeyUtil.GetTableName(item));
             }
         }
         using (SnapshotEnumerator<string> e = names.Enumerate()) {
@@ -2373,7 +2373,7 @@ public AttributeList<RSBItem> GetTablesMatching(string pattern) {
         if (!StringHelper.IsNullOrEmpty(pattern) && !StringUtil.EA(pattern,name)) {
             continue;
         }
-        RSBItem item = CacheKeyUtil.E(name);
+        RSBItem item = CacheKeyUtil.TableItem(name);
         result.Add(item);
     }
     return result;
@@ -2405,7 +2405,7 @@ public AttributeList<RSBItem> GetTableInputItems(string table) {
             column.SetAttr(CacheKeyUtil.ParamDescriptionAttr,item.GetAttr("info:description"));
             column.SetAttr(CacheKeyUtil.ParamColumnKindAttr,CacheKeyUtil.InputKind);
             column.SetAttr(CacheKeyUtil.ParamOrdinalAttr,"" + (ordinal++));
-            column.SetAttr(CacheKeyUtil.ParamKeyAttr,""+CacheKeyUtil.EP(column));
+            column.SetAttr(CacheKeyUtil.ParamKeyAttr,""+CacheKeyUtil.QualifiedColumnName(column));
             
             result.Add(column);
         }

@@ -448,10 +448,10 @@ namespace QbXml.Transactions
 			{
 				bool save = false;
 
-				string tableName = CacheKeyUtil.f(B.Table);
+				string tableName = CacheKeyUtil.TableKey(B.Table);
 				CacheSchema listener = new CacheSchema(Command, Session);
 
-				save = CacheKeyUtil.u(listener);
+				save = CacheKeyUtil.ReadsAllColumns(listener);
 
 				bool _myPreCache = MelmeTro.RSBUtils.GetAsBool(Session.GetSetting(CacheConnection.CachePartialSettingKey));
 
@@ -495,9 +495,9 @@ namespace QbXml.Transactions
 
 			if ((cache != null) && (B != null))
 			{
-				string tableName = CacheKeyUtil.f(B.Table);
+				string tableName = CacheKeyUtil.TableKey(B.Table);
 				CacheSchema listener = new CacheSchema(Command, Session);
-				bool save = CacheKeyUtil.u(listener);
+				bool save = CacheKeyUtil.ReadsAllColumns(listener);
 
 				bool _myPreCache = MelmeTro.RSBUtils.GetAsBool(Session.GetSetting(CacheConnection.CachePartialSettingKey));
 
@@ -948,7 +948,7 @@ namespace QbXml.Transactions
 			SqlStatement source = Command.Statement.Clone();
 
 			// Maps the source table name to its cache-side name.
-			source.Table = CacheKeyUtil.R(source.Table);
+			source.Table = CacheKeyUtil.CacheTableName(source.Table);
 
 			SqlCommand COMMANDRef = SqlCommand.FromStatement(source);
 			return COMMANDRef;
@@ -1084,7 +1084,7 @@ namespace QbXml.Transactions
 
 		private string NormalizeTableName(string NAME)
 		{
-			return CacheKeyUtil.f(NAME);
+			return CacheKeyUtil.TableKey(NAME);
 
 		}
 

@@ -133,17 +133,17 @@ namespace QbXml.Transactions
 		public static string ParamKeyAttr = "Key";
 
 		/// <summary>Whether a script of that name is shipped with the provider.</summary>
-		public static bool t(string scriptName) { return PairHolder.mR(scriptName.ToUpperInvariant()) != null && scriptName.EndsWith("." + ScriptExtension, StringComparison.OrdinalIgnoreCase); }
+		public static bool IsShippedScript(string scriptName) { return PairHolder.mR(scriptName.ToUpperInvariant()) != null && scriptName.EndsWith("." + ScriptExtension, StringComparison.OrdinalIgnoreCase); }
 
 		/// <summary>A table name as the engine keys it.</summary>
-		public static string f(string table) { return table; }
+		public static string TableKey(string table) { return table; }
 
 		/// <summary>Whether the statement reads every column.</summary>
-		public static bool u(CacheSchema schema) { return schema.AllColumns; }
+		public static bool ReadsAllColumns(CacheSchema schema) { return schema.AllColumns; }
 
 		public static bool N(string table) { return table != null && table.StartsWith("cache_", StringComparison.OrdinalIgnoreCase); }
 		public static bool i(string table) { return table != null && table.StartsWith("#"); }
-		public static string R(string table) { return "cache_" + table; }
+		public static string CacheTableName(string table) { return "cache_" + table; }
 
 		/// <summary>Tables are defined by the provider's table file, so every table is of the script kind.</summary>
 		public static TableKind i(string location, string table) { return TableKind.Generic; }
@@ -167,7 +167,7 @@ namespace QbXml.Transactions
 			return list;
 		}
 
-		public static bool w(AttributeList<QbXml.Transactions.PseudoColumn> properties, RSBItem item)
+		public static bool IsAllowed(AttributeList<QbXml.Transactions.PseudoColumn> properties, RSBItem item)
 		{
 			string name = item.GetAttr("info:name");
 			foreach (QbXml.Transactions.PseudoColumn p in properties)
@@ -177,7 +177,7 @@ namespace QbXml.Transactions
 			return false;
 		}
 
-		public static AttributeList<RSBItem> Eu(AttributeList<RSBItem> items)
+		public static AttributeList<RSBItem> CopyItems(AttributeList<RSBItem> items)
 		{
 			AttributeList<RSBItem> copy = new AttributeList<RSBItem>();
 			foreach (RSBItem item in items)
@@ -222,11 +222,11 @@ namespace QbXml.Transactions
 			return item;
 		}
 
-		public static RSBItem E(string table) { return K(table, SchemaKind.Table, ""); }
+		public static RSBItem TableItem(string table) { return K(table, SchemaKind.Table, ""); }
 
-		public static string O(RSBItem table) { return table.GetAttr(TableNameAttr); }
+		public static string GetTableName(RSBItem table) { return table.GetAttr(TableNameAttr); }
 
-		public static string EP(RSBItem column) { return column.GetAttr(ParamTableNameAttr) + "." + column.GetAttr(ParamColumnNameAttr); }
+		public static string QualifiedColumnName(RSBItem column) { return column.GetAttr(ParamTableNameAttr) + "." + column.GetAttr(ParamColumnNameAttr); }
 	}
 
 	/// <summary>A pseudo column a pattern allows.</summary>
