@@ -166,7 +166,7 @@ public class EBill : IBillCallbacks, IComponentHost, IChargeSettings, System.IDi
   public void WriteSecondItemInfo(int index, String value)  {     try {      ((StandardLineItem)this.bill.GetLineItems()[index]).SetItemGroupRef(value);    } catch (QbException e) {      throw new InQBException(e);    }  }
   /// <summary>
   /// The third list has only a count and readers, with no add, remove or write. Entries are cast to
-  /// LinkedTransaction2, so an entry of any other type makes a read throw InvalidCastException.
+  /// LinkedTransaction, so an entry of any other type makes a read throw InvalidCastException.
   /// </summary>
   public int GetThirdListCount()  {  return bill.GetXText().Count;  }
   public String ReadThirdItemOne(int index)  {  return ((LinkedTransaction)this.bill.GetXText()[index]).MarkForced();  }

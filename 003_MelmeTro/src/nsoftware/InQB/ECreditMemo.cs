@@ -513,7 +513,7 @@ namespace nsoftware.InQB {
 
     /// <summary>
     /// Linked transactions can only be read here; this wrapper has no method to add or remove them.
-    /// Each index must be between 0 and count minus 1, and every item must be a LinkedTransaction2.
+    /// Each index must be between 0 and count minus 1, and every item must be a LinkedTransaction.
     /// </summary>
     public int GetLinkedTxnCount() {
       return creditMemo.GetLinkedTxns().Count;

@@ -449,7 +449,7 @@ namespace nsoftware.InQB {
     }
   
     public string ReadEntryWt(int idx) {
-      // Each entry is cast to LinkedTransaction2. An entry of any other type throws
+      // Each entry is cast to LinkedTransaction. An entry of any other type throws
       // InvalidCastException.
       string ret = ((QbXml.Transactions.LinkedTransaction) m_object.GetLinkedTxnList()[idx]).MarkForced();
       return ret;

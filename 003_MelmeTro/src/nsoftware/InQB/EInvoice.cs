@@ -652,7 +652,7 @@ public class EInvoice : InvoiceComponentBase, IComponentHost, IChargeSettings, I
     
   }
   public String /*string*/ GetTaxCategory(int /*int*/ j) {
-    // Each entry is cast to LinkedTransaction2. An index outside 0 to GetTaxCount() minus 1 throws
+    // Each entry is cast to LinkedTransaction. An index outside 0 to GetTaxCount() minus 1 throws
     // the list's own out-of-range exception, unwrapped.
     String ret = ((LinkedTransaction) transaction.GetShipMethodListId()[j]).MarkForced();
     return ret;

@@ -657,7 +657,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetTaxLineName(int index) {
-            // Each entry is cast to LinkedTransaction2, so an entry of any other type throws
+            // Each entry is cast to LinkedTransaction, so an entry of any other type throws
             // InvalidCastException here.
             string result = ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).MarkForced();
 			return result;

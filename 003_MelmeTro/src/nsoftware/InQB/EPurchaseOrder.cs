@@ -628,7 +628,7 @@ namespace nsoftware.InQB
 
         public string GetExtraName(int index)
         {
-            // Entries are cast to LinkedTransaction2. An entry of any other type throws
+            // Entries are cast to LinkedTransaction. An entry of any other type throws
             // InvalidCastException, which is not wrapped.
             string result = ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).MarkForced();
             return result;

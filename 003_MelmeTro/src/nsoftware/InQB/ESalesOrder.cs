@@ -490,7 +490,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetChargeType(int index) {
-			// Charge entries are cast to LinkedTransaction2. Charges are read-only here; no setter
+			// Charge entries are cast to LinkedTransaction. Charges are read-only here; no setter
 			// or add/remove exists for them.
 			string R = ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).MarkForced();
 			return R;

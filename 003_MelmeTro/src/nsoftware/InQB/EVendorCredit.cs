@@ -515,7 +515,7 @@ public class EVendorCredit : QbXml.Transactions.VendorCreditComponentBase, QbXml
 		return (ret);
 	}
 	/// <summary>
-	/// Each linked-transaction getter casts its element to LinkedTransaction2; an element of
+	/// Each linked-transaction getter casts its element to LinkedTransaction; an element of
 	/// another type throws InvalidCastException.
 	/// </summary>
 	public string get_LinkedTxnCreateDates(int linkedTxnIndex) {
