@@ -78,13 +78,11 @@ namespace nsoftware.InQB {
 		/// unconverted.
 		/// </summary>
 		public string GetTxnId() {
-			string result = field.GetXElement();
-			return result;
+			return field.GetXElement();
 		}
 
 		public string GetTxnDate() {
-			string result = field.QueryDataExt();
-			return result;
+			return field.QueryDataExt();
 		}
 
 		/// <summary>
@@ -137,8 +135,7 @@ namespace nsoftware.InQB {
 		}
 
 		public int GetLineCount() {
-			int ParamCount = ((TransactionLineBase)field).IsIncludeLinkedTxns().Count;
-			return ParamCount;
+			return ((TransactionLineBase)field).IsIncludeLinkedTxns().Count;
 		}
 
 		/// <summary>
@@ -146,8 +143,7 @@ namespace nsoftware.InQB {
 		/// RemoveLine, so a caller holding an index must re-read GetLineCount afterwards.
 		/// </summary>
 		public string GetLineMemo(int index) {
-            string result = ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).OwnerHasKey();
-			return result;
+            return ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).OwnerHasKey();
 		}
         
 		public void SetLineMemo(int index, string valueOfTxnLineID) {
@@ -160,8 +156,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineName(int index) {
-            string result = ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).OwnerLacksValue();
-			return result;
+            return ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).OwnerLacksValue();
 		}
         
 		public void SetLineName(int index, string valueOfItemListID) {
@@ -174,8 +169,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineCode(int index) {
-            string result = ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).GetOrdinal();
-			return result;
+            return ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).GetOrdinal();
 		}
         
 		public void SetLineCode(int index, string valueOfItemFullName) {
@@ -192,8 +186,7 @@ namespace nsoftware.InQB {
 		/// this pair.
 		/// </summary>
 		public int GetLineQuantity(int index) {
-            int result = ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).GetFieldName();
-			return result;
+            return ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).GetFieldName();
 		}
         
 		public void SetLineQuantity(int index, int valueOfInventorySiteRefListID) {
@@ -206,8 +199,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineClass(int index) {
-            string result = ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).IsForced();
-			return result;
+            return ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).IsForced();
 		}
         
 		public void SetLineClass(int index, string valueOfInventorySiteRefFullName) {
@@ -220,8 +212,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineAccount(int index) {
-            string result = ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).GetPresence();
-			return result;
+            return ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).GetPresence();
 		}
         
 		public void SetLineAccount(int index, string valueOfInventorySiteLocationRefListID) {
@@ -234,8 +225,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineAmount(int index) {
-            string result = ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).IsModified();
-			return result;
+            return ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).IsModified();
 		}
         
 		public void SetLineAmount(int index, string valueOfInventorySiteLocationRefFullName) {
@@ -248,8 +238,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineReference(int index) {
-            string result = ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).MarkForced();
-			return result;
+            return ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).MarkForced();
 		}
         
 		public void SetLineReference(int index, string valueOfSerialNumber) {
@@ -278,8 +267,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineUnit(int index) {
-            string result = ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).MarkModified();
-			return result;
+            return ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).MarkModified();
 		}
         
 		public void SetLineUnit(int index, string valueOfDesc) {
@@ -294,8 +282,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineTax(int index) {
-            string result = ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).GetSalesTaxCode();
-			return result;
+            return ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).GetSalesTaxCode();
 		}
         
 		public void SetLineTax(int index, string valueOfQuantity) {
@@ -308,8 +295,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLinePrice(int index) {
-            string result = ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).GetTaxCodeName();
-			return result;
+            return ((ExpenseLine)((TransactionLineBase)field).IsIncludeLinkedTxns()[index]).GetTaxCodeName();
 		}
         
 		public void SetLinePrice(int index, string valueOfCost) {
@@ -357,13 +343,11 @@ namespace nsoftware.InQB {
 		}
 
 		public int GetSplitCount() {
-			int ParamCount = field.GetLineItems().Count;
-			return ParamCount;
+			return field.GetLineItems().Count;
 		}
 
 		public string GetSplitMemo(int index) {
-            string result = ((AddModField)((StandardLineItem)field.GetLineItems()[index])).OwnerLacksValue();
-			return result;
+            return ((AddModField)((StandardLineItem)field.GetLineItems()[index])).OwnerLacksValue();
 		}
         
 		public void SetSplitMemo(int index, string valueOfTxnLineID) {
@@ -394,8 +378,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitLabel(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).GetOwner();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).GetOwner();
 		}
         
 		public void SetSplitLabel(int index, string valueOfOwnerID) {
@@ -408,8 +391,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitPayee(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).OwnerHasId();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).OwnerHasId();
 		}
         
 		public void SetSplitPayee(int index, string valueOfDataExtName) {
@@ -422,8 +404,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitDescription(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).OwnerHasName();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).OwnerHasName();
 		}
         
 		public void SetSplitDescription(int index, string valueOfDataExtType) {
@@ -436,8 +417,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitNote(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).OwnerHasKey();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).OwnerHasKey();
 		}
         
 		public void SetSplitNote(int index, string valueOfDataExtValue) {
@@ -450,8 +430,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitPercent(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).OwnerLacksValue();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).OwnerLacksValue();
 		}
         
 		public void SetSplitPercent(int index, string valueOfTxnLineID) {
@@ -464,8 +443,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitBalance(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).GetCost();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).GetCost();
 		}
         
 		public void SetSplitBalance(int index, string valueOfIDKey) {
@@ -478,8 +456,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitStatus(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).IsModified();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).IsModified();
 		}
         
 		public void SetSplitStatus(int index, string valueOfIDValue) {
@@ -492,8 +469,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitTerm(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).GetCustomerName();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).GetCustomerName();
 		}
         
 		public void SetSplitTerm(int index, string valueOfL1Index) {
@@ -506,8 +482,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitRate(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).GetCustomerRef();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).GetCustomerRef();
 		}
         
 		public void SetSplitRate(int index, string valueOfL2Index) {
@@ -520,8 +495,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitOwner(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).GetOrdinal();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).GetOrdinal();
 		}
         
 		public void SetSplitOwner(int index, string valueOfListID) {
@@ -534,8 +508,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitSource(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).MarkModified();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).MarkModified();
 		}
         
 		public void SetSplitSource(int index, string valueOfFullName) {
@@ -548,8 +521,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitTarget(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).MarkForced();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).MarkForced();
 		}
         
 		public void SetSplitTarget(int index, string valueOfIndex) {
@@ -562,8 +534,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitCurrency(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).IsForced();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).IsForced();
 		}
         
 		public void SetSplitCurrency(int index, string valueOfID) {
@@ -592,8 +563,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitTotal(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).GetPresence();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).GetPresence();
 		}
         
 		public void SetSplitTotal(int index, string valueOfType) {
@@ -606,8 +576,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitWeight(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).GetFieldName();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).GetFieldName();
 		}
         
 		public void SetSplitWeight(int index, string valueOfFormat) {
@@ -620,8 +589,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitLimit(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).GetItemGroupRef();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).GetItemGroupRef();
 		}
         
 		public void SetSplitLimit(int index, string valueOfIsNull) {
@@ -634,8 +602,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSplitNumber(int index) {
-            string result = ((StandardLineItem)field.GetLineItems()[index]).GetItemGroupName();
-			return result;
+            return ((StandardLineItem)field.GetLineItems()[index]).GetItemGroupName();
 		}
         
 		public void SetSplitNumber(int index, string valueOfDataExtValue) {
@@ -652,8 +619,7 @@ namespace nsoftware.InQB {
 		/// so the collection is filled only by the inner object, for example from a response.
 		/// </summary>
 		public int GetTaxLineCount() {
-			int ParamCount = field.IsIncludeLinkedTxns().Count;
-			return ParamCount;
+			return field.IsIncludeLinkedTxns().Count;
 		}
 
 		public string GetTaxLineName(int index) {
@@ -664,28 +630,23 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetTaxLineRate(int index) {
-            string result = ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).GetOrdinal();
-			return result;
+            return ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).GetOrdinal();
 		}
 
 		public string GetTaxLineAmount(int index) {
-            string result = ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).IsModified();
-			return result;
+            return ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).IsModified();
 		}
 
 		public string GetTaxLineCode(int index) {
-            string result = ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).MarkModified();
-			return result;
+            return ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).MarkModified();
 		}
 
 		public string GetTaxLineType(int index) {
-            string result = ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).OwnerHasKey();
-			return result;
+            return ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).OwnerHasKey();
 		}
 
 		public string GetTaxLineLabel(int index) {
-            string result = ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).OwnerLacksValue();
-			return result;
+            return ((LinkedTransaction)field.IsIncludeLinkedTxns()[index]).OwnerLacksValue();
 		}
 
 		/// <summary>
@@ -702,8 +663,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetNote() {
-			string result = ((TransactionWithLines)field).GetXPathText();
-			return result;
+			return ((TransactionWithLines)field).GetXPathText();
 		}
 
 		public void SetNote(string valueOfExternalGUID) {
@@ -725,13 +685,11 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetExternalId() {
-			string result = field.GetMessageSetId();
-			return result;
+			return field.GetMessageSetId();
 		}
 
 		public string GetCustomField() {
-			string result = field.GetConnectionMode();
-			return result;
+			return field.GetConnectionMode();
 		}
 
 		public void SetCustomField(string valueOfOuterXML) {
@@ -747,8 +705,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetFootnote() {
-			string result = ((QbConnection)field).GetQbxmlVersion();
-			return result;
+			return ((QbConnection)field).GetQbxmlVersion();
 		}
 
 		public void SetExtraField(string valueOfXMLStream) {
@@ -763,13 +720,11 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetAlias() {
-			string result = ((TransactionWithLines)field).IsIncludeLinkedTxns();
-			return result;
+			return ((TransactionWithLines)field).IsIncludeLinkedTxns();
 		}
 
 		public string GetSecondaryNote() {
-			string result = ((TransactionWithLines)field).GetXChildCount();
-			return result;
+			return ((TransactionWithLines)field).GetXChildCount();
 		}
 
 		public void SetAlias(string valueOfCustomAttrName) {
@@ -782,8 +737,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetHint() {
-			string result = ((TransactionWithLines)field).QueryDataExt();
-			return result;
+			return ((TransactionWithLines)field).QueryDataExt();
 		}
 
 		public void SetHint(string valueOfCustomAttrValue) {
@@ -796,8 +750,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetTag() {
-			string result = field.GetXChildCount();
-			return result;
+			return field.GetXChildCount();
 		}
 
 		public void SetTag(string valueOfKeywords) {
@@ -810,8 +763,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetSource() {
-			string result = field.GetXPathText();
-			return result;
+			return field.GetXPathText();
 		}
 
 		public void SetSource(string valueOfTitle) {
