@@ -1220,7 +1220,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         SqlCommand command = this.ResultCache.GetCommand();
         
         if (command.GetSelect() != null && command.GetSelect().Criteria != null){
-            Object result = command.GetSelect().Criteria.s();
+            Object result = command.GetSelect().Criteria.Fold();
             if (result.Equals(false)){
                 LineItemGroupList empty = new LineItemGroupList();
                 return empty;

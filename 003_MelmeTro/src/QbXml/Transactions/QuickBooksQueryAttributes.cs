@@ -331,8 +331,8 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendStartModifiedDate(compound.agk, builder, parameters);
-                    AppendStartModifiedDate(compound.E, builder, parameters);
+                    AppendStartModifiedDate(compound.Left, builder, parameters);
+                    AppendStartModifiedDate(compound.Right, builder, parameters);
                 }
                 else
                 {
@@ -340,25 +340,25 @@ namespace QbXml.Transactions
                     // ComparisonCriterion, so another ICriterion type would throw
                     // InvalidCastException.
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "timemodified"))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "timemodified"))
                     {
-                        if (comparison.ago.Equals(">") || comparison.ago.Equals(">="))
+                        if (comparison.Operator.Equals(">") || comparison.Operator.Equals(">="))
                         {
-                            QueryValue value = comparison.agp;
+                            QueryValue value = comparison.Right;
                             // When the value passes J() and a parameter list exists, the value is
                             // looked up by its agy text. If the entry is found and its abz is set,
                             // that value replaces the literal, concatenated to a string. If the
                             // lookup misses, the agy text itself is appended.
-                            if (comparison.agp.J() && parameters != null)
+                            if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
                                     value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
-                            builder.Append(value.agy);
+                            builder.Append(value.Text);
                         }
                     }
                 }
@@ -377,28 +377,28 @@ namespace QbXml.Transactions
                 if (builder.Length == 0 && !IsOrGroup(criterion))
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendEndModifiedDate(compound.agk, builder, parameters);
-                    AppendEndModifiedDate(compound.E, builder, parameters);
+                    AppendEndModifiedDate(compound.Left, builder, parameters);
+                    AppendEndModifiedDate(compound.Right, builder, parameters);
                 }
             }
             else
             {
                 ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                if (ColumnNameComparer.AreEqual(comparison.agn.agy, "timemodified"))
+                if (ColumnNameComparer.AreEqual(comparison.Left.Text, "timemodified"))
                 {
-                    if (comparison.ago.Equals("<") || comparison.ago.Equals("<="))
+                    if (comparison.Operator.Equals("<") || comparison.Operator.Equals("<="))
                     {
-                        QueryValue value = comparison.agp;
-                        if (comparison.agp.J() && parameters != null)
+                        QueryValue value = comparison.Right;
+                        if (comparison.Right.IsParameter() && parameters != null)
                         {
-                            ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                            ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
                             if (parameter != null && parameter.Value != null)
                             {
                                 ValueKind kind = ValueKind.String;
                                 value = new QueryValue(System.String.Concat(parameter.Value), kind);
                             }
                         }
-                        builder.Append(value.agy);
+                        builder.Append(value.Text);
                     }
                 }
             }
@@ -415,27 +415,27 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendStartTxnDate(compound.agk, builder, parameters);
-                    AppendStartTxnDate(compound.E, builder, parameters);
+                    AppendStartTxnDate(compound.Left, builder, parameters);
+                    AppendStartTxnDate(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "date") || ColumnNameComparer.AreEqual(comparison.agn.agy, "txndate"))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "date") || ColumnNameComparer.AreEqual(comparison.Left.Text, "txndate"))
                     {
-                        if (comparison.ago.Equals(">") || comparison.ago.Equals(">="))
+                        if (comparison.Operator.Equals(">") || comparison.Operator.Equals(">="))
                         {
-                            QueryValue value = comparison.agp;
-                            if (comparison.agp.J() && parameters != null)
+                            QueryValue value = comparison.Right;
+                            if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
                                     value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
-                            builder.Append(value.agy);
+                            builder.Append(value.Text);
                         }
                     }
                 }
@@ -453,27 +453,27 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendEndTxnDate(compound.agk, builder, parameters);
-                    AppendEndTxnDate(compound.E, builder, parameters);
+                    AppendEndTxnDate(compound.Left, builder, parameters);
+                    AppendEndTxnDate(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "date") || ColumnNameComparer.AreEqual(comparison.agn.agy, "txndate"))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "date") || ColumnNameComparer.AreEqual(comparison.Left.Text, "txndate"))
                     {
-                        if (comparison.ago.Equals("<") || comparison.ago.Equals("<="))
+                        if (comparison.Operator.Equals("<") || comparison.Operator.Equals("<="))
                         {
-                            QueryValue value = comparison.agp;
-                            if (comparison.agp.J() && parameters != null)
+                            QueryValue value = comparison.Right;
+                            if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
                                     value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
-                            builder.Append(value.agy);
+                            builder.Append(value.Text);
                         }
                     }
                 }
@@ -494,38 +494,38 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendNameMatchType(compound.agk, builder, parameters);
-                    AppendNameMatchType(compound.E, builder, parameters);
+                    AppendNameMatchType(compound.Left, builder, parameters);
+                    AppendNameMatchType(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "name") || ColumnNameComparer.AreEqual(comparison.agn.agy, "fullname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname"))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "name") || ColumnNameComparer.AreEqual(comparison.Left.Text, "fullname") || ColumnNameComparer.AreEqual(comparison.Left.Text, "parentname"))
                     {
                         // Any operator other than = or LIKE on these three columns throws, so this
                         // method also validates the Name filter. AppendName, by contrast, skips
                         // such comparisons without throwing.
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                        if (comparison.Operator.Equals("=") || ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                         {
-                            QueryValue value = comparison.agp;
-                            if (comparison.agp.J() && parameters != null)
+                            QueryValue value = comparison.Right;
+                            if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
                                     value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
-                            String result = value.agy;
+                            String result = value.Text;
                             // The parentname check comes first so it wins over "=". This keeps it
                             // consistent with AppendName, which appends a trailing ":" to
                             // parentname values.
-                            if (ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname"))
+                            if (ColumnNameComparer.AreEqual(comparison.Left.Text, "parentname"))
                             {
                                 builder.Append("STARTSWITH");
                             }
-                            else if (comparison.ago.Equals("="))
+                            else if (comparison.Operator.Equals("="))
                             {
                                 builder.Append("EXACT");
                             }
@@ -548,7 +548,7 @@ namespace QbXml.Transactions
                         }
                         else
                         {
-                            throw new MelmeTro.MIRORELException("QBQueryValidation", comparison.ago + " is not supported for the Name column. Only = and LIKE may be used.");
+                            throw new MelmeTro.MIRORELException("QBQueryValidation", comparison.Operator + " is not supported for the Name column. Only = and LIKE may be used.");
                         }
                     }
                 }
@@ -567,30 +567,30 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendReferenceNumberMatchType(compound.agk, builder, parameters);
-                    AppendReferenceNumberMatchType(compound.E, builder, parameters);
+                    AppendReferenceNumberMatchType(compound.Left, builder, parameters);
+                    AppendReferenceNumberMatchType(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "referencenumber") || ColumnNameComparer.AreEqual(comparison.agn.agy, "refnumber"))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "referencenumber") || ColumnNameComparer.AreEqual(comparison.Left.Text, "refnumber"))
                     {
                         // Operators other than = and LIKE on the reference-number columns throw
                         // here.
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                        if (comparison.Operator.Equals("=") || ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                         {
-                            QueryValue value = comparison.agp;
-                            if (comparison.agp.J() && parameters != null)
+                            QueryValue value = comparison.Right;
+                            if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
                                     value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
-                            String result = value.agy;
-                            if (comparison.ago.Equals("="))
+                            String result = value.Text;
+                            if (comparison.Operator.Equals("="))
                             {
                                 builder.Append("EXACT");
                             }
@@ -613,7 +613,7 @@ namespace QbXml.Transactions
                         }
                         else
                         {
-                            throw new MelmeTro.MIRORELException("QBQueryValidation", comparison.ago + " is not supported for the ReferenceNumber column. Only = and LIKE may be used.");
+                            throw new MelmeTro.MIRORELException("QBQueryValidation", comparison.Operator + " is not supported for the ReferenceNumber column. Only = and LIKE may be used.");
                         }
                     }
                 }
@@ -631,27 +631,27 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendMinBalance(compound.agk, builder, parameters);
-                    AppendMinBalance(compound.E, builder, parameters);
+                    AppendMinBalance(compound.Left, builder, parameters);
+                    AppendMinBalance(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "balance"))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "balance"))
                     {
-                        if (comparison.ago.Equals(">") || comparison.ago.Equals(">="))
+                        if (comparison.Operator.Equals(">") || comparison.Operator.Equals(">="))
                         {
-                            QueryValue value = comparison.agp;
-                            if (comparison.agp.J() && parameters != null)
+                            QueryValue value = comparison.Right;
+                            if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
                                     value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
-                            builder.Append(value.agy);
+                            builder.Append(value.Text);
                         }
                     }
                 }
@@ -670,27 +670,27 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendMaxBalance(compound.agk, builder, parameters);
-                    AppendMaxBalance(compound.E, builder, parameters);
+                    AppendMaxBalance(compound.Left, builder, parameters);
+                    AppendMaxBalance(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "balance"))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "balance"))
                     {
-                        if (comparison.ago.Equals("<") || comparison.ago.Equals("<="))
+                        if (comparison.Operator.Equals("<") || comparison.Operator.Equals("<="))
                         {
-                            QueryValue value = comparison.agp;
-                            if (comparison.agp.J() && parameters != null)
+                            QueryValue value = comparison.Right;
+                            if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
                                     value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
-                            builder.Append(value.agy);
+                            builder.Append(value.Text);
                         }
                     }
                 }
@@ -710,27 +710,27 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendName(compound.agk, builder, parameters);
-                    AppendName(compound.E, builder, parameters);
+                    AppendName(compound.Left, builder, parameters);
+                    AppendName(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "name") || ColumnNameComparer.AreEqual(comparison.agn.agy, "fullname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname"))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "name") || ColumnNameComparer.AreEqual(comparison.Left.Text, "fullname") || ColumnNameComparer.AreEqual(comparison.Left.Text, "parentname"))
                     {
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                        if (comparison.Operator.Equals("=") || ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                         {
-                            QueryValue value = comparison.agp;
-                            if (comparison.agp.J() && parameters != null)
+                            QueryValue value = comparison.Right;
+                            if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
                                     value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
-                            String result = value.agy;
+                            String result = value.Text;
                             // The trailing % is cut before the leading one. A value of just "%"
                             // therefore becomes empty after the first step, and the second check
                             // then sees no %.
@@ -747,7 +747,7 @@ namespace QbXml.Transactions
                             }
                             // The ":" is added after the % trimming, so 'Acme%' ends as 'Acme:'
                             // rather than 'Acme%:'.
-                            if (ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
+                            if (ColumnNameComparer.AreEqual(comparison.Left.Text, "parentname") && !result.EndsWith(":"))
                             {
                                 result += ":";
                             }
@@ -769,27 +769,27 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendReferenceNumber(compound.agk, builder, parameters);
-                    AppendReferenceNumber(compound.E, builder, parameters);
+                    AppendReferenceNumber(compound.Left, builder, parameters);
+                    AppendReferenceNumber(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "referencenumber") || ColumnNameComparer.AreEqual(comparison.agn.agy, "refnumber"))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "referencenumber") || ColumnNameComparer.AreEqual(comparison.Left.Text, "refnumber"))
                     {
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                        if (comparison.Operator.Equals("=") || ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                         {
-                            QueryValue value = comparison.agp;
-                            if (comparison.agp.J() && parameters != null)
+                            QueryValue value = comparison.Right;
+                            if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
                                     value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
-                            String result = value.agy;
+                            String result = value.Text;
                             if (result.EndsWith("%"))
                             {
                                 result = StringUtil.h(result, 0, result.Length - 1);
@@ -816,27 +816,27 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendEntity(compound.agk, builder, parameters);
-                    AppendEntity(compound.E, builder, parameters);
+                    AppendEntity(compound.Left, builder, parameters);
+                    AppendEntity(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "entity") || ColumnNameComparer.AreEqual(comparison.agn.agy, "entityid"))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "entity") || ColumnNameComparer.AreEqual(comparison.Left.Text, "entityid"))
                     {
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                        if (comparison.Operator.Equals("=") || ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                         {
-                            QueryValue value = comparison.agp;
-                            if (comparison.agp.J() && parameters != null)
+                            QueryValue value = comparison.Right;
+                            if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
                                     value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
-                            String result = value.agy;
+                            String result = value.Text;
                             if (result.EndsWith("%"))
                             {
                                 result = StringUtil.h(result, 0, result.Length - 1);
@@ -845,7 +845,7 @@ namespace QbXml.Transactions
                             {
                                 result = StringUtil.h(result, 1, result.Length);
                             }
-                            if (ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
+                            if (ColumnNameComparer.AreEqual(comparison.Left.Text, "parentname") && !result.EndsWith(":"))
                             {
                                 result += ":";
                             }
@@ -867,27 +867,27 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendItem(compound.agk, builder, parameters);
-                    AppendItem(compound.E, builder, parameters);
+                    AppendItem(compound.Left, builder, parameters);
+                    AppendItem(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "itemname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "itemid"))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "itemname") || ColumnNameComparer.AreEqual(comparison.Left.Text, "itemid"))
                     {
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                        if (comparison.Operator.Equals("=") || ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                         {
-                            QueryValue value = comparison.agp;
-                            if (comparison.agp.J() && parameters != null)
+                            QueryValue value = comparison.Right;
+                            if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
                                     value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
-                            String result = value.agy;
+                            String result = value.Text;
                             if (result.EndsWith("%"))
                             {
                                 result = StringUtil.h(result, 0, result.Length - 1);
@@ -896,7 +896,7 @@ namespace QbXml.Transactions
                             {
                                 result = StringUtil.h(result, 1, result.Length);
                             }
-                            if (ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
+                            if (ColumnNameComparer.AreEqual(comparison.Left.Text, "parentname") && !result.EndsWith(":"))
                             {
                                 result += ":";
                             }
@@ -917,27 +917,27 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendAccount(compound.agk, builder, parameters);
-                    AppendAccount(compound.E, builder, parameters);
+                    AppendAccount(compound.Left, builder, parameters);
+                    AppendAccount(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "accountname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "accountid"))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "accountname") || ColumnNameComparer.AreEqual(comparison.Left.Text, "accountid"))
                     {
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                        if (comparison.Operator.Equals("=") || ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                         {
-                            QueryValue value = comparison.agp;
-                            if (comparison.agp.J() && parameters != null)
+                            QueryValue value = comparison.Right;
+                            if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
                                     value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
-                            String result = value.agy;
+                            String result = value.Text;
                             if (result.EndsWith("%"))
                             {
                                 result = StringUtil.h(result, 0, result.Length - 1);
@@ -946,7 +946,7 @@ namespace QbXml.Transactions
                             {
                                 result = StringUtil.h(result, 1, result.Length);
                             }
-                            if (ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
+                            if (ColumnNameComparer.AreEqual(comparison.Left.Text, "parentname") && !result.EndsWith(":"))
                             {
                                 result += ":";
                             }
@@ -967,27 +967,27 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendClass(compound.agk, builder, parameters);
-                    AppendClass(compound.E, builder, parameters);
+                    AppendClass(compound.Left, builder, parameters);
+                    AppendClass(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "classname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "classid"))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "classname") || ColumnNameComparer.AreEqual(comparison.Left.Text, "classid"))
                     {
-                        if (comparison.ago.Equals("=") || ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                        if (comparison.Operator.Equals("=") || ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                         {
-                            QueryValue value = comparison.agp;
-                            if (comparison.agp.J() && parameters != null)
+                            QueryValue value = comparison.Right;
+                            if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.agp.agy);
+                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
                                     value = new QueryValue(System.String.Concat(parameter.Value), kind);
                                 }
                             }
-                            String result = value.agy;
+                            String result = value.Text;
                             if (result.EndsWith("%"))
                             {
                                 result = StringUtil.h(result, 0, result.Length - 1);
@@ -996,7 +996,7 @@ namespace QbXml.Transactions
                             {
                                 result = StringUtil.h(result, 1, result.Length);
                             }
-                            if (ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname") && !result.EndsWith(":"))
+                            if (ColumnNameComparer.AreEqual(comparison.Left.Text, "parentname") && !result.EndsWith(":"))
                             {
                                 result += ":";
                             }
@@ -1019,27 +1019,27 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendEntityMatchType(compound.agk, builder, parameters);
-                    AppendEntityMatchType(compound.E, builder, parameters);
+                    AppendEntityMatchType(compound.Left, builder, parameters);
+                    AppendEntityMatchType(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
                     // LIKE selects a WithChildren form whether or not the value holds any %. The %
                     // trimming is done separately, in AppendEntity.
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "entity") && comparison.ago.Equals("="))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "entity") && comparison.Operator.Equals("="))
                     {
                         builder.Append("Name");
                     }
-                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "entity") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.Left.Text, "entity") && ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                     {
                         builder.Append("NameWithChildren");
                     }
-                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "entityid") && comparison.ago.Equals("="))
+                    else if (ColumnNameComparer.AreEqual(comparison.Left.Text, "entityid") && comparison.Operator.Equals("="))
                     {
                         builder.Append("ID");
                     }
-                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "entityid") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.Left.Text, "entityid") && ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                     {
                         builder.Append("IDWithChildren");
                     }
@@ -1058,25 +1058,25 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendAccountMatchType(compound.agk, builder, parameters);
-                    AppendAccountMatchType(compound.E, builder, parameters);
+                    AppendAccountMatchType(compound.Left, builder, parameters);
+                    AppendAccountMatchType(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "accountname") && comparison.ago.Equals("="))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "accountname") && comparison.Operator.Equals("="))
                     {
                         builder.Append("Name");
                     }
-                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "accountname") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.Left.Text, "accountname") && ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                     {
                         builder.Append("NameWithChildren");
                     }
-                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "accountid") && comparison.ago.Equals("="))
+                    else if (ColumnNameComparer.AreEqual(comparison.Left.Text, "accountid") && comparison.Operator.Equals("="))
                     {
                         builder.Append("ID");
                     }
-                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "accountid") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.Left.Text, "accountid") && ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                     {
                         builder.Append("IDWithChildren");
                     }
@@ -1094,25 +1094,25 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendItemMatchType(compound.agk, builder, parameters);
-                    AppendItemMatchType(compound.E, builder, parameters);
+                    AppendItemMatchType(compound.Left, builder, parameters);
+                    AppendItemMatchType(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "itemname") && comparison.ago.Equals("="))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "itemname") && comparison.Operator.Equals("="))
                     {
                         builder.Append("Name");
                     }
-                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "itemname") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.Left.Text, "itemname") && ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                     {
                         builder.Append("NameWithChildren");
                     }
-                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "itemid") && comparison.ago.Equals("="))
+                    else if (ColumnNameComparer.AreEqual(comparison.Left.Text, "itemid") && comparison.Operator.Equals("="))
                     {
                         builder.Append("ID");
                     }
-                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "itemid") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.Left.Text, "itemid") && ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                     {
                         builder.Append("IDWithChildren");
                     }
@@ -1130,25 +1130,25 @@ namespace QbXml.Transactions
                 if (criterion is CompoundCriterion)
                 {
                     CompoundCriterion compound = (CompoundCriterion)criterion;
-                    AppendClassMatchType(compound.agk, builder, parameters);
-                    AppendClassMatchType(compound.E, builder, parameters);
+                    AppendClassMatchType(compound.Left, builder, parameters);
+                    AppendClassMatchType(compound.Right, builder, parameters);
                 }
                 else
                 {
                     ComparisonCriterion comparison = (ComparisonCriterion)criterion;
-                    if (ColumnNameComparer.AreEqual(comparison.agn.agy, "classname") && comparison.ago.Equals("="))
+                    if (ColumnNameComparer.AreEqual(comparison.Left.Text, "classname") && comparison.Operator.Equals("="))
                     {
                         builder.Append("Name");
                     }
-                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "classname") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.Left.Text, "classname") && ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                     {
                         builder.Append("NameWithChildren");
                     }
-                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "classid") && comparison.ago.Equals("="))
+                    else if (ColumnNameComparer.AreEqual(comparison.Left.Text, "classid") && comparison.Operator.Equals("="))
                     {
                         builder.Append("ID");
                     }
-                    else if (ColumnNameComparer.AreEqual(comparison.agn.agy, "classid") && ColumnNameComparer.AreEqual(comparison.ago, "LIKE"))
+                    else if (ColumnNameComparer.AreEqual(comparison.Left.Text, "classid") && ColumnNameComparer.AreEqual(comparison.Operator, "LIKE"))
                     {
                         builder.Append("IDWithChildren");
                     }
@@ -1167,8 +1167,8 @@ namespace QbXml.Transactions
             if (criterion is CompoundCriterion)
             {
                 CompoundCriterion compound = (CompoundCriterion)criterion;
-                ValidateCriteria(compound.agk, parameters);
-                ValidateCriteria(compound.E, parameters);
+                ValidateCriteria(compound.Left, parameters);
+                ValidateCriteria(compound.Right, parameters);
             }
             else
             {
@@ -1176,14 +1176,14 @@ namespace QbXml.Transactions
                 // Columns are matched through ColumnNameComparer.Ey, as in the other methods.
                 // Supporting a new filter column means adding it here as well as to the matching
                 // Append method, or the validate pass rejects it.
-                if (ColumnNameComparer.AreEqual(comparison.agn.agy, "account") || ColumnNameComparer.AreEqual(comparison.agn.agy, "accountid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "accountname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "accountspayable") || ColumnNameComparer.AreEqual(comparison.agn.agy, "accountspayableid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "accountsreceivable") || ColumnNameComparer.AreEqual(comparison.agn.agy, "accountsreceivableid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "activestatus") || ColumnNameComparer.AreEqual(comparison.agn.agy, "balance") || ColumnNameComparer.AreEqual(comparison.agn.agy, "billid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "billpaymentid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "buildassemblyid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "ccchargeid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "cccreditid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "checkid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "class") || ColumnNameComparer.AreEqual(comparison.agn.agy, "classid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "classname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "creditmemoid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "customerid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "customername") || ColumnNameComparer.AreEqual(comparison.agn.agy, "date") || ColumnNameComparer.AreEqual(comparison.agn.agy, "depositid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "deposittoaccount") || ColumnNameComparer.AreEqual(comparison.agn.agy, "deposittoaccountid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "deposittoaccountname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "employeename") || ColumnNameComparer.AreEqual(comparison.agn.agy, "employeeid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "endmodifieddate") || ColumnNameComparer.AreEqual(comparison.agn.agy, "endtxndate") || ColumnNameComparer.AreEqual(comparison.agn.agy, "entity") || ColumnNameComparer.AreEqual(comparison.agn.agy, "entityid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "estimateid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "fullname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "id") || ColumnNameComparer.AreEqual(comparison.agn.agy, "includejobs") || ColumnNameComparer.AreEqual(comparison.agn.agy, "inventoryadjustmentid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "invoiceid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "isactive") || ColumnNameComparer.AreEqual(comparison.agn.agy, "ispaid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "itemid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "itemname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "itemreceiptid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "lineaccount") || ColumnNameComparer.AreEqual(comparison.agn.agy, "lineaccountid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "lineentityname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "lineentityid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "journalentryid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "maxbalance") || ColumnNameComparer.AreEqual(comparison.agn.agy, "minbalance") || ColumnNameComparer.AreEqual(comparison.agn.agy, "name") || ColumnNameComparer.AreEqual(comparison.agn.agy, "namematch") || ColumnNameComparer.AreEqual(comparison.agn.agy, "namematchtype") || ColumnNameComparer.AreEqual(comparison.agn.agy, "parentname") || ColumnNameComparer.AreEqual(comparison.agn.agy, "payee") || ColumnNameComparer.AreEqual(comparison.agn.agy, "payeeid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "payeename") || ColumnNameComparer.AreEqual(comparison.agn.agy, "payeestatus") || ColumnNameComparer.AreEqual(comparison.agn.agy, "postingstatus") || ColumnNameComparer.AreEqual(comparison.agn.agy, "purchaseorderid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "receivepaymentid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "referencenumber") || ColumnNameComparer.AreEqual(comparison.agn.agy, "refnumber") || ColumnNameComparer.AreEqual(comparison.agn.agy, "salesorderid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "salesreceiptid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "startmodifieddate") || ColumnNameComparer.AreEqual(comparison.agn.agy, "starttxndate") || ColumnNameComparer.AreEqual(comparison.agn.agy, "timemodified") || ColumnNameComparer.AreEqual(comparison.agn.agy, "transferinventoryid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "type") || ColumnNameComparer.AreEqual(comparison.agn.agy, "vendorcreditid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "vendorid") || ColumnNameComparer.AreEqual(comparison.agn.agy, "vendorname"))
+                if (ColumnNameComparer.AreEqual(comparison.Left.Text, "account") || ColumnNameComparer.AreEqual(comparison.Left.Text, "accountid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "accountname") || ColumnNameComparer.AreEqual(comparison.Left.Text, "accountspayable") || ColumnNameComparer.AreEqual(comparison.Left.Text, "accountspayableid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "accountsreceivable") || ColumnNameComparer.AreEqual(comparison.Left.Text, "accountsreceivableid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "activestatus") || ColumnNameComparer.AreEqual(comparison.Left.Text, "balance") || ColumnNameComparer.AreEqual(comparison.Left.Text, "billid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "billpaymentid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "buildassemblyid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "ccchargeid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "cccreditid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "checkid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "class") || ColumnNameComparer.AreEqual(comparison.Left.Text, "classid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "classname") || ColumnNameComparer.AreEqual(comparison.Left.Text, "creditmemoid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "customerid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "customername") || ColumnNameComparer.AreEqual(comparison.Left.Text, "date") || ColumnNameComparer.AreEqual(comparison.Left.Text, "depositid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "deposittoaccount") || ColumnNameComparer.AreEqual(comparison.Left.Text, "deposittoaccountid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "deposittoaccountname") || ColumnNameComparer.AreEqual(comparison.Left.Text, "employeename") || ColumnNameComparer.AreEqual(comparison.Left.Text, "employeeid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "endmodifieddate") || ColumnNameComparer.AreEqual(comparison.Left.Text, "endtxndate") || ColumnNameComparer.AreEqual(comparison.Left.Text, "entity") || ColumnNameComparer.AreEqual(comparison.Left.Text, "entityid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "estimateid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "fullname") || ColumnNameComparer.AreEqual(comparison.Left.Text, "id") || ColumnNameComparer.AreEqual(comparison.Left.Text, "includejobs") || ColumnNameComparer.AreEqual(comparison.Left.Text, "inventoryadjustmentid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "invoiceid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "isactive") || ColumnNameComparer.AreEqual(comparison.Left.Text, "ispaid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "itemid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "itemname") || ColumnNameComparer.AreEqual(comparison.Left.Text, "itemreceiptid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "lineaccount") || ColumnNameComparer.AreEqual(comparison.Left.Text, "lineaccountid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "lineentityname") || ColumnNameComparer.AreEqual(comparison.Left.Text, "lineentityid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "journalentryid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "maxbalance") || ColumnNameComparer.AreEqual(comparison.Left.Text, "minbalance") || ColumnNameComparer.AreEqual(comparison.Left.Text, "name") || ColumnNameComparer.AreEqual(comparison.Left.Text, "namematch") || ColumnNameComparer.AreEqual(comparison.Left.Text, "namematchtype") || ColumnNameComparer.AreEqual(comparison.Left.Text, "parentname") || ColumnNameComparer.AreEqual(comparison.Left.Text, "payee") || ColumnNameComparer.AreEqual(comparison.Left.Text, "payeeid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "payeename") || ColumnNameComparer.AreEqual(comparison.Left.Text, "payeestatus") || ColumnNameComparer.AreEqual(comparison.Left.Text, "postingstatus") || ColumnNameComparer.AreEqual(comparison.Left.Text, "purchaseorderid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "receivepaymentid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "referencenumber") || ColumnNameComparer.AreEqual(comparison.Left.Text, "refnumber") || ColumnNameComparer.AreEqual(comparison.Left.Text, "salesorderid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "salesreceiptid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "startmodifieddate") || ColumnNameComparer.AreEqual(comparison.Left.Text, "starttxndate") || ColumnNameComparer.AreEqual(comparison.Left.Text, "timemodified") || ColumnNameComparer.AreEqual(comparison.Left.Text, "transferinventoryid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "type") || ColumnNameComparer.AreEqual(comparison.Left.Text, "vendorcreditid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "vendorid") || ColumnNameComparer.AreEqual(comparison.Left.Text, "vendorname"))
                 {
                 }
                 else
                 {
                     // The message joins comparison.agn itself, not its agy text, so the column
                     // appears as that object's string form.
-                    throw new MelmeTro.MIRORELException("QueryValidation", "QuickBooks only allows certain columns to be used as criteria in a SELECT statement. " + comparison.agn + " is not recognized as a valid criteria column in QuickBooks.");
+                    throw new MelmeTro.MIRORELException("QueryValidation", "QuickBooks only allows certain columns to be used as criteria in a SELECT statement. " + comparison.Left + " is not recognized as a valid criteria column in QuickBooks.");
                 }
             }
         }

@@ -86,7 +86,7 @@ namespace QbXml.Transactions
 					if (definition.Kind.Equals("EXPR"))
 						continue;
 
-					args.Add(((QueryValue)x).agy);
+					args.Add(((QueryValue)x).Text);
 				}
 			}
 

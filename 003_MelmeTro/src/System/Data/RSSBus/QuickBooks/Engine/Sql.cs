@@ -242,7 +242,7 @@ namespace QbXml.Transactions
 	public interface ICriterion
 	{
 		/// <summary>The condition after folding constants: true, false or the remaining criterion.</summary>
-		object s();
+		object Fold();
 		bool Matches(Func<string, string> valueOf, AttributeList<ColumnInfo> parameters);
 	}
 
@@ -251,15 +251,15 @@ namespace QbXml.Transactions
 	/// <summary>A literal, column or parameter in a condition or values list; agy holds its text.</summary>
 	public class QueryValue
 	{
-		public string agy;
+		public string Text;
 		public ValueKind Kind;
 
-		public QueryValue(string text, ValueKind kind) { agy = text; Kind = kind; }
+		public QueryValue(string text, ValueKind kind) { Text = text; Kind = kind; }
 
-		public override string ToString() { return agy; }
+		public override string ToString() { return Text; }
 
 		/// <summary>Whether this is a @parameter.</summary>
-		public bool J() { return Kind == ValueKind.Parameter; }
+		public bool IsParameter() { return Kind == ValueKind.Parameter; }
 
 		/// <summary>The value with parameters resolved; null for NULL.</summary>
 		public string Resolve(AttributeList<ColumnInfo> parameters)
@@ -267,30 +267,30 @@ namespace QbXml.Transactions
 			if (Kind == ValueKind.Null) return null;
 			if (Kind == ValueKind.Parameter)
 			{
-				ColumnInfo p = parameters == null ? null : ColumnLookup.E(parameters, agy);
-				if (p == null) throw new Exception("No value was given for the parameter " + agy + ".");
+				ColumnInfo p = parameters == null ? null : ColumnLookup.E(parameters, Text);
+				if (p == null) throw new Exception("No value was given for the parameter " + Text + ".");
 				return p.Value == null ? null : Convert.ToString(p.Value, CultureInfo.InvariantCulture);
 			}
-			return agy;
+			return Text;
 		}
 	}
 
 	/// <summary>column operator value (=, !=, &lt;&gt;, &lt;, &lt;=, &gt;, &gt;=, LIKE, IS [NOT] NULL).</summary>
 	public class ComparisonCriterion : ICriterion
 	{
-		public QueryValue agn;
-		public string ago;
-		public QueryValue agp;
+		public QueryValue Left;
+		public string Operator;
+		public QueryValue Right;
 
-		public object s() { return this; }
+		public object Fold() { return this; }
 
 		public bool Matches(Func<string, string> valueOf, AttributeList<ColumnInfo> parameters)
 		{
-			string left = valueOf(agn.agy);
-			string op = ago.ToUpperInvariant();
+			string left = valueOf(Left.Text);
+			string op = Operator.ToUpperInvariant();
 			if (op == "IS NULL") return string.IsNullOrEmpty(left);
 			if (op == "IS NOT NULL") return !string.IsNullOrEmpty(left);
-			string right = agp.Kind == ValueKind.Column ? valueOf(agp.agy) : agp.Resolve(parameters);
+			string right = Right.Kind == ValueKind.Column ? valueOf(Right.Text) : Right.Resolve(parameters);
 			if (left == null || right == null) return false;
 			if (op == "LIKE")
 			{
@@ -313,23 +313,23 @@ namespace QbXml.Transactions
 				case ">": return cmp > 0;
 				case ">=": return cmp >= 0;
 			}
-			throw new Exception("Unsupported operator " + ago + ".");
+			throw new Exception("Unsupported operator " + Operator + ".");
 		}
 	}
 
 	/// <summary>left (agk) AND/OR right (E).</summary>
 	public class CompoundCriterion : ICriterion
 	{
-		public ICriterion agk;
-		public ICriterion E;
+		public ICriterion Left;
+		public ICriterion Right;
 		public bool IsOr;
 
-		public object s() { return this; }
+		public object Fold() { return this; }
 
 		public bool Matches(Func<string, string> valueOf, AttributeList<ColumnInfo> parameters)
 		{
-			return IsOr ? (agk.Matches(valueOf, parameters) || E.Matches(valueOf, parameters))
-				: (agk.Matches(valueOf, parameters) && E.Matches(valueOf, parameters));
+			return IsOr ? (Left.Matches(valueOf, parameters) || Right.Matches(valueOf, parameters))
+				: (Left.Matches(valueOf, parameters) && Right.Matches(valueOf, parameters));
 		}
 	}
 
@@ -485,7 +485,7 @@ namespace QbXml.Transactions
 				{
 					int start = pos;
 					QueryValue p = Literal();
-					if (TrySymbol("=")) name = p.agy.Substring(1);
+					if (TrySymbol("=")) name = p.Text.Substring(1);
 					else { pos = start; }
 				}
 				if (name == null) name = "param" + (s.Names.Count + 1);
@@ -500,7 +500,7 @@ namespace QbXml.Transactions
 			ICriterion left = ParseAnd();
 			while (TryWord("OR"))
 			{
-				left = new CompoundCriterion { agk = left, E = ParseAnd(), IsOr = true };
+				left = new CompoundCriterion { Left = left, Right = ParseAnd(), IsOr = true };
 			}
 			return left;
 		}
@@ -510,7 +510,7 @@ namespace QbXml.Transactions
 			ICriterion left = ParseUnary();
 			while (TryWord("AND"))
 			{
-				left = new CompoundCriterion { agk = left, E = ParseUnary() };
+				left = new CompoundCriterion { Left = left, Right = ParseUnary() };
 			}
 			return left;
 		}
@@ -524,30 +524,30 @@ namespace QbXml.Transactions
 				return inner;
 			}
 			ComparisonCriterion c = new ComparisonCriterion();
-			c.agn = new QueryValue(Identifier(), ValueKind.Column);
+			c.Left = new QueryValue(Identifier(), ValueKind.Column);
 			if (TryWord("IS"))
 			{
 				bool not = TryWord("NOT");
 				Expect("NULL");
-				c.ago = not ? "IS NOT NULL" : "IS NULL";
-				c.agp = new QueryValue(null, ValueKind.Null);
+				c.Operator = not ? "IS NOT NULL" : "IS NULL";
+				c.Right = new QueryValue(null, ValueKind.Null);
 				return c;
 			}
-			if (TryWord("LIKE")) c.ago = "LIKE";
+			if (TryWord("LIKE")) c.Operator = "LIKE";
 			else
 			{
 				SkipSpace();
 				string[] ops = { "<=", ">=", "<>", "!=", "=", "<", ">" };
-				c.ago = null;
+				c.Operator = null;
 				foreach (string op in ops)
 				{
-					if (string.CompareOrdinal(sql, pos, op, 0, op.Length) == 0) { c.ago = op; pos += op.Length; break; }
+					if (string.CompareOrdinal(sql, pos, op, 0, op.Length) == 0) { c.Operator = op; pos += op.Length; break; }
 				}
-				if (c.ago == null) throw Error("Expected a comparison");
+				if (c.Operator == null) throw Error("Expected a comparison");
 			}
 			SkipSpace();
-			if (Peek() == '[' || (char.IsLetter(Peek()) && !PeekWord("NULL"))) c.agp = new QueryValue(Identifier(), ValueKind.Column);
-			else c.agp = Literal();
+			if (Peek() == '[' || (char.IsLetter(Peek()) && !PeekWord("NULL"))) c.Right = new QueryValue(Identifier(), ValueKind.Column);
+			else c.Right = Literal();
 			return c;
 		}
 

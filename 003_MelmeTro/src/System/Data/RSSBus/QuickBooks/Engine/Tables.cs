@@ -401,11 +401,11 @@ namespace QbXml.Transactions
 			ComparisonCriterion c = criteria as ComparisonCriterion;
 			if (c != null)
 			{
-				if (c.ago == "=" && ColumnNameComparer.AreEqual(c.agn.agy, "ID") && c.agp.Kind != ValueKind.Column) return c.agp.Resolve(parameters);
+				if (c.Operator == "=" && ColumnNameComparer.AreEqual(c.Left.Text, "ID") && c.Right.Kind != ValueKind.Column) return c.Right.Resolve(parameters);
 				return null;
 			}
 			CompoundCriterion compound = criteria as CompoundCriterion;
-			if (compound != null && !compound.IsOr) return IdCriterion(compound.agk) ?? IdCriterion(compound.E);
+			if (compound != null && !compound.IsOr) return IdCriterion(compound.Left) ?? IdCriterion(compound.Right);
 			return null;
 		}
 
