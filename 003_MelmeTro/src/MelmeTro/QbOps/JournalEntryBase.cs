@@ -601,7 +601,7 @@ namespace MelmeTro.QbOps
 				{
 					info = info + StringHelper.Ng(this) + " request sent\r\n";
 				}
-				StringHelper.m(ctx, info, log);
+				StringHelper.LogToFile(ctx, info, log);
 			}
 		}
 
@@ -616,7 +616,7 @@ namespace MelmeTro.QbOps
 					verbosity = "2";
 				}
 				string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.csa);
-				StringHelper.m(ctx, "\r\n" + timestamp + (char)9 + verbosity + "\tResponse:\r\n" + eobj.GetEntryMemo() + "\r\n", log);
+				StringHelper.LogToFile(ctx, "\r\n" + timestamp + (char)9 + verbosity + "\tResponse:\r\n" + eobj.GetEntryMemo() + "\r\n", log);
 			}
 		}
 

@@ -522,7 +522,7 @@ namespace MelmeTro.QbOps
 					reqLog = reqLog + StringHelper.Ng((Object)this) + " request sent\r\n";
 				}
 
-				StringHelper.m(ctx, reqLog, logfile);
+				StringHelper.LogToFile(ctx, reqLog, logfile);
 			}
 
 		}
@@ -543,7 +543,7 @@ namespace MelmeTro.QbOps
 				// sent.
 				string resLog = "\r\n" + timestamp + "\t" + verbosity + "\tResponse:\r\n" + eobj.GetPaidOn() + "\r\n";
 	
-				StringHelper.m(ctx, resLog, logfile);
+				StringHelper.LogToFile(ctx, resLog, logfile);
 			}
 
 		}

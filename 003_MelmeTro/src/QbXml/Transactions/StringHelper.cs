@@ -264,7 +264,6 @@ namespace QbXml.Transactions
 		public static void FileWriteLine(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
 		public static void WriteToFile(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
 		public static void Log(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
-		public static void m(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
 		public static void LogString(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
 		public static void PrintLog(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
 		public static void WriteLogInfo(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
