@@ -224,7 +224,7 @@ namespace QbXml.Transactions
 			return map;
 		}
 
-		/// <summary>Sets the attributes of a parameter table (as made by Ex), replacing those of the same name.</summary>
+		/// <summary>Sets the attributes of a parameter table (as made by ToParameterMap), replacing those of the same name.</summary>
 		public void SetFromParameterMap(ParameterMap map)
 		{
 			foreach (DictionaryEntry e in (Hashtable)map)

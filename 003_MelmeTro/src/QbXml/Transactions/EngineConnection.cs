@@ -9,7 +9,7 @@ namespace QbXml.Transactions
 {
 	/// <summary>
 	/// One connection's engine: a session that lasts as long as the connection, and a request
-	/// context (NE) that NK starts afresh for each request. Operations run through the context's
+	/// context (GetContext) that StartRequest starts afresh for each request. Operations run through the context's
 	/// Call, named as QbRequestContext describes; the operations come from this assembly.
 	/// Table scripts (.rsd/.rsb) are not interpreted here: EJ refuses them.
 	/// </summary>
