@@ -2042,17 +2042,17 @@ public void InitializeConnection() {
     if (!StringHelper.IsNullOrEmpty(connection)) {
         CacheStore = new CacheDatabase(provider,connection,this.GetCacheDbType());
         CacheOptions options = this.BuildCacheOptions();
-        CacheStore.t(options); 
-        CacheStore.aiq = this;
+        CacheStore.Set(options); 
+        CacheStore.Connection = this;
     }
     connectionSignature = this.BuildConnectionString(false);
     
     string processor = QuickBooksDefaults.Store.i("QueryProcessor");
     if (!processor.Equals("")) {
         ps = QueryProcessors.Create().CreateDatabase(settings);
-        ps.t(this);
-        ps.aiq = this;
-        ps.Em();
+        ps.Set(this);
+        ps.Connection = this;
+        ps.Open();
     }
     
     string cacheQueryStr = GetSetting("querycache");
@@ -2132,8 +2132,8 @@ internal  CacheDatabase CreateTempDatabase() {
             path = ":memory:";
         }
         TempDatabase = new CacheDatabase(CacheProviders.SQLite,"data source=file:" + path);
-        TempDatabase.t(this.BuildCacheOptions());
-        TempDatabase.Em();
+        TempDatabase.Set(this.BuildCacheOptions());
+        TempDatabase.Open();
     } catch (Exception ex){
         String error = "Temp database creation failed. Error: " + StringHelper.GetMessage(ex);
         this.WriteLog(error,3);
@@ -2173,7 +2173,7 @@ public void Close() {
 protected internal virtual void ResetState() {
     this.ReleaseResources();
     if (ps != null) {
-        this.ps.EA();
+        this.ps.Close();
     }
     settings = new KeyedStore<string,string>();
 }
@@ -2183,14 +2183,14 @@ protected internal void ReleaseResources() {
         statusListener.Close();
     }
     if (MetadataStore != null) {
-        MetadataStore.EA();    
+        MetadataStore.Close();    
     }
     if (CacheStore != null) {
-        CacheStore.Et();
+        CacheStore.Flush();
     }
     if (TempDatabase != null) {
         try {
-            TempDatabase.EA();
+            TempDatabase.Close();
         } catch (Exception ex) {
             String error = "Temp database failed to close. Error: " + StringHelper.GetMessage(ex);
             this.WriteLog(error,3);
@@ -2292,7 +2292,7 @@ internal void EnsureDesignTimeCache() {
     
     if (cacheFile.Exists && (DateTime.Now.Subtract(cacheFile.LastAccessTime).TotalMinutes > 30.0)) {
         if (DesignTimeStore != null) {
-            DesignTimeStore.EA();
+            DesignTimeStore.Close();
             DesignTimeStore = null;
         } 
         try {

@@ -296,7 +296,7 @@ namespace QbXml.Transactions
 
 					if (Session.IsCacheEnabled() || bAutoCache)
 					{
-						cacheDb.Em();
+						cacheDb.Open();
 
 						string newCmdText = Command.GetText();
 
@@ -338,7 +338,7 @@ namespace QbXml.Transactions
 
 							// flush db
 
-							cacheDb.Et();
+							cacheDb.Flush();
 
 							// success
 							return new EmptyResult();
@@ -505,15 +505,15 @@ namespace QbXml.Transactions
 				{
 					// Cache begin is logged before any delete, so the cache log records the full
 					// sequence.
-					Session.WriteCacheBegin(tableName, listener, cache.Eu().DropExisting());
+					Session.WriteCacheBegin(tableName, listener, cache.GetOptions().DropExisting());
 
 					// delete data from tables
-					if (cache.Eu().Truncate())
+					if (cache.GetOptions().Truncate())
 					{
-						cache.J(tableName);
+						cache.TruncateTable(tableName);
 					}
 
-					cache.w(tableName, listener, cache.Eu().AlterSchema(), cache.Eu().AutoCommit());
+					cache.PrepareTable(tableName, listener, cache.GetOptions().AlterSchema(), cache.GetOptions().AutoCommit());
 
 					try
 					{
@@ -611,15 +611,15 @@ namespace QbXml.Transactions
 				rows = ResultCache.Execute(tt, PARAMS, REC);
 
 				// A missing target table makes this a no-op that reports 0 rows.
-				if (!DB.v(Q))
+				if (!DB.TableExists(Q))
 				{
 					return new EmptyResult();
 				}
 
 				CacheSchema B = new CacheSchema(cacheCommand, Session);
-				bool _1 = SIR.i || DB.Eu().AlterSchema();
-				bool _2 = SIR.w || DB.Eu().AutoCommit();
-				DB.w(Q, B, _1, _2);
+				bool _1 = SIR.i || DB.GetOptions().AlterSchema();
+				bool _2 = SIR.w || DB.GetOptions().AutoCommit();
+				DB.PrepareTable(Q, B, _1, _2);
 
 				// new schema cached?
 				if (bSave)
@@ -687,7 +687,7 @@ namespace QbXml.Transactions
 			// new name.
 			if (SIR.agd != null && SIR.agd.Length > 0)
 			{
-				DB.s(SIR.Table, SIR.agd);
+				DB.RenameTable(SIR.Table, SIR.agd);
 				SIR.Table = SIR.agd;
 			}
 
@@ -716,10 +716,10 @@ namespace QbXml.Transactions
 			DataResult rows = ResultCache.Execute(tt, PARAMS, REC);
 
 			CacheSchema B = new CacheSchema(cacheCommand, Session);
-			bool _1 = SIR.K || DB.Eu().DropExisting();
-			bool _2 = SIR.N || DB.Eu().Truncate();
-			bool _3 = SIR.w || DB.Eu().AutoCommit();
-			bool _4 = SIR.i || DB.Eu().AlterSchema();
+			bool _1 = SIR.K || DB.GetOptions().DropExisting();
+			bool _2 = SIR.N || DB.GetOptions().Truncate();
+			bool _3 = SIR.w || DB.GetOptions().AutoCommit();
+			bool _4 = SIR.i || DB.GetOptions().AlterSchema();
 
 			int nCount = 0;
 
@@ -734,10 +734,10 @@ namespace QbXml.Transactions
 				// options.
 				if (_2)
 				{
-					DB.J(Q);
+					DB.TruncateTable(Q);
 				}
 
-				DB.w(Q, B, _4, _3);
+				DB.PrepareTable(Q, B, _4, _3);
 
 				// flush index files first
 				if (_1)
@@ -875,7 +875,7 @@ namespace QbXml.Transactions
 			string sQuery = bTempCache ? CMD.GetText() : DB.q(CMD);
 
 			// access only the required cache..
-			DB.Em();
+			DB.Open();
 
 			try
 			{
@@ -886,7 +886,7 @@ namespace QbXml.Transactions
 					{
 						// A temp table is created on demand from a schema-only copy of the source
 						// table.
-						if (!DB.v(Q))
+						if (!DB.TableExists(Q))
 						{
 							string sSchemaQuery = "CACHE SCHEMA ONLY SELECT * FROM [" + Q + "]";
 							try
@@ -917,7 +917,7 @@ namespace QbXml.Transactions
 				REC[0] = DB.h(sQuery, PARAMS);
 
 				// flush db
-				DB.Et();
+				DB.Flush();
 				return new EmptyResult();
 			}
 			catch (System.Exception E_)
@@ -927,7 +927,7 @@ namespace QbXml.Transactions
 				Session.WriteLog(sType + StringHelper.GetMessage(E_) + ".", 1);
 
 				// flush db
-				DB.Et();
+				DB.Flush();
 
 				throw QbXml.Transactions.EngineErrors.Wrap(E_);
 			}
@@ -966,7 +966,7 @@ namespace QbXml.Transactions
 			{
 				cacheDb = new CacheDatabase(Session.GetCacheProvider(), Session.GetCacheConnectionString());
 			}
-			cacheDb.aiq = Session;
+			cacheDb.Connection = Session;
 
 			// Above verbosity 10, aip is turned off on the truncate database.
 			if (Session.GetVerbosity() > 10)
@@ -996,7 +996,7 @@ namespace QbXml.Transactions
 
 			try
 			{
-				cacheDb.Em();
+				cacheDb.Open();
 
 				string sTableName = Command.GetInternalQuery().Table;
 
@@ -1019,7 +1019,7 @@ namespace QbXml.Transactions
 			}
 			catch (System.Exception E_)
 			{
-				cacheDb.Et();
+				cacheDb.Flush();
 				throw QbXml.Transactions.EngineErrors.Wrap(E_);
 			}
 		}
@@ -1038,7 +1038,7 @@ namespace QbXml.Transactions
 
 			try
 			{
-				cacheDb.Em();
+				cacheDb.Open();
 
 				Session.RefreshDesignTimeCache();
 
@@ -1064,12 +1064,12 @@ namespace QbXml.Transactions
 				{
 					try
 					{
-						cacheDb.J(Q[i]);
+						cacheDb.TruncateTable(Q[i]);
 					}
 					catch (System.Exception) { }
 				}
 
-				cacheDb.Et();
+				cacheDb.Flush();
 
 				throw QbXml.Transactions.EngineErrors.Wrap(E_);
 			}

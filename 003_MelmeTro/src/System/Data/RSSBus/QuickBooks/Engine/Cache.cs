@@ -16,7 +16,7 @@ namespace QbXml.Transactions
 		private readonly string provider;
 		private readonly string connectionString;
 		private CacheOptions options = new CacheOptions();
-		internal CacheConnection aiq;
+		internal CacheConnection Connection;
 		internal bool aip = true;
 
 		public CacheDatabase(string provider, string connectionString) : this(provider, connectionString, CacheDbType.MySql) { }
@@ -27,14 +27,14 @@ namespace QbXml.Transactions
 			this.connectionString = connectionString;
 		}
 
-		public void t(CacheOptions options) { this.options = options; }
-		public void t(CacheConnection connection) { aiq = connection; }
-		public CacheOptions Eu() { return options; }
+		public void Set(CacheOptions options) { this.options = options; }
+		public void Set(CacheConnection connection) { Connection = connection; }
+		public CacheOptions GetOptions() { return options; }
 
 		/// <summary>Opens, flushes and closes; with nothing held these have nothing to do.</summary>
-		public void Em() { }
-		public void Et() { }
-		public void EA() { }
+		public void Open() { }
+		public void Flush() { }
+		public void Close() { }
 		public void A(bool commit) { }
 		public bool EC() { return false; }
 		public void Eb() { }
@@ -46,15 +46,15 @@ namespace QbXml.Transactions
 		public int h(string sql, AttributeList<ColumnInfo> parameters) { throw NotAvailable(); }
 		public void h(string table, bool isProcedure, AttributeList<RSBItem> columns) { throw NotAvailable(); }
 		public string q(SqlCommand command) { throw NotAvailable(); }
-		public bool v(string table) { return false; }
-		public void J(string table) { throw NotAvailable(); }
-		public void w(string table, CacheSchema schema, bool alterSchema, bool autoCommit) { throw NotAvailable(); }
+		public bool TableExists(string table) { return false; }
+		public void TruncateTable(string table) { throw NotAvailable(); }
+		public void PrepareTable(string table, CacheSchema schema, bool alterSchema, bool autoCommit) { throw NotAvailable(); }
 		public void g(CacheRow row) { throw NotAvailable(); }
 		public void C(CacheRow row) { throw NotAvailable(); }
 		public void b(CacheRow row) { throw NotAvailable(); }
 		public void b(string table, AttributeList<RSBItem> inputs) { throw NotAvailable(); }
 		public int Es() { return 0; }
-		public void s(string table, string newName) { throw NotAvailable(); }
+		public void RenameTable(string table, string newName) { throw NotAvailable(); }
 
 		private Exception NotAvailable()
 		{

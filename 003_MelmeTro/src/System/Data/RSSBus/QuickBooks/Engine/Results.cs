@@ -83,7 +83,7 @@ namespace QbXml.Transactions
 		public override void Close()
 		{
 			reader.Close();
-			if (closeDatabase && database != null) database.Et();
+			if (closeDatabase && database != null) database.Flush();
 		}
 	}
 
