@@ -84,16 +84,14 @@ namespace nsoftware.InQB {
 		}
 
 		public int GetEntryLineCount() {
-			int ParamCount = field.GetXElement().Count;
-			return ParamCount;
+			return field.GetXElement().Count;
 		}
 
 		/// <summary>
 		/// All per-line accessors index the live collection, so indexes move after RemoveEntryLine.
 		/// </summary>
 		public string GetLineAccount(int index) {
-            string result = ((JournalLine)field.GetXElement()[index]).OwnerLacksValue();
-			return result;
+            return ((JournalLine)field.GetXElement()[index]).OwnerLacksValue();
 		}
         
 		public void SetLineAccount(int index, string value) {
@@ -106,8 +104,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineDebit(int index) {
-            string result = ((JournalLine)field.GetXElement()[index]).OwnerHasKey();
-			return result;
+            return ((JournalLine)field.GetXElement()[index]).OwnerHasKey();
 		}
         
 		public void SetLineDebit(int index, string valueOfTxnLineID) {
@@ -120,8 +117,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineCredit(int index) {
-            string result = ((JournalLine)field.GetXElement()[index]).GetOrdinal();
-			return result;
+            return ((JournalLine)field.GetXElement()[index]).GetOrdinal();
 		}
         
 		public void SetLineCredit(int index, string valueOfAccountFullName) {
@@ -135,8 +131,7 @@ namespace nsoftware.InQB {
 
 		public int GetLineSequence(int index) {
             // The sequence is read through GetFieldName but written through SetBillableStatus.
-            int result = ((JournalLine)field.GetXElement()[index]).GetFieldName();
-			return result;
+            return ((JournalLine)field.GetXElement()[index]).GetFieldName();
 		}
         
 		public void SetLineSequence(int index, int valueOfAmount) {
@@ -149,8 +144,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineMemo(int index) {
-            string result = ((JournalLine)field.GetXElement()[index]).GetPresence();
-			return result;
+            return ((JournalLine)field.GetXElement()[index]).GetPresence();
 		}
         
 		public void SetLineMemo(int index, string valueOfMemo) {
@@ -163,8 +157,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineClass(int index) {
-            string result = ((JournalLine)field.GetXElement()[index]).IsForced();
-			return result;
+            return ((JournalLine)field.GetXElement()[index]).IsForced();
 		}
         
 		public void SetLineClass(int index, string valueOfClassRefFullName) {
@@ -177,8 +170,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineReference(int index) {
-            string result = ((JournalLine)field.GetXElement()[index]).MarkForced();
-			return result;
+            return ((JournalLine)field.GetXElement()[index]).MarkForced();
 		}
         
 		public void SetLineReference(int index, string valueOfClassRefListID) {
@@ -191,8 +183,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineTag(int index) {
-            string result = ((JournalLine)field.GetXElement()[index]).IsModified();
-			return result;
+            return ((JournalLine)field.GetXElement()[index]).IsModified();
 		}
         
 		public void SetLineTag(int index, string valueOfEntityRefFullName) {
@@ -221,8 +212,7 @@ namespace nsoftware.InQB {
 		}
 
 		public int GetLineQuantity(int index) {
-            int result = ((JournalLine)field.GetXElement()[index]).GetLineTypeValue();
-			return result;
+            return ((JournalLine)field.GetXElement()[index]).GetLineTypeValue();
 		}
         
 		public void SetLineQuantity(int index, int valueOfBillableStatus) {
@@ -235,8 +225,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineUnit(int index) {
-            string result = ((JournalLine)field.GetXElement()[index]).MarkModified();
-			return result;
+            return ((JournalLine)field.GetXElement()[index]).MarkModified();
 		}
         
 		public void SetLineUnit(int index, string valueOfSalesRepRefFullName) {
@@ -251,8 +240,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineTax(int index) {
-            string result = ((JournalLine)field.GetXElement()[index]).GetTaxItemValue();
-			return result;
+            return ((JournalLine)field.GetXElement()[index]).GetTaxItemValue();
 		}
         
 		public void SetLineTax(int index, string valueOfSalesRepRefListID) {
@@ -265,8 +253,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineNote(int index) {
-            string result = ((JournalLine)field.GetXElement()[index]).GetTaxItemName();
-			return result;
+            return ((JournalLine)field.GetXElement()[index]).GetTaxItemName();
 		}
         
 		public void SetLineNote(int index, string valueOfDataExt) {
@@ -288,13 +275,11 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetEntryDate() {
-			string result = field.GetMessageSetId();
-			return result;
+			return field.GetMessageSetId();
 		}
 
 		public string GetEntryMemo() {
-			string result = field.GetConnectionMode();
-			return result;
+			return field.GetConnectionMode();
 		}
 
 		public void SetEntryMemo(string valueOfOuterXML) {
@@ -318,13 +303,11 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetEntryReference() {
-			string result = field.IsIncludeLinkedTxns();
-			return result;
+			return field.IsIncludeLinkedTxns();
 		}
 
 		public string GetEntryStatus() {
-			string result = field.QueryDataExt();
-			return result;
+			return field.QueryDataExt();
 		}
 
 		public void SetEntryStatus(string valueOfCustomAttrName) {
@@ -337,8 +320,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetEntryCurrency() {
-			string result = field.GetXPathText();
-			return result;
+			return field.GetXPathText();
 		}
 
 		public void SetEntryCurrency(string valueOfCustomAttrValue) {
