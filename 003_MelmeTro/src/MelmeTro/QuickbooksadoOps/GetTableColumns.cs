@@ -3,5 +3,5 @@ using QbXml.Transactions;
 /// <summary>
 /// Adds no members of its own; all behavior comes from EL.
 /// </summary>
-public class GetTableColumns : QbXml.Transactions.EL {}
+public class GetTableColumns : QbXml.Transactions.GetTableColumnsOperation {}
 }

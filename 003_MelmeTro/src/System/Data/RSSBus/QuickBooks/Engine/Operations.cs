@@ -8,7 +8,7 @@ namespace QbXml.Transactions
 	/// GetTables (quickbooksadoGetTables): pushes one item per provider table with its name (tablename),
 	/// description and entity; input tablename narrows it to one table.
 	/// </summary>
-	public abstract class NK : RSBOperation
+	public abstract class GetTablesOperation : RSBOperation
 	{
 		public void Exec(RSBContext ctx)
 		{
@@ -42,7 +42,7 @@ namespace QbXml.Transactions
 	/// GetTableColumns (quickbooksadoGetTableColumns): pushes one item per column of the table named by
 	/// query:table (or tablename): columnname, datatype, iskey, isreadonly, islist, description.
 	/// </summary>
-	public abstract class EL : RSBOperation
+	public abstract class GetTableColumnsOperation : RSBOperation
 	{
 		public void Exec(RSBContext ctx)
 		{
