@@ -11,7 +11,6 @@ namespace QbXml.Transactions
 	{
 		/// <summary>True when both are equal without regard to case (two nulls are equal).</summary>
 		public static bool EA(string a, string b) { return string.Equals(a, b, StringComparison.OrdinalIgnoreCase); }
-		public static bool EqualsIgnoreCase(string a, string b) { return EA(a, b); }
 
 		/// <summary>The characters from start up to (not including) end.</summary>
 		public static string Substring(string s, int start, int end)
