@@ -197,10 +197,6 @@ namespace QbXml.Transactions
 			return string.Equals(i(name), "true", StringComparison.OrdinalIgnoreCase);
 		}
 
-		public string GetConstant(string name)
-		{
-			return i(name);
-		}
 	}
 
 	/// <summary>Clock and array copy.</summary>
