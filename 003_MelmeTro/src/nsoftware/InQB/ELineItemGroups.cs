@@ -71,8 +71,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetGroupValue() {
-  string result = this.itemGroup.QueryDataExt();
-  return result;
+  return this.itemGroup.QueryDataExt();
  }
  public void SetGroupValue(string value) {
   try {
@@ -91,8 +90,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetGroupTitle() {
-  string result = this.itemGroup.GetXPathText();
-  return result;
+  return this.itemGroup.GetXPathText();
  }
  public void SetGroupTitle(string value) {
   try {
@@ -176,8 +174,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemUnit(int index) {
-  string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).MarkModified();
-  return result;
+  return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).MarkModified();
  }
  public void SetItemUnit(int index,string value) {
   try {
@@ -188,8 +185,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemCode(int index) {
-  string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetOrdinal();
-  return result;
+  return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetOrdinal();
  }
  public void SetItemCode(int index,string value) {
   try {
@@ -200,8 +196,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemAmount(int index) {
-  string result = ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetCost();
-  return result;
+  return ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetCost();
  }
  public void SetItemAmount(int index,string value) {
   try {
@@ -212,8 +207,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemNote(int index) {
-  string result = ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetCustomerRef();
-  return result;
+  return ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetCustomerRef();
  }
  public void SetItemNote(int index,string value) {
   try {
@@ -224,8 +218,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemTag(int index) {
-  string result = ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetCustomerName();
-  return result;
+  return ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetCustomerName();
  }
  public void SetItemTag(int index,string value) {
   try {
@@ -236,8 +229,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemLabel(int index) {
-  string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerHasName();
-  return result;
+  return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerHasName();
  }
  public void SetItemLabel(int index,string value) {
   try {
@@ -248,8 +240,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemSku(int index) {
-  string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerHasId();
-  return result;
+  return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerHasId();
  }
  public void SetItemSku(int index,string value) {
   try {
@@ -260,8 +251,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemBarcode(int index) {
-  string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetOwner();
-  return result;
+  return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetOwner();
  }
  public void SetItemBarcode(int index,string value) {
   try {
@@ -272,8 +262,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemWeight(int index) {
-  string result = ((QbXml.Transactions.AddModField)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerLacksValue();
-  return result;
+  return ((QbXml.Transactions.AddModField)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerLacksValue();
  }
  public void SetItemWeight(int index,string value) {
   try {
@@ -284,8 +273,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public int GetItemIndex(int index) {
-  int result = ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerHasKey();
-  return result;
+  return ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerHasKey();
  }
  public void SetItemIndex(int index,int value) {
   try {
@@ -296,8 +284,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemColor(int index) {
-  string result = ((QbXml.Transactions.ItemLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerHasKey();
-  return result;
+  return ((QbXml.Transactions.ItemLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerHasKey();
  }
  public void SetItemColor(int index,string value) {
   try {
@@ -308,8 +295,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemSize(int index) {
-  string result = ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerLacksValue();
-  return result;
+  return ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerLacksValue();
  }
  public void SetItemSize(int index,string value) {
   try {
@@ -320,8 +306,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemStyle(int index) {
-  string result = ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetFieldName();
-  return result;
+  return ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetFieldName();
  }
  public void SetItemStyle(int index,string value) {
   try {
@@ -332,8 +317,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemFormat(int index) {
-  string result = ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetPresence();
-  return result;
+  return ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetPresence();
  }
  public void SetItemFormat(int index,string value) {
   try {
@@ -360,8 +344,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemOption(int index) {
-  string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerHasKey();
-  return result;
+  return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerHasKey();
  }
  public void SetItemOption(int index,string value) {
   try {
@@ -372,8 +355,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemGroupKey(int index) {
-  string result = ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetOwner();
-  return result;
+  return ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).GetOwner();
  }
  public void SetItemGroupKey(int index,string value) {
   try {
@@ -384,8 +366,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemRank(int index) {
-  string result = ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerHasId();
-  return result;
+  return ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerHasId();
  }
  public void SetItemRank(int index,string value) {
   try {
@@ -396,8 +377,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemPriority(int index) {
-  string result = ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerHasName();
-  return result;
+  return ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerHasName();
  }
  public void SetItemPriority(int index,string value) {
   try {
@@ -408,8 +388,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemLevel(int index) {
-  string result = ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).IsForced();
-  return result;
+  return ((QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).IsForced();
  }
  public void SetItemLevel(int index,string value) {
   try {
@@ -420,8 +399,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemStatus(int index) {
-  string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).MarkForced();
-  return result;
+  return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).MarkForced();
  }
  public void SetItemStatus(int index,string value) {
   try {
@@ -432,8 +410,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetItemOwner(int index) {
-  string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerLacksValue();
-  return result;
+  return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.ItemLineMod)this.itemGroup.GetXText()[index]).OwnerLacksValue();
  }
  public void SetItemOwner(int index,string value) {
   try {
@@ -461,8 +438,7 @@ internal class ELineItemGroups : QbXml.Transactions.ItemGroupHostBase, IDisposab
   }
  }
  public string GetGroupAlias() {
-  string result = this.itemGroup.GetXElement();
-  return result;
+  return this.itemGroup.GetXElement();
  }
  public void SetGroupAlias(string value) {
   try {
