@@ -541,7 +541,7 @@ public void LoadRuntimeSettings() {
             break;
         }
     }
-    content = StringUtil.h(content,start,end + 1).Replace("\r\n","\n").Replace("\n",";");
+    content = StringUtil.Substring(content,start,end + 1).Replace("\r\n","\n").Replace("\n",";");
     ParameterMap map = ColumnLookup.h(content);
     
     EntryEnumerator keys = map.EnumerateKeys();
@@ -923,10 +923,10 @@ public string GetFilePath(string name,bool isTable) {
 
 public static string CombinePath(string directory, string name) {
     if (directory.EndsWith("/")) {
-        directory = StringUtil.h(directory,0,directory.Length - 1);
+        directory = StringUtil.Substring(directory,0,directory.Length - 1);
     }
     if (directory.EndsWith("db.rsc")) {
-        directory = StringUtil.h(directory,0,directory.Length - "db.rsc".Length);
+        directory = StringUtil.Substring(directory,0,directory.Length - "db.rsc".Length);
     }
     if (name.StartsWith("/")) {
         return directory + name;
@@ -1110,7 +1110,7 @@ private string GetExtension(string fileName) {
     if (i == -1) {
         return "";
     }
-    return StringUtil.h(fileName,i,fileName.Length); 
+    return StringUtil.Substring(fileName,i,fileName.Length); 
 }
 
 public string GetSettingOrDefault(string key,string defaultValue) {

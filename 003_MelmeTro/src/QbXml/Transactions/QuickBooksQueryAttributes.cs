@@ -739,11 +739,11 @@ namespace QbXml.Transactions
                                 // StringUtil.h is called here with bounds 0 and Length - 1,
                                 // dropping the last character. The call below uses 1 and Length,
                                 // dropping the first.
-                                result = StringUtil.h(result, 0, result.Length - 1);
+                                result = StringUtil.Substring(result, 0, result.Length - 1);
                             }
                             if (result.StartsWith("%"))
                             {
-                                result = StringUtil.h(result, 1, result.Length);
+                                result = StringUtil.Substring(result, 1, result.Length);
                             }
                             // The ":" is added after the % trimming, so 'Acme%' ends as 'Acme:'
                             // rather than 'Acme%:'.
@@ -792,11 +792,11 @@ namespace QbXml.Transactions
                             String result = value.Text;
                             if (result.EndsWith("%"))
                             {
-                                result = StringUtil.h(result, 0, result.Length - 1);
+                                result = StringUtil.Substring(result, 0, result.Length - 1);
                             }
                             if (result.StartsWith("%"))
                             {
-                                result = StringUtil.h(result, 1, result.Length);
+                                result = StringUtil.Substring(result, 1, result.Length);
                             }
                             builder.Append(result);
                         }
@@ -839,11 +839,11 @@ namespace QbXml.Transactions
                             String result = value.Text;
                             if (result.EndsWith("%"))
                             {
-                                result = StringUtil.h(result, 0, result.Length - 1);
+                                result = StringUtil.Substring(result, 0, result.Length - 1);
                             }
                             if (result.StartsWith("%"))
                             {
-                                result = StringUtil.h(result, 1, result.Length);
+                                result = StringUtil.Substring(result, 1, result.Length);
                             }
                             if (ColumnNameComparer.AreEqual(comparison.Left.Text, "parentname") && !result.EndsWith(":"))
                             {
@@ -890,11 +890,11 @@ namespace QbXml.Transactions
                             String result = value.Text;
                             if (result.EndsWith("%"))
                             {
-                                result = StringUtil.h(result, 0, result.Length - 1);
+                                result = StringUtil.Substring(result, 0, result.Length - 1);
                             }
                             if (result.StartsWith("%"))
                             {
-                                result = StringUtil.h(result, 1, result.Length);
+                                result = StringUtil.Substring(result, 1, result.Length);
                             }
                             if (ColumnNameComparer.AreEqual(comparison.Left.Text, "parentname") && !result.EndsWith(":"))
                             {
@@ -940,11 +940,11 @@ namespace QbXml.Transactions
                             String result = value.Text;
                             if (result.EndsWith("%"))
                             {
-                                result = StringUtil.h(result, 0, result.Length - 1);
+                                result = StringUtil.Substring(result, 0, result.Length - 1);
                             }
                             if (result.StartsWith("%"))
                             {
-                                result = StringUtil.h(result, 1, result.Length);
+                                result = StringUtil.Substring(result, 1, result.Length);
                             }
                             if (ColumnNameComparer.AreEqual(comparison.Left.Text, "parentname") && !result.EndsWith(":"))
                             {
@@ -990,11 +990,11 @@ namespace QbXml.Transactions
                             String result = value.Text;
                             if (result.EndsWith("%"))
                             {
-                                result = StringUtil.h(result, 0, result.Length - 1);
+                                result = StringUtil.Substring(result, 0, result.Length - 1);
                             }
                             if (result.StartsWith("%"))
                             {
-                                result = StringUtil.h(result, 1, result.Length);
+                                result = StringUtil.Substring(result, 1, result.Length);
                             }
                             if (ColumnNameComparer.AreEqual(comparison.Left.Text, "parentname") && !result.EndsWith(":"))
                             {

@@ -418,7 +418,7 @@ namespace MelmeTro.oputils.oauth {
 		  }
 		  tInd += 3;
 		  
-		  String tTemp = StringUtil.h(tString, 0, tInd).ToLower();
+		  String tTemp = StringUtil.Substring(tString, 0, tInd).ToLower();
 		  if (!tTemp.Equals("http://") && !tTemp.Equals("https://")) {
 		    throw new ProviderException("Invalid URL.");
 		  }
@@ -436,7 +436,7 @@ namespace MelmeTro.oputils.oauth {
 		    tInd = tString.Length;
 		  }
 
-		  String tHost = StringUtil.h(tString, 0, tInd).ToLower();
+		  String tHost = StringUtil.Substring(tString, 0, tInd).ToLower();
 		  if (tHost.Length <= 0) {
 		    throw new ProviderException("Invalid URL.");
 		  }
@@ -449,7 +449,7 @@ namespace MelmeTro.oputils.oauth {
 		  if (tInd > 0) {
 		    if ((tTemp.Equals("http://") && StringUtil.Et(tHost, tInd + 1).Equals("80")) ||
 		        (tTemp.Equals("https://") && StringUtil.Et(tHost, tInd + 1).Equals("443"))) {
-		      tHost = StringUtil.h(tHost, 0, tInd);
+		      tHost = StringUtil.Substring(tHost, 0, tInd);
 		    }
 		  }
 		  tSB.Append(OAuthBase.Encode(tHost));
@@ -460,7 +460,7 @@ namespace MelmeTro.oputils.oauth {
 		    if (tInd < 0) {
 		      tSB.Append(OAuthBase.Encode(tString));
 		    } else {
-		      tSB.Append(OAuthBase.Encode(StringUtil.h(tString, 0, tInd)));
+		      tSB.Append(OAuthBase.Encode(StringUtil.Substring(tString, 0, tInd)));
 		      tUrl = StringUtil.Et(tString, tInd + 1);
 		    }
 		  }
@@ -606,7 +606,7 @@ namespace MelmeTro.oputils.oauth {
 		private string trimQuotes(string tString) {
 		  string ret;
 		  if (!StringHelper.IsNullOrEmpty(tString) && tString.StartsWith("\"") && tString.EndsWith("\"")) {
-		    ret = StringUtil.h(tString, 1, tString.Length - 1);
+		    ret = StringUtil.Substring(tString, 1, tString.Length - 1);
 		  } else {
 		    ret = tString;
 		  }
