@@ -839,7 +839,7 @@ public AttributeList<RSBItem> FilterItems(string table, AttributeList<RSBItem> i
 }
 
 public AttributeList<RSBItem> GetTableMetadata() {
-    AttributeList<RSBItem> items = this.GetCachedTableItems(SchemaKind.Procedure);
+    AttributeList<RSBItem> items = this.GetCachedTableItems(SchemaKind.Metadata);
     return items;   
 }
 
@@ -1511,7 +1511,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
 }
 
 public AttributeList<RSBItem> GetCachedTableItems(SchemaKind kind) {
-    bool isTable = (kind != SchemaKind.Procedure);
+    bool isTable = (kind != SchemaKind.Metadata);
     AttributeList<string> names = new AttributeList<string>();
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
     AttributeList<RSBItem> files = new AttributeList<RSBItem>();
@@ -2367,7 +2367,7 @@ public bool IsStreaming() {
 
 public AttributeList<RSBItem> GetTablesMatching(string pattern) {
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
-    AttributeList<RSBItem> tables = this.GetCachedTableItems(SchemaKind.Procedure);
+    AttributeList<RSBItem> tables = this.GetCachedTableItems(SchemaKind.Metadata);
     for (int index = 0; index < tables.Count(); index++) {
         string name = tables.ItemAt(index).GetAttr(CacheKeyUtil.TableNameAttr);
         if (!StringHelper.IsNullOrEmpty(pattern) && !StringUtil.EA(pattern,name)) {
@@ -2414,7 +2414,7 @@ public AttributeList<RSBItem> GetTableInputItems(string table) {
 }
 
 public AttributeList<RSBItem> GetTableItemsForName(string table) {
-    AttributeList<RSBItem> tables = this.GetCachedTableItems(SchemaKind.Procedure);
+    AttributeList<RSBItem> tables = this.GetCachedTableItems(SchemaKind.Metadata);
     AttributeList<string> names = new AttributeList<string>();
     for (int i = 0; i < tables.Count(); i++) {
         names.Add(tables.ItemAt(i).GetAttr(CacheKeyUtil.TableNameAttr).ToUpper());

@@ -273,5 +273,5 @@ namespace QbXml.Transactions
 	public enum RequestType { Info, Schema, Data, Test, ScriptPath, Disconnect }
 
 	/// <summary>Kinds of schema entries: tables (aet), read-only tables and procedures (aen), table metadata (aeo).</summary>
-	public enum SchemaKind { Table, View, Procedure }
+	public enum SchemaKind { Table, View, Metadata }
 }
