@@ -435,7 +435,7 @@ private CacheOptions BuildCacheOptions() {
         options.SetEnforcePrimaryKeys(this.ToBool(value));
     }
     else {
-        value = QuickBooksDefaults.Store.i("EnforcePrimaryKeys");
+        value = QuickBooksDefaults.Store.GetConstant("EnforcePrimaryKeys");
         if (value != null && value.Length > 0) {
             options.SetEnforcePrimaryKeys(this.ToBool(value));
         }
@@ -553,7 +553,7 @@ public void LoadRuntimeSettings() {
 
 public void LoadDynamicProperties() {
     // For all the HasDynamicProperty = true, name = value in the schema that do not exist in the settings, add them. 
-    if (!QuickBooksDefaults.Store.E("HasDynamicProperty")) {
+    if (!QuickBooksDefaults.Store.IsTrue("HasDynamicProperty")) {
         return;
     }
     AttributeList<RSBItem> inputs = this.GetInputItems();
@@ -970,20 +970,20 @@ public RSBItem GetCurrentItem() {
 }
  
 internal string ResolveFlagOption(ConfigurationText option) {
-    if (option.Em("Timeout")) {
-        if (option.Ex()) {
+    if (option.NameIs("Timeout")) {
+        if (option.IsRead()) {
             return StringHelper.Eq(this.GetTimeoutSeconds());
         }
         else {
-            this.SetTimeout(option.NN());
+            this.SetTimeout(option.IntValue());
         }
     }
-    else if (option.Em("FlatProcedureResults")) {
-        if (option.Ex()) {
+    else if (option.NameIs("FlatProcedureResults")) {
+        if (option.IsRead()) {
             return IsStreaming() ? "True" : "False";
         } 
         else {
-            this.SetStreaming(option.NE());
+            this.SetStreaming(option.BoolValue());
         }
     }
     return "";
@@ -1129,7 +1129,7 @@ public AttributeList<string> GetSettingNames() {
 }
 
 public LineItemGroupList ExecuteCommand(string script,ParameterMap parameters, int method, RequestType requestType) {
-    bool useOAuthForSchema = QuickBooksDefaults.Store.E("UseOAuthForSchemaQuery");
+    bool useOAuthForSchema = QuickBooksDefaults.Store.IsTrue("UseOAuthForSchemaQuery");
     bool isSchemaRequest = requestType == RequestType.Schema;
     bool isOfflineRequest = requestType == RequestType.Info;
     bool tryExecuteOffline = isOfflineRequest || isSchemaRequest && !useOAuthForSchema;
@@ -1349,7 +1349,7 @@ public AttributeList<RSBItem> GetTableItemsWithData(SchemaKind kind,string patte
 public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bool withData,bool log) {
     InfoBuilder message = new InfoBuilder();
     message.Append("Executed table schema query: Table Pattern: [" + pattern + "], ");
-    long start = ClockUtil.Eq();
+    long start = ClockUtil.NowMillis();
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
 
     try {
@@ -1501,7 +1501,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
         }
         throw ex;
     }
-    long end = ClockUtil.Eq();
+    long end = ClockUtil.NowMillis();
     message.Append("Success: " + result.Count() + " results (" + (end - start) + " ms)");
     if (log) {
         this.WriteLog(message.ToString(),1);
@@ -1692,7 +1692,7 @@ public AttributeList<RSBItem> GetSchemaColumnItems(string table) {
         }
     }
     else if (tableType == TableKind.anr) {
-        string pseudoColumns = QuickBooksDefaults.Store.i("PseudoColumns");
+        string pseudoColumns = QuickBooksDefaults.Store.GetConstant("PseudoColumns");
         string[] names = StringHelper.O(pseudoColumns,true,",");
         for(int r = 0;r < names.Length;r++) {
             string name = names[r];
@@ -1717,7 +1717,7 @@ public AttributeList<RSBItem> GetColumnsForKind(string table,int kind) {
 public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.CatalogAccess access) {
     InfoBuilder message = new InfoBuilder();
     message.Append("Executed column schema query: [" + table + "]. ");
-    long start = ClockUtil.Eq();
+    long start = ClockUtil.NowMillis();
     AttributeList<RSBItem> result = null;
     AttributeList<RSBItem> cachedColumns = null;
     AttributeList<RSBItem> cachedMetadata = null;
@@ -1772,7 +1772,7 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
         this.WriteLog(message.ToString(),1);
         throw ex;
     }
-    end = ClockUtil.Eq();
+    end = ClockUtil.NowMillis();
     message.Append("Success: " + result.Count() + " results (" + (end - start) + " ms)");    
     this.WriteLog(message.ToString(),1);
     return result;
@@ -1858,7 +1858,7 @@ public AttributeList<RSBItem> GetTableColumnItems(string table) {
 private void Disconnect() {
     InfoBuilder message = new InfoBuilder();
     message.Append("Executed sys_disconnect: ");
-    long start = ClockUtil.Eq();
+    long start = ClockUtil.NowMillis();
     string scriptName = CacheKeyUtil.SysDisconnect + "." + CacheKeyUtil.ScriptExtension;
     if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {        
         string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
@@ -1872,7 +1872,7 @@ private void Disconnect() {
             return;
         }                
     }
-    long end = ClockUtil.Eq();
+    long end = ClockUtil.NowMillis();
     message.Append("Success: (" + (end-start) + " ms)");
     this.WriteLog(message.ToString(),1);            
     return;
@@ -2047,7 +2047,7 @@ public void InitializeConnection() {
     }
     connectionSignature = this.BuildConnectionString(false);
     
-    string processor = QuickBooksDefaults.Store.i("QueryProcessor");
+    string processor = QuickBooksDefaults.Store.GetConstant("QueryProcessor");
     if (!processor.Equals("")) {
         ps = QueryProcessors.Create().CreateDatabase(settings);
         ps.Set(this);
@@ -2234,7 +2234,7 @@ public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
     ResultCache = pendingQuery.ResultCache;
     InfoBuilder message = new InfoBuilder();
     message.Append("Executed query [" + ResultCache.GetCommand().GetText() + "]. NextToken: [" + pendingQuery.Token + "]. ");
-    long start = ClockUtil.Eq();
+    long start = ClockUtil.NowMillis();
     LineItemGroupList rows = null;
     try {
         rows = this.ExecuteCommand(pendingQuery.Script,pendingQuery.Parameters,0,RequestType.Data);
@@ -2252,7 +2252,7 @@ public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
         this.WriteLog(message.ToString(),1);
         throw ex;
     }
-    long end = ClockUtil.Eq();
+    long end = ClockUtil.NowMillis();
     message.Append("Success: (" + (end-start) + " ms)");
     this.WriteLog(message.ToString(),1);
     return ItemFactory.E(rows);    

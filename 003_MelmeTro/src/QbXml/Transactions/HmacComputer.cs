@@ -18,13 +18,13 @@ namespace QbXml.Transactions {
       }
       
       byte[] txt1 = new byte[64 + message.Length];
-      ClockUtil.K(key, 0, txt1, 0, key.Length);
-      ClockUtil.K(message, 0, txt1, key.Length, message.Length);
+      ClockUtil.Copy(key, 0, txt1, 0, key.Length);
+      ClockUtil.Copy(message, 0, txt1, key.Length, message.Length);
       byte[] sh1 = algorithm.ComputeHash(txt1);
 
       byte[] txt2 = new byte[ipad.Length + sh1.Length];
-      ClockUtil.K(ipad, 0, txt2, 0, ipad.Length);
-      ClockUtil.K(sh1, 0, txt2, ipad.Length, sh1.Length);
+      ClockUtil.Copy(ipad, 0, txt2, 0, ipad.Length);
+      ClockUtil.Copy(sh1, 0, txt2, ipad.Length, sh1.Length);
       byte[] hash = algorithm.ComputeHash(txt2);
       
       return hash;
@@ -40,7 +40,7 @@ namespace QbXml.Transactions {
       }
       
       byte[] ret = new byte[64];
-      ClockUtil.K(keyBytes, 0, ret, 0, System.Math.Min(64, keyBytes.Length));
+      ClockUtil.Copy(keyBytes, 0, ret, 0, System.Math.Min(64, keyBytes.Length));
 
       return ret;
 	}

@@ -272,8 +272,8 @@ namespace QbXml.Transactions {
 
 			Tokenizer allProxies = new Tokenizer(ProxySettings.Pf(eag), ";");
 			string retVal = string.Empty;
-			while(allProxies.Ps()) {
-				string curProxy = allProxies.Pv();
+			while(allProxies.HasMoreTokens()) {
+				string curProxy = allProxies.NextToken();
 				int eq_ind = curProxy.IndexOf("=");
 				int colon_ind = curProxy.IndexOf(":");
 				if(eq_ind < 0 && colon_ind > -1 && !scheme.Equals("socks")) {
@@ -294,8 +294,8 @@ namespace QbXml.Transactions {
 			}
 			Tokenizer allProxies = new Tokenizer(ProxySettings.Pf(eag), ";");
 			int firstPort = 0;
-			while(allProxies.Ps()) {
-				string curProxy = allProxies.Pv();
+			while(allProxies.HasMoreTokens()) {
+				string curProxy = allProxies.NextToken();
 				int eq_ind = curProxy.IndexOf("=");
 				int colon_ind = curProxy.IndexOf(":");
 				if(colon_ind > -1 && (eq_ind < 0 && !scheme.Equals("socks") || curProxy.StartsWith(scheme + "="))) {
@@ -1005,8 +1005,8 @@ namespace QbXml.Transactions {
 		protected internal string GetStatusCode(string line) {
 			try {
 				Tokenizer tokens = new Tokenizer(line);
-				tokens.Pv();
-				return tokens.Pv();
+				tokens.NextToken();
+				return tokens.NextToken();
 			} catch(Exception) {
 				string message = @"Http protocol error. Cannot parse status line";
 				if(line != null) {
@@ -1020,8 +1020,8 @@ namespace QbXml.Transactions {
 		protected internal string GetStatusText(string line) {
 			try {
 				Tokenizer tokens = new Tokenizer(line);
-				tokens.Pv();
-				string code = tokens.Pv();
+				tokens.NextToken();
+				string code = tokens.NextToken();
 				return HttpText.iL(line, line.IndexOf(code) + code.Length + 1);
 			} catch(Exception) {
 			}
@@ -1201,9 +1201,9 @@ namespace QbXml.Transactions {
 			string method = challenge.ToLower();
 			if(method.StartsWith(@"ntlm") || method.StartsWith(@"negotiate")) {
 				Tokenizer tokens = new Tokenizer(challenge);
-				authMechanism = tokens.Pv();
-				if(tokens.Ps()) {
-					authToken = tokens.Pv();
+				authMechanism = tokens.NextToken();
+				if(tokens.HasMoreTokens()) {
+					authToken = tokens.NextToken();
 				} else {
 					authToken = string.Empty;
 				}

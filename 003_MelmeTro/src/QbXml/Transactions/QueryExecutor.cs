@@ -83,7 +83,7 @@ namespace QbXml.Transactions
 			}
 
 			DataResult ds = null;
-			long start = ClockUtil.Eq();
+			long start = ClockUtil.NowMillis();
 			try
 			{
 				// Runs before any session state changes, so a refused join leaves the previous
@@ -148,7 +148,7 @@ namespace QbXml.Transactions
 				throw ex;
 			}
 			// Timing covers only a successful run; the failure path logs no duration.
-			long end = ClockUtil.Eq();
+			long end = ClockUtil.NowMillis();
 
 			logger.Append(" Success: (" + (end - start) + " ms)");
 			LogMessage(logger.ToString());
@@ -216,7 +216,7 @@ namespace QbXml.Transactions
 		private void Challenge(SqlCommand COMMAND)
 		{
 			// Commands with a join are refused unless the IsJoinSupport default is enabled.
-			if ((COMMAND.GetSelect() != null) && (COMMAND.GetSelect().Joins.Count() > 0) && (!QuickBooksDefaults.Store.E("IsJoinSupport")))
+			if ((COMMAND.GetSelect() != null) && (COMMAND.GetSelect().Joins.Count() > 0) && (!QuickBooksDefaults.Store.IsTrue("IsJoinSupport")))
 			{
 				throw QbXml.Transactions.EngineErrors.FromCode(402);
 			}

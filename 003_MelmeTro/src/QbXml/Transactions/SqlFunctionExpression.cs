@@ -117,7 +117,7 @@ namespace QbXml.Transactions
 
 				// additional arguments
 				string[] rest = new string[args.Count() - 1];
-				ClockUtil.K(args.ToArray(typeof(string)), 1, rest, 0, rest.Length);
+				ClockUtil.Copy(args.ToArray(typeof(string)), 1, rest, 0, rest.Length);
 
 				return definition.Evaluate(ITEM, func, first, rest);
 			}

@@ -1534,7 +1534,7 @@ namespace System.Data.RSSBus.QuickBooks {
           _UndocumentedKeywords = GetUndocumentedKeywords();
           // An empty or missing constant adds nothing, so only the four built-in names are
           // accepted.
-          string undocumentedKeywords = QuickBooksDefaults.Store.i("UndocumentedProperties");
+          string undocumentedKeywords = QuickBooksDefaults.Store.GetConstant("UndocumentedProperties");
           if (!string.IsNullOrEmpty(undocumentedKeywords)) {
             foreach(string p in StringHelper.Split(undocumentedKeywords, true, ",")) {
               // Store entries are lowercased and their spaces removed, so "Max Precision" is

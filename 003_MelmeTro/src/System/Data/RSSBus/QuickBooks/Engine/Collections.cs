@@ -174,10 +174,10 @@ namespace QbXml.Transactions
 			Value = eq < 0 ? null : text.Substring(eq + 1).Trim();
 		}
 
-		public bool Em(string name) { return string.Equals(Name, name, StringComparison.OrdinalIgnoreCase); }
-		public bool Ex() { return Value == null; }
-		public int NN() { return int.Parse(Value, CultureInfo.InvariantCulture); }
-		public bool NE() { return string.Equals(Value, "true", StringComparison.OrdinalIgnoreCase) || Value == "1"; }
+		public bool NameIs(string name) { return string.Equals(Name, name, StringComparison.OrdinalIgnoreCase); }
+		public bool IsRead() { return Value == null; }
+		public int IntValue() { return int.Parse(Value, CultureInfo.InvariantCulture); }
+		public bool BoolValue() { return string.Equals(Value, "true", StringComparison.OrdinalIgnoreCase) || Value == "1"; }
 	}
 
 	/// <summary>The provider's fixed defaults (no query processor, no join support, no dynamic properties).</summary>
@@ -186,15 +186,15 @@ namespace QbXml.Transactions
 		private readonly Dictionary<string, string> values = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
 
 		/// <summary>The value, or "" when unset.</summary>
-		public string i(string name)
+		public string GetConstant(string name)
 		{
 			string v;
 			return values.TryGetValue(name, out v) ? v : "";
 		}
 
-		public bool E(string name)
+		public bool IsTrue(string name)
 		{
-			return string.Equals(i(name), "true", StringComparison.OrdinalIgnoreCase);
+			return string.Equals(GetConstant(name), "true", StringComparison.OrdinalIgnoreCase);
 		}
 
 	}
@@ -202,9 +202,9 @@ namespace QbXml.Transactions
 	/// <summary>Clock and array copy.</summary>
 	internal static class ClockUtil
 	{
-		public static long Eq() { return DateTime.UtcNow.Ticks / TimeSpan.TicksPerMillisecond; }
+		public static long NowMillis() { return DateTime.UtcNow.Ticks / TimeSpan.TicksPerMillisecond; }
 
-		public static void K(Array source, int sourceIndex, Array target, int targetIndex, int length)
+		public static void Copy(Array source, int sourceIndex, Array target, int targetIndex, int length)
 		{
 			Array.Copy(source, sourceIndex, target, targetIndex, length);
 		}
@@ -223,9 +223,9 @@ namespace QbXml.Transactions
 			tokens = (text ?? "").Split(delimiters.ToCharArray(), StringSplitOptions.RemoveEmptyEntries);
 		}
 
-		public bool Ps() { return index < tokens.Length; }
+		public bool HasMoreTokens() { return index < tokens.Length; }
 
-		public string Pv()
+		public string NextToken()
 		{
 			if (index >= tokens.Length) throw new InvalidOperationException("No more tokens.");
 			return tokens[index++];

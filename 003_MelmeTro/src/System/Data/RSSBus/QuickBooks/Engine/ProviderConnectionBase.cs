@@ -154,8 +154,8 @@ namespace QbXml.Transactions
 		/// <summary>Config("name") reads a setting; Config("name=value") sets it.</summary>
 		public string Config(ConfigurationText option)
 		{
-			if (option.Em("Timeout") || option.Em("FlatProcedureResults")) return ResolveFlagOption(option);
-			if (option.Ex()) return GetSetting(option.Name) ?? "";
+			if (option.NameIs("Timeout") || option.NameIs("FlatProcedureResults")) return ResolveFlagOption(option);
+			if (option.IsRead()) return GetSetting(option.Name) ?? "";
 			PutSetting(option.Name, option.Value);
 			return "";
 		}
