@@ -73,8 +73,7 @@ public class EObjSearch : QbXml.Transactions.SearchHostBase, QbXml.Transactions.
  }
  public bool GetMatchAll() {
   // This getter does not wrap QbException, unlike the setters around it.
-  bool result = this.search.ResetMessageSetId();
-  return result;
+  return this.search.ResetMessageSetId();
  }
  public void SetIncludeHidden(bool value) {
   try {
@@ -103,8 +102,7 @@ public class EObjSearch : QbXml.Transactions.SearchHostBase, QbXml.Transactions.
   }
  }
  public string GetResultText() {
-  string result = this.search.GetQbxmlVersion();
-  return result;
+  return this.search.GetQbxmlVersion();
  }
  public void SetSearchPath(string value) {
   try {
