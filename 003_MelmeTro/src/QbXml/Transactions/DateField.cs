@@ -30,12 +30,12 @@ namespace QbXml.Transactions
             {
                 str3 = "0";
             }
-            str3 = str3 + StringUtil.ED(text, 0, length);
+            str3 = str3 + StringUtil.Substring(text, 0, length);
             if ((num2 - length) == 2)
             {
                 str4 = "0";
             }
-            str4 = str4 + StringUtil.ED(text, length + 1, num2);
+            str4 = str4 + StringUtil.Substring(text, length + 1, num2);
             if ((text.Length - num2) == 3)
             {
                 str2 = "20";

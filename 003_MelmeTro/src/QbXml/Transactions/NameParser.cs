@@ -65,23 +65,23 @@ namespace QbXml.Transactions
             string str = text.ToLower() + "     ";
             // mrs has to be tested before mr, or "mrs" would match as mr followed by s and then be
             // rejected.
-            if (StringUtil.ED(str, start, start + 3).Equals("mrs"))
+            if (StringUtil.Substring(str, start, start + 3).Equals("mrs"))
             {
                 num = 3;
             }
-            else if (StringUtil.ED(str, start, start + 2).Equals("mr"))
+            else if (StringUtil.Substring(str, start, start + 2).Equals("mr"))
             {
                 num = 2;
             }
-            else if (StringUtil.ED(str, start, start + 2).Equals("ms"))
+            else if (StringUtil.Substring(str, start, start + 2).Equals("ms"))
             {
                 num = 2;
             }
-            else if (StringUtil.ED(str, start, start + 2).Equals("dr"))
+            else if (StringUtil.Substring(str, start, start + 2).Equals("dr"))
             {
                 num = 2;
             }
-            else if (StringUtil.ED(str, start, start + 4).Equals("miss"))
+            else if (StringUtil.Substring(str, start, start + 4).Equals("miss"))
             {
                 num = 4;
             }
@@ -162,7 +162,7 @@ namespace QbXml.Transactions
             {
                 throw new NameParseException();
             }
-            words.Add(StringUtil.ED(text, start, start + num));
+            words.Add(StringUtil.Substring(text, start, start + num));
             start += num;
             do
             {
@@ -170,7 +170,7 @@ namespace QbXml.Transactions
                 num = this.GetWordLength(text, start);
                 if (num > 0)
                 {
-                    words.Add(StringUtil.ED(text, start, start + num));
+                    words.Add(StringUtil.Substring(text, start, start + num));
                     start += num;
                 }
             }
@@ -182,7 +182,7 @@ namespace QbXml.Transactions
             int num = this.GetSalutationLength(text, start);
             if (num > 0)
             {
-                this.salutation = StringUtil.ED(text, start, start + num);
+                this.salutation = StringUtil.Substring(text, start, start + num);
                 start += num;
                 start += this.CountSpaces(text, start);
             }
@@ -203,7 +203,7 @@ namespace QbXml.Transactions
             }
             else
             {
-                this.ReadWords(StringUtil.ED(text, 0, num), 0, lastWords);
+                this.ReadWords(StringUtil.Substring(text, 0, num), 0, lastWords);
                 this.ReadSalutationAndWords(StringUtil.iL(text, num + 1), this.CountSpaces(text, num + 1), firstWords);
             }
         }

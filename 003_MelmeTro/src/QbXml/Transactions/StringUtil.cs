@@ -21,7 +21,6 @@ namespace QbXml.Transactions
 			return s.Substring(start, end - start);
 		}
 
-		public static string ED(string s, int start, int end) { return Substring(s, start, end); }
 		/// <summary>The built text from start up to (not including) end.</summary>
 		public static string u(InfoBuilder sb, int start, int end) { return Substring(sb.ToString(), start, end); }
 

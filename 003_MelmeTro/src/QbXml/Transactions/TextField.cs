@@ -49,7 +49,7 @@ namespace QbXml.Transactions
             {
                 // The value is truncated and stored before the throw, so the field keeps the
                 // shortened text even though error 0x65 is raised.
-                this.Value = StringUtil.ED(value, 0, this.MaxLength);
+                this.Value = StringUtil.Substring(value, 0, this.MaxLength);
                 throw new QbStatusException(0x65, "String " + value + " too long. Maximum length: " + this.MaxLength);
             }
         }
