@@ -5,7 +5,7 @@ using MelmeTro;
 
 namespace QbXml.Transactions
 {
-	/// <summary>The current row of a result: N (schema table), K (value at ordinal).</summary>
+	/// <summary>The current row of a result: its schema table and the value at an ordinal.</summary>
 	public abstract class CacheRow
 	{
 		public abstract DataTable GetSchemaTable();

@@ -7,7 +7,7 @@ namespace QbXml.Transactions
 {
 	/// <summary>
 	/// One parsed statement of a command: its text and, when the text is SQL the engine knows, the
-	/// statement tree in E.
+	/// statement tree in Statement.
 	/// </summary>
 	public class SqlCommand
 	{
