@@ -509,7 +509,7 @@ public void LoadDefaultSettings() {
 }
 
 public void LoadSettingsString(string text) {
-    ParameterMap map = ColumnLookup.h(text);
+    ParameterMap map = ColumnLookup.ParseConnectionString(text);
     EntryEnumerator keys = map.EnumerateKeys();
     while (keys.MoveNext()) {
         String key = (String)keys.Current();
@@ -542,7 +542,7 @@ public void LoadRuntimeSettings() {
         }
     }
     content = StringUtil.Substring(content,start,end + 1).Replace("\r\n","\n").Replace("\n",";");
-    ParameterMap map = ColumnLookup.h(content);
+    ParameterMap map = ColumnLookup.ParseConnectionString(content);
     
     EntryEnumerator keys = map.EnumerateKeys();
     while (keys.MoveNext()) {
@@ -1034,7 +1034,7 @@ internal void WriteCacheInsert(string table, CacheRow row) {
     for (int index = 0; index < schemaTable.Rows.Count; index++) {
         System.Data.DataRow column = schemaTable.Rows[index];
         item.SetAttr("colName",column[CacheKeyUtil.ColumnNameAttr] as string,index);
-        item.SetAttr("colType",ColumnLookup.w(column[CacheKeyUtil.DataTypeAttr] as Type),index);
+        item.SetAttr("colType",ColumnLookup.EngineTypeName(column[CacheKeyUtil.DataTypeAttr] as Type),index);
         Object value = row.GetValue(index);
         item.SetAttr("colValue","" + value,index);
         item.SetAttr("colIsNull","" + (value == null),index);
@@ -1054,7 +1054,7 @@ internal void WriteCacheDelete(string table, CacheRow row) {
     for (int index = 0; index < row.GetSchemaTable().Rows.Count; index++) {
         System.Data.DataRow column = row.GetSchemaTable().Rows[index];
         item.SetAttr("colName",column["ColumnName"].ToString());
-        item.SetAttr("colType",ColumnLookup.w((Type)column["SystemDataType"]));
+        item.SetAttr("colType",ColumnLookup.EngineTypeName((Type)column["SystemDataType"]));
         object value = row.GetValue(index);
         item.SetAttr("colValue",value == null?"":value.ToString());
     }

@@ -318,7 +318,7 @@ namespace QbXml.Transactions
 
 						if (SqlCommand.ReturnsRows(Command.GetText()))
 						{
-							CommandBehavior eVb = ColumnLookup.f(MODE) | CommandBehavior.KeyInfo;
+							CommandBehavior eVb = ColumnLookup.BehaviorOf(MODE) | CommandBehavior.KeyInfo;
 
 							System.Data.IDataReader reader = cacheDb.K(newCmdText, eVb, P);
 
@@ -413,7 +413,7 @@ namespace QbXml.Transactions
 			{
 				if (Session.ps != null)
 				{
-					CommandBehavior eVb = ColumnLookup.f(MODE) | CommandBehavior.KeyInfo;
+					CommandBehavior eVb = ColumnLookup.BehaviorOf(MODE) | CommandBehavior.KeyInfo;
 					System.Data.IDataReader reader = Session.ps.N(Command.GetText(), eVb, P);
 					return new ReaderResult((CacheDatabase)Session.ps, reader);
 				}
@@ -908,7 +908,7 @@ namespace QbXml.Transactions
 				// execute query
 				if (HasResultSet(CMD))
 				{
-					CommandBehavior eVT = ColumnLookup.f(MODE) | CommandBehavior.KeyInfo;
+					CommandBehavior eVT = ColumnLookup.BehaviorOf(MODE) | CommandBehavior.KeyInfo;
 					System.Data.IDataReader reader = DB.K(sQuery, eVT, PARAMS);
 					DataResult ds = new ReaderResult(DB, reader);
 					return ds;

@@ -351,7 +351,7 @@ namespace QbXml.Transactions
                             // lookup misses, the agy text itself is appended.
                             if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
+                                ColumnInfo parameter = ColumnLookup.Find(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
@@ -391,7 +391,7 @@ namespace QbXml.Transactions
                         QueryValue value = comparison.Right;
                         if (comparison.Right.IsParameter() && parameters != null)
                         {
-                            ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
+                            ColumnInfo parameter = ColumnLookup.Find(parameters, comparison.Right.Text);
                             if (parameter != null && parameter.Value != null)
                             {
                                 ValueKind kind = ValueKind.String;
@@ -428,7 +428,7 @@ namespace QbXml.Transactions
                             QueryValue value = comparison.Right;
                             if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
+                                ColumnInfo parameter = ColumnLookup.Find(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
@@ -466,7 +466,7 @@ namespace QbXml.Transactions
                             QueryValue value = comparison.Right;
                             if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
+                                ColumnInfo parameter = ColumnLookup.Find(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
@@ -510,7 +510,7 @@ namespace QbXml.Transactions
                             QueryValue value = comparison.Right;
                             if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
+                                ColumnInfo parameter = ColumnLookup.Find(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
@@ -582,7 +582,7 @@ namespace QbXml.Transactions
                             QueryValue value = comparison.Right;
                             if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
+                                ColumnInfo parameter = ColumnLookup.Find(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
@@ -644,7 +644,7 @@ namespace QbXml.Transactions
                             QueryValue value = comparison.Right;
                             if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
+                                ColumnInfo parameter = ColumnLookup.Find(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
@@ -683,7 +683,7 @@ namespace QbXml.Transactions
                             QueryValue value = comparison.Right;
                             if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
+                                ColumnInfo parameter = ColumnLookup.Find(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
@@ -723,7 +723,7 @@ namespace QbXml.Transactions
                             QueryValue value = comparison.Right;
                             if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
+                                ColumnInfo parameter = ColumnLookup.Find(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
@@ -782,7 +782,7 @@ namespace QbXml.Transactions
                             QueryValue value = comparison.Right;
                             if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
+                                ColumnInfo parameter = ColumnLookup.Find(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
@@ -829,7 +829,7 @@ namespace QbXml.Transactions
                             QueryValue value = comparison.Right;
                             if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
+                                ColumnInfo parameter = ColumnLookup.Find(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
@@ -880,7 +880,7 @@ namespace QbXml.Transactions
                             QueryValue value = comparison.Right;
                             if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
+                                ColumnInfo parameter = ColumnLookup.Find(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
@@ -930,7 +930,7 @@ namespace QbXml.Transactions
                             QueryValue value = comparison.Right;
                             if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
+                                ColumnInfo parameter = ColumnLookup.Find(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;
@@ -980,7 +980,7 @@ namespace QbXml.Transactions
                             QueryValue value = comparison.Right;
                             if (comparison.Right.IsParameter() && parameters != null)
                             {
-                                ColumnInfo parameter = ColumnLookup.E(parameters, comparison.Right.Text);
+                                ColumnInfo parameter = ColumnLookup.Find(parameters, comparison.Right.Text);
                                 if (parameter != null && parameter.Value != null)
                                 {
                                     ValueKind kind = ValueKind.String;

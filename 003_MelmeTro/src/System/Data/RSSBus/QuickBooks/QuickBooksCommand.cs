@@ -228,8 +228,8 @@ executor = new QbXml.Transactions.QueryExecutor();
 executor.ResultCache = commandCore;
 executor.Session = this.connection.mk;
 executor.Parameters = (QbXml.Transactions.AttributeList<QbXml.Transactions.ColumnInfo>) BuildParameterList();
-executor.Phase = QbXml.Transactions.ColumnLookup.R(this.CommandType);
-executor.Mode = QbXml.Transactions.ColumnLookup.P(behavior);
+executor.Phase = QbXml.Transactions.ColumnLookup.PhaseOf(this.CommandType);
+executor.Mode = QbXml.Transactions.ColumnLookup.ModeOf(behavior);
 reader = new QuickBooksDataReader(statements, executor);
 reader.Closed += closedHandler;
 return reader;
@@ -271,7 +271,7 @@ case ParameterDirection.Output:
 default: {
 info.Direction = 1; break;}
 }
-info.DbType = QbXml.Transactions.ColumnLookup.i(p.DbType);
+info.DbType = QbXml.Transactions.ColumnLookup.TypeCodeOf(p.DbType);
 list.Add(info);
 }
 List<QbXml.Transactions.ColumnInfo> result = list;

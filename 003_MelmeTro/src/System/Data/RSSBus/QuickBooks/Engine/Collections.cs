@@ -91,7 +91,7 @@ namespace QbXml.Transactions
 	internal static class ColumnLookup
 	{
 		/// <summary>The parameter with the name, with or without its '@'; null when none.</summary>
-		public static ColumnInfo E(AttributeList<ColumnInfo> parameters, string name)
+		public static ColumnInfo Find(AttributeList<ColumnInfo> parameters, string name)
 		{
 			if (parameters == null || name == null) return null;
 			string bare = name.TrimStart('@');
@@ -104,26 +104,26 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>Command type to phase: Text 1, StoredProcedure 4, TableDirect 512.</summary>
-		public static int R(CommandType type)
+		public static int PhaseOf(CommandType type)
 		{
 			return (int)type;
 		}
 
 		/// <summary>Reader behaviour to mode bits; 2 marks schema only.</summary>
-		public static int P(CommandBehavior behavior)
+		public static int ModeOf(CommandBehavior behavior)
 		{
 			return (behavior & CommandBehavior.SchemaOnly) != 0 ? 2 : 0;
 		}
 
-		public static CommandBehavior f(int mode)
+		public static CommandBehavior BehaviorOf(int mode)
 		{
 			return (mode & 2) != 0 ? CommandBehavior.SchemaOnly : CommandBehavior.Default;
 		}
 
-		public static int i(DbType type) { return (int)type; }
+		public static int TypeCodeOf(DbType type) { return (int)type; }
 
 		/// <summary>The engine's name of a .NET type.</summary>
-		public static string w(Type type)
+		public static string EngineTypeName(Type type)
 		{
 			if (type == null) return "string";
 			if (type == typeof(int) || type == typeof(long) || type == typeof(short)) return "int";
@@ -135,7 +135,7 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>Parses "name=value;name2='va;lue'" into a map.</summary>
-		public static ParameterMap h(string text)
+		public static ParameterMap ParseConnectionString(string text)
 		{
 			ParameterMap map = new ParameterMap();
 			if (string.IsNullOrEmpty(text)) return map;

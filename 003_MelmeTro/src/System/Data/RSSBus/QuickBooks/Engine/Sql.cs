@@ -267,7 +267,7 @@ namespace QbXml.Transactions
 			if (Kind == ValueKind.Null) return null;
 			if (Kind == ValueKind.Parameter)
 			{
-				ColumnInfo p = parameters == null ? null : ColumnLookup.E(parameters, Text);
+				ColumnInfo p = parameters == null ? null : ColumnLookup.Find(parameters, Text);
 				if (p == null) throw new Exception("No value was given for the parameter " + Text + ".");
 				return p.Value == null ? null : Convert.ToString(p.Value, CultureInfo.InvariantCulture);
 			}
