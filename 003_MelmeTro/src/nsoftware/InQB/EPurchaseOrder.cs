@@ -228,8 +228,7 @@ namespace nsoftware.InQB
 
         public string GetLineCode(int index)
         {
-            string result = ((QbXml.Transactions.OptionalField)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetOwner();
-            return result;
+            return ((QbXml.Transactions.OptionalField)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetOwner();
         }
 
         public void SetLineCode(int index, string value)
@@ -246,8 +245,7 @@ namespace nsoftware.InQB
 
         public string GetLineUnit(int index)
         {
-            string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetOwner();
-            return result;
+            return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetOwner();
         }
 
         public void SetLineUnit(int index, string value)
@@ -264,8 +262,7 @@ namespace nsoftware.InQB
 
         public string GetLineNote(int index)
         {
-            string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerHasId();
-            return result;
+            return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerHasId();
         }
 
         public void SetLineNote(int index, string value)
@@ -282,8 +279,7 @@ namespace nsoftware.InQB
 
         public string GetLineTag(int index)
         {
-            string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerHasName();
-            return result;
+            return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerHasName();
         }
 
         public void SetLineTag(int index, string value)
@@ -300,8 +296,7 @@ namespace nsoftware.InQB
 
         public string GetLineAccount(int index)
         {
-            string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerHasKey();
-            return result;
+            return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerHasKey();
         }
 
         public void SetLineAccount(int index, string value)
@@ -318,8 +313,7 @@ namespace nsoftware.InQB
 
         public string GetLineDate(int index)
         {
-            string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerLacksValue();
-            return result;
+            return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerLacksValue();
         }
 
         public void SetLineDate(int index, string value)
@@ -336,8 +330,7 @@ namespace nsoftware.InQB
 
         public string GetLineItemName(int index)
         {
-            string result = ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetOwner();
-            return result;
+            return ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetOwner();
         }
 
         public void SetLineItemName(int index, string value)
@@ -354,8 +347,7 @@ namespace nsoftware.InQB
 
         public string GetLineTaxCode(int index)
         {
-            string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetOrdinal();
-            return result;
+            return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetOrdinal();
         }
 
         public void SetLineTaxCode(int index, string value)
@@ -372,8 +364,7 @@ namespace nsoftware.InQB
 
         public string GetLineClass(int index)
         {
-            string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).MarkModified();
-            return result;
+            return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).MarkModified();
         }
 
         public void SetLineClass(int index, string value)
@@ -390,8 +381,7 @@ namespace nsoftware.InQB
 
         public string GetLineSku(int index)
         {
-            string result = ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).IsModified();
-            return result;
+            return ((QbXml.Transactions.StandardLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).IsModified();
         }
 
         public void SetLineSku(int index, string value)
@@ -408,8 +398,7 @@ namespace nsoftware.InQB
 
         public string GetLineRate(int index)
         {
-            string result = ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetCustomerName();
-            return result;
+            return ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetCustomerName();
         }
 
         public void SetLineRate(int index, string value)
@@ -426,8 +415,7 @@ namespace nsoftware.InQB
 
         public string GetLineQuantity(int index)
         {
-            string result = ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetCustomerRef();
-            return result;
+            return ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetCustomerRef();
         }
 
         public void SetLineQuantity(int index, string value)
@@ -444,8 +432,7 @@ namespace nsoftware.InQB
 
         public string GetLineAmount(int index)
         {
-            string result = ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerHasName();
-            return result;
+            return ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerHasName();
         }
 
         public void SetLineAmount(int index, string value)
@@ -462,8 +449,7 @@ namespace nsoftware.InQB
 
         public string GetLineDiscount(int index)
         {
-            string result = ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetPresence();
-            return result;
+            return ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetPresence();
         }
 
         public void SetLineDiscount(int index, string value)
@@ -480,8 +466,7 @@ namespace nsoftware.InQB
 
         public string GetLineDueDate(int index)
         {
-            string result = ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetFieldName();
-            return result;
+            return ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetFieldName();
         }
 
         public void SetLineDueDate(int index, string value)
@@ -498,8 +483,7 @@ namespace nsoftware.InQB
 
         public string GetLineWarehouse(int index)
         {
-            string result = ((QbXml.Transactions.ItemLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerHasKey();
-            return result;
+            return ((QbXml.Transactions.ItemLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerHasKey();
         }
 
         public void SetLineWarehouse(int index, string value)
@@ -516,8 +500,7 @@ namespace nsoftware.InQB
 
         public string GetLineLocation(int index)
         {
-            string result = ((QbXml.Transactions.ItemLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerLacksValue();
-            return result;
+            return ((QbXml.Transactions.ItemLineItem)(QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerLacksValue();
         }
 
         public void SetLineLocation(int index, string value)
@@ -534,8 +517,7 @@ namespace nsoftware.InQB
 
         public string GetLineCost(int index)
         {
-            string result = ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetItemGroupName();
-            return result;
+            return ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetItemGroupName();
         }
 
         public void SetLineCost(int index, string value)
@@ -552,8 +534,7 @@ namespace nsoftware.InQB
 
         public string GetLineTotal(int index)
         {
-            string result = ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetItemGroupRef();
-            return result;
+            return ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetItemGroupRef();
         }
 
         public void SetLineTotal(int index, string value)
@@ -573,8 +554,7 @@ namespace nsoftware.InQB
         /// </summary>
         public int GetLineIndex(int index)
         {
-            int result = ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerLacksValue();
-            return result;
+            return ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerLacksValue();
         }
 
         public void SetLineIndex(int index, int value)
@@ -591,8 +571,7 @@ namespace nsoftware.InQB
 
         public string GetLineFlag(int index)
         {
-            string result = ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerHasKey();
-            return result;
+            return ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).OwnerHasKey();
         }
 
         public void SetLineFlag(int index, string value)
@@ -612,8 +591,7 @@ namespace nsoftware.InQB
         /// </summary>
         public string GetLineStatus(int index)
         {
-            string result = ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetOrdinal();
-            return result;
+            return ((QbXml.Transactions.PurchaseOrderLine)this.purchaseOrder.GetLineItems()[index]).GetOrdinal();
         }
 
         /// <summary>
@@ -622,8 +600,7 @@ namespace nsoftware.InQB
         /// </summary>
         public int GetExtraCount()
         {
-            int result = purchaseOrder.GetLinkedTxns().Count;
-            return result;
+            return purchaseOrder.GetLinkedTxns().Count;
         }
 
         public string GetExtraName(int index)
@@ -636,32 +613,27 @@ namespace nsoftware.InQB
 
         public string GetExtraValue(int index)
         {
-            string result = ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).GetOrdinal();
-            return result;
+            return ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).GetOrdinal();
         }
 
         public string GetExtraType(int index)
         {
-            string result = ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).IsModified();
-            return result;
+            return ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).IsModified();
         }
 
         public string GetExtraKind(int index)
         {
-            string result = ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).MarkModified();
-            return result;
+            return ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).MarkModified();
         }
 
         public string GetExtraGroup(int index)
         {
-            string result = ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).OwnerHasKey();
-            return result;
+            return ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).OwnerHasKey();
         }
 
         public string GetExtraOwner(int index)
         {
-            string result = ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).OwnerLacksValue();
-            return result;
+            return ((QbXml.Transactions.LinkedTransaction)this.purchaseOrder.GetLinkedTxns()[index]).OwnerLacksValue();
         }
 
         /// <summary>
@@ -669,8 +641,7 @@ namespace nsoftware.InQB
         /// </summary>
         public int GetPageCount()
         {
-            int result = purchaseOrder.GetManuallyClosedFlag();
-            return result;
+            return purchaseOrder.GetManuallyClosedFlag();
         }
 
         public void SetPageCount(int value)
@@ -687,8 +658,7 @@ namespace nsoftware.InQB
 
         public string GetCurrency()
         {
-            string result = purchaseOrder.GetMemo();
-            return result;
+            return purchaseOrder.GetMemo();
         }
 
         public void SetCurrency(string value)
@@ -705,8 +675,7 @@ namespace nsoftware.InQB
 
         public string GetShipAddress()
         {
-            string result = purchaseOrder.GetOther1();
-            return result;
+            return purchaseOrder.GetOther1();
         }
 
         public void SetShipAddress(string value)
@@ -723,8 +692,7 @@ namespace nsoftware.InQB
 
         public string GetBillAddress()
         {
-            string result = purchaseOrder.GetOther2();
-            return result;
+            return purchaseOrder.GetOther2();
         }
 
         public void SetBillAddress(string value)
@@ -756,14 +724,12 @@ namespace nsoftware.InQB
 
         public string GetTerms()
         {
-            string result = purchaseOrder.GetMessageSetId();
-            return result;
+            return purchaseOrder.GetMessageSetId();
         }
 
         public string GetPaymentMethod()
         {
-            string result = purchaseOrder.GetConnectionMode();
-            return result;
+            return purchaseOrder.GetConnectionMode();
         }
 
         public void SetPaymentMethod(string value)
@@ -782,8 +748,7 @@ namespace nsoftware.InQB
 
         public string GetComments()
         {
-            string result = ((QbXml.Transactions.QbConnection)purchaseOrder).GetQbxmlVersion();
-            return result;
+            return ((QbXml.Transactions.QbConnection)purchaseOrder).GetQbxmlVersion();
         }
 
         public void SetComments(string value)
@@ -800,14 +765,12 @@ namespace nsoftware.InQB
 
         public string GetFooter()
         {
-            string result = purchaseOrder.IsIncludeLinkedTxns();
-            return result;
+            return purchaseOrder.IsIncludeLinkedTxns();
         }
 
         public string GetHeader()
         {
-            string result = purchaseOrder.GetXText();
-            return result;
+            return purchaseOrder.GetXText();
         }
 
         public void SetHeader(string value)
@@ -824,8 +787,7 @@ namespace nsoftware.InQB
 
         public string GetPrefix()
         {
-            string result = purchaseOrder.CloseSession();
-            return result;
+            return purchaseOrder.CloseSession();
         }
 
         public void SetPrefix(string value)
@@ -842,8 +804,7 @@ namespace nsoftware.InQB
 
         public string GetSuffix()
         {
-            string result = purchaseOrder.EstablishSession();
-            return result;
+            return purchaseOrder.EstablishSession();
         }
 
         public void SetSuffix(string value)
@@ -860,8 +821,7 @@ namespace nsoftware.InQB
 
         public string GetVersion()
         {
-            string result = purchaseOrder.GetDllVersion();
-            return result;
+            return purchaseOrder.GetDllVersion();
         }
 
         public void SetVersion(string value)
@@ -878,8 +838,7 @@ namespace nsoftware.InQB
 
         public string GetContact()
         {
-            string result = purchaseOrder.GetXElement();
-            return result;
+            return purchaseOrder.GetXElement();
         }
 
         public void SetContact(string value)
@@ -896,8 +855,7 @@ namespace nsoftware.InQB
 
         public string GetPhone()
         {
-            string result = purchaseOrder.GetXChildCount();
-            return result;
+            return purchaseOrder.GetXChildCount();
         }
 
         public void SetPhone(string value)
@@ -914,8 +872,7 @@ namespace nsoftware.InQB
 
         public string GetFax()
         {
-            string result = purchaseOrder.GetTermsFullName();
-            return result;
+            return purchaseOrder.GetTermsFullName();
         }
 
         public void SetFax(string value)
@@ -932,8 +889,7 @@ namespace nsoftware.InQB
 
         public string GetEmail()
         {
-            string result = purchaseOrder.GetTermsListId();
-            return result;
+            return purchaseOrder.GetTermsListId();
         }
 
         public void SetEmail(string value)
@@ -950,14 +906,12 @@ namespace nsoftware.InQB
 
         public string GetWebsite()
         {
-            string result = purchaseOrder.GetTotalAmount();
-            return result;
+            return purchaseOrder.GetTotalAmount();
         }
 
         public string GetAccountRef()
         {
-            string result = purchaseOrder.ResetMessageSetId();
-            return result;
+            return purchaseOrder.ResetMessageSetId();
         }
 
         public void SetAccountRef(string value)
@@ -974,8 +928,7 @@ namespace nsoftware.InQB
 
         public string GetClassRef()
         {
-            string result = purchaseOrder.GetSupportedVersions();
-            return result;
+            return purchaseOrder.GetSupportedVersions();
         }
 
         public void SetClassRef(string value)
@@ -992,8 +945,7 @@ namespace nsoftware.InQB
 
         public string GetTemplate()
         {
-            string result = purchaseOrder.GetXPathText();
-            return result;
+            return purchaseOrder.GetXPathText();
         }
 
         public void SetTemplate(string value)
@@ -1010,8 +962,7 @@ namespace nsoftware.InQB
 
         public string GetDueDateText()
         {
-            string result = purchaseOrder.GetVendorMessage();
-            return result;
+            return purchaseOrder.GetVendorMessage();
         }
 
         public void SetDueDateText(string value)
@@ -1028,8 +979,7 @@ namespace nsoftware.InQB
 
         public string GetShipMethod()
         {
-            string result = purchaseOrder.QueryDataExt();
-            return result;
+            return purchaseOrder.QueryDataExt();
         }
 
         public void SetShipMethod(string value)
