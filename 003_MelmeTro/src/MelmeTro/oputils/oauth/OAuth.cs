@@ -424,7 +424,7 @@ namespace MelmeTro.oputils.oauth {
 		  }
 		  tSB.Append(OAuthBase.Encode(tTemp));
 	
-		  tString = StringUtil.Et(tString, tInd);
+		  tString = StringUtil.Substring(tString, tInd);
 		  
 		  // The host ends at the first "/", or at "?" when there is no path, or at the end of the
 		  // string.
@@ -441,14 +441,14 @@ namespace MelmeTro.oputils.oauth {
 		    throw new ProviderException("Invalid URL.");
 		  }
 
-		  tString = tInd < tString.Length ? StringUtil.Et(tString, tInd) : "";
+		  tString = tInd < tString.Length ? StringUtil.Substring(tString, tInd) : "";
 
 		  // Default ports are dropped so that ex.com:80 over http signs the same as ex.com. Any
 		  // other port stays in the host.
 		  tInd = tHost.IndexOf(":");
 		  if (tInd > 0) {
-		    if ((tTemp.Equals("http://") && StringUtil.Et(tHost, tInd + 1).Equals("80")) ||
-		        (tTemp.Equals("https://") && StringUtil.Et(tHost, tInd + 1).Equals("443"))) {
+		    if ((tTemp.Equals("http://") && StringUtil.Substring(tHost, tInd + 1).Equals("80")) ||
+		        (tTemp.Equals("https://") && StringUtil.Substring(tHost, tInd + 1).Equals("443"))) {
 		      tHost = StringUtil.Substring(tHost, 0, tInd);
 		    }
 		  }
@@ -461,7 +461,7 @@ namespace MelmeTro.oputils.oauth {
 		      tSB.Append(OAuthBase.Encode(tString));
 		    } else {
 		      tSB.Append(OAuthBase.Encode(StringUtil.Substring(tString, 0, tInd)));
-		      tUrl = StringUtil.Et(tString, tInd + 1);
+		      tUrl = StringUtil.Substring(tString, tInd + 1);
 		    }
 		  }
 		  
