@@ -617,8 +617,8 @@ namespace QbXml.Transactions
 				}
 
 				CacheSchema B = new CacheSchema(cacheCommand, Session);
-				bool _1 = SIR.i || DB.GetOptions().AlterSchema();
-				bool _2 = SIR.w || DB.GetOptions().AutoCommit();
+				bool _1 = SIR.AlterSchema || DB.GetOptions().AlterSchema();
+				bool _2 = SIR.AutoCommit || DB.GetOptions().AutoCommit();
 				DB.PrepareTable(Q, B, _1, _2);
 
 				// new schema cached?
@@ -685,10 +685,10 @@ namespace QbXml.Transactions
 
 			// A table rename is applied in the database first, and every later step then uses the
 			// new name.
-			if (SIR.agd != null && SIR.agd.Length > 0)
+			if (SIR.RenameTo != null && SIR.RenameTo.Length > 0)
 			{
-				DB.RenameTable(SIR.Table, SIR.agd);
-				SIR.Table = SIR.agd;
+				DB.RenameTable(SIR.Table, SIR.RenameTo);
+				SIR.Table = SIR.RenameTo;
 			}
 
 			if (SIR.Inner == null)
@@ -708,7 +708,7 @@ namespace QbXml.Transactions
 			Session.ResultCache = newN;
 
 			int tt = 0;
-			if (SIR.E)
+			if (SIR.SchemaOnly)
 			{
 				// SIR.E selects schema-only fetching (mode 2), so no rows are read.
 				tt = 2;
@@ -716,10 +716,10 @@ namespace QbXml.Transactions
 			DataResult rows = ResultCache.Execute(tt, PARAMS, REC);
 
 			CacheSchema B = new CacheSchema(cacheCommand, Session);
-			bool _1 = SIR.K || DB.GetOptions().DropExisting();
-			bool _2 = SIR.N || DB.GetOptions().Truncate();
-			bool _3 = SIR.w || DB.GetOptions().AutoCommit();
-			bool _4 = SIR.i || DB.GetOptions().AlterSchema();
+			bool _1 = SIR.DropExisting || DB.GetOptions().DropExisting();
+			bool _2 = SIR.Truncate || DB.GetOptions().Truncate();
+			bool _3 = SIR.AutoCommit || DB.GetOptions().AutoCommit();
+			bool _4 = SIR.AlterSchema || DB.GetOptions().AlterSchema();
 
 			int nCount = 0;
 
@@ -783,7 +783,7 @@ namespace QbXml.Transactions
 				DB.A(false);	// flush cache
 
 				// A partial update is reported in the error, e.g. "... Cache update affected: 42."
-				if ((nCount > 0) && (SIR.w))
+				if ((nCount > 0) && (SIR.AutoCommit))
 				{
 					E_ = new System.Exception(StringHelper.GetMessage(E_) + " Cache update affected: " + nCount + ".");
 				}

@@ -150,8 +150,8 @@ namespace QbXml.Transactions
 	public class CacheStatement : SqlStatement
 	{
 		public SqlStatement Inner;
-		public string agd;
-		public bool E, K, N, w, i;
+		public string RenameTo;
+		public bool SchemaOnly, DropExisting, Truncate, AutoCommit, AlterSchema;
 		public new bool t() { return false; }
 	}
 
