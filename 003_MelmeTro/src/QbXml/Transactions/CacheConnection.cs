@@ -2081,7 +2081,7 @@ public void InitializeConnection() {
     }
 
     if (this.settings.ContainsKey("emptyvaluemode")){
-        EmptyValueMode = ValueMode.E(settings.Get("emptyvaluemode"));
+        EmptyValueMode = ValueMode.N(settings.Get("emptyvaluemode"));
     }
     if (this.settings.ContainsKey("nullvaluemode")){
         NullValueMode = ValueMode.N(settings.Get("nullvaluemode"));

@@ -375,7 +375,6 @@ namespace QbXml.Transactions
 		public static readonly ValueMode vn = new ValueMode("asnull");
 		private readonly string name;
 		private ValueMode(string name) { this.name = name; }
-		public static ValueMode E(string text) { return Parse(text); }
 		public static ValueMode N(string text) { return Parse(text); }
 		private static ValueMode Parse(string text)
 		{
