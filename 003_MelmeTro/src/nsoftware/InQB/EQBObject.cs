@@ -130,8 +130,7 @@ namespace nsoftware.InQB
         /// </summary>
         public int GetItemCount()
         {
-            int result = request.QueryDataExt().Count;
-            return result;
+            return request.QueryDataExt().Count;
         }
 
         public string GetItemName(int index)
@@ -144,8 +143,7 @@ namespace nsoftware.InQB
 
         public int GetTypeCode()
         {
-            int result = ((QbXml.Transactions.QbXmlRequestBase)request).GetXChildCount();
-            return result;
+            return ((QbXml.Transactions.QbXmlRequestBase)request).GetXChildCount();
         }
 
         public void SetCategory(string value)
