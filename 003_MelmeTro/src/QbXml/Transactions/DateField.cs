@@ -40,7 +40,7 @@ namespace QbXml.Transactions
             {
                 str2 = "20";
             }
-            return (str2 + StringUtil.iL(text, num2 + 1) + "-" + str3 + "-" + str4);
+            return (str2 + StringUtil.Substring(text, num2 + 1) + "-" + str3 + "-" + str4);
         }
 
         private string NormalizeDate(string text)

@@ -204,7 +204,7 @@ namespace QbXml.Transactions
             else
             {
                 this.ReadWords(StringUtil.Substring(text, 0, num), 0, lastWords);
-                this.ReadSalutationAndWords(StringUtil.iL(text, num + 1), this.CountSpaces(text, num + 1), firstWords);
+                this.ReadSalutationAndWords(StringUtil.Substring(text, num + 1), this.CountSpaces(text, num + 1), firstWords);
             }
         }
 

@@ -28,7 +28,6 @@ namespace QbXml.Transactions
 		public static string Substring(string s, int start) { return s == null ? null : Substring(s, start, s.Length); }
 		public static string SubString(string s, int start) { return Substring(s, start); }
 		public static string SubstringFrom(string s, int start) { return Substring(s, start); }
-		public static string iL(string s, int start) { return Substring(s, start); }
 
 		/// <summary>The parts between the delimiters; null gives an empty array.</summary>
 		public static string[] Em(string s, string delimiter)
