@@ -48,8 +48,8 @@ public static object SyncRoot = new object();
 private KeyedStore<string, SqlFunctionExpression> functions = new KeyedStore<string, SqlFunctionExpression>();
 private KeyedStore<string, TableSchema> tableSchemas = new KeyedStore<string, TableSchema>();
 internal IdentityTracker IdentityTracker = null;
-internal ValueMode EmptyValueMode = ValueMode.vo;
-internal ValueMode NullValueMode = ValueMode.vn;
+internal ValueMode EmptyValueMode = ValueMode.AsEmpty;
+internal ValueMode NullValueMode = ValueMode.AsNull;
 internal string ConnectionKey = ConnectionKeys.NewKey();
 internal AuthorizationGuard connectionGuard;
 bool hasQueryCriteria = false;
@@ -2081,10 +2081,10 @@ public void InitializeConnection() {
     }
 
     if (this.settings.ContainsKey("emptyvaluemode")){
-        EmptyValueMode = ValueMode.N(settings.Get("emptyvaluemode"));
+        EmptyValueMode = ValueMode.FromName(settings.Get("emptyvaluemode"));
     }
     if (this.settings.ContainsKey("nullvaluemode")){
-        NullValueMode = ValueMode.N(settings.Get("nullvaluemode"));
+        NullValueMode = ValueMode.FromName(settings.Get("nullvaluemode"));
     }
     string maxconnections = settings.Get("maxconnections");
     if (maxconnections != null && maxconnections.Length > 0){

@@ -371,15 +371,15 @@ namespace QbXml.Transactions
 	/// <summary>How empty and null values are sent: as given (vo), as empty (vn).</summary>
 	internal class ValueMode
 	{
-		public static readonly ValueMode vo = new ValueMode("asempty");
-		public static readonly ValueMode vn = new ValueMode("asnull");
+		public static readonly ValueMode AsEmpty = new ValueMode("asempty");
+		public static readonly ValueMode AsNull = new ValueMode("asnull");
 		private readonly string name;
 		private ValueMode(string name) { this.name = name; }
-		public static ValueMode N(string text) { return Parse(text); }
+		public static ValueMode FromName(string text) { return Parse(text); }
 		private static ValueMode Parse(string text)
 		{
-			if (string.Equals(text, vn.name, StringComparison.OrdinalIgnoreCase)) return vn;
-			if (string.Equals(text, vo.name, StringComparison.OrdinalIgnoreCase)) return vo;
+			if (string.Equals(text, AsNull.name, StringComparison.OrdinalIgnoreCase)) return AsNull;
+			if (string.Equals(text, AsEmpty.name, StringComparison.OrdinalIgnoreCase)) return AsEmpty;
 			throw new Exception("Unrecognized value mode [" + text + "]; use AsEmpty or AsNull.");
 		}
 	}
