@@ -112,8 +112,7 @@ namespace nsoftware.InQB
         /// </summary>
         public int GetLineCount()
         {
-            int result = payment.GetAppliedToTxns().Count;
-            return result;
+            return payment.GetAppliedToTxns().Count;
         }
 
         /// <summary>
@@ -122,20 +121,17 @@ namespace nsoftware.InQB
         /// </summary>
         public string GetLineReference(int index)
         {
-            string result = ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).OwnerHasName();
-            return result;
+            return ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).OwnerHasName();
         }
 
         public string GetLineDate(int index)
         {
-            string result = ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).OwnerHasKey();
-            return result;
+            return ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).OwnerHasKey();
         }
 
         public string GetLineAmount(int index)
         {
-            string result = ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).OwnerLacksValue();
-            return result;
+            return ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).OwnerLacksValue();
         }
 
         public void SetLineAmount(int index, string value)
@@ -152,8 +148,7 @@ namespace nsoftware.InQB
 
         public string GetLineMemo(int index)
         {
-            string result = ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).GetOrdinal();
-            return result;
+            return ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).GetOrdinal();
         }
 
         public void SetLineMemo(int index, string value)
@@ -170,8 +165,7 @@ namespace nsoftware.InQB
 
         public string GetLineDiscount(int index)
         {
-            string result = ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).MarkModified();
-            return result;
+            return ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).MarkModified();
         }
 
         public void SetLineDiscount(int index, string value)
@@ -188,8 +182,7 @@ namespace nsoftware.InQB
 
         public string GetLineTax(int index)
         {
-            string result = ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).IsModified();
-            return result;
+            return ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).IsModified();
         }
 
         public void SetLineTax(int index, string value)
@@ -206,8 +199,7 @@ namespace nsoftware.InQB
 
         public string GetLineNote(int index)
         {
-            string result = ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).MarkForced();
-            return result;
+            return ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).MarkForced();
         }
 
         public void SetLineNote(int index, string value)
@@ -224,8 +216,7 @@ namespace nsoftware.InQB
 
         public string GetLineCode(int index)
         {
-            string result = ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).IsForced();
-            return result;
+            return ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).IsForced();
         }
 
         public void SetLineCode(int index, string value)
@@ -242,8 +233,7 @@ namespace nsoftware.InQB
 
         public string GetLineId(int index)
         {
-            string result = ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).GetPresence();
-            return result;
+            return ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).GetPresence();
         }
 
         public void SetLineId(int index, string value)
@@ -263,20 +253,17 @@ namespace nsoftware.InQB
         /// </summary>
         public string GetLineKind(int index)
         {
-            string result = ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).GetFieldName();
-            return result;
+            return ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).GetFieldName();
         }
 
         public string GetLineAccount(int index)
         {
-            string result = ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).GetTransactionDate();
-            return result;
+            return ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).GetTransactionDate();
         }
 
         public string GetLineClass(int index)
         {
-            string result = ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).GetTransactionType();
-            return result;
+            return ((QbXml.Transactions.AppliedToTransaction)this.payment.GetAppliedToTxns()[index]).GetTransactionType();
         }
 
         public string GetDepositAccount()
@@ -299,8 +286,7 @@ namespace nsoftware.InQB
 
         public string GetMemo()
         {
-            string result = payment.GetArAccountName();
-            return result;
+            return payment.GetArAccountName();
         }
 
         public void SetMemo(string value)
@@ -320,8 +306,7 @@ namespace nsoftware.InQB
         /// </summary>
         public int GetLineTotalCount()
         {
-            int result = payment.QueryDataExt();
-            return result;
+            return payment.QueryDataExt();
         }
 
         /// <summary>
@@ -341,8 +326,7 @@ namespace nsoftware.InQB
 
         public string GetCurrency()
         {
-            string result = payment.ResetMessageSetId();
-            return result;
+            return payment.ResetMessageSetId();
         }
 
         public void SetCurrency(string value)
@@ -359,8 +343,7 @@ namespace nsoftware.InQB
 
         public string GetTotal()
         {
-            string result = payment.GetXText();
-            return result;
+            return payment.GetXText();
         }
 
         public void SetTotal(string value)
@@ -377,8 +360,7 @@ namespace nsoftware.InQB
 
         public string GetFee()
         {
-            string result = payment.CloseSession();
-            return result;
+            return payment.CloseSession();
         }
 
         public void SetFee(string value)
@@ -395,8 +377,7 @@ namespace nsoftware.InQB
 
         public string GetReference()
         {
-            string result = payment.EstablishSession();
-            return result;
+            return payment.EstablishSession();
         }
 
         public void SetReference(string value)
@@ -413,8 +394,7 @@ namespace nsoftware.InQB
 
         public string GetNote()
         {
-            string result = payment.GetDllVersion();
-            return result;
+            return payment.GetDllVersion();
         }
 
         public void SetNote(string value)
@@ -431,8 +411,7 @@ namespace nsoftware.InQB
 
         public string GetDueDate()
         {
-            string result = payment.GetPaymentMethodId();
-            return result;
+            return payment.GetPaymentMethodId();
         }
 
         public void SetDueDate(string value)
@@ -449,8 +428,7 @@ namespace nsoftware.InQB
 
         public string GetTerms()
         {
-            string result = payment.GetPaymentMethodName();
-            return result;
+            return payment.GetPaymentMethodName();
         }
 
         public void SetTerms(string value)
@@ -479,14 +457,12 @@ namespace nsoftware.InQB
 
         public string GetIsPaid()
         {
-            string result = payment.GetMessageSetId();
-            return result;
+            return payment.GetMessageSetId();
         }
 
         public string GetPaidOn()
         {
-            string result = payment.GetConnectionMode();
-            return result;
+            return payment.GetConnectionMode();
         }
 
         public void SetPaidOn(string value)
@@ -515,14 +491,12 @@ namespace nsoftware.InQB
 
         public string GetBank()
         {
-            string result = payment.GetXPathText();
-            return result;
+            return payment.GetXPathText();
         }
 
         public string GetBankRef()
         {
-            string result = payment.GetXChildCount();
-            return result;
+            return payment.GetXChildCount();
         }
 
         public void SetBankRef(string value)
@@ -539,8 +513,7 @@ namespace nsoftware.InQB
 
         public string GetBankName()
         {
-            string result = payment.GetXElement();
-            return result;
+            return payment.GetXElement();
         }
 
         public void SetBankName(string value)
@@ -560,8 +533,7 @@ namespace nsoftware.InQB
         /// </summary>
         public string GetBankCode()
         {
-            string result = payment.GetUnusedPayment();
-            return result;
+            return payment.GetUnusedPayment();
         }
 
         /// <summary>
