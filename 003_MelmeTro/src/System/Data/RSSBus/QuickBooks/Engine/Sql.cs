@@ -152,7 +152,7 @@ namespace QbXml.Transactions
 		public SqlStatement Inner;
 		public string RenameTo;
 		public bool SchemaOnly, DropExisting, Truncate, AutoCommit, AlterSchema;
-		public new bool t() { return false; }
+		public bool t() { return false; }
 	}
 
 	/// <summary>An internal query: its table and SQL text.</summary>
