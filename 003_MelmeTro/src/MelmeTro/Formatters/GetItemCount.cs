@@ -14,26 +14,26 @@ namespace MelmeTro.Formatters
             // its own error.
             if (aval.Length > 1)
             {
-                throw new RSBException(StringHelper.Ng(this), "This formatter accepts only single valued attributes.");
+                throw new RSBException(StringHelper.GetTypeName(this), "This formatter accepts only single valued attributes.");
             }
             if (aval.Length < 1 || aval[0] == null)
             {
-                throw new RSBException(StringHelper.Ng(this), "The attribute does not exist. This formatter cannot be called with non-existant attributes.");
+                throw new RSBException(StringHelper.GetTypeName(this), "The attribute does not exist. This formatter cannot be called with non-existant attributes.");
             }
             if (param.Length > 0)
             {
-                throw new RSBException(StringHelper.Ng(this), "Formatter accepts no parameters.");
+                throw new RSBException(StringHelper.GetTypeName(this), "Formatter accepts no parameters.");
             }
 
             // A null split result means nothing to count and returns "0"; otherwise the count is
             // the number of pieces, e.g. "a+b+c" gives "3".
-            string[] rows = StringHelper.O(aval[0], false, "+");
+            string[] rows = StringHelper.SplitOrNull(aval[0], false, "+");
             if (rows == null)
             {
                 return "0";
             }
 
-            return StringHelper.Eq(rows.Length);
+            return StringHelper.IntToString(rows.Length);
         }
 
         public string Info()

@@ -14,32 +14,32 @@ namespace MelmeTro.Formatters
         {
             if (aval.Length > 1)
             {
-                throw new RSBException(StringHelper.Ng(this), "This formatter accepts only single valued attributes.");
+                throw new RSBException(StringHelper.GetTypeName(this), "This formatter accepts only single valued attributes.");
             }
             if (aval.Length < 1 || aval[0] == null)
             {
-                throw new RSBException(StringHelper.Ng(this), "The attribute does not exist. This formatter cannot be called with non-existant attributes.");
+                throw new RSBException(StringHelper.GetTypeName(this), "The attribute does not exist. This formatter cannot be called with non-existant attributes.");
             }
             if (param.Length != 1)
             {
-                throw new RSBException(StringHelper.Ng(this), "Formatter accepts only one parameter");
+                throw new RSBException(StringHelper.GetTypeName(this), "Formatter accepts only one parameter");
             }
             // A non-numeric index makes int.Parse throw before bounds are checked.
             int ind = int.Parse(param[0]);
 
-            string[] itemData = StringHelper.O(aval[0], false, "+");
+            string[] itemData = StringHelper.SplitOrNull(aval[0], false, "+");
             // Index is 1-based: for "2*A+5*B", index 1 selects "2*A"; out-of-range indexes throw.
             if (itemData == null || itemData.Length < ind || ind < 1)
             {
-                throw new RSBException(StringHelper.Ng(this), "Index was outside the bounds of the items attribute.");
+                throw new RSBException(StringHelper.GetTypeName(this), "Index was outside the bounds of the items attribute.");
             }
             string inner = itemData[ind - 1];
             //second split is our row
-            string[] splitElem = StringHelper.O(inner, false, "*");
+            string[] splitElem = StringHelper.SplitOrNull(inner, false, "*");
             // An item must split on "*" into exactly two parts, quantity first then name.
             if (splitElem.Length != 2)
             {
-                throw new RSBException(StringHelper.Ng(this), "Format of item indexed is not valid.");
+                throw new RSBException(StringHelper.GetTypeName(this), "Format of item indexed is not valid.");
             }
 
             string itemQuantity;

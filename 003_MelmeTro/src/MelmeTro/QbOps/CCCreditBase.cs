@@ -865,7 +865,7 @@ namespace MelmeTro.QbOps{
 					}else if (GetJobType()==0){
 						message = message + "Add request\r\n" + eobj.GetCardType() + "\r\n";
 					}else{
-						message = message + StringHelper.Ng(this) + " request sent\r\n";
+						message = message + StringHelper.GetTypeName(this) + " request sent\r\n";
 					}
 					StringHelper.WriteLog(ctx, message, logfile);
 				}

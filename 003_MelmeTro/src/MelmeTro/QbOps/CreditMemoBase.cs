@@ -393,7 +393,7 @@ public class CreditMemoBase : QBBase
                 }
                 else
                 {
-                    toWrite += StringHelper.Ng(this) + " request sent\r\n";
+                    toWrite += StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
                 StringHelper.AppendLog(ctx, toWrite, logFile);
             }

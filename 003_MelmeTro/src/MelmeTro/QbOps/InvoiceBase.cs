@@ -893,7 +893,7 @@ public class InvoiceBase : QBBase
                 }
                 else
                 {
-                    toWrite += StringHelper.Ng(this) + " request sent\r\n";
+                    toWrite += StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
                 StringHelper.AppendLog(ctx, toWrite, logFile);
             }

@@ -599,7 +599,7 @@ namespace MelmeTro.QbOps
 				}
 				else 
 				{
-					info = info + StringHelper.Ng(this) + " request sent\r\n";
+					info = info + StringHelper.GetTypeName(this) + " request sent\r\n";
 				}
 				StringHelper.LogToFile(ctx, info, log);
 			}

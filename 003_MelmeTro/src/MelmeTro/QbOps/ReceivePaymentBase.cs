@@ -519,7 +519,7 @@ namespace MelmeTro.QbOps
 				{
 					// Jobs that are neither add nor update log only the type name, with no request
 					// body.
-					reqLog = reqLog + StringHelper.Ng((Object)this) + " request sent\r\n";
+					reqLog = reqLog + StringHelper.GetTypeName((Object)this) + " request sent\r\n";
 				}
 
 				StringHelper.LogToFile(ctx, reqLog, logfile);

@@ -217,7 +217,7 @@ namespace MelmeTro.QbOps
         else if (GetJobType() == 0)
           reqLog += "Add request:" + Environment.NewLine + eobj.getRequest() + Environment.NewLine;
         else
-          reqLog += StringHelper.Ng(this) + " request sent" + Environment.NewLine;
+          reqLog += StringHelper.GetTypeName(this) + " request sent" + Environment.NewLine;
 
         StringHelper.WriteLog(ctx, reqLog, logFile);
       }

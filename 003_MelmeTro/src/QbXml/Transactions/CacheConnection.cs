@@ -398,18 +398,18 @@ internal string ResolveFilePath(string path,bool checkExists) {
     if (StringHelper.IsNullOrEmpty(path)) {
         return path;
     }
-    else if (StringHelper.EJ(path)) {
+    else if (StringHelper.IsAbsolutePath(path)) {
         return path;
     } 
     string mapped = this.MapServerPath(path);
     if (mapped != null) {
         return mapped;
     }
-    string combined = StringHelper.EO(Directory.GetCurrentDirectory(),path);
-    if (checkExists && StringHelper.Et(combined)){
+    string combined = StringHelper.CombinePath(Directory.GetCurrentDirectory(),path);
+    if (checkExists && StringHelper.GetScriptFileName(combined)){
         return combined;
     }
-    else if (StringHelper.EO(combined)){
+    else if (StringHelper.CombinePath(combined)){
         return combined;
     }
     return Path.Combine(Directory.GetParent(Assembly.GetExecutingAssembly().Location).ToString(),path);
@@ -443,7 +443,7 @@ private CacheOptions BuildCacheOptions() {
 
     String cacheOptions = settings.Get("cacheoptions");
     if (cacheOptions != null && cacheOptions.Length > 0) {
-        cacheOptions = StringHelper.A(cacheOptions,"\\s+","");
+        cacheOptions = StringHelper.RegexReplace(cacheOptions,"\\s+","");
         String[] optionList = StringUtil.Em(cacheOptions,",");
         foreach(String option in optionList) {
             if (StringUtil.EA(option,"AutoCommit")) {
@@ -485,7 +485,7 @@ public void SetSetting(string key,string value) {
 
 public void PutSetting(string key,string value) {
     string normalized = key.ToLower();
-    normalized = StringHelper.A(normalized,"\\s+","");
+    normalized = StringHelper.RegexReplace(normalized,"\\s+","");
     if (settings == null) {
         settings = new KeyedStore<string,string>();
     }
@@ -527,7 +527,7 @@ public void LoadRuntimeSettings() {
     if (!file.Exists()) {
         throw new Exception("Loading runtime settings failed. The file specified does not exist. File: " + fileName + ".");
     }
-    String content = StringHelper.Em(fileName);
+    String content = StringHelper.ReadFile(fileName);
     int start,end;
     for (start = 0;start < content.Length;start++) {
         char c = content[start];
@@ -562,7 +562,7 @@ public void LoadDynamicProperties() {
             RSBItem input = e.get_Current();
             string name = input.GetAttr("info:name");
             if (name != null) {
-                name = StringHelper.A(name.ToLower(),"\\s+","");
+                name = StringHelper.RegexReplace(name.ToLower(),"\\s+","");
             } else {
                 continue;
             }
@@ -577,7 +577,7 @@ public void LoadDynamicProperties() {
 public AttributeList<RSBItem> GetInputItems() {
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
     string scriptName = CacheKeyUtil.SysConnection + "." + CacheKeyUtil.ScriptExtension;
-    if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {
+    if (StringHelper.GetScriptFileName(StringHelper.CombinePath(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {
         AttributeList<RSBItem> items = this.LoadSchemaItems(CacheKeyUtil.SysConnection,true);
         using (SnapshotEnumerator<RSBItem> e = items.Enumerate()) {
             while (e.MoveNext()) {
@@ -619,8 +619,8 @@ public string GetCacheConnectionString() {
 private void ValidateLocation() {
     string location = this.GetLocation();
     if (!StringHelper.IsNullOrEmpty(location)) {
-        string directory = StringHelper.Es(location);
-        if (!StringHelper.Et(directory)) {
+        string directory = StringHelper.GetFiles(location);
+        if (!StringHelper.GetScriptFileName(directory)) {
             throw new Exception("The file or the folder provided in the connection string does not exist. Location = " + location);
         }
     }
@@ -630,11 +630,11 @@ internal string GetCacheFilePath() {
     this.ValidateLocation();
     string cachePath = "";
     string location = this.GetLocation();
-    string directory = StringHelper.Es(location);
+    string directory = StringHelper.GetFiles(location);
     string resolved = this.ResolveFilePath(this.GetLocation(),false);
     if (StringHelper.IsNullOrEmpty(directory)) {
         if (!StringHelper.IsNullOrEmpty(resolved)) {
-            StringHelper.EO(resolved,cacheFileName);
+            StringHelper.CombinePath(resolved,cacheFileName);
         } 
         string fileName = "cache.db";
         bool writable = false;  
@@ -673,7 +673,7 @@ internal string GetCacheFilePath() {
         }
         return cachePath;
     } else {
-        return StringHelper.EO(directory,cacheFileName);
+        return StringHelper.CombinePath(directory,cacheFileName);
     }
 }
 
@@ -860,14 +860,14 @@ public AttributeList<RSBItem> LoadSchemaItemsFromScript(string script) {
 
 public string ResolveSchemaScript(string table,bool isTable,bool[] usesGenericScript) { 
     string scriptName = table + "." + CacheKeyUtil.ScriptExtension;
-    string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
+    string scriptPath = StringHelper.CombinePath(this.GetLocation(),scriptName);
     if (new SettingsFile(scriptPath).Exists() || CacheKeyUtil.IsShippedScript(scriptName) || !isTable || !CacheKeyUtil.m(this.GetLocation())) {
         usesGenericScript[0] = false;
         return this.GetFilePath(table,isTable);
     }
     else {
         usesGenericScript[0] = true;
-        return StringHelper.EO(this.GetLocation(),CacheKeyUtil.SysGeneric + "." + CacheKeyUtil.ScriptExtension);
+        return StringHelper.CombinePath(this.GetLocation(),CacheKeyUtil.SysGeneric + "." + CacheKeyUtil.ScriptExtension);
     }
 }
 
@@ -944,12 +944,12 @@ public static string CombinePath(string directory, string name) {
 internal void ResolveSchemaDirectory() { 
     string assemblyDir = null;
     try {
-        string schemaDir = StringHelper.Es(this.GetLocation());
+        string schemaDir = StringHelper.GetFiles(this.GetLocation());
         if (!StringHelper.IsNullOrEmpty(schemaDir)) {
-            string binDir = StringHelper.EO(schemaDir,"bin");
-            if (StringHelper.Es(schemaDir,"*.dll").Length != 0) {
+            string binDir = StringHelper.CombinePath(schemaDir,"bin");
+            if (StringHelper.GetFiles(schemaDir,"*.dll").Length != 0) {
                 assemblyDir = schemaDir;
-            } else if (StringHelper.EO(binDir) && StringHelper.Es(binDir,"*.dll").Length != 0) {
+            } else if (StringHelper.CombinePath(binDir) && StringHelper.GetFiles(binDir,"*.dll").Length != 0) {
                 assemblyDir = binDir;
             }
         }
@@ -972,7 +972,7 @@ public RSBItem GetCurrentItem() {
 internal string ResolveFlagOption(ConfigurationText option) {
     if (option.NameIs("Timeout")) {
         if (option.IsRead()) {
-            return StringHelper.Eq(this.GetTimeoutSeconds());
+            return StringHelper.IntToString(this.GetTimeoutSeconds());
         }
         else {
             this.SetTimeout(option.IntValue());
@@ -992,7 +992,7 @@ internal string ResolveFlagOption(ConfigurationText option) {
 internal void WriteCacheBegin(string table,CacheSchema schema,bool truncate) {
     transactionId = DateTime.Now.ToString("yyyy_MM_dd_HHmmss");
     string script = this.GetFilePath("cache_begin.rsb",false);
-    if (!StringHelper.Et(script)) {
+    if (!StringHelper.GetScriptFileName(script)) {
         return;
     }
     RSBItem item = CacheWriter.m();
@@ -1010,7 +1010,7 @@ internal void WriteCacheBegin(string table,CacheSchema schema,bool truncate) {
 
 internal void WriteCacheEnd(string table,bool success) {
     string script = this.GetFilePath("cache_end.rsb",false);
-    if (!StringHelper.Et(script)) {
+    if (!StringHelper.GetScriptFileName(script)) {
         return;
     }
     RSBItem item = CacheWriter.m();
@@ -1024,7 +1024,7 @@ internal void WriteCacheEnd(string table,bool success) {
 
 internal void WriteCacheInsert(string table, CacheRow row) {
     string script = this.GetFilePath("cache_insert.rsb",false);
-    if (!StringHelper.Et(script)) {
+    if (!StringHelper.GetScriptFileName(script)) {
         return;
     }
     RSBItem item = CacheWriter.m();
@@ -1045,7 +1045,7 @@ internal void WriteCacheInsert(string table, CacheRow row) {
 
 internal void WriteCacheDelete(string table, CacheRow row) {
     string script = this.GetFilePath("cache_delete.rsb",false);
-    if (!StringHelper.Et(script)) {
+    if (!StringHelper.GetScriptFileName(script)) {
         return;
     }
     RSBItem item = CacheWriter.m();
@@ -1087,8 +1087,8 @@ public void TestConnection() {
         return;
     }
     string scriptName = CacheKeyUtil.SysConnection + "." + CacheKeyUtil.ScriptExtension;
-    if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {
-        string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
+    if (StringHelper.GetScriptFileName(StringHelper.CombinePath(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {
+        string scriptPath = StringHelper.CombinePath(this.GetLocation(),scriptName);
         this.ExecuteCommand(scriptPath,null,0, RequestType.Test);
     }
     else {
@@ -1257,15 +1257,15 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
     }
     else {
         string baseDir = this.ResolveFilePath(this.GetLocation(),false);
-        string scriptName = StringHelper.Et(engineConnection.GetContext(),script);
-        string scriptPath = StringHelper.EO(baseDir,scriptName);
-        if (StringHelper.Et(scriptPath)) {
+        string scriptName = StringHelper.GetScriptFileName(engineConnection.GetContext(),script);
+        string scriptPath = StringHelper.CombinePath(baseDir,scriptName);
+        if (StringHelper.GetScriptFileName(scriptPath)) {
             engineConnection.RunScript(scriptPath);
         }
         else {
             string embedded = PairHolder.mR(scriptName.ToUpper());
             if (StringHelper.IsNullOrEmpty(embedded)) {
-                throw new Exception(StringHelper.Ez("Script {0} not found.",scriptName));
+                throw new Exception(StringHelper.FormatInvariant("Script {0} not found.",scriptName));
             }
             RSBContext context = engineConnection.GetContext();
             QbSessionScope scope = ((QbRequestContext)context).EC();
@@ -1315,7 +1315,7 @@ internal string BuildConnectionString(bool includeHidden) {
         if (builder.Length > 0) {
             builder.Append(";");
         }
-        builder.Append(StringHelper.Ez("{0}={1}",key,value));
+        builder.Append(StringHelper.FormatInvariant("{0}={1}",key,value));
     }
     return builder.ToString();
 }
@@ -1404,8 +1404,8 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
                     names.Add(name.ToUpper());                
                 }
             }
-            if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptFile)) || CacheKeyUtil.IsShippedScript(scriptFile.ToUpper())) {
-                string scriptPath = StringHelper.EO(this.GetLocation(),scriptFile);
+            if (StringHelper.GetScriptFileName(StringHelper.CombinePath(this.GetLocation(),scriptFile)) || CacheKeyUtil.IsShippedScript(scriptFile.ToUpper())) {
+                string scriptPath = StringHelper.CombinePath(this.GetLocation(),scriptFile);
                 if (!StringHelper.IsNullOrEmpty(pattern)) {
                     parameters.Put("TableName",pattern);
                 }                
@@ -1609,7 +1609,7 @@ private SchemaKind ParseMethods(string methods) {
     }
     else {
         if (methods.Contains(",")) {
-            String[] parts = StringHelper.O(methods,true,", ");
+            String[] parts = StringHelper.SplitOrNull(methods,true,", ");
             for(int i = 0; i < parts.Length; i++) {
                 String part = parts[i];
                 list.Add(part.ToUpper());
@@ -1638,7 +1638,7 @@ private SchemaKind ParseMethods(string methods) {
 }
 
 private AttributeList<RSBItem> GetScriptFiles() {
-    string directory = StringHelper.Es(this.GetLocation());
+    string directory = StringHelper.GetFiles(this.GetLocation());
     AttributeList<RSBItem> files = new AttributeList<RSBItem>();
     if (directory != null && !directory.Equals("")) {
         DirectoryInfo info = new DirectoryInfo(directory);
@@ -1693,7 +1693,7 @@ public AttributeList<RSBItem> GetSchemaColumnItems(string table) {
     }
     else if (tableType == TableKind.anr) {
         string pseudoColumns = QuickBooksDefaults.Store.GetConstant("PseudoColumns");
-        string[] names = StringHelper.O(pseudoColumns,true,",");
+        string[] names = StringHelper.SplitOrNull(pseudoColumns,true,",");
         for(int r = 0;r < names.Length;r++) {
             string name = names[r];
             result.Add(CacheKeyUtil.K(table,name,0,"string",false,false));
@@ -1818,7 +1818,7 @@ public AttributeList<RSBItem> BuildColumnItems(string table,AttributeList<RSBIte
 public AttributeList<RSBItem> GetTableColumnItems(string table) {
     AttributeList<RSBItem> columns = new AttributeList<RSBItem>();
     string scriptName = CacheKeyUtil.SysTableColumns + "." + CacheKeyUtil.ScriptExtension;
-    string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
+    string scriptPath = StringHelper.CombinePath(this.GetLocation(),scriptName);
     ParameterMap parameters = new ParameterMap();
     parameters.Put("TableName",table); 
     DbConnection2 cacheConnection = null;
@@ -1860,8 +1860,8 @@ private void Disconnect() {
     message.Append("Executed sys_disconnect: ");
     long start = ClockUtil.NowMillis();
     string scriptName = CacheKeyUtil.SysDisconnect + "." + CacheKeyUtil.ScriptExtension;
-    if (StringHelper.Et(StringHelper.EO(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {        
-        string scriptPath = StringHelper.EO(this.GetLocation(),scriptName);
+    if (StringHelper.GetScriptFileName(StringHelper.CombinePath(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {        
+        string scriptPath = StringHelper.CombinePath(this.GetLocation(),scriptName);
         ParameterMap parameters = new ParameterMap();
         try {
             this.ExecuteCommand(scriptPath,parameters,0,RequestType.Disconnect);
@@ -1897,7 +1897,7 @@ protected internal bool ReplaceTableRows(DbConnection2 connection, string table,
                 tableName = "tablename = '" + tableName.Replace("'","''") + "'";
             }
             String format = "DELETE FROM {0} WHERE ({1})";
-            sql = StringHelper.Ez(format,connection.q(table),tableName);
+            sql = StringHelper.FormatInvariant(format,connection.q(table),tableName);
             DbOperations.A(connection,sql);
         }
         success = this.InsertCachedRows(connection,table,rows);

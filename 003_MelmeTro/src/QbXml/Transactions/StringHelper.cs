@@ -57,7 +57,7 @@ namespace QbXml.Transactions
 		public static string Format(bool b) { return BoolToString(b); }
 
 		/// <summary>The number as text (invariant culture).</summary>
-		public static string Eq(int i) { return i.ToString(CultureInfo.InvariantCulture); }
+		public static string IntToString(int i) { return i.ToString(CultureInfo.InvariantCulture); }
 
 		/// <summary>The whole number in the text, or the default when there is none.</summary>
 		public static int ToInt(string s, int defaultValue)
@@ -92,10 +92,10 @@ namespace QbXml.Transactions
 		public static string Replace(string s, string oldValue, string newValue) { return s == null ? null : s.Replace(oldValue, newValue); }
 
 		/// <summary>Replaces every match of the regular expression.</summary>
-		public static string A(string s, string pattern, string replacement) { return s == null ? null : Regex.Replace(s, pattern, replacement); }
+		public static string RegexReplace(string s, string pattern, string replacement) { return s == null ? null : Regex.Replace(s, pattern, replacement); }
 
 		/// <summary>string.Format with the invariant culture.</summary>
-		public static string Ez(string format, params object[] args) { return string.Format(CultureInfo.InvariantCulture, format, args); }
+		public static string FormatInvariant(string format, params object[] args) { return string.Format(CultureInfo.InvariantCulture, format, args); }
 
 		/// <summary>Escapes &amp;, &lt;, &gt;, quotes and apostrophes for XML text; null gives "".</summary>
 		public static string EscapeXml(string s) { return s == null ? "" : SecurityElement.Escape(s); }
@@ -118,7 +118,7 @@ namespace QbXml.Transactions
 		/// Splits on any of the delimiter characters; with trim set, parts are trimmed and empty
 		/// ones dropped. Null or "" gives null (nothing to split).
 		/// </summary>
-		public static string[] O(string s, bool trim, string delimiters)
+		public static string[] SplitOrNull(string s, bool trim, string delimiters)
 		{
 			if (string.IsNullOrEmpty(s)) return null;
 			string[] parts = s.Split(delimiters.ToCharArray());
@@ -134,39 +134,39 @@ namespace QbXml.Transactions
 		/// <summary>As O, but null or "" gives an empty array.</summary>
 		public static string[] Split(string s, bool trim, string delimiters)
 		{
-			string[] parts = O(s, trim, delimiters);
+			string[] parts = SplitOrNull(s, trim, delimiters);
 			return parts == null ? new string[0] : parts;
 		}
 
 		/// <summary>The UTF-8 bytes of the text.</summary>
-		public static byte[] Nv(string s) { return Encoding.UTF8.GetBytes(s ?? ""); }
+		public static byte[] GetUtf8Bytes(string s) { return Encoding.UTF8.GetBytes(s ?? ""); }
 		/// <summary>The bytes as Base64 text.</summary>
-		public static string Nh(byte[] bytes) { return Convert.ToBase64String(bytes); }
+		public static string ToBase64(byte[] bytes) { return Convert.ToBase64String(bytes); }
 		/// <summary>The bytes read as UTF-8 text; null gives "".</summary>
-		public static string NJ(byte[] bytes) { return bytes == null ? "" : Encoding.UTF8.GetString(bytes); }
+		public static string GetUtf8String(byte[] bytes) { return bytes == null ? "" : Encoding.UTF8.GetString(bytes); }
 		/// <summary>The bytes read in the named encoding; null gives "".</summary>
-		public static string NE(byte[] bytes, string encoding) { return bytes == null ? "" : Encoding.GetEncoding(encoding).GetString(bytes); }
+		public static string GetStringInEncoding(byte[] bytes, string encoding) { return bytes == null ? "" : Encoding.GetEncoding(encoding).GetString(bytes); }
 		/// <summary>Decodes a form-encoded (URL-encoded) body.</summary>
-		public static string NK(string s) { return s == null ? null : HttpUtility.UrlDecode(s); }
+		public static string UrlDecode(string s) { return s == null ? null : HttpUtility.UrlDecode(s); }
 
 		#endregion
 
 		#region Names and errors
 
 		/// <summary>The class name of the object, used as an error code and in log lines ("X request sent").</summary>
-		public static string Ng(object o) { return o.GetType().Name; }
-		public static string GetClassName(object o) { return Ng(o); }
-		public static string GetObjectName(object o) { return Ng(o); }
-		public static string getOpName(object o) { return Ng(o); }
-		public static string GetName(object o) { return Ng(o); }
-		public static string JobToString(object o) { return Ng(o); }
-		public static string DisplayJobName(object o) { return Ng(o); }
-		public static string GetJobTypeString(object o) { return Ng(o); }
-		public static string GetSourceTypeName(object o) { return Ng(o); }
-		public static string GetJobInfo(object o) { return Ng(o); }
-		public static string GetBaseName(object o) { return Ng(o); }
-		public static string GetMethodName(object o) { return Ng(o); }
-		public static string UpperCaseFirstChar(object o) { return Ng(o); }
+		public static string GetTypeName(object o) { return o.GetType().Name; }
+		public static string GetClassName(object o) { return GetTypeName(o); }
+		public static string GetObjectName(object o) { return GetTypeName(o); }
+		public static string getOpName(object o) { return GetTypeName(o); }
+		public static string GetName(object o) { return GetTypeName(o); }
+		public static string JobToString(object o) { return GetTypeName(o); }
+		public static string DisplayJobName(object o) { return GetTypeName(o); }
+		public static string GetJobTypeString(object o) { return GetTypeName(o); }
+		public static string GetSourceTypeName(object o) { return GetTypeName(o); }
+		public static string GetJobInfo(object o) { return GetTypeName(o); }
+		public static string GetBaseName(object o) { return GetTypeName(o); }
+		public static string GetMethodName(object o) { return GetTypeName(o); }
+		public static string UpperCaseFirstChar(object o) { return GetTypeName(o); }
 		public static string GetMessage(Exception e) { return e.Message; }
 		public static string ToString(Exception e) { return e.Message; }
 		public static string ThrowableToString(Exception e) { return e.Message; }
@@ -275,32 +275,32 @@ namespace QbXml.Transactions
 		public static void WriteDataToFile(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
 
 		/// <summary>The whole content of the file.</summary>
-		public static string Em(string path) { return File.ReadAllText(path); }
+		public static string ReadFile(string path) { return File.ReadAllText(path); }
 
 		/// <summary>True when the path names an existing file or folder.</summary>
-		public static bool Et(string path) { return !string.IsNullOrEmpty(path) && (File.Exists(path) || Directory.Exists(path)); }
+		public static bool GetScriptFileName(string path) { return !string.IsNullOrEmpty(path) && (File.Exists(path) || Directory.Exists(path)); }
 
 		/// <summary>True when the folder exists.</summary>
-		public static bool EO(string path) { return !string.IsNullOrEmpty(path) && Directory.Exists(path); }
+		public static bool CombinePath(string path) { return !string.IsNullOrEmpty(path) && Directory.Exists(path); }
 
 		/// <summary>The two path parts joined.</summary>
-		public static string EO(string directory, string name) { return Path.Combine(directory ?? "", name); }
+		public static string CombinePath(string directory, string name) { return Path.Combine(directory ?? "", name); }
 
 		/// <summary>True when the path is absolute.</summary>
-		public static bool EJ(string path) { return Path.IsPathRooted(path); }
+		public static bool IsAbsolutePath(string path) { return Path.IsPathRooted(path); }
 
 		/// <summary>The folder a location names: the location itself when it is a folder, else the folder of the file.</summary>
-		public static string Es(string location)
+		public static string GetFiles(string location)
 		{
 			if (string.IsNullOrEmpty(location) || Directory.Exists(location)) return location;
 			return Path.GetDirectoryName(location);
 		}
 
 		/// <summary>The files in the folder matching the pattern (e.g. "*.dll").</summary>
-		public static string[] Es(string directory, string pattern) { return Directory.GetFiles(directory, pattern); }
+		public static string[] GetFiles(string directory, string pattern) { return Directory.GetFiles(directory, pattern); }
 
 		/// <summary>The file name of a table script: the name given, with ".rsd" added when it has no extension.</summary>
-		public static string Et(RSBContext ctx, string script)
+		public static string GetScriptFileName(RSBContext ctx, string script)
 		{
 			string name = Path.GetFileName(script);
 			return Path.HasExtension(name) ? name : name + ".rsd";

@@ -370,7 +370,7 @@ namespace MelmeTro.oputils.oauth {
 		private string getRandomNonce() {
 		  byte[] bytes = new byte[4];
 		  OAuth.random.GetBytes(bytes);
-		  var tString = StringHelper.Nh(bytes);
+		  var tString = StringHelper.ToBase64(bytes);
 		  return tString;
 		}
 
@@ -481,7 +481,7 @@ namespace MelmeTro.oputils.oauth {
 		    if (tUrl.Length > 0) {
 		      tUrl += "&";
 		    }
-		    tUrl += StringHelper.NJ(tHTTP.GetBody());
+		    tUrl += StringHelper.GetUtf8String(tHTTP.GetBody());
 		  }
 
 		  if (tUrl.Length > 0) {
@@ -536,15 +536,15 @@ namespace MelmeTro.oputils.oauth {
 		    setParam("oauth_timestamp", timestamp + getSecondsSinceEpoch());
 		    setParam("oauth_nonce", getRandomNonce());
 
-		    byte[] tURLbytes = StringHelper.Nv(Do_Normalize(tMethod, tURL));
+		    byte[] tURLbytes = StringHelper.GetUtf8Bytes(Do_Normalize(tMethod, tURL));
 
 		    if (signatureMethod == SIGMETHOD_HMAC_SHA1) {
 		      // The HMAC key is the client secret and the token secret joined by "&". The "&"
 		      // stays even when the token secret is empty.
-		      byte[] tSecret = StringHelper.Nv(GetClientSecret() + "&" + GetTokenSecret());
+		      byte[] tSecret = StringHelper.GetUtf8Bytes(GetClientSecret() + "&" + GetTokenSecret());
 		      try {
 		        setParam("oauth_signature",
-		                StringHelper.Nh(
+		                StringHelper.ToBase64(
 		                        HmacComputer.ComputeHmac(
 		                                        System.Security.Cryptography.HashAlgorithm.Create("SHA1"),
 		                                        HmacComputer.PadKey(System.Security.Cryptography.HashAlgorithm.Create("SHA1"), tSecret),
@@ -618,7 +618,7 @@ namespace MelmeTro.oputils.oauth {
 		/// request failed and there is no body, the original exception is rethrown at once.
 		/// </summary>
 		private void Do_Parse(IPWorksSSLException tIPPE) {
-		  string body = StringHelper.NE(tHTTP.GetResponseBody(), "utf-8");
+		  string body = StringHelper.GetStringInEncoding(tHTTP.GetResponseBody(), "utf-8");
 	
 		  if (tIPPE!=null && StringHelper.IsNullOrEmpty(body)) {
 			throw tIPPE;
@@ -642,7 +642,7 @@ namespace MelmeTro.oputils.oauth {
 		      tParams.Add(new OAuthParam(name, value, false));
 		    }
 		  } else {
-		    body = StringHelper.NK(body);
+		    body = StringHelper.UrlDecode(body);
 		    LineItemGroupList tAuthParams = new LineItemGroupList();
 		    Do_Split(body, "&", tAuthParams);
 		    LineItemGroupList tAuthParamParts = new LineItemGroupList();
@@ -762,7 +762,7 @@ namespace MelmeTro.oputils.oauth {
 		      }
 		    }
 		    if (tString.GetLength() > 0) {
-		      tHTTP.SetBody(StringHelper.Nv(StringUtil.u(tString, 0, tString.GetLength() - 1)));
+		      tHTTP.SetBody(StringHelper.GetUtf8Bytes(StringUtil.u(tString, 0, tString.GetLength() - 1)));
 		    } else {
 		      tHTTP.SetBodyText("");
 		    }
