@@ -169,13 +169,13 @@ private static SchemaCache GetGlobalSchemaCache(string key,int duration) {
     string lowerKey = key.ToLower();
     lock (SyncRoot) {
         SchemaCache cache = SchemaCaches.Get(lowerKey);
-        if (cache == null || cache.E(duration)) {
+        if (cache == null || cache.IsOlderThan(duration)) {
             cache = new SchemaCache();
             SchemaCaches.Put(lowerKey,cache);
         }
 
         foreach (string k in SchemaCaches.Keys()){
-            if (SchemaCaches.Get(k).E(duration)) {
+            if (SchemaCaches.Get(k).IsOlderThan(duration)) {
                 SchemaCaches.Remove(k);
             }
         }
@@ -191,7 +191,7 @@ private SchemaCache GetSchemaCache(string key,int duration) {
     if ("global".Equals(scope.ToLower())) {
         return GetGlobalSchemaCache(key,duration);
     }
-    if (defaultSchemaCache == null || defaultSchemaCache.E(duration)) {
+    if (defaultSchemaCache == null || defaultSchemaCache.IsOlderThan(duration)) {
         defaultSchemaCache = new SchemaCache();
     }
     return  defaultSchemaCache;
@@ -205,10 +205,10 @@ private AttributeList<RSBItem> GetCachedColumns(string scope,string table,Schema
         return null;
     }
     if (access == SchemaCatalog.CatalogAccess.kU) {
-        columns = cache.pj.Get(table.ToUpper());
+        columns = cache.MetadataColumns.Get(table.ToUpper());
     }
     else {
-        columns = cache.K.Get(table.ToUpper());
+        columns = cache.Columns.Get(table.ToUpper());
     }
     if (columns != null) {
         columns = CacheKeyUtil.CopyItems(columns);
@@ -229,19 +229,19 @@ private RSBItem GetCachedTable(string scope,string table,SchemaCatalog.CatalogAc
     RSBItem item = null;
 
     if (kind == SchemaKind.Table ){
-        if (access == SchemaCatalog.CatalogAccess.kT) {
-            item = cache.pk.Get(key);
+        if (access == SchemaCatalog.CatalogAccess.Metadata) {
+            item = cache.Tables.Get(key);
         }
         else if (access == SchemaCatalog.CatalogAccess.kU) {
-            item = cache.pl.Get(key);
+            item = cache.TableMetadata.Get(key);
         }
     }
     else if (kind == SchemaKind.View){
-        if (access == SchemaCatalog.CatalogAccess.kT) {
-            item = cache.N.Get(key);
+        if (access == SchemaCatalog.CatalogAccess.Metadata) {
+            item = cache.Views.Get(key);
         }
         else if (access == SchemaCatalog.CatalogAccess.kU) {
-            item = cache.i.Get(key);
+            item = cache.ViewMetadata.Get(key);
         }
     }
     
@@ -265,10 +265,10 @@ private void StoreCachedColumns(string scope,string table,AttributeList<RSBItem>
             return;
         }
         if (access == SchemaCatalog.CatalogAccess.kU) {
-            cache.pj.Put(table.ToUpper(),columns);
+            cache.MetadataColumns.Put(table.ToUpper(),columns);
         }
         else{
-            cache.K.Put(table.ToUpper(),columns);
+            cache.Columns.Put(table.ToUpper(),columns);
         }
     }
 }
@@ -284,19 +284,19 @@ private void StoreCachedTable(string scope,string table,RSBItem item,SchemaCatal
     lock (cache) {
         string key = table.ToUpper();
         if (kind == SchemaKind.Table ) {
-            if (access == SchemaCatalog.CatalogAccess.kT) {
-                cache.pk.Put(key,item);            
+            if (access == SchemaCatalog.CatalogAccess.Metadata) {
+                cache.Tables.Put(key,item);            
             }
             else if (access == SchemaCatalog.CatalogAccess.kU) {
-                cache.pl.Put(key,item);            
+                cache.TableMetadata.Put(key,item);            
             }
         }
         else if (kind == SchemaKind.View){
-            if (access == SchemaCatalog.CatalogAccess.kT) {
-                cache.N.Put(key,item);            
+            if (access == SchemaCatalog.CatalogAccess.Metadata) {
+                cache.Views.Put(key,item);            
             }
             else if (access == SchemaCatalog.CatalogAccess.kU) {
-                cache.i.Put(key,item);            
+                cache.ViewMetadata.Put(key,item);            
             }
         }
     }
@@ -1357,7 +1357,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
         AttributeList<RSBItem> tables = new AttributeList<RSBItem>();
         AttributeList<RSBItem> metadata = new AttributeList<RSBItem>();
         List<string> names = new List<string>();
-        RSBItem cachedTable = this.GetCachedTable(connectionSignature,pattern,SchemaCatalog.CatalogAccess.kT,kind,SchemaCacheDuration);
+        RSBItem cachedTable = this.GetCachedTable(connectionSignature,pattern,SchemaCatalog.CatalogAccess.Metadata,kind,SchemaCacheDuration);
         RSBItem cachedMetadata = this.GetCachedTable(connectionSignature,pattern,SchemaCatalog.CatalogAccess.kU,kind,SchemaCacheDuration);
         if (cachedTable != null && cachedMetadata != null) {
             metadata.Add(cachedMetadata);
@@ -1464,7 +1464,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
                     if (!ColumnNameComparer.AreEqual(tableName,name)) {
                         continue;
                     }
-                    this.StoreCachedTable(connectionSignature,tableName,table,SchemaCatalog.CatalogAccess.kT,kind,SchemaCacheDuration);
+                    this.StoreCachedTable(connectionSignature,tableName,table,SchemaCatalog.CatalogAccess.Metadata,kind,SchemaCacheDuration);
                     if (!StringHelper.IsNullOrEmpty(pattern) && !ColumnNameComparer.AreEqual(tableName,pattern)) {                
                         continue;
                     }
@@ -1672,7 +1672,7 @@ private AttributeList<RSBItem> GetScriptFiles() {
 }
 
 public AttributeList<RSBItem> GetCommandItems(string table) {
-    AttributeList<RSBItem> items = this.QueryColumnSchema(table,SchemaCatalog.CatalogAccess.kT);
+    AttributeList<RSBItem> items = this.QueryColumnSchema(table,SchemaCatalog.CatalogAccess.Metadata);
     return items;
 }
 
@@ -1703,9 +1703,9 @@ public AttributeList<RSBItem> GetSchemaColumnItems(string table) {
 }
 
 public AttributeList<RSBItem> GetColumnsForKind(string table,int kind) {
-    SchemaCatalog.CatalogAccess access = SchemaCatalog.CatalogAccess.kT;     
+    SchemaCatalog.CatalogAccess access = SchemaCatalog.CatalogAccess.Metadata;     
     if (kind == 0) {
-        access = SchemaCatalog.CatalogAccess.kT;
+        access = SchemaCatalog.CatalogAccess.Metadata;
     } 
     else if (kind == 1) {
         access = SchemaCatalog.CatalogAccess.kU;
@@ -1724,14 +1724,14 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
     TableKind tableType;
     long end;
     try {
-        cachedColumns = this.GetCachedColumns(connectionSignature,table,SchemaCatalog.CatalogAccess.kT,SchemaCacheDuration);
+        cachedColumns = this.GetCachedColumns(connectionSignature,table,SchemaCatalog.CatalogAccess.Metadata,SchemaCacheDuration);
         cachedMetadata = this.GetCachedColumns(connectionSignature,table,SchemaCatalog.CatalogAccess.kU,SchemaCacheDuration);
         if (cachedColumns != null && cachedMetadata != null) {
             if (ResultCache != null) {
                 ResultCache.MetadataByTable.Put(table.ToLower(),cachedMetadata);
                 ResultCache.ColumnsByTable.Put(table.ToLower(),cachedColumns); 
             }
-            if (access == SchemaCatalog.CatalogAccess.kT) {
+            if (access == SchemaCatalog.CatalogAccess.Metadata) {
                 result = cachedColumns;
             }
             else {
@@ -1754,7 +1754,7 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
                 ResultCache.MetadataByTable.Put(table.ToLower(),metadata);
                 ResultCache.ColumnsByTable.Put(table.ToLower(),columns);
             }
-            this.StoreCachedColumns(connectionSignature,table,columns,SchemaCatalog.CatalogAccess.kT,SchemaCacheDuration);
+            this.StoreCachedColumns(connectionSignature,table,columns,SchemaCatalog.CatalogAccess.Metadata,SchemaCacheDuration);
             this.StoreCachedColumns(connectionSignature,table,metadata,SchemaCatalog.CatalogAccess.kU,SchemaCacheDuration);
             if (access == SchemaCatalog.CatalogAccess.kU) {
                 result = metadata;

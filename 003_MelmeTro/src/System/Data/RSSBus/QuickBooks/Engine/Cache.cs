@@ -435,15 +435,15 @@ namespace QbXml.Transactions
 	internal class SchemaCache
 	{
 		private readonly DateTime created = DateTime.Now;
-		public KeyedStore<string, AttributeList<RSBItem>> pj = new KeyedStore<string, AttributeList<RSBItem>>();
-		public KeyedStore<string, AttributeList<RSBItem>> K = new KeyedStore<string, AttributeList<RSBItem>>();
-		public KeyedStore<string, RSBItem> pk = new KeyedStore<string, RSBItem>();
-		public KeyedStore<string, RSBItem> pl = new KeyedStore<string, RSBItem>();
-		public KeyedStore<string, RSBItem> N = new KeyedStore<string, RSBItem>();
-		public KeyedStore<string, RSBItem> i = new KeyedStore<string, RSBItem>();
+		public KeyedStore<string, AttributeList<RSBItem>> MetadataColumns = new KeyedStore<string, AttributeList<RSBItem>>();
+		public KeyedStore<string, AttributeList<RSBItem>> Columns = new KeyedStore<string, AttributeList<RSBItem>>();
+		public KeyedStore<string, RSBItem> Tables = new KeyedStore<string, RSBItem>();
+		public KeyedStore<string, RSBItem> TableMetadata = new KeyedStore<string, RSBItem>();
+		public KeyedStore<string, RSBItem> Views = new KeyedStore<string, RSBItem>();
+		public KeyedStore<string, RSBItem> ViewMetadata = new KeyedStore<string, RSBItem>();
 
 		/// <summary>Whether the entries are older than the duration in seconds.</summary>
-		public bool E(int duration) { return (DateTime.Now - created).TotalSeconds > duration; }
+		public bool IsOlderThan(int duration) { return (DateTime.Now - created).TotalSeconds > duration; }
 	}
 
 	/// <summary>New items and item lists.</summary>

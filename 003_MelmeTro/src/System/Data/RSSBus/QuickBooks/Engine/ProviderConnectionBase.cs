@@ -197,7 +197,7 @@ namespace QbXml.Transactions
 	/// <summary>The sys_ tables: sys_tables and sys_tablecolumns, from the provider's table definitions.</summary>
 	public class SchemaCatalog
 	{
-		public enum CatalogAccess { kT, kU }
+		public enum CatalogAccess { Metadata, kU }
 
 		private readonly CacheConnection connection;
 
