@@ -75,13 +75,11 @@ namespace nsoftware.InQB {
 		/// reaches the caller unwrapped. Only setters and actions convert it to InQBException.
 		/// </summary>
 		public string GetBillingAddress() {
-			string R = m_ESalesOrder.GetXElement();
-			return R;
+			return m_ESalesOrder.GetXElement();
 		}
 
 		public string GetShippingAddress() {
-			string R = m_ESalesOrder.GetSupportedVersions();
-			return R;
+			return m_ESalesOrder.GetSupportedVersions();
 		}
 
 		/// <summary>
@@ -97,13 +95,11 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetCustomerCode() {
-			string R = ((TransactionBase)m_ESalesOrder).GetXPathText();
-			return R;
+			return ((TransactionBase)m_ESalesOrder).GetXPathText();
 		}
 
 		public string GetCustomerName() {
-			string R = m_ESalesOrder.GetCustomerMessageListId();
-			return R;
+			return m_ESalesOrder.GetCustomerMessageListId();
 		}
 
 		public void SetShippingAddress(string value) {
@@ -115,8 +111,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetCurrency() {
-			string R = m_ESalesOrder.GetCustomerMessageFullName();
-			return R;
+			return m_ESalesOrder.GetCustomerMessageFullName();
 		}
 
 		public void SetCustomerCode(string value) {
@@ -128,8 +123,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetPaymentTerms() {
-			string R = ((TransactionBase)m_ESalesOrder).QueryDataExt();
-			return R;
+			return ((TransactionBase)m_ESalesOrder).QueryDataExt();
 		}
 
 		public void SetCustomerName(string value) {
@@ -141,8 +135,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetShipMethod() {
-			string R = ((TransactionBase)m_ESalesOrder).GetCompanyFileName();
-			return R;
+			return ((TransactionBase)m_ESalesOrder).GetCompanyFileName();
 		}
 
 		public void SetCurrency(string value) {
@@ -154,8 +147,7 @@ namespace nsoftware.InQB {
 		}
 
 		public bool GetIsTaxable() {
-			bool R = ((TransactionQuery)m_ESalesOrder).IsIncludeLinkedTxns();
-			return R;
+			return ((TransactionQuery)m_ESalesOrder).IsIncludeLinkedTxns();
 		}
 
 		public void SetIsTaxable(bool value) {
@@ -167,13 +159,11 @@ namespace nsoftware.InQB {
 		}
 
 		public bool GetIsPosted() {
-			bool R = m_ESalesOrder.GetXText();
-			return R;
+			return m_ESalesOrder.GetXText();
 		}
 
 		public bool GetIsClosed() {
-			bool R = m_ESalesOrder.GetIsToBePrinted();
-			return R;
+			return m_ESalesOrder.GetIsToBePrinted();
 		}
 
 		public void SetIsPosted(bool value) {
@@ -205,8 +195,7 @@ namespace nsoftware.InQB {
 		}
 
 		public int GetItemCount() {
-			int R = m_ESalesOrder.GetLineItems().Count;
-			return R;
+			return m_ESalesOrder.GetLineItems().Count;
 		}
 
 		public string GetLineOption(int index) {
@@ -226,8 +215,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineTag(int index) {
-			string R = ((OptionalField)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).GetOwner();
-			return R;
+			return ((OptionalField)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).GetOwner();
 		}
 
 		public void SetLineTag(int index, string value) {
@@ -239,8 +227,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineNote(int index) {
-			string R = ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).GetOwner();
-			return R;
+			return ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).GetOwner();
 		}
 
 		public void SetLineNote(int index, string value) {
@@ -252,8 +239,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineUnit(int index) {
-			string R = ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).OwnerHasId();
-			return R;
+			return ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).OwnerHasId();
 		}
 
 		public void SetLineUnit(int index, string value) {
@@ -265,8 +251,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineCode(int index) {
-			string R = ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).OwnerHasName();
-			return R;
+			return ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).OwnerHasName();
 		}
 
 		public void SetLineCode(int index, string value) {
@@ -278,8 +263,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineDescription(int index) {
-			string R = ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).OwnerHasKey();
-			return R;
+			return ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).OwnerHasKey();
 		}
 
 		public void SetLineDescription(int index, string value) {
@@ -291,8 +275,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineSku(int index) {
-			string R = ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).OwnerLacksValue();
-			return R;
+			return ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).OwnerLacksValue();
 		}
 
 		public void SetLineSku(int index, string value) {
@@ -304,8 +287,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineLabel(int index) {
-			string R = ((SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).GetOwner();
-			return R;
+			return ((SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).GetOwner();
 		}
 
 		public void SetLineLabel(int index, string value) {
@@ -317,8 +299,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineColor(int index) {
-			string R = ((SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).OwnerHasId();
-			return R;
+			return ((SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).OwnerHasId();
 		}
 
 		public void SetLineColor(int index, string value) {
@@ -346,8 +327,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineMaterial(int index) {
-			string R = ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).GetOrdinal();
-			return R;
+			return ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).GetOrdinal();
 		}
 
 		public void SetLineMaterial(int index, string value) {
@@ -359,8 +339,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineFinish(int index) {
-			string R = ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).MarkModified();
-			return R;
+			return ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).MarkModified();
 		}
 
 		public void SetLineFinish(int index, string value) {
@@ -372,8 +351,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineStyle(int index) {
-			string R = ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).IsModified();
-			return R;
+			return ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).IsModified();
 		}
 
 		public void SetLineStyle(int index, string value) {
@@ -385,8 +363,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineGrade(int index) {
-			string R = ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).MarkForced();
-			return R;
+			return ((StandardLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).MarkForced();
 		}
 
 		public void SetLineGrade(int index, string value) {
@@ -398,8 +375,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineBatch(int index) {
-			string R = ((SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).IsForced();
-			return R;
+			return ((SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).IsForced();
 		}
 
 		public void SetLineBatch(int index, string value) {
@@ -411,8 +387,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineLot(int index) {
-			string R = ((SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).OwnerHasKey();
-			return R;
+			return ((SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).OwnerHasKey();
 		}
 
 		public void SetLineLot(int index, string value) {
@@ -424,8 +399,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineSerial(int index) {
-			string R = ((ItemLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).OwnerLacksValue();
-			return R;
+			return ((ItemLineItem)(SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).OwnerLacksValue();
 		}
 
 		public void SetLineSerial(int index, string value) {
@@ -437,8 +411,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineRevision(int index) {
-			string R = ((SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).GetItemGroupName();
-			return R;
+			return ((SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).GetItemGroupName();
 		}
 
 		public void SetLineRevision(int index, string value) {
@@ -450,8 +423,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineVersion(int index) {
-			string R = ((SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).GetItemGroupRef();
-			return R;
+			return ((SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).GetItemGroupRef();
 		}
 
 		public void SetLineVersion(int index, string value) {
@@ -463,8 +435,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetLineOrigin(int index) {
-			string R = ((SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).GetOrdinal();
-			return R;
+			return ((SalesOrderLine)m_ESalesOrder.GetLineItems()[index]).GetOrdinal();
 		}
 
 		public int GetLineQuantity(int index) {
@@ -497,33 +468,27 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetChargeCode(int index) {
-			string R = ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).GetOrdinal();
-			return R;
+			return ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).GetOrdinal();
 		}
 
 		public string GetChargeLabel(int index) {
-			string R = ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).IsModified();
-			return R;
+			return ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).IsModified();
 		}
 
 		public string GetChargeNote(int index) {
-			string R = ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).MarkModified();
-			return R;
+			return ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).MarkModified();
 		}
 
 		public string GetChargeRate(int index) {
-			string R = ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).OwnerHasKey();
-			return R;
+			return ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).OwnerHasKey();
 		}
 
 		public string GetChargeAmount(int index) {
-			string R = ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).OwnerLacksValue();
-			return R;
+			return ((LinkedTransaction)m_ESalesOrder.GetShipMethodListId()[index]).OwnerLacksValue();
 		}
 
 		public int GetDiscountPercent() {
-			int R = m_ESalesOrder.ResetMessageSetId();
-			return R;
+			return m_ESalesOrder.ResetMessageSetId();
 		}
 
 		/// <summary>
@@ -539,8 +504,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetOrderDate() {
-			string R = m_ESalesOrder.GetMemo();
-			return R;
+			return m_ESalesOrder.GetMemo();
 		}
 
 		public void SetPaymentTerms(string value) {
@@ -552,8 +516,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetOrderDateText() {
-			string R = m_ESalesOrder.GetCompanyFileName();
-			return R;
+			return m_ESalesOrder.GetCompanyFileName();
 		}
 
 		public void SetOrderDateText(string value) {
@@ -565,8 +528,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetOrderReference() {
-			string R = m_ESalesOrder.QueryDataExt();
-			return R;
+			return m_ESalesOrder.QueryDataExt();
 		}
 
 		public void SetOrderReference(string value) {
@@ -586,13 +548,11 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetNotes() {
-			string R = m_ESalesOrder.GetMessageSetId();
-			return R;
+			return m_ESalesOrder.GetMessageSetId();
 		}
 
 		public string GetSalesRep() {
-			string R = m_ESalesOrder.GetConnectionMode();
-			return R;
+			return m_ESalesOrder.GetConnectionMode();
 		}
 
 		public void SetRegionCode(string value) {
@@ -606,8 +566,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetRegion() {
-			string R = ((QbConnection)m_ESalesOrder).GetQbxmlVersion();
-			return R;
+			return ((QbConnection)m_ESalesOrder).GetQbxmlVersion();
 		}
 
 		public void SetTerritoryCode(string value) {
@@ -619,13 +578,11 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetTerritory() {
-			string R = m_ESalesOrder.IsIncludeLinkedTxns();
-			return R;
+			return m_ESalesOrder.IsIncludeLinkedTxns();
 		}
 
 		public string GetDepartment() {
-			string R = ((TransactionBase)m_ESalesOrder).GetXChildCount();
-			return R;
+			return ((TransactionBase)m_ESalesOrder).GetXChildCount();
 		}
 
 		public void SetShipMethod(string value) {
@@ -639,8 +596,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetProjectCode() {
-			string R = m_ESalesOrder.GetSalesRepListId();
-			return R;
+			return m_ESalesOrder.GetSalesRepListId();
 		}
 
 		public void SetProjectCode(string value) {
@@ -652,8 +608,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetCostCenter() {
-			string R = m_ESalesOrder.GetSalesRepFullName();
-			return R;
+			return m_ESalesOrder.GetSalesRepFullName();
 		}
 
 		public void SetCostCenter(string value) {
@@ -665,13 +620,11 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetApprover() {
-			string R = m_ESalesOrder.GetSalesTaxTotal();
-			return R;
+			return m_ESalesOrder.GetSalesTaxTotal();
 		}
 
 		public string GetBranch() {
-			string R = ((TransactionBase)m_ESalesOrder).GetXText();
-			return R;
+			return ((TransactionBase)m_ESalesOrder).GetXText();
 		}
 
 		public void SetApprover(string value) {
@@ -685,8 +638,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetWarehouse() {
-			string R = ((TransactionBase)m_ESalesOrder).GetShipMethodListId();
-			return R;
+			return ((TransactionBase)m_ESalesOrder).GetShipMethodListId();
 		}
 
 		public void SetBranchCode(string value) {
@@ -698,8 +650,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetChannel() {
-			string R = ((TransactionBase)m_ESalesOrder).ResetMessageSetId();
-			return R;
+			return ((TransactionBase)m_ESalesOrder).ResetMessageSetId();
 		}
 
 		public void SetWarehouseCode(string value) {
@@ -711,8 +662,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetPriority() {
-			string R = m_ESalesOrder.GetDllVersion();
-			return R;
+			return m_ESalesOrder.GetDllVersion();
 		}
 
 		public void SetChannelCode(string value) {
@@ -725,13 +675,11 @@ namespace nsoftware.InQB {
 
 		public string GetContactName() {
 			// Calls EstablishSession, so reading this value opens a session as a side effect.
-			string R = m_ESalesOrder.EstablishSession();
-			return R;
+			return m_ESalesOrder.EstablishSession();
 		}
 
 		public string GetContactEmail() {
-			string R = m_ESalesOrder.GetTaxItemListId();
-			return R;
+			return m_ESalesOrder.GetTaxItemListId();
 		}
 
 		public void SetPriorityCode(string value) {
@@ -744,8 +692,7 @@ namespace nsoftware.InQB {
 
 		public string GetContactPhone() {
 			// Calls CloseSession, so reading this value closes the session as a side effect.
-			string R = m_ESalesOrder.CloseSession();
-			return R;
+			return m_ESalesOrder.CloseSession();
 		}
 
 		public void SetContactName(string v) {
@@ -757,8 +704,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetReferenceCode() {
-			string R = m_ESalesOrder.GetXPathText();
-			return R;
+			return m_ESalesOrder.GetXPathText();
 		}
 
 		public void SetContactEmail(string value) {
@@ -770,8 +716,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetDescription() {
-			string R = m_ESalesOrder.GetXChildCount();
-			return R;
+			return m_ESalesOrder.GetXChildCount();
 		}
 
 		public void SetContactPhone(string value) {
@@ -783,8 +728,7 @@ namespace nsoftware.InQB {
 		}
 
 		public string GetComments() {
-			string R = ((TransactionBase)m_ESalesOrder).GetXElement();
-			return R;
+			return ((TransactionBase)m_ESalesOrder).GetXElement();
 		}
 
 		public void SetReferenceCode(string value) {
