@@ -71,7 +71,7 @@ public void Exec(MIRORELContext ctx) {
          String endMod = NormalizeDateTime(ctx,ctx.GetInput("endmodifieddate"));
          // Explicit modified dates are used only when modifieddatemacro is empty or "All". Any
          // other macro value overrides them.
-         if (!(StringHelper.IsNullOrEmpty(startMod) && StringHelper.IsNullOrEmpty(endMod) || !(StringUtil.EA(modifiedMacro, "All")))) {
+         if (!(StringHelper.IsNullOrEmpty(startMod) && StringHelper.IsNullOrEmpty(endMod) || !(StringUtil.EqualsIgnoreCase(modifiedMacro, "All")))) {
             // When both ends are given they go in one filter. Otherwise an open-ended filter is
             // built from whichever end is present.
             if (!(StringHelper.IsNullOrEmpty(startMod) || StringHelper.IsNullOrEmpty(endMod))) {
@@ -97,11 +97,11 @@ public void Exec(MIRORELContext ctx) {
          String range = (startDate==null?"":startDate) +":"+ (endDate==null?"":endDate);
          // A non-"All" transactiondatemacro overrides explicit dates. A bare ":" also falls to the
          // macro branch.
-         if (!(StringHelper.IsNullOrEmpty(range) || range.Equals(":") || !(StringUtil.EA(macro, "All")))) {
+         if (!(StringHelper.IsNullOrEmpty(range) || range.Equals(":") || !(StringUtil.EqualsIgnoreCase(macro, "All")))) {
                     try {
                         // An empty side stays as an empty string, so an open end yields an empty
                         // FromTxnDate or ToTxnDate element.
-                        String[] split = StringUtil.Em(range,":");
+                        String[] split = StringUtil.Split(range,":");
                         request+=XmlField("TransactionDateRangeFilter", XmlField("FromTxnDate", split[0]),
                                               XmlField("ToTxnDate", split[1]));
                     } catch (Exception e) {

@@ -110,7 +110,7 @@ private string AdjustColumnSize(string size,string dataType) {
         if (size != null && size.Length >  0) {
             val = Int32.Parse(adjusted);
         }
-        if (val <= 0 && StringUtil.EA(dataType,"string")) {
+        if (val <= 0 && StringUtil.EqualsIgnoreCase(dataType,"string")) {
             adjusted = CacheKeyUtil.DefaultStringColumnSize;
         }
     }
@@ -444,30 +444,30 @@ private CacheOptions BuildCacheOptions() {
     String cacheOptions = settings.Get("cacheoptions");
     if (cacheOptions != null && cacheOptions.Length > 0) {
         cacheOptions = StringHelper.RegexReplace(cacheOptions,"\\s+","");
-        String[] optionList = StringUtil.Em(cacheOptions,",");
+        String[] optionList = StringUtil.Split(cacheOptions,",");
         foreach(String option in optionList) {
-            if (StringUtil.EA(option,"AutoCommit")) {
+            if (StringUtil.EqualsIgnoreCase(option,"AutoCommit")) {
                 options.SetAutoCommit(true);
             }
-            else if (StringUtil.EA(option,"AlterSchema")) {
+            else if (StringUtil.EqualsIgnoreCase(option,"AlterSchema")) {
                 options.SetAlterSchema(true);
             }
-            else if (StringUtil.EA(option,"WithTruncate")) {
+            else if (StringUtil.EqualsIgnoreCase(option,"WithTruncate")) {
                 options.SetTruncate(true);
             }
-            else if (StringUtil.EA(option,"DropExisting")) {
+            else if (StringUtil.EqualsIgnoreCase(option,"DropExisting")) {
                 options.SetDropExisting(true);
             }
-            else if (StringUtil.EA(option,"EnforcePrimaryKeys")) {
+            else if (StringUtil.EqualsIgnoreCase(option,"EnforcePrimaryKeys")) {
                 options.SetEnforcePrimaryKeys(true);
             }
-            else if (StringUtil.EA(option,"ReplaceInvalidDatesWithNull")) {
+            else if (StringUtil.EqualsIgnoreCase(option,"ReplaceInvalidDatesWithNull")) {
                 options.SetReplaceDates(true);
             }
-            else if (StringUtil.EA(option,"StoresUppercaseIdentifiers")) {
+            else if (StringUtil.EqualsIgnoreCase(option,"StoresUppercaseIdentifiers")) {
                 options.SetStoresUppercase(true);
             }
-            else if (StringUtil.EA(option,"StoresLowercaseIdentifiers")) {
+            else if (StringUtil.EqualsIgnoreCase(option,"StoresLowercaseIdentifiers")) {
                 options.SetStoresLowercase(true);
             }
         }            
@@ -583,7 +583,7 @@ public AttributeList<RSBItem> GetInputItems() {
             while (e.MoveNext()) {
                 RSBItem item = e.get_Current();
                 String type = item.GetAttr("info:type");
-                if (type != null && StringUtil.EA(type,"input")) {
+                if (type != null && StringUtil.EqualsIgnoreCase(type,"input")) {
                     result.Add(item);
                 }
             }
@@ -1627,7 +1627,7 @@ private SchemaKind ParseMethods(string methods) {
             }
         }
         else {
-            if (StringUtil.EA(methods,"GET")) {
+            if (StringUtil.EqualsIgnoreCase(methods,"GET")) {
                 return SchemaKind.View;
             }
             else {
@@ -2036,7 +2036,7 @@ public void InitializeConnection() {
     int verbosity = this.GetVerbosity();
     string provider = this.GetCacheProvider();
     string connection = this.GetCacheConnectionString();
-    if (!StringUtil.EA(provider,DefaultCacheProvider) && StringHelper.IsNullOrEmpty(connection)) {
+    if (!StringUtil.EqualsIgnoreCase(provider,DefaultCacheProvider) && StringHelper.IsNullOrEmpty(connection)) {
         throw new Exception("You must provide the cache connection.");
     }
     if (!StringHelper.IsNullOrEmpty(connection)) {
@@ -2107,19 +2107,19 @@ private CacheDbType GetCacheDbType() {
     if (dbType == null || dbType.Length <= 0) {
         return defaultType;
     }
-    if (StringUtil.EA(dbType,"MySQL")) {
+    if (StringUtil.EqualsIgnoreCase(dbType,"MySQL")) {
         return CacheDbType.Oracle;
     }
-    else if (StringUtil.EA(dbType,"SQLServer")) {
+    else if (StringUtil.EqualsIgnoreCase(dbType,"SQLServer")) {
         return CacheDbType.ade;
     }
-    else if (StringUtil.EA(dbType,"Oracle")) {
+    else if (StringUtil.EqualsIgnoreCase(dbType,"Oracle")) {
         return CacheDbType.PostgreSql;
     }
-    else if (StringUtil.EA(dbType,"PostgreSQL")) {
+    else if (StringUtil.EqualsIgnoreCase(dbType,"PostgreSQL")) {
         return CacheDbType.adi;
     }
-    else if (StringUtil.EA(dbType,"Generic")) {
+    else if (StringUtil.EqualsIgnoreCase(dbType,"Generic")) {
         return CacheDbType.MySql;
     }
     throw new Exception("Unrecognized 'Cache DB Type' value encountered: [" + dbType + "]. Possible values are: 'MySQL', 'SQLServer', 'Oracle' and 'Generic'.");
@@ -2210,7 +2210,7 @@ public void SetStatusListener(DataResult listener) {
 }
 
 public AttributeList<RSBItem> GetCachedItemsFor(string key) {
-    if (!StringHelper.IsNullOrEmpty(CachedKey) && key != null && !key.Equals("") && !StringUtil.EA(key,CachedKey)) {
+    if (!StringHelper.IsNullOrEmpty(CachedKey) && key != null && !key.Equals("") && !StringUtil.EqualsIgnoreCase(key,CachedKey)) {
         return new AttributeList<RSBItem>();
     }
     return  cachedItems;
@@ -2370,7 +2370,7 @@ public AttributeList<RSBItem> GetTablesMatching(string pattern) {
     AttributeList<RSBItem> tables = this.GetCachedTableItems(SchemaKind.Metadata);
     for (int index = 0; index < tables.Count(); index++) {
         string name = tables.ItemAt(index).GetAttr(CacheKeyUtil.TableNameAttr);
-        if (!StringHelper.IsNullOrEmpty(pattern) && !StringUtil.EA(pattern,name)) {
+        if (!StringHelper.IsNullOrEmpty(pattern) && !StringUtil.EqualsIgnoreCase(pattern,name)) {
             continue;
         }
         RSBItem item = CacheKeyUtil.TableItem(name);

@@ -174,7 +174,7 @@ namespace QbXml.Transactions
 			for (int i=0; i<FieldCount; i++)
 			{
 				string n = Fields[i].GetFieldName();
-				if (StringUtil.EA(n, name))
+				if (StringUtil.EqualsIgnoreCase(n, name))
 					return i;
 			}
 			// The value -100 means not found. Callers test for a result of 0 or more, so any

@@ -103,7 +103,7 @@ namespace QbXml.Transactions
                 throw new MelmeTro.MIRORELException("500", StringHelper.GetMessage(ex));
             }
             System.String retVal;
-            if (StringUtil.EA(attrName, QuickBooksQueryAttributes.StartModifiedDateAttr))
+            if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.StartModifiedDateAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 // Tables named Templates get no modified-date or name filters. For those
@@ -123,7 +123,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EndModifiedDateAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.EndModifiedDateAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (!result.Equals("Templates"))
@@ -139,7 +139,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.StartTxnDateAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.StartTxnDateAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 // The transaction-date, balance, reference, entity, item, account and class
@@ -150,7 +150,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EndTxnDateAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.EndTxnDateAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
@@ -159,7 +159,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.NameMatchTypeAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.NameMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (!result.Equals("Templates"))
@@ -171,7 +171,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ReferenceNumberMatchTypeAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.ReferenceNumberMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
@@ -180,7 +180,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.MaxBalanceAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.MaxBalanceAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
@@ -189,7 +189,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.MinBalanceAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.MinBalanceAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
@@ -198,7 +198,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.NameAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.NameAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (!result.Equals("Templates"))
@@ -210,7 +210,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EntityAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.EntityAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
@@ -219,7 +219,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ItemAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.ItemAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
@@ -228,7 +228,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.AccountAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.AccountAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
@@ -237,7 +237,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ClassAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.ClassAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
@@ -246,7 +246,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ReferenceNumberAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.ReferenceNumberAttr))
             {
                 System.Text.StringBuilder builder2 = new System.Text.StringBuilder();
                 if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
@@ -255,7 +255,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder2.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.AccountMatchTypeAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.AccountMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
@@ -264,7 +264,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.EntityMatchTypeAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.EntityMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
@@ -273,7 +273,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ItemMatchTypeAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.ItemMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
@@ -282,7 +282,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ClassMatchTypeAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.ClassMatchTypeAttr))
             {
                 System.Text.StringBuilder builder = new System.Text.StringBuilder();
                 if (context.Command != null && context.Command.GetSelect() != null && context.Command.GetSelect().Criteria != null)
@@ -291,7 +291,7 @@ namespace QbXml.Transactions
                 }
                 retVal = builder.ToString();
             }
-            else if (StringUtil.EA(attrName, QuickBooksQueryAttributes.ValidateQueryAttr))
+            else if (StringUtil.EqualsIgnoreCase(attrName, QuickBooksQueryAttributes.ValidateQueryAttr))
             {
                 // Validation runs only for this attribute and always yields an empty string. A
                 // rejected column therefore surfaces as an exception from GetAttr.

@@ -484,7 +484,7 @@ namespace QbXml.Transactions
 
 			// A value that contains its own colon, such as one with a time of day, gives more than
 			// two parts and is rejected here.
-			parts = StringUtil.Em(text, ":");
+			parts = StringUtil.Split(text, ":");
 			check = parts.Length == 2;
 			if (!check)
 			{
@@ -604,7 +604,7 @@ namespace QbXml.Transactions
 			{
 				// ID and full-name text is broken on commas and each piece is added to the
 				// existing list, so repeated calls keep adding entries.
-				ids = StringUtil.Em(text, ",");
+				ids = StringUtil.Split(text, ",");
 				for (index = 0; index < ids.Length; index++)
 				{
 					this.GetListIds().Add(ids[index]);
@@ -615,7 +615,7 @@ namespace QbXml.Transactions
 				check = this.GetElementType() == ListElementType.FullName;
 				if (check)
 				{
-					string[] names = StringUtil.Em(text, ",");
+					string[] names = StringUtil.Split(text, ",");
 					for (index = 0; index < names.Length; index++)
 					{
 						this.GetFullNames().Add(names[index]);

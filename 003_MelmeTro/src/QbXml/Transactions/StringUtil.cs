@@ -10,7 +10,7 @@ namespace QbXml.Transactions
 	public static class StringUtil
 	{
 		/// <summary>True when both are equal without regard to case (two nulls are equal).</summary>
-		public static bool EA(string a, string b) { return string.Equals(a, b, StringComparison.OrdinalIgnoreCase); }
+		public static bool EqualsIgnoreCase(string a, string b) { return string.Equals(a, b, StringComparison.OrdinalIgnoreCase); }
 
 		/// <summary>The characters from start up to (not including) end.</summary>
 		public static string Substring(string s, int start, int end)
@@ -22,7 +22,7 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>The built text from start up to (not including) end.</summary>
-		public static string u(InfoBuilder sb, int start, int end) { return Substring(sb.ToString(), start, end); }
+		public static string Substring(InfoBuilder sb, int start, int end) { return Substring(sb.ToString(), start, end); }
 
 		/// <summary>The characters from start to the end of the text.</summary>
 		public static string Substring(string s, int start) { return s == null ? null : Substring(s, start, s.Length); }
@@ -30,7 +30,7 @@ namespace QbXml.Transactions
 		public static string SubstringFrom(string s, int start) { return Substring(s, start); }
 
 		/// <summary>The parts between the delimiters; null gives an empty array.</summary>
-		public static string[] Em(string s, string delimiter)
+		public static string[] Split(string s, string delimiter)
 		{
 			if (s == null) return new string[0];
 			return s.Split(new string[] { delimiter }, StringSplitOptions.None);

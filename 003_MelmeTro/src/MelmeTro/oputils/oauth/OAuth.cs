@@ -581,7 +581,7 @@ namespace MelmeTro.oputils.oauth {
 		  
 		  // Drops the trailing separator; with the header form and no parameters it removes the
 		  // space after "OAuth".
-		  string tAuthStr = StringUtil.u(tAuth, 0, tAuth.GetLength() - 1);
+		  string tAuthStr = StringUtil.Substring(tAuth, 0, tAuth.GetLength() - 1);
 		  return tAuthStr;
 		}
   
@@ -762,7 +762,7 @@ namespace MelmeTro.oputils.oauth {
 		      }
 		    }
 		    if (tString.GetLength() > 0) {
-		      tHTTP.SetBody(StringHelper.GetUtf8Bytes(StringUtil.u(tString, 0, tString.GetLength() - 1)));
+		      tHTTP.SetBody(StringHelper.GetUtf8Bytes(StringUtil.Substring(tString, 0, tString.GetLength() - 1)));
 		    } else {
 		      tHTTP.SetBodyText("");
 		    }
@@ -875,7 +875,7 @@ namespace MelmeTro.oputils.oauth {
 		        tSB.Append('&');
 		      }
 		    }
-		    return StringUtil.u(tSB, 0, tSB.GetLength() - 1);
+		    return StringUtil.Substring(tSB, 0, tSB.GetLength() - 1);
 		  }
 
 		  return tSB.ToString();
