@@ -222,7 +222,7 @@ namespace QbXml.Transactions
 	/// <summary>A function in a select list: its name (E) and arguments (K: iR, iv or QueryValue).</summary>
 	public class SelectFunction : SelectColumn
 	{
-		public new LineItemGroupList Arguments = new LineItemGroupList();
+		public LineItemGroupList Arguments = new LineItemGroupList();
 	}
 
 	/// <summary>A column of a CREATE TABLE.</summary>
