@@ -246,7 +246,7 @@ private RSBItem GetCachedTable(string scope,string table,SchemaCatalog.CatalogAc
     }
     
     if (item != null) {
-        RSBItem copy = ItemFactory.m();
+        RSBItem copy = ItemFactory.NewItem();
         ParameterMap attributes = ((QbItemWrapper)item).Ey().ToParameterMap();
         ((QbItemWrapper)copy).Ey().SetFromParameterMap(attributes);
         item = copy;
@@ -847,14 +847,14 @@ public AttributeList<RSBItem> LoadSchemaItems(string table,bool isTable) {
     ParameterMap parameters = new ParameterMap();
     parameters.Put("@info","1");
     string path = this.GetFilePath(table,isTable);
-    AttributeList<RSBItem> items = ItemFactory.E(this.ExecuteCommand(path,parameters,1,RequestType.Info));
+    AttributeList<RSBItem> items = ItemFactory.FromRows(this.ExecuteCommand(path,parameters,1,RequestType.Info));
     return items;
 }
 
 public AttributeList<RSBItem> LoadSchemaItemsFromScript(string script) {
     ParameterMap parameters = new ParameterMap();
     parameters.Put("@info","1");
-    AttributeList<RSBItem> items = ItemFactory.E(this.ExecuteCommand(script,parameters,1,RequestType.Info));
+    AttributeList<RSBItem> items = ItemFactory.FromRows(this.ExecuteCommand(script,parameters,1,RequestType.Info));
     return items;
 }
 
@@ -995,7 +995,7 @@ internal void WriteCacheBegin(string table,CacheSchema schema,bool truncate) {
     if (!StringHelper.GetScriptFileName(script)) {
         return;
     }
-    RSBItem item = CacheWriter.m();
+    RSBItem item = CacheWriter.NewItem();
     item.SetAttr("tableName",table);
     item.SetAttr("transactionid", transactionId);
     item.SetAttr("truncate",truncate ? "true" : "false");
@@ -1004,8 +1004,8 @@ internal void WriteCacheBegin(string table,CacheSchema schema,bool truncate) {
         item.SetAttr("colName",column.GetName(),index);
         item.SetAttr("colType",column.GetDataType(),index);
     }
-    CacheWriter.N(item);
-    CacheWriter.E(script);
+    CacheWriter.SetItem(item);
+    CacheWriter.RunScript(script);
 }
 
 internal void WriteCacheEnd(string table,bool success) {
@@ -1013,13 +1013,13 @@ internal void WriteCacheEnd(string table,bool success) {
     if (!StringHelper.GetScriptFileName(script)) {
         return;
     }
-    RSBItem item = CacheWriter.m();
+    RSBItem item = CacheWriter.NewItem();
     item.SetAttr("tableName",table);
     item.SetAttr("transactionid",transactionId);
     item.SetAttr("state",success ? "success" : "fail");
     transactionId = "";
-    CacheWriter.N(item);
-    CacheWriter.E(script);
+    CacheWriter.SetItem(item);
+    CacheWriter.RunScript(script);
 }
 
 internal void WriteCacheInsert(string table, CacheRow row) {
@@ -1027,7 +1027,7 @@ internal void WriteCacheInsert(string table, CacheRow row) {
     if (!StringHelper.GetScriptFileName(script)) {
         return;
     }
-    RSBItem item = CacheWriter.m();
+    RSBItem item = CacheWriter.NewItem();
     item.SetAttr("tableName",table);
     item.SetAttr("transactionid", transactionId);
     System.Data.DataTable schemaTable = row.GetSchemaTable();
@@ -1039,8 +1039,8 @@ internal void WriteCacheInsert(string table, CacheRow row) {
         item.SetAttr("colValue","" + value,index);
         item.SetAttr("colIsNull","" + (value == null),index);
     }
-    CacheWriter.N(item);
-    CacheWriter.E(script);
+    CacheWriter.SetItem(item);
+    CacheWriter.RunScript(script);
 }
 
 internal void WriteCacheDelete(string table, CacheRow row) {
@@ -1048,7 +1048,7 @@ internal void WriteCacheDelete(string table, CacheRow row) {
     if (!StringHelper.GetScriptFileName(script)) {
         return;
     }
-    RSBItem item = CacheWriter.m();
+    RSBItem item = CacheWriter.NewItem();
     item.SetAttr("tableName",table);
     item.SetAttr("transactionid", transactionId);
     for (int index = 0; index < row.GetSchemaTable().Rows.Count; index++) {
@@ -1058,8 +1058,8 @@ internal void WriteCacheDelete(string table, CacheRow row) {
         object value = row.GetValue(index);
         item.SetAttr("colValue",value == null?"":value.ToString());
     }
-    CacheWriter.N(item);
-    CacheWriter.E(script);
+    CacheWriter.SetItem(item);
+    CacheWriter.RunScript(script);
 }
 
 public void ReleaseEngine() {
@@ -1423,7 +1423,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
                     }
                     if (scriptItems == null || scriptItems.Count() < 1) {
                         LineItemGroupList rows = this.ExecuteCommand(scriptPath,parameters,0,RequestType.Schema);
-                        scriptItems = ItemFactory.E(rows);
+                        scriptItems = ItemFactory.FromRows(rows);
                         if (this.IsCacheMetadataEnabled()) {
                             try {
                                 this.InsertCachedRows(cacheConnection,cacheTable,scriptItems);
@@ -1525,7 +1525,7 @@ public AttributeList<RSBItem> GetCachedTableItems(SchemaKind kind) {
         bool isDesign = this.IsDesignFile(file.GetAttr("rsb:filename"));
         if (isTable && isDesign) {
             SchemaKind methods = this.ParseMethods(file.GetAttr("rsb:methods"));
-            RSBItem item = ItemFactory.m();
+            RSBItem item = ItemFactory.NewItem();
             if (kind == methods) {
                 names.Add(name.ToUpper());
                 item.SetAttr(CacheKeyUtil.TableNameAttr,name); 
@@ -1534,7 +1534,7 @@ public AttributeList<RSBItem> GetCachedTableItems(SchemaKind kind) {
             }
         }
         else if (!isTable && !isDesign) {
-            RSBItem item = ItemFactory.m();
+            RSBItem item = ItemFactory.NewItem();
             names.Add(name.ToUpper());
             item.SetAttr(CacheKeyUtil.TableNameAttr,name);
             item.SetAttr(CacheKeyUtil.DescriptionAttr,file.GetAttr("rsb:properties"));
@@ -1552,7 +1552,7 @@ public AttributeList<RSBItem> GetCachedTableItems(SchemaKind kind) {
             continue;
         }
         if (isTable && embeddedName.EndsWith(".RSD")) {
-            RSBItem item = ItemFactory.m();
+            RSBItem item = ItemFactory.NewItem();
             SchemaKind methods = this.ParseMethods(embedded.ItemAt(j).GetAttr("info:methods"));
             if (kind == methods) {
                 names.Add(this.GetScriptName(embeddedName).ToUpper());
@@ -1562,7 +1562,7 @@ public AttributeList<RSBItem> GetCachedTableItems(SchemaKind kind) {
             }
         }
         else if (!isTable && !embeddedName.EndsWith(".RSD")) {
-            RSBItem item = ItemFactory.m();
+            RSBItem item = ItemFactory.NewItem();
             names.Add(this.GetScriptName(embeddedName).ToUpper());
             item.SetAttr(CacheKeyUtil.TableNameAttr,this.GetScriptName(embeddedName));
             item.SetAttr(CacheKeyUtil.DescriptionAttr,embedded.ItemAt(j).GetAttr("info:properties"));
@@ -1647,7 +1647,7 @@ private AttributeList<RSBItem> GetScriptFiles() {
             FileInfo fileInfo = entries[i];
             string name = fileInfo.Name.ToLower();
             if((name.EndsWith(".rsb") || name.EndsWith(".rsd")) && !name.StartsWith(CacheKeyUtil.SysPrefix)) {
-                RSBItem file = ItemFactory.m();
+                RSBItem file = ItemFactory.NewItem();
                 file.SetAttr("rsb:fullpath",fileInfo.FullName);
                 file.SetAttr("rsb:filename",fileInfo.Name);
                 files.Add(file);
@@ -1833,7 +1833,7 @@ public AttributeList<RSBItem> GetTableColumnItems(string table) {
         }
         if (columns.Count() == 0 && !this.IsOffline()) {
             LineItemGroupList rows = this.ExecuteCommand(scriptPath,parameters,0, RequestType.Schema);
-            columns = ItemFactory.E(rows);
+            columns = ItemFactory.FromRows(rows);
             if (this.IsCacheMetadataEnabled()) {
                 using (SnapshotEnumerator<RSBItem> e = columns.Enumerate()) {
                     for (;e.MoveNext();) {
@@ -2255,7 +2255,7 @@ public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
     long end = ClockUtil.NowMillis();
     message.Append("Success: (" + (end-start) + " ms)");
     this.WriteLog(message.ToString(),1);
-    return ItemFactory.E(rows);    
+    return ItemFactory.FromRows(rows);    
 }
 
 internal  DataResult CreateQueryListener(SqlCommand command, AttributeList<ColumnInfo> columns) {
@@ -2396,7 +2396,7 @@ public AttributeList<RSBItem> GetTableInputItems(string table) {
         }
         string xsType = item.GetAttr("xs:type");
         if (name != null) {
-            RSBItem column = ItemFactory.m();
+            RSBItem column = ItemFactory.NewItem();
             column.SetAttr(CacheKeyUtil.ParamFullNameAttr,"[" + table + "][@" + name + "]");
             column.SetAttr(CacheKeyUtil.ParamTableNameAttr,table);
             column.SetAttr(CacheKeyUtil.ParamColumnNameAttr,"@" + name);

@@ -478,7 +478,7 @@ namespace QbXml.Transactions
 			// local methods
 			void OnRow(CacheRow row)
 			{
-				indexer.AddRow(row, Session.CacheWriter.t());
+				indexer.AddRow(row, Session.CacheWriter.GetItem());
 			}
 
 			void OnComplete(bool success)

@@ -91,10 +91,10 @@ namespace QbXml.Transactions
 		public CacheWriter(string writer, string assemblyDirectory) { }
 		public CacheWriter(EngineConnection engine) { this.engine = engine; }
 
-		public RSBItem m() { return ItemFactory.m(); }
-		public void N(RSBItem item) { this.item = item; }
-		public void E(string script) { throw new NotSupportedException("Cache log scripts are not run by this build of the provider: " + script); }
-		public object t() { return item; }
+		public RSBItem NewItem() { return ItemFactory.NewItem(); }
+		public void SetItem(RSBItem item) { this.item = item; }
+		public void RunScript(string script) { throw new NotSupportedException("Cache log scripts are not run by this build of the provider: " + script); }
+		public object GetItem() { return item; }
 	}
 
 	/// <summary>Names and helpers of the schema items the engine passes around.</summary>
@@ -182,7 +182,7 @@ namespace QbXml.Transactions
 			AttributeList<RSBItem> copy = new AttributeList<RSBItem>();
 			foreach (RSBItem item in items)
 			{
-				RSBItem c = ItemFactory.m();
+				RSBItem c = ItemFactory.NewItem();
 				c.CopyFrom(item);
 				copy.Add(c);
 			}
@@ -192,7 +192,7 @@ namespace QbXml.Transactions
 		/// <summary>A column item.</summary>
 		public static RSBItem K(string table, string name, string columnSize, int ordinal, string dataType, bool isKey, bool isReadOnly, string isNullable, string description, string properties, string scale)
 		{
-			RSBItem item = ItemFactory.m();
+			RSBItem item = ItemFactory.NewItem();
 			item.SetAttr(TableNameAttr, table);
 			item.SetAttr(ColumnNameAttr, name);
 			item.SetAttr(ColumnSizeAttr, columnSize ?? "");
@@ -215,7 +215,7 @@ namespace QbXml.Transactions
 		/// <summary>A table item.</summary>
 		public static RSBItem K(string table, SchemaKind kind, string description)
 		{
-			RSBItem item = ItemFactory.m();
+			RSBItem item = ItemFactory.NewItem();
 			item.SetAttr(TableNameAttr, table);
 			item.SetAttr(DescriptionAttr, description ?? "");
 			item.SetAttr("TableType", kind == SchemaKind.Table ? "TABLE" : "VIEW");
@@ -449,9 +449,9 @@ namespace QbXml.Transactions
 	/// <summary>New items and item lists.</summary>
 	internal static class ItemFactory
 	{
-		public static RSBItem m() { return new QbItemWrapper(new DataRecord()); }
+		public static RSBItem NewItem() { return new QbItemWrapper(new DataRecord()); }
 
-		public static AttributeList<RSBItem> E(LineItemGroupList rows)
+		public static AttributeList<RSBItem> FromRows(LineItemGroupList rows)
 		{
 			AttributeList<RSBItem> list = new AttributeList<RSBItem>();
 			for (int index = 0; index < rows.Eq(); index++) list.Add((RSBItem)rows.Em(index));

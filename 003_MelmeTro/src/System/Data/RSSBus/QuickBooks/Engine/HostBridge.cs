@@ -13,7 +13,7 @@ namespace QbXml.Transactions
 	{
 		public static RSBItem NewItem(CacheConnection session)
 		{
-			return ItemFactory.m();
+			return ItemFactory.NewItem();
 		}
 
 		public static List<RSBItem> Call(CacheConnection session, string operation, RSBItem input, RSBItem query)
@@ -51,7 +51,7 @@ namespace QbXml.Transactions
 
 			public void FireItem(RSBItem item)
 			{
-				RSBItem copy = ItemFactory.m();
+				RSBItem copy = ItemFactory.NewItem();
 				copy.CopyFrom(item);
 				Items.Add(copy);
 			}
