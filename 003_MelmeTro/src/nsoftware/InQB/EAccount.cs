@@ -388,7 +388,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.Error(code, (string)description);
+                eventSink.Error(code, description);
             }
         }
 
@@ -399,7 +399,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.SSLServerAuthentication((byte[])data, (string)text, (string)name, (string)value, (bool[])handled);
+                eventSink.SSLServerAuthentication(data, text, name, value, handled);
             }
         }
 
@@ -423,7 +423,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.Warning(code, (string)description);
+                eventSink.Warning(code, description);
             }
         }
 
