@@ -233,7 +233,7 @@ namespace MelmeTro {
 
         if (objectType.Equals("List") || objectType.Equals("Transaction") ||
           objectType.Equals("KnownList") || objectType.Equals("KnownTransaction")) {//These types are simple to work with.
-          if (aggregates.Eq() < 1) {
+          if (aggregates.GetCount() < 1) {
             PushEntity();
           } else {
             PushEntityWithAggregate();
@@ -356,7 +356,7 @@ namespace MelmeTro {
         }
 
         if (objectType.Equals("List") || objectType.Equals("Transaction") || objectType.Equals("KnownList") || objectType.Equals("KnownTransaction")) {//These types are simple to work with.
-          if (aggregates.Eq() < 1) {
+          if (aggregates.GetCount() < 1) {
             PushEntity();
           } else {
             PushEntityWithAggregate();

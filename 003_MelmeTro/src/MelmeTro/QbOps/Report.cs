@@ -57,9 +57,9 @@ namespace MelmeTro.QbOps
 		  if (returnRows != null) returnRows.Write(sb);
 		  if (returnColumns != null) returnColumns.Write(sb);
 		  
-		  if (includeColumns.Eq() > 0)
+		  if (includeColumns.GetCount() > 0)
 		  {
-			  for (int a = 0; a < includeColumns.Eq(); ++a)
+			  for (int a = 0; a < includeColumns.GetCount(); ++a)
 				  ((IncludeColumn)(includeColumns.Eh(a))).Write(sb);
 		  }
 		  if (includeAccounts != null) includeAccounts.Write(sb);
@@ -393,12 +393,12 @@ private void GetTitleRows(RSBContext ctx)
 		/// <param name="ctx">RSBContext object is used to get and set RSB context at runtime.</param>
 private void IteratorParameters(RSBContext ctx)
 {
-    if ((titleRows != null) && (titleRows.Eq() > 0))
+    if ((titleRows != null) && (titleRows.GetCount() > 0))
     {
-	int num3 = ((ReportContainer)(titleRows.Eh(0))).Options.Eq();
+	int num3 = ((ReportContainer)(titleRows.Eh(0))).Options.GetCount();
 	for (int i2 = 0; i2 < num3; ++i2)
 	{
-		for (int i3 = 0; i3 < titleRows.Eq(); ++i3)
+		for (int i3 = 0; i3 < titleRows.GetCount(); ++i3)
 		{
 			string val4 = (string)(((ReportContainer)(titleRows.Eh(i3))).Options.Eh(i2));
 			ctx.SetOutput("column_value", val4, i3);

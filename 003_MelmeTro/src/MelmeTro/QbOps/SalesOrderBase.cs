@@ -973,7 +973,7 @@ namespace MelmeTro.QbOps
 			if (GetJobType() == 1)
 			{
 				//Now go and update the groups that were collected from the existing line items
-				for (int i = 0; i < groupLines.Eq(); i++)
+				for (int i = 0; i < groupLines.GetCount(); i++)
 				{
 					// New group lines are appended, so the index of the next line is the item
 					// count taken before AddItem.

@@ -1282,7 +1282,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
     listener.Clear();
     engineConnection.StartRequest(); 
     HasMoreRows = false;
-    if (RowLimit != -1 && results.Eq() > RowLimit && requestType == RequestType.Data) {
+    if (RowLimit != -1 && results.GetCount() > RowLimit && requestType == RequestType.Data) {
         HasMoreRows = true;
     }
     
@@ -1302,7 +1302,7 @@ internal string BuildConnectionString(bool includeHidden) {
         keys.Add(key);
     }
     keys.Sort();
-    for (int index = 0; index < keys.Eq(); index++) {
+    for (int index = 0; index < keys.GetCount(); index++) {
         String key = (String)keys.Eh(index);
         string value = settings.Get(key);
         if (value.Equals("") || key.Equals(ConnectionObjectKey)) {
@@ -1615,7 +1615,7 @@ private SchemaKind ParseMethods(string methods) {
                 list.Add(part.ToUpper());
             }
             if (list.Contains("GET")) {
-                if (list.Eq() > 1) {
+                if (list.GetCount() > 1) {
                     return SchemaKind.Table;
                 }
                 else {
@@ -1943,7 +1943,7 @@ private bool InsertCachedRows(DbConnection2 connection, string table, AttributeL
             while (e.MoveNext()) {
                 RSBItem row = e.get_Current();
                 LineItemGroupList values = new LineItemGroupList(); 
-                for(int column = 0; column < attrNames.Eq(); column++) {
+                for(int column = 0; column < attrNames.GetCount(); column++) {
                     string attr = (string)attrNames.Em(column);
                     object value = row.GetAttr(attr);
                     values.Add(value);
@@ -2238,8 +2238,8 @@ public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
     LineItemGroupList rows = null;
     try {
         rows = this.ExecuteCommand(pendingQuery.Script,pendingQuery.Parameters,0,RequestType.Data);
-        if (rows.Eq() > 0) {
-            RSBItem last = (RSBItem)rows.Em(rows.Eq() - 1);
+        if (rows.GetCount() > 0) {
+            RSBItem last = (RSBItem)rows.Em(rows.GetCount() - 1);
             this.SetPendingQuery(last,pendingQuery.Parameters,pendingQuery.Script,pendingQuery.ResultCache);
         }
         else {

@@ -22,7 +22,7 @@ namespace QbXml.Transactions {
 			// The top value is read through Peek before the removal below, so it is captured while
 			// still stored.
 			int R = this.Peek();
-			this.items.EA( this.items.Eq() - 1 );
+			this.items.EA( this.items.GetCount() - 1 );
 			return ( int ) R;
 		}
 
@@ -32,7 +32,7 @@ namespace QbXml.Transactions {
 		}
 
 		public int Size() {
-			int R = this.items.Eq();
+			int R = this.items.GetCount();
 			return ( int ) R;
 		}
 

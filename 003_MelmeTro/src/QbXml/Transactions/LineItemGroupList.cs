@@ -8,8 +8,6 @@ namespace QbXml.Transactions
 	/// </summary>
 	public class LineItemGroupList : ArrayList
 	{
-		/// <summary>The number of entries.</summary>
-		public int Eq() { return Count; }
 		public int GetCount() { return Count; }
 		public int Size() { return Count; }
 

@@ -653,20 +653,20 @@ namespace QbXml.Transactions
 			int index;
 			bool check;
 
-			check = this.listIds.Eq() > 0;
+			check = this.listIds.GetCount() > 0;
 			if (check)
 			{
-				for (index = 0; index < this.listIds.Eq(); index++)
+				for (index = 0; index < this.listIds.GetCount(); index++)
 				{
 					(new XmlSection("ListID", (string)this.listIds.Eh(index))).Write(writer);
 				}
 			}
 			else
 			{
-				check = this.fullNames.Eq() > 0;
+				check = this.fullNames.GetCount() > 0;
 				if (check)
 				{
-					for (index = 0; index < this.fullNames.Eq(); index++)
+					for (index = 0; index < this.fullNames.GetCount(); index++)
 					{
 						(new XmlSection("FullName", (string)this.fullNames.Eh(index))).Write(writer);
 					}
@@ -696,7 +696,7 @@ namespace QbXml.Transactions
 		/// </summary>
 		public override bool IsEnabled()
 		{
-			bool enabled = (this.listIds.Eq() > 0 || this.fullNames.Eq() > 0 || !StringHelper.IsNullOrEmpty(this.listIdWithChildren) || !StringHelper.IsNullOrEmpty(this.fullNameWithChildren)) ? true : false;
+			bool enabled = (this.listIds.GetCount() > 0 || this.fullNames.GetCount() > 0 || !StringHelper.IsNullOrEmpty(this.listIdWithChildren) || !StringHelper.IsNullOrEmpty(this.fullNameWithChildren)) ? true : false;
 
 			bool result = enabled;
 			return result;

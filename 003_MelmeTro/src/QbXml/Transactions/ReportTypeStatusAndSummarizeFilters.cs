@@ -357,7 +357,7 @@ namespace QbXml.Transactions
         protected override void WriteContent( InfoBuilder writer)
         {
             int index = 0;
-            while (index < this.items.Eq())
+            while (index < this.items.GetCount())
             {
                 ((TxnTypeFilterValue)this.items.Eh( index)).Write( writer);
                 index++;
@@ -370,7 +370,7 @@ namespace QbXml.Transactions
         /// </summary>
         public override bool IsEnabled()
         {
-            return this.items.Eq() > 0;
+            return this.items.GetCount() > 0;
         }
     }
 

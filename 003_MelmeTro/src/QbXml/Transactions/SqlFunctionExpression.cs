@@ -33,10 +33,10 @@ namespace QbXml.Transactions
 				throw new MelmeTro.RSBException("sql:function", "Unknown function encountered. Function: '" + Function.Name + "'.");
 
 			// The argument count must lie in [abq, abp]; both ends are inclusive.
-			if (Function.Arguments.Eq() > definition.MaxArgs)
+			if (Function.Arguments.GetCount() > definition.MaxArgs)
 				throw new MelmeTro.RSBException("sql:function", "Function '" + Function.Name + "' accepts at most " + definition.MaxArgs + " arguments.");
 
-			if (Function.Arguments.Eq() < definition.MinArgs)
+			if (Function.Arguments.GetCount() < definition.MinArgs)
 				throw new MelmeTro.RSBException("sql:function", "Function '" + Function.Name + "' accepts at least " + definition.MinArgs + " arguments.");
 		}
 
@@ -66,7 +66,7 @@ namespace QbXml.Transactions
 				return null;
 
 			AttributeList<string> args = new AttributeList<string>();
-			for (int i = 0; i < func.Arguments.Eq(); i++)
+			for (int i = 0; i < func.Arguments.GetCount(); i++)
 			{
 				object x = func.Arguments.Em(i);
 				if (x is SelectFunction)

@@ -111,7 +111,7 @@ namespace MelmeTro.oputils.oauth {
 		/// last response.
 		/// </summary>
 		public int GetParams_Count() {
-		  int arLength = tParams.Eq();
+		  int arLength = tParams.GetCount();
 		  int ret = arLength;
 		  return ret;
 		}
@@ -340,7 +340,7 @@ namespace MelmeTro.oputils.oauth {
 		/// </summary>
 		private int findParam(string name, bool isRequest) {
 		  name = name.ToLower();
-		  for (int i = 0; i < tParams.Eq(); i++) {
+		  for (int i = 0; i < tParams.GetCount(); i++) {
 		    OAuthParam p = (OAuthParam) tParams.Em(i);
 		    if (p.GetIsRequest() == isRequest && p.GetName().Equals(name)) {
 		      return i;
@@ -379,7 +379,7 @@ namespace MelmeTro.oputils.oauth {
 		/// signature base string requires. Equal names therefore fall into order by value.
 		/// </summary>
 		private void Do_Sort(LineItemGroupList tParams) {
-		  var count = tParams.Eq();
+		  var count = tParams.GetCount();
 		  
 		  for (int i = 0; i < count; i++) {
 		    for (int j = count - 1; j > i; j--) {
@@ -468,7 +468,7 @@ namespace MelmeTro.oputils.oauth {
 		  tSB.Append("&");
 		  LineItemGroupList tParams = new LineItemGroupList();
 		  // Only request parameters are signed. realm is excluded, as OAuth 1.0 requires.
-		  for (int i = 0; i < this.tParams.Eq(); i++) {
+		  for (int i = 0; i < this.tParams.GetCount(); i++) {
 		    OAuthParam param = (OAuthParam) this.tParams.Em(i);
 		    if (param.GetIsRequest() && !param.GetName().Equals("realm")) {
 		      tParams.Add(OAuthBase.Encode(param.GetName()) + "=" + 
@@ -488,25 +488,25 @@ namespace MelmeTro.oputils.oauth {
 		    LineItemGroupList params1 = new LineItemGroupList();
 		    Do_Split(tUrl, "&", params1);
 		    LineItemGroupList param1 = new LineItemGroupList();
-		    for (int i = 0; i < params1.Eq(); i++) {
+		    for (int i = 0; i < params1.GetCount(); i++) {
 		      param1.Clear();
 		      Do_Split((string) params1.Em(i), "=", param1);
-		      if (param1.Eq() < 1) {
+		      if (param1.GetCount() < 1) {
 		        continue;
 		      }
 		      // A pair with no "=" is signed with an empty value, for example "x" becomes "x=".
-		      tParams.Add((string) param1.Em(0) + "=" + ((param1.Eq() < 2) ? "" : (string) param1.Em(1)));
+		      tParams.Add((string) param1.Em(0) + "=" + ((param1.GetCount() < 2) ? "" : (string) param1.Em(1)));
 		    }
 		  }
 		  
-		  if (tParams.Eq() > 0) {
+		  if (tParams.GetCount() > 0) {
 		    InfoBuilder tParamStr = new InfoBuilder();
 		    Do_Sort(tParams);
-		    for (int i = 0; i < tParams.Eq(); i++) {
+		    for (int i = 0; i < tParams.GetCount(); i++) {
 		      // "+" becomes "%20" so that form-style spaces match the percent-encoding used in the
 		      // signature.
 		      tParamStr.Append(StringHelper.Replace((string) tParams.Em(i), "+", "%20"));
-		      if (i != tParams.Eq() - 1) {
+		      if (i != tParams.GetCount() - 1) {
 		        tParamStr.Append("&");
 		      }
 		    }
@@ -569,7 +569,7 @@ namespace MelmeTro.oputils.oauth {
 		    tSS = "&";
 		  }
 		  
-		  for (int i = 0; i < tParams.Eq(); i++) {
+		  for (int i = 0; i < tParams.GetCount(); i++) {
 		    OAuthParam tParam = (OAuthParam) tParams.Em(i);
 		    if (tParam.GetIsRequest()) {
 		      tAuth.Append(tParam.GetName());
@@ -646,14 +646,14 @@ namespace MelmeTro.oputils.oauth {
 		    LineItemGroupList tAuthParams = new LineItemGroupList();
 		    Do_Split(body, "&", tAuthParams);
 		    LineItemGroupList tAuthParamParts = new LineItemGroupList();
-		    for (int i = 0; i < tAuthParams.Eq(); i++) {
+		    for (int i = 0; i < tAuthParams.GetCount(); i++) {
 		      tAuthParamParts.Clear();
 		      Do_Split((string) tAuthParams.Em(i), "=", tAuthParamParts);
-		      if (tAuthParamParts.Eq() < 1) {
+		      if (tAuthParamParts.GetCount() < 1) {
 		        tAuthParamParts.Add(tAuthParams.Em(i));
 		        // A part with no "=" gets timestamp as its value, so every entry has two items.
 		        tAuthParamParts.Add(timestamp);
-		      } else if (tAuthParamParts.Eq() == 1) {
+		      } else if (tAuthParamParts.GetCount() == 1) {
 		        tAuthParamParts.Add(timestamp);
 		      }
 		      FireParameter((string) tAuthParamParts.Em(0), (string) tAuthParamParts.Em(1));
@@ -661,7 +661,7 @@ namespace MelmeTro.oputils.oauth {
 		    }
 		  }
 	
-		  for (int i = 0; i < tParams.Eq(); i++) {
+		  for (int i = 0; i < tParams.GetCount(); i++) {
 		    OAuthParam tParam = (OAuthParam) tParams.Em(i);
 		    if (!tParam.GetIsRequest()) {
 		      string tName = tParam.GetName().ToLower();
@@ -752,7 +752,7 @@ namespace MelmeTro.oputils.oauth {
 		        break;
 		    }
 		    
-		    for (int i = 0; i < tParams.Eq(); i++) {
+		    for (int i = 0; i < tParams.GetCount(); i++) {
 		      OAuthParam param = (OAuthParam) tParams.Em(i);
 		      if (param.GetIsRequest()) {
 		        tString.Append(OAuthBase.Encode(param.GetName()));
@@ -866,7 +866,7 @@ namespace MelmeTro.oputils.oauth {
 		  }
 		  
 		  if (oauthVersion == OAUTHVERSION_2_0) {
-		    for (int i = 0; i < tParams.Eq(); i++) {
+		    for (int i = 0; i < tParams.GetCount(); i++) {
 		      OAuthParam param = (OAuthParam) tParams.Em(i);
 		      if (param.GetIsRequest()) {
 		        tSB.Append(OAuthBase.Encode(param.GetName()));
