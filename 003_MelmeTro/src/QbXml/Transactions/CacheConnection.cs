@@ -1263,7 +1263,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
             engineConnection.RunScript(scriptPath);
         }
         else {
-            string embedded = PairHolder.mR(scriptName.ToUpper());
+            string embedded = PairHolder.GetFile(scriptName.ToUpper());
             if (StringHelper.IsNullOrEmpty(embedded)) {
                 throw new Exception(StringHelper.FormatInvariant("Script {0} not found.",scriptName));
             }
@@ -1574,7 +1574,7 @@ public AttributeList<RSBItem> GetCachedTableItems(SchemaKind kind) {
 
 private AttributeList<RSBItem> GetEmbeddedScripts() {
     ParameterMap parameters = new ParameterMap();
-    string[] names = PairHolder.Pq();
+    string[] names = PairHolder.FileNames();
     parameters.Put("@info","1");
     AttributeList<RSBItem> scripts = new AttributeList<RSBItem>();
     for (int i = 0; i < names.Length; i++) {
@@ -2064,9 +2064,9 @@ public void InitializeConnection() {
             throw new Exception("You must provide a numeric value for QueryCache.");
         }
         if (QueryCacheCount > 0) {
-            QueryCache = QueryCacheManager.E(connectionSignature);
+            QueryCache = QueryCacheManager.Find(connectionSignature);
             if (QueryCache == null){
-                QueryCache = QueryCacheManager.N(connectionSignature);
+                QueryCache = QueryCacheManager.Create(connectionSignature);
             }
         }
     }
@@ -2259,7 +2259,7 @@ public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
 }
 
 internal  DataResult CreateQueryListener(SqlCommand command, AttributeList<ColumnInfo> columns) {
-    DataResult result = catalog.i(command,columns);
+    DataResult result = catalog.Query(command,columns);
     return result;
 }
 

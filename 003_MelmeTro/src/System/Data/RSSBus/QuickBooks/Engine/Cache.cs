@@ -133,7 +133,7 @@ namespace QbXml.Transactions
 		public static string ParamKeyAttr = "Key";
 
 		/// <summary>Whether a script of that name is shipped with the provider.</summary>
-		public static bool IsShippedScript(string scriptName) { return PairHolder.mR(scriptName.ToUpperInvariant()) != null && scriptName.EndsWith("." + ScriptExtension, StringComparison.OrdinalIgnoreCase); }
+		public static bool IsShippedScript(string scriptName) { return PairHolder.GetFile(scriptName.ToUpperInvariant()) != null && scriptName.EndsWith("." + ScriptExtension, StringComparison.OrdinalIgnoreCase); }
 
 		/// <summary>A table name as the engine keys it.</summary>
 		public static string TableKey(string table) { return table; }
@@ -288,8 +288,8 @@ namespace QbXml.Transactions
 	{
 		private static readonly KeyedStore<string, QueryCacheManager> managers = new KeyedStore<string, QueryCacheManager>();
 
-		public static QueryCacheManager E(string key) { lock (managers) return managers.Get(key); }
-		public static QueryCacheManager N(string key) { lock (managers) { QueryCacheManager m = new QueryCacheManager(); managers.Put(key, m); return m; } }
+		public static QueryCacheManager Find(string key) { lock (managers) return managers.Get(key); }
+		public static QueryCacheManager Create(string key) { lock (managers) { QueryCacheManager m = new QueryCacheManager(); managers.Put(key, m); return m; } }
 		public DataResult R(QueryExecutor executor) { return null; }
 	}
 

@@ -203,7 +203,7 @@ namespace QbXml.Transactions
 
 		public SchemaCatalog(CacheConnection connection) { this.connection = connection; }
 
-		internal DataResult i(SqlCommand command, AttributeList<ColumnInfo> parameters)
+		internal DataResult Query(SqlCommand command, AttributeList<ColumnInfo> parameters)
 		{
 			string name = command.GetSelect().Table.ToLowerInvariant();
 			DataTable table = new DataTable(name);
@@ -269,13 +269,13 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>The shipped file of that (upper-case) name, or null.</summary>
-		internal static string mR(string name)
+		internal static string GetFile(string name)
 		{
 			return Entries.Get(name);
 		}
 
 		/// <summary>The names of the shipped files.</summary>
-		internal static string[] Pq()
+		internal static string[] FileNames()
 		{
 			return Entries.Keys().ToArray();
 		}

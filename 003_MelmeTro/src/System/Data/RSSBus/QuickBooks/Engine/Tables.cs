@@ -79,7 +79,7 @@ namespace QbXml.Transactions
 		{
 			get
 			{
-				if (tables == null) tables = Load(PairHolder.mR(FileName.ToUpperInvariant()));
+				if (tables == null) tables = Load(PairHolder.GetFile(FileName.ToUpperInvariant()));
 				return tables;
 			}
 		}
