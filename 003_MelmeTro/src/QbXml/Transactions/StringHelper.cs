@@ -131,7 +131,7 @@ namespace QbXml.Transactions
 			return kept.ToArray();
 		}
 
-		/// <summary>As O, but null or "" gives an empty array.</summary>
+		/// <summary>As SplitOrNull, but null or "" gives an empty array.</summary>
 		public static string[] Split(string s, bool trim, string delimiters)
 		{
 			string[] parts = SplitOrNull(s, trim, delimiters);
