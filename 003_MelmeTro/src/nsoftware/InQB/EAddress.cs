@@ -234,7 +234,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.Error(code, (string)description);
+                eventSink.Error(code, description);
             }
         }
 
