@@ -1132,7 +1132,7 @@ namespace MelmeTro.QbOps
 			ELineItemGroups lineGroup = null;
 
 			
-			for (int j = 0; j < iGroups.Size(); j++) 
+			for (int j = 0; j < iGroups.GetCount(); j++) 
 			{
 				ELineItemGroups currentLineGroup = (ELineItemGroups)iGroups.GetAt(j);
 				if (((! StringHelper.IsEmptyString(itemGroupId) && currentLineGroup.GetGroupName().Equals(itemGroupId)) ||
@@ -1186,7 +1186,7 @@ namespace MelmeTro.QbOps
 			{
 				if (lineGroup == null) 
 				{
-					for (int j = 0; j < iGroups.Size(); j++) 
+					for (int j = 0; j < iGroups.GetCount(); j++) 
 					{
 						ELineItemGroups currentLineGroup = (ELineItemGroups)iGroups.GetAt(j);
 						for (int k = 0; k < currentLineGroup.GetItemCount(); k++) 
@@ -1216,7 +1216,7 @@ namespace MelmeTro.QbOps
 			{
 				if (lineGroup == null) 
 				{
-					for (int j = 0; j < iGroups.Size(); j++) 
+					for (int j = 0; j < iGroups.GetCount(); j++) 
 					{
 						ELineItemGroups currentLineGroup = (ELineItemGroups)iGroups.GetAt(j);
 						for (int k = 0; k < currentLineGroup.GetItemCount(); k++) 

@@ -9,7 +9,6 @@ namespace QbXml.Transactions
 	public class LineItemGroupList : ArrayList
 	{
 		public int GetCount() { return Count; }
-		public int Size() { return Count; }
 
 		/// <summary>The entry at the position.</summary>
 		public object Em(int index) { return this[index]; }
