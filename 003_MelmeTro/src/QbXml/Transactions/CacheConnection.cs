@@ -2458,7 +2458,7 @@ public bool IsOpen() {
 
 public void WriteLog(string message,int level) {
     try {
-        ProviderState.K(this.ConnectionKey,message,level,this.GetLogFile(),this.GetBaseDirectory(),this.GetVerbosity());
+        ProviderState.WriteLog(this.ConnectionKey,message,level,this.GetLogFile(),this.GetBaseDirectory(),this.GetVerbosity());
     }
     catch (Exception){
     }

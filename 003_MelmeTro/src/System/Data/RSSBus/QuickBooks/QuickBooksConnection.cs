@@ -362,12 +362,12 @@ namespace System.Data.RSSBus.QuickBooks {
         ConnectionState cs = State;
         mk.Open();
         if (cs != State) OnStateChange(new StateChangeEventArgs(cs, State));
-        ProviderState.E = mk.GetConnectionKey();
-        ProviderState.abx = ConnectionOptions.Logfile;
+        ProviderState.LastConnectionKey = mk.GetConnectionKey();
+        ProviderState.LogFile = ConnectionOptions.Logfile;
         int verb = 1;
         // A Verbosity that does not parse as an integer falls back to 1, as does an empty or null
         // setting.
-        ProviderState.aby = Int32.TryParse(ConnectionOptions.Verbosity, out verb) ? verb : 1;
+        ProviderState.Verbosity = Int32.TryParse(ConnectionOptions.Verbosity, out verb) ? verb : 1;
       }
       catch (ArgumentException) { throw;
       } catch (DbException) { throw;

@@ -177,13 +177,13 @@ namespace QbXml.Transactions
 	/// <summary>The provider's log: the last opened connection's key, log file and verbosity, and the writer (K).</summary>
 	public static class ProviderState
 	{
-		public static string E;
-		public static string abx;
-		public static int aby = 1;
+		public static string LastConnectionKey;
+		public static string LogFile;
+		public static int Verbosity = 1;
 		private static readonly object sync = new object();
 
 		/// <summary>Appends the message to the log file when its level is within the verbosity.</summary>
-		public static void K(string connectionKey, string message, int level, string logFile, string baseDirectory, int verbosity)
+		public static void WriteLog(string connectionKey, string message, int level, string logFile, string baseDirectory, int verbosity)
 		{
 			if (string.IsNullOrEmpty(logFile) || level > verbosity) return;
 			string path = Path.IsPathRooted(logFile) || string.IsNullOrEmpty(baseDirectory) ? logFile : Path.Combine(baseDirectory, logFile);
