@@ -454,7 +454,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.Error(code, (string)description);
+                eventSink.Error(code, description);
             }
         }
 
@@ -465,7 +465,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.SSLServerAuthentication((byte[])data, (string)text, (string)name, (string)value, (bool[])handled);
+                eventSink.SSLServerAuthentication(data, text, name, value, handled);
             }
         }
 
@@ -489,7 +489,7 @@ namespace nsoftware.InQB
         {
             if (eventSink != null)
             {
-                eventSink.Warning(code, (string)description);
+                eventSink.Warning(code, description);
             }
         }
 
