@@ -978,7 +978,7 @@ namespace MelmeTro.QbOps
 					// New group lines are appended, so the index of the next line is the item
 					// count taken before AddItem.
 					int idx = salesorder.GetItemCount();
-					nsoftware.InQB.ELineItemGroups qlg = (nsoftware.InQB.ELineItemGroups) groupLines.Em(i);
+					nsoftware.InQB.ELineItemGroups qlg = (nsoftware.InQB.ELineItemGroups) groupLines.GetItem(i);
 					string curlineid = qlg.GetGroupTitle();
 					// A group title of "-1" marks a group added during this request; any other
 					// title is an existing line id, which is also recorded so the absent-line pass

@@ -1583,7 +1583,7 @@ private AttributeList<RSBItem> GetEmbeddedScripts() {
             continue;
         }
         LineItemGroupList rows = this.ExecuteCommand(name,parameters,1,RequestType.Info);
-        RSBItem info = (RSBItem)rows.Em(0);
+        RSBItem info = (RSBItem)rows.GetItem(0);
         string displayName = info.GetAttr("info:name");
         displayName = displayName.Replace(" ","");
         if (name.EndsWith(".RSD")) {
@@ -1944,7 +1944,7 @@ private bool InsertCachedRows(DbConnection2 connection, string table, AttributeL
                 RSBItem row = e.get_Current();
                 LineItemGroupList values = new LineItemGroupList(); 
                 for(int column = 0; column < attrNames.GetCount(); column++) {
-                    string attr = (string)attrNames.Em(column);
+                    string attr = (string)attrNames.GetItem(column);
                     object value = row.GetAttr(attr);
                     values.Add(value);
                 }
@@ -2239,7 +2239,7 @@ public AttributeList<RSBItem> ExecuteNextPage(DataResult result) {
     try {
         rows = this.ExecuteCommand(pendingQuery.Script,pendingQuery.Parameters,0,RequestType.Data);
         if (rows.GetCount() > 0) {
-            RSBItem last = (RSBItem)rows.Em(rows.GetCount() - 1);
+            RSBItem last = (RSBItem)rows.GetItem(rows.GetCount() - 1);
             this.SetPendingQuery(last,pendingQuery.Parameters,pendingQuery.Script,pendingQuery.ResultCache);
         }
         else {

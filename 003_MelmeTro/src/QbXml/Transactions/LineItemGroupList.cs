@@ -9,9 +9,6 @@ namespace QbXml.Transactions
 	public class LineItemGroupList : ArrayList
 	{
 		public int GetCount() { return Count; }
-
-		/// <summary>The entry at the position.</summary>
-		public object Em(int index) { return this[index]; }
 		public object Eh(int index) { return this[index]; }
 		public object Get(int index) { return this[index]; }
 		public object GetItem(int index) { return this[index]; }

@@ -68,7 +68,7 @@ namespace QbXml.Transactions
 			AttributeList<string> args = new AttributeList<string>();
 			for (int i = 0; i < func.Arguments.GetCount(); i++)
 			{
-				object x = func.Arguments.Em(i);
+				object x = func.Arguments.GetItem(i);
 				if (x is SelectFunction)
 				{
 					// Nested functions are validated and built recursively with the same registry

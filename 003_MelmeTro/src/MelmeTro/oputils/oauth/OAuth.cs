@@ -117,12 +117,12 @@ namespace MelmeTro.oputils.oauth {
 		}
   
 		public String GetParams_Name(int i) {
-		  String ret = ((OAuthParam)tParams.Em(i)).GetName();
+		  String ret = ((OAuthParam)tParams.GetItem(i)).GetName();
 		  return ret;
 		}
   
 		public String GetParams_Value(int i) {
-		  String ret = ((OAuthParam)tParams.Em(i)).GetValue();
+		  String ret = ((OAuthParam)tParams.GetItem(i)).GetValue();
 		  return ret;
 		}
 
@@ -341,7 +341,7 @@ namespace MelmeTro.oputils.oauth {
 		private int findParam(string name, bool isRequest) {
 		  name = name.ToLower();
 		  for (int i = 0; i < tParams.GetCount(); i++) {
-		    OAuthParam p = (OAuthParam) tParams.Em(i);
+		    OAuthParam p = (OAuthParam) tParams.GetItem(i);
 		    if (p.GetIsRequest() == isRequest && p.GetName().Equals(name)) {
 		      return i;
 		    }
@@ -383,8 +383,8 @@ namespace MelmeTro.oputils.oauth {
 		  
 		  for (int i = 0; i < count; i++) {
 		    for (int j = count - 1; j > i; j--) {
-		      string a = (string) tParams.Em(j - 1);
-		      string b = (string) tParams.Em(j);
+		      string a = (string) tParams.GetItem(j - 1);
+		      string b = (string) tParams.GetItem(j);
 		      if (StringComparer.Ordinal.Compare(a, b) > 0) {
 		        tParams.SetAt(b, j - 1);
 		        tParams.SetAt(a, j);
@@ -469,7 +469,7 @@ namespace MelmeTro.oputils.oauth {
 		  LineItemGroupList tParams = new LineItemGroupList();
 		  // Only request parameters are signed. realm is excluded, as OAuth 1.0 requires.
 		  for (int i = 0; i < this.tParams.GetCount(); i++) {
-		    OAuthParam param = (OAuthParam) this.tParams.Em(i);
+		    OAuthParam param = (OAuthParam) this.tParams.GetItem(i);
 		    if (param.GetIsRequest() && !param.GetName().Equals("realm")) {
 		      tParams.Add(OAuthBase.Encode(param.GetName()) + "=" + 
 		                   OAuthBase.Encode(param.GetValue()));
@@ -490,12 +490,12 @@ namespace MelmeTro.oputils.oauth {
 		    LineItemGroupList param1 = new LineItemGroupList();
 		    for (int i = 0; i < params1.GetCount(); i++) {
 		      param1.Clear();
-		      Do_Split((string) params1.Em(i), "=", param1);
+		      Do_Split((string) params1.GetItem(i), "=", param1);
 		      if (param1.GetCount() < 1) {
 		        continue;
 		      }
 		      // A pair with no "=" is signed with an empty value, for example "x" becomes "x=".
-		      tParams.Add((string) param1.Em(0) + "=" + ((param1.GetCount() < 2) ? "" : (string) param1.Em(1)));
+		      tParams.Add((string) param1.GetItem(0) + "=" + ((param1.GetCount() < 2) ? "" : (string) param1.GetItem(1)));
 		    }
 		  }
 		  
@@ -505,7 +505,7 @@ namespace MelmeTro.oputils.oauth {
 		    for (int i = 0; i < tParams.GetCount(); i++) {
 		      // "+" becomes "%20" so that form-style spaces match the percent-encoding used in the
 		      // signature.
-		      tParamStr.Append(StringHelper.Replace((string) tParams.Em(i), "+", "%20"));
+		      tParamStr.Append(StringHelper.Replace((string) tParams.GetItem(i), "+", "%20"));
 		      if (i != tParams.GetCount() - 1) {
 		        tParamStr.Append("&");
 		      }
@@ -570,7 +570,7 @@ namespace MelmeTro.oputils.oauth {
 		  }
 		  
 		  for (int i = 0; i < tParams.GetCount(); i++) {
-		    OAuthParam tParam = (OAuthParam) tParams.Em(i);
+		    OAuthParam tParam = (OAuthParam) tParams.GetItem(i);
 		    if (tParam.GetIsRequest()) {
 		      tAuth.Append(tParam.GetName());
 		      tAuth.Append(tSR);
@@ -648,21 +648,21 @@ namespace MelmeTro.oputils.oauth {
 		    LineItemGroupList tAuthParamParts = new LineItemGroupList();
 		    for (int i = 0; i < tAuthParams.GetCount(); i++) {
 		      tAuthParamParts.Clear();
-		      Do_Split((string) tAuthParams.Em(i), "=", tAuthParamParts);
+		      Do_Split((string) tAuthParams.GetItem(i), "=", tAuthParamParts);
 		      if (tAuthParamParts.GetCount() < 1) {
-		        tAuthParamParts.Add(tAuthParams.Em(i));
+		        tAuthParamParts.Add(tAuthParams.GetItem(i));
 		        // A part with no "=" gets timestamp as its value, so every entry has two items.
 		        tAuthParamParts.Add(timestamp);
 		      } else if (tAuthParamParts.GetCount() == 1) {
 		        tAuthParamParts.Add(timestamp);
 		      }
-		      FireParameter((string) tAuthParamParts.Em(0), (string) tAuthParamParts.Em(1));
-		      tParams.Add(new OAuthParam((string) tAuthParamParts.Em(0), (string) tAuthParamParts.Em(1), false));
+		      FireParameter((string) tAuthParamParts.GetItem(0), (string) tAuthParamParts.GetItem(1));
+		      tParams.Add(new OAuthParam((string) tAuthParamParts.GetItem(0), (string) tAuthParamParts.GetItem(1), false));
 		    }
 		  }
 	
 		  for (int i = 0; i < tParams.GetCount(); i++) {
-		    OAuthParam tParam = (OAuthParam) tParams.Em(i);
+		    OAuthParam tParam = (OAuthParam) tParams.GetItem(i);
 		    if (!tParam.GetIsRequest()) {
 		      string tName = tParam.GetName().ToLower();
 		      // access_token (OAuth 2.0) and oauth_token (OAuth 1.0) both update Token, so later
@@ -689,7 +689,7 @@ namespace MelmeTro.oputils.oauth {
 		  paramName = paramName.ToLower();
 		  int ind = findParam(paramName, true);
 		  if (ind >= 0) {
-		    ((OAuthParam) tParams.Em(ind)).SetValue(paramValue);
+		    ((OAuthParam) tParams.GetItem(ind)).SetValue(paramValue);
 		  } else {
 		    tParams.Add(new OAuthParam(paramName.ToLower(), paramValue));
 		  }
@@ -753,7 +753,7 @@ namespace MelmeTro.oputils.oauth {
 		    }
 		    
 		    for (int i = 0; i < tParams.GetCount(); i++) {
-		      OAuthParam param = (OAuthParam) tParams.Em(i);
+		      OAuthParam param = (OAuthParam) tParams.GetItem(i);
 		      if (param.GetIsRequest()) {
 		        tString.Append(OAuthBase.Encode(param.GetName()));
 		        tString.Append('=');
@@ -867,7 +867,7 @@ namespace MelmeTro.oputils.oauth {
 		  
 		  if (oauthVersion == OAUTHVERSION_2_0) {
 		    for (int i = 0; i < tParams.GetCount(); i++) {
-		      OAuthParam param = (OAuthParam) tParams.Em(i);
+		      OAuthParam param = (OAuthParam) tParams.GetItem(i);
 		      if (param.GetIsRequest()) {
 		        tSB.Append(OAuthBase.Encode(param.GetName()));
 		        tSB.Append('=');

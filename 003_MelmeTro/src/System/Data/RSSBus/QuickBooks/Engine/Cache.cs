@@ -454,7 +454,7 @@ namespace QbXml.Transactions
 		public static AttributeList<RSBItem> FromRows(LineItemGroupList rows)
 		{
 			AttributeList<RSBItem> list = new AttributeList<RSBItem>();
-			for (int index = 0; index < rows.GetCount(); index++) list.Add((RSBItem)rows.Em(index));
+			for (int index = 0; index < rows.GetCount(); index++) list.Add((RSBItem)rows.GetItem(index));
 			return list;
 		}
 	}
