@@ -1882,7 +1882,7 @@ private void CloseCacheConnection(DbConnection2 connection) {
     if (connection == null) {
         return;
     }
-    connection.Ev();
+    connection.Close();
 }
 
 protected internal bool ReplaceTableRows(DbConnection2 connection, string table, AttributeList<RSBItem> rows,string tableName) {
@@ -1897,7 +1897,7 @@ protected internal bool ReplaceTableRows(DbConnection2 connection, string table,
                 tableName = "tablename = '" + tableName.Replace("'","''") + "'";
             }
             String format = "DELETE FROM {0} WHERE ({1})";
-            sql = StringHelper.FormatInvariant(format,connection.q(table),tableName);
+            sql = StringHelper.FormatInvariant(format,connection.QuoteIdentifier(table),tableName);
             DbOperations.A(connection,sql);
         }
         success = this.InsertCachedRows(connection,table,rows);
@@ -1911,7 +1911,7 @@ protected internal bool ReplaceTableRows(DbConnection2 connection, string table,
 
 private bool InsertCachedRows(DbConnection2 connection, string table, AttributeList<RSBItem> rows) {
     bool success = false;
-    string paramPrefix = connection.NK();
+    string paramPrefix = connection.ParameterMarker();
     int paramIndex = 1;
     if (connection == null || rows == null || rows.Count() == 0 || table == null || table.Equals("")) {
         return success;
@@ -1930,12 +1930,12 @@ private bool InsertCachedRows(DbConnection2 connection, string table, AttributeL
                 paramNames = paramNames + ",";
             }
             attrNames.Add(attr);
-            columnDefs = columnDefs + connection.q(attr) + " " + connection.A("string",2000);
-            columnNames = columnNames + connection.q(attr);
+            columnDefs = columnDefs + connection.QuoteIdentifier(attr) + " " + connection.ColumnType("string",2000);
+            columnNames = columnNames + connection.QuoteIdentifier(attr);
             paramNames = paramNames + paramPrefix + "p" + (paramIndex++);
         }
-        String insertSql = "INSERT INTO " + connection.q(table) + " (" + columnNames + ") VALUES (" + paramNames + ")";
-        String createSql = "CREATE TABLE " + connection.q(table) + " (" + columnDefs + ")";
+        String insertSql = "INSERT INTO " + connection.QuoteIdentifier(table) + " (" + columnNames + ") VALUES (" + paramNames + ")";
+        String createSql = "CREATE TABLE " + connection.QuoteIdentifier(table) + " (" + columnDefs + ")";
         if (!DbOperations.m(connection,table)) {
             DbOperations.A(connection,createSql);
         }
@@ -1970,23 +1970,23 @@ private AttributeList<RSBItem> ReadCachedRows(DbConnection2 connection,string ta
     try {
         if (DbOperations.m(connection,table)) {
             if (tableName != null && tableName.Length > 0) {
-                tableName = connection.q("tablename") + "= '" + tableName.Replace("'","''") + "'"; 
+                tableName = connection.QuoteIdentifier("tablename") + "= '" + tableName.Replace("'","''") + "'"; 
             }
             sql = DbOperations.K(connection,table,tableName);
-            connection.h(sql,false);
+            connection.Execute(sql,false);
             connection.ED();
-            while(connection.Ex()) {
+            while(connection.Read()) {
                 DataRecord record = new DataRecord();
                 QbItemWrapper wrapper = new QbItemWrapper(record);
                 wrapper.SetEngineItem(true);
                 RSBItem row = wrapper;
-                int count = connection.Eq();
+                int count = connection.FieldCount();
                 for (int index = 0; index < count; index++) {
-                    Object value = connection.y(index);
+                    Object value = connection.GetValue(index);
                     if (value == null || value == DBNull.Value) {
                         value = "";
                     }
-                    row.SetAttr(connection.D(index),""+value);
+                    row.SetAttr(connection.GetName(index),""+value);
                 }
                 rows.Add(row);
             }

@@ -260,16 +260,16 @@ namespace QbXml.Transactions
 	/// <summary>A connection to a cache database; see CacheDatabase.</summary>
 	public class DbConnection2
 	{
-		public string q(string name) { return "[" + name + "]"; }
-		public string NK() { return "@"; }
-		public string A(string type, int size) { return "VARCHAR(" + size + ")"; }
-		public void Ev() { }
-		public void h(string sql, bool update) { throw new NotSupportedException("The cache database is not available."); }
+		public string QuoteIdentifier(string name) { return "[" + name + "]"; }
+		public string ParameterMarker() { return "@"; }
+		public string ColumnType(string type, int size) { return "VARCHAR(" + size + ")"; }
+		public void Close() { }
+		public void Execute(string sql, bool update) { throw new NotSupportedException("The cache database is not available."); }
 		public void ED() { }
-		public bool Ex() { return false; }
-		public int Eq() { return 0; }
-		public object y(int index) { return null; }
-		public string D(int index) { return null; }
+		public bool Read() { return false; }
+		public int FieldCount() { return 0; }
+		public object GetValue(int index) { return null; }
+		public string GetName(int index) { return null; }
 	}
 
 	/// <summary>Statements on a cache connection; no cache connection is ever opened by this build.</summary>
@@ -277,10 +277,10 @@ namespace QbXml.Transactions
 	{
 		public static DbConnection2 h(string provider, string connectionString) { throw new NotSupportedException("The cache database " + provider + " is not available."); }
 		public static bool m(DbConnection2 connection, string table) { return false; }
-		public static void A(DbConnection2 connection, string sql) { connection.h(sql, true); }
+		public static void A(DbConnection2 connection, string sql) { connection.Execute(sql, true); }
 		public static void t(DbConnection2 connection, string table) { }
-		public static void E(DbConnection2 connection, string sql, LineItemGroupList values) { connection.h(sql, true); }
-		public static string K(DbConnection2 connection, string table, string where) { return "SELECT * FROM " + connection.q(table) + (string.IsNullOrEmpty(where) ? "" : " WHERE " + where); }
+		public static void E(DbConnection2 connection, string sql, LineItemGroupList values) { connection.Execute(sql, true); }
+		public static string K(DbConnection2 connection, string table, string where) { return "SELECT * FROM " + connection.QuoteIdentifier(table) + (string.IsNullOrEmpty(where) ? "" : " WHERE " + where); }
 	}
 
 	/// <summary>Query results kept per connection string for QueryCache; a statement is always read from the source here.</summary>
