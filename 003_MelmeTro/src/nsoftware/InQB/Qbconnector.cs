@@ -262,14 +262,14 @@ internal class Qbconnector : System.ComponentModel.Component
         // A handler exception becomes error code -1 and is reported first to OnError. That call is
         // direct, not through EventControl, and may run off the UI thread. It is then passed to
         // FireException.
-        QbException nse = new QbException(ex, -1, "External application error: " + ex.Message);
+        QbException appError = new QbException(ex, -1, "External application error: " + ex.Message);
         if (m_OnError != null) {
           QbconnectorErrorEventArgs err = new QbconnectorErrorEventArgs();
-          err.ErrorCode = nse.ReadErrorCode();
-          err.Message = nse.ReadDescription();
+          err.ErrorCode = appError.ReadErrorCode();
+          err.Message = appError.ReadDescription();
           m_OnError(this, err);
         }
-        m_qbconnector.FireException(nse);
+        m_qbconnector.FireException(appError);
       }
 
       // This runs after the catch as well, so a handler that throws still returns whatever it had
@@ -303,14 +303,14 @@ internal class Qbconnector : System.ComponentModel.Component
           m_OnConnected(this, e);
         }
       } catch(Exception ex) {
-        QbException nse = new QbException(ex, -1, "External application error: " + ex.Message);
+        QbException appError = new QbException(ex, -1, "External application error: " + ex.Message);
         if (m_OnError != null) {
           QbconnectorErrorEventArgs err = new QbconnectorErrorEventArgs();
-          err.ErrorCode = nse.ReadErrorCode();
-          err.Message = nse.ReadDescription();
+          err.ErrorCode = appError.ReadErrorCode();
+          err.Message = appError.ReadDescription();
           m_OnError(this, err);
         }
-        m_qbconnector.FireException(nse);
+        m_qbconnector.FireException(appError);
       }
 
     }
@@ -341,14 +341,14 @@ internal class Qbconnector : System.ComponentModel.Component
           m_OnConnectionRequest(this, e);
         }
       } catch(Exception ex) {
-        QbException nse = new QbException(ex, -1, "External application error: " + ex.Message);
+        QbException appError = new QbException(ex, -1, "External application error: " + ex.Message);
         if (m_OnError != null) {
           QbconnectorErrorEventArgs err = new QbconnectorErrorEventArgs();
-          err.ErrorCode = nse.ReadErrorCode();
-          err.Message = nse.ReadDescription();
+          err.ErrorCode = appError.ReadErrorCode();
+          err.Message = appError.ReadDescription();
           m_OnError(this, err);
         }
-        m_qbconnector.FireException(nse);
+        m_qbconnector.FireException(appError);
       }
 
       // The connection decision is copied back to the caller through Accepted[0], including when
@@ -382,14 +382,14 @@ internal class Qbconnector : System.ComponentModel.Component
           m_OnDisconnected(this, e);
         }
       } catch(Exception ex) {
-        QbException nse = new QbException(ex, -1, "External application error: " + ex.Message);
+        QbException appError = new QbException(ex, -1, "External application error: " + ex.Message);
         if (m_OnError != null) {
           QbconnectorErrorEventArgs err = new QbconnectorErrorEventArgs();
-          err.ErrorCode = nse.ReadErrorCode();
-          err.Message = nse.ReadDescription();
+          err.ErrorCode = appError.ReadErrorCode();
+          err.Message = appError.ReadDescription();
           m_OnError(this, err);
         }
-        m_qbconnector.FireException(nse);
+        m_qbconnector.FireException(appError);
       }
 
     }
@@ -422,8 +422,8 @@ internal class Qbconnector : System.ComponentModel.Component
           m_OnError(this, e);
         }
       } catch(Exception ex) {
-        QbException nse = new QbException(ex, -1, "External application error: " + ex.Message);
-        m_qbconnector.FireException(nse);
+        QbException appError = new QbException(ex, -1, "External application error: " + ex.Message);
+        m_qbconnector.FireException(appError);
       }
     }
   }
@@ -453,14 +453,14 @@ internal class Qbconnector : System.ComponentModel.Component
           m_OnHeader(this, e);
         }
       } catch(Exception ex) {
-        QbException nse = new QbException(ex, -1, "External application error: " + ex.Message);
+        QbException appError = new QbException(ex, -1, "External application error: " + ex.Message);
         if (m_OnError != null) {
           QbconnectorErrorEventArgs err = new QbconnectorErrorEventArgs();
-          err.ErrorCode = nse.ReadErrorCode();
-          err.Message = nse.ReadDescription();
+          err.ErrorCode = appError.ReadErrorCode();
+          err.Message = appError.ReadDescription();
           m_OnError(this, err);
         }
-        m_qbconnector.FireException(nse);
+        m_qbconnector.FireException(appError);
       }
 
     }
@@ -491,14 +491,14 @@ internal class Qbconnector : System.ComponentModel.Component
           m_OnRequest(this, e);
         }
       } catch(Exception ex) {
-        QbException nse = new QbException(ex, -1, "External application error: " + ex.Message);
+        QbException appError = new QbException(ex, -1, "External application error: " + ex.Message);
         if (m_OnError != null) {
           QbconnectorErrorEventArgs err = new QbconnectorErrorEventArgs();
-          err.ErrorCode = nse.ReadErrorCode();
-          err.Message = nse.ReadDescription();
+          err.ErrorCode = appError.ReadErrorCode();
+          err.Message = appError.ReadDescription();
           m_OnError(this, err);
         }
-        m_qbconnector.FireException(nse);
+        m_qbconnector.FireException(appError);
       }
 
     }
@@ -529,14 +529,14 @@ internal class Qbconnector : System.ComponentModel.Component
           m_OnResponse(this, e);
         }
       } catch(Exception ex) {
-        QbException nse = new QbException(ex, -1, "External application error: " + ex.Message);
+        QbException appError = new QbException(ex, -1, "External application error: " + ex.Message);
         if (m_OnError != null) {
           QbconnectorErrorEventArgs err = new QbconnectorErrorEventArgs();
-          err.ErrorCode = nse.ReadErrorCode();
-          err.Message = nse.ReadDescription();
+          err.ErrorCode = appError.ReadErrorCode();
+          err.Message = appError.ReadDescription();
           m_OnError(this, err);
         }
-        m_qbconnector.FireException(nse);
+        m_qbconnector.FireException(appError);
       }
 
     }
@@ -570,14 +570,14 @@ internal class Qbconnector : System.ComponentModel.Component
           m_OnSSLClientAuthentication(this, e);
         }
       } catch(Exception ex) {
-        QbException nse = new QbException(ex, -1, "External application error: " + ex.Message);
+        QbException appError = new QbException(ex, -1, "External application error: " + ex.Message);
         if (m_OnError != null) {
           QbconnectorErrorEventArgs err = new QbconnectorErrorEventArgs();
-          err.ErrorCode = nse.ReadErrorCode();
-          err.Message = nse.ReadDescription();
+          err.ErrorCode = appError.ReadErrorCode();
+          err.Message = appError.ReadDescription();
           m_OnError(this, err);
         }
-        m_qbconnector.FireException(nse);
+        m_qbconnector.FireException(appError);
       }
 
       // The certificate decision returns through Accepted[0], with the same behavior on handler
@@ -610,14 +610,14 @@ internal class Qbconnector : System.ComponentModel.Component
           m_OnSSLStatus(this, e);
         }
       } catch(Exception ex) {
-        QbException nse = new QbException(ex, -1, "External application error: " + ex.Message);
+        QbException appError = new QbException(ex, -1, "External application error: " + ex.Message);
         if (m_OnError != null) {
           QbconnectorErrorEventArgs err = new QbconnectorErrorEventArgs();
-          err.ErrorCode = nse.ReadErrorCode();
-          err.Message = nse.ReadDescription();
+          err.ErrorCode = appError.ReadErrorCode();
+          err.Message = appError.ReadDescription();
           m_OnError(this, err);
         }
-        m_qbconnector.FireException(nse);
+        m_qbconnector.FireException(appError);
       }
 
     }
@@ -647,14 +647,14 @@ internal class Qbconnector : System.ComponentModel.Component
           m_OnStatus(this, e);
         }
       } catch(Exception ex) {
-        QbException nse = new QbException(ex, -1, "External application error: " + ex.Message);
+        QbException appError = new QbException(ex, -1, "External application error: " + ex.Message);
         if (m_OnError != null) {
           QbconnectorErrorEventArgs err = new QbconnectorErrorEventArgs();
-          err.ErrorCode = nse.ReadErrorCode();
-          err.Message = nse.ReadDescription();
+          err.ErrorCode = appError.ReadErrorCode();
+          err.Message = appError.ReadDescription();
           m_OnError(this, err);
         }
-        m_qbconnector.FireException(nse);
+        m_qbconnector.FireException(appError);
       }
 
     }
