@@ -60,7 +60,7 @@ namespace MelmeTro.QbOps
 		  if (includeColumns.GetCount() > 0)
 		  {
 			  for (int a = 0; a < includeColumns.GetCount(); ++a)
-				  ((IncludeColumn)(includeColumns.Eh(a))).Write(sb);
+				  ((IncludeColumn)(includeColumns.GetItem(a))).Write(sb);
 		  }
 		  if (includeAccounts != null) includeAccounts.Write(sb);
 		  if (asOfFilter != null) asOfFilter.Write(sb);
@@ -395,15 +395,15 @@ private void IteratorParameters(RSBContext ctx)
 {
     if ((titleRows != null) && (titleRows.GetCount() > 0))
     {
-	int num3 = ((ReportContainer)(titleRows.Eh(0))).Options.GetCount();
+	int num3 = ((ReportContainer)(titleRows.GetItem(0))).Options.GetCount();
 	for (int i2 = 0; i2 < num3; ++i2)
 	{
 		for (int i3 = 0; i3 < titleRows.GetCount(); ++i3)
 		{
-			string val4 = (string)(((ReportContainer)(titleRows.Eh(i3))).Options.Eh(i2));
+			string val4 = (string)(((ReportContainer)(titleRows.GetItem(i3))).Options.GetItem(i2));
 			ctx.SetOutput("column_value", val4, i3);
 		}
-		ctx.SetOutput("rowtype", (string)(rowTypes.Eh(i2)));
+		ctx.SetOutput("rowtype", (string)(rowTypes.GetItem(i2)));
 		ctx.PushItem();
 	}
     }

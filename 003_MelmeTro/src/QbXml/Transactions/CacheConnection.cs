@@ -1303,7 +1303,7 @@ internal string BuildConnectionString(bool includeHidden) {
     }
     keys.Sort();
     for (int index = 0; index < keys.GetCount(); index++) {
-        String key = (String)keys.Eh(index);
+        String key = (String)keys.GetItem(index);
         string value = settings.Get(key);
         if (value.Equals("") || key.Equals(ConnectionObjectKey)) {
             continue;

@@ -658,7 +658,7 @@ namespace QbXml.Transactions
 			{
 				for (index = 0; index < this.listIds.GetCount(); index++)
 				{
-					(new XmlSection("ListID", (string)this.listIds.Eh(index))).Write(writer);
+					(new XmlSection("ListID", (string)this.listIds.GetItem(index))).Write(writer);
 				}
 			}
 			else
@@ -668,7 +668,7 @@ namespace QbXml.Transactions
 				{
 					for (index = 0; index < this.fullNames.GetCount(); index++)
 					{
-						(new XmlSection("FullName", (string)this.fullNames.Eh(index))).Write(writer);
+						(new XmlSection("FullName", (string)this.fullNames.GetItem(index))).Write(writer);
 					}
 				}
 				else

@@ -359,7 +359,7 @@ namespace QbXml.Transactions
             int index = 0;
             while (index < this.items.GetCount())
             {
-                ((TxnTypeFilterValue)this.items.Eh( index)).Write( writer);
+                ((TxnTypeFilterValue)this.items.GetItem( index)).Write( writer);
                 index++;
             }
         }
