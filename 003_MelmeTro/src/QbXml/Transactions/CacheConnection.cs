@@ -1134,7 +1134,7 @@ public LineItemGroupList ExecuteCommand(string script,ParameterMap parameters, i
     bool isOfflineRequest = requestType == RequestType.Info;
     bool tryExecuteOffline = isOfflineRequest || isSchemaRequest && !useOAuthForSchema;
     
-    bool guardInactive = this.connectionGuard == null || !this.connectionGuard.h();
+    bool guardInactive = this.connectionGuard == null || !this.connectionGuard.IsActive();
     if (!guardInactive && !tryExecuteOffline) {
         this.connectionGuard.m();
     }
@@ -1892,13 +1892,13 @@ protected internal bool ReplaceTableRows(DbConnection2 connection, string table,
     }
     String sql;
     try {
-        if (DbOperations.m(connection,table)) {
+        if (DbOperations.TableExists(connection,table)) {
             if (tableName != null && tableName.Length > 0) {
                 tableName = "tablename = '" + tableName.Replace("'","''") + "'";
             }
             String format = "DELETE FROM {0} WHERE ({1})";
             sql = StringHelper.FormatInvariant(format,connection.QuoteIdentifier(table),tableName);
-            DbOperations.A(connection,sql);
+            DbOperations.ExecuteSql(connection,sql);
         }
         success = this.InsertCachedRows(connection,table,rows);
     } 
@@ -1936,8 +1936,8 @@ private bool InsertCachedRows(DbConnection2 connection, string table, AttributeL
         }
         String insertSql = "INSERT INTO " + connection.QuoteIdentifier(table) + " (" + columnNames + ") VALUES (" + paramNames + ")";
         String createSql = "CREATE TABLE " + connection.QuoteIdentifier(table) + " (" + columnDefs + ")";
-        if (!DbOperations.m(connection,table)) {
-            DbOperations.A(connection,createSql);
+        if (!DbOperations.TableExists(connection,table)) {
+            DbOperations.ExecuteSql(connection,createSql);
         }
         using (SnapshotEnumerator<RSBItem> e = rows.Enumerate()) {
             while (e.MoveNext()) {
@@ -1948,7 +1948,7 @@ private bool InsertCachedRows(DbConnection2 connection, string table, AttributeL
                     object value = row.GetAttr(attr);
                     values.Add(value);
                 }
-                DbOperations.E(connection,insertSql,values);
+                DbOperations.ExecuteWithValues(connection,insertSql,values);
             }
         }
         success = true;
@@ -1968,11 +1968,11 @@ private AttributeList<RSBItem> ReadCachedRows(DbConnection2 connection,string ta
     }
     string sql;
     try {
-        if (DbOperations.m(connection,table)) {
+        if (DbOperations.TableExists(connection,table)) {
             if (tableName != null && tableName.Length > 0) {
                 tableName = connection.QuoteIdentifier("tablename") + "= '" + tableName.Replace("'","''") + "'"; 
             }
-            sql = DbOperations.K(connection,table,tableName);
+            sql = DbOperations.SelectSql(connection,table,tableName);
             connection.Execute(sql,false);
             connection.ED();
             while(connection.Read()) {
@@ -2006,7 +2006,7 @@ private AttributeList<RSBItem> ReadCachedRows(DbConnection2 connection,string ta
 private DbConnection2 OpenCacheConnection(string provider,string connectionString) {
     DbConnection2 connection = null;
     try {
-        connection = DbOperations.h(provider,connectionString);
+        connection = DbOperations.Open(provider,connectionString);
     } catch (Exception) {
         connection = null;
     }

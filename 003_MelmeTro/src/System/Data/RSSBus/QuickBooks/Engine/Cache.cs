@@ -275,12 +275,12 @@ namespace QbXml.Transactions
 	/// <summary>Statements on a cache connection; no cache connection is ever opened by this build.</summary>
 	internal static class DbOperations
 	{
-		public static DbConnection2 h(string provider, string connectionString) { throw new NotSupportedException("The cache database " + provider + " is not available."); }
-		public static bool m(DbConnection2 connection, string table) { return false; }
-		public static void A(DbConnection2 connection, string sql) { connection.Execute(sql, true); }
+		public static DbConnection2 Open(string provider, string connectionString) { throw new NotSupportedException("The cache database " + provider + " is not available."); }
+		public static bool TableExists(DbConnection2 connection, string table) { return false; }
+		public static void ExecuteSql(DbConnection2 connection, string sql) { connection.Execute(sql, true); }
 		public static void t(DbConnection2 connection, string table) { }
-		public static void E(DbConnection2 connection, string sql, LineItemGroupList values) { connection.Execute(sql, true); }
-		public static string K(DbConnection2 connection, string table, string where) { return "SELECT * FROM " + connection.QuoteIdentifier(table) + (string.IsNullOrEmpty(where) ? "" : " WHERE " + where); }
+		public static void ExecuteWithValues(DbConnection2 connection, string sql, LineItemGroupList values) { connection.Execute(sql, true); }
+		public static string SelectSql(DbConnection2 connection, string table, string where) { return "SELECT * FROM " + connection.QuoteIdentifier(table) + (string.IsNullOrEmpty(where) ? "" : " WHERE " + where); }
 	}
 
 	/// <summary>Query results kept per connection string for QueryCache; a statement is always read from the source here.</summary>
@@ -332,7 +332,7 @@ namespace QbXml.Transactions
 	{
 		private readonly CacheConnection connection;
 		public AuthorizationGuard(CacheConnection connection) { this.connection = connection; }
-		public bool h() { return false; }
+		public bool IsActive() { return false; }
 		public void m() { }
 	}
 
