@@ -171,13 +171,11 @@ updateSource = value;
    }
 
    protected override System.Data.Common.DbParameter CreateDbParameter() {
-      System.Data.Common.DbParameter result = new QuickBooksParameter();
-      return result;
+      return new QuickBooksParameter();
    }
 
    public QuickBooksParameter CreateParameter() {
-      QuickBooksParameter result = new QuickBooksParameter();
-      return result;
+      return new QuickBooksParameter();
    }
 
    public override int ExecuteNonQuery() {
@@ -209,8 +207,7 @@ updateSource = value;
    }
 
    protected override System.Data.Common.DbDataReader ExecuteDbDataReader(CommandBehavior behavior) {
-      System.Data.Common.DbDataReader result = ExecuteReaderCore(behavior);
-      return result;
+      return ExecuteReaderCore(behavior);
    }
 
 private QuickBooksDataReader ExecuteReaderCore(CommandBehavior behavior)   {
@@ -239,13 +236,11 @@ throw QbXml.Transactions.ErrorFactory.WrapException(500, "Could not execute spec
 }
 }
 public QuickBooksDataReader ExecuteReader() {
-      QuickBooksDataReader result = (QuickBooksDataReader) base.ExecuteReader();
-      return result;
+      return (QuickBooksDataReader) base.ExecuteReader();
    }
 
 public QuickBooksDataReader ExecuteReader(CommandBehavior behavior) {
-      QuickBooksDataReader result = (QuickBooksDataReader) base.ExecuteReader(behavior);
-      return result;
+      return (QuickBooksDataReader) base.ExecuteReader(behavior);
    }
 
    public override void Prepare() {
@@ -430,39 +425,32 @@ public class QuickBooksCommandBuilder : System.Data.Common.DbCommandBuilder {
    }
 
    public QuickBooksCommand GetDeleteCommand() {
-      QuickBooksCommand result = (QuickBooksCommand) base.GetDeleteCommand();
-      return result;
+      return (QuickBooksCommand) base.GetDeleteCommand();
    }
 
    public new QuickBooksCommand GetDeleteCommand(bool useColumnsForParameterNames) {
-      QuickBooksCommand result = (QuickBooksCommand) base.GetDeleteCommand(useColumnsForParameterNames);
-      return result;
+      return (QuickBooksCommand) base.GetDeleteCommand(useColumnsForParameterNames);
    }
 
    public QuickBooksCommand GetInsertCommand() {
-      QuickBooksCommand result = (QuickBooksCommand) base.GetInsertCommand();
-      return result;
+      return (QuickBooksCommand) base.GetInsertCommand();
    }
 
    public new QuickBooksCommand GetInsertCommand(bool useColumnsForParameterNames) {
-      QuickBooksCommand result = (QuickBooksCommand) base.GetInsertCommand(useColumnsForParameterNames);
-      return result;
+      return (QuickBooksCommand) base.GetInsertCommand(useColumnsForParameterNames);
    }
 
    protected override string GetParameterName(int ordinal) {
       // Ordinal 0 gives "@p0"; placeholders and parameter names are the same text.
-      string result = "@p" + ordinal;
-      return result;
+      return "@p" + ordinal;
    }
 
    protected override string GetParameterName(string name) {
-      string result = "@" + name;
-      return result;
+      return "@" + name;
    }
 
    protected override string GetParameterPlaceholder(int ordinal) {
-      string result = GetParameterName(ordinal);
-      return result;
+      return GetParameterName(ordinal);
    }
 
    protected override System.Data.DataTable GetSchemaTable(System.Data.Common.DbCommand srcCommand) {
@@ -476,13 +464,11 @@ public class QuickBooksCommandBuilder : System.Data.Common.DbCommandBuilder {
    }
 
    public QuickBooksCommand GetUpdateCommand() {
-      QuickBooksCommand result = (QuickBooksCommand) base.GetUpdateCommand();
-      return result;
+      return (QuickBooksCommand) base.GetUpdateCommand();
    }
 
    public new QuickBooksCommand GetUpdateCommand(bool useColumnsForParameterNames) {
-      QuickBooksCommand result = (QuickBooksCommand) base.GetUpdateCommand(useColumnsForParameterNames);
-      return result;
+      return (QuickBooksCommand) base.GetUpdateCommand(useColumnsForParameterNames);
    }
 
    protected override void SetRowUpdatingHandler(System.Data.Common.DbDataAdapter adapter) {
