@@ -211,7 +211,7 @@ namespace MelmeTro.QuickbooksadoOps {
 
       int k;
       for (k = 0; k < results.Count(); k++) {
-        DataRecord col = (DataRecord)results.Get(k);
+        DataRecord col = (DataRecord)results.GetItem(k);
 
         string columnName = col.GetValue("columnname");
         string readOnly = col.GetValue("isreadonly");
@@ -247,7 +247,7 @@ namespace MelmeTro.QuickbooksadoOps {
 
           // replace the qbcollection with the appropriate name
           for (j = 0; j < qbCollections.Count(); j++) {
-            string value = (string)qbCollections.Get(j);
+            string value = (string)qbCollections.GetItem(j);
 
             if (columnName.StartsWith(value)) {
               columnNameString = Replace(columnName, value, value + "#" + (i + 1));
@@ -280,7 +280,7 @@ namespace MelmeTro.QuickbooksadoOps {
       int i;
       int j;
       for (i = 0; i < results.Count(); i++) {
-        DataRecord resultsRow = (DataRecord)results.Get(i);
+        DataRecord resultsRow = (DataRecord)results.GetItem(i);
         DataRecord output = ((QbItemWrapper)_ctx.GetOutputItem()).GetRecord();
 
         output.SetSize(resultsRow.GetSize());
@@ -314,7 +314,7 @@ namespace MelmeTro.QuickbooksadoOps {
       int i;
       int j;
       for (i = 0; i < results.Count(); i++) {
-        DataRecord resultsRow = (DataRecord)results.Get(i);
+        DataRecord resultsRow = (DataRecord)results.GetItem(i);
         LineItemGroupList keys = resultsRow.GetKeys("*");
 
         // find the maximum number of rows to output
@@ -372,7 +372,7 @@ namespace MelmeTro.QuickbooksadoOps {
               string outKey = StringUtil.SubString(_key, cIndex);
               bool aggregateCalled = false;
               for (int aIndex = 0; aIndex < aggregates.Count(); aIndex++) {
-                AggregateClass aggregate = (AggregateClass)aggregates.Get(aIndex);
+                AggregateClass aggregate = (AggregateClass)aggregates.GetItem(aIndex);
                 if (aggregate.aggregateColumns.ContainsKey(outKey)) {
                   outKey = (string)aggregate.aggregateColumns.GetValue(outKey);
                   aggregateCalled = true;
@@ -401,7 +401,7 @@ namespace MelmeTro.QuickbooksadoOps {
           }
 
           for (j = 0; j < aggregates.Count(); j++) {
-            AggregateClass aggregate = (AggregateClass)aggregates.Get(j);
+            AggregateClass aggregate = (AggregateClass)aggregates.GetItem(j);
             // A Row opened during this pass is closed here, so the next pass opens a fresh Row
             // instead of appending to this one.
             if (!StringHelper.IsNullOrEmpty(aggregate.aggregate) && !aggregate.aggregate.EndsWith("</Row>"))
@@ -412,7 +412,7 @@ namespace MelmeTro.QuickbooksadoOps {
 
         // write the aggregates to the results
         for (j = 0; j < aggregates.Count(); j++) {
-          AggregateClass aggregate = (AggregateClass)aggregates.Get(j);
+          AggregateClass aggregate = (AggregateClass)aggregates.GetItem(j);
           // The table element is closed only when something was written, but the output column is
           // always set. It gets an empty string when there were no rows, then the buffer is reset
           // for the next record.
@@ -436,7 +436,7 @@ namespace MelmeTro.QuickbooksadoOps {
         i = results.Count() - 1;
       }
       for (; i < results.Count(); i++) {
-        DataRecord resultsRow = (DataRecord)results.Get(i);
+        DataRecord resultsRow = (DataRecord)results.GetItem(i);
 
         // An empty lineId accepts every row. Otherwise only the row holding a line whose line key
         // equals lineId is emitted, with that line's values (the k-th of each repeated key).
@@ -511,7 +511,7 @@ namespace MelmeTro.QuickbooksadoOps {
       int i;
       int j;
       for (i = 0; i < results.Count(); i++) {
-        DataRecord resultsRow = (DataRecord)results.Get(i);
+        DataRecord resultsRow = (DataRecord)results.GetItem(i);
         LineItemGroupList resultKeys = resultsRow.GetKeys("qb:*");
 
         int k;
@@ -601,7 +601,7 @@ namespace MelmeTro.QuickbooksadoOps {
 
             int j;
             for (j = 0; j < results.Count(); j++) {
-              DataRecord col = (DataRecord)results.Get(j);
+              DataRecord col = (DataRecord)results.GetItem(j);
 
               string columnName = col.GetValue("columnname");
               string isList = col.GetValue("islist");

@@ -38,7 +38,7 @@ namespace MelmeTro.QuickbooksadoOps {
 		/// </summary>
 		public void PushStoredProc() {
 			for(int i = 0; i < results.Count(); i++){
-				DataRecord result = (DataRecord)results.Get(i);
+				DataRecord result = (DataRecord)results.GetItem(i);
 				DataRecord rp = ((QbItemWrapper)_ctx.GetOutputItem()).CreateRs();
 				rp.SetAttrs(result.GetAttrs());
 				_ctx.PushItem();

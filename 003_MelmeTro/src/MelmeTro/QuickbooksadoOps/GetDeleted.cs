@@ -55,7 +55,7 @@ namespace MelmeTro.QuickbooksadoOps {
             ctx.Call(operationName, _input, this);
 
             for ( int i = 0 ; i < results.Count() ; i++ ) {
-                MIRORELItem result = (MIRORELItem)results.Get(i);
+                MIRORELItem result = (MIRORELItem)results.GetItem(i);
                 // Stays empty when the row lacks the id attribute for its search, and an empty id
                 // is still pushed.
                 string id = "";

@@ -9,7 +9,6 @@ namespace QbXml.Transactions
 	public class LineItemGroupList : ArrayList
 	{
 		public int GetCount() { return Count; }
-		public object Get(int index) { return this[index]; }
 		public object GetItem(int index) { return this[index]; }
 		public object GetAt(int index) { return this[index]; }
 		public object GetValue(int index) { return this[index]; }
