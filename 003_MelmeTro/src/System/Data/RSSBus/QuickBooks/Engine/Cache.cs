@@ -62,7 +62,7 @@ namespace QbXml.Transactions
 		}
 	}
 
-	/// <summary>Cache options: set with A, O, D, v, s, J, C, b; read with EA (index first), EO (truncate), Em (alter schema), Et (auto commit).</summary>
+	/// <summary>Cache options: set with the Set methods; read with DropExisting, Truncate, AlterSchema, AutoCommit.</summary>
 	internal class CacheOptions
 	{
 		private bool upper, lower, primaryKeys, autoCommit, alterSchema, truncate, dropExisting, replaceDates;

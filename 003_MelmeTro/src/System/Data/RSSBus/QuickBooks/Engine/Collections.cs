@@ -6,7 +6,7 @@ using System.Globalization;
 
 namespace QbXml.Transactions
 {
-	/// <summary>The engine's list: Add, NK (count), Ef (item at), EL (enumerator), Eu (array).</summary>
+	/// <summary>The engine's list: Add, Count, ItemAt, Enumerate (snapshot enumerator), ToArray.</summary>
 	public class AttributeList<T> : IEnumerable<T>
 	{
 		private readonly List<T> items;

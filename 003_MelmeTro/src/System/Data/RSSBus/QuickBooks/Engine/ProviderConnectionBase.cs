@@ -129,7 +129,7 @@ namespace QbXml.Transactions
 
 	/// <summary>
 	/// The connection's engine: the engine connection with the members the provider's connection drives it
-	/// by (options R, open Es, close Ey, state NR, Config v) and the last result of a statement.
+	/// by (options PutSetting, open Open, close CloseIfOpen, state IsOpen, Config) and the last result of a statement.
 	/// </summary>
 	public class ProviderSession : CacheConnection
 	{
