@@ -99,8 +99,7 @@ namespace System.Data.RSSBus.QuickBooks {
     }
 
     private static object GetStaticProperty(){
-      object retVal = null;
-      return retVal;
+      return null;
     }
 
     private static object PropertyAccessTest() {
