@@ -406,10 +406,10 @@ internal string ResolveFilePath(string path,bool checkExists) {
         return mapped;
     }
     string combined = StringHelper.CombinePath(Directory.GetCurrentDirectory(),path);
-    if (checkExists && StringHelper.GetScriptFileName(combined)){
+    if (checkExists && StringHelper.PathExists(combined)){
         return combined;
     }
-    else if (StringHelper.CombinePath(combined)){
+    else if (StringHelper.DirectoryExists(combined)){
         return combined;
     }
     return Path.Combine(Directory.GetParent(Assembly.GetExecutingAssembly().Location).ToString(),path);
@@ -577,7 +577,7 @@ public void LoadDynamicProperties() {
 public AttributeList<RSBItem> GetInputItems() {
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
     string scriptName = CacheKeyUtil.SysConnection + "." + CacheKeyUtil.ScriptExtension;
-    if (StringHelper.GetScriptFileName(StringHelper.CombinePath(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {
+    if (StringHelper.PathExists(StringHelper.CombinePath(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {
         AttributeList<RSBItem> items = this.LoadSchemaItems(CacheKeyUtil.SysConnection,true);
         using (SnapshotEnumerator<RSBItem> e = items.Enumerate()) {
             while (e.MoveNext()) {
@@ -619,8 +619,8 @@ public string GetCacheConnectionString() {
 private void ValidateLocation() {
     string location = this.GetLocation();
     if (!StringHelper.IsNullOrEmpty(location)) {
-        string directory = StringHelper.GetFiles(location);
-        if (!StringHelper.GetScriptFileName(directory)) {
+        string directory = StringHelper.GetFolder(location);
+        if (!StringHelper.PathExists(directory)) {
             throw new Exception("The file or the folder provided in the connection string does not exist. Location = " + location);
         }
     }
@@ -630,7 +630,7 @@ internal string GetCacheFilePath() {
     this.ValidateLocation();
     string cachePath = "";
     string location = this.GetLocation();
-    string directory = StringHelper.GetFiles(location);
+    string directory = StringHelper.GetFolder(location);
     string resolved = this.ResolveFilePath(this.GetLocation(),false);
     if (StringHelper.IsNullOrEmpty(directory)) {
         if (!StringHelper.IsNullOrEmpty(resolved)) {
@@ -944,12 +944,12 @@ public static string CombinePath(string directory, string name) {
 internal void ResolveSchemaDirectory() { 
     string assemblyDir = null;
     try {
-        string schemaDir = StringHelper.GetFiles(this.GetLocation());
+        string schemaDir = StringHelper.GetFolder(this.GetLocation());
         if (!StringHelper.IsNullOrEmpty(schemaDir)) {
             string binDir = StringHelper.CombinePath(schemaDir,"bin");
             if (StringHelper.GetFiles(schemaDir,"*.dll").Length != 0) {
                 assemblyDir = schemaDir;
-            } else if (StringHelper.CombinePath(binDir) && StringHelper.GetFiles(binDir,"*.dll").Length != 0) {
+            } else if (StringHelper.DirectoryExists(binDir) && StringHelper.GetFiles(binDir,"*.dll").Length != 0) {
                 assemblyDir = binDir;
             }
         }
@@ -992,7 +992,7 @@ internal string ResolveFlagOption(ConfigurationText option) {
 internal void WriteCacheBegin(string table,CacheSchema schema,bool truncate) {
     transactionId = DateTime.Now.ToString("yyyy_MM_dd_HHmmss");
     string script = this.GetFilePath("cache_begin.rsb",false);
-    if (!StringHelper.GetScriptFileName(script)) {
+    if (!StringHelper.PathExists(script)) {
         return;
     }
     RSBItem item = CacheWriter.NewItem();
@@ -1010,7 +1010,7 @@ internal void WriteCacheBegin(string table,CacheSchema schema,bool truncate) {
 
 internal void WriteCacheEnd(string table,bool success) {
     string script = this.GetFilePath("cache_end.rsb",false);
-    if (!StringHelper.GetScriptFileName(script)) {
+    if (!StringHelper.PathExists(script)) {
         return;
     }
     RSBItem item = CacheWriter.NewItem();
@@ -1024,7 +1024,7 @@ internal void WriteCacheEnd(string table,bool success) {
 
 internal void WriteCacheInsert(string table, CacheRow row) {
     string script = this.GetFilePath("cache_insert.rsb",false);
-    if (!StringHelper.GetScriptFileName(script)) {
+    if (!StringHelper.PathExists(script)) {
         return;
     }
     RSBItem item = CacheWriter.NewItem();
@@ -1045,7 +1045,7 @@ internal void WriteCacheInsert(string table, CacheRow row) {
 
 internal void WriteCacheDelete(string table, CacheRow row) {
     string script = this.GetFilePath("cache_delete.rsb",false);
-    if (!StringHelper.GetScriptFileName(script)) {
+    if (!StringHelper.PathExists(script)) {
         return;
     }
     RSBItem item = CacheWriter.NewItem();
@@ -1087,7 +1087,7 @@ public void TestConnection() {
         return;
     }
     string scriptName = CacheKeyUtil.SysConnection + "." + CacheKeyUtil.ScriptExtension;
-    if (StringHelper.GetScriptFileName(StringHelper.CombinePath(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {
+    if (StringHelper.PathExists(StringHelper.CombinePath(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {
         string scriptPath = StringHelper.CombinePath(this.GetLocation(),scriptName);
         this.ExecuteCommand(scriptPath,null,0, RequestType.Test);
     }
@@ -1259,7 +1259,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         string baseDir = this.ResolveFilePath(this.GetLocation(),false);
         string scriptName = StringHelper.GetScriptFileName(engineConnection.GetContext(),script);
         string scriptPath = StringHelper.CombinePath(baseDir,scriptName);
-        if (StringHelper.GetScriptFileName(scriptPath)) {
+        if (StringHelper.PathExists(scriptPath)) {
             engineConnection.RunScript(scriptPath);
         }
         else {
@@ -1404,7 +1404,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
                     names.Add(name.ToUpper());                
                 }
             }
-            if (StringHelper.GetScriptFileName(StringHelper.CombinePath(this.GetLocation(),scriptFile)) || CacheKeyUtil.IsShippedScript(scriptFile.ToUpper())) {
+            if (StringHelper.PathExists(StringHelper.CombinePath(this.GetLocation(),scriptFile)) || CacheKeyUtil.IsShippedScript(scriptFile.ToUpper())) {
                 string scriptPath = StringHelper.CombinePath(this.GetLocation(),scriptFile);
                 if (!StringHelper.IsNullOrEmpty(pattern)) {
                     parameters.Put("TableName",pattern);
@@ -1638,7 +1638,7 @@ private SchemaKind ParseMethods(string methods) {
 }
 
 private AttributeList<RSBItem> GetScriptFiles() {
-    string directory = StringHelper.GetFiles(this.GetLocation());
+    string directory = StringHelper.GetFolder(this.GetLocation());
     AttributeList<RSBItem> files = new AttributeList<RSBItem>();
     if (directory != null && !directory.Equals("")) {
         DirectoryInfo info = new DirectoryInfo(directory);
@@ -1860,7 +1860,7 @@ private void Disconnect() {
     message.Append("Executed sys_disconnect: ");
     long start = ClockUtil.NowMillis();
     string scriptName = CacheKeyUtil.SysDisconnect + "." + CacheKeyUtil.ScriptExtension;
-    if (StringHelper.GetScriptFileName(StringHelper.CombinePath(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {        
+    if (StringHelper.PathExists(StringHelper.CombinePath(this.GetLocation(),scriptName)) || CacheKeyUtil.IsShippedScript(scriptName.ToUpper())) {        
         string scriptPath = StringHelper.CombinePath(this.GetLocation(),scriptName);
         ParameterMap parameters = new ParameterMap();
         try {

@@ -278,10 +278,10 @@ namespace QbXml.Transactions
 		public static string ReadFile(string path) { return File.ReadAllText(path); }
 
 		/// <summary>True when the path names an existing file or folder.</summary>
-		public static bool GetScriptFileName(string path) { return !string.IsNullOrEmpty(path) && (File.Exists(path) || Directory.Exists(path)); }
+		public static bool PathExists(string path) { return !string.IsNullOrEmpty(path) && (File.Exists(path) || Directory.Exists(path)); }
 
 		/// <summary>True when the folder exists.</summary>
-		public static bool CombinePath(string path) { return !string.IsNullOrEmpty(path) && Directory.Exists(path); }
+		public static bool DirectoryExists(string path) { return !string.IsNullOrEmpty(path) && Directory.Exists(path); }
 
 		/// <summary>The two path parts joined.</summary>
 		public static string CombinePath(string directory, string name) { return Path.Combine(directory ?? "", name); }
@@ -290,7 +290,7 @@ namespace QbXml.Transactions
 		public static bool IsAbsolutePath(string path) { return Path.IsPathRooted(path); }
 
 		/// <summary>The folder a location names: the location itself when it is a folder, else the folder of the file.</summary>
-		public static string GetFiles(string location)
+		public static string GetFolder(string location)
 		{
 			if (string.IsNullOrEmpty(location) || Directory.Exists(location)) return location;
 			return Path.GetDirectoryName(location);
