@@ -499,7 +499,7 @@ namespace MelmeTro.QbOps {
                 // matched by line id among the lines as they now stand.
                 for (int i = 0; i < groups.GetCount(); i++) {
                     int index = bill.GetSecondListCount();
-                    nsoftware.InQB.ELineItemGroups group = (nsoftware.InQB.ELineItemGroups)groups.GetAt(i);
+                    nsoftware.InQB.ELineItemGroups group = (nsoftware.InQB.ELineItemGroups)groups.GetItem(i);
                     String lineid = group.GetGroupTitle();
                     if (lineid.Equals("-1")) {
                         bill.AddSecondListItem();

@@ -392,7 +392,7 @@ namespace MelmeTro.QbOps{
 			if (GetJobType()==1){
 							for(int i=0; i<expenseGroups.GetCount(); i++){
 								int iItemLineCount = credit.GetRecordCount();
-								ELineItemGroups item = (ELineItemGroups)expenseGroups.GetAt(i);
+								ELineItemGroups item = (ELineItemGroups)expenseGroups.GetItem(i);
 
 								string lineID = item.GetGroupTitle();
 

@@ -1134,7 +1134,7 @@ namespace MelmeTro.QbOps
 			
 			for (int j = 0; j < iGroups.GetCount(); j++) 
 			{
-				ELineItemGroups currentLineGroup = (ELineItemGroups)iGroups.GetAt(j);
+				ELineItemGroups currentLineGroup = (ELineItemGroups)iGroups.GetItem(j);
 				if (((! StringHelper.IsEmptyString(itemGroupId) && currentLineGroup.GetGroupName().Equals(itemGroupId)) ||
 					(! StringHelper.IsEmptyString(itemGroup) && currentLineGroup.GetGroupValue().Equals(itemGroup))) &&
 					operationType.ToUpper().Equals("ADD") ||
@@ -1188,7 +1188,7 @@ namespace MelmeTro.QbOps
 				{
 					for (int j = 0; j < iGroups.GetCount(); j++) 
 					{
-						ELineItemGroups currentLineGroup = (ELineItemGroups)iGroups.GetAt(j);
+						ELineItemGroups currentLineGroup = (ELineItemGroups)iGroups.GetItem(j);
 						for (int k = 0; k < currentLineGroup.GetItemCount(); k++) 
 						{
 							if (currentLineGroup.GetItemWeight(k).Equals(lineId)) 
@@ -1218,7 +1218,7 @@ namespace MelmeTro.QbOps
 				{
 					for (int j = 0; j < iGroups.GetCount(); j++) 
 					{
-						ELineItemGroups currentLineGroup = (ELineItemGroups)iGroups.GetAt(j);
+						ELineItemGroups currentLineGroup = (ELineItemGroups)iGroups.GetItem(j);
 						for (int k = 0; k < currentLineGroup.GetItemCount(); k++) 
 						{
 							if (currentLineGroup.GetItemWeight(k).Equals(lineId)) 

@@ -441,7 +441,7 @@ namespace MelmeTro.QbOps
                 for(count = 0; count < aGroups.GetCount(); ++count)
                 {
                     int lineitemcount = eobj.GetItemLineCount();
-                    ELineItemGroups iGroups = (ELineItemGroups)aGroups.GetAt(count);
+                    ELineItemGroups iGroups = (ELineItemGroups)aGroups.GetItem(count);
                     string iLineID = iGroups.GetGroupTitle();
                     if(iLineID.Equals("-1"))
                     {
