@@ -100,8 +100,7 @@ namespace System.Data.RSSBus.QuickBooks {
     /// because bool formats as "True" or "False".
     /// </summary>
     public string GetDefaultConnectionString() {
-      string CS = string.Format("Offline={0}", Offline);
-      return CS;
+      return string.Format("Offline={0}", Offline);
     }
 
 
@@ -1226,8 +1225,7 @@ namespace System.Data.RSSBus.QuickBooks {
     /// throw expression.
     /// </summary>
     private Exception NotSupported(string key) {
-      Exception e = new ArgumentException(string.Format("Keyword not supported '{0}'", key));
-      return e;
+      return new ArgumentException(string.Format("Keyword not supported '{0}'", key));
     }
 
     /// <summary>
