@@ -236,7 +236,7 @@ namespace QbXml.Transactions
 		public PseudoColumn(string name) { Name = name; }
 	}
 
-	/// <summary>Table kinds: defined by a script (anq) or by the generic script's column list (anr).</summary>
+	/// <summary>Table kinds: defined by a script (Script) or by the generic script's column list (Generic).</summary>
 	internal enum TableKind { Generic, anr }
 
 	/// <summary>Cache database kinds.</summary>
@@ -293,7 +293,7 @@ namespace QbXml.Transactions
 		public DataResult R(QueryExecutor executor) { return null; }
 	}
 
-	/// <summary>The open connections by key (u), and the limit on them (i).</summary>
+	/// <summary>The open connections by key (Instance), and the limit on them (SetMaxConnections).</summary>
 	internal class ConnectionRegistry
 	{
 		private static readonly ConnectionRegistry registry = new ConnectionRegistry();
@@ -347,7 +347,7 @@ namespace QbXml.Transactions
 		public SqlFunctionDefinition Find(SelectFunction function) { return functions.Get((function.Name ?? "").ToUpperInvariant()); }
 	}
 
-	/// <summary>A SQL function: its kind (K), argument bounds (abq..abp) and its value (E).</summary>
+	/// <summary>A SQL function: its Kind, argument bounds (MinArgs..MaxArgs) and its value (Evaluate).</summary>
 	public abstract class SqlFunctionDefinition
 	{
 		public string Kind = "FUNCTION";
@@ -368,7 +368,7 @@ namespace QbXml.Transactions
 		}
 	}
 
-	/// <summary>How empty and null values are sent: as given (vo), as empty (vn).</summary>
+	/// <summary>How empty and null values are sent: as empty (AsEmpty), as null (AsNull).</summary>
 	internal class ValueMode
 	{
 		public static readonly ValueMode AsEmpty = new ValueMode("asempty");
@@ -384,7 +384,7 @@ namespace QbXml.Transactions
 		}
 	}
 
-	/// <summary>The column list of a statement for the cache: aeq holds its columns.</summary>
+	/// <summary>The column list of a statement for the cache: Columns holds its columns.</summary>
 	internal class CacheSchema
 	{
 		public AttributeList<CacheColumn> Columns = new AttributeList<CacheColumn>();
@@ -401,7 +401,7 @@ namespace QbXml.Transactions
 		}
 	}
 
-	/// <summary>A column for the cache: name t(), type O().</summary>
+	/// <summary>A column for the cache: GetName, GetDataType.</summary>
 	internal class CacheColumn
 	{
 		private readonly string name, type;
@@ -419,7 +419,7 @@ namespace QbXml.Transactions
 		public void AddRow(CacheRow row, object writer) { }
 	}
 
-	/// <summary>The header of a script file: its methods (m) and properties (t).</summary>
+	/// <summary>The header of a script file: its Methods and Properties.</summary>
 	public class ScriptHeader
 	{
 		public string Methods;

@@ -40,7 +40,7 @@ namespace QbXml.Transactions
 		public void Dispose() { }
 	}
 
-	/// <summary>A dictionary: Ef (get or default), Em (put), EP (remove), Ez (keys), EL (key enumerator).</summary>
+	/// <summary>A dictionary: Get (or default), Put, Remove, Keys, EnumerateKeys.</summary>
 	public class KeyedStore<K, V>
 	{
 		private readonly Dictionary<K, V> map = new Dictionary<K, V>();
@@ -58,7 +58,7 @@ namespace QbXml.Transactions
 		public EntryEnumerator EnumerateKeys() { return new EntryEnumerator(new List<K>(map.Keys)); }
 	}
 
-	/// <summary>Walks keys: Eg (move next), Eq (current).</summary>
+	/// <summary>Walks keys: MoveNext, Current.</summary>
 	public class EntryEnumerator
 	{
 		private readonly IList keys;
@@ -78,7 +78,7 @@ namespace QbXml.Transactions
 		public EntryEnumerator EnumerateKeys() { return new EntryEnumerator(new ArrayList(Keys)); }
 	}
 
-	/// <summary>A command parameter as the engine sees it: name K, value abz, direction aca (0 in, 1 out, 2 both), type E.</summary>
+	/// <summary>A command parameter as the engine sees it: Name, Value, Direction (0 in, 1 out, 2 both), DbType.</summary>
 	public class ColumnInfo
 	{
 		public string Name;
@@ -159,7 +159,7 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>
-	/// A Config() request: "Name" reads a setting (Ex is true), "Name=value" writes it.
+	/// A Config() request: "Name" reads a setting (IsRead is true), "Name=value" writes it.
 	/// </summary>
 	public class ConfigurationText
 	{
@@ -210,7 +210,7 @@ namespace QbXml.Transactions
 		}
 	}
 
-	/// <summary>Splits text into tokens: Ps (more tokens?), Pv (next token).</summary>
+	/// <summary>Splits text into tokens: HasMoreTokens, NextToken.</summary>
 	internal class Tokenizer
 	{
 		private readonly string[] tokens;

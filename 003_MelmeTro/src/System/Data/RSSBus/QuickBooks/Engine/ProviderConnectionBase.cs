@@ -8,8 +8,8 @@ using MelmeTro;
 namespace QbXml.Transactions
 {
 	/// <summary>
-	/// The base of the provider's connection: it holds the connection's engine (mk) and answers GetSchema (K),
-	/// GetLastResult (E) and TestConnection (i). The constants name the columns of the data source
+	/// The base of the provider's connection: it holds the connection's engine (mk) and answers GetSchema (GetSchemaCollection),
+	/// GetLastResult (CopyLastResult) and TestConnection (RunConnectionTest). The constants name the columns of the data source
 	/// information row.
 	/// </summary>
 	public abstract class ProviderConnectionBase : DbConnection
@@ -139,7 +139,6 @@ namespace QbXml.Transactions
 		/// <summary>Set by the connection's licence check; see QuickBooksConnection.EnsureLicense.</summary>
 		internal int rt;
 
-
 		public void CloseIfOpen()
 		{
 			if (IsOpen()) Close();
@@ -160,7 +159,6 @@ namespace QbXml.Transactions
 			return "";
 		}
 
-
 		/// <summary>Finalizer cleanup: an engine still open is released.</summary>
 		public void ReleaseIfOpen()
 		{
@@ -174,7 +172,7 @@ namespace QbXml.Transactions
 		}
 	}
 
-	/// <summary>The provider's log: the last opened connection's key, log file and verbosity, and the writer (K).</summary>
+	/// <summary>The provider's log: the last opened connection's key, log file and verbosity, and the writer (WriteLog).</summary>
 	public static class ProviderState
 	{
 		public static string LastConnectionKey;
