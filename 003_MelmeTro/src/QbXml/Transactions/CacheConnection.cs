@@ -13,7 +13,7 @@ internal CacheDatabase CacheStore;
 internal CacheDatabase MetadataStore;
 internal CacheDatabase DesignTimeStore;
 internal CacheDatabase TempDatabase;
-internal CacheDatabase ps;
+internal CacheDatabase QueryProcessorStore;
 internal QueryCacheManager QueryCache;
 private string cacheFileName = "cache.db";
 internal PendingQuery pendingQuery;
@@ -1083,7 +1083,7 @@ public AttributeList<RSBItem> GetTableItems(string pattern) {
 }
 
 public void TestConnection() {
-    if (ps != null) {
+    if (QueryProcessorStore != null) {
         return;
     }
     string scriptName = CacheKeyUtil.SysConnection + "." + CacheKeyUtil.ScriptExtension;
@@ -2049,10 +2049,10 @@ public void InitializeConnection() {
     
     string processor = QuickBooksDefaults.Store.GetConstant("QueryProcessor");
     if (!processor.Equals("")) {
-        ps = QueryProcessors.Create().CreateDatabase(settings);
-        ps.Set(this);
-        ps.Connection = this;
-        ps.Open();
+        QueryProcessorStore = QueryProcessors.Create().CreateDatabase(settings);
+        QueryProcessorStore.Set(this);
+        QueryProcessorStore.Connection = this;
+        QueryProcessorStore.Open();
     }
     
     string cacheQueryStr = GetSetting("querycache");
@@ -2172,8 +2172,8 @@ public void Close() {
 
 protected internal virtual void ResetState() {
     this.ReleaseResources();
-    if (ps != null) {
-        this.ps.Close();
+    if (QueryProcessorStore != null) {
+        this.QueryProcessorStore.Close();
     }
     settings = new KeyedStore<string,string>();
 }

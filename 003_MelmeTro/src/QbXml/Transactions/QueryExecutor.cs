@@ -92,7 +92,7 @@ namespace QbXml.Transactions
 
 				bAutoCache = false;
 
-				if (Session.ps != null)
+				if (Session.QueryProcessorStore != null)
 				{
 					// Commands that fail the SqlCommand.u test are reparsed rather than
 					// auto-cached.
@@ -128,7 +128,7 @@ namespace QbXml.Transactions
 
 				// return an empty result for commands without a result set
 				if (!HasResultSet(Command) && Phase == 1 && Command.z() == null &&
-					!(Session.IsOffline() && Session.IsCacheEnabled()) && Session.ps == null)
+					!(Session.IsOffline() && Session.IsCacheEnabled()) && Session.QueryProcessorStore == null)
 				{
 					// The result from ExecuteCore is released before it is replaced, keeping only
 					// its affected-row count.
@@ -291,7 +291,7 @@ namespace QbXml.Transactions
 					CacheDatabase cacheDb = Session.CacheStore;
 					if (bAutoCache)
 					{
-						cacheDb = Session.ps;
+						cacheDb = Session.QueryProcessorStore;
 					}
 
 					if (Session.IsCacheEnabled() || bAutoCache)
@@ -324,7 +324,7 @@ namespace QbXml.Transactions
 
 							if (bAutoCache && (newCommand != null))
 							{
-								return new ReaderResult(cacheDb, reader, Session.ps.K(newCommand, reader, P));
+								return new ReaderResult(cacheDb, reader, Session.QueryProcessorStore.K(newCommand, reader, P));
 							}
 							else
 							{
@@ -411,11 +411,11 @@ namespace QbXml.Transactions
 			}
 			else
 			{
-				if (Session.ps != null)
+				if (Session.QueryProcessorStore != null)
 				{
 					CommandBehavior eVb = ColumnLookup.BehaviorOf(MODE) | CommandBehavior.KeyInfo;
-					System.Data.IDataReader reader = Session.ps.N(Command.GetText(), eVb, P);
-					return new ReaderResult((CacheDatabase)Session.ps, reader);
+					System.Data.IDataReader reader = Session.QueryProcessorStore.N(Command.GetText(), eVb, P);
+					return new ReaderResult((CacheDatabase)Session.QueryProcessorStore, reader);
 				}
 
 				if (this.IsOffline())
