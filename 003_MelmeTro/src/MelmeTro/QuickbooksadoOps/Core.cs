@@ -322,8 +322,8 @@ namespace MelmeTro.QuickbooksadoOps {
         // The number of output rows is the largest value count of any key in the row. A key with
         // fewer values falls back to its first value on later rows.
         for (j = 0; j < keys.Count(); j++) {
-          if (resultsRow.GetCount((string)keys.GetValue(j)) > maxCount) {
-            maxCount = resultsRow.GetCount((string)keys.GetValue(j));
+          if (resultsRow.GetCount((string)keys.GetItem(j)) > maxCount) {
+            maxCount = resultsRow.GetCount((string)keys.GetItem(j));
           }
         }
 
@@ -338,7 +338,7 @@ namespace MelmeTro.QuickbooksadoOps {
           // ok, get the list of results to see if there are any null and if qb: exists,
           // if so, set needed output.
           for (j = 0; j < keys.Count(); j++) {
-            string _key = (string)keys.GetValue(j);
+            string _key = (string)keys.GetItem(j);
 
             if (!_key.StartsWith("qb:"))
               continue;
@@ -528,7 +528,7 @@ namespace MelmeTro.QuickbooksadoOps {
 
 
           for (j = 0; j < resultKeys.Count(); j++) {
-            string key = (string)resultKeys.GetValue(j);
+            string key = (string)resultKeys.GetItem(j);
 
             if (key.Equals("qb:id") || key.Equals("qb:txnid") || key.Equals("qb:listid")) {
               // insert the value of this key with what the user is expecting
