@@ -65,8 +65,7 @@ namespace System.Data.RSSBus.QuickBooks
 
         public QuickBooksParameter Clone()
         {
-            QuickBooksParameter p = (QuickBooksParameter)MemberwiseClone();
-            return p;
+            return (QuickBooksParameter)MemberwiseClone();
         }
 
         object ICloneable.Clone() { return Clone(); }
