@@ -536,7 +536,7 @@ namespace QbXml.Transactions
 				void OnRowCached(CacheRow row)
 				{
 					Session.WriteCacheInsert(tableName, row);
-					cache.g(row);
+					cache.InsertRow(row);
 				}
 
 				void OnCompleteCached(bool success)
@@ -631,7 +631,7 @@ namespace QbXml.Transactions
 				{
 					DB.b((CacheRow)rows);
 					// Only rows whose removal affected records are counted and logged.
-					if (DB.Es() > 0)
+					if (DB.RowsAffected() > 0)
 					{
 						if (bSave)
 						{
@@ -758,7 +758,7 @@ namespace QbXml.Transactions
 					}
 					else
 					{
-						DB.g(rows);
+						DB.InsertRow(rows);
 					}
 					nCount++;
 				}

@@ -49,11 +49,11 @@ namespace QbXml.Transactions
 		public bool TableExists(string table) { return false; }
 		public void TruncateTable(string table) { throw NotAvailable(); }
 		public void PrepareTable(string table, CacheSchema schema, bool alterSchema, bool autoCommit) { throw NotAvailable(); }
-		public void g(CacheRow row) { throw NotAvailable(); }
+		public void InsertRow(CacheRow row) { throw NotAvailable(); }
 		public void C(CacheRow row) { throw NotAvailable(); }
 		public void b(CacheRow row) { throw NotAvailable(); }
 		public void b(string table, AttributeList<RSBItem> inputs) { throw NotAvailable(); }
-		public int Es() { return 0; }
+		public int RowsAffected() { return 0; }
 		public void RenameTable(string table, string newName) { throw NotAvailable(); }
 
 		private Exception NotAvailable()
