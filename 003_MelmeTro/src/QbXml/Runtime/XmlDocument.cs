@@ -279,10 +279,6 @@ namespace QbXml.Transactions
             this.fragmentMode = value;
         }
 
-        public void LoadXml(string xml)
-        {
-            this.wP(xml);
-        }
 
         public void Load(string xml)
         {

@@ -32,7 +32,7 @@ namespace QbXml.Transactions
 			{
 				XmlTextCodec OutXML = new XmlTextCodec();
 				OutXML.SetQbxmlMode(true);
-				OutXML.LoadXml("<SubscribedServices>" + passedXML + "</SubscribedServices>");
+				OutXML.wP("<SubscribedServices>" + passedXML + "</SubscribedServices>");
 				OutXML.SelectPath("/SubscribedServices");
 				ConnectionList forSubscribers = OutXML.GetChildElements();
 				int outer = 0;

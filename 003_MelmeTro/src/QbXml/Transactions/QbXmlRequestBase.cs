@@ -368,7 +368,7 @@ namespace QbXml.Transactions
 				XmlTextCodec myParser = new XmlTextCodec();
 				myParser.Clear();
 				myParser.SetLazyParsing(true);
-				myParser.LoadXml(xml);
+				myParser.wP(xml);
 				myParser.SetXPath("/AcctSync-Export");
 
 				// Every attribute of the root element, such as Version and MIC, is stored so it
@@ -546,7 +546,7 @@ namespace QbXml.Transactions
 		{
 			XmlTextCodec tempXml = new XmlTextCodec();
 			tempXml.SetLazyParsing(true);
-			tempXml.LoadXml(str);
+			tempXml.wP(str);
 			ParseResponse(tempXml, isRead);
 			OnResponseParsed(tempXml);
 		}
@@ -561,7 +561,7 @@ namespace QbXml.Transactions
 			{
 				Document.Clear();
 				Document.SetLazyParsing(true);
-				Document.LoadXml(xml);
+				Document.wP(xml);
 				
 				// The sign-on reply is checked only when a session ticket is present, which is the
 				// online case.
