@@ -684,7 +684,7 @@ namespace MelmeTro
 					for (int index=0; index < groups.Count(); index++)
 					{
 						int newIndex = estimate.ItemCount();
-						ELineItemGroups tmp = (ELineItemGroups)groups.Index(index);
+						ELineItemGroups tmp = (ELineItemGroups)groups.GetItem(index);
 						if (tmp.GetGroupTitle().Equals("-1"))
 						{
 							estimate.AddItem();

@@ -10,7 +10,6 @@ namespace QbXml.Transactions
 	{
 		public int GetCount() { return Count; }
 		public object GetItem(int index) { return this[index]; }
-		public object Index(int index) { return this[index]; }
 
 		/// <summary>The last entry.</summary>
 		public object GetLast() { return this[Count - 1]; }
