@@ -82,8 +82,7 @@ namespace MelmeTro.oputils.oauth {
 		}
 
 		public String GetClientId() {
-		  String ret = clientId;
-		  return ret;
+		  return clientId;
 		}
 
 		public void SetClientId(String clientId) {
@@ -92,8 +91,7 @@ namespace MelmeTro.oputils.oauth {
 
 
 		public String GetClientSecret() {
-		  String ret = clientSecret;
-		  return ret;
+		  return clientSecret;
 		}
 
 		public void SetClientSecret(String clientSecret) {
@@ -102,8 +100,7 @@ namespace MelmeTro.oputils.oauth {
 
 
 		public LineItemGroupList GetParams() {
-		  LineItemGroupList ret = tParams;
-		  return ret;
+		  return tParams;
 		}
   
 		/// <summary>
@@ -112,23 +109,19 @@ namespace MelmeTro.oputils.oauth {
 		/// </summary>
 		public int GetParams_Count() {
 		  int arLength = tParams.GetCount();
-		  int ret = arLength;
-		  return ret;
+		  return arLength;
 		}
   
 		public String GetParams_Name(int i) {
-		  String ret = ((OAuthParam)tParams.GetItem(i)).GetName();
-		  return ret;
+		  return ((OAuthParam)tParams.GetItem(i)).GetName();
 		}
   
 		public String GetParams_Value(int i) {
-		  String ret = ((OAuthParam)tParams.GetItem(i)).GetValue();
-		  return ret;
+		  return ((OAuthParam)tParams.GetItem(i)).GetValue();
 		}
 
 		public int GetSignatureMethod() {
-		  int ret = signatureMethod;
-		  return ret;
+		  return signatureMethod;
 		}
 
 		public String GetSignatureMethodString() {
@@ -173,8 +166,7 @@ namespace MelmeTro.oputils.oauth {
 		}
 
 		public String GetToken() {
-		  String ret = token;
-		  return ret;
+		  return token;
 		}
 
 		public void SetToken(String token) {
@@ -182,8 +174,7 @@ namespace MelmeTro.oputils.oauth {
 		}
   
 		public String GetTokenSecret() {
-		  String ret = tokenSecret;
-		  return ret;
+		  return tokenSecret;
 		}
 
 		public void SetTokenSecret(String tokenSecret) {
@@ -191,8 +182,7 @@ namespace MelmeTro.oputils.oauth {
 		}
 
 		public String GetOAuthVersion() {
-		  String ret = ((oauthVersion == OAUTHVERSION_1_0) ? "1.0" : "2.0");
-		  return ret;
+		  return ((oauthVersion == OAUTHVERSION_1_0) ? "1.0" : "2.0");
 		}
 
 		/// <summary>
@@ -208,8 +198,7 @@ namespace MelmeTro.oputils.oauth {
 		}
 
 		public String GetCallbackURL() {
-		  String ret = callbackURL;
-		  return ret;
+		  return callbackURL;
 		}
 
 		/// <summary>
@@ -289,8 +278,7 @@ namespace MelmeTro.oputils.oauth {
 		}
 
 		public string GetAuthorizationStringType() {
-		  string ret = (authorizationStringType == AUTH_HEADER) ? "Header" : "URL";
-		  return ret;
+		  return (authorizationStringType == AUTH_HEADER) ? "Header" : "URL";
 		}
 
 		/// <summary>
@@ -309,8 +297,7 @@ namespace MelmeTro.oputils.oauth {
 		}
 
 		public string GetOtherOptions() {
-		  string ret = tOtheroptions;
-		  return ret;
+		  return tOtheroptions;
 		}
 
 		public void SetOtherOptions(string otheroptions) {
@@ -360,8 +347,7 @@ namespace MelmeTro.oputils.oauth {
 		}
 
 		private long getSecondsSinceEpoch() {
-		  long ret = (long) (DateTime.UtcNow - new DateTime(1970, 1, 1)).TotalSeconds;
-		  return ret;
+		  return (long) (DateTime.UtcNow - new DateTime(1970, 1, 1)).TotalSeconds;
 		}
 
 		/// <summary>
@@ -902,8 +888,7 @@ namespace MelmeTro.oputils.oauth {
 		}
 		
 		public string Do_Config(string cfg) {
-		  string ret = tHTTP.mO(cfg);
-		  return ret;
+		  return tHTTP.mO(cfg);
 		}
 
 		public void SetFirewall_FirewallType(Int32 type) {
@@ -940,13 +925,11 @@ namespace MelmeTro.oputils.oauth {
 	    }
 
 		public Byte[] GetPostDataB() {
-		  Byte[] ret = tHTTP.GetBody();
-		  return ret;
+		  return tHTTP.GetBody();
 		}
 
 		public string GetTransferredHeaders() {
-		  string ret = tHTTP.GetResponseText();
-		  return ret;
+		  return tHTTP.GetResponseText();
 		}
 
 		public void SetPostData(string postData) {
