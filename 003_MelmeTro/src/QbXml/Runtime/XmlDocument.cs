@@ -280,10 +280,6 @@ namespace QbXml.Transactions
         }
 
 
-        public void Load(string xml)
-        {
-            this.wP(xml);
-        }
 
         public void Parse(string xml)
         {
