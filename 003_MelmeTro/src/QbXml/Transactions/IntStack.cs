@@ -22,7 +22,7 @@ namespace QbXml.Transactions {
 			// The top value is read through Peek before the removal below, so it is captured while
 			// still stored.
 			int R = this.Peek();
-			this.items.EA( this.items.GetCount() - 1 );
+			this.items.RemoveAt( this.items.GetCount() - 1 );
 			return ( int ) R;
 		}
 

@@ -16,9 +16,6 @@ namespace QbXml.Transactions
 
 		/// <summary>Replaces the entry at the position.</summary>
 		public void SetAt(object value, int index) { this[index] = value; }
-
-		/// <summary>Removes the entry at the position.</summary>
-		public void EA(int index) { RemoveAt(index); }
 	}
 
 	/// <summary>Count() as a call, as some callers write it, next to the Count property.</summary>
