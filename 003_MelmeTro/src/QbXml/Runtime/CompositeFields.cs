@@ -106,7 +106,7 @@ namespace QbXml.Transactions
                 return;
             XmlTextCodec codec = new XmlTextCodec();
             codec.SetLenient(true);
-            codec.Parse("<Dummy>" + xml + "</Dummy>");
+            codec.wP("<Dummy>" + xml + "</Dummy>");
             codec.SelectPath("/[1]");
             XmlElement root = codec.Current;
             ConnectionList children = root.GetChildren();

@@ -281,10 +281,6 @@ namespace QbXml.Transactions
 
 
 
-        public void Parse(string xml)
-        {
-            this.wP(xml);
-        }
 
         /// <summary>Parses the text given as input of the XmlClient.</summary>
         public void wN(string xml)
