@@ -215,7 +215,7 @@ namespace MelmeTro {
         // The first connection hash seen for a query hash is kept; later calls with the same query
         // hash don't replace it.
         if (!queries.ContainsKey(pseudoCols.Eh("_hashcode"))) {
-          queries.Em(pseudoCols.Eh("_hashcode"), connection.Eh("_hashcode"));
+          queries.Add(pseudoCols.Eh("_hashcode"), connection.Eh("_hashcode"));
         }
 
         _input.SetAttr("connectionguid", pseudoCols.Eh("_hashcode"));

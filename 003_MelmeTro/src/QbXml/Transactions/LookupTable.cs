@@ -11,7 +11,6 @@ namespace QbXml.Transactions
 		private readonly Hashtable table = Hashtable.Synchronized(new Hashtable());
 
 		public void Add(object key, object value) { table[key] = value; }
-		public void Em(object key, object value) { table[key] = value; }
 		public object GetValue(object key) { return table[key]; }
 		public bool ContainsKey(object key) { return key != null && table.ContainsKey(key); }
 		public void Remove(object key) { table.Remove(key); }
