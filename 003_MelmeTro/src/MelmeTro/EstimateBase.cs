@@ -272,7 +272,7 @@ namespace MelmeTro
 				{
 					if (ctx.GetInput("referencenumber") != null)
 					{
-						estimate.WriteIs(ctx.GetInput("referencenumber"));
+						estimate.SetReferenceNumber(ctx.GetInput("referencenumber"));
 					}																		
 
 					if (!StringHelper.IsEmpty(ctx.GetInput("includelinkedtxns")))
@@ -282,47 +282,47 @@ namespace MelmeTro
 					
 					if (ctx.GetInput("date") != null)
 					{
-						estimate.WriteIv(NormalizeDate(ctx.GetInput("date")));
+						estimate.SetDate(NormalizeDate(ctx.GetInput("date")));
 					}
 
 					if (ctx.GetInput("duedate") != null)
 					{
-						estimate.WriteIj(NormalizeDate(ctx.GetInput("duedate")));
+						estimate.SetDueDate(NormalizeDate(ctx.GetInput("duedate")));
 					}
 		
 					if (ctx.GetInput("terms") != null)
 					{
-						estimate.WriteWN(ctx.GetInput("terms"));
+						estimate.SetTerms(ctx.GetInput("terms"));
 					}
 
 					if (ctx.GetInput("termsid") != null)
 					{
-						estimate.WriteWE(ctx.GetInput("termsid"));
+						estimate.SetTermsId(ctx.GetInput("termsid"));
 					}
 
 					if (ctx.GetInput("memo") != null)
 					{
-						estimate.WriteIq(ctx.GetInput("memo"));
+						estimate.SetMemo(ctx.GetInput("memo"));
 					}
 
 					if (ctx.GetInput("taxagency") != null)
 					{
-						estimate.WriteID(ctx.GetInput("taxagency"));
+						estimate.SetTaxAgency(ctx.GetInput("taxagency"));
 					}
 
 					if (ctx.GetInput("taxagencyid") != null)
 					{
-						estimate.WriteIy(ctx.GetInput("taxagencyid"));
+						estimate.SetTaxAgencyId(ctx.GetInput("taxagencyid"));
 					}
 					
 					if (!StringHelper.IsEmpty(ctx.GetInput("isactive")))
 					{
-						estimate.WriteWi(RSBUtils.GetAsBool(ctx.GetInput("isactive")));
+						estimate.SetIsActive(RSBUtils.GetAsBool(ctx.GetInput("isactive")));
 					}
 
 					if (ctx.GetInput("ponumber") != null)
 					{
-						estimate.WriteWK(ctx.GetInput("ponumber"));
+						estimate.SetPONumber(ctx.GetInput("ponumber"));
 					}
 
 					if (ctx.GetInput("fob") != null)
@@ -337,22 +337,22 @@ namespace MelmeTro
 
 					if (ctx.GetInput("message") != null)
 					{
-						estimate.WriteIg(ctx.GetInput("message"));
+						estimate.SetMessage(ctx.GetInput("message"));
 					}
 
 					if (ctx.GetInput("messageid") != null)
 					{
-						estimate.WriteIx(ctx.GetInput("messageid"));
+						estimate.SetMessageId(ctx.GetInput("messageid"));
 					}
 
 					if (ctx.GetInput("salesrep") != null)
 					{
-						estimate.WriteIL(ctx.GetInput("salesrep"));
+						estimate.SetSalesRep(ctx.GetInput("salesrep"));
 					}
 
 					if (ctx.GetInput("salesrepid") != null)
 					{
-						estimate.WriteIz(ctx.GetInput("salesrepid"));
+						estimate.SetSalesRepId(ctx.GetInput("salesrepid"));
 					}
 
 					if (ctx.GetInput("class") != null)
@@ -740,7 +740,7 @@ namespace MelmeTro
 				bool firsttime = false;
 				if (cfcount > 0)
 				{
-					estimate.WriteIK(estimate.ReadWf());
+					estimate.WriteIK(estimate.GetId());
 				}
 				for (int index=0; index < cfcount; index++)
 				{
@@ -755,7 +755,7 @@ namespace MelmeTro
 				}
 				if (firsttime)
 				{
-					estimate.WriteIK(estimate.ReadWf());
+					estimate.WriteIK(estimate.GetId());
 				}
 			}
 
@@ -791,41 +791,41 @@ namespace MelmeTro
 
 			private void PushMainData(RSBContext ctx, EEstimate estimate)
 		{
-			ctx.SetOutput("id", estimate.ReadWf());
-			ctx.SetOutput("referencenumber", estimate.ReadWh());
-			ctx.SetOutput("customername", estimate.ReadWp());
-			ctx.SetOutput("customerid", estimate.ReadWu());
-			if (!StringHelper.IsEmpty(estimate.ReadWm()))
+			ctx.SetOutput("id", estimate.GetId());
+			ctx.SetOutput("referencenumber", estimate.GetReferenceNumber());
+			ctx.SetOutput("customername", estimate.GetCustomerName());
+			ctx.SetOutput("customerid", estimate.GetCustomerId());
+			if (!StringHelper.IsEmpty(estimate.GetDate()))
 			{
-				ctx.SetOutput("date", estimate.ReadWm());
+				ctx.SetOutput("date", estimate.GetDate());
 			}
-			if (!StringHelper.IsEmpty(estimate.ReadWt()))
+			if (!StringHelper.IsEmpty(estimate.GetDueDate()))
 			{
-				ctx.SetOutput("duedate", estimate.ReadWt());
+				ctx.SetOutput("duedate", estimate.GetDueDate());
 			}
-			ctx.SetOutput("ponumber", estimate.ReadWx());
-			ctx.SetOutput("terms", estimate.ReadWz());
-			ctx.SetOutput("termsid", estimate.ReadWL());
-			ctx.SetOutput("memo", estimate.ReadWb());
-			ctx.SetOutput("isactive", "" + estimate.ReadRn());			
+			ctx.SetOutput("ponumber", estimate.GetPONumber());
+			ctx.SetOutput("terms", estimate.GetTerms());
+			ctx.SetOutput("termsid", estimate.GetTermsId());
+			ctx.SetOutput("memo", estimate.GetMemo());
+			ctx.SetOutput("isactive", "" + estimate.GetIsActive());			
 			ctx.SetOutput("istaxincluded", estimate.ProcessIR("IsTaxIncluded"));			
-			ctx.SetOutput("message", estimate.ReadWd());
-			ctx.SetOutput("messageid", estimate.ReadWy());
-			ctx.SetOutput("salesrep", estimate.ReadWq());
-			ctx.SetOutput("salesrepid", estimate.ReadWg());
+			ctx.SetOutput("message", estimate.GetMessage());
+			ctx.SetOutput("messageid", estimate.GetMessageId());
+			ctx.SetOutput("salesrep", estimate.GetSalesRep());
+			ctx.SetOutput("salesrepid", estimate.GetSalesRepId());
 			ctx.SetOutput("class", estimate.ProcessIR("ClassName"));
 			ctx.SetOutput("classid", estimate.ProcessIR("ClassId"));
 			ctx.SetOutput("template", estimate.ProcessIR("TemplateName"));
 			ctx.SetOutput("templateid", estimate.ProcessIR("TemplateId"));
-			ctx.SetOutput("totalamount", estimate.ReadRk());
-			OutputAddress(ctx, "billing", estimate.ReadWa());
+			ctx.SetOutput("totalamount", estimate.GetTotalAmount());
+			OutputAddress(ctx, "billing", estimate.GetBillingAddress());
 			OutputAddress(ctx, "shipping", estimate.ProcessIR("ShippingAddress"));
-			ctx.SetOutput("subtotal", estimate.ReadWs());
+			ctx.SetOutput("subtotal", estimate.GetSubtotal());
 			ctx.SetOutput("fob", estimate.ProcessIR("FOB"));
 			ctx.SetOutput("other", estimate.ProcessIR("Other"));
-			ctx.SetOutput("tax", estimate.ReadWC());
-			ctx.SetOutput("taxagency", estimate.ReadWv());
-			ctx.SetOutput("taxagencyid", estimate.ReadWJ());
+			ctx.SetOutput("tax", estimate.GetTax());
+			ctx.SetOutput("taxagency", estimate.GetTaxAgency());
+			ctx.SetOutput("taxagencyid", estimate.GetTaxAgencyId());
 			ctx.SetOutput("taxpercent", estimate.ProcessIR("SalesTaxPercentage"));	
 			ctx.SetOutput("exchangerate", estimate.ProcessIR("ExchangeRate"));	
 			if (!StringHelper.IsEmpty(estimate.ProcessIR("TimeCreated")))

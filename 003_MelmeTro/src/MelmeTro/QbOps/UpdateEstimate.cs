@@ -103,7 +103,7 @@ namespace MelmeTro.QbOps
                 else
                 {
                     // With no new customer, the estimate's own stored addresses are the base.
-                    billingAddress = estimate.ReadWa();
+                    billingAddress = estimate.GetBillingAddress();
                     shippingAddress = estimate.ProcessIR("ShippingAddress");
                 }
 

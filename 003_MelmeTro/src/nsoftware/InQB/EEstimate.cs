@@ -55,14 +55,14 @@ namespace nsoftware.InQB {
 
     // Properties
 
-    public string ReadRk() {
+    public string GetTotalAmount() {
       // Plain reads return the transaction's value directly and do not translate exceptions. Only
       // the Write, Reset and action members turn QbException into InQBException.
       string ret = m_object.GetTotalAmount();
       return ret;
     }
 
-    public string ReadWa() {
+    public string GetBillingAddress() {
       return m_object.ResetMessageSetId();
     }
 
@@ -79,15 +79,15 @@ namespace nsoftware.InQB {
       }
     }
 
-    public string ReadWu() {
+    public string GetCustomerId() {
       return m_object.GetXPathText();
     }
 
-    public string ReadWy() {
+    public string GetMessageId() {
       return m_object.GetCustomerMessageId();
     }
 
-    public void WriteIx(string chRef) {
+    public void SetMessageId(string chRef) {
       try {
         m_object.SetCustomerMessageName(chRef);
       } catch (QbXml.Transactions.QbException ex) {
@@ -95,11 +95,11 @@ namespace nsoftware.InQB {
       }
     }
 
-    public string ReadWd() {
+    public string GetMessage() {
       return m_object.GetCustomerMessageName();
     }
 
-    public void WriteIg(string cRef) {
+    public void SetMessage(string cRef) {
       try {
         m_object.SetCustomerMessageId(cRef);
       } catch (QbXml.Transactions.QbException ex) {
@@ -107,7 +107,7 @@ namespace nsoftware.InQB {
       }
     }
 
-    public string ReadWp() {
+    public string GetCustomerName() {
       return m_object.QueryDataExt();
     }
 
@@ -119,11 +119,11 @@ namespace nsoftware.InQB {
       }
     }
 
-    public string ReadWt() {
+    public string GetDueDate() {
       return m_object.GetXText();
     }
 
-    public void WriteIj(string temRef) {
+    public void SetDueDate(string temRef) {
       try {
         m_object.SendRequest(temRef);
       } catch (QbXml.Transactions.QbException ex) {
@@ -131,11 +131,11 @@ namespace nsoftware.InQB {
       }
     }
 
-    public bool ReadRn() {
+    public bool GetIsActive() {
       return m_object.IsActive();
     }
 
-    public void WriteWi(bool isActive) {
+    public void SetIsActive(bool isActive) {
       try {
         m_object.SetIsActive(isActive);
       } catch (QbXml.Transactions.QbException ex) {
@@ -475,11 +475,11 @@ namespace nsoftware.InQB {
       return ((QbXml.Transactions.LinkedTransaction) m_object.GetLinkedTxnList()[idx]).OwnerLacksValue();
     }
 
-    public string ReadWb() {
+    public string GetMemo() {
       return m_object.CloseSession();
     }
 
-    public void WriteIq(string cMemo) {
+    public void SetMemo(string cMemo) {
       try {
         m_object.SetMemo(cMemo);
       } catch (QbXml.Transactions.QbException ex) {
@@ -487,11 +487,11 @@ namespace nsoftware.InQB {
       }
     }
 
-    public string ReadWx() {
+    public string GetPONumber() {
       return m_object.GetPoNumber();
     }
 
-    public void WriteWK(string expirationDate) {
+    public void SetPONumber(string expirationDate) {
       try {
         m_object.SetPoNumber(expirationDate);
       } catch (QbXml.Transactions.QbException ex) {
@@ -540,15 +540,15 @@ namespace nsoftware.InQB {
       }
     }
 
-    public string ReadWf() {
+    public string GetId() {
       return m_object.IsIncludeLinkedTxns();
     }
 
-    public string ReadWh() {
+    public string GetReferenceNumber() {
       return m_object.GetXChildCount();
     }
 
-    public void WriteIs(string fOB) {
+    public void SetReferenceNumber(string fOB) {
       try {
         m_object.BuildGetXml(fOB);
       } catch (QbXml.Transactions.QbException ex) {
@@ -556,11 +556,11 @@ namespace nsoftware.InQB {
       }
     }
 
-    public string ReadWg() {
+    public string GetSalesRepId() {
       return m_object.GetSalesRepId();
     }
 
-    public void WriteIz(string isPending) {
+    public void SetSalesRepId(string isPending) {
       try {
         m_object.SetSalesRepName(isPending);
       } catch (QbXml.Transactions.QbException ex) {
@@ -568,11 +568,11 @@ namespace nsoftware.InQB {
       }
     }
 
-    public string ReadWq() {
+    public string GetSalesRep() {
       return m_object.GetSalesRepName();
     }
 
-    public void WriteIL(string accepted) {
+    public void SetSalesRep(string accepted) {
       try {
         m_object.SetSalesRepId(accepted);
       } catch (QbXml.Transactions.QbException ex) {
@@ -580,19 +580,19 @@ namespace nsoftware.InQB {
       }
     }
 
-    public string ReadWC() {
+    public string GetTax() {
       return m_object.EstablishSession();
     }
 
-    public string ReadWs() {
+    public string GetSubtotal() {
       return m_object.GetCompanyFileName();
     }
 
-    public string ReadWJ() {
+    public string GetTaxAgencyId() {
       return m_object.GetSupportedVersions();
     }
 
-    public void WriteIy(string poNumber) {
+    public void SetTaxAgencyId(string poNumber) {
       try {
         m_object.SetTaxItemName(poNumber);
       } catch (QbXml.Transactions.QbException ex) {
@@ -600,11 +600,11 @@ namespace nsoftware.InQB {
       }
     }
 
-    public string ReadWv() {
+    public string GetTaxAgency() {
       return m_object.GetDllVersion();
     }
 
-    public void WriteID(string termsRef) {
+    public void SetTaxAgency(string termsRef) {
       try {
         m_object.SetTaxItemId(termsRef);
       } catch (QbXml.Transactions.QbException ex) {
@@ -612,11 +612,11 @@ namespace nsoftware.InQB {
       }
     }
 
-    public string ReadWL() {
+    public string GetTermsId() {
       return m_object.GetTermsId();
     }
 
-    public void WriteWE(string custom2) {
+    public void SetTermsId(string custom2) {
       try {
         m_object.SetTermsName(custom2);
       } catch (QbXml.Transactions.QbException ex) {
@@ -624,11 +624,11 @@ namespace nsoftware.InQB {
       }
     }
 
-    public string ReadWz() {
+    public string GetTerms() {
       return m_object.GetTermsName();
     }
 
-    public void WriteWN(string custom4) {
+    public void SetTerms(string custom4) {
       try {
         m_object.SetTermsId(custom4);
       } catch (QbXml.Transactions.QbException ex) {
@@ -636,11 +636,11 @@ namespace nsoftware.InQB {
       }
     }
 
-    public string ReadWm() {
+    public string GetDate() {
       return m_object.GetXElement();
     }
 
-    public void WriteIv(string salesRepRef) {
+    public void SetDate(string salesRepRef) {
       try {
         m_object.NotifyStatusText(salesRepRef);
       } catch (QbXml.Transactions.QbException ex) {
