@@ -279,15 +279,6 @@ namespace QbXml.Transactions
             this.fragmentMode = value;
         }
 
-
-
-
-        /// <summary>Parses the text given as input of the XmlClient.</summary>
-        public void wN(string xml)
-        {
-            this.wP(xml);
-        }
-
         /// <summary>
         /// Parses the text; the cursor is then on the first top-level element.
         /// </summary>

@@ -101,7 +101,7 @@ return this.core.iR(path);
 }
 public void Navigate(string path) {
 try {
-this.core.wN(path);
+this.core.wP(path);
 } catch(QbXml.Transactions.QbException ex) {
  throw new IPWorksException(ex);
 }
