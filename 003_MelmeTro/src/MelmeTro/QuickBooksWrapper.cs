@@ -137,7 +137,7 @@ namespace MelmeTro {
         QbSessionScope u = ((QbRequestContext)ctx).EC();
         // The "_query" record holds the pseudo column values for this query; each filter below is
         // copied only when its value is non-empty.
-        DataRecord pseudoCols = u.Em("_query");
+        DataRecord pseudoCols = u.GetRecord("_query");
 
         //Handling the querying capabilities that require xml to be conditionally generated.
         pseudoCols.Eh("QBValidateQuery");
@@ -210,7 +210,7 @@ namespace MelmeTro {
           Connection.GetPseudoColumns(pseudoColumns, _ctx);
         }
         BuildAggregateCollections(this);
-        DataRecord connection = u.Em("_connection");
+        DataRecord connection = u.GetRecord("_connection");
 
         // The first connection hash seen for a query hash is kept; later calls with the same query
         // hash don't replace it.

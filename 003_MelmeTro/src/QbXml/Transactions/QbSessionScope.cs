@@ -42,7 +42,6 @@ namespace QbXml.Transactions
 		public TextService GetLanguageService() { return language; }
 
 		public DataRecord GetHashtable(string name) { return GetRecord(name); }
-		public DataRecord Em(string name) { return GetRecord(name); }
 
 		/// <summary>The options of the table script the session runs.</summary>
 		public ScriptOptions GetScriptOptions() { return scriptOptions; }
