@@ -749,7 +749,7 @@ namespace MelmeTro
 					{
 						String cvalue = ctx.GetInput("customfield_value", index);
 						cvalue = cvalue == null ? "" : cvalue;
-						estimate.WriteNu(tmp, cvalue);
+						estimate.SetCustomField(tmp, cvalue);
 						firsttime = true;
 					}
 				}
@@ -998,11 +998,11 @@ namespace MelmeTro
 					String log = "\r\n"+ date +"\t"+verbosity+"\t";	
 					if (GetJobType() == 1)
 					{				
-						log += "Update request:\r\n" + eobj.ReadWE() + "\r\n";
+						log += "Update request:\r\n" + eobj.GetRequestXml() + "\r\n";
 					}
 					else if (GetJobType() == 0)
 					{
-						log += "Add request:\r\n" + eobj.ReadWE() + "\r\n";
+						log += "Add request:\r\n" + eobj.GetRequestXml() + "\r\n";
 					}
 					else
 					{

@@ -98,7 +98,7 @@ namespace MelmeTro.QbOps
                   // FullRequest is set so that the text read back is the whole request, which is
                   // then written to the file.
                   estimate.ProcessIR("FullRequest=True");
-                  WriteToFile(ctx, estimate.ReadWE());
+                  WriteToFile(ctx, estimate.GetRequestXml());
               }
 
           }

@@ -507,7 +507,7 @@ namespace nsoftware.InQB {
       }
     }
 
-    public string ReadWE() {
+    public string GetRequestXml() {
       return m_object.GetMessageSetId();
     }
 
@@ -703,7 +703,7 @@ namespace nsoftware.InQB {
       }
     }
   
-    public void WriteNu(string cDid, string cData) {
+    public void SetCustomField(string cDid, string cData) {
       try {
         // Both the custom field id and its data are passed through as given. Validation, if any,
         // happens in the transaction and surfaces as InQBException.
