@@ -466,10 +466,6 @@ namespace QbXml.Transactions
             this.currentPath = resolved;
         }
 
-        public void SetXPath(string path)
-        {
-            this.wm(path);
-        }
 
         public void SelectPath(string path)
         {

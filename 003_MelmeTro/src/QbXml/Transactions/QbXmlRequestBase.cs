@@ -369,7 +369,7 @@ namespace QbXml.Transactions
 				myParser.Clear();
 				myParser.SetLazyParsing(true);
 				myParser.wP(xml);
-				myParser.SetXPath("/AcctSync-Export");
+				myParser.wm("/AcctSync-Export");
 
 				// Every attribute of the root element, such as Version and MIC, is stored so it
 				// can later be read through "import-<name>" settings.
@@ -469,7 +469,7 @@ namespace QbXml.Transactions
 		{
 			//We receive from QuickBooks all of our data in one element.
 			//Unpack it.
-			xml.SetXPath("/[1]");
+			xml.wm("/[1]");
 			DepositLineCollection e = xml.GetChildren();
 			
 			int n = e.GetCount();
@@ -572,7 +572,7 @@ namespace QbXml.Transactions
 				
 				if (failed == null)
 				{
-					Document.SetXPath("/QBXML/QBXMLMsgsRs");
+					Document.wm("/QBXML/QBXMLMsgsRs");
 					int count = Document.GetAttributeCount();
 					for (int i=0; i<count; ++i)
 					{
@@ -588,7 +588,7 @@ namespace QbXml.Transactions
 					// The first child of QBXMLMsgsRs is the reply to this request, and its
 					// statusCode decides success. A statusCode that is not an integer ends in
 					// status 901.
-					Document.SetXPath("/QBXML/QBXMLMsgsRs/[1]");
+					Document.wm("/QBXML/QBXMLMsgsRs/[1]");
 
 					int statusCode = int.Parse(Document.GetAttribute("statusCode"));
 					failed = this.MapStatusException(statusCode, XmlTextCodec.Unescape(Document.GetAttribute("statusMessage")), op);
@@ -1294,7 +1294,7 @@ namespace QbXml.Transactions
 
 		public void NotifyStatusText(string xpath)
 		{
-			Document.SetXPath(xpath);
+			Document.wm(xpath);
 		}
 
 		public string GetXPathText()
