@@ -278,7 +278,7 @@ namespace MelmeTro {
       /// methods use them after the call returns.
       /// </summary>
       public void FireItem(RSBItem item) {
-        DataRecord row = ((QbItemWrapper)item).Ey();
+        DataRecord row = ((QbItemWrapper)item).GetRecord();
         results.Add(row);
       }
     }
@@ -388,7 +388,7 @@ namespace MelmeTro {
       }
 
       public void FireItem(RSBItem item) {
-        DataRecord row = ((QbItemWrapper)item).Ey();
+        DataRecord row = ((QbItemWrapper)item).GetRecord();
         results.Add(row);
       }
     }

@@ -247,8 +247,8 @@ private RSBItem GetCachedTable(string scope,string table,SchemaCatalog.CatalogAc
     
     if (item != null) {
         RSBItem copy = ItemFactory.NewItem();
-        ParameterMap attributes = ((QbItemWrapper)item).Ey().ToParameterMap();
-        ((QbItemWrapper)copy).Ey().SetFromParameterMap(attributes);
+        ParameterMap attributes = ((QbItemWrapper)item).GetRecord().ToParameterMap();
+        ((QbItemWrapper)copy).GetRecord().SetFromParameterMap(attributes);
         item = copy;
     }
     
