@@ -107,7 +107,7 @@ namespace QbXml.Transactions
             XmlTextCodec codec = new XmlTextCodec();
             codec.SetLenient(true);
             codec.wP("<Dummy>" + xml + "</Dummy>");
-            codec.SelectPath("/[1]");
+            codec.wm("/[1]");
             XmlElement root = codec.Current;
             ConnectionList children = root.GetChildren();
             if (children.Count == 1 && this.FindField(((XmlElement)children[0]).GetName()) == null && ((XmlElement)children[0]).GetSize() > 0)

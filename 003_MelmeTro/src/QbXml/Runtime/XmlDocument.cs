@@ -467,10 +467,6 @@ namespace QbXml.Transactions
         }
 
 
-        public void SelectPath(string path)
-        {
-            this.wm(path);
-        }
 
         /// <summary>Moves the cursor when the path exists and tells whether it did.</summary>
         public bool wt(string path)

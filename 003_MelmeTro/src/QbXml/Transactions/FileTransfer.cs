@@ -33,7 +33,7 @@ namespace QbXml.Transactions
 				XmlTextCodec OutXML = new XmlTextCodec();
 				OutXML.SetQbxmlMode(true);
 				OutXML.wP("<SubscribedServices>" + passedXML + "</SubscribedServices>");
-				OutXML.SelectPath("/SubscribedServices");
+				OutXML.wm("/SubscribedServices");
 				ConnectionList forSubscribers = OutXML.GetChildElements();
 				int outer = 0;
 				while (outer < forSubscribers.GetCount())
@@ -274,7 +274,7 @@ namespace QbXml.Transactions
 			fileId = "";
 			if (passedQBXMLDoc.HasPath("/[1]/DataExtRet/OwnerID") == true)
 			{
-				passedQBXMLDoc.SelectPath("/[1]/DataExtRet/OwnerID");
+				passedQBXMLDoc.wm("/[1]/DataExtRet/OwnerID");
 				ownerId = passedQBXMLDoc.GetCurrentText();
 			}
 			if ((ownerId != null) && (ownerId.Length > 0))

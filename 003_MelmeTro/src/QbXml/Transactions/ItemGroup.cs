@@ -297,7 +297,7 @@ namespace QbXml.Transactions
             reader.SetLenient(true);
             reader.wP(xml);
             // Moves to the first top-level element before reading its children.
-            reader.SelectPath("/[1]");
+            reader.wm("/[1]");
             XmlElement root = reader.Current;
             string rootName = root.GetName();
             ConnectionList children = root.GetChildren();
