@@ -134,7 +134,7 @@ namespace MelmeTro {
           }
         }
 
-        QbSessionScope u = ((QbRequestContext)ctx).EC();
+        QbSessionScope u = ((QbRequestContext)ctx).GetSession();
         // The "_query" record holds the pseudo column values for this query; each filter below is
         // copied only when its value is non-empty.
         DataRecord pseudoCols = u.GetRecord("_query");

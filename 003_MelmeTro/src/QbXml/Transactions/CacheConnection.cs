@@ -1149,8 +1149,8 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
         this.InitializeConnection();
     }
     engineConnection.StartRequest();
-    ((QbRequestContext)engineConnection.GetContext()).EC().Flags.aks = true;
-    ((QbRequestContext)engineConnection.GetContext()).EC().Flags.akt = true;
+    ((QbRequestContext)engineConnection.GetContext()).GetSession().Flags.aks = true;
+    ((QbRequestContext)engineConnection.GetContext()).GetSession().Flags.akt = true;
     bool infoRequested = false;
     if (parameters.Contains("@info")) {
         infoRequested = true;
@@ -1268,7 +1268,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
                 throw new Exception(StringHelper.FormatInvariant("Script {0} not found.",scriptName));
             }
             RSBContext context = engineConnection.GetContext();
-            QbSessionScope scope = ((QbRequestContext)context).EC();
+            QbSessionScope scope = ((QbRequestContext)context).GetSession();
             TableScript runner = new TableScript((string)null);
             scope.GetScriptOptions().Embedded = true;
             scope.GetScriptOptions().Location = this.GetLocation();

@@ -121,7 +121,6 @@ namespace QbXml.Transactions
 
 		public QbSessionScope GetSession() { return session; }
 		public QbSessionScope GetSessionScope() { return session; }
-		public QbSessionScope EC() { return session; }
 
 		public string GetInput(string name) { return input.GetAttr(name); }
 		public string GetInput(string name, int i) { return input.GetAttr(name, i); }
