@@ -503,12 +503,6 @@ namespace QbXml.Transactions
             get { return this.CurrentElement; }
         }
 
-        /// <summary>The cursor's path.</summary>
-        public string wq()
-        {
-            return this.currentPath;
-        }
-
         public string GetXPath()
         {
             return this.currentPath;

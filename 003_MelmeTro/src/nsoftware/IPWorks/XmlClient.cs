@@ -66,7 +66,7 @@ public string GetOutput() {
 return core.wb();
 }
 public string GetInput() {
-return core.wq();
+return core.GetXPath();
 }
 public void SetSource(string value) {
 try {
