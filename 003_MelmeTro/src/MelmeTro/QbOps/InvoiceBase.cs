@@ -649,54 +649,54 @@ public class InvoiceBase : QBBase
         /// Writes the header fields of one invoice row. Some dates and timestamps are written only
         /// when non-empty, so absent values leave no output key instead of an empty one.
         /// </summary>
-        private void PushTransactionLocal(RSBContext K, EInvoice E)
+        private void PushTransactionLocal(RSBContext ctx, EInvoice E)
         {
-            K.SetOutput("id", E.GetEndpoint());
-            K.SetOutput("referencenumber", E.GetRouting());
-            K.SetOutput("customername", E.GetBuyerName());
-            K.SetOutput("customerid", E.GetNote());
-            if (!StringHelper.IsEmpty(E.GetSpecId())) K.SetOutput("date", E.GetSpecId());
-            if (!StringHelper.IsEmpty(E.GetTimeout())) K.SetOutput("shipdate", E.GetTimeout());
-            if (!StringHelper.IsEmpty(E.GetBuyerTaxId())) K.SetOutput("duedate", E.GetBuyerTaxId());
-            K.SetOutput("shipmethod", E.GetSignatureAlgorithm());
-            K.SetOutput("shipmethodid", E.GetHashAlgorithm());
-            K.SetOutput("terms", E.GetDocType());
-            K.SetOutput("termsid", E.GetSchema());
-            K.SetOutput("memo", E.GetFooterText());
-            K.SetOutput("salesrep", E.GetInputFile());
-            K.SetOutput("salesrepid", E.GetOutputFile());
-            K.SetOutput("class", E.TransformText("ClassName"));
-            K.SetOutput("classid", E.TransformText("ClassId"));
-            K.SetOutput("ponumber", E.GetAltReference());
-            K.SetOutput("ispending", "" + E.GetIsCancelled());
-            K.SetOutput("ispaid", "" + E.GetIsPaid());
-            K.SetOutput("account", E.GetIssueDate());
-            K.SetOutput("accountid", E.GetReference());
-            K.SetOutput("istaxincluded", E.TransformText("IsTaxIncluded"));
-            K.SetOutput("suggesteddiscountamount", E.TransformText("SuggestedDiscountAmount"));
-            if (!StringHelper.IsEmpty(E.TransformText("SuggestedDiscountDate"))) K.SetOutput("suggesteddiscountdate", E.TransformText("SuggestedDiscountDate"));
+            ctx.SetOutput("id", E.GetEndpoint());
+            ctx.SetOutput("referencenumber", E.GetRouting());
+            ctx.SetOutput("customername", E.GetBuyerName());
+            ctx.SetOutput("customerid", E.GetNote());
+            if (!StringHelper.IsEmpty(E.GetSpecId())) ctx.SetOutput("date", E.GetSpecId());
+            if (!StringHelper.IsEmpty(E.GetTimeout())) ctx.SetOutput("shipdate", E.GetTimeout());
+            if (!StringHelper.IsEmpty(E.GetBuyerTaxId())) ctx.SetOutput("duedate", E.GetBuyerTaxId());
+            ctx.SetOutput("shipmethod", E.GetSignatureAlgorithm());
+            ctx.SetOutput("shipmethodid", E.GetHashAlgorithm());
+            ctx.SetOutput("terms", E.GetDocType());
+            ctx.SetOutput("termsid", E.GetSchema());
+            ctx.SetOutput("memo", E.GetFooterText());
+            ctx.SetOutput("salesrep", E.GetInputFile());
+            ctx.SetOutput("salesrepid", E.GetOutputFile());
+            ctx.SetOutput("class", E.TransformText("ClassName"));
+            ctx.SetOutput("classid", E.TransformText("ClassId"));
+            ctx.SetOutput("ponumber", E.GetAltReference());
+            ctx.SetOutput("ispending", "" + E.GetIsCancelled());
+            ctx.SetOutput("ispaid", "" + E.GetIsPaid());
+            ctx.SetOutput("account", E.GetIssueDate());
+            ctx.SetOutput("accountid", E.GetReference());
+            ctx.SetOutput("istaxincluded", E.TransformText("IsTaxIncluded"));
+            ctx.SetOutput("suggesteddiscountamount", E.TransformText("SuggestedDiscountAmount"));
+            if (!StringHelper.IsEmpty(E.TransformText("SuggestedDiscountDate"))) ctx.SetOutput("suggesteddiscountdate", E.TransformText("SuggestedDiscountDate"));
 
-            K.SetOutput("exchangerate", E.TransformText("ExchangeRate"));
-            K.SetOutput("balanceinhomecurrency", E.TransformText("BalanceInHomeCurrency"));
-            K.SetOutput("currencyname", E.TransformText("CurrencyName"));
-            K.SetOutput("currencyid", E.TransformText("CurrencyId"));
-            K.SetOutput("fob", E.TransformText("FOB"));
+            ctx.SetOutput("exchangerate", E.TransformText("ExchangeRate"));
+            ctx.SetOutput("balanceinhomecurrency", E.TransformText("BalanceInHomeCurrency"));
+            ctx.SetOutput("currencyname", E.TransformText("CurrencyName"));
+            ctx.SetOutput("currencyid", E.TransformText("CurrencyId"));
+            ctx.SetOutput("fob", E.TransformText("FOB"));
 
-            K.SetOutput("linktotxnid", E.GetTermsText());
-            K.SetOutput("includelinkedtxns", "" + E.GetIsDraft());
-            if (!StringHelper.IsEmpty(E.TransformText("other"))) K.SetOutput("other", E.TransformText("other"));
+            ctx.SetOutput("linktotxnid", E.GetTermsText());
+            ctx.SetOutput("includelinkedtxns", "" + E.GetIsDraft());
+            if (!StringHelper.IsEmpty(E.TransformText("other"))) ctx.SetOutput("other", E.TransformText("other"));
 
             // Turns the stored code back into the isfinancecharge text used on input: 0 = NotSet,
             // 1 = IsFinanceCharge, 2 = NotFinanceCharge. Any other code writes nothing.
             if (E.GetPrecision() == 0)
-                K.SetOutput("isfinancecharge", "NotSet");
+                ctx.SetOutput("isfinancecharge", "NotSet");
             else if (E.GetPrecision() == 1)
-                K.SetOutput("isfinancecharge", "IsFinanceCharge");
+                ctx.SetOutput("isfinancecharge", "IsFinanceCharge");
             else if (E.GetPrecision() == 2)
-                K.SetOutput("isfinancecharge", "NotFinanceCharge");
+                ctx.SetOutput("isfinancecharge", "NotFinanceCharge");
 
-            OutputAddress(K, "billing", E.GetCurrency());
-            OutputAddress(K, "shipping", E.GetLocale());
+            OutputAddress(ctx, "billing", E.GetCurrency());
+            OutputAddress(ctx, "shipping", E.GetLocale());
 
             // Amount is not read directly. It is subtotal plus tax, for example 100.00 + 8.25 =
             // 108.25. An empty or unparsable part counts as 0.
@@ -706,33 +706,33 @@ public class InvoiceBase : QBBase
             if (!E.GetCountryCode().Equals("")) subTotal = StringHelper.ParseDouble(E.GetCountryCode(), 0);
             if (!E.GetCertificate().Equals("")) tax = StringHelper.ParseDouble(E.GetCertificate(), 0);
 
-            K.SetOutput("amount", "" + (subTotal + tax));
-            K.SetOutput("message", E.GetSupplierTaxId());
-            K.SetOutput("messageid", E.GetSupplierName());
-            K.SetOutput("subtotal", E.GetCountryCode());
-            K.SetOutput("balance", E.GetDueDate());
-            K.SetOutput("tax", E.GetCertificate());
-            K.SetOutput("taxagency", E.GetVersionName());
-            K.SetOutput("taxagencyid", E.GetLanguageCode());
-            K.SetOutput("taxpercent", E.TransformText("SalesTaxPercentage"));
-            K.SetOutput("template", E.GetProfile());
-            K.SetOutput("templateid", E.GetSchemaVersion());
-            K.SetOutput("istobeprinted", "" + E.GetIsArchived());
-            K.SetOutput("appliedamount", E.GetInvoiceNumber());
-            K.SetOutput("customertaxcode", E.TransformText("CustomerSalesTaxName"));
-            K.SetOutput("customertaxcodeid", E.TransformText("CustomerSalesTaxId"));
-            K.SetOutput("txnnumber", E.TransformText("TransactionNumber"));
-            if (!StringHelper.IsEmpty(E.TransformText("TimeCreated"))) K.SetOutput("timecreated", E.TransformText("TimeCreated"));
-            if (!StringHelper.IsEmpty(E.TransformText("TimeModified"))) K.SetOutput("timemodified", E.TransformText("TimeModified"));
-            K.SetOutput("istobeemailed", "" + StringHelper.ParseBool(E.TransformText("IsToBeEmailed"), false));
-            K.SetOutput("editsequence", E.TransformText("EditSequence"));
+            ctx.SetOutput("amount", "" + (subTotal + tax));
+            ctx.SetOutput("message", E.GetSupplierTaxId());
+            ctx.SetOutput("messageid", E.GetSupplierName());
+            ctx.SetOutput("subtotal", E.GetCountryCode());
+            ctx.SetOutput("balance", E.GetDueDate());
+            ctx.SetOutput("tax", E.GetCertificate());
+            ctx.SetOutput("taxagency", E.GetVersionName());
+            ctx.SetOutput("taxagencyid", E.GetLanguageCode());
+            ctx.SetOutput("taxpercent", E.TransformText("SalesTaxPercentage"));
+            ctx.SetOutput("template", E.GetProfile());
+            ctx.SetOutput("templateid", E.GetSchemaVersion());
+            ctx.SetOutput("istobeprinted", "" + E.GetIsArchived());
+            ctx.SetOutput("appliedamount", E.GetInvoiceNumber());
+            ctx.SetOutput("customertaxcode", E.TransformText("CustomerSalesTaxName"));
+            ctx.SetOutput("customertaxcodeid", E.TransformText("CustomerSalesTaxId"));
+            ctx.SetOutput("txnnumber", E.TransformText("TransactionNumber"));
+            if (!StringHelper.IsEmpty(E.TransformText("TimeCreated"))) ctx.SetOutput("timecreated", E.TransformText("TimeCreated"));
+            if (!StringHelper.IsEmpty(E.TransformText("TimeModified"))) ctx.SetOutput("timemodified", E.TransformText("TimeModified"));
+            ctx.SetOutput("istobeemailed", "" + StringHelper.ParseBool(E.TransformText("IsToBeEmailed"), false));
+            ctx.SetOutput("editsequence", E.TransformText("EditSequence"));
 
             int tCount = E.GetTaxCount();
-            K.SetOutput("transactioncount", "" + tCount);
+            ctx.SetOutput("transactioncount", "" + tCount);
 
             int count = E.GetLineCount();
-            K.SetOutput("itemcount", "" + count);
-			ParseCustomField(K, E.GetRemarks());
+            ctx.SetOutput("itemcount", "" + count);
+			ParseCustomField(ctx, E.GetRemarks());
         }
 
         /// <summary>
@@ -740,22 +740,22 @@ public class InvoiceBase : QBBase
         /// row with the header fields repeated; otherwise the values are only staged as # fields
         /// for the caller's single row.
         /// </summary>
-        private void PushRowLocal(RSBContext K, EInvoice E, bool emptyItems, String outCounter)
+        private void PushRowLocal(RSBContext ctx, EInvoice E, bool emptyItems, String outCounter)
         {
             for (int i = 0; i < E.GetTaxCount(); i++)
             {
-                K.SetOutput("transactionid#", E.GetTaxValue(i));
-                K.SetOutput("transactiondate#", E.GetTaxType(i));
-                K.SetOutput("transactionlinktype#", E.GetTaxRegion(i));
-                K.SetOutput("transactionreferencenumber#", E.GetTaxDate(i) ?? "");
-                K.SetOutput("transactiontype#", E.GetTaxNote(i) ?? "");
-                K.SetOutput("transactionamount#", E.GetTaxCategory(i));
+                ctx.SetOutput("transactionid#", E.GetTaxValue(i));
+                ctx.SetOutput("transactiondate#", E.GetTaxType(i));
+                ctx.SetOutput("transactionlinktype#", E.GetTaxRegion(i));
+                ctx.SetOutput("transactionreferencenumber#", E.GetTaxDate(i) ?? "");
+                ctx.SetOutput("transactiontype#", E.GetTaxNote(i) ?? "");
+                ctx.SetOutput("transactionamount#", E.GetTaxCategory(i));
 
                 if (emptyItems)
                 {
-                    PushTransactionLocal(K, E);
-                    K.SetOutput("rows@next", outCounter);
-                    K.PushItem();
+                    PushTransactionLocal(ctx, E);
+                    ctx.SetOutput("rows@next", outCounter);
+                    ctx.PushItem();
                 }
             }
         }
@@ -764,38 +764,38 @@ public class InvoiceBase : QBBase
         /// Writes line items. A line with a group name expands into one row for the group itself,
         /// followed by one row per item inside the group. Otherwise the line is written as one row.
         /// </summary>
-        private void PushItemLocal(RSBContext K, EInvoice E, bool emptyItems, String outCounter)
+        private void PushItemLocal(RSBContext ctx, EInvoice E, bool emptyItems, String outCounter)
         {
             for (int i = 0; i < E.GetLineCount(); i++)
             {
                 // lineitems in Invoice also contain ItemGroup information along with the regular line items.
-                K.SetOutput("itemid#", E.GetLineQuantity(i));
-                K.SetOutput("itemlineid#", E.GetLineText(i));
-                K.SetOutput("itemname#", E.GetLineUnit(i));
-                K.SetOutput("itemgroup#", E.GetLineWeight(i));
-                K.SetOutput("itemgroupid#", E.GetLineVolume(i));
+                ctx.SetOutput("itemid#", E.GetLineQuantity(i));
+                ctx.SetOutput("itemlineid#", E.GetLineText(i));
+                ctx.SetOutput("itemname#", E.GetLineUnit(i));
+                ctx.SetOutput("itemgroup#", E.GetLineWeight(i));
+                ctx.SetOutput("itemgroupid#", E.GetLineVolume(i));
 
-                K.SetOutput("itemquantity#", E.GetLineAmount(i));
-                K.SetOutput("itemrate#", E.GetLineDiscount(i));
-                K.SetOutput("itemdescription#", E.GetLineRate(i));
-                K.SetOutput("itemtaxcode#", E.GetLineCategory(i));
+                ctx.SetOutput("itemquantity#", E.GetLineAmount(i));
+                ctx.SetOutput("itemrate#", E.GetLineDiscount(i));
+                ctx.SetOutput("itemdescription#", E.GetLineRate(i));
+                ctx.SetOutput("itemtaxcode#", E.GetLineCategory(i));
 
-                K.SetOutput("itemtaxcodeid#", E.GetLineCharge(i));
-                K.SetOutput("itemunitofmeasure#", E.GetLineTaxCode(i));
-                K.SetOutput("itemratepercent#", E.GetLineNotes(i));
-                K.SetOutput("itemclass#", E.GetLineTotal(i));
-                K.SetOutput("itemclassid#", E.GetLineDate(i));
-                if (!StringHelper.IsEmpty(E.GetLineBasis(i))) K.SetOutput("itemservicedate#", E.GetLineBasis(i));
-                K.SetOutput("itemoverrideaccount#", E.GetLineSubtotal(i));
-                K.SetOutput("itemoverrideaccountid#", E.GetLineAllowance(i));
-                K.SetOutput("itemlinktotxnid#", E.GetLineCustom(i));
-                K.SetOutput("itemlinktotxnlineid#", E.GetLineComment(i));
-                K.SetOutput("itemother1#", E.GetLineTaxRate(i));
-                K.SetOutput("itemother2#", E.GetLineUnitPrice(i));
-                K.SetOutput("iteminventorysiteid#", E.TransformText("LineItems[" + i + "].InventorySiteId"));
-                K.SetOutput("iteminventorysitename#", E.TransformText("LineItems[" + i + "].InventorySiteName"));
-                K.SetOutput("itemserialnumber#", E.TransformText("LineItems[" + i + "].SerialNumber"));
-                K.SetOutput("itemlotnumber#", E.TransformText("LineItems[" + i + "].LotNumber"));
+                ctx.SetOutput("itemtaxcodeid#", E.GetLineCharge(i));
+                ctx.SetOutput("itemunitofmeasure#", E.GetLineTaxCode(i));
+                ctx.SetOutput("itemratepercent#", E.GetLineNotes(i));
+                ctx.SetOutput("itemclass#", E.GetLineTotal(i));
+                ctx.SetOutput("itemclassid#", E.GetLineDate(i));
+                if (!StringHelper.IsEmpty(E.GetLineBasis(i))) ctx.SetOutput("itemservicedate#", E.GetLineBasis(i));
+                ctx.SetOutput("itemoverrideaccount#", E.GetLineSubtotal(i));
+                ctx.SetOutput("itemoverrideaccountid#", E.GetLineAllowance(i));
+                ctx.SetOutput("itemlinktotxnid#", E.GetLineCustom(i));
+                ctx.SetOutput("itemlinktotxnlineid#", E.GetLineComment(i));
+                ctx.SetOutput("itemother1#", E.GetLineTaxRate(i));
+                ctx.SetOutput("itemother2#", E.GetLineUnitPrice(i));
+                ctx.SetOutput("iteminventorysiteid#", E.TransformText("LineItems[" + i + "].InventorySiteId"));
+                ctx.SetOutput("iteminventorysitename#", E.TransformText("LineItems[" + i + "].InventorySiteName"));
+                ctx.SetOutput("itemserialnumber#", E.TransformText("LineItems[" + i + "].SerialNumber"));
+                ctx.SetOutput("itemlotnumber#", E.TransformText("LineItems[" + i + "].LotNumber"));
 
                 // The group name decides whether the line is a group. A line with only a group id
                 // is written as a regular line here.
@@ -808,62 +808,62 @@ public class InvoiceBase : QBBase
                     grps.SetGroupTag(E.GetLineCode(i));
                     // For a group row, the amount comes from the group object, not from the line's
                     // own amount field.
-                    K.SetOutput("itemamount#", grps.GetGroupAlias());
-                    K.SetOutput("itemcustomfield#", GetItemCustomField(K, E.GetLineCode(i), true));
+                    ctx.SetOutput("itemamount#", grps.GetGroupAlias());
+                    ctx.SetOutput("itemcustomfield#", GetItemCustomField(ctx, E.GetLineCode(i), true));
 
                     if (emptyItems)
                     {
-                        PushTransactionLocal(K, E);
-                        K.SetOutput("rows@next", outCounter);
-                        K.PushItem();
+                        PushTransactionLocal(ctx, E);
+                        ctx.SetOutput("rows@next", outCounter);
+                        ctx.PushItem();
                     }
 
                     for (int j = 0; j < grps.GetItemCount(); j++)
                     {
-                        K.SetOutput("itemamount#", grps.GetItemDescription(j));
-                        K.SetOutput("itemid#", grps.GetItemSku(j));
-                        K.SetOutput("itemlineid#", grps.GetItemWeight(j));
-                        K.SetOutput("itemname#", grps.GetItemBarcode(j));
-                        K.SetOutput("itemgroup#", grps.GetGroupValue());
-                        K.SetOutput("itemgroupid#", grps.GetGroupName());
-                        K.SetOutput("itemquantity#", grps.GetItemOption(j));
-                        K.SetOutput("itemrate#", grps.GetItemGroupKey(j));
-                        K.SetOutput("itemdescription#", grps.GetItemLabel(j));
-                        K.SetOutput("itemtaxcode#", grps.GetItemStatus(j));
-                        K.SetOutput("itemunitofmeasure#", grps.GetItemOwner(j));
-                        K.SetOutput("itemratepercent#", grps.GetItemRank(j));
-                        K.SetOutput("itemclass#", grps.GetItemCode(j));
-                        K.SetOutput("itemclassid#", grps.GetItemUnit(j));
-                        K.SetOutput("itemservicedate#", grps.GetItemPriority(j));
-                        K.SetOutput("itemoverrideaccount#", grps.GetItemFormat(j));
-                        K.SetOutput("itemoverrideaccountid#", grps.GetItemStyle(j));
+                        ctx.SetOutput("itemamount#", grps.GetItemDescription(j));
+                        ctx.SetOutput("itemid#", grps.GetItemSku(j));
+                        ctx.SetOutput("itemlineid#", grps.GetItemWeight(j));
+                        ctx.SetOutput("itemname#", grps.GetItemBarcode(j));
+                        ctx.SetOutput("itemgroup#", grps.GetGroupValue());
+                        ctx.SetOutput("itemgroupid#", grps.GetGroupName());
+                        ctx.SetOutput("itemquantity#", grps.GetItemOption(j));
+                        ctx.SetOutput("itemrate#", grps.GetItemGroupKey(j));
+                        ctx.SetOutput("itemdescription#", grps.GetItemLabel(j));
+                        ctx.SetOutput("itemtaxcode#", grps.GetItemStatus(j));
+                        ctx.SetOutput("itemunitofmeasure#", grps.GetItemOwner(j));
+                        ctx.SetOutput("itemratepercent#", grps.GetItemRank(j));
+                        ctx.SetOutput("itemclass#", grps.GetItemCode(j));
+                        ctx.SetOutput("itemclassid#", grps.GetItemUnit(j));
+                        ctx.SetOutput("itemservicedate#", grps.GetItemPriority(j));
+                        ctx.SetOutput("itemoverrideaccount#", grps.GetItemFormat(j));
+                        ctx.SetOutput("itemoverrideaccountid#", grps.GetItemStyle(j));
                         // Group members carry no link ids of their own, so the parent line's links
                         // are repeated on every member row.
-                        K.SetOutput("itemlinktotxnid#", E.GetLineCustom(i));
-                        K.SetOutput("itemlinktotxnlineid#", E.GetLineComment(i));
-                        K.SetOutput("itemother1#", grps.GetItemColor(j));
-                        K.SetOutput("itemother2#", grps.GetItemSize(j));
-                        K.SetOutput("itemcustomfield#", GetItemCustomField(K, grps.GetItemCaption(j)));
+                        ctx.SetOutput("itemlinktotxnid#", E.GetLineCustom(i));
+                        ctx.SetOutput("itemlinktotxnlineid#", E.GetLineComment(i));
+                        ctx.SetOutput("itemother1#", grps.GetItemColor(j));
+                        ctx.SetOutput("itemother2#", grps.GetItemSize(j));
+                        ctx.SetOutput("itemcustomfield#", GetItemCustomField(ctx, grps.GetItemCaption(j)));
 
                         if (emptyItems)
                         {
-                            PushTransactionLocal(K, E);
-                            K.SetOutput("rows@next", outCounter);
-                            K.PushItem();
+                            PushTransactionLocal(ctx, E);
+                            ctx.SetOutput("rows@next", outCounter);
+                            ctx.PushItem();
                         }
 
                     }
                 }
                 else // a regular line item
                 {
-                    K.SetOutput("itemcustomfield#", GetItemCustomField(K, E.GetLineCode(i)));
-                    K.SetOutput("itemamount#", E.GetLineReference(i));
+                    ctx.SetOutput("itemcustomfield#", GetItemCustomField(ctx, E.GetLineCode(i)));
+                    ctx.SetOutput("itemamount#", E.GetLineReference(i));
 
                     if (emptyItems)
                     {
-                        PushTransactionLocal(K, E);
-                        K.SetOutput("rows@next", outCounter);
-                        K.PushItem();
+                        PushTransactionLocal(ctx, E);
+                        ctx.SetOutput("rows@next", outCounter);
+                        ctx.PushItem();
                     }
                 }
             }

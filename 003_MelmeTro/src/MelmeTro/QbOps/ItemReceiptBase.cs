@@ -157,7 +157,7 @@ namespace MelmeTro.QbOps
 		}
 
 
-		void GetInItemLines(RSBContext K, EItemReceipt E)
+		void GetInItemLines(RSBContext ctx, EItemReceipt E)
 		{
 			string[] lineIds = null;//record the existing lineids.
 			LineItemGroupList lineItemGroup = new LineItemGroupList();
@@ -185,12 +185,12 @@ namespace MelmeTro.QbOps
 				}
 				// On update, the number of request rows is the count of item_behavior values. Item
 				// rows beyond that count are never read, so every row needs a behavior.
-				inputCount = K.GetInputCount("item_behavior"); //indicate the item records size.
+				inputCount = ctx.GetInputCount("item_behavior"); //indicate the item records size.
 
 			}
 			else if (GetJobType() == JobType.ADD)
 			{
-				RSBItem inputItem = K.GetInputItem();
+				RSBItem inputItem = ctx.GetInputItem();
 				// On add, the row count is the largest count of any item* attribute. For example,
 				// itemname given 3 times and itemcost given 2 times yields 3 lines, and the
 				// missing values read as absent.
@@ -210,26 +210,26 @@ namespace MelmeTro.QbOps
 			string updatedLineIds = "";
 			for (int i = 0; i < inputCount; i++)
 			{
-				String inputLineId = K.GetInput("itemlineid", i);
-				String inputItemName = K.GetInput("itemname", i);
-				String inputItemId = K.GetInput("itemid", i);
-				String inputItemDescription = K.GetInput("itemdescription", i);
-				String inputItemQuantity = K.GetInput("itemquantity", i);
-				String inputItemUnitOfMeasure = K.GetInput("itemunitofmeasure", i);
-				String inputItemCost = K.GetInput("itemcost", i);
-				String inputItemAmount = K.GetInput("itemamount", i);
-				String inputItemCustomer = K.GetInput("itemcustomer", i);
-				String inputItemCustomerid = K.GetInput("itemcustomerid", i);
-				String inputItemClass = K.GetInput("itemclass", i);
-				String inputItemClassId = K.GetInput("itemclassid", i);
-				String inputItemTaxcode = K.GetInput("itemtaxcode", i);
-				String inputItemTaxcodeId = K.GetInput("itemtaxcodeid", i);
-				String inputItemBillablestatus = K.GetInput("itembillablestatus", i);
-				String inputItemOverrideaccount = K.GetInput("itemoverrideaccount", i);
-				String inputItemOverrideaccountId = K.GetInput("itemoverrideaccountid", i);
-				String inputItemGroupName = K.GetInput("itemgroup", i);
-				String inputItemGroupId = K.GetInput("itemgroupid", i);
-				String inputBehavior = K.GetInput("item_behavior", i);
+				String inputLineId = ctx.GetInput("itemlineid", i);
+				String inputItemName = ctx.GetInput("itemname", i);
+				String inputItemId = ctx.GetInput("itemid", i);
+				String inputItemDescription = ctx.GetInput("itemdescription", i);
+				String inputItemQuantity = ctx.GetInput("itemquantity", i);
+				String inputItemUnitOfMeasure = ctx.GetInput("itemunitofmeasure", i);
+				String inputItemCost = ctx.GetInput("itemcost", i);
+				String inputItemAmount = ctx.GetInput("itemamount", i);
+				String inputItemCustomer = ctx.GetInput("itemcustomer", i);
+				String inputItemCustomerid = ctx.GetInput("itemcustomerid", i);
+				String inputItemClass = ctx.GetInput("itemclass", i);
+				String inputItemClassId = ctx.GetInput("itemclassid", i);
+				String inputItemTaxcode = ctx.GetInput("itemtaxcode", i);
+				String inputItemTaxcodeId = ctx.GetInput("itemtaxcodeid", i);
+				String inputItemBillablestatus = ctx.GetInput("itembillablestatus", i);
+				String inputItemOverrideaccount = ctx.GetInput("itemoverrideaccount", i);
+				String inputItemOverrideaccountId = ctx.GetInput("itemoverrideaccountid", i);
+				String inputItemGroupName = ctx.GetInput("itemgroup", i);
+				String inputItemGroupId = ctx.GetInput("itemgroupid", i);
+				String inputBehavior = ctx.GetInput("item_behavior", i);
 				int lineIndex = i;
 
 				if (GetJobType() == JobType.UPDATE)
@@ -243,7 +243,7 @@ namespace MelmeTro.QbOps
 					// A row that names a group or a line id is first offered to the group update.
 					// When UpdateGroup takes it, the group is rewritten after this loop and the
 					// row is not treated as a plain line.
-					if ((!StringHelper.IsEmpty(inputItemGroupName) || !StringHelper.IsEmpty(inputItemGroupId) || !StringHelper.IsEmpty(inputLineId)) && UpdateGroup(lineItemGroup, 0, K, i))
+					if ((!StringHelper.IsEmpty(inputItemGroupName) || !StringHelper.IsEmpty(inputItemGroupId) || !StringHelper.IsEmpty(inputLineId)) && UpdateGroup(lineItemGroup, 0, ctx, i))
 					{//it is the item of a lineitem group, so it is handled by the group update.
 						continue;
 					}
@@ -484,9 +484,9 @@ namespace MelmeTro.QbOps
 
 				// The option is matched case-insensitively and by substring. Any value containing
 				// itemreceiptlineitems turns the pass on for item lines.
-				if (GetJobType() == JobType.UPDATE && !StringHelper.IsEmpty(K.GetInput("deleteabsentlines")))
+				if (GetJobType() == JobType.UPDATE && !StringHelper.IsEmpty(ctx.GetInput("deleteabsentlines")))
 				{
-					String inLower = K.GetInput("deleteabsentlines").ToLower();//deleteabsentlines
+					String inLower = ctx.GetInput("deleteabsentlines").ToLower();//deleteabsentlines
 					if (inLower.Contains("itemreceiptlineitems"))
 					{
 						for (int i = 0; i < lineIds.Length; i++)
@@ -520,7 +520,7 @@ namespace MelmeTro.QbOps
 
 
 
-		void GetInExpenseLine(RSBContext K, EItemReceipt E)
+		void GetInExpenseLine(RSBContext ctx, EItemReceipt E)
 		{
 			string[] lineIds = null;//record the existing lineids.
 			int inputCount = 0;
@@ -534,11 +534,11 @@ namespace MelmeTro.QbOps
 				}
 				// On update, the expense row count comes from the number of expensebehavior
 				// values.
-				inputCount = K.GetInputCount("expensebehavior"); //indicate the item records size.
+				inputCount = ctx.GetInputCount("expensebehavior"); //indicate the item records size.
 			}
 			else if (GetJobType() == JobType.ADD)
 			{
-				RSBItem inputItem = K.GetInputItem();
+				RSBItem inputItem = ctx.GetInputItem();
 				String[] inputAttrs = inputItem.ListAttrs("expense*");
 				// On add, the largest count of any expense* attribute decides how many expense
 				// lines are made.
@@ -556,19 +556,19 @@ namespace MelmeTro.QbOps
 			String updatedLineIds = "";
 			for (int i = 0; i < inputCount; i++)
 			{
-				String in_expenseaccount = K.GetInput("expenseaccount", i);
-				String in_expenseaccountid = K.GetInput("expenseaccountid", i);
-				String in_expensememo = K.GetInput("expensememo", i);
-				String in_expenseamount = K.GetInput("expenseamount", i);
-				String in_expensebillablestatus = K.GetInput("expensebillablestatus", i);
-				String in_expensecustomer = K.GetInput("expensecustomer", i);
-				String in_expensecustomerid = K.GetInput("expensecustomerid", i);
-				String in_expenseclass = K.GetInput("expenseclass", i);
-				String in_expenseclassid = K.GetInput("expenseclassid", i);
-				String in_expensetaxcode = K.GetInput("expensetaxcode", i);
-				String in_expensetaxcodeid = K.GetInput("expensetaxcodeid", i);
-				String inputLineId = K.GetInput("expenselineid", i);
-				String inputBehavior = K.GetInput("expensebehavior", i);
+				String in_expenseaccount = ctx.GetInput("expenseaccount", i);
+				String in_expenseaccountid = ctx.GetInput("expenseaccountid", i);
+				String in_expensememo = ctx.GetInput("expensememo", i);
+				String in_expenseamount = ctx.GetInput("expenseamount", i);
+				String in_expensebillablestatus = ctx.GetInput("expensebillablestatus", i);
+				String in_expensecustomer = ctx.GetInput("expensecustomer", i);
+				String in_expensecustomerid = ctx.GetInput("expensecustomerid", i);
+				String in_expenseclass = ctx.GetInput("expenseclass", i);
+				String in_expenseclassid = ctx.GetInput("expenseclassid", i);
+				String in_expensetaxcode = ctx.GetInput("expensetaxcode", i);
+				String in_expensetaxcodeid = ctx.GetInput("expensetaxcodeid", i);
+				String inputLineId = ctx.GetInput("expenselineid", i);
+				String inputBehavior = ctx.GetInput("expensebehavior", i);
 				int lineIndex = i;
 
 				if (GetJobType() == JobType.UPDATE)
@@ -682,9 +682,9 @@ namespace MelmeTro.QbOps
 			}
 
 
-			if (GetJobType() == JobType.UPDATE && !StringHelper.IsEmpty(K.GetInput("deleteabsentlines")))
+			if (GetJobType() == JobType.UPDATE && !StringHelper.IsEmpty(ctx.GetInput("deleteabsentlines")))
 			{
-				String inLower = K.GetInput("deleteabsentlines").ToLower();//deleteabsentlines
+				String inLower = ctx.GetInput("deleteabsentlines").ToLower();//deleteabsentlines
 				// Only a value containing itemreceiptexpenseitems prunes expense lines. Item lines
 				// are governed by their own keyword.
 				if (inLower.Contains("itemreceiptexpenseitems"))
@@ -789,116 +789,116 @@ namespace MelmeTro.QbOps
 			}
 		}
 
-		void GetOutItemReceipt(RSBContext K, EItemReceipt E)
+		void GetOutItemReceipt(RSBContext ctx, EItemReceipt E)
 		{
-			K.SetOutput("id", E.GetAlias());
-			K.SetOutput("referencenumber", E.GetSecondaryNote());
-			K.SetOutput("vendorname", E.GetSource());
-			K.SetOutput("vendorid", E.GetTag());
+			ctx.SetOutput("id", E.GetAlias());
+			ctx.SetOutput("referencenumber", E.GetSecondaryNote());
+			ctx.SetOutput("vendorname", E.GetSource());
+			ctx.SetOutput("vendorid", E.GetTag());
 			if (!StringHelper.IsEmpty(E.GetHint()))
 			{
-				K.SetOutput("date", E.GetHint());
+				ctx.SetOutput("date", E.GetHint());
 			}
-			K.SetOutput("accountspayable", E.GetRefNumber());
-			K.SetOutput("accountspayableid", E.GetTxnDate());
-			K.SetOutput("amount", E.GetTxnId());
-			K.SetOutput("memo", E.GetNote());
-			K.SetOutput("exchangerate", E.Lookup("ExchangeRate"));
-			K.SetOutput("includelinkedtxns", E.GetPrinted() + "");
+			ctx.SetOutput("accountspayable", E.GetRefNumber());
+			ctx.SetOutput("accountspayableid", E.GetTxnDate());
+			ctx.SetOutput("amount", E.GetTxnId());
+			ctx.SetOutput("memo", E.GetNote());
+			ctx.SetOutput("exchangerate", E.Lookup("ExchangeRate"));
+			ctx.SetOutput("includelinkedtxns", E.GetPrinted() + "");
 			if (!StringHelper.IsEmpty(E.Lookup("TimeCreated")))
 			{
-				K.SetOutput("timecreated", E.Lookup("TimeCreated"));
+				ctx.SetOutput("timecreated", E.Lookup("TimeCreated"));
 			}
 			if (!StringHelper.IsEmpty(E.Lookup("TimeModified")))
 			{
-				K.SetOutput("timemodified", E.Lookup("TimeModified"));
+				ctx.SetOutput("timemodified", E.Lookup("TimeModified"));
 			}
-			K.SetOutput("editsequence", E.Lookup("EditSequence"));
-			K.SetOutput("istaxincluded", E.Lookup("IsTaxIncluded"));
-			K.SetOutput("txnnumber", E.Lookup("TransactionNumber"));
+			ctx.SetOutput("editsequence", E.Lookup("EditSequence"));
+			ctx.SetOutput("istaxincluded", E.Lookup("IsTaxIncluded"));
+			ctx.SetOutput("txnnumber", E.Lookup("TransactionNumber"));
 			// The linked transaction count is reported as transactioncount.
 			int count = E.GetTaxLineCount();
-			K.SetOutput("transactioncount", count + "");
-			this.ParseCustomField(K, E.GetCustomField());
+			ctx.SetOutput("transactioncount", count + "");
+			this.ParseCustomField(ctx, E.GetCustomField());
 		}
 
-		void GetOutLinkedTxns(RSBContext K, EItemReceipt E, bool isOutput, String outCounter)
+		void GetOutLinkedTxns(RSBContext ctx, EItemReceipt E, bool isOutput, String outCounter)
 		{
 			for (int i = 0; i < E.GetTaxLineCount(); i++)
 			{
-				K.SetOutput("transactionid#", E.GetTaxLineType(i));
+				ctx.SetOutput("transactionid#", E.GetTaxLineType(i));
 				if (!StringHelper.IsEmpty(E.GetTaxLineRate(i)))
 				{
-					K.SetOutput("transactiondate#", E.GetTaxLineRate(i));
+					ctx.SetOutput("transactiondate#", E.GetTaxLineRate(i));
 				}
-				K.SetOutput("transactionlinktype#", E.GetTaxLineAmount(i));
-				K.SetOutput("transactionreferencenumber#", E.GetTaxLineCode(i));
-				K.SetOutput("transactiontype#", E.GetTaxLineLabel(i));
-				K.SetOutput("transactionamount#", E.GetTaxLineName(i));
+				ctx.SetOutput("transactionlinktype#", E.GetTaxLineAmount(i));
+				ctx.SetOutput("transactionreferencenumber#", E.GetTaxLineCode(i));
+				ctx.SetOutput("transactiontype#", E.GetTaxLineLabel(i));
+				ctx.SetOutput("transactionamount#", E.GetTaxLineName(i));
 				// In per-row mode the header is repeated on every row, because each pushed row
 				// stands alone.
 				if (isOutput)
 				{
-					GetOutItemReceipt(K, E);
-					K.SetOutput("rows@next", outCounter);
-					K.PushItem();
+					GetOutItemReceipt(ctx, E);
+					ctx.SetOutput("rows@next", outCounter);
+					ctx.PushItem();
 				}
 			}
 		}
 
-		void GetOutExpenseLines(RSBContext K, EItemReceipt E, bool isOutput, String outCounter)
+		void GetOutExpenseLines(RSBContext ctx, EItemReceipt E, bool isOutput, String outCounter)
 		{
 			// The count is output before the rows so it is present even when there are no expense
 			// lines.
 			int count = E.GetLineCount();
-			K.SetOutput("expenseitemcount", count + "");
+			ctx.SetOutput("expenseitemcount", count + "");
 			for (int i = 0; i < count; i++)
 			{
-				K.SetOutput("expensememo#", E.GetLineUnit(i));
-				K.SetOutput("expenseaccount#", E.GetLineName(i));
-				K.SetOutput("expenseaccountid#", E.GetLineMemo(i));
-				K.SetOutput("expenseamount#", E.GetLineCode(i));
-				K.SetOutput("expensebillablestatus#", BillableStatusMapper.FormatBillableStatus(E.GetLineQuantity(i)));
-				K.SetOutput("expensecustomer#", E.GetLineReference(i));
-				K.SetOutput("expensecustomerid#", E.GetLineAmount(i));
-				K.SetOutput("expenseclass#", E.GetLineAccount(i));
-				K.SetOutput("expenseclassid#", E.GetLineClass(i));
-				K.SetOutput("expensetaxcode#", E.GetLinePrice(i));
-				K.SetOutput("expensetaxcodeid#", E.GetLineTax(i));
-				K.SetOutput("expenselineid#", E.GetLineDate(i));
+				ctx.SetOutput("expensememo#", E.GetLineUnit(i));
+				ctx.SetOutput("expenseaccount#", E.GetLineName(i));
+				ctx.SetOutput("expenseaccountid#", E.GetLineMemo(i));
+				ctx.SetOutput("expenseamount#", E.GetLineCode(i));
+				ctx.SetOutput("expensebillablestatus#", BillableStatusMapper.FormatBillableStatus(E.GetLineQuantity(i)));
+				ctx.SetOutput("expensecustomer#", E.GetLineReference(i));
+				ctx.SetOutput("expensecustomerid#", E.GetLineAmount(i));
+				ctx.SetOutput("expenseclass#", E.GetLineAccount(i));
+				ctx.SetOutput("expenseclassid#", E.GetLineClass(i));
+				ctx.SetOutput("expensetaxcode#", E.GetLinePrice(i));
+				ctx.SetOutput("expensetaxcodeid#", E.GetLineTax(i));
+				ctx.SetOutput("expenselineid#", E.GetLineDate(i));
 				if (isOutput)
 				{
-					GetOutItemReceipt(K, E);
-					K.SetOutput("rows@next", outCounter);
-					K.PushItem();
+					GetOutItemReceipt(ctx, E);
+					ctx.SetOutput("rows@next", outCounter);
+					ctx.PushItem();
 				}
 			}
 		}
 
-		void GetOutItemLines(RSBContext K, EItemReceipt E, bool isOutput, String outCounter)
+		void GetOutItemLines(RSBContext ctx, EItemReceipt E, bool isOutput, String outCounter)
 		{
 			int count = E.GetSplitCount();
-			K.SetOutput("itemcount", count + "");
+			ctx.SetOutput("itemcount", count + "");
 			for (int i = 0; i < count; i++)
 			{
-				K.SetOutput("itemname#", E.GetSplitLabel(i));
-				K.SetOutput("itemid#", E.GetSplitPayee(i));
-				K.SetOutput("itemlineid#", E.GetSplitMemo(i));
-				K.SetOutput("itemgroup#", E.GetSplitNumber(i));
-				K.SetOutput("itemgroupid#", E.GetSplitLimit(i));
-				K.SetOutput("itemdescription#", E.GetSplitDescription(i));
-				K.SetOutput("itemquantity#", E.GetSplitNote(i));
-				K.SetOutput("itemtaxcode#", E.GetSplitTarget(i));
-				K.SetOutput("itemtaxcodeid#", E.GetSplitCurrency(i));
-				K.SetOutput("itemunitofmeasure#", E.GetSplitPercent(i));
-				K.SetOutput("itemoverrideaccount#", E.GetSplitTotal(i));
-				K.SetOutput("itemoverrideaccountid#", E.GetSplitWeight(i));
-				K.SetOutput("itemcost#", E.GetSplitBalance(i));
-				K.SetOutput("itemcustomer#", E.GetSplitTerm(i));
-				K.SetOutput("itemcustomerid#", E.GetSplitRate(i));
-				K.SetOutput("itemclass#", E.GetSplitOwner(i));
-				K.SetOutput("itemclassid#", E.GetSplitSource(i));
-				K.SetOutput("itembillablestatus#", BillableStatusMapper.FormatBillableStatus(E.GetSplitOrder(i)));
+				ctx.SetOutput("itemname#", E.GetSplitLabel(i));
+				ctx.SetOutput("itemid#", E.GetSplitPayee(i));
+				ctx.SetOutput("itemlineid#", E.GetSplitMemo(i));
+				ctx.SetOutput("itemgroup#", E.GetSplitNumber(i));
+				ctx.SetOutput("itemgroupid#", E.GetSplitLimit(i));
+				ctx.SetOutput("itemdescription#", E.GetSplitDescription(i));
+				ctx.SetOutput("itemquantity#", E.GetSplitNote(i));
+				ctx.SetOutput("itemtaxcode#", E.GetSplitTarget(i));
+				ctx.SetOutput("itemtaxcodeid#", E.GetSplitCurrency(i));
+				ctx.SetOutput("itemunitofmeasure#", E.GetSplitPercent(i));
+				ctx.SetOutput("itemoverrideaccount#", E.GetSplitTotal(i));
+				ctx.SetOutput("itemoverrideaccountid#", E.GetSplitWeight(i));
+				ctx.SetOutput("itemcost#", E.GetSplitBalance(i));
+				ctx.SetOutput("itemcustomer#", E.GetSplitTerm(i));
+				ctx.SetOutput("itemcustomerid#", E.GetSplitRate(i));
+				ctx.SetOutput("itemclass#", E.GetSplitOwner(i));
+				ctx.SetOutput("itemclassid#", E.GetSplitSource(i));
+				ctx.SetOutput("itembillablestatus#", BillableStatusMapper.FormatBillableStatus(E.GetSplitOrder(i)));
 
 
 				String itemGroupName = E.GetSplitNumber(i);
@@ -910,42 +910,42 @@ namespace MelmeTro.QbOps
 					lig.SetGroupIndex(0);
 					lig.CreateGroup(E.GetFootnote());
 					lig.SetGroupTag(E.GetSplitCategory(i));
-					K.SetOutput("itemamount#", lig.GetGroupAlias());
+					ctx.SetOutput("itemamount#", lig.GetGroupAlias());
 
 					// In per-row mode the group itself gets a row before its members do.
 					if (isOutput)
 					{
-						GetOutItemReceipt(K, E);
-						K.SetOutput("rows@next", outCounter);
-						K.PushItem();
+						GetOutItemReceipt(ctx, E);
+						ctx.SetOutput("rows@next", outCounter);
+						ctx.PushItem();
 					}
 
 					for (int j = 0; j < lig.GetItemCount(); j++)
 					{
-						K.SetOutput("itemamount#", lig.GetItemDescription(j));
-						K.SetOutput("itemname#", lig.GetItemBarcode(j));
-						K.SetOutput("itemid#", lig.GetItemSku(j));
-						K.SetOutput("itemlineid#", lig.GetItemWeight(j));
-						K.SetOutput("itemgroup#", lig.GetGroupValue());
-						K.SetOutput("itemgroupid#", lig.GetGroupName());
-						K.SetOutput("itemdescription#", lig.GetItemLabel(j));
-						K.SetOutput("itemquantity#", lig.GetItemOption(j));
-						K.SetOutput("itemtaxcode#", lig.GetItemStatus(j));
-						K.SetOutput("itemtaxcodeid#", lig.GetItemLevel(j));
-						K.SetOutput("itemunitofmeasure#", lig.GetItemOwner(j));
-						K.SetOutput("itemoverrideaccount#", lig.GetItemFormat(j));
-						K.SetOutput("itemoverrideaccountid#", lig.GetItemStyle(j));
-						K.SetOutput("itemcost#", lig.GetItemAmount(j));
-						K.SetOutput("itemcustomer#", lig.GetItemTag(j));
-						K.SetOutput("itemcustomerid#", lig.GetItemNote(j));
-						K.SetOutput("itemclass#", lig.GetItemCode(j));
-						K.SetOutput("itemclassid#", lig.GetItemUnit(j));
-						K.SetOutput("itembillablestatus#", BillableStatusMapper.FormatBillableStatus(lig.GetItemQuantity(j)));
+						ctx.SetOutput("itemamount#", lig.GetItemDescription(j));
+						ctx.SetOutput("itemname#", lig.GetItemBarcode(j));
+						ctx.SetOutput("itemid#", lig.GetItemSku(j));
+						ctx.SetOutput("itemlineid#", lig.GetItemWeight(j));
+						ctx.SetOutput("itemgroup#", lig.GetGroupValue());
+						ctx.SetOutput("itemgroupid#", lig.GetGroupName());
+						ctx.SetOutput("itemdescription#", lig.GetItemLabel(j));
+						ctx.SetOutput("itemquantity#", lig.GetItemOption(j));
+						ctx.SetOutput("itemtaxcode#", lig.GetItemStatus(j));
+						ctx.SetOutput("itemtaxcodeid#", lig.GetItemLevel(j));
+						ctx.SetOutput("itemunitofmeasure#", lig.GetItemOwner(j));
+						ctx.SetOutput("itemoverrideaccount#", lig.GetItemFormat(j));
+						ctx.SetOutput("itemoverrideaccountid#", lig.GetItemStyle(j));
+						ctx.SetOutput("itemcost#", lig.GetItemAmount(j));
+						ctx.SetOutput("itemcustomer#", lig.GetItemTag(j));
+						ctx.SetOutput("itemcustomerid#", lig.GetItemNote(j));
+						ctx.SetOutput("itemclass#", lig.GetItemCode(j));
+						ctx.SetOutput("itemclassid#", lig.GetItemUnit(j));
+						ctx.SetOutput("itembillablestatus#", BillableStatusMapper.FormatBillableStatus(lig.GetItemQuantity(j)));
 						if (isOutput)
 						{
-							GetOutItemReceipt(K, E);
-							K.SetOutput("rows@next", outCounter);
-							K.PushItem();
+							GetOutItemReceipt(ctx, E);
+							ctx.SetOutput("rows@next", outCounter);
+							ctx.PushItem();
 						}
 					}
 
@@ -955,12 +955,12 @@ namespace MelmeTro.QbOps
 				else
 				{//it is an item 
 					// A plain item line reports its stored amount directly.
-					K.SetOutput("itemamount#", E.GetSplitStatus(i));
+					ctx.SetOutput("itemamount#", E.GetSplitStatus(i));
 					if (isOutput)
 					{
-						GetOutItemReceipt(K, E);
-						K.SetOutput("rows@next", outCounter);
-						K.PushItem();
+						GetOutItemReceipt(ctx, E);
+						ctx.SetOutput("rows@next", outCounter);
+						ctx.PushItem();
 					}
 				}
 			}
