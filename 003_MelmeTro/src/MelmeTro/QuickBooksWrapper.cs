@@ -140,61 +140,61 @@ namespace MelmeTro {
         DataRecord pseudoCols = u.GetRecord("_query");
 
         //Handling the querying capabilities that require xml to be conditionally generated.
-        pseudoCols.Eh("QBValidateQuery");
+        pseudoCols.GetValue("QBValidateQuery");
 
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBStartModifiedDate"))) {
-          _input.SetAttr("startmodifieddate", pseudoCols.Eh("QBStartModifiedDate"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBStartModifiedDate"))) {
+          _input.SetAttr("startmodifieddate", pseudoCols.GetValue("QBStartModifiedDate"));
         }
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBEndModifiedDate"))) {
-          _input.SetAttr("endmodifieddate", pseudoCols.Eh("QBEndModifiedDate"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBEndModifiedDate"))) {
+          _input.SetAttr("endmodifieddate", pseudoCols.GetValue("QBEndModifiedDate"));
         }
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBStartTxnDate"))) {
-          _input.SetAttr("starttxndate", pseudoCols.Eh("QBStartTxnDate"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBStartTxnDate"))) {
+          _input.SetAttr("starttxndate", pseudoCols.GetValue("QBStartTxnDate"));
         }
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBEndTxnDate"))) {
-          _input.SetAttr("endtxndate", pseudoCols.Eh("QBEndTxnDate"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBEndTxnDate"))) {
+          _input.SetAttr("endtxndate", pseudoCols.GetValue("QBEndTxnDate"));
         }
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBNameMatchType"))) {
-          _input.SetAttr("namematchtype", pseudoCols.Eh("QBNameMatchType"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBNameMatchType"))) {
+          _input.SetAttr("namematchtype", pseudoCols.GetValue("QBNameMatchType"));
         }
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBReferenceNumberMatchType"))) {
-          _input.SetAttr("referencenumbermatchtype", pseudoCols.Eh("QBReferenceNumberMatchType"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBReferenceNumberMatchType"))) {
+          _input.SetAttr("referencenumbermatchtype", pseudoCols.GetValue("QBReferenceNumberMatchType"));
         }
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBReferenceNumber"))) {
-          _input.SetAttr("referencenumber", pseudoCols.Eh("QBReferenceNumber"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBReferenceNumber"))) {
+          _input.SetAttr("referencenumber", pseudoCols.GetValue("QBReferenceNumber"));
         }
         // When both bounds are given, only the maximum balance is sent and the minimum is dropped.
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBMaxBalance"))) {
-          _input.SetAttr("maxbalance", pseudoCols.Eh("QBMaxBalance"));
-        } else if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBMinBalance"))) {
-          _input.SetAttr("minbalance", pseudoCols.Eh("QBMinBalance"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBMaxBalance"))) {
+          _input.SetAttr("maxbalance", pseudoCols.GetValue("QBMaxBalance"));
+        } else if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBMinBalance"))) {
+          _input.SetAttr("minbalance", pseudoCols.GetValue("QBMinBalance"));
         }
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBName"))) {
-          _input.SetAttr("name", pseudoCols.Eh("QBName"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBName"))) {
+          _input.SetAttr("name", pseudoCols.GetValue("QBName"));
         }
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBEntity"))) {
-          _input.SetAttr("entity", pseudoCols.Eh("QBEntity"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBEntity"))) {
+          _input.SetAttr("entity", pseudoCols.GetValue("QBEntity"));
         }
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBItem"))) {
-          _input.SetAttr("item", pseudoCols.Eh("QBItem"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBItem"))) {
+          _input.SetAttr("item", pseudoCols.GetValue("QBItem"));
         }
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBAccount"))) {
-          _input.SetAttr("account", pseudoCols.Eh("QBAccount"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBAccount"))) {
+          _input.SetAttr("account", pseudoCols.GetValue("QBAccount"));
         }
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBClass"))) {
-          _input.SetAttr("class", pseudoCols.Eh("QBClass"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBClass"))) {
+          _input.SetAttr("class", pseudoCols.GetValue("QBClass"));
         }
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBEntityMatchType"))) {
-          _input.SetAttr("entitytype", pseudoCols.Eh("QBEntityMatchType"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBEntityMatchType"))) {
+          _input.SetAttr("entitytype", pseudoCols.GetValue("QBEntityMatchType"));
         }
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBAccountMatchType"))) {
-          _input.SetAttr("accounttype", pseudoCols.Eh("QBAccountMatchType"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBAccountMatchType"))) {
+          _input.SetAttr("accounttype", pseudoCols.GetValue("QBAccountMatchType"));
         }
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBClassMatchType"))) {
-          _input.SetAttr("classtype", pseudoCols.Eh("QBClassMatchType"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBClassMatchType"))) {
+          _input.SetAttr("classtype", pseudoCols.GetValue("QBClassMatchType"));
         }
-        if (!StringHelper.IsNullOrEmpty(pseudoCols.Eh("QBItemMatchType"))) {
-          _input.SetAttr("itemtype", pseudoCols.Eh("QBItemMatchType"));
+        if (!StringHelper.IsNullOrEmpty(pseudoCols.GetValue("QBItemMatchType"))) {
+          _input.SetAttr("itemtype", pseudoCols.GetValue("QBItemMatchType"));
         }
 
         // This check runs after all the filter setup above, so an unknown objecttype still reads
@@ -214,11 +214,11 @@ namespace MelmeTro {
 
         // The first connection hash seen for a query hash is kept; later calls with the same query
         // hash don't replace it.
-        if (!queries.ContainsKey(pseudoCols.Eh("_hashcode"))) {
-          queries.Add(pseudoCols.Eh("_hashcode"), connection.Eh("_hashcode"));
+        if (!queries.ContainsKey(pseudoCols.GetValue("_hashcode"))) {
+          queries.Add(pseudoCols.GetValue("_hashcode"), connection.GetValue("_hashcode"));
         }
 
-        _input.SetAttr("connectionguid", pseudoCols.Eh("_hashcode"));
+        _input.SetAttr("connectionguid", pseudoCols.GetValue("_hashcode"));
 
         // FireItem appends to results, so it is cleared before each call to keep rows from an
         // earlier call out of this one.
