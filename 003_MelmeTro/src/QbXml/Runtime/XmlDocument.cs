@@ -527,10 +527,6 @@ namespace QbXml.Transactions
             return this.Cursor().GetOuterXml();
         }
 
-        public string GetElementXml()
-        {
-            return this.wJ();
-        }
 
         /// <summary>Content XML of the current element.</summary>
         public string ToXmlContent()

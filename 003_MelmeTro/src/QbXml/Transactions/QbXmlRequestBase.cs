@@ -1311,7 +1311,7 @@ namespace QbXml.Transactions
 
 		public string GetXElement()
 		{
-			string result = Document.GetElementXml();
+			string result = Document.wJ();
 			return result;
 		}
 
