@@ -275,7 +275,7 @@ namespace MelmeTro
 						estimate.SetReferenceNumber(ctx.GetInput("referencenumber"));
 					}																		
 
-					if (!StringHelper.IsEmpty(ctx.GetInput("includelinkedtxns")))
+					if (!StringHelper.IsNullOrEmpty(ctx.GetInput("includelinkedtxns")))
 					{
 						estimate.ProcessIR("IncludeLinkedTxns=" + ctx.GetInput("includelinkedtxns"));
 					}																		
@@ -315,7 +315,7 @@ namespace MelmeTro
 						estimate.SetTaxAgencyId(ctx.GetInput("taxagencyid"));
 					}
 					
-					if (!StringHelper.IsEmpty(ctx.GetInput("isactive")))
+					if (!StringHelper.IsNullOrEmpty(ctx.GetInput("isactive")))
 					{
 						estimate.SetIsActive(RSBUtils.GetAsBool(ctx.GetInput("isactive")));
 					}
@@ -403,7 +403,7 @@ namespace MelmeTro
 					for (int index=0; index < estimate.ItemCount(); index++)
 					{
 						lineids[index] = estimate.ReadItemWp(index);						 
-						if (!StringHelper.IsEmpty(estimate.ReadItemWJ(index)))
+						if (!StringHelper.IsNullOrEmpty(estimate.ReadItemWJ(index)))
 						{
 							ELineItemGroups tmpGroup = new ELineItemGroups();  
 							tmpGroup.SetGroupIndex(2);
@@ -461,9 +461,9 @@ namespace MelmeTro
 					if (GetJobType() == 1)
 					{
 						// if item behavior is delete, remove the item
-						if (StringHelper.IsEmpty(itemBehavior))
+						if (StringHelper.IsNullOrEmpty(itemBehavior))
 							throw new ProviderException("The item_behavior must be specified for Update items.");
-						if (!(StringHelper.IsEmpty(itemGroup) && StringHelper.IsEmpty(itemGroupId) && StringHelper.IsEmpty(itemlineid)))
+						if (!(StringHelper.IsNullOrEmpty(itemGroup) && StringHelper.IsNullOrEmpty(itemGroupId) && StringHelper.IsNullOrEmpty(itemlineid)))
 						{							
 							if (UpdateGroup(groups, 2, ctx, idx))
 							{			
@@ -481,7 +481,7 @@ namespace MelmeTro
 						else
 						{
 							// update or delete an item, use lineid
-							if (!StringHelper.IsEmpty(itemlineid))
+							if (!StringHelper.IsNullOrEmpty(itemlineid))
 							{
 								deleteItem += itemlineid + ",";								
 								for(lineitemindex=0; lineitemindex<estimate.ItemCount(); lineitemindex++)
@@ -537,16 +537,16 @@ namespace MelmeTro
 					}
 					
 					bool isItem = false;
-					if (!StringHelper.IsEmpty(itemGroup) || !StringHelper.IsEmpty(itemGroupId))
+					if (!StringHelper.IsNullOrEmpty(itemGroup) || !StringHelper.IsNullOrEmpty(itemGroupId))
 					{
 						isItem = true;
 					}
-					else if (!StringHelper.IsEmpty(itemName) || !StringHelper.IsEmpty(itemId))
+					else if (!StringHelper.IsNullOrEmpty(itemName) || !StringHelper.IsNullOrEmpty(itemId))
 					{
 						isItem = false;
 					}				
 
-					if (!StringHelper.IsEmpty(itemQuantity))
+					if (!StringHelper.IsNullOrEmpty(itemQuantity))
 					{
 						estimate.WriteItemNodeIs(lineitemindex,itemQuantity);					
 					}
@@ -557,22 +557,22 @@ namespace MelmeTro
 					// itemgroup or item
 					if (isItem)
 					{
-						if (!StringHelper.IsEmpty(itemGroup))
+						if (!StringHelper.IsNullOrEmpty(itemGroup))
 						{
 							estimate.WriteItemIx(lineitemindex,itemGroup);																
 						}
-						if (!StringHelper.IsEmpty(itemGroupId))
+						if (!StringHelper.IsNullOrEmpty(itemGroupId))
 						{
 							estimate.WriteItemIL(lineitemindex,itemGroupId);																
 						}
 					}
 					else
 					{
-						if (!StringHelper.IsEmpty(itemName))
+						if (!StringHelper.IsNullOrEmpty(itemName))
 						{
 							estimate.WriteItemNodeIt(lineitemindex,itemName);																
 						}
-						if (!StringHelper.IsEmpty(itemId))
+						if (!StringHelper.IsNullOrEmpty(itemId))
 						{
 							estimate.WriteItemNodeIa(lineitemindex,itemId);																
 						}
@@ -608,7 +608,7 @@ namespace MelmeTro
 							estimate.WriteItemIgAlt(lineitemindex,itemOverrideaccountid);
 						}
 						//amount
-						if (!StringHelper.IsEmpty(itemAmount))
+						if (!StringHelper.IsNullOrEmpty(itemAmount))
 						{
 							estimate.WriteItemIb(lineitemindex,itemAmount);						
 						}
@@ -644,27 +644,27 @@ namespace MelmeTro
 							estimate.ProcessIR("LineItems["+lineitemindex+"].InventorySiteName="+itemInventorySiteName);
 						}
 						//rate and ratepercent is mutual exclude
-						if (!StringHelper.IsEmpty(itemRate))
+						if (!StringHelper.IsNullOrEmpty(itemRate))
 						{
 							estimate.WriteItemIp(lineitemindex,itemRate);
 						}
-						else if (!StringHelper.IsEmpty(itemRatepercent))
+						else if (!StringHelper.IsNullOrEmpty(itemRatepercent))
 						{
 							estimate.WriteItemIu(lineitemindex,itemRatepercent);
 						}
 						//markuprate and markupratepercent is mutual exclude
-						if (!StringHelper.IsEmpty(itemMarkupRate))
+						if (!StringHelper.IsNullOrEmpty(itemMarkupRate))
 						{
 							estimate.WriteItemIaAlt(lineitemindex,itemMarkupRate);
 						}
-						else if (!StringHelper.IsEmpty(itemMarkupRatePercent))
+						else if (!StringHelper.IsNullOrEmpty(itemMarkupRatePercent))
 						{
 							estimate.WriteItemIoAlt(lineitemindex,itemMarkupRatePercent);
 						}
 					}
 							
 					if ((GetJobType() == 1) && (itemBehavior.ToUpper().Equals("UPDATE")) 
-						&& (StringHelper.IsEmpty(itemAmount)))
+						&& (StringHelper.IsNullOrEmpty(itemAmount)))
 					{
 						double price = 0.00; 
 						double num = 0.00;
@@ -703,7 +703,7 @@ namespace MelmeTro
 							}
 						}
 					}
-					if ((GetJobType() == 1) && (!StringHelper.IsEmpty(ctx.GetInput("deleteabsentlines"))))
+					if ((GetJobType() == 1) && (!StringHelper.IsNullOrEmpty(ctx.GetInput("deleteabsentlines"))))
 					{
 						String option = ctx.GetInput("deleteabsentlines").ToLower();
 						if (option.Contains("estimatelineitems")) 
@@ -745,7 +745,7 @@ namespace MelmeTro
 				for (int index=0; index < cfcount; index++)
 				{
 					String tmp = ctx.GetInput("customfield_name", index);
-					if (!StringHelper.IsEmpty(tmp))
+					if (!StringHelper.IsNullOrEmpty(tmp))
 					{
 						String cvalue = ctx.GetInput("customfield_value", index);
 						cvalue = cvalue == null ? "" : cvalue;
@@ -771,11 +771,11 @@ namespace MelmeTro
 				// push result				
 				String outputitem = ctx.GetInput("outputitem");
 				
-				if (!StringHelper.IsEmpty(outputitem) && outputitem.Equals("lineitem"))
+				if (!StringHelper.IsNullOrEmpty(outputitem) && outputitem.Equals("lineitem"))
 				{
 					PushLines(ctx, estimate, true, outCounter);
 				}				
-				else if (!StringHelper.IsEmpty(outputitem) && outputitem.Equals("linkedtxn"))
+				else if (!StringHelper.IsNullOrEmpty(outputitem) && outputitem.Equals("linkedtxn"))
 				{
 					PushLinks(ctx, estimate, true, outCounter);
 				}
@@ -795,11 +795,11 @@ namespace MelmeTro
 			ctx.SetOutput("referencenumber", estimate.GetReferenceNumber());
 			ctx.SetOutput("customername", estimate.GetCustomerName());
 			ctx.SetOutput("customerid", estimate.GetCustomerId());
-			if (!StringHelper.IsEmpty(estimate.GetDate()))
+			if (!StringHelper.IsNullOrEmpty(estimate.GetDate()))
 			{
 				ctx.SetOutput("date", estimate.GetDate());
 			}
-			if (!StringHelper.IsEmpty(estimate.GetDueDate()))
+			if (!StringHelper.IsNullOrEmpty(estimate.GetDueDate()))
 			{
 				ctx.SetOutput("duedate", estimate.GetDueDate());
 			}
@@ -828,11 +828,11 @@ namespace MelmeTro
 			ctx.SetOutput("taxagencyid", estimate.GetTaxAgencyId());
 			ctx.SetOutput("taxpercent", estimate.ProcessIR("SalesTaxPercentage"));	
 			ctx.SetOutput("exchangerate", estimate.ProcessIR("ExchangeRate"));	
-			if (!StringHelper.IsEmpty(estimate.ProcessIR("TimeCreated")))
+			if (!StringHelper.IsNullOrEmpty(estimate.ProcessIR("TimeCreated")))
 			{
 				ctx.SetOutput("timecreated", estimate.ProcessIR("TimeCreated"));	
 			}
-			if (!StringHelper.IsEmpty(estimate.ProcessIR("TimeModified")))
+			if (!StringHelper.IsNullOrEmpty(estimate.ProcessIR("TimeModified")))
 			{
 				ctx.SetOutput("timemodified", estimate.ProcessIR("TimeModified"));	
 			}
@@ -857,7 +857,7 @@ namespace MelmeTro
 			for (int i=0; i<estimate.EntryCount(); i++)
 			{
 				ctx.SetOutput("transactionid#", estimate.ReadEntryWf(i));				
-				if (!StringHelper.IsEmpty(estimate.ReadEntryWu(i)))
+				if (!StringHelper.IsNullOrEmpty(estimate.ReadEntryWu(i)))
 				{
 					ctx.SetOutput("transactiondate#", estimate.ReadEntryWu(i));				
 				}
@@ -912,7 +912,7 @@ namespace MelmeTro
 				ctx.SetOutput("iteminventorysitename#", estimate.ProcessIR("LineItems["+i+"].InventorySiteName"));
  
  				String itemNameGroup = estimate.ReadItemWv(i);
- 				if (!StringHelper.IsEmpty(itemNameGroup))
+ 				if (!StringHelper.IsNullOrEmpty(itemNameGroup))
  				{
 					ELineItemGroups tmp = new ELineItemGroups();
 					tmp.SetGroupIndex(2);
@@ -986,10 +986,10 @@ namespace MelmeTro
 			protected internal void LogRequest(RSBContext ctx, EEstimate eobj)
 			{
 				String logfile = ctx.GetInput("logfile");			
-				if (!StringHelper.IsEmpty(logfile))
+				if (!StringHelper.IsNullOrEmpty(logfile))
 				{
 					String verbosity = ctx.GetInput("verbosity");			
-					if (StringHelper.IsEmpty(verbosity))
+					if (StringHelper.IsNullOrEmpty(verbosity))
 					{
 						verbosity = "2";
 					}
@@ -1015,10 +1015,10 @@ namespace MelmeTro
 			protected internal void LogResponse(RSBContext ctx, EEstimate eobj)
 			{
 				String logfile = ctx.GetInput("logfile");			
-				if (!StringHelper.IsEmpty(logfile))
+				if (!StringHelper.IsNullOrEmpty(logfile))
 				{
 					String verbosity = ctx.GetInput("verbosity");			
-					if (StringHelper.IsEmpty(verbosity))
+					if (StringHelper.IsNullOrEmpty(verbosity))
 					{
 						verbosity = "2";
 					}					
@@ -1032,7 +1032,7 @@ namespace MelmeTro
 			protected internal void CheckRecordToFile(RSBContext ctx, EEstimate eobj)
 			{
 				String filename = ctx.GetInput("recordtofile");
-				if (!StringHelper.IsEmpty(filename))
+				if (!StringHelper.IsNullOrEmpty(filename))
 				{
 					eobj.ProcessIR("RecordToFile=\"" + filename + "\"");
 				}

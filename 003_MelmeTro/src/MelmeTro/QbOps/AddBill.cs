@@ -29,7 +29,7 @@ namespace MelmeTro.QbOps
                 writeToFile = ctx.GetInput("writetofile");
                 // An empty writetofile input means submit. Any non-empty value only writes the
                 // request, so custom fields are not updated and no row is output.
-                if (StringHelper.IsEmpty(writeToFile))
+                if (StringHelper.IsNullOrEmpty(writeToFile))
                 {
                     bill.ExecuteOperationOne();
 

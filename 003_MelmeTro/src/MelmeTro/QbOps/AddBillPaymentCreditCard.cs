@@ -28,7 +28,7 @@ namespace MelmeTro.QbOps
 
                 //Write to File or sent the request to QB
                 writeToFile = ctx.GetInput("writetofile");
-                if (StringHelper.IsEmpty(writeToFile))
+                if (StringHelper.IsNullOrEmpty(writeToFile))
                 {
                     billPayment.ExecutePaymentOperationThree();
 

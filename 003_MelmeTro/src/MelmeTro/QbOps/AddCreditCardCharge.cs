@@ -21,7 +21,7 @@ namespace MelmeTro.QbOps
 				this.LogRequest(ctx, ccCharge);
 
 				// An empty "writetofile" input selects the direct path.
-				if (StringHelper.IsEmpty(ctx.GetInput("writetofile")))
+				if (StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 				{
 					// Only the direct path commits the charge; custom fields and the pushed output
 					// come after the commit, so they act on the saved charge.

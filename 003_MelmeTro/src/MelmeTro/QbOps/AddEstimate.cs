@@ -67,7 +67,7 @@ namespace MelmeTro.QbOps
 
               // Only customername is checked here; customerid is listed as an input but is not
               // read in this method.
-              if (StringHelper.IsEmpty(ctx.GetInput("customername")))
+              if (StringHelper.IsNullOrEmpty(ctx.GetInput("customername")))
                   throw new QbXml.Transactions.ProviderException("Customer name is missing.");
               // Loads the customer so its stored billing and shipping addresses can serve as the
               // base that InputAddress combines with the request inputs.
@@ -85,7 +85,7 @@ namespace MelmeTro.QbOps
               // Logging happens before the send-or-write decision, so a logged request appears for
               // both paths.
               LogRequest(ctx, estimate);
-              if (StringHelper.IsEmpty(ctx.GetInput("writetofile")))
+              if (StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
               {
                   // Reset comes after the request was built and logged and before custom fields
                   // are applied and the estimate is pushed; moving it changes what is sent.

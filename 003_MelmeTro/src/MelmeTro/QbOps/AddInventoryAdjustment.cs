@@ -83,7 +83,7 @@ namespace MelmeTro.QbOps
               // With writetofile empty the adjustment is committed and its outputs pushed;
               // otherwise FullRequest is set and the request text is written to the file without
               // committing.
-              if (StringHelper.IsEmpty(ctx.GetInput("writetofile")))
+              if (StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
               {
                   inventoryAdjust.Commit();
                   PushInventoryAdjustment(ctx, inventoryAdjust);

@@ -101,7 +101,7 @@ namespace MelmeTro.QbOps
                 invoice.SetLocale(this.InputAddress(ctx, "shipping", customer.GetAddressShipping()));
 
 
-                if (!StringHelper.IsEmpty(ctx.GetInput("template")))
+                if (!StringHelper.IsNullOrEmpty(ctx.GetInput("template")))
                 {
                     invoice.SetProfile(ctx.GetInput("template"));
                 }
@@ -114,7 +114,7 @@ namespace MelmeTro.QbOps
 
                 // Any non-empty writetofile value selects file output; the invoice is then written
                 // out but never applied, and custom fields are not updated.
-                if (!StringHelper.IsEmpty(ctx.GetInput("writetofile")))
+                if (!StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
                 {
                     // FullRequest=True is set just before GetSignature so the file receives the
                     // full request.

@@ -20,7 +20,7 @@ namespace MelmeTro.QbOps
 				OpenQBConnection(ctx,itemSetter);
 				// The name is checked only after the connection is opened, so a missing name still
 				// passes through the close in the finally block.
-				if (StringHelper.IsEmpty(ctx.GetInput("name")))
+				if (StringHelper.IsNullOrEmpty(ctx.GetInput("name")))
 				{
 					throw(new ProviderException("Item name is missing."));
 				}
@@ -30,7 +30,7 @@ namespace MelmeTro.QbOps
 				LogRequest(ctx,itemSetter);
 				// An empty "writetofile" input means the item is submitted; any non-empty value
 				// writes the full request to a file and nothing is submitted.
-				if (StringHelper.IsEmpty(ctx.GetInput("writetofile")))
+				if (StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 				{
 					itemSetter.ApplyItem();
 					UpdateCustomFields(ctx,itemSetter);

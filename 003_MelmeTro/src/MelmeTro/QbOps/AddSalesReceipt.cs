@@ -73,7 +73,7 @@ namespace MelmeTro.QbOps
 
         // The name is checked after the customer connection is open, so the finally block still
         // closes that connection when the name is missing.
-        if (StringHelper.IsEmpty(ctx.GetInput("customername")))
+        if (StringHelper.IsNullOrEmpty(ctx.GetInput("customername")))
           throw new ProviderException("Customer name is missing.");
 
         customer.setName(ctx.GetInput("customername"));
@@ -91,7 +91,7 @@ namespace MelmeTro.QbOps
 
         // With writetofile empty the receipt is added and the result pushed; otherwise nothing is
         // sent and only the request XML is written.
-        if (StringHelper.IsEmpty(ctx.GetInput("writetofile")))
+        if (StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
         {
           receipt.doAdd();
           // Custom fields are set only after doAdd, because they need the id the add returns.

@@ -66,7 +66,7 @@ namespace MelmeTro.QbOps
 
         // Only an empty writetofile input sends the add; any non-empty value writes the request
         // instead.
-        if (StringHelper.IsEmpty(ctx.GetInput("writetofile")))
+        if (StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
         {
           timeTracking.doAdd();
           UpdateCustomFields(ctx, timeTracking);

@@ -23,7 +23,7 @@ namespace MelmeTro.QbOps
                 // The connection is opened before validation, so the finally block always closes
                 // it, even when the name check throws.
                 OpenQBConnection(ctx, ed);
-                if (StringHelper.IsEmpty(ctx.GetInput("name")))
+                if (StringHelper.IsNullOrEmpty(ctx.GetInput("name")))
                 {
                     throw new ProviderException("Vendor name is missing.");
                 }
@@ -31,7 +31,7 @@ namespace MelmeTro.QbOps
                 GetData(ctx, ed);
                 LogRequest(ctx, ed);
 
-                if (StringHelper.IsEmpty(ctx.GetInput("writetofile")))
+                if (StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
                 {
                     ed.DoRequest();
                     // Custom fields are updated only after DoRequest, on the sending path; the

@@ -285,7 +285,7 @@ namespace MelmeTro.QbOps {
                 for (int i = 0; i < bill.GetSecondListCount(); i++) {
                     itemlineids[i] = bill.ReadSecondItemName(i);
                     //deal with group
-                    if (!StringHelper.IsEmpty(bill.ReadSecondItemDetail(i))) {
+                    if (!StringHelper.IsNullOrEmpty(bill.ReadSecondItemDetail(i))) {
                         nsoftware.InQB.ELineItemGroups group = new nsoftware.InQB.ELineItemGroups();
                         group.SetGroupIndex(0);
                         group.CreateGroup(bill.ReadDeltaText());
@@ -338,13 +338,13 @@ namespace MelmeTro.QbOps {
                 String behavior = ctx.GetInput("item_behavior", i);
                 int itemIndex = i;
                 if (GetJobType() == 1) {
-                    if (StringHelper.IsEmpty(behavior)) {
+                    if (StringHelper.IsNullOrEmpty(behavior)) {
                         throw new ProviderException("The item_behavior must be specified for Update items.");
                     }
                     // When a group, group id or line id is given, UpdateGroup may take the whole
                     // line and consume it. In that case none of the per-line handling below runs
                     // for this index.
-                    if (!(StringHelper.IsEmpty(itemgroup) && StringHelper.IsEmpty(itemgroupid) && StringHelper.IsEmpty(lineid))) {
+                    if (!(StringHelper.IsNullOrEmpty(itemgroup) && StringHelper.IsNullOrEmpty(itemgroupid) && StringHelper.IsNullOrEmpty(lineid))) {
                         if (UpdateGroup(groups, 0, ctx, i)) {
                             continue;
                         }
@@ -356,7 +356,7 @@ namespace MelmeTro.QbOps {
                         itemIndex = bill.GetSecondListCount();//Append to the line
                         bill.AddSecondListItem();
                     } else {
-                        if (!StringHelper.IsEmpty(lineid)) {
+                        if (!StringHelper.IsNullOrEmpty(lineid)) {
                             usedLineIds += (lineid + ",");
                             //Locate the item
                             int j = 0;
@@ -408,13 +408,13 @@ namespace MelmeTro.QbOps {
                 // A group reference takes priority over an item reference. When both are given,
                 // only the group fields are written and all per-item fields in the else branch are
                 // ignored.
-                if (!(StringHelper.IsEmpty(itemgroup) && StringHelper.IsEmpty(itemgroupid))) {
+                if (!(StringHelper.IsNullOrEmpty(itemgroup) && StringHelper.IsNullOrEmpty(itemgroupid))) {
                     useLineGroup = true;
-                } else if (!(StringHelper.IsEmpty(itemname) && StringHelper.IsEmpty(itemid))) {
+                } else if (!(StringHelper.IsNullOrEmpty(itemname) && StringHelper.IsNullOrEmpty(itemid))) {
                     useLineGroup = false;
                 }
 
-                if (!StringHelper.IsEmpty(itemquantity)) {
+                if (!StringHelper.IsNullOrEmpty(itemquantity)) {
                     bill.WriteSecondItemNote(itemIndex, itemquantity);
                 }
                 if (IsPresent(itemunitofmeasure)) {
@@ -424,26 +424,26 @@ namespace MelmeTro.QbOps {
                 // cost, amount, customer, class, tax code, billable status and override account
                 // inputs are dropped.
                 if (useLineGroup) {
-                    if (!StringHelper.IsEmpty(itemgroup)) {
+                    if (!StringHelper.IsNullOrEmpty(itemgroup)) {
                         bill.WriteSecondItemInfo(itemIndex, itemgroup);
                     }
-                    if (!StringHelper.IsEmpty(itemgroupid)) {
+                    if (!StringHelper.IsNullOrEmpty(itemgroupid)) {
                         bill.WriteSecondItemDetail(itemIndex, itemgroupid);
                     }
                 } else {
-                    if (!StringHelper.IsEmpty(itemname)) {
+                    if (!StringHelper.IsNullOrEmpty(itemname)) {
                         bill.WriteSecondItemLabel(itemIndex, itemname);
                     }
-                    if (!StringHelper.IsEmpty(itemid)) {
+                    if (!StringHelper.IsNullOrEmpty(itemid)) {
                         bill.WriteSecondItemValue(itemIndex, itemid);
                     }
                     if (IsPresent(itemdescription)) {
                         bill.WriteSecondItemText(itemIndex, itemdescription);
                     }
-                    if (!StringHelper.IsEmpty(itemcost)) {
+                    if (!StringHelper.IsNullOrEmpty(itemcost)) {
                         bill.WriteSecondItemRemark(itemIndex, itemcost);
                     }
-                    if (!StringHelper.IsEmpty(itemamount)) {
+                    if (!StringHelper.IsNullOrEmpty(itemamount)) {
                         bill.WriteSecondItemTag(itemIndex, itemamount);
                     }
                     if (IsPresent(itemcustomer)) {
@@ -464,7 +464,7 @@ namespace MelmeTro.QbOps {
                     if (IsPresent(itemtaxcodeid)) {
                         bill.WriteSecondItemKind(itemIndex, itemtaxcodeid);
                     }
-                    if (!StringHelper.IsEmpty(itembillablestatus)) {
+                    if (!StringHelper.IsNullOrEmpty(itembillablestatus)) {
                         bill.WriteSecondItemRank(itemIndex, BillableStatusMapper.ParseBillableStatus(itembillablestatus));
                     }
                     if (IsPresent(itemoverrideaccount)) {
@@ -480,7 +480,7 @@ namespace MelmeTro.QbOps {
                     // When an update gives no amount, the amount is recomputed from the line's
                     // stored quantity and cost. For example, quantity 3 and cost 2.5 give an
                     // amount of 7.5. The amount is left alone if either value is negative.
-                    if (StringHelper.IsEmpty(itemamount)) {
+                    if (StringHelper.IsNullOrEmpty(itemamount)) {
 
                         double qty = 0, cost = 0;
                         qty = ToDouble(bill.ReadSecondItemNote(itemIndex));
@@ -518,7 +518,7 @@ namespace MelmeTro.QbOps {
                     }
                 }
                 //Delete the absent line items for update
-                if ((GetJobType() == 1) && !StringHelper.IsEmpty(ctx.GetInput("deleteabsentlines"))) {
+                if ((GetJobType() == 1) && !StringHelper.IsNullOrEmpty(ctx.GetInput("deleteabsentlines"))) {
                     String deleteabsentlines = ctx.GetInput("deleteabsentlines").ToLower();
                     if (deleteabsentlines.Contains("billlineitems")) {
                         for (int i = 0; i < itemlineids.Length; i++) {
@@ -590,7 +590,7 @@ namespace MelmeTro.QbOps {
                 int expenseIndex = i;
 
                 if (GetJobType() == 1) {
-                    if (StringHelper.IsEmpty(behavior)) {
+                    if (StringHelper.IsNullOrEmpty(behavior)) {
                         throw new ProviderException("The expensebehavior must be specified for Update items.");
                     }
                     if (behavior.ToUpper().Equals("ADD")) {
@@ -598,7 +598,7 @@ namespace MelmeTro.QbOps {
                         expenseIndex = bill.GetListItemCount();//Append to the line
                         bill.AddListItem();
                     } else {
-                        if (!StringHelper.IsEmpty(expenselineid)) {
+                        if (!StringHelper.IsNullOrEmpty(expenselineid)) {
                             usedLineIds += (expenselineid + ",");
                             //Locate the item
                             int j = 0;
@@ -625,19 +625,19 @@ namespace MelmeTro.QbOps {
                     bill.AddListItem();
                 }
 
-                if (!StringHelper.IsEmpty(expenseaccount)) {
+                if (!StringHelper.IsNullOrEmpty(expenseaccount)) {
                     bill.WriteListItemCode(expenseIndex, expenseaccount);
                 }
-                if (!StringHelper.IsEmpty(expenseaccountid)) {
+                if (!StringHelper.IsNullOrEmpty(expenseaccountid)) {
                     bill.WriteListItemName(expenseIndex, expenseaccountid);
                 }
                 if (IsPresent(expensememo)) {
                     bill.WriteListItemSku(expenseIndex, expensememo);
                 }
-                if (!StringHelper.IsEmpty(expenseamount)) {
+                if (!StringHelper.IsNullOrEmpty(expenseamount)) {
                     bill.WriteListItemAmount(expenseIndex, expenseamount);
                 }
-                if (!StringHelper.IsEmpty(expensebillablestatus)) {
+                if (!StringHelper.IsNullOrEmpty(expensebillablestatus)) {
                     bill.WriteListItemQuantity(expenseIndex, BillableStatusMapper.ParseBillableStatus(expensebillablestatus));
                 }
                 if (IsPresent(expensecustomer)) {
@@ -660,7 +660,7 @@ namespace MelmeTro.QbOps {
                 }
             }
             //Delete the absent line items for update
-            if ((GetJobType() == 1) && !StringHelper.IsEmpty(ctx.GetInput("deleteabsentlines"))) {
+            if ((GetJobType() == 1) && !StringHelper.IsNullOrEmpty(ctx.GetInput("deleteabsentlines"))) {
                 String deleteabsentlines = ctx.GetInput("deleteabsentlines").ToLower();
                 if (deleteabsentlines.Contains("billexpenseitems")) {
                     for (int i = 0; i < expenselineids.Length; i++) {
@@ -701,7 +701,7 @@ namespace MelmeTro.QbOps {
             }
             for (int i = 0; i < inputCount; i++) {
                 String name = ctx.GetInput("customfield_name", i);
-                if (!StringHelper.IsEmpty(name)) {//Update existing value
+                if (!StringHelper.IsNullOrEmpty(name)) {//Update existing value
                     String value = ctx.GetInput("customfield_value", i);
                     value = (value == null) ? "" : value;
                     bill.ExecuteOperationSix(name, value);
@@ -727,15 +727,15 @@ namespace MelmeTro.QbOps {
             LogResponse(ctx, bill);
 
             String outputitem = ctx.GetInput("outputitem");
-            if (!StringHelper.IsEmpty(outputitem) && outputitem.Equals("lineitem")) {
+            if (!StringHelper.IsNullOrEmpty(outputitem) && outputitem.Equals("lineitem")) {
                 PushItemLine(ctx, bill, true, outCounter);
                 return;
             }
-            if (!StringHelper.IsEmpty(outputitem) && outputitem.Equals("expenseitem")) {
+            if (!StringHelper.IsNullOrEmpty(outputitem) && outputitem.Equals("expenseitem")) {
                 PushExpenseItemLine(ctx, bill, true, outCounter);
                 return;
             }
-            if (!StringHelper.IsEmpty(outputitem) && outputitem.Equals("linkedtxn")) {
+            if (!StringHelper.IsNullOrEmpty(outputitem) && outputitem.Equals("linkedtxn")) {
                 PushLinkedTxn(ctx, bill, true, outCounter);
                 return;
             }
@@ -759,10 +759,10 @@ namespace MelmeTro.QbOps {
 
             ctx.SetOutput("vendorname", bill.ReadLambdaText());
             ctx.SetOutput("vendorid", bill.ReadKappaText());
-            if (!StringHelper.IsEmpty(bill.ReadIotaText())) {
+            if (!StringHelper.IsNullOrEmpty(bill.ReadIotaText())) {
                 ctx.SetOutput("date", bill.ReadIotaText());
             }
-            if (!StringHelper.IsEmpty(bill.ReadQuaternaryText())) {
+            if (!StringHelper.IsNullOrEmpty(bill.ReadQuaternaryText())) {
                 ctx.SetOutput("duedate", bill.ReadQuaternaryText());
             }
             ctx.SetOutput("terms", bill.ReadThetaText());
@@ -778,9 +778,9 @@ namespace MelmeTro.QbOps {
             ctx.SetOutput("exchangerate", bill.ProcessText("ExchangeRate"));
             ctx.SetOutput("istaxincluded", bill.ProcessText("IsTaxIncluded"));
             ctx.SetOutput("txnnumber", bill.ProcessText("TransactionNumber"));
-            if (!StringHelper.IsEmpty(bill.ProcessText("TimeCreated")))
+            if (!StringHelper.IsNullOrEmpty(bill.ProcessText("TimeCreated")))
                 ctx.SetOutput("timecreated", bill.ProcessText("TimeCreated"));
-            if (!StringHelper.IsEmpty(bill.ProcessText("TimeModified")))
+            if (!StringHelper.IsNullOrEmpty(bill.ProcessText("TimeModified")))
                 ctx.SetOutput("timemodified", bill.ProcessText("TimeModified"));
             ctx.SetOutput("ispaid", bill.ReadFlagTwo() + "");
             ParseCustomField(ctx, bill.ReadGammaText());
@@ -795,7 +795,7 @@ namespace MelmeTro.QbOps {
             ctx.SetOutput("transactioncount", itemcount + "");
             for (int count = 0; count < bill.GetThirdListCount(); count++) {
                 ctx.SetOutput("transactionid#", bill.ReadThirdItemFive(count));
-                if (!StringHelper.IsEmpty(bill.ReadThirdItemTwo(count)))
+                if (!StringHelper.IsNullOrEmpty(bill.ReadThirdItemTwo(count)))
                     ctx.SetOutput("transactiondate#", bill.ReadThirdItemTwo(count));
                 ctx.SetOutput("transactionlinktype#", bill.ReadThirdItemThree(count));
                 ctx.SetOutput("transactionreferencenumber#", bill.ReadThirdItemFour(count));
@@ -862,7 +862,7 @@ namespace MelmeTro.QbOps {
                 ctx.SetOutput("itemclassid#", bill.ReadSecondItemCategory(count));
                 ctx.SetOutput("itembillablestatus#", BillableStatusMapper.FormatBillableStatus(bill.GetSecondItemRank(count)));
                 String group = bill.ReadSecondItemInfo(count);
-                if (!StringHelper.IsEmpty(group)) {
+                if (!StringHelper.IsNullOrEmpty(group)) {
                     nsoftware.InQB.ELineItemGroups eobj = new nsoftware.InQB.ELineItemGroups();
                     eobj.SetGroupIndex(0);
                     eobj.CreateGroup(bill.ReadDeltaText());
@@ -920,10 +920,10 @@ namespace MelmeTro.QbOps {
         /// </summary>
         protected internal void LogRequest(RSBContext ctx, nsoftware.InQB.EBill eobj) {
             String logfile = ctx.GetInput("logfile");
-            if (!StringHelper.IsEmpty(logfile)) {
+            if (!StringHelper.IsNullOrEmpty(logfile)) {
 
                 String verbosity = ctx.GetInput("verbosity");
-                if (StringHelper.IsEmpty(verbosity)) {
+                if (StringHelper.IsNullOrEmpty(verbosity)) {
                     verbosity = "2";
                 }
                 String formertime = StringHelper.FormatTime(StringHelper.Now(), StringHelper.LogTimeFormat);
@@ -944,10 +944,10 @@ namespace MelmeTro.QbOps {
         /// </summary>
         protected internal void LogResponse(RSBContext ctx, nsoftware.InQB.EBill eobj) {
             String logfile = ctx.GetInput("logfile");
-            if (!StringHelper.IsEmpty(logfile)) {
+            if (!StringHelper.IsNullOrEmpty(logfile)) {
 
                 String verbosity = ctx.GetInput("verbosity");
-                if (StringHelper.IsEmpty(verbosity)) {
+                if (StringHelper.IsNullOrEmpty(verbosity)) {
                     verbosity = "2";
                 }
                 String formertime = StringHelper.FormatTime(StringHelper.Now(), StringHelper.LogTimeFormat);

@@ -78,7 +78,7 @@ namespace MelmeTro.QbOps
                 {
                     // Every update line must carry a behavior, so an empty one throws before
                     // anything else is changed.
-                    if (StringHelper.IsEmpty(itemBehavior))
+                    if (StringHelper.IsNullOrEmpty(itemBehavior))
                     {
                         throw new ProviderException("The appliedto_behavior must be specified for Update items.");
                     }
@@ -155,7 +155,7 @@ namespace MelmeTro.QbOps
             // Removes existing lines whose ref id was not named by an input line. This happens
             // only when deleteabsentlines names one of the two applied-to lists; the match is
             // case-insensitive and by substring.
-            if (GetJobType() == (int) JobType.JOBTYPEUPDATE && StringHelper.IsEmpty(ctx.GetInput("deleteabsentlines")) == false)
+            if (GetJobType() == (int) JobType.JOBTYPEUPDATE && StringHelper.IsNullOrEmpty(ctx.GetInput("deleteabsentlines")) == false)
             {
                 string deleteAbsent = ctx.GetInput("deleteabsentlines").ToLower();
                 if (deleteAbsent.Contains("billpaymentchecksappliedto") || deleteAbsent.Contains("billpaymentcreditcardsappliedto"))
@@ -268,14 +268,14 @@ namespace MelmeTro.QbOps
             string istobeprinted = ctx.GetInput("istobeprinted");
             // A check payment cannot take both a reference number and istobeprinted=true. A
             // credit-card payment is not checked here.
-            if (billPayment.GetPaymentCount() == 0 && StringHelper.ToBool(istobeprinted, false) && !StringHelper.IsEmpty(referencenumber))
+            if (billPayment.GetPaymentCount() == 0 && StringHelper.ToBool(istobeprinted, false) && !StringHelper.IsNullOrEmpty(referencenumber))
             {
                 throw new ProviderException("Can not specify the referencenumber and set the "
                     +"istobeprinted to true for check payment at same time.");
             }
             // When a reference number is given, the print flag is not written at all. It is
             // written only when no reference number is given.
-            if (!StringHelper.IsEmpty(referencenumber))
+            if (!StringHelper.IsNullOrEmpty(referencenumber))
             {
                 billPayment.WritePaymentTextNine(referencenumber);
             }
@@ -317,7 +317,7 @@ namespace MelmeTro.QbOps
             // The value "applyto" outputs one row per applied-to line, with the header repeated on
             // each row. Any other value outputs a single transaction row. The comparison is
             // case-sensitive.
-            if (!StringHelper.IsEmpty(outputitem) && outputitem.Equals("applyto"))
+            if (!StringHelper.IsNullOrEmpty(outputitem) && outputitem.Equals("applyto"))
             {
                 OutputBillPayment(ctx, billPayment, true, outCounter);
                 return;
@@ -358,15 +358,15 @@ namespace MelmeTro.QbOps
             {
                 ctx.SetOutput("paymentmethod", "CreditCard");
             }
-            if (!StringHelper.IsEmpty(billPayment.ReadPaymentTextThirteen()))
+            if (!StringHelper.IsNullOrEmpty(billPayment.ReadPaymentTextThirteen()))
             {
                 ctx.SetOutput("date", billPayment.ReadPaymentTextThirteen());
             }
-            if (!StringHelper.IsEmpty(billPayment.ProcessPaymentText("TimeCreated")))
+            if (!StringHelper.IsNullOrEmpty(billPayment.ProcessPaymentText("TimeCreated")))
             {
                 ctx.SetOutput("timecreated", billPayment.ProcessPaymentText("TimeCreated"));
             }
-            if (!StringHelper.IsEmpty(billPayment.ProcessPaymentText("TimeModified")))
+            if (!StringHelper.IsNullOrEmpty(billPayment.ProcessPaymentText("TimeModified")))
             {
                 ctx.SetOutput("timemodified", billPayment.ProcessPaymentText("TimeModified"));
             }
@@ -393,7 +393,7 @@ namespace MelmeTro.QbOps
                 ctx.SetOutput("appliedtodiscountamount#", billPayment.ReadPaymentItemSeven(i));
                 ctx.SetOutput("appliedtorefid#", billPayment.ReadPaymentItemEight(i));
                 ctx.SetOutput("appliedtoreferencenumber#", billPayment.ReadPaymentItemNine(i));
-                if (!StringHelper.IsEmpty(billPayment.ReadPaymentItemTen(i)))
+                if (!StringHelper.IsNullOrEmpty(billPayment.ReadPaymentItemTen(i)))
                 {
                     ctx.SetOutput("appliedtotxndate#", billPayment.ReadPaymentItemTen(i));
                 }
@@ -429,7 +429,7 @@ namespace MelmeTro.QbOps
 	        {
                 string tmpName = ctx.GetInput("customfield_name",i);
 
-		        if (!StringHelper.IsEmpty(tmpName))
+		        if (!StringHelper.IsNullOrEmpty(tmpName))
 		        {
 			        string tmpVal = ctx.GetInput("customfield_value",i);
 			        // A missing value becomes the empty string, so the field is still written.
@@ -453,10 +453,10 @@ namespace MelmeTro.QbOps
         {
             string logfile = ctx.GetInput("logfile");
 
-            if (!StringHelper.IsEmpty(logfile))
+            if (!StringHelper.IsNullOrEmpty(logfile))
             {
                 string verbosity = ctx.GetInput("verbosity");
-                if (StringHelper.IsEmpty(verbosity))
+                if (StringHelper.IsNullOrEmpty(verbosity))
                 {
                     verbosity = "2";
                 }
@@ -486,10 +486,10 @@ namespace MelmeTro.QbOps
         protected internal void LogResponse(RSBContext ctx, EBillPayment eobj)
         {
             String logfile = ctx.GetInput("logfile");
-            if (!StringHelper.IsEmpty(logfile))
+            if (!StringHelper.IsNullOrEmpty(logfile))
             {
                 string verbosity = ctx.GetInput("verbosity");
-                if (StringHelper.IsEmpty(verbosity))
+                if (StringHelper.IsNullOrEmpty(verbosity))
                 {
                     verbosity = "2";
                 }

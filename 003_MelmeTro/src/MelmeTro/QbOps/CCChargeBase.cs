@@ -206,7 +206,7 @@ namespace MelmeTro.QbOps
                     arrItemLineIds[i] = charge.GetRecordTitle(i);
                     // Only existing lines with a non-empty group id get a group object here. These
                     // are written back through SetRecordKind after the main loop.
-                    if (StringHelper.IsEmpty(charge.GetRecordVersion(i))==false)
+                    if (StringHelper.IsNullOrEmpty(charge.GetRecordVersion(i))==false)
                     {
                         var lineItemGroup = new ELineItemGroups();
                         lineItemGroup.SetGroupIndex(0);
@@ -269,13 +269,13 @@ namespace MelmeTro.QbOps
                 {
                     // Every update line must state its behavior, because the behavior decides
                     // between appending a line and looking one up by id.
-                    if (StringHelper.IsEmpty(strBehavior))
+                    if (StringHelper.IsNullOrEmpty(strBehavior))
                     {
                         throw new ProviderException("The item_behavior must be specified for Update items.");
                     }
                     // When a group name, group id or line id is given, UpdateGroup is tried first.
                     // If it reports the line as handled, the normal item handling is skipped.
-                    if (!(StringHelper.IsEmpty(strItemGroup) && StringHelper.IsEmpty(strItemGroupId) && StringHelper.IsEmpty(strItemLineId)))
+                    if (!(StringHelper.IsNullOrEmpty(strItemGroup) && StringHelper.IsNullOrEmpty(strItemGroupId) && StringHelper.IsNullOrEmpty(strItemLineId)))
                     {
                         if (UpdateGroup(lineItemGroups, 0, ctx, i))
                             continue;
@@ -293,7 +293,7 @@ namespace MelmeTro.QbOps
                     }
                     else
                     {
-                        if (StringHelper.IsEmpty(strItemLineId) == false)
+                        if (StringHelper.IsNullOrEmpty(strItemLineId) == false)
                         {
                             // Only update and delete lines are recorded here. Added lines have no
                             // id yet and so are never protected from deleteabsentlines.
@@ -359,38 +359,38 @@ namespace MelmeTro.QbOps
 
                 // If both group and item references are given, the line is treated as a group and
                 // the item name and id are not written.
-                if (StringHelper.IsEmpty(strItemGroup) == false || StringHelper.IsEmpty(strItemGroupId) == false)
+                if (StringHelper.IsNullOrEmpty(strItemGroup) == false || StringHelper.IsNullOrEmpty(strItemGroupId) == false)
                 {
                     isItemGroup = true;
                 }
-                else if(StringHelper.IsEmpty(strItemName) == false || StringHelper.IsEmpty(strItemId) == false)
+                else if(StringHelper.IsNullOrEmpty(strItemName) == false || StringHelper.IsNullOrEmpty(strItemId) == false)
                 {
                     isItemGroup = false;
                 }
 
                 // Quantity and unit of measure are set for both groups and plain items.
-                if (StringHelper.IsEmpty(strQuantity) == false) { charge.SetRecordChannel(nItemIndex, strQuantity); }
+                if (StringHelper.IsNullOrEmpty(strQuantity) == false) { charge.SetRecordChannel(nItemIndex, strQuantity); }
                 if (IsPresent(strUnitOfMeasure)) { charge.SetRecordSource(nItemIndex, strUnitOfMeasure); }
                 if (isItemGroup) //group
                 {
 
-                    if (StringHelper.IsEmpty(strItemGroup) == false) { charge.SetRecordSuffix(nItemIndex, strItemGroup); }
-                    if (StringHelper.IsEmpty(strItemGroupId) == false) { charge.SetRecordVersion(nItemIndex, strItemGroupId); }
+                    if (StringHelper.IsNullOrEmpty(strItemGroup) == false) { charge.SetRecordSuffix(nItemIndex, strItemGroup); }
+                    if (StringHelper.IsNullOrEmpty(strItemGroupId) == false) { charge.SetRecordVersion(nItemIndex, strItemGroupId); }
                 }
                 else //item
                 {
-                    if (StringHelper.IsEmpty(strItemName) == false) { charge.SetRecordOwner(nItemIndex, strItemName); }
-                    if (StringHelper.IsEmpty(strItemId) == false) { charge.SetRecordLevel(nItemIndex, strItemId); }
+                    if (StringHelper.IsNullOrEmpty(strItemName) == false) { charge.SetRecordOwner(nItemIndex, strItemName); }
+                    if (StringHelper.IsNullOrEmpty(strItemId) == false) { charge.SetRecordLevel(nItemIndex, strItemId); }
                     if (IsPresent(strDesc)) { charge.SetRecordRegion(nItemIndex, strDesc); }
-                    if (StringHelper.IsEmpty(strCost) == false) { charge.SetRecordTarget(nItemIndex, strCost); }
-                    if (StringHelper.IsEmpty(strAmount) == false) { charge.SetRecordStatus(nItemIndex, strAmount); }
+                    if (StringHelper.IsNullOrEmpty(strCost) == false) { charge.SetRecordTarget(nItemIndex, strCost); }
+                    if (StringHelper.IsNullOrEmpty(strAmount) == false) { charge.SetRecordStatus(nItemIndex, strAmount); }
                     if (IsPresent(strCustomerName)) { charge.SetRecordReason(nItemIndex, strCustomerName); }
                     if (IsPresent(strCustomerId)) { charge.SetRecordCategory(nItemIndex, strCustomerId); }
                     if (IsPresent(strClassName)) { charge.SetRecordPriority(nItemIndex, strClassName); }
                     if (IsPresent(strClassId)) { charge.SetRecordDetail(nItemIndex, strClassId); }
                     if (IsPresent(strTaxCodeName)) { charge.SetRecordComment(nItemIndex, strTaxCodeName); }
                     if (IsPresent(strTaxCodeId)) { charge.SetRecordSerial(nItemIndex, strTaxCodeId); }
-                    if (StringHelper.IsEmpty(strBillStatus) == false) { charge.SetRecordWeight(nItemIndex, BillableStatusMapper.ParseBillableStatus(strBillStatus)); }
+                    if (StringHelper.IsNullOrEmpty(strBillStatus) == false) { charge.SetRecordWeight(nItemIndex, BillableStatusMapper.ParseBillableStatus(strBillStatus)); }
                     if (IsPresent(strOverrideAccountName)) { charge.SetRecordReference(nItemIndex, strOverrideAccountName); }
                     if (IsPresent(strOverrideAccountId)) { charge.SetRecordHash(nItemIndex, strOverrideAccountId); }
                 }
@@ -399,7 +399,7 @@ namespace MelmeTro.QbOps
                 // as it was if either value is negative.
                 if (GetJobType() == 1 && strBehavior.ToUpper().Equals("UPDATE"))
                 {
-                    if (StringHelper.IsEmpty(strAmount))
+                    if (StringHelper.IsNullOrEmpty(strAmount))
                     {
                         double nCost = 0;
                         double nQuantity = 0;
@@ -445,7 +445,7 @@ namespace MelmeTro.QbOps
                 }
                 // deleteabsentlines is read case-insensitively. Its value must contain
                 // "creditcardchargelineitems" to drop item lines that this request did not name.
-                if (GetJobType() == 1 && StringHelper.IsEmpty(ctx.GetInput("deleteabsentlines")) == false)
+                if (GetJobType() == 1 && StringHelper.IsNullOrEmpty(ctx.GetInput("deleteabsentlines")) == false)
                 {
                     var arg = ctx.GetInput("deleteabsentlines").ToLower();
                     if (arg.Contains("creditcardchargelineitems"))
@@ -536,7 +536,7 @@ namespace MelmeTro.QbOps
                 int nExpenseItemIndex = i;
                 if (GetJobType() == 1)
                 {
-                    if (StringHelper.IsEmpty(strBehavior))
+                    if (StringHelper.IsNullOrEmpty(strBehavior))
                     {
                         throw new ProviderException("The expensebehavior must be specified for Update items.");
                     }
@@ -549,7 +549,7 @@ namespace MelmeTro.QbOps
                     }
                     else
                     {
-                        if (StringHelper.IsEmpty(strExpenseLineId) == false)
+                        if (StringHelper.IsNullOrEmpty(strExpenseLineId) == false)
                         {
                             strUpdatedExpenseLineIds = strUpdatedExpenseLineIds + strExpenseLineId + ",";
                             int j = 0;
@@ -584,11 +584,11 @@ namespace MelmeTro.QbOps
                     charge.AddItem();
                 }
 
-                if (StringHelper.IsEmpty(strAccountName) == false) { charge.SetItemValue(nExpenseItemIndex, strAccountName); }
-                if (StringHelper.IsEmpty(strAccountId) == false) { charge.SetItemName(nExpenseItemIndex, strAccountId); }
+                if (StringHelper.IsNullOrEmpty(strAccountName) == false) { charge.SetItemValue(nExpenseItemIndex, strAccountName); }
+                if (StringHelper.IsNullOrEmpty(strAccountId) == false) { charge.SetItemName(nExpenseItemIndex, strAccountId); }
                 if (IsPresent(strMemo)) { charge.SetItemLabel(nExpenseItemIndex, strMemo); }
-                if (StringHelper.IsEmpty(strAmount) == false) { charge.SetItemType(nExpenseItemIndex, strAmount); }
-                if (StringHelper.IsEmpty(strBillStatus) == false) { charge.SetItemAmount(nExpenseItemIndex, BillableStatusMapper.ParseBillableStatus(strBillStatus)); }
+                if (StringHelper.IsNullOrEmpty(strAmount) == false) { charge.SetItemType(nExpenseItemIndex, strAmount); }
+                if (StringHelper.IsNullOrEmpty(strBillStatus) == false) { charge.SetItemAmount(nExpenseItemIndex, BillableStatusMapper.ParseBillableStatus(strBillStatus)); }
                 if (IsPresent(strCustomerName)) { charge.SetItemTag(nExpenseItemIndex, strCustomerName); }
                 if (IsPresent(strCustomerId)) { charge.SetItemCode(nExpenseItemIndex, strCustomerId); }
                 if (IsPresent(strClassName)) { charge.SetItemDescription(nExpenseItemIndex, strClassName); }
@@ -598,7 +598,7 @@ namespace MelmeTro.QbOps
             }
             // Needs "creditcardchargeexpenseitems" in deleteabsentlines. The item option does not
             // cover expenses.
-            if (GetJobType() == 1 && StringHelper.IsEmpty(ctx.GetInput("deleteabsentlines")) == false)
+            if (GetJobType() == 1 && StringHelper.IsNullOrEmpty(ctx.GetInput("deleteabsentlines")) == false)
             {
                 var arg = ctx.GetInput("deleteabsentlines").ToLower();
                 if (arg.Contains("creditcardchargeexpenseitems"))
@@ -648,7 +648,7 @@ namespace MelmeTro.QbOps
             for (int i = 0; i < countFields; i++)
             {
                 string fieldName = ctx.GetInput("customfield_name", i);
-                if (StringHelper.IsEmpty(fieldName) == false)
+                if (StringHelper.IsNullOrEmpty(fieldName) == false)
                 {
                     string fieldValue = ctx.GetInput("customfield_value", i);
                     fieldValue = fieldValue != null ? fieldValue : "";
@@ -676,11 +676,11 @@ namespace MelmeTro.QbOps
         {
             // The response is logged before anything is output, whatever the row mode.
             LogResponse(ctx, charge);
-            if (StringHelper.IsEmpty(ctx.GetInput("outputitem")) == false && ctx.GetInput("outputitem").Equals("lineitem"))
+            if (StringHelper.IsNullOrEmpty(ctx.GetInput("outputitem")) == false && ctx.GetInput("outputitem").Equals("lineitem"))
             {
                 PushItems(ctx, charge, true, outCounter);
             }
-            else if (StringHelper.IsEmpty(ctx.GetInput("outputitem")) == false && ctx.GetInput("outputitem").Equals("expenseitem"))
+            else if (StringHelper.IsNullOrEmpty(ctx.GetInput("outputitem")) == false && ctx.GetInput("outputitem").Equals("expenseitem"))
             {
                 PushExpenses(ctx, charge, true, outCounter);
             }
@@ -711,18 +711,18 @@ namespace MelmeTro.QbOps
             ctx.SetOutput("referencenumber", charge.GetTitleText());
             // Date and the timestamps are output only when not empty. The other header fields are
             // always written, even if empty.
-            if (StringHelper.IsEmpty(charge.GetNoteText()) == false)
+            if (StringHelper.IsNullOrEmpty(charge.GetNoteText()) == false)
             {
                 ctx.SetOutput("date", charge.GetNoteText());
             }
             ctx.SetOutput("amount", charge.GetUrl());
             ctx.SetOutput("exchangerate", charge.ComputeCheckDigit("ExchangeRate"));
             ctx.SetOutput("istaxincluded", charge.ComputeCheckDigit("IsTaxIncluded"));
-            if (StringHelper.IsEmpty(charge.ComputeCheckDigit("TimeModified")) == false)
+            if (StringHelper.IsNullOrEmpty(charge.ComputeCheckDigit("TimeModified")) == false)
             {
                 ctx.SetOutput("timemodified", charge.ComputeCheckDigit("TimeModified"));
             }
-            if (StringHelper.IsEmpty(charge.ComputeCheckDigit("TimeCreated")) == false)
+            if (StringHelper.IsNullOrEmpty(charge.ComputeCheckDigit("TimeCreated")) == false)
             {
                 ctx.SetOutput("timecreated", charge.ComputeCheckDigit("TimeCreated"));
             }
@@ -767,7 +767,7 @@ namespace MelmeTro.QbOps
                 // A line with a group name is expanded from the response footer text. Its record
                 // kind picks the group, and the group's own amount comes from the group alias.
                 var itemGroupName = charge.GetRecordSuffix(i);
-                if (StringHelper.IsEmpty(itemGroupName) == false)
+                if (StringHelper.IsNullOrEmpty(itemGroupName) == false)
                 {
                     var lineItemGroup = new ELineItemGroups();
                     lineItemGroup.SetGroupIndex(0);
@@ -865,10 +865,10 @@ namespace MelmeTro.QbOps
         protected internal void LogRequest(RSBContext ctx, ECCCharge eobj)
         {
             string LogFile = ctx.GetInput("logfile");
-            if (StringHelper.IsEmpty(LogFile) == false)
+            if (StringHelper.IsNullOrEmpty(LogFile) == false)
             {
                 string Verbosity = ctx.GetInput("verbosity");
-                if (StringHelper.IsEmpty(Verbosity))
+                if (StringHelper.IsNullOrEmpty(Verbosity))
                 {
                     Verbosity = "2";
                 }
@@ -898,10 +898,10 @@ namespace MelmeTro.QbOps
         protected internal void LogResponse(RSBContext ctx, ECCCharge eobj)
         {
             string LogFile = ctx.GetInput("logfile");
-            if (StringHelper.IsEmpty(LogFile) == false)
+            if (StringHelper.IsNullOrEmpty(LogFile) == false)
             {
                 string Verbosity = ctx.GetInput("verbosity");
-                if (StringHelper.IsEmpty(Verbosity))
+                if (StringHelper.IsNullOrEmpty(Verbosity))
                 {
                     Verbosity = "2";
                 }

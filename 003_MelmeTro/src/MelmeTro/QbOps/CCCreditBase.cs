@@ -167,7 +167,7 @@ namespace MelmeTro.QbOps{
 							lineids[i] = credit.GetRecordTag(i);
 							// Lines that already carry a group id are loaded into expenseGroups,
 							// so group edits can be written back as group data after the loop.
-							if (!StringHelper.IsEmpty(credit.GetRecordVendor(i))){
+							if (!StringHelper.IsNullOrEmpty(credit.GetRecordVendor(i))){
 								ELineItemGroups grp = new ELineItemGroups();
 								grp.SetGroupIndex(0);
 								grp.CreateGroup(credit.GetCardCountry());
@@ -230,7 +230,7 @@ namespace MelmeTro.QbOps{
 				if (GetJobType()==1){
 						// Every update line must name its behavior; one missing value aborts the
 						// whole request.
-						if(StringHelper.IsEmpty(behavior))
+						if(StringHelper.IsNullOrEmpty(behavior))
 						{
 							throw new ProviderException("The item_behavior must be specified for Update items.");
 						}
@@ -238,7 +238,7 @@ namespace MelmeTro.QbOps{
 						// Lines naming a group, or carrying any line id, are first offered to
 						// UpdateGroup. When it reports the line as handled, nothing below runs for
 						// that index.
-						if (!StringHelper.IsEmpty(group) || !StringHelper.IsEmpty(groupid) || !StringHelper.IsEmpty(lineid)){
+						if (!StringHelper.IsNullOrEmpty(group) || !StringHelper.IsNullOrEmpty(groupid) || !StringHelper.IsNullOrEmpty(lineid)){
 							if (UpdateGroup(expenseGroups, 0, ctx, i)){
 								continue;
 							}
@@ -250,7 +250,7 @@ namespace MelmeTro.QbOps{
 							lineid = "-1";
 							linePos = credit.GetRecordCount();
 							credit.AddRecord();
-						}else if (!StringHelper.IsEmpty(lineid)){
+						}else if (!StringHelper.IsNullOrEmpty(lineid)){
 						    // Each referenced id is appended with a trailing comma. The
 						    // delete-absent pass later treats ids found in this list as kept.
 						    strLineIDs = strLineIDs + lineid+",";
@@ -299,16 +299,16 @@ namespace MelmeTro.QbOps{
 						// measure and the group references, and the item fields below are not
 						// written.
 						bool bGroup = false;
-						if (!StringHelper.IsEmpty(group) || !StringHelper.IsEmpty(groupid)){
+						if (!StringHelper.IsNullOrEmpty(group) || !StringHelper.IsNullOrEmpty(groupid)){
 							bGroup = true;
 						}else{
-							if (!StringHelper.IsEmpty(itemname) || !StringHelper.IsEmpty(itemref) ){
+							if (!StringHelper.IsNullOrEmpty(itemname) || !StringHelper.IsNullOrEmpty(itemref) ){
 								bGroup = false;
 							}
 						}
 
 						// Quantity and unit of measure apply to both group and item lines.
-						if (!StringHelper.IsEmpty(qty)){
+						if (!StringHelper.IsNullOrEmpty(qty)){
 							credit.SetRecordNumber(linePos, qty);
 						}
 						if(IsPresent(qtyaUOM))
@@ -316,26 +316,26 @@ namespace MelmeTro.QbOps{
 							credit.SetRecordHolder(linePos, qtyaUOM);
 						}
 						if (bGroup){
-							if (!StringHelper.IsEmpty(group)){
+							if (!StringHelper.IsNullOrEmpty(group)){
 								credit.SetRecordProduct(linePos, group);
 							}
-							if (!StringHelper.IsEmpty(groupid)){
+							if (!StringHelper.IsNullOrEmpty(groupid)){
 								credit.SetRecordVendor(linePos, groupid);
 							}
 						}else{
-							if (!StringHelper.IsEmpty(itemname)){
+							if (!StringHelper.IsNullOrEmpty(itemname)){
 								credit.SetRecordAmount(linePos, itemname);
 							}
-							if (!StringHelper.IsEmpty(itemref)){
+							if (!StringHelper.IsNullOrEmpty(itemref)){
 								credit.SetRecordDate(linePos, itemref);
 							}
 							if (IsPresent(desc)){
 								credit.SetRecordTime(linePos, desc);
 							}
-							if (!StringHelper.IsEmpty(cost)){
+							if (!StringHelper.IsNullOrEmpty(cost)){
 								credit.SetRecordCode(linePos, cost);
 							}
-							if (!StringHelper.IsEmpty(amount)){
+							if (!StringHelper.IsNullOrEmpty(amount)){
 								credit.SetRecordMemo(linePos, amount);
 							}
 							if (IsPresent(cust)){
@@ -366,7 +366,7 @@ namespace MelmeTro.QbOps{
 								credit.SetRecordRegion(linePos, overrideaccountid);
 							}
 
-							if (!StringHelper.IsEmpty(billstatus)){
+							if (!StringHelper.IsNullOrEmpty(billstatus)){
 							// The billable status text is converted by BillableStatusMapper before
 							// storing, and formatted back on output.
 							credit.SetRecordQuantity(linePos, BillableStatusMapper.ParseBillableStatus(billstatus));
@@ -374,7 +374,7 @@ namespace MelmeTro.QbOps{
 						}
 						
 						// New amount
-						if (GetJobType() == 1 && behavior.ToUpper().Equals("UPDATE") && StringHelper.IsEmpty(amount) ){
+						if (GetJobType() == 1 && behavior.ToUpper().Equals("UPDATE") && StringHelper.IsNullOrEmpty(amount) ){
 							//Automatically calculate amount only when amount is not specified in this update call.
 							Double dblQty  = 0;
 							Double dblCost = 0;
@@ -418,7 +418,7 @@ namespace MelmeTro.QbOps{
 							}//for each group
 					// deleteabsentlines is matched case-insensitively as a substring. The item
 					// list is pruned only when the text contains creditcardcreditlineitems.
-					if (GetJobType()==1 && !StringHelper.IsEmpty(ctx.GetInput("deleteabsentlines"))){
+					if (GetJobType()==1 && !StringHelper.IsNullOrEmpty(ctx.GetInput("deleteabsentlines"))){
 						string strDeleteAbsent = ctx.GetInput("deleteabsentlines").ToLower();
 						
 						if(strDeleteAbsent.Contains("creditcardcreditlineitems"))
@@ -506,7 +506,7 @@ namespace MelmeTro.QbOps{
 
 					int p = i;
 					if (GetJobType() == 1){
-						if(StringHelper.IsEmpty(xbehavior))
+						if(StringHelper.IsNullOrEmpty(xbehavior))
 						{
 							throw new ProviderException("The expensebehavior must be specified for Update items.");
 						}
@@ -516,7 +516,7 @@ namespace MelmeTro.QbOps{
 							xlineid = "-1";
 							p = credit.GetEntryCount();
 							credit.AddEntry();
-						}else if (!StringHelper.IsEmpty(xlineid)){
+						}else if (!StringHelper.IsNullOrEmpty(xlineid)){
 							strLineIDs = strLineIDs + xlineid+",";
 
 						    int j;
@@ -547,11 +547,11 @@ namespace MelmeTro.QbOps{
 					}
 
 					// Set data with given expense item position
-					if(!StringHelper.IsEmpty(xaccount))
+					if(!StringHelper.IsNullOrEmpty(xaccount))
 					{
 						credit.SetEntryCode(p, xaccount);
 					}
-					if(!StringHelper.IsEmpty(xaccountid))
+					if(!StringHelper.IsNullOrEmpty(xaccountid))
 					{
 						credit.SetEntryValue(p, xaccountid);
 					}
@@ -559,11 +559,11 @@ namespace MelmeTro.QbOps{
 					{
 						credit.SetEntryTitle(p, xmemo);
 					}
-					if(!StringHelper.IsEmpty(xamount))
+					if(!StringHelper.IsNullOrEmpty(xamount))
 					{
 						credit.SetEntryLabel(p, xamount);
 					}
-					if(!StringHelper.IsEmpty(xbillablestatus))
+					if(!StringHelper.IsNullOrEmpty(xbillablestatus))
 					{
 						credit.SetEntryLength(p, BillableStatusMapper.ParseBillableStatus(xbillablestatus));
 					}
@@ -599,7 +599,7 @@ namespace MelmeTro.QbOps{
 					}
 				}//for 
 
-			    if (GetJobType()==1 && !StringHelper.IsEmpty(ctx.GetInput("deleteabsentlines"))){
+			    if (GetJobType()==1 && !StringHelper.IsNullOrEmpty(ctx.GetInput("deleteabsentlines"))){
 
 						string strDeleteAbsent = ctx.GetInput("deleteabsentlines").ToLower();
 						
@@ -646,7 +646,7 @@ namespace MelmeTro.QbOps{
 			for (int i=0; i<cnt; i++){
 				string fname, fvalue;
 				fname = ctx.GetInput("customfield_name", i);
-				if (!StringHelper.IsEmpty(fname)){
+				if (!StringHelper.IsNullOrEmpty(fname)){
 					
 					fvalue = ctx.GetInput("customfield_value", i);
 					// A missing value is stored as an empty string, so the name is still sent.
@@ -676,8 +676,8 @@ namespace MelmeTro.QbOps{
 				LogResponse(ctx, credit);
 
 				string info = ctx.GetInput("outputitem");
-				if (StringHelper.IsEmpty(info) || !info.Equals("lineitem")){
-					if (StringHelper.IsEmpty(info) || !info.Equals("expenseitem")){
+				if (StringHelper.IsNullOrEmpty(info) || !info.Equals("lineitem")){
+					if (StringHelper.IsNullOrEmpty(info) || !info.Equals("expenseitem")){
 						PushCCCreditInfo(ctx, credit);
 						PushExpenseItems(ctx, credit, false, outCounter);
 						PushItems(ctx, credit, false, outCounter);
@@ -704,16 +704,16 @@ namespace MelmeTro.QbOps{
 				ctx.SetOutput("payeeid", credit.GetCardHolder());
 				ctx.SetOutput("payeename", credit.GetCardExpiry());
 				ctx.SetOutput("referencenumber", credit.GetCardAlias());
-				if (!StringHelper.IsEmpty(credit.GetCardDigest())){
+				if (!StringHelper.IsNullOrEmpty(credit.GetCardDigest())){
 					ctx.SetOutput("date", credit.GetCardDigest());
 				}
 				ctx.SetOutput("amount", credit.GetTertiaryName());
 				ctx.SetOutput("exchangerate", credit.TranslateCode("ExchangeRate"));
 				ctx.SetOutput("istaxincluded", credit.TranslateCode("IsTaxIncluded"));
-				if (!StringHelper.IsEmpty(credit.TranslateCode("TimeModified"))){
+				if (!StringHelper.IsNullOrEmpty(credit.TranslateCode("TimeModified"))){
 					ctx.SetOutput("timemodified", credit.TranslateCode("TimeModified"));
 				}
-				if (!StringHelper.IsEmpty(credit.TranslateCode("TimeCreated"))){
+				if (!StringHelper.IsNullOrEmpty(credit.TranslateCode("TimeCreated"))){
 					ctx.SetOutput("timecreated", credit.TranslateCode("TimeCreated"));
 				}
 
@@ -786,7 +786,7 @@ namespace MelmeTro.QbOps{
 						ctx.SetOutput("itembillablestatus#", BillableStatusMapper.FormatBillableStatus(credit.GetRecordQuantity(i)));
 
 						string group =credit.GetRecordProduct(i);
-						if (!StringHelper.IsEmpty(group)){
+						if (!StringHelper.IsNullOrEmpty(group)){
 							// The group data is rebuilt from the credit's group source and the
 							// record's key, so member details come from the group object, not from
 							// the record.
@@ -853,9 +853,9 @@ namespace MelmeTro.QbOps{
 		/// </summary>
 		protected internal void LogRequest(RSBContext ctx, ECCCredit eobj){
 				string logfile = ctx.GetInput("logfile");
-				if (!StringHelper.IsEmpty(logfile)){
+				if (!StringHelper.IsNullOrEmpty(logfile)){
 					string verbosity = ctx.GetInput("verbosity");
-					if (StringHelper.IsEmpty(verbosity)){
+					if (StringHelper.IsNullOrEmpty(verbosity)){
 						verbosity = "2";
 					}
 					string timestamp = StringHelper.FormatDateTime(StringHelper.GetNow(), StringHelper.LogTimeFormat);
@@ -876,9 +876,9 @@ namespace MelmeTro.QbOps{
 		/// </summary>
 		protected internal void LogResponse(RSBContext ctx, ECCCredit eobj){
 				string logfile = ctx.GetInput("logfile");
-				if (!StringHelper.IsEmpty(logfile)){
+				if (!StringHelper.IsNullOrEmpty(logfile)){
 					string verbosity = ctx.GetInput("verbosity");
-					if (StringHelper.IsEmpty(verbosity)){
+					if (StringHelper.IsNullOrEmpty(verbosity)){
 						verbosity = "2";
 					}
 					string timestamp = StringHelper.FormatDateTime(StringHelper.GetNow(), StringHelper.LogTimeFormat);

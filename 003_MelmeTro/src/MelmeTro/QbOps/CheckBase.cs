@@ -400,7 +400,7 @@ namespace MelmeTro.QbOps
 			for(i=0;i<count;i++)
 			{
 				string fieldname=ctx.GetInput("customfield_name",i);
-				if(!StringHelper.IsEmpty(fieldname))
+				if(!StringHelper.IsNullOrEmpty(fieldname))
 				{
 					string fieldvalue=ctx.GetInput("customfield_value",i);
 					// A missing value is written as an empty string, so a named field with no
@@ -433,11 +433,11 @@ namespace MelmeTro.QbOps
 			string outputItem = ctx.GetInput("outputitem");
 			// With outputitem set, one row is pushed for each expense line or each item line, each
 			// carrying the check fields; otherwise a single row holds the whole check.
-			if(!StringHelper.IsEmpty(outputItem) && outputItem.Equals("expenseitem"))
+			if(!StringHelper.IsNullOrEmpty(outputItem) && outputItem.Equals("expenseitem"))
 			{
 				PushOutExpenseLine(ctx, check, true, outCounter);
 			}
-			else if(!StringHelper.IsEmpty(outputItem) && outputItem.Equals("lineitem"))
+			else if(!StringHelper.IsNullOrEmpty(outputItem) && outputItem.Equals("lineitem"))
 			{
 				PushOutItemLine(ctx, check, true, outCounter);
 			}
@@ -474,16 +474,16 @@ namespace MelmeTro.QbOps
 			int num;
 			int num2;
 
-			if (!StringHelper.IsEmpty(check.GetSenderWebsite())) 
+			if (!StringHelper.IsNullOrEmpty(check.GetSenderWebsite())) 
 			{
 				res.SetOutput ("date", check.GetSenderWebsite());
 			}
 			res.SetOutput("txnnumber", check.GetConfigValue("TransactionNumber"));
-			if ((!StringHelper.IsEmpty(check.GetConfigValue ("TimeCreated")))) 
+			if ((!StringHelper.IsNullOrEmpty(check.GetConfigValue ("TimeCreated")))) 
 			{
 				res.SetOutput("timecreated", check.GetConfigValue ("TimeCreated"));
 			}
-			if ((!StringHelper.IsEmpty(check.GetConfigValue ("TimeModified")))) 
+			if ((!StringHelper.IsNullOrEmpty(check.GetConfigValue ("TimeModified")))) 
 			{
 				res.SetOutput("timemodified", check.GetConfigValue ("TimeModified"));
 			}
@@ -545,7 +545,7 @@ namespace MelmeTro.QbOps
 				// For a group line, the group's own amount is written first, and then each item in
 				// the group writes its own row values into the same item fields.
 				string thisGroup=check.GetEntryReference(i);
-				if(!StringHelper.IsEmpty(thisGroup))
+				if(!StringHelper.IsNullOrEmpty(thisGroup))
 				{
 					ELineItemGroups lig=new ELineItemGroups();
 					lig.SetGroupIndex(0);
@@ -613,7 +613,7 @@ namespace MelmeTro.QbOps
 				for(int i=0;i<check.GetEntryCount();i++)
 				{
 					oldlinelist[i]=check.GetEntryName(i);
-					if(!StringHelper.IsEmpty(check.GetEntryDescription(i)))
+					if(!StringHelper.IsNullOrEmpty(check.GetEntryDescription(i)))
 					{
 						ELineItemGroups lig = new ELineItemGroups();
 						lig.SetGroupIndex(0);
@@ -672,14 +672,14 @@ namespace MelmeTro.QbOps
 				int index=j;
 				if(GetJobType()==EJobType.JT_MOD)
 				{
-					if(StringHelper.IsEmpty(itembehavior))
+					if(StringHelper.IsNullOrEmpty(itembehavior))
 					{
 						throw new ProviderException("The item_behavior must be specified for Update items.");
 					}
 					// When any group name, group id or line id is given, the matching stored group
 					// gets the first chance at the line; if UpdateGroup handles it, the line
 					// settings below are skipped.
-					if(!(StringHelper.IsEmpty(itemgroup) && StringHelper.IsEmpty(itemgroupid) && StringHelper.IsEmpty(itemlineid)))
+					if(!(StringHelper.IsNullOrEmpty(itemgroup) && StringHelper.IsNullOrEmpty(itemgroupid) && StringHelper.IsNullOrEmpty(itemlineid)))
 					{
 						if(UpdateGroup(groups,0,res,j))
 						{
@@ -697,7 +697,7 @@ namespace MelmeTro.QbOps
 					}
 					else
 					{
-						if(StringHelper.IsEmpty(itemlineid))
+						if(StringHelper.IsNullOrEmpty(itemlineid))
 						{
 							throw new ProviderException("The itemlineid must be specified for update or delete line items.");
 						}
@@ -764,17 +764,17 @@ namespace MelmeTro.QbOps
 				// If a group name or id is given, the line is treated as a group and only
 				// quantity, unit of measure and the group fields are written, because QuickBooks
 				// returns error 3100 when group lines carry item details.
-				if(!StringHelper.IsEmpty(itemgroup) || !StringHelper.IsEmpty(itemgroupid))
+				if(!StringHelper.IsNullOrEmpty(itemgroup) || !StringHelper.IsNullOrEmpty(itemgroupid))
 				{
 					targetisgroup = true;
 				}
-				else if(!StringHelper.IsEmpty(itemname) || !StringHelper.IsEmpty(itemid))
+				else if(!StringHelper.IsNullOrEmpty(itemname) || !StringHelper.IsNullOrEmpty(itemid))
 				{
 					targetisgroup = false;
 				}
 
 				// item quantity
-				if(!StringHelper.IsEmpty(itemqty))
+				if(!StringHelper.IsNullOrEmpty(itemqty))
 				{
 					check.SetEntryPostalCode(index,itemqty);
 				}
@@ -789,12 +789,12 @@ namespace MelmeTro.QbOps
 				if(targetisgroup)
 				{
 					// item group
-					if(!StringHelper.IsEmpty(itemgroup))
+					if(!StringHelper.IsNullOrEmpty(itemgroup))
 					{
 						check.SetEntryReference(index,itemgroup);		
 					}
 					// item group id
-					if(!StringHelper.IsEmpty(itemgroupid))
+					if(!StringHelper.IsNullOrEmpty(itemgroupid))
 					{
 						check.SetEntryDescription(index, itemgroupid);
 					}
@@ -802,12 +802,12 @@ namespace MelmeTro.QbOps
 				else
 				{
 					// item name
-					if(!StringHelper.IsEmpty(itemname))
+					if(!StringHelper.IsNullOrEmpty(itemname))
 					{
 						check.SetEntryCity(index, itemname);
 					}
 					// item list id
-					if(!StringHelper.IsEmpty(itemid))
+					if(!StringHelper.IsNullOrEmpty(itemid))
 					{
 						check.SetEntryRegion(index, itemid);
 					}
@@ -817,12 +817,12 @@ namespace MelmeTro.QbOps
 						check.SetEntryCountry(index,itemdescription);
 					}
 					// item cost
-					if(!StringHelper.IsEmpty(itemcost))
+					if(!StringHelper.IsNullOrEmpty(itemcost))
 					{
 						check.SetEntryEmail(index, itemcost);
 					}
 					// item amount
-					if(!StringHelper.IsEmpty(itemamount))
+					if(!StringHelper.IsNullOrEmpty(itemamount))
 					{
 						check.SetEntryFax(index, itemamount);
 					}
@@ -857,7 +857,7 @@ namespace MelmeTro.QbOps
 						check.SetEntryAccountNumber(index, itemtaxcodeid);
 					}
 
-					if(!StringHelper.IsEmpty(itembillablestatus))
+					if(!StringHelper.IsNullOrEmpty(itembillablestatus))
 					{
 						check.SetEntryCheckNumber(index, BillableStatusMapper.ParseBillableStatus(itembillablestatus));
 					}
@@ -877,7 +877,7 @@ namespace MelmeTro.QbOps
 				// is not using item side amount
 				if( GetJobType()==EJobType.JT_MOD &&
 					itembehavior.ToUpper().Equals("UPDATE") &&
-					StringHelper.IsEmpty(itemamount))
+					StringHelper.IsNullOrEmpty(itemamount))
 				{
 					// update amount based on the cost and quantity
 					double cost=0,qty=0;
@@ -918,7 +918,7 @@ namespace MelmeTro.QbOps
 				}
 
 				// remove the old lines that were not named in the input
-				if(!StringHelper.IsEmpty(res.GetInput("deleteabsentlines")))
+				if(!StringHelper.IsNullOrEmpty(res.GetInput("deleteabsentlines")))
 				{
 					string deleteabsentlines = res.GetInput("deleteabsentlines").ToLower();
 					if(deleteabsentlines.Contains("checklineitems"))
@@ -1009,7 +1009,7 @@ namespace MelmeTro.QbOps
 
 				if(GetJobType()==EJobType.JT_MOD)
 				{
-					if(StringHelper.IsEmpty(expensebehavior))
+					if(StringHelper.IsNullOrEmpty(expensebehavior))
 					{
 						throw new ProviderException("The expensebehavior must be specified for Update items.");
 					}
@@ -1022,7 +1022,7 @@ namespace MelmeTro.QbOps
 					}
 					else
 					{
-						if(StringHelper.IsEmpty(expenselineid))
+						if(StringHelper.IsNullOrEmpty(expenselineid))
 						{
 							throw new ProviderException("The expenselineid must be specified for update or delete line items.");
 						}
@@ -1063,12 +1063,12 @@ namespace MelmeTro.QbOps
 				}
 				// update all primitive items
 				// expense account
-				if(!StringHelper.IsEmpty(expenseaccount))
+				if(!StringHelper.IsNullOrEmpty(expenseaccount))
 				{
 					check.SetRecordCode (index, expenseaccount);
 				}
 				// expense account id
-				if(!StringHelper.IsEmpty(expenseaccountid))
+				if(!StringHelper.IsNullOrEmpty(expenseaccountid))
 				{
 					check.SetRecordName (index, expenseaccountid);
 				}
@@ -1078,12 +1078,12 @@ namespace MelmeTro.QbOps
 					check.SetRecordHash (index, expensememo);
 				}
 				// expense amount
-				if(!StringHelper.IsEmpty(expenseamount))
+				if(!StringHelper.IsNullOrEmpty(expenseamount))
 				{
 					check.SetRecordMemo (index, expenseamount);
 				}
 				// expense billable status
-				if(!StringHelper.IsEmpty(expensebillablestatus))
+				if(!StringHelper.IsNullOrEmpty(expensebillablestatus))
 				{
 					check.SetRecordLength (index, BillableStatusMapper.ParseBillableStatus(expensebillablestatus));
 				}
@@ -1120,7 +1120,7 @@ namespace MelmeTro.QbOps
 			}
 
 			// remove the old lines that were not named in the input
-			if(GetJobType()==EJobType.JT_MOD && !StringHelper.IsEmpty(res.GetInput("deleteabsentlines")))
+			if(GetJobType()==EJobType.JT_MOD && !StringHelper.IsNullOrEmpty(res.GetInput("deleteabsentlines")))
 			{
 				string deleteabsentlines = res.GetInput("deleteabsentlines").ToLower();
 				if(deleteabsentlines.Contains("checkexpenselines"))
@@ -1162,11 +1162,11 @@ namespace MelmeTro.QbOps
 		{
 			// find output file
 			string lfile = ctx.GetInput("logfile");
-			if (!StringHelper.IsEmpty(lfile)) 
+			if (!StringHelper.IsNullOrEmpty(lfile)) 
 			{
 				// find verbosity
 				string ver = ctx.GetInput("verbosity");
-				if (StringHelper.IsEmpty(ver))
+				if (StringHelper.IsNullOrEmpty(ver))
 				{
 					// When no verbosity is given, 2 is written to the log.
 					ver = "2";
@@ -1199,12 +1199,12 @@ namespace MelmeTro.QbOps
 			// find output file
 			string lfile = ctx.GetInput("logfile");
 			
-			if (!StringHelper.IsEmpty(lfile)) 
+			if (!StringHelper.IsNullOrEmpty(lfile)) 
 			{
 				// find verbosity
 				string ver = ctx.GetInput ("verbosity");
 				
-				if (StringHelper.IsEmpty(ver))
+				if (StringHelper.IsNullOrEmpty(ver))
 				{
 					ver = "2";
 				}				
@@ -1222,7 +1222,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(MIRORELContext ctx, ECheck eobj)
 		{
 			string rfile = ctx.GetInput ("recordtofile");
-			if(!StringHelper.IsEmpty(rfile))
+			if(!StringHelper.IsNullOrEmpty(rfile))
 			{
 				// The path is wrapped in quotes so that a path containing spaces stays one config
 				// value.

@@ -148,11 +148,11 @@ public class CreditMemoBase : QBBase
             if (ctx.GetInput("salesrepid") != null) creditMemo.SetSalesRepFullName(ctx.GetInput("salesrepid"));
             if (ctx.GetInput("taxitem") != null) creditMemo.SetTaxItemListId(ctx.GetInput("taxitem"));
             if (ctx.GetInput("taxitemid") != null) creditMemo.SetTaxItemFullName(ctx.GetInput("taxitemid"));
-            if (!StringHelper.IsEmpty(ctx.GetInput("ispending")))
+            if (!StringHelper.IsNullOrEmpty(ctx.GetInput("ispending")))
                 creditMemo.SetIsPending(RSBUtils.GetAsBool(ctx.GetInput("ispending")));
-            if (!StringHelper.IsEmpty(ctx.GetInput("istobeprinted")))
+            if (!StringHelper.IsNullOrEmpty(ctx.GetInput("istobeprinted")))
                 creditMemo.SetIsToBePrinted(RSBUtils.GetAsBool(ctx.GetInput("istobeprinted")));
-            if (!StringHelper.IsEmpty(ctx.GetInput("includelinkedtxns")))
+            if (!StringHelper.IsNullOrEmpty(ctx.GetInput("includelinkedtxns")))
                 creditMemo.SetIncludeLinkedTxns(RSBUtils.GetAsBool(ctx.GetInput("includelinkedtxns")));
         }
 
@@ -188,7 +188,7 @@ public class CreditMemoBase : QBBase
                 if (GetJobType() == 1)
                 {
                     string behavior = ctx.GetInput("item_behavior", i);
-                    if (StringHelper.IsEmpty(behavior)) throw new ProviderException("The item_behavior must be specified for Update items.");
+                    if (StringHelper.IsNullOrEmpty(behavior)) throw new ProviderException("The item_behavior must be specified for Update items.");
                     if (!behavior.ToUpper().Equals("ADD")) throw new ProviderException("Credit memo lines can only be added (item_behavior ADD); the lines carry no line id to update or delete by.");
                 }
 
@@ -229,7 +229,7 @@ public class CreditMemoBase : QBBase
             for (int i = 0; i < cfcount; i++)
             {
                 String cfName = ctx.GetInput("customfield_name", i);
-                if (!StringHelper.IsEmpty(cfName))
+                if (!StringHelper.IsNullOrEmpty(cfName))
                 {
                     String cfValue = ctx.GetInput("customfield_value", i);
                     creditMemo.SetCustomField(cfName, (cfValue != null) ? cfValue : "");
@@ -254,11 +254,11 @@ public class CreditMemoBase : QBBase
             {
                 string outputItem = ctx.GetInput("outputitem");
 
-                if (!StringHelper.IsEmpty(outputItem) && outputItem.Equals("lineitem"))
+                if (!StringHelper.IsNullOrEmpty(outputItem) && outputItem.Equals("lineitem"))
                 {
                     PushItemLocal(ctx, creditMemo, true, outCounter);
                 }
-                else if (!StringHelper.IsEmpty(outputItem) && outputItem.Equals("linkedtxn"))
+                else if (!StringHelper.IsNullOrEmpty(outputItem) && outputItem.Equals("linkedtxn"))
                 {
                     PushRowLocal(ctx, creditMemo, true, outCounter);
                 }
@@ -289,8 +289,8 @@ public class CreditMemoBase : QBBase
             ctx.SetOutput("customerid", creditMemo.GetBaseXPathText());
             ctx.SetOutput("account", creditMemo.GetIncludeLinkedTxnsText());
             ctx.SetOutput("accountid", creditMemo.GetQueryDataExt());
-            if (!StringHelper.IsEmpty(creditMemo.GetBaseXElement())) ctx.SetOutput("date", creditMemo.GetBaseXElement());
-            if (!StringHelper.IsEmpty(creditMemo.GetBaseXText())) ctx.SetOutput("shipdate", creditMemo.GetBaseXText());
+            if (!StringHelper.IsNullOrEmpty(creditMemo.GetBaseXElement())) ctx.SetOutput("date", creditMemo.GetBaseXElement());
+            if (!StringHelper.IsNullOrEmpty(creditMemo.GetBaseXText())) ctx.SetOutput("shipdate", creditMemo.GetBaseXText());
             ctx.SetOutput("shipmethodid", creditMemo.GetShipMethodListId());
             ctx.SetOutput("ponumber", creditMemo.GetXPathText());
             ctx.SetOutput("terms", creditMemo.GetXElement());
@@ -377,10 +377,10 @@ public class CreditMemoBase : QBBase
         protected internal void LogRequest(RSBContext ctx, ECreditMemo eobj)
         {
             String logFile = ctx.GetInput("logfile");
-            if (!StringHelper.IsEmpty(logFile))
+            if (!StringHelper.IsNullOrEmpty(logFile))
             {
                 String vb = ctx.GetInput("verbosity");
-                if (StringHelper.IsEmpty(vb)) vb = "2";
+                if (StringHelper.IsNullOrEmpty(vb)) vb = "2";
                 string curTime = StringHelper.FormatDate(StringHelper.Now(), StringHelper.TimestampFormat);
                 string toWrite = "\r\n" + curTime + "\t" + vb + "\t";
                 if (GetJobType() == 1)

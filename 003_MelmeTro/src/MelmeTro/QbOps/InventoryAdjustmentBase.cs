@@ -126,27 +126,27 @@ namespace MelmeTro.QbOps
               // A line is added before the fields are set so that index i refers to it; empty
               // values are skipped, leaving that field unset rather than blank.
               inventoryAdjust.AddLine();
-              if (!StringHelper.IsEmpty(itemName))
+              if (!StringHelper.IsNullOrEmpty(itemName))
               {
                   inventoryAdjust.SetLineDescription(i, itemName);
               }
-              if (!StringHelper.IsEmpty(itemId))
+              if (!StringHelper.IsNullOrEmpty(itemId))
               {
                   inventoryAdjust.SetLineCode(i, itemId);
               }
-              if (!StringHelper.IsEmpty(itemQuantity))
+              if (!StringHelper.IsNullOrEmpty(itemQuantity))
               {
                   inventoryAdjust.SetLineUnitCost(i, itemQuantity);
               }
-              if (!StringHelper.IsEmpty(itemNewValue))
+              if (!StringHelper.IsNullOrEmpty(itemNewValue))
               {
                   inventoryAdjust.SetLineWarehouse(i, itemNewValue);
               }
-              if (!StringHelper.IsEmpty(itemQuantityDiff))
+              if (!StringHelper.IsNullOrEmpty(itemQuantityDiff))
               {
                   inventoryAdjust.SetLineLot(i, itemQuantityDiff);
               }
-              if (!StringHelper.IsEmpty(itemLotNumber))
+              if (!StringHelper.IsNullOrEmpty(itemLotNumber))
               {
                   // Lot number uses an indexed configuration string, so i must match the position
                   // of the line just added.
@@ -170,18 +170,18 @@ namespace MelmeTro.QbOps
           ctx.SetOutput("customername", retObject.GetWarehouse());
           ctx.SetOutput("customerid", retObject.GetAdjustmentType());
           ctx.SetOutput("memo", retObject.GetAccount());
-          if (!StringHelper.IsEmpty(retObject.GetBatch()))
+          if (!StringHelper.IsNullOrEmpty(retObject.GetBatch()))
           {
               ctx.SetOutput("date", retObject.GetBatch());
           }
           ctx.SetOutput("inventorysite", retObject.ExecuteCommand("InventorySiteName"));
           ctx.SetOutput("inventorysiteid", retObject.ExecuteCommand("InventorySiteId"));
 
-          if (!StringHelper.IsEmpty(retObject.ExecuteCommand("TimeCreated")))
+          if (!StringHelper.IsNullOrEmpty(retObject.ExecuteCommand("TimeCreated")))
           {
               ctx.SetOutput("timecreated", retObject.ExecuteCommand("TimeCreated"));
           }
-          if (!StringHelper.IsEmpty(retObject.ExecuteCommand("TimeModified")))
+          if (!StringHelper.IsNullOrEmpty(retObject.ExecuteCommand("TimeModified")))
           {
               ctx.SetOutput("timemodified", retObject.ExecuteCommand("TimeModified"));
           }
@@ -240,7 +240,7 @@ namespace MelmeTro.QbOps
               LogResponse(ctx, inventoryAdjust);
 
               String outputType = ctx.GetInput("outputitem");
-              if (!StringHelper.IsEmpty(outputType) && outputType.Equals("lineitem"))
+              if (!StringHelper.IsNullOrEmpty(outputType) && outputType.Equals("lineitem"))
               {
                   PopulateLineItemOutputs(ctx, inventoryAdjust, true, outCounter);
               }
@@ -266,10 +266,10 @@ namespace MelmeTro.QbOps
       {
           String filename = ctx.GetInput("logfile");
 
-          if (!StringHelper.IsEmpty(filename))
+          if (!StringHelper.IsNullOrEmpty(filename))
           {
               String loglevel = ctx.GetInput("verbosity");
-              if (StringHelper.IsEmpty(loglevel)) loglevel = "2";
+              if (StringHelper.IsNullOrEmpty(loglevel)) loglevel = "2";
 
               String timestamp = StringHelper.FormatDate(StringHelper.GetNow(), StringHelper.TimestampFormat);
               String logbuf = "\r\n" + timestamp + "\t" + loglevel + "\t";
@@ -291,10 +291,10 @@ namespace MelmeTro.QbOps
       {
           String filename = ctx.GetInput("logfile");
 
-          if (!StringHelper.IsEmpty(filename))
+          if (!StringHelper.IsNullOrEmpty(filename))
           {
               String loglevel = ctx.GetInput("verbosity");
-              if (StringHelper.IsEmpty(loglevel)) loglevel = "2";
+              if (StringHelper.IsNullOrEmpty(loglevel)) loglevel = "2";
 
               String timestamp = StringHelper.FormatDate(StringHelper.GetNow(), StringHelper.TimestampFormat);
 
@@ -308,7 +308,7 @@ namespace MelmeTro.QbOps
       protected internal void CheckRecordToFile(RSBContext ctx, EAdjustInventory eobj)
       {
           String recfname = ctx.GetInput("recordtofile");
-          if (!StringHelper.IsEmpty(recfname))
+          if (!StringHelper.IsNullOrEmpty(recfname))
           {
               eobj.ExecuteCommand("RecordToFile=\"" + recfname + "\"");
           }

@@ -194,7 +194,7 @@ public class InvoiceBase : QBBase
         protected internal void GetOtherData(RSBContext ctx, EInvoice invoice)
         {
             if (ctx.GetInput("referencenumber") != null) invoice.SetEndpoint(ctx.GetInput("referencenumber"));
-            if (!StringHelper.IsEmpty(ctx.GetInput("ispending"))) invoice.SetIsPaid(RSBUtils.GetAsBool(ctx.GetInput("ispending")));
+            if (!StringHelper.IsNullOrEmpty(ctx.GetInput("ispending"))) invoice.SetIsPaid(RSBUtils.GetAsBool(ctx.GetInput("ispending")));
             if (ctx.GetInput("date") != null) invoice.SetSpecId(NormalizeDate(ctx.GetInput("date")));
             if (ctx.GetInput("shipdate") != null) invoice.SetTimeout(NormalizeDate(ctx.GetInput("shipdate")));
             if (ctx.GetInput("duedate") != null) invoice.SetBuyerTaxId(NormalizeDate(ctx.GetInput("duedate")));
@@ -220,27 +220,27 @@ public class InvoiceBase : QBBase
             if (ctx.GetInput("linktotxnid") != null) invoice.SetTermsText(ctx.GetInput("linktotxnid"));
             if (ctx.GetInput("account") != null) invoice.SetIssueDate(ctx.GetInput("account"));
             if (ctx.GetInput("accountid") != null) invoice.SetReference(ctx.GetInput("accountid"));
-            if (!StringHelper.IsEmpty(ctx.GetInput("includelinkedtxns")))
+            if (!StringHelper.IsNullOrEmpty(ctx.GetInput("includelinkedtxns")))
                 invoice.SetIsDraft(RSBUtils.GetAsBool(ctx.GetInput("includelinkedtxns")));
-            if (!StringHelper.IsEmpty(ctx.GetInput("istobeemailed")))
+            if (!StringHelper.IsNullOrEmpty(ctx.GetInput("istobeemailed")))
                 invoice.TransformText("IsToBeEmailed=" + StringHelper.ParseBool(ctx.GetInput("istobeemailed"), false));
-            if (!StringHelper.IsEmpty(ctx.GetInput("istobeprinted")))
+            if (!StringHelper.IsNullOrEmpty(ctx.GetInput("istobeprinted")))
                 invoice.SetIsArchived(RSBUtils.GetAsBool(ctx.GetInput("istobeprinted")));
             if (IsPresent(ctx.GetInput("template")))
                 invoice.SetProfile(ctx.GetInput("template"));
             if (IsPresent(ctx.GetInput("templateid")))
                 invoice.SetVersionName(ctx.GetInput("templateid"));
-            if (!StringHelper.IsEmpty(ctx.GetInput("istaxincluded")))
+            if (!StringHelper.IsNullOrEmpty(ctx.GetInput("istaxincluded")))
                 invoice.TransformText("IsTaxIncluded=" + ctx.GetInput("istaxincluded"));
-            if (!StringHelper.IsEmpty(ctx.GetInput("exchangerate")))
+            if (!StringHelper.IsNullOrEmpty(ctx.GetInput("exchangerate")))
                 invoice.TransformText("ExchangeRate=" + ctx.GetInput("exchangerate"));
-            if (!StringHelper.IsEmpty(ctx.GetInput("balanceinhomecurrency")))
+            if (!StringHelper.IsNullOrEmpty(ctx.GetInput("balanceinhomecurrency")))
                 invoice.TransformText("BalanceInHomeCurrency=" + ctx.GetInput("balanceinhomecurrency"));
-            if (!StringHelper.IsEmpty(ctx.GetInput("currencyname")))
+            if (!StringHelper.IsNullOrEmpty(ctx.GetInput("currencyname")))
                 invoice.TransformText("CurrencyName=" + ctx.GetInput("currencyname"));
-            if (!StringHelper.IsEmpty(ctx.GetInput("currencyid")))
+            if (!StringHelper.IsNullOrEmpty(ctx.GetInput("currencyid")))
                 invoice.TransformText("CurrencyId=" + ctx.GetInput("currencyid"));
-            if (!StringHelper.IsEmpty(ctx.GetInput("other")))
+            if (!StringHelper.IsNullOrEmpty(ctx.GetInput("other")))
                 invoice.TransformText("Other=" + ctx.GetInput("other"));
             if (ctx.GetInput("isfinancecharge") != null)
             {
@@ -284,7 +284,7 @@ public class InvoiceBase : QBBase
                 for (i = 0; i < invoice.GetLineCount(); i++)
                 {
                     lineIds[i] = invoice.GetLineText(i);
-                    if (!StringHelper.IsEmpty(invoice.GetLineVolume(i)))
+                    if (!StringHelper.IsNullOrEmpty(invoice.GetLineVolume(i)))
                     {
                         ELineItemGroups iGrp = new ELineItemGroups();
                         iGrp.SetGroupIndex(3);
@@ -357,11 +357,11 @@ public class InvoiceBase : QBBase
                 {
                     // Every update line needs a behavior. There is no default, so a missing one
                     // fails the whole request.
-                    if (StringHelper.IsEmpty(behavior)) throw new ProviderException("The item_behavior must be specified for Update items.");
+                    if (StringHelper.IsNullOrEmpty(behavior)) throw new ProviderException("The item_behavior must be specified for Update items.");
                     // A line with a group reference or a line id goes to UpdateGroup first. If
                     // that call returns true, the group entry has taken the line and normal line
                     // handling is skipped.
-                    if (!(StringHelper.IsEmpty(itemGroup) && StringHelper.IsEmpty(itemGroupId) && StringHelper.IsEmpty(lineId)))
+                    if (!(StringHelper.IsNullOrEmpty(itemGroup) && StringHelper.IsNullOrEmpty(itemGroupId) && StringHelper.IsNullOrEmpty(lineId)))
                     {
                         if (UpdateGroup(itemGroups, 3, ctx, i))
                         {
@@ -377,7 +377,7 @@ public class InvoiceBase : QBBase
                         index = invoice.GetLineCount();
                         invoice.AddLine();
                     }
-                    else if (!StringHelper.IsEmpty(lineId))
+                    else if (!StringHelper.IsNullOrEmpty(lineId))
                     {
                         keyLineIds += lineId + ",";
                         int j;
@@ -427,13 +427,13 @@ public class InvoiceBase : QBBase
                 // case sets regularLineUpdated.
                 bool itemGroupUpdated = false;
                 bool regularLineUpdated = false;
-                if (!(StringHelper.IsEmpty(itemGroup) && StringHelper.IsEmpty(itemGroupId))) itemGroupUpdated = true;
-                else if (!(StringHelper.IsEmpty(itemName) && StringHelper.IsEmpty(itemId))) itemGroupUpdated = false;
-                else if (!StringHelper.IsEmpty(linkToTxnId)) regularLineUpdated = true;
+                if (!(StringHelper.IsNullOrEmpty(itemGroup) && StringHelper.IsNullOrEmpty(itemGroupId))) itemGroupUpdated = true;
+                else if (!(StringHelper.IsNullOrEmpty(itemName) && StringHelper.IsNullOrEmpty(itemId))) itemGroupUpdated = false;
+                else if (!StringHelper.IsNullOrEmpty(linkToTxnId)) regularLineUpdated = true;
 
                 // Quantity and unit of measure are set for every kind of line, before the group,
                 // item and linked-line branches split.
-                if (!StringHelper.IsEmpty(quantity)) invoice.SetLineAmount(index, quantity);
+                if (!StringHelper.IsNullOrEmpty(quantity)) invoice.SetLineAmount(index, quantity);
                 if (IsPresent(unitOfMeasure)) invoice.SetLineTaxCode(index, unitOfMeasure);
 
                 // In add mode, a line that only links to another transaction gets just its link
@@ -442,7 +442,7 @@ public class InvoiceBase : QBBase
                 {
                     if (IsPresent(linkToTxnId)) invoice.SetLineCustom(index, linkToTxnId);
                     if (IsPresent(linkToTxnLineId)) invoice.SetLineComment(index, linkToTxnLineId);
-                    if (!StringHelper.IsEmpty(amount)) invoice.SetLineReference(index, amount);
+                    if (!StringHelper.IsNullOrEmpty(amount)) invoice.SetLineReference(index, amount);
                     continue;
                 }
 
@@ -450,22 +450,22 @@ public class InvoiceBase : QBBase
                 // entry are not applied to them.
                 if (itemGroupUpdated)
                 {
-                    if (!StringHelper.IsEmpty(itemGroup)) invoice.SetLineWeight(index, itemGroup);
-                    if (!StringHelper.IsEmpty(itemGroupId)) invoice.SetLineVolume(index, itemGroupId);
+                    if (!StringHelper.IsNullOrEmpty(itemGroup)) invoice.SetLineWeight(index, itemGroup);
+                    if (!StringHelper.IsNullOrEmpty(itemGroupId)) invoice.SetLineVolume(index, itemGroupId);
                 }
                 else
                 {
                     // Regular item line. Empty values mostly leave the existing field unchanged.
                     // The IsPresent checks decide separately which values get written.
-                    if (!StringHelper.IsEmpty(itemName)) invoice.SetLineUnit(index, itemName);
-                    if (!StringHelper.IsEmpty(itemId)) invoice.SetLineQuantity(index, itemId);
+                    if (!StringHelper.IsNullOrEmpty(itemName)) invoice.SetLineUnit(index, itemName);
+                    if (!StringHelper.IsNullOrEmpty(itemId)) invoice.SetLineQuantity(index, itemId);
                     if (IsPresent(description)) invoice.SetLineRate(index, description);
                     if (IsPresent(itemClass)) invoice.SetLineTotal(index, itemClass);
                     if (IsPresent(itemClassId)) invoice.SetLineDate(index, itemClassId);
                     if (IsPresent(serviceDate)) invoice.SetLineBasis(index, NormalizeDate(serviceDate));
                     if (IsPresent(overrideAccount)) invoice.SetLineSubtotal(index, overrideAccount);
                     if (IsPresent(overrideAccountId)) invoice.SetLineAllowance(index, overrideAccountId);
-                    if (!StringHelper.IsEmpty(amount)) invoice.SetLineReference(index, amount);
+                    if (!StringHelper.IsNullOrEmpty(amount)) invoice.SetLineReference(index, amount);
                     if (IsPresent(taxCode)) invoice.SetLineCategory(index, taxCode);
                     if (IsPresent(taxCodeId)) invoice.SetLineCharge(index, taxCodeId);
                     if (IsPresent(other1)) invoice.SetLineTaxRate(index, other1);
@@ -478,17 +478,17 @@ public class InvoiceBase : QBBase
                     // Only one pricing input is applied, in this order of precedence: rate, then
                     // rate percent, then price level name, then price level id. For example,
                     // giving both itemrate and itempricelevel applies only the rate.
-                    if (!StringHelper.IsEmpty(rate))
+                    if (!StringHelper.IsNullOrEmpty(rate))
                         invoice.SetLineDiscount(index, rate);
-                    else if (!StringHelper.IsEmpty(ratePercent))
+                    else if (!StringHelper.IsNullOrEmpty(ratePercent))
                         invoice.SetLineNotes(index, ratePercent);
-                    else if (!StringHelper.IsEmpty(priceLevel))
+                    else if (!StringHelper.IsNullOrEmpty(priceLevel))
                         invoice.SetLineNetAmount(index, priceLevel);
-                    else if (!StringHelper.IsEmpty(priceLevelId))
+                    else if (!StringHelper.IsNullOrEmpty(priceLevelId))
                         invoice.SetLineGrossAmount(index, priceLevelId);
 
                     // if quantity and rate are updated but amount is not, calculate the amount
-                    if (GetJobType() == 1 && behavior.ToUpper().Equals("UPDATE") && StringHelper.IsEmpty(amount))
+                    if (GetJobType() == 1 && behavior.ToUpper().Equals("UPDATE") && StringHelper.IsNullOrEmpty(amount))
                     {
                         // Amount = rate × quantity, taken from the values now on the line, so
                         // either one may come from the stored line. For example, a rate of 2.50
@@ -535,7 +535,7 @@ public class InvoiceBase : QBBase
                 }
 
                 // DeleteAbsent
-                if (GetJobType() == 1 && !StringHelper.IsEmpty(ctx.GetInput("deleteabsentlines")))
+                if (GetJobType() == 1 && !StringHelper.IsNullOrEmpty(ctx.GetInput("deleteabsentlines")))
                 {
                     // The option is matched case-insensitively and by substring, so any value
                     // containing "invoicelineitems" turns it on.
@@ -584,7 +584,7 @@ public class InvoiceBase : QBBase
             for (int i = 0; i < cfcount; i++)
             {
                 String cfName = ctx.GetInput("customfield_name", i);
-                if (!StringHelper.IsEmpty(cfName))
+                if (!StringHelper.IsNullOrEmpty(cfName))
                 {
                     String cfValue = ctx.GetInput("customfield_value", i);
                     cfValue = (cfValue != null) ? cfValue : "";
@@ -619,11 +619,11 @@ public class InvoiceBase : QBBase
 
                 string outputItem = ctx.GetInput("outputitem");
 
-                if (!StringHelper.IsEmpty(outputItem) && outputItem.Equals("lineitem"))
+                if (!StringHelper.IsNullOrEmpty(outputItem) && outputItem.Equals("lineitem"))
                 {
                     PushItemLocal(ctx, invoice, true, outCounter);
                 }
-                else if (!StringHelper.IsEmpty(outputItem) && outputItem.Equals("linkedtxn"))
+                else if (!StringHelper.IsNullOrEmpty(outputItem) && outputItem.Equals("linkedtxn"))
                 {
                     PushRowLocal(ctx, invoice, true, outCounter);
                 }
@@ -655,9 +655,9 @@ public class InvoiceBase : QBBase
             ctx.SetOutput("referencenumber", E.GetRouting());
             ctx.SetOutput("customername", E.GetBuyerName());
             ctx.SetOutput("customerid", E.GetNote());
-            if (!StringHelper.IsEmpty(E.GetSpecId())) ctx.SetOutput("date", E.GetSpecId());
-            if (!StringHelper.IsEmpty(E.GetTimeout())) ctx.SetOutput("shipdate", E.GetTimeout());
-            if (!StringHelper.IsEmpty(E.GetBuyerTaxId())) ctx.SetOutput("duedate", E.GetBuyerTaxId());
+            if (!StringHelper.IsNullOrEmpty(E.GetSpecId())) ctx.SetOutput("date", E.GetSpecId());
+            if (!StringHelper.IsNullOrEmpty(E.GetTimeout())) ctx.SetOutput("shipdate", E.GetTimeout());
+            if (!StringHelper.IsNullOrEmpty(E.GetBuyerTaxId())) ctx.SetOutput("duedate", E.GetBuyerTaxId());
             ctx.SetOutput("shipmethod", E.GetSignatureAlgorithm());
             ctx.SetOutput("shipmethodid", E.GetHashAlgorithm());
             ctx.SetOutput("terms", E.GetDocType());
@@ -674,7 +674,7 @@ public class InvoiceBase : QBBase
             ctx.SetOutput("accountid", E.GetReference());
             ctx.SetOutput("istaxincluded", E.TransformText("IsTaxIncluded"));
             ctx.SetOutput("suggesteddiscountamount", E.TransformText("SuggestedDiscountAmount"));
-            if (!StringHelper.IsEmpty(E.TransformText("SuggestedDiscountDate"))) ctx.SetOutput("suggesteddiscountdate", E.TransformText("SuggestedDiscountDate"));
+            if (!StringHelper.IsNullOrEmpty(E.TransformText("SuggestedDiscountDate"))) ctx.SetOutput("suggesteddiscountdate", E.TransformText("SuggestedDiscountDate"));
 
             ctx.SetOutput("exchangerate", E.TransformText("ExchangeRate"));
             ctx.SetOutput("balanceinhomecurrency", E.TransformText("BalanceInHomeCurrency"));
@@ -684,7 +684,7 @@ public class InvoiceBase : QBBase
 
             ctx.SetOutput("linktotxnid", E.GetTermsText());
             ctx.SetOutput("includelinkedtxns", "" + E.GetIsDraft());
-            if (!StringHelper.IsEmpty(E.TransformText("other"))) ctx.SetOutput("other", E.TransformText("other"));
+            if (!StringHelper.IsNullOrEmpty(E.TransformText("other"))) ctx.SetOutput("other", E.TransformText("other"));
 
             // Turns the stored code back into the isfinancecharge text used on input: 0 = NotSet,
             // 1 = IsFinanceCharge, 2 = NotFinanceCharge. Any other code writes nothing.
@@ -722,8 +722,8 @@ public class InvoiceBase : QBBase
             ctx.SetOutput("customertaxcode", E.TransformText("CustomerSalesTaxName"));
             ctx.SetOutput("customertaxcodeid", E.TransformText("CustomerSalesTaxId"));
             ctx.SetOutput("txnnumber", E.TransformText("TransactionNumber"));
-            if (!StringHelper.IsEmpty(E.TransformText("TimeCreated"))) ctx.SetOutput("timecreated", E.TransformText("TimeCreated"));
-            if (!StringHelper.IsEmpty(E.TransformText("TimeModified"))) ctx.SetOutput("timemodified", E.TransformText("TimeModified"));
+            if (!StringHelper.IsNullOrEmpty(E.TransformText("TimeCreated"))) ctx.SetOutput("timecreated", E.TransformText("TimeCreated"));
+            if (!StringHelper.IsNullOrEmpty(E.TransformText("TimeModified"))) ctx.SetOutput("timemodified", E.TransformText("TimeModified"));
             ctx.SetOutput("istobeemailed", "" + StringHelper.ParseBool(E.TransformText("IsToBeEmailed"), false));
             ctx.SetOutput("editsequence", E.TransformText("EditSequence"));
 
@@ -785,7 +785,7 @@ public class InvoiceBase : QBBase
                 ctx.SetOutput("itemratepercent#", E.GetLineNotes(i));
                 ctx.SetOutput("itemclass#", E.GetLineTotal(i));
                 ctx.SetOutput("itemclassid#", E.GetLineDate(i));
-                if (!StringHelper.IsEmpty(E.GetLineBasis(i))) ctx.SetOutput("itemservicedate#", E.GetLineBasis(i));
+                if (!StringHelper.IsNullOrEmpty(E.GetLineBasis(i))) ctx.SetOutput("itemservicedate#", E.GetLineBasis(i));
                 ctx.SetOutput("itemoverrideaccount#", E.GetLineSubtotal(i));
                 ctx.SetOutput("itemoverrideaccountid#", E.GetLineAllowance(i));
                 ctx.SetOutput("itemlinktotxnid#", E.GetLineCustom(i));
@@ -800,7 +800,7 @@ public class InvoiceBase : QBBase
                 // The group name decides whether the line is a group. A line with only a group id
                 // is written as a regular line here.
                 String grp = E.GetLineWeight(i);
-                if (!StringHelper.IsEmpty(grp))
+                if (!StringHelper.IsNullOrEmpty(grp))
                 {
                     ELineItemGroups grps = new ELineItemGroups();
                     grps.SetGroupIndex(3);
@@ -877,10 +877,10 @@ public class InvoiceBase : QBBase
         protected internal void LogRequest(RSBContext ctx, EInvoice eobj)
         {
             String logFile = ctx.GetInput("logfile");
-            if (!StringHelper.IsEmpty(logFile))
+            if (!StringHelper.IsNullOrEmpty(logFile))
             {
                 String vb = ctx.GetInput("verbosity");
-                if (StringHelper.IsEmpty(vb)) vb = "2";
+                if (StringHelper.IsNullOrEmpty(vb)) vb = "2";
                 string curTime = StringHelper.FormatDate(StringHelper.Now(), StringHelper.TimestampFormat);
                 string toWrite = "\r\n" + curTime + "\t" + vb + "\t";
                 if (GetJobType() == 1)
@@ -905,10 +905,10 @@ public class InvoiceBase : QBBase
         protected internal void LogResponse(RSBContext ctx, EInvoice eobj)
         {
             String logFile = ctx.GetInput("logfile");
-            if (!StringHelper.IsEmpty(logFile))
+            if (!StringHelper.IsNullOrEmpty(logFile))
             {
                 String vb = ctx.GetInput("verbosity");
-                if (StringHelper.IsEmpty(vb)) vb = "2";
+                if (StringHelper.IsNullOrEmpty(vb)) vb = "2";
                 string curTime = StringHelper.FormatDate(StringHelper.Now(), StringHelper.TimestampFormat);
                 string toWrite = "\r\n" + curTime + "\t" + vb + "\tResponse:\r\n" + eobj.GetRemarks() + "\r\n";
                 StringHelper.AppendLog(ctx, toWrite, logFile);
@@ -921,7 +921,7 @@ public class InvoiceBase : QBBase
         protected internal void CheckRecordToFile(RSBContext ctx, EInvoice eobj)
         {
             String recordToFile = ctx.GetInput("recordtofile");
-            if (!StringHelper.IsEmpty(recordToFile))
+            if (!StringHelper.IsNullOrEmpty(recordToFile))
             {
                 eobj.TransformText("RecordToFile=\"" + recordToFile + "\"");
             }

@@ -174,7 +174,7 @@ namespace MelmeTro.QbOps
 					// Only existing lines with a non-empty value at this position are collected as
 					// line item groups. Each one is rebuilt from the footnote data and tagged with
 					// that line's category, so UpdateGroup can match request rows to it.
-					if (!StringHelper.IsEmpty(E.GetSplitLimit(i)))
+					if (!StringHelper.IsNullOrEmpty(E.GetSplitLimit(i)))
 					{
 						ELineItemGroups l = new ELineItemGroups();
 						l.SetGroupIndex(0);
@@ -235,7 +235,7 @@ namespace MelmeTro.QbOps
 				if (GetJobType() == JobType.UPDATE)
 				{
 
-					if (StringHelper.IsEmpty(inputBehavior))
+					if (StringHelper.IsNullOrEmpty(inputBehavior))
 					{
 						throw new ProviderException("The item_behavior must be specified for Update items.");
 					}
@@ -243,7 +243,7 @@ namespace MelmeTro.QbOps
 					// A row that names a group or a line id is first offered to the group update.
 					// When UpdateGroup takes it, the group is rewritten after this loop and the
 					// row is not treated as a plain line.
-					if ((!StringHelper.IsEmpty(inputItemGroupName) || !StringHelper.IsEmpty(inputItemGroupId) || !StringHelper.IsEmpty(inputLineId)) && UpdateGroup(lineItemGroup, 0, ctx, i))
+					if ((!StringHelper.IsNullOrEmpty(inputItemGroupName) || !StringHelper.IsNullOrEmpty(inputItemGroupId) || !StringHelper.IsNullOrEmpty(inputLineId)) && UpdateGroup(lineItemGroup, 0, ctx, i))
 					{//it is the item of a lineitem group, so it is handled by the group update.
 						continue;
 					}
@@ -255,7 +255,7 @@ namespace MelmeTro.QbOps
 						lineIndex = E.GetSplitCount();
 						E.AddSplit();
 					}
-					else if (!StringHelper.IsEmpty(inputLineId))
+					else if (!StringHelper.IsNullOrEmpty(inputLineId))
 					{
 						// Ids sent for update or delete are collected as comma-joined text. The
 						// delete-absent pass keeps any old line whose id is listed in this
@@ -326,18 +326,18 @@ namespace MelmeTro.QbOps
 
 				// When both a group and an item are given, group wins. When neither is given, the
 				// line is treated as an ordinary item.
-				if (!StringHelper.IsEmpty(inputItemGroupName) || !StringHelper.IsEmpty(inputItemGroupId))
+				if (!StringHelper.IsNullOrEmpty(inputItemGroupName) || !StringHelper.IsNullOrEmpty(inputItemGroupId))
 				{//if a group is set, it is a group line
 					isGroup = true;
 				}
-				else if (!StringHelper.IsEmpty(inputItemName) || !StringHelper.IsEmpty(inputItemId))
+				else if (!StringHelper.IsNullOrEmpty(inputItemName) || !StringHelper.IsNullOrEmpty(inputItemId))
 				{//if item id or item is set, it is an ordinary one
 					isGroup = false;
 				}
 
 				// Quantity and unit of measure are set on both group and item lines. The fields
 				// below apply only to the branch chosen.
-				if (!StringHelper.IsEmpty(inputItemQuantity))
+				if (!StringHelper.IsNullOrEmpty(inputItemQuantity))
 				{
 					E.SetSplitNote(lineIndex, inputItemQuantity);
 				}
@@ -349,24 +349,24 @@ namespace MelmeTro.QbOps
 
 				if (isGroup)
 				{
-					if (!StringHelper.IsEmpty(inputItemGroupName))
+					if (!StringHelper.IsNullOrEmpty(inputItemGroupName))
 					{
 						E.SetSplitNumber(lineIndex, inputItemGroupName);
 					}
 
-					if (!StringHelper.IsEmpty(inputItemGroupId))
+					if (!StringHelper.IsNullOrEmpty(inputItemGroupId))
 					{
 						E.SetSplitLimit(lineIndex, inputItemGroupId);
 					}
 				}
 				else
 				{
-					if (!StringHelper.IsEmpty(inputItemName))
+					if (!StringHelper.IsNullOrEmpty(inputItemName))
 					{
 						E.SetSplitLabel(lineIndex, inputItemName);
 					}
 
-					if (!StringHelper.IsEmpty(inputItemId))
+					if (!StringHelper.IsNullOrEmpty(inputItemId))
 					{
 						E.SetSplitPayee(lineIndex, inputItemId);
 					}
@@ -376,12 +376,12 @@ namespace MelmeTro.QbOps
 						E.SetSplitDescription(lineIndex, inputItemDescription);
 					}
 
-					if (!StringHelper.IsEmpty(inputItemCost))
+					if (!StringHelper.IsNullOrEmpty(inputItemCost))
 					{
 						E.SetSplitBalance(lineIndex, inputItemCost);
 					}
 
-					if (!StringHelper.IsEmpty(inputItemAmount))
+					if (!StringHelper.IsNullOrEmpty(inputItemAmount))
 					{
 						E.SetSplitStatus(lineIndex, inputItemAmount);
 					}
@@ -416,7 +416,7 @@ namespace MelmeTro.QbOps
 						E.SetSplitCurrency(lineIndex, inputItemTaxcodeId);
 					}
 
-					if (!StringHelper.IsEmpty(inputItemBillablestatus))
+					if (!StringHelper.IsNullOrEmpty(inputItemBillablestatus))
 					{
 						E.SetSplitOrder(lineIndex, BillableStatusMapper.ParseBillableStatus(inputItemBillablestatus));
 					}
@@ -433,7 +433,7 @@ namespace MelmeTro.QbOps
 				}//end isGroup
 
 				//	we need to calculate the amount if no inputItemAmount and update the itemqunatity or itemcost
-				if (GetJobType() == JobType.UPDATE && inputBehavior.ToUpper().Equals("UPDATE") && StringHelper.IsEmpty(inputItemAmount))
+				if (GetJobType() == JobType.UPDATE && inputBehavior.ToUpper().Equals("UPDATE") && StringHelper.IsNullOrEmpty(inputItemAmount))
 				{
 					double dOldQty = 0.0;
 					double dOldCost = 0.0;
@@ -484,7 +484,7 @@ namespace MelmeTro.QbOps
 
 				// The option is matched case-insensitively and by substring. Any value containing
 				// itemreceiptlineitems turns the pass on for item lines.
-				if (GetJobType() == JobType.UPDATE && !StringHelper.IsEmpty(ctx.GetInput("deleteabsentlines")))
+				if (GetJobType() == JobType.UPDATE && !StringHelper.IsNullOrEmpty(ctx.GetInput("deleteabsentlines")))
 				{
 					String inLower = ctx.GetInput("deleteabsentlines").ToLower();//deleteabsentlines
 					if (inLower.Contains("itemreceiptlineitems"))
@@ -574,7 +574,7 @@ namespace MelmeTro.QbOps
 				if (GetJobType() == JobType.UPDATE)
 				{
 
-					if (StringHelper.IsEmpty(inputBehavior))
+					if (StringHelper.IsNullOrEmpty(inputBehavior))
 					{
 						throw new ProviderException("The expensebehavior must be specified for Update items.");
 					}
@@ -585,7 +585,7 @@ namespace MelmeTro.QbOps
 						lineIndex = E.GetLineCount();
 						E.AddLine();
 					}
-					else if (!StringHelper.IsEmpty(inputLineId))
+					else if (!StringHelper.IsNullOrEmpty(inputLineId))
 					{
 						// Ids collected here decide which old expense lines survive
 						// deleteabsentlines.
@@ -624,12 +624,12 @@ namespace MelmeTro.QbOps
 					E.AddLine();
 				}
 
-				if (!StringHelper.IsEmpty(in_expenseaccount))
+				if (!StringHelper.IsNullOrEmpty(in_expenseaccount))
 				{
 					E.SetLineName(lineIndex, in_expenseaccount);
 				}
 
-				if (!StringHelper.IsEmpty(in_expenseaccountid))
+				if (!StringHelper.IsNullOrEmpty(in_expenseaccountid))
 				{
 					E.SetLineMemo(lineIndex, in_expenseaccountid);
 				}
@@ -639,12 +639,12 @@ namespace MelmeTro.QbOps
 					E.SetLineUnit(lineIndex, in_expensememo);
 				}
 
-				if (!StringHelper.IsEmpty(in_expenseamount))
+				if (!StringHelper.IsNullOrEmpty(in_expenseamount))
 				{
 					E.SetLineCode(lineIndex, in_expenseamount);
 				}
 
-				if (!StringHelper.IsEmpty(in_expensebillablestatus))
+				if (!StringHelper.IsNullOrEmpty(in_expensebillablestatus))
 				{
 					E.SetLineQuantity(lineIndex, BillableStatusMapper.ParseBillableStatus(in_expensebillablestatus));
 				}
@@ -682,7 +682,7 @@ namespace MelmeTro.QbOps
 			}
 
 
-			if (GetJobType() == JobType.UPDATE && !StringHelper.IsEmpty(ctx.GetInput("deleteabsentlines")))
+			if (GetJobType() == JobType.UPDATE && !StringHelper.IsNullOrEmpty(ctx.GetInput("deleteabsentlines")))
 			{
 				String inLower = ctx.GetInput("deleteabsentlines").ToLower();//deleteabsentlines
 				// Only a value containing itemreceiptexpenseitems prunes expense lines. Item lines
@@ -733,7 +733,7 @@ namespace MelmeTro.QbOps
 			for (int i = 0; i < customfield_num; i++)
 			{
 				String name = ctx.GetInput("customfield_name", i);
-				if (!StringHelper.IsEmpty(name))
+				if (!StringHelper.IsNullOrEmpty(name))
 				{
 					String value = ctx.GetInput("customfield_value", i);
 					value = value == null ? "" : value;
@@ -764,15 +764,15 @@ namespace MelmeTro.QbOps
 			// rows fails.
 			LogResponse(ctx, itemReceipt);
 			string outputItemLvl = ctx.GetInput("outputitem");
-			if (!StringHelper.IsEmpty(outputItemLvl) && outputItemLvl.Equals("lineitem"))
+			if (!StringHelper.IsNullOrEmpty(outputItemLvl) && outputItemLvl.Equals("lineitem"))
 			{
 				GetOutItemLines(ctx, itemReceipt, true, outCounter);
 			}
-			else if (!StringHelper.IsEmpty(outputItemLvl) && outputItemLvl.Equals("expenseitem"))
+			else if (!StringHelper.IsNullOrEmpty(outputItemLvl) && outputItemLvl.Equals("expenseitem"))
 			{
 				GetOutExpenseLines(ctx, itemReceipt, true, outCounter);
 			}
-			else if (!StringHelper.IsEmpty(outputItemLvl) && outputItemLvl.Equals("linkedtxn"))
+			else if (!StringHelper.IsNullOrEmpty(outputItemLvl) && outputItemLvl.Equals("linkedtxn"))
 			{
 				GetOutLinkedTxns(ctx, itemReceipt, true, outCounter);
 			}
@@ -795,7 +795,7 @@ namespace MelmeTro.QbOps
 			ctx.SetOutput("referencenumber", E.GetSecondaryNote());
 			ctx.SetOutput("vendorname", E.GetSource());
 			ctx.SetOutput("vendorid", E.GetTag());
-			if (!StringHelper.IsEmpty(E.GetHint()))
+			if (!StringHelper.IsNullOrEmpty(E.GetHint()))
 			{
 				ctx.SetOutput("date", E.GetHint());
 			}
@@ -805,11 +805,11 @@ namespace MelmeTro.QbOps
 			ctx.SetOutput("memo", E.GetNote());
 			ctx.SetOutput("exchangerate", E.Lookup("ExchangeRate"));
 			ctx.SetOutput("includelinkedtxns", E.GetPrinted() + "");
-			if (!StringHelper.IsEmpty(E.Lookup("TimeCreated")))
+			if (!StringHelper.IsNullOrEmpty(E.Lookup("TimeCreated")))
 			{
 				ctx.SetOutput("timecreated", E.Lookup("TimeCreated"));
 			}
-			if (!StringHelper.IsEmpty(E.Lookup("TimeModified")))
+			if (!StringHelper.IsNullOrEmpty(E.Lookup("TimeModified")))
 			{
 				ctx.SetOutput("timemodified", E.Lookup("TimeModified"));
 			}
@@ -827,7 +827,7 @@ namespace MelmeTro.QbOps
 			for (int i = 0; i < E.GetTaxLineCount(); i++)
 			{
 				ctx.SetOutput("transactionid#", E.GetTaxLineType(i));
-				if (!StringHelper.IsEmpty(E.GetTaxLineRate(i)))
+				if (!StringHelper.IsNullOrEmpty(E.GetTaxLineRate(i)))
 				{
 					ctx.SetOutput("transactiondate#", E.GetTaxLineRate(i));
 				}
@@ -904,7 +904,7 @@ namespace MelmeTro.QbOps
 				String itemGroupName = E.GetSplitNumber(i);
 				// A line with a group name is rebuilt as a group. The group's own amount is output
 				// first, then one set of values per member item.
-				if (!StringHelper.IsEmpty(itemGroupName))
+				if (!StringHelper.IsNullOrEmpty(itemGroupName))
 				{//it is an item group
 					ELineItemGroups lig = new ELineItemGroups();
 					lig.SetGroupIndex(0);
@@ -971,12 +971,12 @@ namespace MelmeTro.QbOps
 		protected internal void LogRequest(RSBContext ctx, EItemReceipt eobj)
 		{
 			string logFile = ctx.GetInput("logfile");
-			if (!StringHelper.IsEmpty(logFile))
+			if (!StringHelper.IsNullOrEmpty(logFile))
 			{
 				string verbosity = ctx.GetInput("verbosity");
 				// Verbosity defaults to "2" when not given. Nothing is written unless logfile is
 				// set.
-				if (StringHelper.IsEmpty(verbosity))
+				if (StringHelper.IsNullOrEmpty(verbosity))
 				{
 					verbosity = "2";
 				}
@@ -1007,10 +1007,10 @@ namespace MelmeTro.QbOps
 		protected internal void LogResponse(RSBContext ctx, EItemReceipt eobj)
 		{
 			string logFile = ctx.GetInput("logfile");
-			if (!StringHelper.IsEmpty(logFile))
+			if (!StringHelper.IsNullOrEmpty(logFile))
 			{
 				string verbosity = ctx.GetInput("verbosity");
-				if (StringHelper.IsEmpty(verbosity))
+				if (StringHelper.IsNullOrEmpty(verbosity))
 				{
 					verbosity = "2";
 				}
@@ -1029,7 +1029,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EItemReceipt eobj)
 		{
 			string recordToFile = ctx.GetInput("recordtofile");
-			if (!StringHelper.IsEmpty(recordToFile))
+			if (!StringHelper.IsNullOrEmpty(recordToFile))
 			{
 				// The path is wrapped in double quotes inside the setting string.
 				eobj.Lookup("RecordToFile=\"" + recordToFile + "\"");

@@ -48,7 +48,7 @@ namespace MelmeTro.QbOps
                 string maxResultsInput = ctx.GetInput("maxresults");
 
                 string pageSizeStr = ctx.GetInput("pagesize");
-                if (!StringHelper.IsEmpty(pageSizeStr))
+                if (!StringHelper.IsNullOrEmpty(pageSizeStr))
                 {
                     try
                     {
@@ -74,7 +74,7 @@ namespace MelmeTro.QbOps
                 {
                     // maxresults is only parsed when paging is on. With pagesize 0, maxResults
                     // stays 0 and the loops below treat that as no limit.
-                    if (!StringHelper.IsEmpty(maxResultsInput))
+                    if (!StringHelper.IsNullOrEmpty(maxResultsInput))
                     {
                         maxResults = (int)RSBUtils.GetAsLong(maxResultsInput);
                     }
@@ -91,20 +91,20 @@ namespace MelmeTro.QbOps
                 // A follow-up page needs three things: a token, a guid, and a live entry for that
                 // guid. If any is missing, the request is either a new search or one of the errors
                 // below.
-                if ((!StringHelper.IsEmpty(nextToken)) && (!StringHelper.IsEmpty(connectionGuid))
+                if ((!StringHelper.IsNullOrEmpty(nextToken)) && (!StringHelper.IsNullOrEmpty(connectionGuid))
                     && (QBBase.connectionTable.ContainsKey(connectionGuid)))
                 {
                     isStartSearch = false;
                 }
                 else
                 {
-                    if (!StringHelper.IsEmpty(nextToken))
+                    if (!StringHelper.IsNullOrEmpty(nextToken))
                     {
                         // A token whose guid is not in the table means the connection was already
                         // closed, for example after the last page.
                         throw new RSBException("500", "Unable to retrieve next page of results from a closed connection.");
                     }
-                    else if ((!StringHelper.IsEmpty(connectionGuid)) && (QBBase.connectionTable.ContainsKey(connectionGuid)))
+                    else if ((!StringHelper.IsNullOrEmpty(connectionGuid)) && (QBBase.connectionTable.ContainsKey(connectionGuid)))
                     {
                         // A live guid without a token would start a new search under a key that is
                         // already in use, so it is rejected here, before the Add below.
@@ -134,11 +134,11 @@ namespace MelmeTro.QbOps
                     string startTxnDate = NormalizeDate(ctx.GetInput("startdate"));
                     string endTxnDate = NormalizeDate(ctx.GetInput("enddate"));
 
-                    if (!StringHelper.IsEmpty(ctx.GetInput("starttxndate")))
+                    if (!StringHelper.IsNullOrEmpty(ctx.GetInput("starttxndate")))
                     {
                         startTxnDate = NormalizeDate(ctx.GetInput("starttxndate"));
                     }
-                    if (!StringHelper.IsEmpty(ctx.GetInput("endtxndate")))
+                    if (!StringHelper.IsNullOrEmpty(ctx.GetInput("endtxndate")))
                     {
                         endTxnDate = NormalizeDate(ctx.GetInput("endtxndate"));
                     }
@@ -179,7 +179,7 @@ namespace MelmeTro.QbOps
 
                     // ispaid is checked after paidstatus and overrides it when it holds a
                     // recognized value. Its matching is case-sensitive, unlike paidstatus.
-                    if (!StringHelper.IsEmpty(ctx.GetInput("ispaid")))
+                    if (!StringHelper.IsNullOrEmpty(ctx.GetInput("ispaid")))
                     {
                         string paidInput = ctx.GetInput("ispaid"); 
                         if (paidInput.Equals("true") || paidInput.Equals("t") || paidInput.Equals("1")) {

@@ -44,7 +44,7 @@ namespace MelmeTro.QbOps
                 string maxResultsInput = ctx.GetInput("maxresults");
 
                 string pageSizeStr = ctx.GetInput("pagesize");
-                if (!StringHelper.IsEmpty(pageSizeStr))
+                if (!StringHelper.IsNullOrEmpty(pageSizeStr))
                 {
                     try
                     {
@@ -68,7 +68,7 @@ namespace MelmeTro.QbOps
 
                 if (pageSize > 0)
                 {
-                    if (!StringHelper.IsEmpty(maxResultsInput))
+                    if (!StringHelper.IsNullOrEmpty(maxResultsInput))
                     {
                         maxResults = (int)RSBUtils.GetAsLong(maxResultsInput);
                     }
@@ -83,18 +83,18 @@ namespace MelmeTro.QbOps
                 bool isStartSearch = true;
                 // Continuing a search needs a token, a guid, and a live entry in the connection
                 // table. Anything else is a new search or an error.
-                if ((!StringHelper.IsEmpty(nextToken)) && (!StringHelper.IsEmpty(connectionGuid))
+                if ((!StringHelper.IsNullOrEmpty(nextToken)) && (!StringHelper.IsNullOrEmpty(connectionGuid))
                     && (QBBase.connectionTable.ContainsKey(connectionGuid)))
                 {
                     isStartSearch = false;
                 }
                 else
                 {
-                    if (!StringHelper.IsEmpty(nextToken))
+                    if (!StringHelper.IsNullOrEmpty(nextToken))
                     {
                         throw new RSBException("500", "Unable to retrieve next page of results from a closed connection.");
                     }
-                    else if ((!StringHelper.IsEmpty(connectionGuid)) && (QBBase.connectionTable.ContainsKey(connectionGuid)))
+                    else if ((!StringHelper.IsNullOrEmpty(connectionGuid)) && (QBBase.connectionTable.ContainsKey(connectionGuid)))
                     {
                         throw new RSBException("500", "Attempted to retrieve next page of results without a starting point.");
                     }
@@ -122,11 +122,11 @@ namespace MelmeTro.QbOps
                     string startTxnDate = NormalizeDate(ctx.GetInput("startdate"));
                     string endTxnDate = NormalizeDate(ctx.GetInput("enddate"));
 
-                    if (!StringHelper.IsEmpty(ctx.GetInput("starttxndate")))
+                    if (!StringHelper.IsNullOrEmpty(ctx.GetInput("starttxndate")))
                     {
                         startTxnDate = NormalizeDate(ctx.GetInput("starttxndate"));
                     }
-                    if (!StringHelper.IsEmpty(ctx.GetInput("endtxndate")))
+                    if (!StringHelper.IsNullOrEmpty(ctx.GetInput("endtxndate")))
                     {
                         endTxnDate = NormalizeDate(ctx.GetInput("endtxndate"));
                     }
@@ -167,7 +167,7 @@ namespace MelmeTro.QbOps
 
                     // ispaid overrides paidstatus when it holds a recognized value. It is compared
                     // case-sensitively.
-                    if (!StringHelper.IsEmpty(ctx.GetInput("ispaid")))
+                    if (!StringHelper.IsNullOrEmpty(ctx.GetInput("ispaid")))
                     {
                         string paidInput = ctx.GetInput("ispaid"); 
                         if (paidInput.Equals("true") || paidInput.Equals("t") || paidInput.Equals("1")) {

@@ -43,7 +43,7 @@ namespace MelmeTro.QbOps {
                 string maxResultsInput = ctx.GetInput("maxresults");
 
                 string pageSizeStr = ctx.GetInput("pagesize");
-                if (!StringHelper.IsEmpty(pageSizeStr))
+                if (!StringHelper.IsNullOrEmpty(pageSizeStr))
                 {
                     try
                     {
@@ -64,7 +64,7 @@ namespace MelmeTro.QbOps {
                 }
 
                 if (pageSize > 0) {
-                    if (!StringHelper.IsEmpty(maxResultsInput))
+                    if (!StringHelper.IsNullOrEmpty(maxResultsInput))
                     {
                         maxResults = (int)RSBUtils.GetAsLong(maxResultsInput);
                     }
@@ -78,14 +78,14 @@ namespace MelmeTro.QbOps {
                 bool isStartSearch = true;
                 // Continuing a search needs a token, a guid, and a live table entry. A live guid
                 // without a token is rejected so that the Add below cannot reuse its key.
-                if ((!StringHelper.IsEmpty(nextToken)) && (!StringHelper.IsEmpty(connectionGuid))
+                if ((!StringHelper.IsNullOrEmpty(nextToken)) && (!StringHelper.IsNullOrEmpty(connectionGuid))
                     && (QBBase.connectionTable.ContainsKey(connectionGuid))) {
                         isStartSearch = false;
                 }
                 else {
-                    if (!StringHelper.IsEmpty(nextToken)) {
+                    if (!StringHelper.IsNullOrEmpty(nextToken)) {
                         throw new RSBException("500","Unable to retrieve next page of results from a closed connection.");
-                    } else if ((!StringHelper.IsEmpty(connectionGuid)) && (QBBase.connectionTable.ContainsKey(connectionGuid))) {
+                    } else if ((!StringHelper.IsNullOrEmpty(connectionGuid)) && (QBBase.connectionTable.ContainsKey(connectionGuid))) {
                         throw new RSBException("500", "Attempted to retrieve next page of results without a starting point.");
                     }
                 }
@@ -110,10 +110,10 @@ namespace MelmeTro.QbOps {
                     string startTxnDate = NormalizeDate(ctx.GetInput("startdate"));
                     string endTxnDate = NormalizeDate(ctx.GetInput("enddate"));
 
-                    if (!StringHelper.IsEmpty(ctx.GetInput("starttxndate"))) {
+                    if (!StringHelper.IsNullOrEmpty(ctx.GetInput("starttxndate"))) {
                         startTxnDate = NormalizeDate(ctx.GetInput("starttxndate"));
                     }
-                    if (!StringHelper.IsEmpty(ctx.GetInput("endtxndate"))) {
+                    if (!StringHelper.IsNullOrEmpty(ctx.GetInput("endtxndate"))) {
                         endTxnDate = NormalizeDate(ctx.GetInput("endtxndate"));
                     }
                     string startModifiedDate = NormalizeDateTime(ctx, ctx.GetInput("startmodifieddate"));

@@ -44,7 +44,7 @@ namespace MelmeTro.QbOps
                 String maxResults = ctx.GetInput("maxresults");
                 String pageSizeStr = ctx.GetInput("pagesize");
 
-                if (!StringHelper.IsEmpty(pageSizeStr))
+                if (!StringHelper.IsNullOrEmpty(pageSizeStr))
                 {
                     try
                     {
@@ -73,7 +73,7 @@ namespace MelmeTro.QbOps
                 // we must specify it to the QB Driver.
                 if (pageSize > 0)
                 {
-                    if (!StringHelper.IsEmpty(maxResults))
+                    if (!StringHelper.IsNullOrEmpty(maxResults))
                     {
                         max = (int)RSBUtils.GetAsLong(maxResults);
                     }
@@ -90,7 +90,7 @@ namespace MelmeTro.QbOps
 
                 // A continuation needs a token, a guid, and that guid still present in the
                 // connection table.
-                if (!StringHelper.IsEmpty(Next) && !StringHelper.IsEmpty(connGUID) && connectionTable.ContainsKey(connGUID))
+                if (!StringHelper.IsNullOrEmpty(Next) && !StringHelper.IsNullOrEmpty(connGUID) && connectionTable.ContainsKey(connGUID))
                 {
                     doSearch = false;
                 }
@@ -98,11 +98,11 @@ namespace MelmeTro.QbOps
                 {
                     // A token for a closed connection is rejected, and so is a live guid sent
                     // without a token. A held search is never silently restarted.
-                    if (!StringHelper.IsEmpty(Next))
+                    if (!StringHelper.IsNullOrEmpty(Next))
                     {
                         throw new RSBException("500", "Unable to retrieve next page of results from a closed connection.");
                     }
-                    if (!StringHelper.IsEmpty(connGUID) && connectionTable.ContainsKey(connGUID))
+                    if (!StringHelper.IsNullOrEmpty(connGUID) && connectionTable.ContainsKey(connGUID))
                     {
                         throw new RSBException("500", "Attempted to retrieve next page of results without a starting point.");
                     }
@@ -126,12 +126,12 @@ namespace MelmeTro.QbOps
                     String fromTxn = NormalizeDate(ctx.GetInput("startdate"));
                     String toTxn = NormalizeDate(ctx.GetInput("enddate"));
 
-                    if (!StringHelper.IsEmpty(ctx.GetInput("starttxndate")))
+                    if (!StringHelper.IsNullOrEmpty(ctx.GetInput("starttxndate")))
                     {
                         fromTxn = NormalizeDate(ctx.GetInput("starttxndate"));
                     }
 
-                    if (!StringHelper.IsEmpty(ctx.GetInput("endtxndate")))
+                    if (!StringHelper.IsNullOrEmpty(ctx.GetInput("endtxndate")))
                     {
                         toTxn = NormalizeDate(ctx.GetInput("endtxndate"));
                     }

@@ -56,7 +56,7 @@ namespace MelmeTro.QbOps
     {
       // Matching is case-sensitive. An unrecognised value, such as "billable", is dropped without
       // an error and the record keeps its default status.
-      if (!StringHelper.IsEmpty(ctx.GetInput("billablestatus")))
+      if (!StringHelper.IsNullOrEmpty(ctx.GetInput("billablestatus")))
       {
         string bs = ctx.GetInput("billablestatus");
         if (bs.Equals("bsEmpty"))
@@ -127,7 +127,7 @@ namespace MelmeTro.QbOps
         string csn = ctx.GetInput("customfield_name", i);
         // A pair whose name is empty is skipped. A missing value is sent as an empty string, so
         // the field is set to empty instead of being skipped.
-        if (!StringHelper.IsEmpty(csn))
+        if (!StringHelper.IsNullOrEmpty(csn))
         {
           string csv = ctx.GetInput("customfield_value", i);
           if (csv == null) csv = "";
@@ -181,11 +181,11 @@ namespace MelmeTro.QbOps
       ctx.SetOutput("serviceitemname",         timeTracking.getServiceItemName());
       // Date and the two timestamps are output only when they are non-empty; the other fields are
       // always set, even when empty.
-      if (!StringHelper.IsEmpty(timeTracking.getDate()))
+      if (!StringHelper.IsNullOrEmpty(timeTracking.getDate()))
         ctx.SetOutput("date",                    timeTracking.getDate());
-      if (!StringHelper.IsEmpty(timeTracking.config("TimeCreated")))
+      if (!StringHelper.IsNullOrEmpty(timeTracking.config("TimeCreated")))
         ctx.SetOutput("timecreated",             timeTracking.config("TimeCreated"));
-      if (!StringHelper.IsEmpty(timeTracking.config("TimeModified")))
+      if (!StringHelper.IsNullOrEmpty(timeTracking.config("TimeModified")))
         ctx.SetOutput("timemodified",            timeTracking.config("TimeModified"));
 
       // Custom fields are parsed from the raw response, not from the object's properties.
@@ -201,11 +201,11 @@ namespace MelmeTro.QbOps
     protected internal void LogRequest(RSBContext ctx, ETimeTracking eobj)
     {
       string logFile = ctx.GetInput("logfile");
-      if (!StringHelper.IsEmpty(logFile))
+      if (!StringHelper.IsNullOrEmpty(logFile))
       {
         string verbosity = ctx.GetInput("verbosity");
 
-        if (StringHelper.IsEmpty(verbosity))
+        if (StringHelper.IsNullOrEmpty(verbosity))
           verbosity = "2";
 
         String reqLog = Environment.NewLine + StringHelper.GetAsTimeStampTZ(StringHelper.LocalNow(), StringHelper.TimeStampFormat) + "\t" + verbosity + "\t";
@@ -229,11 +229,11 @@ namespace MelmeTro.QbOps
     protected internal void LogResponse(RSBContext ctx, ETimeTracking eobj)
     {
       string logFile = ctx.GetInput("logfile");
-      if (!StringHelper.IsEmpty(logFile))
+      if (!StringHelper.IsNullOrEmpty(logFile))
       {
         string verbosity = ctx.GetInput("verbosity");
 
-        if (StringHelper.IsEmpty(verbosity))
+        if (StringHelper.IsNullOrEmpty(verbosity))
           verbosity = "2";
 
         String reqLog = Environment.NewLine + StringHelper.GetAsTimeStampTZ(StringHelper.LocalNow(), StringHelper.TimeStampFormat) + "\t" + verbosity + "\t";

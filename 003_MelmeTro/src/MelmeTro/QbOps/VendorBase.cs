@@ -115,14 +115,14 @@ namespace MelmeTro.QbOps
           vendor.setFax(ctx.GetInput("fax"));
         // The boolean and currency inputs are skipped when empty, so an empty value leaves the
         // default in place instead of being parsed.
-        if (!StringHelper.IsEmpty(ctx.GetInput("isactive")))
+        if (!StringHelper.IsNullOrEmpty(ctx.GetInput("isactive")))
           vendor.setActive(RSBUtils.GetAsBool(ctx.GetInput("isactive")));
         if (ctx.GetInput("email") != null)
           vendor.setEmail(ctx.GetInput("email"));
         if (ctx.GetInput("notes") != null)
           vendor.setNotes(ctx.GetInput("notes"));
 
-        if (!StringHelper.IsEmpty(ctx.GetInput("eligiblefor1099")))
+        if (!StringHelper.IsNullOrEmpty(ctx.GetInput("eligiblefor1099")))
           vendor.setEligibleFor1099(RSBUtils.GetAsBool(ctx.GetInput("eligiblefor1099")));
         if (ctx.GetInput("type") != null)
           vendor.setVendorType(ctx.GetInput("type"));
@@ -142,9 +142,9 @@ namespace MelmeTro.QbOps
         if (ctx.GetInput("nameoncheck") != null)
           vendor.setNameOnCheck(ctx.GetInput("nameoncheck"));
 
-        if (!StringHelper.IsEmpty(ctx.GetInput("currencyname")))
+        if (!StringHelper.IsNullOrEmpty(ctx.GetInput("currencyname")))
           vendor.config("CurrencyName=" + ctx.GetInput("currencyname"));
-        if (!StringHelper.IsEmpty(ctx.GetInput("currencyid")))
+        if (!StringHelper.IsNullOrEmpty(ctx.GetInput("currencyid")))
           vendor.config("CurrencyId=" + ctx.GetInput("currencyid"));
 
         // The vendor's current address is passed as the starting value, and the address inputs
@@ -176,7 +176,7 @@ namespace MelmeTro.QbOps
       {
         string csn = ctx.GetInput("customfield_name", i);
         // A pair whose name is empty is skipped; a missing value is sent as an empty string.
-        if (!StringHelper.IsEmpty(csn))
+        if (!StringHelper.IsNullOrEmpty(csn))
         {
           string csv = ctx.GetInput("customfield_value", i);
           if (csv == null) csv = "";
@@ -238,9 +238,9 @@ namespace MelmeTro.QbOps
       // The edit sequence is output so that a later update can send it back.
       ctx.SetOutput("editsequence",       vendor.config("EditSequence"));
 
-      if (!StringHelper.IsEmpty(vendor.config("TimeCreated")))
+      if (!StringHelper.IsNullOrEmpty(vendor.config("TimeCreated")))
         ctx.SetOutput("timecreated",        vendor.config("TimeCreated"));
-      if (!StringHelper.IsEmpty(vendor.config("TimeModified")))
+      if (!StringHelper.IsNullOrEmpty(vendor.config("TimeModified")))
         ctx.SetOutput("timemodified",       vendor.config("TimeModified"));
 
       ParseCustomField(ctx, vendor.getResponse());
@@ -256,11 +256,11 @@ namespace MelmeTro.QbOps
     protected internal void LogRequest(RSBContext ctx, EVendor eobj)
     {
       string logFile = ctx.GetInput("logfile");
-      if (!StringHelper.IsEmpty(logFile))
+      if (!StringHelper.IsNullOrEmpty(logFile))
       {
         string verbosity = ctx.GetInput("verbosity");
 
-        if (StringHelper.IsEmpty(verbosity))
+        if (StringHelper.IsNullOrEmpty(verbosity))
           verbosity = "2";
 
         String reqLog = Environment.NewLine + StringHelper.GetAsTimeStampTZ(StringHelper.LocalNow(), StringHelper.TimeStampFormat) + "\t" + verbosity + "\t";
@@ -282,11 +282,11 @@ namespace MelmeTro.QbOps
     protected internal void LogResponse(RSBContext ctx, EVendor eobj)
     {
       string logFile = ctx.GetInput("logfile");
-      if (!StringHelper.IsEmpty(logFile))
+      if (!StringHelper.IsNullOrEmpty(logFile))
       {
         string verbosity = ctx.GetInput("verbosity");
 
-        if (StringHelper.IsEmpty(verbosity))
+        if (StringHelper.IsNullOrEmpty(verbosity))
           verbosity = "2";
 
         String reqLog = Environment.NewLine + StringHelper.GetAsTimeStampTZ(StringHelper.LocalNow(), StringHelper.TimeStampFormat) + "\t" + verbosity + "\t";
