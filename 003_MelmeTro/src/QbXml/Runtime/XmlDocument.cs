@@ -540,10 +540,6 @@ namespace QbXml.Transactions
             return this.Cursor().GetText();
         }
 
-        public string GetText()
-        {
-            return this.wy();
-        }
 
         public string GetCurrentText()
         {

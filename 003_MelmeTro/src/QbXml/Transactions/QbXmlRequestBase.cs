@@ -1317,7 +1317,7 @@ namespace QbXml.Transactions
 
 		public string GetXText()
 		{
-			string result = Document.GetText();
+			string result = Document.wy();
 			return result;
 		}
 
