@@ -3,12 +3,15 @@ using System.Collections;
 namespace QbXml.Transactions
 {
 	/// <summary>
-	/// An ordered list of objects (line item groups, rows, keys, parameters). Reading by position
-	/// comes under several names; positions count from 0.
+	/// An ordered list of objects (line item groups, rows, keys, parameters). Positions count
+	/// from 0.
 	/// </summary>
 	public class LineItemGroupList : ArrayList
 	{
+		/// <summary>The number of entries.</summary>
 		public int GetCount() { return Count; }
+
+		/// <summary>The entry at the position.</summary>
 		public object GetItem(int index) { return this[index]; }
 
 		/// <summary>The last entry.</summary>

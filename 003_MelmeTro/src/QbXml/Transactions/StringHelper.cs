@@ -166,6 +166,7 @@ namespace QbXml.Transactions
 		public static string GetBaseName(object o) { return GetTypeName(o); }
 		public static string GetMethodName(object o) { return GetTypeName(o); }
 		public static string UpperCaseFirstChar(object o) { return GetTypeName(o); }
+		/// <summary>The exception's message, the text a wrapping ProviderException carries on.</summary>
 		public static string GetMessage(Exception e) { return e.Message; }
 		public static string ToString(Exception e) { return e.Message; }
 		public static string ThrowableToString(Exception e) { return e.Message; }
