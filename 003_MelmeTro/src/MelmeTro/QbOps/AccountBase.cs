@@ -65,7 +65,7 @@ namespace MelmeTro.QbOps{
 				if (ctx.GetInput("description") != null) 
 					acct.SetPassword(ctx.GetInput("description"));
 
-				if (!StringHelper.IsEmptyString(ctx.GetInput("isactive"))){
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("isactive"))){
 					acct.SetIsActive(RSBUtils.GetAsBool(ctx.GetInput("isactive")));
 				}
 				
@@ -83,7 +83,7 @@ namespace MelmeTro.QbOps{
 
 				accountType = ctx.GetInput("type");
 
-				if (!StringHelper.IsEmptyString(accountType)){
+				if (!StringHelper.IsNullOrEmpty(accountType)){
 					accountType = accountType.ToLower();
 
 					if (accountType.Equals("accountspayable"))
@@ -147,9 +147,9 @@ namespace MelmeTro.QbOps{
 			ctx.SetOutput("sublevel", acct.ExecuteCommand("Sublevel"));
 			ctx.SetOutput("editsequence", acct.ExecuteCommand("EditSequence"));
 
-			if (!StringHelper.IsEmptyString(acct.ExecuteCommand("TimeCreated")))
+			if (!StringHelper.IsNullOrEmpty(acct.ExecuteCommand("TimeCreated")))
 				ctx.SetOutput("timecreated", acct.ExecuteCommand("TimeCreated"));
-			if (!StringHelper.IsEmptyString(acct.ExecuteCommand("TimeModified")))
+			if (!StringHelper.IsNullOrEmpty(acct.ExecuteCommand("TimeModified")))
 				ctx.SetOutput("timemodified", acct.ExecuteCommand("TimeModified"));
 
 			ctx.SetOutput("balance", acct.GetCompany());
@@ -187,7 +187,7 @@ namespace MelmeTro.QbOps{
 			ctx.SetOutput("currencyname", acct.ExecuteCommand("CurrencyName"));
 			ctx.SetOutput("currencyid", acct.ExecuteCommand("CurrencyId"));
 
-			if (!StringHelper.IsEmptyString(acct.ExecuteCommand("TaxLineInfo"))){
+			if (!StringHelper.IsNullOrEmpty(acct.ExecuteCommand("TaxLineInfo"))){
 				string TaxInfo = acct.ExecuteCommand("TaxLineInfo");
 				if (TaxInfo.IndexOf("</TaxLineID>") > -1){
 					ctx.SetOutput("taxlineid",  TaxInfo.Substring(TaxInfo.IndexOf("<TaxLineID>")+11, TaxInfo.IndexOf("</TaxLineID>") - TaxInfo.IndexOf("<TaxLineID>") - 11));
@@ -202,10 +202,10 @@ namespace MelmeTro.QbOps{
 		internal protected void LogRequest(RSBContext ctx, EAccount eobj){
 			string logfile = ctx.GetInput("logfile");
 
-			if (!StringHelper.IsEmptyString(logfile)){
+			if (!StringHelper.IsNullOrEmpty(logfile)){
 				String verbosity = ctx.GetInput("verbosity");
 
-				if (StringHelper.IsEmptyString(verbosity))
+				if (StringHelper.IsNullOrEmpty(verbosity))
 					verbosity = "2";
 
 				string Line1 = "\r\n" + System.DateTime.Now + "\t" + verbosity + "\t";
@@ -224,10 +224,10 @@ namespace MelmeTro.QbOps{
 		internal protected void LogResponse(RSBContext ctx, EAccount eobj){
 			string logfile = ctx.GetInput("logfile");
 
-			if (!StringHelper.IsEmptyString(logfile)){
+			if (!StringHelper.IsNullOrEmpty(logfile)){
 				String verbosity = ctx.GetInput("verbosity");
 
-				if (StringHelper.IsEmptyString(verbosity))
+				if (StringHelper.IsNullOrEmpty(verbosity))
 					verbosity = "2";
 
 				string Line1 = "\r\n" + System.DateTime.Now + "\t" + verbosity + "\tResponse:\r\n" + eobj.GetCurrency() + "\r\n";

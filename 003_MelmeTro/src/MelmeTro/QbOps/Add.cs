@@ -30,7 +30,7 @@ namespace MelmeTro.QbOps{
 					// Do the QB request
 					// eObj is the EQBObject as defined by the API
 					//
-					if (StringHelper.IsEmptyString(ctx.GetInput("writetofile"))){
+					if (StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile"))){
 						eobj.Close();
 						ProcessResponse("Object added successfully.", eobj);
 					}else{

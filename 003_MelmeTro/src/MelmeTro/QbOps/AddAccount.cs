@@ -18,14 +18,14 @@ namespace MelmeTro.QbOps{
 			try{
 				OpenQBConnection(ctx, acct);
 				
-				if (StringHelper.IsEmptyString(ctx.GetInput("name")))
+				if (StringHelper.IsNullOrEmpty(ctx.GetInput("name")))
 					throw new ProviderException("Customer name is missing.");
 
 				GetData(ctx, acct);
 
 				LogRequest(ctx, acct);
 				
-				if (StringHelper.IsEmptyString(ctx.GetInput("writetofile"))){
+				if (StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile"))){
 					acct.Connect();
 					PushAccount(ctx, acct);
 				}else{

@@ -93,7 +93,7 @@ namespace MelmeTro.QbOps
 
 				// Only customername is checked, so a call that supplies customerid alone fails
 				// here.
-				if (StringHelper.IsEmptyString(ctx.GetInput("customername")))
+				if (StringHelper.IsNullOrEmpty(ctx.GetInput("customername")))
 				{
 					throw new ProviderException("Customer name is missing.");
 				}
@@ -115,7 +115,7 @@ namespace MelmeTro.QbOps
 				// and when writing to a file.
 				LogRequest(ctx, creditMemo);	//Logging the actual request
 
-				if (StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if (StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 				{
 					// cancel() is called just before the custom fields are applied and the memo is
 					// pushed to QuickBooks; those calls run only on this branch.

@@ -118,7 +118,7 @@ namespace MelmeTro.QbOps
 		/// <returns></returns>
 		protected internal String XmlField(String field, String value) 
 		{
-			if(! StringHelper.IsEmptyString(value))
+			if(! StringHelper.IsNullOrEmpty(value))
 				return "<" + field + ">" + value +
 					"</" + field + ">";
 			else
@@ -332,7 +332,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				EAddress address = new EAddress();
-				if(! StringHelper.IsEmptyString(aggregate))
+				if(! StringHelper.IsNullOrEmpty(aggregate))
 					address.SetAddress1(aggregate);
 
 				if(ctx.GetInput(prefix+"line1") != null)
@@ -513,7 +513,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					search.ExecuteSearch("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -527,7 +527,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					obj.GetResolvedName("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -541,7 +541,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					obj.GetConfigValue("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -555,7 +555,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					account.ExecuteCommand("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -569,7 +569,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					adjustinventory.ExecuteCommand("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -583,7 +583,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					bill.ProcessText("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -597,7 +597,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					billpayment.ProcessPaymentText("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -611,7 +611,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					check.GetConfigValue("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -625,7 +625,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					cccharge.ComputeCheckDigit("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -639,7 +639,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					cccredit.TranslateCode("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -653,7 +653,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					customer.Config("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -667,7 +667,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					creditmemo.Config("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -681,7 +681,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					deposit.TransformDeposit("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -695,7 +695,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					employee.TransformEmployee("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -709,7 +709,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					estimate.ProcessIR("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -723,7 +723,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					invoice.TransformText("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -737,7 +737,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					item.ConvertText("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -751,7 +751,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					itemreceipt.Lookup("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -765,7 +765,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					journalentry.LookupEntry("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -779,7 +779,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					purchaseorder.ResolveName("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -793,7 +793,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					receivepayment.ResolveName("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -807,7 +807,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					salesorder.LookupCode("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -821,7 +821,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					salesreceipt.Config("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -835,7 +835,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					timetracking.Config("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -849,7 +849,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					vendor.Config("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -863,7 +863,7 @@ namespace MelmeTro.QbOps
 			try 
 			{
 				String sslServerCert = ctx.GetInput("SSLServerCert");
-				if(! StringHelper.IsEmptyString(sslServerCert))
+				if(! StringHelper.IsNullOrEmpty(sslServerCert))
 					vendorcredit.Config("SSLAcceptServerCert=" + sslServerCert);
 			} 
 			catch (Exception e) 
@@ -885,23 +885,23 @@ namespace MelmeTro.QbOps
 
 				//Start and End Dates
 
-				if(! StringHelper.IsEmptyString(startModifiedDate)) 
+				if(! StringHelper.IsNullOrEmpty(startModifiedDate)) 
 				{
 					search.SetFilterTitle(startModifiedDate);
 				}
 							
-				if(! StringHelper.IsEmptyString(endModifiedDate)) 
+				if(! StringHelper.IsNullOrEmpty(endModifiedDate)) 
 				{
 					search.SetFilterPattern(endModifiedDate);
 				}
 							
 
 				String name = ctx.GetInput("name");
-				if (! StringHelper.IsEmptyString(ctx.GetInput("name"))) 
+				if (! StringHelper.IsNullOrEmpty(ctx.GetInput("name"))) 
 				{
 					//MatchType only applies if names has already been specified.
 					String matchType;
-					if(! StringHelper.IsEmptyString(ctx.GetInput("namematchtype")))
+					if(! StringHelper.IsNullOrEmpty(ctx.GetInput("namematchtype")))
 						matchType = ctx.GetInput("namematchtype").ToUpper();
 					else
 						matchType = "CONTAINS";
@@ -925,7 +925,7 @@ namespace MelmeTro.QbOps
 				}
         
 				String activeStatus = ctx.GetInput("activestatus");
-				if(StringHelper.IsEmptyString(activeStatus)) 
+				if(StringHelper.IsNullOrEmpty(activeStatus)) 
 					search.SetFilterLimit(0);
 				else if(activeStatus.Equals("ALL"))
 					search.SetFilterLimit(3);
@@ -934,7 +934,7 @@ namespace MelmeTro.QbOps
 				else if(activeStatus.Equals("INACTIVE"))
 					search.SetFilterLimit(2);
 
-				if(! StringHelper.IsEmptyString(ctx.GetInput("isactive")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("isactive")))
 				{
 					string isactive = ctx.GetInput("isactive").ToLower();
 					if(isactive.Equals("true") || isactive.Equals("t") || isactive.Equals("1"))
@@ -943,7 +943,7 @@ namespace MelmeTro.QbOps
 						search.SetFilterLimit(2);
 				}
 
-				if(! StringHelper.IsEmptyString(maxResults))
+				if(! StringHelper.IsNullOrEmpty(maxResults))
 				{
 					try 
 					{
@@ -980,7 +980,7 @@ namespace MelmeTro.QbOps
 				search.SetWholeWord(true);
 				search.SetCaseSensitive(true);
 
-				if(! StringHelper.IsEmptyString(ctx.GetInput("includelinkedtxns"))) 
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("includelinkedtxns"))) 
 				{
 					if (ctx.GetInput("includelinkedtxns").ToLower().Equals("false")) 
 					{
@@ -988,7 +988,7 @@ namespace MelmeTro.QbOps
 					}
 				}
 
-				if(! StringHelper.IsEmptyString(ctx.GetInput("includelineitems"))) 
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("includelineitems"))) 
 				{
 					if (ctx.GetInput("includelineitems").ToLower().Equals("false")) 
 					{
@@ -996,12 +996,12 @@ namespace MelmeTro.QbOps
 					}
 				}
 
-				if(! StringHelper.IsEmptyString(refNumber)) 
+				if(! StringHelper.IsNullOrEmpty(refNumber)) 
 				{
 
 					//MatchType only applies if refNumber has already been specified.
 					String matchType;
-					if(! StringHelper.IsEmptyString(ctx.GetInput("referencenumbermatchtype")))
+					if(! StringHelper.IsNullOrEmpty(ctx.GetInput("referencenumbermatchtype")))
 						matchType = ctx.GetInput("referencenumbermatchtype").ToUpper();
 					else
 						matchType = "CONTAINS";
@@ -1028,48 +1028,48 @@ namespace MelmeTro.QbOps
 					}
 				}
 
-				if(! StringHelper.IsEmptyString(entityName)) 
+				if(! StringHelper.IsNullOrEmpty(entityName)) 
 				{
 					search.SetFilterType(entityName);
 				}
 
-				if(! StringHelper.IsEmptyString(entityId)) 
+				if(! StringHelper.IsNullOrEmpty(entityId)) 
 				{
 					search.SetFilterOwner(entityId);
 				}
 
-				if(! StringHelper.IsEmptyString(account)) 
+				if(! StringHelper.IsNullOrEmpty(account)) 
 				{
 					search.SetFilterPath(account);
 				}
 
-				if(! StringHelper.IsEmptyString(accountId)) 
+				if(! StringHelper.IsNullOrEmpty(accountId)) 
 				{
 					search.SetFilterName(accountId);
 				}
 
 				//Start and End Dates
-				if(! StringHelper.IsEmptyString(txStartDate)) 
+				if(! StringHelper.IsNullOrEmpty(txStartDate)) 
 				{
 					search.SetFilterSize(txStartDate);
 				}
       
-				if(! StringHelper.IsEmptyString(txEndDate)) 
+				if(! StringHelper.IsNullOrEmpty(txEndDate)) 
 				{
 					search.SetFilterColor(txEndDate);
 				}
 
-				if(! StringHelper.IsEmptyString(txModifiedStartDate)) 
+				if(! StringHelper.IsNullOrEmpty(txModifiedStartDate)) 
 				{
 					search.SetFilterTitle(txModifiedStartDate);
 				}
 
-				if(! StringHelper.IsEmptyString(txModifiedEndDate)) 
+				if(! StringHelper.IsNullOrEmpty(txModifiedEndDate)) 
 				{
 					search.SetFilterPattern(txModifiedEndDate);
 				}
       
-				if(! StringHelper.IsEmptyString(maxResults))
+				if(! StringHelper.IsNullOrEmpty(maxResults))
 				{
 					try 
 					{
@@ -1135,10 +1135,10 @@ namespace MelmeTro.QbOps
 			for (int j = 0; j < iGroups.GetCount(); j++) 
 			{
 				ELineItemGroups currentLineGroup = (ELineItemGroups)iGroups.GetItem(j);
-				if (((! StringHelper.IsEmptyString(itemGroupId) && currentLineGroup.GetGroupName().Equals(itemGroupId)) ||
-					(! StringHelper.IsEmptyString(itemGroup) && currentLineGroup.GetGroupValue().Equals(itemGroup))) &&
+				if (((! StringHelper.IsNullOrEmpty(itemGroupId) && currentLineGroup.GetGroupName().Equals(itemGroupId)) ||
+					(! StringHelper.IsNullOrEmpty(itemGroup) && currentLineGroup.GetGroupValue().Equals(itemGroup))) &&
 					operationType.ToUpper().Equals("ADD") ||
-					(!StringHelper.IsEmptyString(lineId) && currentLineGroup.GetGroupTitle().Equals(lineId) &&
+					(!StringHelper.IsNullOrEmpty(lineId) && currentLineGroup.GetGroupTitle().Equals(lineId) &&
 					(operationType.ToUpper().Equals("UPDATE") || operationType.ToUpper().Equals("DELETE")))) 
 				{
 					lineGroup = currentLineGroup;
@@ -1151,7 +1151,7 @@ namespace MelmeTro.QbOps
 				lineId = "-1";
 				if (lineGroup == null) 
 				{
-					if(StringHelper.IsEmptyString(itemGroup) && StringHelper.IsEmptyString(itemGroupId))
+					if(StringHelper.IsNullOrEmpty(itemGroup) && StringHelper.IsNullOrEmpty(itemGroupId))
 						return false;
 					//Add new line item group
 
@@ -1160,24 +1160,24 @@ namespace MelmeTro.QbOps
 					lineGroup.SetGroupIndex(groupType);
 					lineGroup.SetGroupTitle(lineId);
 					lineGroup.CreateGroup(qbxmlver);
-					if(! StringHelper.IsEmptyString(itemGroupId))
+					if(! StringHelper.IsNullOrEmpty(itemGroupId))
 						lineGroup.SetGroupName(itemGroupId);
 
-					if(! StringHelper.IsEmptyString(itemGroup))
+					if(! StringHelper.IsNullOrEmpty(itemGroup))
 						lineGroup.SetGroupValue(itemGroup);
 
 					iGroups.Add(lineGroup);
 				}
-				if(! StringHelper.IsEmptyString(itemName) || ! StringHelper.IsEmptyString(itemId))
+				if(! StringHelper.IsNullOrEmpty(itemName) || ! StringHelper.IsNullOrEmpty(itemId))
 				{
 					lineGroup.AddItem();
 					rowIndex = lineGroup.GetItemCount() - 1;
 				}
 				else
 				{
-					if(!StringHelper.IsEmptyString(itemQty))
+					if(!StringHelper.IsNullOrEmpty(itemQty))
 						lineGroup.SetGroupFlag(itemQty);
-					if(!StringHelper.IsEmptyString(itemUnit))
+					if(!StringHelper.IsNullOrEmpty(itemUnit))
 						lineGroup.SetGroupAlias(itemUnit);
 					return true;
 				}
@@ -1205,7 +1205,7 @@ namespace MelmeTro.QbOps
 				} 
 				else 
 				{
-					if(! StringHelper.IsEmptyString(itemQty))
+					if(! StringHelper.IsNullOrEmpty(itemQty))
 						lineGroup.SetGroupFlag(itemQty);
 					if(IsPresent(itemUnit))
 						lineGroup.SetGroupAlias(itemUnit);
@@ -1255,19 +1255,19 @@ namespace MelmeTro.QbOps
 
 			//TxLineId:
 			lineGroup.SetItemWeight(rowIndex, lineId);
-			if(! StringHelper.IsEmptyString(itemQty))
+			if(! StringHelper.IsNullOrEmpty(itemQty))
 				lineGroup.SetItemOption(rowIndex, itemQty);
 			if(IsPresent(itemUnit))
 				lineGroup.SetItemOwner(rowIndex, itemUnit);
-			if(! StringHelper.IsEmptyString(itemName))
+			if(! StringHelper.IsNullOrEmpty(itemName))
 				lineGroup.SetItemBarcode(rowIndex, itemName);
-			if(! StringHelper.IsEmptyString(itemId))
+			if(! StringHelper.IsNullOrEmpty(itemId))
 				lineGroup.SetItemSku(rowIndex, itemId);
 			if(IsPresent(itemDesc))
 				lineGroup.SetItemLabel(rowIndex, itemDesc);
-			if(! StringHelper.IsEmptyString(itemCost))
+			if(! StringHelper.IsNullOrEmpty(itemCost))
 				lineGroup.SetItemAmount(rowIndex, itemCost);
-			if(! StringHelper.IsEmptyString(itemAmount))
+			if(! StringHelper.IsNullOrEmpty(itemAmount))
 				lineGroup.SetItemCaption(rowIndex, itemAmount);
 
 			if(IsPresent(itemCust))
@@ -1290,7 +1290,7 @@ namespace MelmeTro.QbOps
 				lineGroup.SetItemPriority(rowIndex, NormalizeDate(itemServiceDate));
 			//Set Invoice Specific params
 
-			if(! StringHelper.IsEmptyString(itemBillStatus))
+			if(! StringHelper.IsNullOrEmpty(itemBillStatus))
 				lineGroup.SetItemQuantity(rowIndex, BillableStatusMapper.ParseBillableStatus(itemBillStatus));
 			if(IsPresent(itemOverrideAccount))
 				lineGroup.SetItemFormat(rowIndex, itemOverrideAccount);
@@ -1305,24 +1305,24 @@ namespace MelmeTro.QbOps
 			}
 			//Set Estimate Specific params
 			//Cost
-			if(! StringHelper.IsEmptyString(itemRate)) 
+			if(! StringHelper.IsNullOrEmpty(itemRate)) 
 			{
 				lineGroup.SetItemGroupKey(rowIndex, itemRate);
 				//Make sure we do this AFTER SetCost 
 			}
-			else if(! StringHelper.IsEmptyString(itemRatePercent))
+			else if(! StringHelper.IsNullOrEmpty(itemRatePercent))
 			{
 				lineGroup.SetItemRank(rowIndex, itemRatePercent);
 			}
 			else 
 			{
-				if(! StringHelper.IsEmptyString(itemPricelevel))
+				if(! StringHelper.IsNullOrEmpty(itemPricelevel))
 					lineGroup.SetItemSuffix(rowIndex, itemPricelevel);
-				else if(! StringHelper.IsEmptyString(itemPricelevelId))
+				else if(! StringHelper.IsNullOrEmpty(itemPricelevelId))
 					lineGroup.SetItemPrefix(rowIndex, itemPricelevelId);
 			}
 
-			if(operationType.ToUpper().Equals("UPDATE") && StringHelper.IsEmptyString(itemAmount)) 
+			if(operationType.ToUpper().Equals("UPDATE") && StringHelper.IsNullOrEmpty(itemAmount)) 
 			{
 				//Re-calculate
 				//Get Old Quantity,Cost. New Quantity
@@ -1358,7 +1358,7 @@ namespace MelmeTro.QbOps
 					ParseObjTree(ctx, parser, root + "/[" + (i + 1) + "]/");
 					parser.SetSource(root);
 				}
-				else if (StringHelper.IsEmptyString(parser.GetAttributeValue(i)))
+				else if (StringHelper.IsNullOrEmpty(parser.GetAttributeValue(i)))
 				{
 					ParseObjTree(ctx, parser, root + "/" + parser.GetAttributeName(i));
 				}
@@ -1398,12 +1398,12 @@ namespace MelmeTro.QbOps
 
 		protected internal String NormalizeDate(String value) 
 		{
-			return ( (StringHelper.IsEmptyString(value)) ? "" : LenientDateTime.Parse(value).ToFormattedString("yyyy-MM-dd") );
+			return ( (StringHelper.IsNullOrEmpty(value)) ? "" : LenientDateTime.Parse(value).ToFormattedString("yyyy-MM-dd") );
 		}
 
 		protected internal String NormalizeDateTime(String value) 
 		{
-			return ( (StringHelper.IsEmptyString(value)) ? "" : LenientDateTime.Parse(value).ToFormattedString("") );
+			return ( (StringHelper.IsNullOrEmpty(value)) ? "" : LenientDateTime.Parse(value).ToFormattedString("") );
 		}
 
 		protected internal String NormalizeDateTime(RSBContext ctx, String value) 
@@ -1429,7 +1429,7 @@ namespace MelmeTro.QbOps
 		protected internal string[] GetStreetLines(String street) 
 		{
 			string[] streetlines = new string[0];
-			if(!StringHelper.IsEmptyString(street)) 
+			if(!StringHelper.IsNullOrEmpty(street)) 
 			{
 				streetlines = street.Trim().Replace("\r", "").Split('\n');
 				if(streetlines.Length > 1) 
@@ -1457,7 +1457,7 @@ namespace MelmeTro.QbOps
 		protected internal void WriteToFile(RSBContext ctx, String data) 
 		{
 			String filepath = ctx.GetInput("writetofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				StringHelper.WriteStringToFile(ctx, data, filepath, false);
 				ctx.PushItem("writetofile", "The request XML aggregate is save to "+filepath);
@@ -1468,11 +1468,11 @@ namespace MelmeTro.QbOps
 		{
 			String logfile = ctx.GetInput("logfile");
 
-			if(!StringHelper.IsEmptyString(logfile)) 
+			if(!StringHelper.IsNullOrEmpty(logfile)) 
 			{
 
 				String verbosity = ctx.GetInput("verbosity");
-				if(StringHelper.IsEmptyString(verbosity))
+				if(StringHelper.IsNullOrEmpty(verbosity))
 					verbosity = "2";
 				String now = StringHelper.FormatTimeInstantUTC(StringHelper.GetNow(), StringHelper.DATETIME_FORMAT);
 
@@ -1484,11 +1484,11 @@ namespace MelmeTro.QbOps
 		{
 			String logfile = ctx.GetInput("logfile");
 
-			if(!StringHelper.IsEmptyString(logfile)) 
+			if(!StringHelper.IsNullOrEmpty(logfile)) 
 			{
 
 				String verbosity = ctx.GetInput("verbosity");
-				if(StringHelper.IsEmptyString(verbosity))
+				if(StringHelper.IsNullOrEmpty(verbosity))
 					verbosity = "2";
 				String now = StringHelper.FormatTimeInstantUTC(StringHelper.GetNow(), StringHelper.DATETIME_FORMAT);
 
@@ -1499,7 +1499,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EObjSearch eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.ExecuteSearch("RecordToFile=\""+filepath+"\"");
 			}
@@ -1508,7 +1508,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, ECompany eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.GetConfigValue("RecordToFile=\""+filepath+"\"");
 			}
@@ -1517,7 +1517,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EQBObject eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.GetResolvedName("RecordToFile=\""+filepath+"\"");
 			}
@@ -1526,7 +1526,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, ECustomer eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.Config("RecordToFile=\""+filepath+"\"");
 			}
@@ -1535,7 +1535,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EAccount eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.ExecuteCommand("RecordToFile=\""+filepath+"\"");
 			}
@@ -1544,7 +1544,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EBill eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.ProcessText("RecordToFile=\""+filepath+"\"");
 			}
@@ -1553,7 +1553,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EBillPayment eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.ProcessPaymentText("RecordToFile=\""+filepath+"\"");
 			}
@@ -1562,7 +1562,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, ECCCharge eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.ComputeCheckDigit("RecordToFile=\""+filepath+"\"");
 			}
@@ -1571,7 +1571,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, ECCCredit eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.TranslateCode("RecordToFile=\""+filepath+"\"");
 			}
@@ -1580,7 +1580,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, ECheck eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.GetConfigValue("RecordToFile=\""+filepath+"\"");
 			}
@@ -1589,7 +1589,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, ECreditMemo eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.Config("RecordToFile=\""+filepath+"\"");
 			}
@@ -1598,7 +1598,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EDeposit eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.TransformDeposit("RecordToFile=\""+filepath+"\"");
 			}
@@ -1607,7 +1607,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EEmployee eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.TransformEmployee("RecordToFile=\""+filepath+"\"");
 			}
@@ -1616,7 +1616,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EEstimate eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.ProcessIR("RecordToFile=\""+filepath+"\"");
 			}
@@ -1625,7 +1625,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EAdjustInventory eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.ExecuteCommand("RecordToFile=\""+filepath+"\"");
 			}
@@ -1634,7 +1634,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EInvoice eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.TransformText("RecordToFile=\""+filepath+"\"");
 			}
@@ -1643,7 +1643,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EItem eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.ConvertText("RecordToFile=\""+filepath+"\"");
 			}
@@ -1652,7 +1652,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EJournalEntry eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.LookupEntry("RecordToFile=\""+filepath+"\"");
 			}
@@ -1661,7 +1661,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EPurchaseOrder eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.ResolveName("RecordToFile=\""+filepath+"\"");
 			}
@@ -1670,7 +1670,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EReceivePayment eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.ResolveName("RecordToFile=\""+filepath+"\"");
 			}
@@ -1679,7 +1679,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, ESalesOrder eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.LookupCode("RecordToFile=\""+filepath+"\"");
 			}
@@ -1688,7 +1688,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, ESalesReceipt eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.Config("RecordToFile=\""+filepath+"\"");
 			}
@@ -1697,7 +1697,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, ETimeTracking eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.Config("RecordToFile=\""+filepath+"\"");
 			}
@@ -1706,7 +1706,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EVendor eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.Config("RecordToFile=\""+filepath+"\"");
 			}
@@ -1715,7 +1715,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EVendorCredit eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.Config("RecordToFile=\""+filepath+"\"");
 			}
@@ -1724,7 +1724,7 @@ namespace MelmeTro.QbOps
 		protected internal void CheckRecordToFile(RSBContext ctx, EItemReceipt eobj) 
 		{
 			String filepath = ctx.GetInput("recordtofile");
-			if(!StringHelper.IsEmptyString(filepath)) 
+			if(!StringHelper.IsNullOrEmpty(filepath)) 
 			{
 				eobj.Lookup("RecordToFile=\""+filepath+"\"");
 			}
@@ -1754,7 +1754,7 @@ namespace MelmeTro.QbOps
 			//Try Connection String
 			String connectionString = ctx.GetInput("conn");
 			String sessionTicket;
-			if (! StringHelper.IsEmptyString(connectionString)) 
+			if (! StringHelper.IsNullOrEmpty(connectionString)) 
 			{
 				qbobj.SetSearchText(connectionString);
 				if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -1769,13 +1769,13 @@ namespace MelmeTro.QbOps
 			bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 			bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-			if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+			if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 				beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 			SetSSLTrustSearch(ctx, qbobj);
 
 			//Open QB Connection and Start QBOE session if required.
-			if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+			if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 			{
 				qbobj.ExecuteSearch("QBOEFinalSessionTicket=" + sessionTicket);
 			} 
@@ -1813,7 +1813,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetQBConnectionString(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -1828,13 +1828,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.Config("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -1870,7 +1870,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetCode(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -1885,13 +1885,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.GetResolvedName("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -1928,7 +1928,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetCode(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -1943,13 +1943,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.ExecuteCommand("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -1986,7 +1986,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.WriteBetaText(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2001,13 +2001,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.ProcessText("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2044,7 +2044,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.WritePaymentTextEight(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2059,13 +2059,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.ProcessPaymentText("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2102,7 +2102,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetQuaternaryText(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2117,13 +2117,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.ComputeCheckDigit("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2160,7 +2160,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetCardVerification(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2175,13 +2175,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.TranslateCode("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2218,7 +2218,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetSenderRegion(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2233,13 +2233,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.GetConfigValue("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2276,7 +2276,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetQBConnectionString(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2291,13 +2291,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.Config("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2334,7 +2334,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetRoutingNumber(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2349,13 +2349,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.TransformDeposit("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2392,7 +2392,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetCostCenter(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2407,13 +2407,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.TransformEmployee("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2450,7 +2450,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.WriteYIa(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2465,13 +2465,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.ProcessIR("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2508,7 +2508,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetInventoryReference(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2523,13 +2523,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.ExecuteCommand("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2566,7 +2566,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetSignatureName(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2581,13 +2581,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.TransformText("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2624,7 +2624,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetSerialNumber(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2639,13 +2639,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.ConvertText("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2682,7 +2682,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetEntryDate(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2697,13 +2697,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.LookupEntry("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2740,7 +2740,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetStatus(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2755,13 +2755,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.ResolveName("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2798,7 +2798,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetQBConnectionString(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2813,13 +2813,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.Config("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2856,7 +2856,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetIsPaid(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2871,13 +2871,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.ResolveName("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2914,7 +2914,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetSalesRepCode(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2929,13 +2929,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.LookupCode("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -2972,7 +2972,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetQBConnectionString(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -2987,13 +2987,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.Config("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -3030,7 +3030,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetQBConnectionString(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -3045,13 +3045,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.Config("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -3088,7 +3088,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetQBConnectionString(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -3103,13 +3103,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.Config("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -3147,7 +3147,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetCompanyName(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -3164,7 +3164,7 @@ namespace MelmeTro.QbOps
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.GetConfigValue("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -3197,7 +3197,7 @@ namespace MelmeTro.QbOps
 				//Try Connection String
 				String connectionString = ctx.GetInput("conn");
 				String sessionTicket;
-				if (! StringHelper.IsEmptyString(connectionString)) 
+				if (! StringHelper.IsNullOrEmpty(connectionString)) 
 				{
 					qbobj.SetFootnote(connectionString);
 					if(connectionString.ToLower().IndexOf("qboeconnectionticket") >= 0)
@@ -3212,13 +3212,13 @@ namespace MelmeTro.QbOps
 				bool uselastsession = StringHelper.GetAsBool(ctx.GetInput("uselastsession"), false);//default is false.
 
 				bool beIgnored = false;//Utilized to avoid save to xml file and OpenFile/CloseFile again.
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;//In this case DoQBRequest will not save to xml file. 
 
 				SetSSLTrustSearch(ctx, qbobj);
 
 				//Open QB Connection and Start QBOE session if required.
-				if (usesessionticket && uselastsession && ! StringHelper.IsEmptyString(sessionTicket)) 
+				if (usesessionticket && uselastsession && ! StringHelper.IsNullOrEmpty(sessionTicket)) 
 				{
 					qbobj.Lookup("QBOEFinalSessionTicket=" + sessionTicket);
 				} 
@@ -3244,7 +3244,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EObjSearch qbobj, String connectionguid) 
 		{
 			bool beIgnored = false;
-			if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+			if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 				beIgnored = true;
 
 			try 
@@ -3266,7 +3266,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, ECustomer qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3286,7 +3286,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EQBObject qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3306,7 +3306,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EAccount qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3326,7 +3326,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EBill qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3346,7 +3346,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EBillPayment qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3366,7 +3366,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, ECCCharge qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3386,7 +3386,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, ECCCredit qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3406,7 +3406,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, ECheck qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3426,7 +3426,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, ECreditMemo qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3446,7 +3446,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EDeposit qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3466,7 +3466,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EEmployee qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3486,7 +3486,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EEstimate qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3506,7 +3506,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EAdjustInventory qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3526,7 +3526,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EInvoice qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3546,7 +3546,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EItem qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3566,7 +3566,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EJournalEntry qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3586,7 +3586,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EPurchaseOrder qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3606,7 +3606,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EVendor qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3626,7 +3626,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EReceivePayment qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3646,7 +3646,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, ESalesOrder qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3666,7 +3666,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, ESalesReceipt qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3686,7 +3686,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, ETimeTracking qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3705,7 +3705,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EVendorCredit qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 
@@ -3725,7 +3725,7 @@ namespace MelmeTro.QbOps
 		protected internal void CloseQBConnection(RSBContext ctx, EItemReceipt qbobj) 
 		{
 				bool beIgnored = false;
-				if(! StringHelper.IsEmptyString(ctx.GetInput("writetofile")))
+				if(! StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 					beIgnored = true;
 
 				try 

@@ -207,7 +207,7 @@ namespace MelmeTro.QbOps{
 		internal protected void LogAction(RSBContext ctx, EQBObject eobj){
 			string logfile = ctx.GetInput("logfile");
 
-			if (!StringHelper.IsEmptyString(logfile)){
+			if (!StringHelper.IsNullOrEmpty(logfile)){
 				if (this.GetJobType() == 1){
 					StringHelper.FileWriteLine(ctx, System.DateTime.Now + eobj.GetLabel() + "\r\n" , logfile);
 				}else if (this.GetJobType() == 0){

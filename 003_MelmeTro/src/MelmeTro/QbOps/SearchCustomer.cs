@@ -34,7 +34,7 @@ namespace MelmeTro.QbOps
 
                 String SMaxResults = ctx.GetInput("maxresults");
                 string sPageSize = ctx.GetInput("pagesize");
-                if(!(StringHelper.IsEmptyString(sPageSize))){
+                if(!(StringHelper.IsNullOrEmpty(sPageSize))){
                     //sPageSize should be an integer. 
                     try{
                         iPageSize = (int)RSBUtils.GetAsLong(sPageSize);
@@ -54,7 +54,7 @@ namespace MelmeTro.QbOps
                 }
 
                 if(iPageSize > 0){ // only valid with qbxml v5.0 and higher
-                    if(!(StringHelper.IsEmptyString(SMaxResults))){
+                    if(!(StringHelper.IsNullOrEmpty(SMaxResults))){
                         EMaxResults = (int)RSBUtils.GetAsLong(SMaxResults);
                     }
                     // The page size becomes the batch limit only when maxresults is unset or
@@ -69,14 +69,14 @@ namespace MelmeTro.QbOps
                 // A follow-up page needs all three: a rows@next token, a connectionguid, and a
                 // search object still held under that guid. Any partial set is rejected below
                 // instead of silently starting a new search.
-                if(!(StringHelper.IsEmptyString(SNextLoc)) &&
-                    !(StringHelper.IsEmptyString(SConnectionGuid)) &&
+                if(!(StringHelper.IsNullOrEmpty(SNextLoc)) &&
+                    !(StringHelper.IsNullOrEmpty(SConnectionGuid)) &&
                     QBBase.connectionTable.ContainsKey(SConnectionGuid)){
                     BNewQbSearch = false;
                 } else {
-                    if(!(StringHelper.IsEmptyString(SNextLoc)))
+                    if(!(StringHelper.IsNullOrEmpty(SNextLoc)))
                         throw new RSBException("500", "Unable to retrieve next page of results from a closed connection.");
-                    if(!(StringHelper.IsEmptyString(SConnectionGuid)) &&
+                    if(!(StringHelper.IsNullOrEmpty(SConnectionGuid)) &&
                        QBBase.connectionTable.ContainsKey(SConnectionGuid))
                         throw new RSBException("500", "Attempted to retrieve next page of results without a starting point.");
                 }
@@ -90,7 +90,7 @@ namespace MelmeTro.QbOps
                     // non-null. Only the exact upper-case "EXACT" takes this path.
                     if(SMatchType.Equals("EXACT")) {
 						string sName = ctx.GetInput("name");
-						if(StringHelper.IsEmptyString(sName)){
+						if(StringHelper.IsNullOrEmpty(sName)){
 							throw new ProviderException("Please enter the customer's fullname to search for in QuickBooks."); 
 						} else {
 							try{
@@ -121,19 +121,19 @@ namespace MelmeTro.QbOps
                     vS.SetStartIndex(12);
                     string SStartDate = NormalizeDateTime(ctx.GetInput("startdate"));
                     string SEndDate = NormalizeDateTime(ctx.GetInput("enddate"));
-                    if(!(StringHelper.IsEmptyString(ctx.GetInput("startmodifieddate")))){
+                    if(!(StringHelper.IsNullOrEmpty(ctx.GetInput("startmodifieddate")))){
                         SStartDate = NormalizeDateTime(ctx.GetInput("startmodifieddate"));
                     }
-                    if(!(StringHelper.IsEmptyString(ctx.GetInput("endmodifieddate")))){
+                    if(!(StringHelper.IsNullOrEmpty(ctx.GetInput("endmodifieddate")))){
                         SEndDate = NormalizeDateTime(ctx.GetInput("endmodifieddate"));
                     }
 					
 					string minBalLimit = ctx.GetInput("minbalance");
 					string maxBalLimit = ctx.GetInput("maxbalance");
-					if(!(StringHelper.IsEmptyString(maxBalLimit))){
+					if(!(StringHelper.IsNullOrEmpty(maxBalLimit))){
 						vS.SetFilterGroup(maxBalLimit);
 					}
-					if(!(StringHelper.IsEmptyString(minBalLimit))){
+					if(!(StringHelper.IsNullOrEmpty(minBalLimit))){
 						vS.SetFilterNote(minBalLimit);
 					}
 

@@ -40,7 +40,7 @@ namespace MelmeTro.QbOps
                 vS.SetCaseSensitive(true); 
 
                 string SMaxResults = ctx.GetInput("maxresults");
-                if(StringHelper.IsEmptyString(SMaxResults)){
+                if(StringHelper.IsNullOrEmpty(SMaxResults)){
                     MaxResults = 0;
                 } else {
                     //SMaxResults should be an integer. 
@@ -59,13 +59,13 @@ namespace MelmeTro.QbOps
 
                 string SStartDate = NormalizeDateTime(ctx.GetInput("startmodifieddate"));
                 string SEndDate = NormalizeDateTime(ctx.GetInput("endmodifieddate"));
-                if(!(StringHelper.IsEmptyString(SStartDate)))
+                if(!(StringHelper.IsNullOrEmpty(SStartDate)))
                     vS.ExecuteSearch("TransactionDateStart="+SStartDate);
-                if(!(StringHelper.IsEmptyString(SEndDate)))
+                if(!(StringHelper.IsNullOrEmpty(SEndDate)))
                     vS.ExecuteSearch("TransactionDateEnd="+SEndDate);
                 int iPageSize = 0;
                 string sPageSize = ctx.GetInput("pagesize");
-                if(!(StringHelper.IsEmptyString(sPageSize))){
+                if(!(StringHelper.IsNullOrEmpty(sPageSize))){
                     //sPageSize should be an integer. 
                     try{
                         iPageSize = (int)RSBUtils.GetAsLong(sPageSize);

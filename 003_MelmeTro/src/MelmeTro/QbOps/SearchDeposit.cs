@@ -30,7 +30,7 @@ namespace MelmeTro.QbOps
 
                 String SMaxResults = ctx.GetInput("maxresults");
                 string sPageSize = ctx.GetInput("pagesize");
-                if(!(StringHelper.IsEmptyString(sPageSize))){
+                if(!(StringHelper.IsNullOrEmpty(sPageSize))){
                     //sPageSize should be an integer. 
                     try{
                         iPageSize = (int)RSBUtils.GetAsLong(sPageSize);
@@ -50,7 +50,7 @@ namespace MelmeTro.QbOps
                 // Paging needs qbXML 5.0 or higher. maxresults is parsed only when paging is on,
                 // so without paging EMaxResults stays 0 and this code applies no cap.
                 if(iPageSize > 0){ // only valid with qbxml v5.0 and higher
-                    if(!(StringHelper.IsEmptyString(SMaxResults))){
+                    if(!(StringHelper.IsNullOrEmpty(SMaxResults))){
                         EMaxResults = (int)RSBUtils.GetAsLong(SMaxResults);
                     }
                     if(EMaxResults <= 0 || EMaxResults > iPageSize){
@@ -62,14 +62,14 @@ namespace MelmeTro.QbOps
                 bool BNewQbSearch = true;
                 // A follow-up page needs a token, a guid, and a live table entry. Any partial set
                 // of these is an error.
-                if(!(StringHelper.IsEmptyString(SNextLoc)) &&
-                    !(StringHelper.IsEmptyString(SConnectionGuid)) &&
+                if(!(StringHelper.IsNullOrEmpty(SNextLoc)) &&
+                    !(StringHelper.IsNullOrEmpty(SConnectionGuid)) &&
                     QBBase.connectionTable.ContainsKey(SConnectionGuid)){
                     BNewQbSearch = false;
                 } else {
-                    if(!(StringHelper.IsEmptyString(SNextLoc)))
+                    if(!(StringHelper.IsNullOrEmpty(SNextLoc)))
                         throw new RSBException("500", "Unable to retrieve next page of results from a closed connection.");
-                    if(!(StringHelper.IsEmptyString(SConnectionGuid)) &&
+                    if(!(StringHelper.IsNullOrEmpty(SConnectionGuid)) &&
                        QBBase.connectionTable.ContainsKey(SConnectionGuid))
                         throw new RSBException("500", "Attempted to retrieve next page of results without a starting point.");
                 }
@@ -92,10 +92,10 @@ namespace MelmeTro.QbOps
                     // their place.
                     string SEndDate = NormalizeDate(ctx.GetInput("enddate"));
                     //if these new inputs are set, use them instead.
-                    if(!(StringHelper.IsEmptyString(ctx.GetInput("starttxndate")))){
+                    if(!(StringHelper.IsNullOrEmpty(ctx.GetInput("starttxndate")))){
                         SStartDate = NormalizeDate(ctx.GetInput("starttxndate"));
                     }
-                    if(!(StringHelper.IsEmptyString(ctx.GetInput("endtxndate")))){
+                    if(!(StringHelper.IsNullOrEmpty(ctx.GetInput("endtxndate")))){
                         SEndDate = NormalizeDate(ctx.GetInput("endtxndate"));
                     }
 
