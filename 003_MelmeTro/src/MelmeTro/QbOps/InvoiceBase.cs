@@ -649,90 +649,90 @@ public class InvoiceBase : QBBase
         /// Writes the header fields of one invoice row. Some dates and timestamps are written only
         /// when non-empty, so absent values leave no output key instead of an empty one.
         /// </summary>
-        private void PushTransactionLocal(RSBContext ctx, EInvoice E)
+        private void PushTransactionLocal(RSBContext ctx, EInvoice invoice)
         {
-            ctx.SetOutput("id", E.GetEndpoint());
-            ctx.SetOutput("referencenumber", E.GetRouting());
-            ctx.SetOutput("customername", E.GetBuyerName());
-            ctx.SetOutput("customerid", E.GetNote());
-            if (!StringHelper.IsNullOrEmpty(E.GetSpecId())) ctx.SetOutput("date", E.GetSpecId());
-            if (!StringHelper.IsNullOrEmpty(E.GetTimeout())) ctx.SetOutput("shipdate", E.GetTimeout());
-            if (!StringHelper.IsNullOrEmpty(E.GetBuyerTaxId())) ctx.SetOutput("duedate", E.GetBuyerTaxId());
-            ctx.SetOutput("shipmethod", E.GetSignatureAlgorithm());
-            ctx.SetOutput("shipmethodid", E.GetHashAlgorithm());
-            ctx.SetOutput("terms", E.GetDocType());
-            ctx.SetOutput("termsid", E.GetSchema());
-            ctx.SetOutput("memo", E.GetFooterText());
-            ctx.SetOutput("salesrep", E.GetInputFile());
-            ctx.SetOutput("salesrepid", E.GetOutputFile());
-            ctx.SetOutput("class", E.TransformText("ClassName"));
-            ctx.SetOutput("classid", E.TransformText("ClassId"));
-            ctx.SetOutput("ponumber", E.GetAltReference());
-            ctx.SetOutput("ispending", "" + E.GetIsCancelled());
-            ctx.SetOutput("ispaid", "" + E.GetIsPaid());
-            ctx.SetOutput("account", E.GetIssueDate());
-            ctx.SetOutput("accountid", E.GetReference());
-            ctx.SetOutput("istaxincluded", E.TransformText("IsTaxIncluded"));
-            ctx.SetOutput("suggesteddiscountamount", E.TransformText("SuggestedDiscountAmount"));
-            if (!StringHelper.IsNullOrEmpty(E.TransformText("SuggestedDiscountDate"))) ctx.SetOutput("suggesteddiscountdate", E.TransformText("SuggestedDiscountDate"));
+            ctx.SetOutput("id", invoice.GetEndpoint());
+            ctx.SetOutput("referencenumber", invoice.GetRouting());
+            ctx.SetOutput("customername", invoice.GetBuyerName());
+            ctx.SetOutput("customerid", invoice.GetNote());
+            if (!StringHelper.IsNullOrEmpty(invoice.GetSpecId())) ctx.SetOutput("date", invoice.GetSpecId());
+            if (!StringHelper.IsNullOrEmpty(invoice.GetTimeout())) ctx.SetOutput("shipdate", invoice.GetTimeout());
+            if (!StringHelper.IsNullOrEmpty(invoice.GetBuyerTaxId())) ctx.SetOutput("duedate", invoice.GetBuyerTaxId());
+            ctx.SetOutput("shipmethod", invoice.GetSignatureAlgorithm());
+            ctx.SetOutput("shipmethodid", invoice.GetHashAlgorithm());
+            ctx.SetOutput("terms", invoice.GetDocType());
+            ctx.SetOutput("termsid", invoice.GetSchema());
+            ctx.SetOutput("memo", invoice.GetFooterText());
+            ctx.SetOutput("salesrep", invoice.GetInputFile());
+            ctx.SetOutput("salesrepid", invoice.GetOutputFile());
+            ctx.SetOutput("class", invoice.TransformText("ClassName"));
+            ctx.SetOutput("classid", invoice.TransformText("ClassId"));
+            ctx.SetOutput("ponumber", invoice.GetAltReference());
+            ctx.SetOutput("ispending", "" + invoice.GetIsCancelled());
+            ctx.SetOutput("ispaid", "" + invoice.GetIsPaid());
+            ctx.SetOutput("account", invoice.GetIssueDate());
+            ctx.SetOutput("accountid", invoice.GetReference());
+            ctx.SetOutput("istaxincluded", invoice.TransformText("IsTaxIncluded"));
+            ctx.SetOutput("suggesteddiscountamount", invoice.TransformText("SuggestedDiscountAmount"));
+            if (!StringHelper.IsNullOrEmpty(invoice.TransformText("SuggestedDiscountDate"))) ctx.SetOutput("suggesteddiscountdate", invoice.TransformText("SuggestedDiscountDate"));
 
-            ctx.SetOutput("exchangerate", E.TransformText("ExchangeRate"));
-            ctx.SetOutput("balanceinhomecurrency", E.TransformText("BalanceInHomeCurrency"));
-            ctx.SetOutput("currencyname", E.TransformText("CurrencyName"));
-            ctx.SetOutput("currencyid", E.TransformText("CurrencyId"));
-            ctx.SetOutput("fob", E.TransformText("FOB"));
+            ctx.SetOutput("exchangerate", invoice.TransformText("ExchangeRate"));
+            ctx.SetOutput("balanceinhomecurrency", invoice.TransformText("BalanceInHomeCurrency"));
+            ctx.SetOutput("currencyname", invoice.TransformText("CurrencyName"));
+            ctx.SetOutput("currencyid", invoice.TransformText("CurrencyId"));
+            ctx.SetOutput("fob", invoice.TransformText("FOB"));
 
-            ctx.SetOutput("linktotxnid", E.GetTermsText());
-            ctx.SetOutput("includelinkedtxns", "" + E.GetIsDraft());
-            if (!StringHelper.IsNullOrEmpty(E.TransformText("other"))) ctx.SetOutput("other", E.TransformText("other"));
+            ctx.SetOutput("linktotxnid", invoice.GetTermsText());
+            ctx.SetOutput("includelinkedtxns", "" + invoice.GetIsDraft());
+            if (!StringHelper.IsNullOrEmpty(invoice.TransformText("other"))) ctx.SetOutput("other", invoice.TransformText("other"));
 
             // Turns the stored code back into the isfinancecharge text used on input: 0 = NotSet,
             // 1 = IsFinanceCharge, 2 = NotFinanceCharge. Any other code writes nothing.
-            if (E.GetPrecision() == 0)
+            if (invoice.GetPrecision() == 0)
                 ctx.SetOutput("isfinancecharge", "NotSet");
-            else if (E.GetPrecision() == 1)
+            else if (invoice.GetPrecision() == 1)
                 ctx.SetOutput("isfinancecharge", "IsFinanceCharge");
-            else if (E.GetPrecision() == 2)
+            else if (invoice.GetPrecision() == 2)
                 ctx.SetOutput("isfinancecharge", "NotFinanceCharge");
 
-            OutputAddress(ctx, "billing", E.GetCurrency());
-            OutputAddress(ctx, "shipping", E.GetLocale());
+            OutputAddress(ctx, "billing", invoice.GetCurrency());
+            OutputAddress(ctx, "shipping", invoice.GetLocale());
 
             // Amount is not read directly. It is subtotal plus tax, for example 100.00 + 8.25 =
             // 108.25. An empty or unparsable part counts as 0.
             double subTotal = 0.0;
             double tax = 0.0;
 
-            if (!E.GetCountryCode().Equals("")) subTotal = StringHelper.ParseDouble(E.GetCountryCode(), 0);
-            if (!E.GetCertificate().Equals("")) tax = StringHelper.ParseDouble(E.GetCertificate(), 0);
+            if (!invoice.GetCountryCode().Equals("")) subTotal = StringHelper.ParseDouble(invoice.GetCountryCode(), 0);
+            if (!invoice.GetCertificate().Equals("")) tax = StringHelper.ParseDouble(invoice.GetCertificate(), 0);
 
             ctx.SetOutput("amount", "" + (subTotal + tax));
-            ctx.SetOutput("message", E.GetSupplierTaxId());
-            ctx.SetOutput("messageid", E.GetSupplierName());
-            ctx.SetOutput("subtotal", E.GetCountryCode());
-            ctx.SetOutput("balance", E.GetDueDate());
-            ctx.SetOutput("tax", E.GetCertificate());
-            ctx.SetOutput("taxagency", E.GetVersionName());
-            ctx.SetOutput("taxagencyid", E.GetLanguageCode());
-            ctx.SetOutput("taxpercent", E.TransformText("SalesTaxPercentage"));
-            ctx.SetOutput("template", E.GetProfile());
-            ctx.SetOutput("templateid", E.GetSchemaVersion());
-            ctx.SetOutput("istobeprinted", "" + E.GetIsArchived());
-            ctx.SetOutput("appliedamount", E.GetInvoiceNumber());
-            ctx.SetOutput("customertaxcode", E.TransformText("CustomerSalesTaxName"));
-            ctx.SetOutput("customertaxcodeid", E.TransformText("CustomerSalesTaxId"));
-            ctx.SetOutput("txnnumber", E.TransformText("TransactionNumber"));
-            if (!StringHelper.IsNullOrEmpty(E.TransformText("TimeCreated"))) ctx.SetOutput("timecreated", E.TransformText("TimeCreated"));
-            if (!StringHelper.IsNullOrEmpty(E.TransformText("TimeModified"))) ctx.SetOutput("timemodified", E.TransformText("TimeModified"));
-            ctx.SetOutput("istobeemailed", "" + StringHelper.ParseBool(E.TransformText("IsToBeEmailed"), false));
-            ctx.SetOutput("editsequence", E.TransformText("EditSequence"));
+            ctx.SetOutput("message", invoice.GetSupplierTaxId());
+            ctx.SetOutput("messageid", invoice.GetSupplierName());
+            ctx.SetOutput("subtotal", invoice.GetCountryCode());
+            ctx.SetOutput("balance", invoice.GetDueDate());
+            ctx.SetOutput("tax", invoice.GetCertificate());
+            ctx.SetOutput("taxagency", invoice.GetVersionName());
+            ctx.SetOutput("taxagencyid", invoice.GetLanguageCode());
+            ctx.SetOutput("taxpercent", invoice.TransformText("SalesTaxPercentage"));
+            ctx.SetOutput("template", invoice.GetProfile());
+            ctx.SetOutput("templateid", invoice.GetSchemaVersion());
+            ctx.SetOutput("istobeprinted", "" + invoice.GetIsArchived());
+            ctx.SetOutput("appliedamount", invoice.GetInvoiceNumber());
+            ctx.SetOutput("customertaxcode", invoice.TransformText("CustomerSalesTaxName"));
+            ctx.SetOutput("customertaxcodeid", invoice.TransformText("CustomerSalesTaxId"));
+            ctx.SetOutput("txnnumber", invoice.TransformText("TransactionNumber"));
+            if (!StringHelper.IsNullOrEmpty(invoice.TransformText("TimeCreated"))) ctx.SetOutput("timecreated", invoice.TransformText("TimeCreated"));
+            if (!StringHelper.IsNullOrEmpty(invoice.TransformText("TimeModified"))) ctx.SetOutput("timemodified", invoice.TransformText("TimeModified"));
+            ctx.SetOutput("istobeemailed", "" + StringHelper.ParseBool(invoice.TransformText("IsToBeEmailed"), false));
+            ctx.SetOutput("editsequence", invoice.TransformText("EditSequence"));
 
-            int tCount = E.GetTaxCount();
+            int tCount = invoice.GetTaxCount();
             ctx.SetOutput("transactioncount", "" + tCount);
 
-            int count = E.GetLineCount();
+            int count = invoice.GetLineCount();
             ctx.SetOutput("itemcount", "" + count);
-			ParseCustomField(ctx, E.GetRemarks());
+			ParseCustomField(ctx, invoice.GetRemarks());
         }
 
         /// <summary>
@@ -740,20 +740,20 @@ public class InvoiceBase : QBBase
         /// row with the header fields repeated; otherwise the values are only staged as # fields
         /// for the caller's single row.
         /// </summary>
-        private void PushRowLocal(RSBContext ctx, EInvoice E, bool emptyItems, String outCounter)
+        private void PushRowLocal(RSBContext ctx, EInvoice invoice, bool emptyItems, String outCounter)
         {
-            for (int i = 0; i < E.GetTaxCount(); i++)
+            for (int i = 0; i < invoice.GetTaxCount(); i++)
             {
-                ctx.SetOutput("transactionid#", E.GetTaxValue(i));
-                ctx.SetOutput("transactiondate#", E.GetTaxType(i));
-                ctx.SetOutput("transactionlinktype#", E.GetTaxRegion(i));
-                ctx.SetOutput("transactionreferencenumber#", E.GetTaxDate(i) ?? "");
-                ctx.SetOutput("transactiontype#", E.GetTaxNote(i) ?? "");
-                ctx.SetOutput("transactionamount#", E.GetTaxCategory(i));
+                ctx.SetOutput("transactionid#", invoice.GetTaxValue(i));
+                ctx.SetOutput("transactiondate#", invoice.GetTaxType(i));
+                ctx.SetOutput("transactionlinktype#", invoice.GetTaxRegion(i));
+                ctx.SetOutput("transactionreferencenumber#", invoice.GetTaxDate(i) ?? "");
+                ctx.SetOutput("transactiontype#", invoice.GetTaxNote(i) ?? "");
+                ctx.SetOutput("transactionamount#", invoice.GetTaxCategory(i));
 
                 if (emptyItems)
                 {
-                    PushTransactionLocal(ctx, E);
+                    PushTransactionLocal(ctx, invoice);
                     ctx.SetOutput("rows@next", outCounter);
                     ctx.PushItem();
                 }
@@ -764,56 +764,56 @@ public class InvoiceBase : QBBase
         /// Writes line items. A line with a group name expands into one row for the group itself,
         /// followed by one row per item inside the group. Otherwise the line is written as one row.
         /// </summary>
-        private void PushItemLocal(RSBContext ctx, EInvoice E, bool emptyItems, String outCounter)
+        private void PushItemLocal(RSBContext ctx, EInvoice invoice, bool emptyItems, String outCounter)
         {
-            for (int i = 0; i < E.GetLineCount(); i++)
+            for (int i = 0; i < invoice.GetLineCount(); i++)
             {
                 // lineitems in Invoice also contain ItemGroup information along with the regular line items.
-                ctx.SetOutput("itemid#", E.GetLineQuantity(i));
-                ctx.SetOutput("itemlineid#", E.GetLineText(i));
-                ctx.SetOutput("itemname#", E.GetLineUnit(i));
-                ctx.SetOutput("itemgroup#", E.GetLineWeight(i));
-                ctx.SetOutput("itemgroupid#", E.GetLineVolume(i));
+                ctx.SetOutput("itemid#", invoice.GetLineQuantity(i));
+                ctx.SetOutput("itemlineid#", invoice.GetLineText(i));
+                ctx.SetOutput("itemname#", invoice.GetLineUnit(i));
+                ctx.SetOutput("itemgroup#", invoice.GetLineWeight(i));
+                ctx.SetOutput("itemgroupid#", invoice.GetLineVolume(i));
 
-                ctx.SetOutput("itemquantity#", E.GetLineAmount(i));
-                ctx.SetOutput("itemrate#", E.GetLineDiscount(i));
-                ctx.SetOutput("itemdescription#", E.GetLineRate(i));
-                ctx.SetOutput("itemtaxcode#", E.GetLineCategory(i));
+                ctx.SetOutput("itemquantity#", invoice.GetLineAmount(i));
+                ctx.SetOutput("itemrate#", invoice.GetLineDiscount(i));
+                ctx.SetOutput("itemdescription#", invoice.GetLineRate(i));
+                ctx.SetOutput("itemtaxcode#", invoice.GetLineCategory(i));
 
-                ctx.SetOutput("itemtaxcodeid#", E.GetLineCharge(i));
-                ctx.SetOutput("itemunitofmeasure#", E.GetLineTaxCode(i));
-                ctx.SetOutput("itemratepercent#", E.GetLineNotes(i));
-                ctx.SetOutput("itemclass#", E.GetLineTotal(i));
-                ctx.SetOutput("itemclassid#", E.GetLineDate(i));
-                if (!StringHelper.IsNullOrEmpty(E.GetLineBasis(i))) ctx.SetOutput("itemservicedate#", E.GetLineBasis(i));
-                ctx.SetOutput("itemoverrideaccount#", E.GetLineSubtotal(i));
-                ctx.SetOutput("itemoverrideaccountid#", E.GetLineAllowance(i));
-                ctx.SetOutput("itemlinktotxnid#", E.GetLineCustom(i));
-                ctx.SetOutput("itemlinktotxnlineid#", E.GetLineComment(i));
-                ctx.SetOutput("itemother1#", E.GetLineTaxRate(i));
-                ctx.SetOutput("itemother2#", E.GetLineUnitPrice(i));
-                ctx.SetOutput("iteminventorysiteid#", E.TransformText("LineItems[" + i + "].InventorySiteId"));
-                ctx.SetOutput("iteminventorysitename#", E.TransformText("LineItems[" + i + "].InventorySiteName"));
-                ctx.SetOutput("itemserialnumber#", E.TransformText("LineItems[" + i + "].SerialNumber"));
-                ctx.SetOutput("itemlotnumber#", E.TransformText("LineItems[" + i + "].LotNumber"));
+                ctx.SetOutput("itemtaxcodeid#", invoice.GetLineCharge(i));
+                ctx.SetOutput("itemunitofmeasure#", invoice.GetLineTaxCode(i));
+                ctx.SetOutput("itemratepercent#", invoice.GetLineNotes(i));
+                ctx.SetOutput("itemclass#", invoice.GetLineTotal(i));
+                ctx.SetOutput("itemclassid#", invoice.GetLineDate(i));
+                if (!StringHelper.IsNullOrEmpty(invoice.GetLineBasis(i))) ctx.SetOutput("itemservicedate#", invoice.GetLineBasis(i));
+                ctx.SetOutput("itemoverrideaccount#", invoice.GetLineSubtotal(i));
+                ctx.SetOutput("itemoverrideaccountid#", invoice.GetLineAllowance(i));
+                ctx.SetOutput("itemlinktotxnid#", invoice.GetLineCustom(i));
+                ctx.SetOutput("itemlinktotxnlineid#", invoice.GetLineComment(i));
+                ctx.SetOutput("itemother1#", invoice.GetLineTaxRate(i));
+                ctx.SetOutput("itemother2#", invoice.GetLineUnitPrice(i));
+                ctx.SetOutput("iteminventorysiteid#", invoice.TransformText("LineItems[" + i + "].InventorySiteId"));
+                ctx.SetOutput("iteminventorysitename#", invoice.TransformText("LineItems[" + i + "].InventorySiteName"));
+                ctx.SetOutput("itemserialnumber#", invoice.TransformText("LineItems[" + i + "].SerialNumber"));
+                ctx.SetOutput("itemlotnumber#", invoice.TransformText("LineItems[" + i + "].LotNumber"));
 
                 // The group name decides whether the line is a group. A line with only a group id
                 // is written as a regular line here.
-                String grp = E.GetLineWeight(i);
+                String grp = invoice.GetLineWeight(i);
                 if (!StringHelper.IsNullOrEmpty(grp))
                 {
                     ELineItemGroups grps = new ELineItemGroups();
                     grps.SetGroupIndex(3);
-                    grps.CreateGroup(E.GetAttachmentName());
-                    grps.SetGroupTag(E.GetLineCode(i));
+                    grps.CreateGroup(invoice.GetAttachmentName());
+                    grps.SetGroupTag(invoice.GetLineCode(i));
                     // For a group row, the amount comes from the group object, not from the line's
                     // own amount field.
                     ctx.SetOutput("itemamount#", grps.GetGroupAlias());
-                    ctx.SetOutput("itemcustomfield#", GetItemCustomField(ctx, E.GetLineCode(i), true));
+                    ctx.SetOutput("itemcustomfield#", GetItemCustomField(ctx, invoice.GetLineCode(i), true));
 
                     if (emptyItems)
                     {
-                        PushTransactionLocal(ctx, E);
+                        PushTransactionLocal(ctx, invoice);
                         ctx.SetOutput("rows@next", outCounter);
                         ctx.PushItem();
                     }
@@ -839,15 +839,15 @@ public class InvoiceBase : QBBase
                         ctx.SetOutput("itemoverrideaccountid#", grps.GetItemStyle(j));
                         // Group members carry no link ids of their own, so the parent line's links
                         // are repeated on every member row.
-                        ctx.SetOutput("itemlinktotxnid#", E.GetLineCustom(i));
-                        ctx.SetOutput("itemlinktotxnlineid#", E.GetLineComment(i));
+                        ctx.SetOutput("itemlinktotxnid#", invoice.GetLineCustom(i));
+                        ctx.SetOutput("itemlinktotxnlineid#", invoice.GetLineComment(i));
                         ctx.SetOutput("itemother1#", grps.GetItemColor(j));
                         ctx.SetOutput("itemother2#", grps.GetItemSize(j));
                         ctx.SetOutput("itemcustomfield#", GetItemCustomField(ctx, grps.GetItemCaption(j)));
 
                         if (emptyItems)
                         {
-                            PushTransactionLocal(ctx, E);
+                            PushTransactionLocal(ctx, invoice);
                             ctx.SetOutput("rows@next", outCounter);
                             ctx.PushItem();
                         }
@@ -856,12 +856,12 @@ public class InvoiceBase : QBBase
                 }
                 else // a regular line item
                 {
-                    ctx.SetOutput("itemcustomfield#", GetItemCustomField(ctx, E.GetLineCode(i)));
-                    ctx.SetOutput("itemamount#", E.GetLineReference(i));
+                    ctx.SetOutput("itemcustomfield#", GetItemCustomField(ctx, invoice.GetLineCode(i)));
+                    ctx.SetOutput("itemamount#", invoice.GetLineReference(i));
 
                     if (emptyItems)
                     {
-                        PushTransactionLocal(ctx, E);
+                        PushTransactionLocal(ctx, invoice);
                         ctx.SetOutput("rows@next", outCounter);
                         ctx.PushItem();
                     }

@@ -157,7 +157,7 @@ namespace MelmeTro.QbOps
 		}
 
 
-		void GetInItemLines(RSBContext ctx, EItemReceipt E)
+		void GetInItemLines(RSBContext ctx, EItemReceipt itemReceipt)
 		{
 			string[] lineIds = null;//record the existing lineids.
 			LineItemGroupList lineItemGroup = new LineItemGroupList();
@@ -167,19 +167,19 @@ namespace MelmeTro.QbOps
 			{
 				// This snapshots the line ids that exist before any edit. The delete-absent pass
 				// goes by this snapshot, so later adds and removes on E do not change it.
-				lineIds = new String[E.GetSplitCount()];
-				for (int i = 0; i < E.GetSplitCount(); i++)
+				lineIds = new String[itemReceipt.GetSplitCount()];
+				for (int i = 0; i < itemReceipt.GetSplitCount(); i++)
 				{
-					lineIds[i] = E.GetSplitMemo(i);
+					lineIds[i] = itemReceipt.GetSplitMemo(i);
 					// Only existing lines with a non-empty value at this position are collected as
 					// line item groups. Each one is rebuilt from the footnote data and tagged with
 					// that line's category, so UpdateGroup can match request rows to it.
-					if (!StringHelper.IsNullOrEmpty(E.GetSplitLimit(i)))
+					if (!StringHelper.IsNullOrEmpty(itemReceipt.GetSplitLimit(i)))
 					{
 						ELineItemGroups l = new ELineItemGroups();
 						l.SetGroupIndex(0);
-						l.CreateGroup(E.GetFootnote());
-						l.SetGroupTag(E.GetSplitCategory(i));
+						l.CreateGroup(itemReceipt.GetFootnote());
+						l.SetGroupTag(itemReceipt.GetSplitCategory(i));
 						lineItemGroup.Add(l);
 					}
 				}
@@ -205,7 +205,7 @@ namespace MelmeTro.QbOps
 				}
 				// Add starts from an empty split list so that line index i maps to the i-th
 				// request row.
-				E.ClearSplits();
+				itemReceipt.ClearSplits();
 			}
 			string updatedLineIds = "";
 			for (int i = 0; i < inputCount; i++)
@@ -252,8 +252,8 @@ namespace MelmeTro.QbOps
 						// "-1" marks a line that does not exist yet. The new split is appended, so
 						// its index equals the count before AddSplit.
 						inputLineId = "-1";
-						lineIndex = E.GetSplitCount();
-						E.AddSplit();
+						lineIndex = itemReceipt.GetSplitCount();
+						itemReceipt.AddSplit();
 					}
 					else if (!StringHelper.IsNullOrEmpty(inputLineId))
 					{
@@ -263,9 +263,9 @@ namespace MelmeTro.QbOps
 						updatedLineIds += inputLineId + ",";
 
 						int j;
-						for (j = 0; j < E.GetSplitCount(); j++)
+						for (j = 0; j < itemReceipt.GetSplitCount(); j++)
 						{
-							if (inputLineId.Equals(E.GetSplitMemo(j)))
+							if (inputLineId.Equals(itemReceipt.GetSplitMemo(j)))
 							{
 								lineIndex = j;
 								break;
@@ -273,7 +273,7 @@ namespace MelmeTro.QbOps
 						}
 						// The loop only runs to the end when no current line matched, so an unknown
 						// line id fails the whole request.
-						if (j == E.GetSplitCount())
+						if (j == itemReceipt.GetSplitCount())
 						{
 							throw new ProviderException("The line item of lineid " + inputLineId + " can not be found.");
 						}
@@ -287,7 +287,7 @@ namespace MelmeTro.QbOps
 					// A deleted line gets no field values and no line id written back.
 					if (inputBehavior.ToUpper().Equals("DELETE"))
 					{
-						E.RemoveSplit(lineIndex);
+						itemReceipt.RemoveSplit(lineIndex);
 						continue;
 					}
 				
@@ -298,29 +298,29 @@ namespace MelmeTro.QbOps
 						// below. An empty string is not filled.
 						if (inputItemGroupName == null)
 						{
-							inputItemGroupName = E.GetSplitNumber(lineIndex);
+							inputItemGroupName = itemReceipt.GetSplitNumber(lineIndex);
 						}
 						if (inputItemGroupId == null)
 						{
-							inputItemGroupId = E.GetSplitLimit(lineIndex);
+							inputItemGroupId = itemReceipt.GetSplitLimit(lineIndex);
 						}
 						if (inputItemName == null)
 						{
-							inputItemName = E.GetSplitLabel(lineIndex);
+							inputItemName = itemReceipt.GetSplitLabel(lineIndex);
 						}
 						if (inputItemId == null)
 						{
-							inputItemId = E.GetSplitPayee(lineIndex);
+							inputItemId = itemReceipt.GetSplitPayee(lineIndex);
 						}
 						
 					}
 					// The line id is written back so the line keeps its identity. For new lines
 					// this stores the "-1" marker.
-					E.SetSplitMemo(lineIndex, inputLineId);
+					itemReceipt.SetSplitMemo(lineIndex, inputLineId);
 				}
 				else if (GetJobType() == JobType.ADD)
 				{
-					E.AddSplit();
+					itemReceipt.AddSplit();
 				}
 				bool isGroup = false;
 
@@ -339,96 +339,96 @@ namespace MelmeTro.QbOps
 				// below apply only to the branch chosen.
 				if (!StringHelper.IsNullOrEmpty(inputItemQuantity))
 				{
-					E.SetSplitNote(lineIndex, inputItemQuantity);
+					itemReceipt.SetSplitNote(lineIndex, inputItemQuantity);
 				}
 
 				if (IsPresent(inputItemUnitOfMeasure))
 				{
-					E.SetSplitPercent(lineIndex, inputItemUnitOfMeasure);
+					itemReceipt.SetSplitPercent(lineIndex, inputItemUnitOfMeasure);
 				}
 
 				if (isGroup)
 				{
 					if (!StringHelper.IsNullOrEmpty(inputItemGroupName))
 					{
-						E.SetSplitNumber(lineIndex, inputItemGroupName);
+						itemReceipt.SetSplitNumber(lineIndex, inputItemGroupName);
 					}
 
 					if (!StringHelper.IsNullOrEmpty(inputItemGroupId))
 					{
-						E.SetSplitLimit(lineIndex, inputItemGroupId);
+						itemReceipt.SetSplitLimit(lineIndex, inputItemGroupId);
 					}
 				}
 				else
 				{
 					if (!StringHelper.IsNullOrEmpty(inputItemName))
 					{
-						E.SetSplitLabel(lineIndex, inputItemName);
+						itemReceipt.SetSplitLabel(lineIndex, inputItemName);
 					}
 
 					if (!StringHelper.IsNullOrEmpty(inputItemId))
 					{
-						E.SetSplitPayee(lineIndex, inputItemId);
+						itemReceipt.SetSplitPayee(lineIndex, inputItemId);
 					}
 
 					if (IsPresent(inputItemDescription))
 					{
-						E.SetSplitDescription(lineIndex, inputItemDescription);
+						itemReceipt.SetSplitDescription(lineIndex, inputItemDescription);
 					}
 
 					if (!StringHelper.IsNullOrEmpty(inputItemCost))
 					{
-						E.SetSplitBalance(lineIndex, inputItemCost);
+						itemReceipt.SetSplitBalance(lineIndex, inputItemCost);
 					}
 
 					if (!StringHelper.IsNullOrEmpty(inputItemAmount))
 					{
-						E.SetSplitStatus(lineIndex, inputItemAmount);
+						itemReceipt.SetSplitStatus(lineIndex, inputItemAmount);
 					}
 
 					if (IsPresent(inputItemCustomer))
 					{
-						E.SetSplitTerm(lineIndex, inputItemCustomer);
+						itemReceipt.SetSplitTerm(lineIndex, inputItemCustomer);
 					}
 
 					if (IsPresent(inputItemCustomerid))
 					{
-						E.SetSplitRate(lineIndex, inputItemCustomerid);
+						itemReceipt.SetSplitRate(lineIndex, inputItemCustomerid);
 					}
 
 					if (IsPresent(inputItemClass))
 					{
-						E.SetSplitOwner(lineIndex, inputItemClass);
+						itemReceipt.SetSplitOwner(lineIndex, inputItemClass);
 					}
 
 					if (IsPresent(inputItemClassId))
 					{
-						E.SetSplitSource(lineIndex, inputItemClassId);
+						itemReceipt.SetSplitSource(lineIndex, inputItemClassId);
 					}
 
 					if (IsPresent(inputItemTaxcode))
 					{
-						E.SetSplitTarget(lineIndex, inputItemTaxcode);
+						itemReceipt.SetSplitTarget(lineIndex, inputItemTaxcode);
 					}
 
 					if (IsPresent(inputItemTaxcodeId))
 					{
-						E.SetSplitCurrency(lineIndex, inputItemTaxcodeId);
+						itemReceipt.SetSplitCurrency(lineIndex, inputItemTaxcodeId);
 					}
 
 					if (!StringHelper.IsNullOrEmpty(inputItemBillablestatus))
 					{
-						E.SetSplitOrder(lineIndex, BillableStatusMapper.ParseBillableStatus(inputItemBillablestatus));
+						itemReceipt.SetSplitOrder(lineIndex, BillableStatusMapper.ParseBillableStatus(inputItemBillablestatus));
 					}
 
 					if (IsPresent(inputItemOverrideaccount))
 					{
-						E.SetSplitTotal(lineIndex, inputItemOverrideaccount);
+						itemReceipt.SetSplitTotal(lineIndex, inputItemOverrideaccount);
 					}
 
 					if (IsPresent(inputItemOverrideaccountId))
 					{
-						E.SetSplitWeight(lineIndex, inputItemOverrideaccountId);
+						itemReceipt.SetSplitWeight(lineIndex, inputItemOverrideaccountId);
 					}
 				}//end isGroup
 
@@ -438,12 +438,12 @@ namespace MelmeTro.QbOps
 					double dOldQty = 0.0;
 					double dOldCost = 0.0;
 
-					dOldQty = ToDouble(E.GetSplitBalance(lineIndex));
-					dOldCost = ToDouble(E.GetSplitNote(lineIndex));
+					dOldQty = ToDouble(itemReceipt.GetSplitBalance(lineIndex));
+					dOldCost = ToDouble(itemReceipt.GetSplitNote(lineIndex));
 					if (dOldQty >= 0 && dOldCost >= 0)
 					{
 						//update the itemamount
-						E.SetSplitStatus(lineIndex, ToString(dOldQty * dOldCost));
+						itemReceipt.SetSplitStatus(lineIndex, ToString(dOldQty * dOldCost));
 					}
 
 				}
@@ -457,13 +457,13 @@ namespace MelmeTro.QbOps
 			{
 				for (int i = 0; i < lineItemGroup.GetCount(); i++)
 				{
-					int count = E.GetSplitCount();
+					int count = itemReceipt.GetSplitCount();
 					ELineItemGroups li = (ELineItemGroups)lineItemGroup.GetItem(i);
 					String lineid = li.GetGroupTitle();
 					if (lineid.Equals("-1"))
 					{
-						E.AddSplit();
-						E.SetSplitCategory(count, li.GetGroupTag());
+						itemReceipt.AddSplit();
+						itemReceipt.SetSplitCategory(count, li.GetGroupTag());
 					}
 					else
 					{
@@ -471,9 +471,9 @@ namespace MelmeTro.QbOps
 						updatedLineIds += lineid + ",";
 						for (int j = 0; j < count; j++)
 						{
-							if (lineid.Equals(E.GetSplitMemo(j)))
+							if (lineid.Equals(itemReceipt.GetSplitMemo(j)))
 							{
-								E.SetSplitCategory(j, li.GetGroupTag());
+								itemReceipt.SetSplitCategory(j, li.GetGroupTag());
 								break;
 							}
 						}
@@ -497,11 +497,11 @@ namespace MelmeTro.QbOps
 							// removal.
 							if (("," + updatedLineIds).IndexOf("," + lineId + ",") == -1)
 							{
-								for (int j = 0; j < E.GetSplitCount(); j++)
+								for (int j = 0; j < itemReceipt.GetSplitCount(); j++)
 								{
-									if (lineId.Equals(E.GetSplitMemo(j)))
+									if (lineId.Equals(itemReceipt.GetSplitMemo(j)))
 									{
-										E.RemoveSplit(j);
+										itemReceipt.RemoveSplit(j);
 										break;
 									}
 								}
@@ -511,26 +511,26 @@ namespace MelmeTro.QbOps
 				}
 				// When rows were sent but no item line is left, the flag is set so the item lines
 				// are cleared rather than left unchanged.
-				if (inputCount > 0 && E.GetSplitCount() == 0)
+				if (inputCount > 0 && itemReceipt.GetSplitCount() == 0)
 				{
-					E.Lookup("ClearItemLinesFlag=True");
+					itemReceipt.Lookup("ClearItemLinesFlag=True");
 				}
 			}
 		}
 
 
 
-		void GetInExpenseLine(RSBContext ctx, EItemReceipt E)
+		void GetInExpenseLine(RSBContext ctx, EItemReceipt itemReceipt)
 		{
 			string[] lineIds = null;//record the existing lineids.
 			int inputCount = 0;
 			if (GetJobType() == JobType.UPDATE)
 			{
 				// Expense line ids are snapshotted the same way, before any add or remove.
-				lineIds = new String[E.GetLineCount()];
-				for (int i = 0; i < E.GetLineCount(); i++)
+				lineIds = new String[itemReceipt.GetLineCount()];
+				for (int i = 0; i < itemReceipt.GetLineCount(); i++)
 				{
-					lineIds[i] = E.GetLineDate(i);
+					lineIds[i] = itemReceipt.GetLineDate(i);
 				}
 				// On update, the expense row count comes from the number of expensebehavior
 				// values.
@@ -550,7 +550,7 @@ namespace MelmeTro.QbOps
 						inputCount = inputItem.GetAttrCount(inputAttrs[i]);
 					}
 				}
-				E.ClearLines();
+				itemReceipt.ClearLines();
 			}
 
 			String updatedLineIds = "";
@@ -582,8 +582,8 @@ namespace MelmeTro.QbOps
 					{
 						// A new expense line is marked "-1" and appended at the end.
 						inputLineId = "-1";
-						lineIndex = E.GetLineCount();
-						E.AddLine();
+						lineIndex = itemReceipt.GetLineCount();
+						itemReceipt.AddLine();
 					}
 					else if (!StringHelper.IsNullOrEmpty(inputLineId))
 					{
@@ -591,16 +591,16 @@ namespace MelmeTro.QbOps
 						// deleteabsentlines.
 						updatedLineIds += inputLineId + ",";
 						int j;
-						for (j = 0; j < E.GetLineCount(); j++)
+						for (j = 0; j < itemReceipt.GetLineCount(); j++)
 						{
-							if (inputLineId.Equals(E.GetLineDate(j)))
+							if (inputLineId.Equals(itemReceipt.GetLineDate(j)))
 							{
 								lineIndex = j;
 								break;
 							}
 						}
 						// No current line matched, so the request fails.
-						if (j == E.GetLineCount())
+						if (j == itemReceipt.GetLineCount())
 						{
 							throw new ProviderException("The expense item of lineid " + inputLineId + " can not be found.");
 						}
@@ -611,73 +611,73 @@ namespace MelmeTro.QbOps
 					}
 					if (inputBehavior.ToUpper().Equals("DELETE"))
 					{
-						E.RemoveLine(lineIndex); //deletes the expense line instead of setting a flag.
+						itemReceipt.RemoveLine(lineIndex); //deletes the expense line instead of setting a flag.
 						continue;
 					}
 
 					// The line id is stored back so the line keeps its identity through the
 					// update.
-					E.SetLineDate(lineIndex, inputLineId);
+					itemReceipt.SetLineDate(lineIndex, inputLineId);
 				}
 				else if (GetJobType() == JobType.ADD)
 				{
-					E.AddLine();
+					itemReceipt.AddLine();
 				}
 
 				if (!StringHelper.IsNullOrEmpty(in_expenseaccount))
 				{
-					E.SetLineName(lineIndex, in_expenseaccount);
+					itemReceipt.SetLineName(lineIndex, in_expenseaccount);
 				}
 
 				if (!StringHelper.IsNullOrEmpty(in_expenseaccountid))
 				{
-					E.SetLineMemo(lineIndex, in_expenseaccountid);
+					itemReceipt.SetLineMemo(lineIndex, in_expenseaccountid);
 				}
 
 				if (IsPresent(in_expensememo))
 				{
-					E.SetLineUnit(lineIndex, in_expensememo);
+					itemReceipt.SetLineUnit(lineIndex, in_expensememo);
 				}
 
 				if (!StringHelper.IsNullOrEmpty(in_expenseamount))
 				{
-					E.SetLineCode(lineIndex, in_expenseamount);
+					itemReceipt.SetLineCode(lineIndex, in_expenseamount);
 				}
 
 				if (!StringHelper.IsNullOrEmpty(in_expensebillablestatus))
 				{
-					E.SetLineQuantity(lineIndex, BillableStatusMapper.ParseBillableStatus(in_expensebillablestatus));
+					itemReceipt.SetLineQuantity(lineIndex, BillableStatusMapper.ParseBillableStatus(in_expensebillablestatus));
 				}
 
 				if (IsPresent(in_expensecustomer))
 				{
-					E.SetLineReference(lineIndex, in_expensecustomer);
+					itemReceipt.SetLineReference(lineIndex, in_expensecustomer);
 				}
 
 				if (IsPresent(in_expensecustomerid))
 				{
-					E.SetLineAmount(lineIndex, in_expensecustomerid);
+					itemReceipt.SetLineAmount(lineIndex, in_expensecustomerid);
 				}
 
 				if (IsPresent(in_expenseclass))
 				{
-					E.SetLineAccount(lineIndex, in_expenseclass);
+					itemReceipt.SetLineAccount(lineIndex, in_expenseclass);
 				}
 
 				if (IsPresent(in_expenseclassid))
 				{
-					E.SetLineClass(lineIndex, in_expenseclassid);
+					itemReceipt.SetLineClass(lineIndex, in_expenseclassid);
 				}
 
 				if (IsPresent(in_expensetaxcode))
 				{
-					E.SetLinePrice(lineIndex, in_expensetaxcode);
+					itemReceipt.SetLinePrice(lineIndex, in_expensetaxcode);
 				}
 
 
 				if (IsPresent(in_expensetaxcodeid))
 				{
-					E.SetLineTax(lineIndex, in_expensetaxcodeid);
+					itemReceipt.SetLineTax(lineIndex, in_expensetaxcodeid);
 				}
 			}
 
@@ -694,11 +694,11 @@ namespace MelmeTro.QbOps
 						String lineId = lineIds[i];
 						if (("," + updatedLineIds).IndexOf("," + lineId + ",") == -1)
 						{
-							for (int j = 0; j < E.GetLineCount(); j++)
+							for (int j = 0; j < itemReceipt.GetLineCount(); j++)
 							{
-								if (lineId.Equals(E.GetLineDate(j)))
+								if (lineId.Equals(itemReceipt.GetLineDate(j)))
 								{
-									E.RemoveLine(j);
+									itemReceipt.RemoveLine(j);
 									break;
 								}
 							}
@@ -708,9 +708,9 @@ namespace MelmeTro.QbOps
 			}
 
 			// Rows were sent but no expense line remains, so the lines are cleared explicitly.
-			if (GetJobType() == JobType.UPDATE && inputCount > 0 && E.GetLineCount() == 0)
+			if (GetJobType() == JobType.UPDATE && inputCount > 0 && itemReceipt.GetLineCount() == 0)
 			{
-				E.Lookup("ClearExpenseLinesFlag=True");
+				itemReceipt.Lookup("ClearExpenseLinesFlag=True");
 			}
 		}
 
@@ -789,133 +789,133 @@ namespace MelmeTro.QbOps
 			}
 		}
 
-		void GetOutItemReceipt(RSBContext ctx, EItemReceipt E)
+		void GetOutItemReceipt(RSBContext ctx, EItemReceipt itemReceipt)
 		{
-			ctx.SetOutput("id", E.GetAlias());
-			ctx.SetOutput("referencenumber", E.GetSecondaryNote());
-			ctx.SetOutput("vendorname", E.GetSource());
-			ctx.SetOutput("vendorid", E.GetTag());
-			if (!StringHelper.IsNullOrEmpty(E.GetHint()))
+			ctx.SetOutput("id", itemReceipt.GetAlias());
+			ctx.SetOutput("referencenumber", itemReceipt.GetSecondaryNote());
+			ctx.SetOutput("vendorname", itemReceipt.GetSource());
+			ctx.SetOutput("vendorid", itemReceipt.GetTag());
+			if (!StringHelper.IsNullOrEmpty(itemReceipt.GetHint()))
 			{
-				ctx.SetOutput("date", E.GetHint());
+				ctx.SetOutput("date", itemReceipt.GetHint());
 			}
-			ctx.SetOutput("accountspayable", E.GetRefNumber());
-			ctx.SetOutput("accountspayableid", E.GetTxnDate());
-			ctx.SetOutput("amount", E.GetTxnId());
-			ctx.SetOutput("memo", E.GetNote());
-			ctx.SetOutput("exchangerate", E.Lookup("ExchangeRate"));
-			ctx.SetOutput("includelinkedtxns", E.GetPrinted() + "");
-			if (!StringHelper.IsNullOrEmpty(E.Lookup("TimeCreated")))
+			ctx.SetOutput("accountspayable", itemReceipt.GetRefNumber());
+			ctx.SetOutput("accountspayableid", itemReceipt.GetTxnDate());
+			ctx.SetOutput("amount", itemReceipt.GetTxnId());
+			ctx.SetOutput("memo", itemReceipt.GetNote());
+			ctx.SetOutput("exchangerate", itemReceipt.Lookup("ExchangeRate"));
+			ctx.SetOutput("includelinkedtxns", itemReceipt.GetPrinted() + "");
+			if (!StringHelper.IsNullOrEmpty(itemReceipt.Lookup("TimeCreated")))
 			{
-				ctx.SetOutput("timecreated", E.Lookup("TimeCreated"));
+				ctx.SetOutput("timecreated", itemReceipt.Lookup("TimeCreated"));
 			}
-			if (!StringHelper.IsNullOrEmpty(E.Lookup("TimeModified")))
+			if (!StringHelper.IsNullOrEmpty(itemReceipt.Lookup("TimeModified")))
 			{
-				ctx.SetOutput("timemodified", E.Lookup("TimeModified"));
+				ctx.SetOutput("timemodified", itemReceipt.Lookup("TimeModified"));
 			}
-			ctx.SetOutput("editsequence", E.Lookup("EditSequence"));
-			ctx.SetOutput("istaxincluded", E.Lookup("IsTaxIncluded"));
-			ctx.SetOutput("txnnumber", E.Lookup("TransactionNumber"));
+			ctx.SetOutput("editsequence", itemReceipt.Lookup("EditSequence"));
+			ctx.SetOutput("istaxincluded", itemReceipt.Lookup("IsTaxIncluded"));
+			ctx.SetOutput("txnnumber", itemReceipt.Lookup("TransactionNumber"));
 			// The linked transaction count is reported as transactioncount.
-			int count = E.GetTaxLineCount();
+			int count = itemReceipt.GetTaxLineCount();
 			ctx.SetOutput("transactioncount", count + "");
-			this.ParseCustomField(ctx, E.GetCustomField());
+			this.ParseCustomField(ctx, itemReceipt.GetCustomField());
 		}
 
-		void GetOutLinkedTxns(RSBContext ctx, EItemReceipt E, bool isOutput, String outCounter)
+		void GetOutLinkedTxns(RSBContext ctx, EItemReceipt itemReceipt, bool isOutput, String outCounter)
 		{
-			for (int i = 0; i < E.GetTaxLineCount(); i++)
+			for (int i = 0; i < itemReceipt.GetTaxLineCount(); i++)
 			{
-				ctx.SetOutput("transactionid#", E.GetTaxLineType(i));
-				if (!StringHelper.IsNullOrEmpty(E.GetTaxLineRate(i)))
+				ctx.SetOutput("transactionid#", itemReceipt.GetTaxLineType(i));
+				if (!StringHelper.IsNullOrEmpty(itemReceipt.GetTaxLineRate(i)))
 				{
-					ctx.SetOutput("transactiondate#", E.GetTaxLineRate(i));
+					ctx.SetOutput("transactiondate#", itemReceipt.GetTaxLineRate(i));
 				}
-				ctx.SetOutput("transactionlinktype#", E.GetTaxLineAmount(i));
-				ctx.SetOutput("transactionreferencenumber#", E.GetTaxLineCode(i));
-				ctx.SetOutput("transactiontype#", E.GetTaxLineLabel(i));
-				ctx.SetOutput("transactionamount#", E.GetTaxLineName(i));
+				ctx.SetOutput("transactionlinktype#", itemReceipt.GetTaxLineAmount(i));
+				ctx.SetOutput("transactionreferencenumber#", itemReceipt.GetTaxLineCode(i));
+				ctx.SetOutput("transactiontype#", itemReceipt.GetTaxLineLabel(i));
+				ctx.SetOutput("transactionamount#", itemReceipt.GetTaxLineName(i));
 				// In per-row mode the header is repeated on every row, because each pushed row
 				// stands alone.
 				if (isOutput)
 				{
-					GetOutItemReceipt(ctx, E);
+					GetOutItemReceipt(ctx, itemReceipt);
 					ctx.SetOutput("rows@next", outCounter);
 					ctx.PushItem();
 				}
 			}
 		}
 
-		void GetOutExpenseLines(RSBContext ctx, EItemReceipt E, bool isOutput, String outCounter)
+		void GetOutExpenseLines(RSBContext ctx, EItemReceipt itemReceipt, bool isOutput, String outCounter)
 		{
 			// The count is output before the rows so it is present even when there are no expense
 			// lines.
-			int count = E.GetLineCount();
+			int count = itemReceipt.GetLineCount();
 			ctx.SetOutput("expenseitemcount", count + "");
 			for (int i = 0; i < count; i++)
 			{
-				ctx.SetOutput("expensememo#", E.GetLineUnit(i));
-				ctx.SetOutput("expenseaccount#", E.GetLineName(i));
-				ctx.SetOutput("expenseaccountid#", E.GetLineMemo(i));
-				ctx.SetOutput("expenseamount#", E.GetLineCode(i));
-				ctx.SetOutput("expensebillablestatus#", BillableStatusMapper.FormatBillableStatus(E.GetLineQuantity(i)));
-				ctx.SetOutput("expensecustomer#", E.GetLineReference(i));
-				ctx.SetOutput("expensecustomerid#", E.GetLineAmount(i));
-				ctx.SetOutput("expenseclass#", E.GetLineAccount(i));
-				ctx.SetOutput("expenseclassid#", E.GetLineClass(i));
-				ctx.SetOutput("expensetaxcode#", E.GetLinePrice(i));
-				ctx.SetOutput("expensetaxcodeid#", E.GetLineTax(i));
-				ctx.SetOutput("expenselineid#", E.GetLineDate(i));
+				ctx.SetOutput("expensememo#", itemReceipt.GetLineUnit(i));
+				ctx.SetOutput("expenseaccount#", itemReceipt.GetLineName(i));
+				ctx.SetOutput("expenseaccountid#", itemReceipt.GetLineMemo(i));
+				ctx.SetOutput("expenseamount#", itemReceipt.GetLineCode(i));
+				ctx.SetOutput("expensebillablestatus#", BillableStatusMapper.FormatBillableStatus(itemReceipt.GetLineQuantity(i)));
+				ctx.SetOutput("expensecustomer#", itemReceipt.GetLineReference(i));
+				ctx.SetOutput("expensecustomerid#", itemReceipt.GetLineAmount(i));
+				ctx.SetOutput("expenseclass#", itemReceipt.GetLineAccount(i));
+				ctx.SetOutput("expenseclassid#", itemReceipt.GetLineClass(i));
+				ctx.SetOutput("expensetaxcode#", itemReceipt.GetLinePrice(i));
+				ctx.SetOutput("expensetaxcodeid#", itemReceipt.GetLineTax(i));
+				ctx.SetOutput("expenselineid#", itemReceipt.GetLineDate(i));
 				if (isOutput)
 				{
-					GetOutItemReceipt(ctx, E);
+					GetOutItemReceipt(ctx, itemReceipt);
 					ctx.SetOutput("rows@next", outCounter);
 					ctx.PushItem();
 				}
 			}
 		}
 
-		void GetOutItemLines(RSBContext ctx, EItemReceipt E, bool isOutput, String outCounter)
+		void GetOutItemLines(RSBContext ctx, EItemReceipt itemReceipt, bool isOutput, String outCounter)
 		{
-			int count = E.GetSplitCount();
+			int count = itemReceipt.GetSplitCount();
 			ctx.SetOutput("itemcount", count + "");
 			for (int i = 0; i < count; i++)
 			{
-				ctx.SetOutput("itemname#", E.GetSplitLabel(i));
-				ctx.SetOutput("itemid#", E.GetSplitPayee(i));
-				ctx.SetOutput("itemlineid#", E.GetSplitMemo(i));
-				ctx.SetOutput("itemgroup#", E.GetSplitNumber(i));
-				ctx.SetOutput("itemgroupid#", E.GetSplitLimit(i));
-				ctx.SetOutput("itemdescription#", E.GetSplitDescription(i));
-				ctx.SetOutput("itemquantity#", E.GetSplitNote(i));
-				ctx.SetOutput("itemtaxcode#", E.GetSplitTarget(i));
-				ctx.SetOutput("itemtaxcodeid#", E.GetSplitCurrency(i));
-				ctx.SetOutput("itemunitofmeasure#", E.GetSplitPercent(i));
-				ctx.SetOutput("itemoverrideaccount#", E.GetSplitTotal(i));
-				ctx.SetOutput("itemoverrideaccountid#", E.GetSplitWeight(i));
-				ctx.SetOutput("itemcost#", E.GetSplitBalance(i));
-				ctx.SetOutput("itemcustomer#", E.GetSplitTerm(i));
-				ctx.SetOutput("itemcustomerid#", E.GetSplitRate(i));
-				ctx.SetOutput("itemclass#", E.GetSplitOwner(i));
-				ctx.SetOutput("itemclassid#", E.GetSplitSource(i));
-				ctx.SetOutput("itembillablestatus#", BillableStatusMapper.FormatBillableStatus(E.GetSplitOrder(i)));
+				ctx.SetOutput("itemname#", itemReceipt.GetSplitLabel(i));
+				ctx.SetOutput("itemid#", itemReceipt.GetSplitPayee(i));
+				ctx.SetOutput("itemlineid#", itemReceipt.GetSplitMemo(i));
+				ctx.SetOutput("itemgroup#", itemReceipt.GetSplitNumber(i));
+				ctx.SetOutput("itemgroupid#", itemReceipt.GetSplitLimit(i));
+				ctx.SetOutput("itemdescription#", itemReceipt.GetSplitDescription(i));
+				ctx.SetOutput("itemquantity#", itemReceipt.GetSplitNote(i));
+				ctx.SetOutput("itemtaxcode#", itemReceipt.GetSplitTarget(i));
+				ctx.SetOutput("itemtaxcodeid#", itemReceipt.GetSplitCurrency(i));
+				ctx.SetOutput("itemunitofmeasure#", itemReceipt.GetSplitPercent(i));
+				ctx.SetOutput("itemoverrideaccount#", itemReceipt.GetSplitTotal(i));
+				ctx.SetOutput("itemoverrideaccountid#", itemReceipt.GetSplitWeight(i));
+				ctx.SetOutput("itemcost#", itemReceipt.GetSplitBalance(i));
+				ctx.SetOutput("itemcustomer#", itemReceipt.GetSplitTerm(i));
+				ctx.SetOutput("itemcustomerid#", itemReceipt.GetSplitRate(i));
+				ctx.SetOutput("itemclass#", itemReceipt.GetSplitOwner(i));
+				ctx.SetOutput("itemclassid#", itemReceipt.GetSplitSource(i));
+				ctx.SetOutput("itembillablestatus#", BillableStatusMapper.FormatBillableStatus(itemReceipt.GetSplitOrder(i)));
 
 
-				String itemGroupName = E.GetSplitNumber(i);
+				String itemGroupName = itemReceipt.GetSplitNumber(i);
 				// A line with a group name is rebuilt as a group. The group's own amount is output
 				// first, then one set of values per member item.
 				if (!StringHelper.IsNullOrEmpty(itemGroupName))
 				{//it is an item group
 					ELineItemGroups lig = new ELineItemGroups();
 					lig.SetGroupIndex(0);
-					lig.CreateGroup(E.GetFootnote());
-					lig.SetGroupTag(E.GetSplitCategory(i));
+					lig.CreateGroup(itemReceipt.GetFootnote());
+					lig.SetGroupTag(itemReceipt.GetSplitCategory(i));
 					ctx.SetOutput("itemamount#", lig.GetGroupAlias());
 
 					// In per-row mode the group itself gets a row before its members do.
 					if (isOutput)
 					{
-						GetOutItemReceipt(ctx, E);
+						GetOutItemReceipt(ctx, itemReceipt);
 						ctx.SetOutput("rows@next", outCounter);
 						ctx.PushItem();
 					}
@@ -943,7 +943,7 @@ namespace MelmeTro.QbOps
 						ctx.SetOutput("itembillablestatus#", BillableStatusMapper.FormatBillableStatus(lig.GetItemQuantity(j)));
 						if (isOutput)
 						{
-							GetOutItemReceipt(ctx, E);
+							GetOutItemReceipt(ctx, itemReceipt);
 							ctx.SetOutput("rows@next", outCounter);
 							ctx.PushItem();
 						}
@@ -955,10 +955,10 @@ namespace MelmeTro.QbOps
 				else
 				{//it is an item 
 					// A plain item line reports its stored amount directly.
-					ctx.SetOutput("itemamount#", E.GetSplitStatus(i));
+					ctx.SetOutput("itemamount#", itemReceipt.GetSplitStatus(i));
 					if (isOutput)
 					{
-						GetOutItemReceipt(ctx, E);
+						GetOutItemReceipt(ctx, itemReceipt);
 						ctx.SetOutput("rows@next", outCounter);
 						ctx.PushItem();
 					}
