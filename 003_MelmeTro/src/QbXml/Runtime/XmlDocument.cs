@@ -541,10 +541,6 @@ namespace QbXml.Transactions
         }
 
 
-        public string GetCurrentText()
-        {
-            return this.wy();
-        }
 
         /// <summary>Child elements of the current element.</summary>
         public ConnectionList ws()

@@ -275,7 +275,7 @@ namespace QbXml.Transactions
 			if (passedQBXMLDoc.HasPath("/[1]/DataExtRet/OwnerID") == true)
 			{
 				passedQBXMLDoc.wm("/[1]/DataExtRet/OwnerID");
-				ownerId = passedQBXMLDoc.GetCurrentText();
+				ownerId = passedQBXMLDoc.wy();
 			}
 			if ((ownerId != null) && (ownerId.Length > 0))
 			{
