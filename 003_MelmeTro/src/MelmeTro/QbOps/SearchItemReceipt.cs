@@ -29,7 +29,7 @@ namespace MelmeTro.QbOps
 				String qbVersion = ctx.GetInput("qbxmlversion");
 				String maxResult = ctx.GetInput("maxresults");
 				String sPageSize=ctx.GetInput("pagesize");
-				if (!StringHelper.IsEmptyOrNull(sPageSize))
+				if (!StringHelper.IsNullOrEmpty(sPageSize))
 					try
 					{
 						// Any parse failure is reported with one fixed message, so the caller sees
@@ -46,7 +46,7 @@ namespace MelmeTro.QbOps
 					pageSize = 0;
 				if (pageSize > 0 )
 				{
-					if (!StringHelper.IsEmptyOrNull(maxResult)) 
+					if (!StringHelper.IsNullOrEmpty(maxResult)) 
 						maxResultVal = (int) RSBUtils.GetAsLong(maxResult);
 					// The page size becomes the search limit only when maxresults does not already
 					// fit inside one page. With maxresults 10 and pagesize 50 no limit is set
@@ -58,11 +58,11 @@ namespace MelmeTro.QbOps
 				// Continuing needs all three: a next token, a guid, and that guid still open in
 				// the table. A token without an open connection, or an open guid without a token,
 				// is rejected.
-				if (!StringHelper.IsEmptyOrNull(next) && !StringHelper.IsEmptyOrNull(guid) && connectionTable.ContainsKey(guid))
+				if (!StringHelper.IsNullOrEmpty(next) && !StringHelper.IsNullOrEmpty(guid) && connectionTable.ContainsKey(guid))
 					performSearch = false;
-				else if (!StringHelper.IsEmptyOrNull(next))
+				else if (!StringHelper.IsNullOrEmpty(next))
 					throw new RSBException("500", "Unable to retrieve next page of results from a closed connection.");
-				else if (!StringHelper.IsEmptyOrNull(guid) && connectionTable.ContainsKey(guid))
+				else if (!StringHelper.IsNullOrEmpty(guid) && connectionTable.ContainsKey(guid))
 				    throw new RSBException("500", "Attempted to retrieve next page of results without a starting point.");
 				
 				if (performSearch)
@@ -89,9 +89,9 @@ namespace MelmeTro.QbOps
 					//TxnDate search input (Start & End dates)
 					String startDate = NormalizeDate(ctx.GetInput("startdate"));
 					String endDate = NormalizeDate(ctx.GetInput("enddate"));
-					if (!StringHelper.IsEmptyOrNull(ctx.GetInput("starttxndate")))
+					if (!StringHelper.IsNullOrEmpty(ctx.GetInput("starttxndate")))
 						startDate = NormalizeDate(ctx.GetInput("starttxndate"));
-					if (!StringHelper.IsEmptyOrNull(ctx.GetInput("endtxndate")))
+					if (!StringHelper.IsNullOrEmpty(ctx.GetInput("endtxndate")))
 						endDate = NormalizeDate(ctx.GetInput("endtxndate"));
 
 					//TimeModified search input (DateTimes)

@@ -28,7 +28,7 @@ namespace MelmeTro.QbOps
 				String qbVersion = ctx.GetInput("qbxmlversion");
 				String maxResult = ctx.GetInput("maxresults");
 				String sPageSize=ctx.GetInput("pagesize");
-				if (!StringHelper.IsEmptyOrNull(sPageSize))
+				if (!StringHelper.IsNullOrEmpty(sPageSize))
 					try
 					{
 						pageSize= (int)RSBUtils.GetAsLong(sPageSize);
@@ -42,7 +42,7 @@ namespace MelmeTro.QbOps
 					pageSize = 0;
 				if (pageSize > 0 )
 				{
-					if (!StringHelper.IsEmptyOrNull(maxResult)) 
+					if (!StringHelper.IsNullOrEmpty(maxResult)) 
 						maxResultVal = (int) RSBUtils.GetAsLong(maxResult);
 					// The page size caps the query only when maxresults is unset or larger than
 					// one page. For example, with maxresults 25 and pagesize 100 no cap is set
@@ -54,11 +54,11 @@ namespace MelmeTro.QbOps
 				// The guid must still be present in connectionTable for a next token to be
 				// honoured. Otherwise the request fails, or starts a fresh search when no token
 				// was given.
-				if (!StringHelper.IsEmptyOrNull(next) && !StringHelper.IsEmptyOrNull(guid) && connectionTable.ContainsKey(guid))
+				if (!StringHelper.IsNullOrEmpty(next) && !StringHelper.IsNullOrEmpty(guid) && connectionTable.ContainsKey(guid))
 					performSearch = false;
-				else if (!StringHelper.IsEmptyOrNull(next))
+				else if (!StringHelper.IsNullOrEmpty(next))
 					throw new RSBException("500", "Unable to retrieve next page of results from a closed connection.");
-				else if (!StringHelper.IsEmptyOrNull(guid) && connectionTable.ContainsKey(guid))
+				else if (!StringHelper.IsNullOrEmpty(guid) && connectionTable.ContainsKey(guid))
 				    throw new RSBException("500", "Attempted to retrieve next page of results without a starting point.");
 				
 				if (performSearch)
@@ -84,9 +84,9 @@ namespace MelmeTro.QbOps
 					//TxnDate search input (Start & End dates)
 					String startDate = NormalizeDate(ctx.GetInput("startdate"));
 					String endDate = NormalizeDate(ctx.GetInput("enddate"));
-					if (!StringHelper.IsEmptyOrNull(ctx.GetInput("starttxndate")))
+					if (!StringHelper.IsNullOrEmpty(ctx.GetInput("starttxndate")))
 						startDate = NormalizeDate(ctx.GetInput("starttxndate"));
-					if (!StringHelper.IsEmptyOrNull(ctx.GetInput("endtxndate")))
+					if (!StringHelper.IsNullOrEmpty(ctx.GetInput("endtxndate")))
 						endDate = NormalizeDate(ctx.GetInput("endtxndate"));
 
 					//TimeModified search input (DateTimes)

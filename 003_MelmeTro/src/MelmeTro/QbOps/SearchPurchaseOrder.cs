@@ -28,7 +28,7 @@ namespace MelmeTro.QbOps
 				String qbVersion = ctx.GetInput("qbxmlversion");
 				String maxResult = ctx.GetInput("maxresults");
 				String sPageSize=ctx.GetInput("pagesize");
-				if (!StringHelper.IsEmptyOrNull(sPageSize))
+				if (!StringHelper.IsNullOrEmpty(sPageSize))
 					try
 					{
 						pageSize= (int)RSBUtils.GetAsLong(sPageSize);
@@ -43,7 +43,7 @@ namespace MelmeTro.QbOps
 					pageSize = 0;
 				if (pageSize > 0 )
 				{
-					if (!StringHelper.IsEmptyOrNull(maxResult)) 
+					if (!StringHelper.IsNullOrEmpty(maxResult)) 
 						maxResultVal = (int) RSBUtils.GetAsLong(maxResult);
 					// Example: with pagesize 20 and no maxresults the search is limited to 20;
 					// with maxresults 5 no limit is set here and the loop below stops at 5.
@@ -53,11 +53,11 @@ namespace MelmeTro.QbOps
 				bool performSearch = true;
 				// Only a token paired with a guid that is still open continues a search.
 				// Mismatched inputs raise a 500 error before anything opens.
-				if (!StringHelper.IsEmptyOrNull(next) && !StringHelper.IsEmptyOrNull(guid) && connectionTable.ContainsKey(guid))
+				if (!StringHelper.IsNullOrEmpty(next) && !StringHelper.IsNullOrEmpty(guid) && connectionTable.ContainsKey(guid))
 					performSearch = false;
-				else if (!StringHelper.IsEmptyOrNull(next))
+				else if (!StringHelper.IsNullOrEmpty(next))
 					throw new RSBException("500", "Unable to retrieve next page of results from a closed connection.");
-				else if (!StringHelper.IsEmptyOrNull(guid) && connectionTable.ContainsKey(guid))
+				else if (!StringHelper.IsNullOrEmpty(guid) && connectionTable.ContainsKey(guid))
 				    throw new RSBException("500", "Attempted to retrieve next page of results without a starting point.");
 				
 				if (performSearch)
@@ -80,9 +80,9 @@ namespace MelmeTro.QbOps
 				//TxnDate search input (Start & End dates)
 					String startDate = NormalizeDate(ctx.GetInput("startdate"));
 					String endDate = NormalizeDate(ctx.GetInput("enddate"));
-					if (!StringHelper.IsEmptyOrNull(ctx.GetInput("starttxndate")))
+					if (!StringHelper.IsNullOrEmpty(ctx.GetInput("starttxndate")))
 						startDate = NormalizeDate(ctx.GetInput("starttxndate"));
-					if (!StringHelper.IsEmptyOrNull(ctx.GetInput("endtxndate")))
+					if (!StringHelper.IsNullOrEmpty(ctx.GetInput("endtxndate")))
 						endDate = NormalizeDate(ctx.GetInput("endtxndate"));
 
 					//TimeModified search input (DateTimes)

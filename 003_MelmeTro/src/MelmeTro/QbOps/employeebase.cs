@@ -145,7 +145,7 @@ namespace MelmeTro.QbOps
 				if (GetJobType() == QBBase.JobType.UpdateQBObject)
 				{
 
-					if(StringHelper.IsEmptyOrNull(b))
+					if(StringHelper.IsNullOrEmpty(b))
 						throw new ProviderException("The earningsbehavior must be specified for Update earnings.");
 		
 					if(b.ToUpper().Equals("ADD"))
@@ -156,7 +156,7 @@ namespace MelmeTro.QbOps
 					else
 					{
 						//If it is not an ADD, then an earnings id must be provided
-						if(!StringHelper.IsEmptyOrNull(id))
+						if(!StringHelper.IsNullOrEmpty(id))
 						{
 							int idn = -1;
 							try
@@ -181,7 +181,7 @@ namespace MelmeTro.QbOps
 				}
 				else if(GetJobType() == QBBase.JobType.AddQBObject)
 				{
-					if(StringHelper.IsEmptyOrNull(wn) && StringHelper.IsEmptyOrNull(wi))
+					if(StringHelper.IsNullOrEmpty(wn) && StringHelper.IsNullOrEmpty(wi))
 						throw new ProviderException("Either the earningswagename or the earningswageid must be provided.");
 
 					employee.AddItem();
@@ -190,9 +190,9 @@ namespace MelmeTro.QbOps
 					employee.SetEntryName(bi, r);
 				if (IsPresent(rp))
 					employee.SetEntryCode(bi,rp);
-				if(!StringHelper.IsEmptyOrNull(wi))
+				if(!StringHelper.IsNullOrEmpty(wi))
 					employee.SetEntryNote(bi,wi);
-				if(!StringHelper.IsEmptyOrNull(wn))
+				if(!StringHelper.IsNullOrEmpty(wn))
 					employee.SetEntryDate(bi,wn);
 			}
 
@@ -204,7 +204,7 @@ namespace MelmeTro.QbOps
 
 		protected internal void GetData(RSBContext ctx, EEmployee employee)
 		{
-			if (!StringHelper.IsEmptyOrNull(ctx.GetInput("name")))
+			if (!StringHelper.IsNullOrEmpty(ctx.GetInput("name")))
 				employee.SetTitle(ctx.GetInput("name"));
 
 			//Accountnumber
@@ -238,7 +238,7 @@ namespace MelmeTro.QbOps
 				employee.TransformEmployee("LastName="+ctx.GetInput("lastname"));
 
 			//Type
-			if (!StringHelper.IsEmptyOrNull(ctx.GetInput("employeetype")))
+			if (!StringHelper.IsNullOrEmpty(ctx.GetInput("employeetype")))
 			{
 				string etype = ctx.GetInput("employeetype");
 
@@ -256,7 +256,7 @@ namespace MelmeTro.QbOps
 			}
 
 			//Gender
-			if (!StringHelper.IsEmptyOrNull(ctx.GetInput("gender")))
+			if (!StringHelper.IsNullOrEmpty(ctx.GetInput("gender")))
 			{
 				string gtype = ctx.GetInput("gender");
 				if(gtype.Equals("gUnspecified"))
@@ -273,7 +273,7 @@ namespace MelmeTro.QbOps
 				employee.SetLocation(NormalizeDate(ctx.GetInput("hireddate")));
 
 			//IsActive
-			if (!StringHelper.IsEmptyOrNull(ctx.GetInput("isactive")))
+			if (!StringHelper.IsNullOrEmpty(ctx.GetInput("isactive")))
 				employee.SetIsActive(RSBUtils.GetAsBool(ctx.GetInput("isactive")));
 
 			//Notes
@@ -281,7 +281,7 @@ namespace MelmeTro.QbOps
 				employee.SetManager(ctx.GetInput("notes"));
 
 			//PayPeriod
-			if (!StringHelper.IsEmptyOrNull(ctx.GetInput("payperiod")))
+			if (!StringHelper.IsNullOrEmpty(ctx.GetInput("payperiod")))
 			{
 				string ppt = ctx.GetInput("payperiod");
 
@@ -346,7 +346,7 @@ namespace MelmeTro.QbOps
 				employee.TransformEmployee("BirthDate=" + NormalizeDate(ctx.GetInput("birthdate")));
 
 			//TimeDataForPaychecks
-			if (!StringHelper.IsEmptyOrNull(ctx.GetInput("timedataforpaychecks")))
+			if (!StringHelper.IsNullOrEmpty(ctx.GetInput("timedataforpaychecks")))
 			{
 				string tpc = ctx.GetInput("timedataforpaychecks");
 
@@ -364,7 +364,7 @@ namespace MelmeTro.QbOps
                 IsPresent(ctx.GetInput("sicktimeused")))
 			{
 				string accrualperiod = ctx.GetInput("sicktimeaccrualperiod");
-				if (!StringHelper.IsEmptyOrNull(accrualperiod))
+				if (!StringHelper.IsNullOrEmpty(accrualperiod))
 				{
 					if (accrualperiod.Equals("BeginningOfYear"))
 						employee.SetAddressNumber(1);
@@ -391,7 +391,7 @@ namespace MelmeTro.QbOps
 
 				//SicktimeYearlyReset
 				string syr = ctx.GetInput("sicktimeyearlyreset");
-				if (!StringHelper.IsEmptyOrNull(syr))
+				if (!StringHelper.IsNullOrEmpty(syr))
 					employee.SetAddressVerified(RSBUtils.GetAsBool(syr));
 			}
 
@@ -403,7 +403,7 @@ namespace MelmeTro.QbOps
                 IsPresent(ctx.GetInput("vacationtimeused")))
 			{
 				string accrualperiod = ctx.GetInput("vacationtimeaccrualperiod");
-				if (!StringHelper.IsEmptyOrNull(accrualperiod))
+				if (!StringHelper.IsNullOrEmpty(accrualperiod))
 				{
 					if(accrualperiod.Equals("BeginningOfYear"))
 						employee.SetReferenceNumber(1);
@@ -430,7 +430,7 @@ namespace MelmeTro.QbOps
 
 				//VacationTimeYearlyReset
 				string vr = ctx.GetInput("vacationtimeyearlyreset");
-				if (!StringHelper.IsEmptyOrNull(vr))
+				if (!StringHelper.IsNullOrEmpty(vr))
 					employee.SetReferenceActive(RSBUtils.GetAsBool(vr));
 			}
 
@@ -451,7 +451,7 @@ namespace MelmeTro.QbOps
 			for (int i = 0; i < count; i++)
 			{
 				string fieldName = ctx.GetInput("customfield_name", i);
-				if (StringHelper.IsEmptyOrNull(fieldName))
+				if (StringHelper.IsNullOrEmpty(fieldName))
 					continue;
 
 				string fieldValue = ctx.GetInput("customfield_value", i);
@@ -471,7 +471,7 @@ namespace MelmeTro.QbOps
 			LogResponse(ctx, employee);
 
 			string op = ctx.GetInput("outputitem");
-			if (!StringHelper.IsEmptyOrNull(op) && op.Equals("earnings"))
+			if (!StringHelper.IsNullOrEmpty(op) && op.Equals("earnings"))
 			{
 				FillEmployeeEarnings(ctx, employee, true);
 			}
@@ -489,7 +489,7 @@ namespace MelmeTro.QbOps
 			ctx.SetOutput("accountnumber", employee.GetFirstName());
 
 			//Name
-			if (!StringHelper.IsEmptyOrNull(employee.GetTitle()))
+			if (!StringHelper.IsNullOrEmpty(employee.GetTitle()))
 				ctx.SetOutput("name", employee.GetTitle());
 
 			ctx.SetOutput("salutation", employee.TransformEmployee("Salutation"));
@@ -541,7 +541,7 @@ namespace MelmeTro.QbOps
 			}
 
 			//HiredDate
-			if (!StringHelper.IsEmptyOrNull(employee.GetLocation()))
+			if (!StringHelper.IsNullOrEmpty(employee.GetLocation()))
 				ctx.SetOutput("hireddate", employee.GetLocation());
 
 			//IsActive
@@ -595,7 +595,7 @@ namespace MelmeTro.QbOps
 			ctx.SetOutput("id", employee.GetRegion());
 
 			//ReleasedDate
-			if (!StringHelper.IsEmptyOrNull(employee.GetShift()))
+			if (!StringHelper.IsNullOrEmpty(employee.GetShift()))
 				ctx.SetOutput("releaseddate", employee.GetShift());
 
 			//PrintAs
@@ -614,7 +614,7 @@ namespace MelmeTro.QbOps
 			ctx.SetOutput("fax", employee.TransformEmployee("Fax"));
 
 			//Birthdate
-			if (!StringHelper.IsEmptyOrNull(employee.TransformEmployee("BirthDate")))
+			if (!StringHelper.IsNullOrEmpty(employee.TransformEmployee("BirthDate")))
 				ctx.SetOutput("birthdate", employee.TransformEmployee("BirthDate"));
 
 			
@@ -631,10 +631,10 @@ namespace MelmeTro.QbOps
 					break;
 			}
 
-			if (!StringHelper.IsEmptyOrNull(employee.TransformEmployee("TimeCreated")))
+			if (!StringHelper.IsNullOrEmpty(employee.TransformEmployee("TimeCreated")))
 				ctx.SetOutput("timecreated", employee.TransformEmployee("TimeCreated"));
 
-			if (!StringHelper.IsEmptyOrNull(employee.TransformEmployee("TimeModified")))
+			if (!StringHelper.IsNullOrEmpty(employee.TransformEmployee("TimeModified")))
 				ctx.SetOutput("timemodified", employee.TransformEmployee("TimeModified"));
 
 			ctx.SetOutput("editsequence", employee.TransformEmployee("EditSequence"));
@@ -657,7 +657,7 @@ namespace MelmeTro.QbOps
 
 			ctx.SetOutput("sicktimemaximum", employee.GetAddressCountry());
 
-			if(!StringHelper.IsEmptyOrNull(employee.GetAddressStreet()))
+			if(!StringHelper.IsNullOrEmpty(employee.GetAddressStreet()))
 				ctx.SetOutput("sicktimeaccrualstartdate", employee.GetAddressStreet());
 
 			ctx.SetOutput("sicktimeyearlyreset", employee.GetAddressVerified()?"true":"false");
@@ -679,7 +679,7 @@ namespace MelmeTro.QbOps
 
 			ctx.SetOutput("vacationtimemaximum", employee.GetReferenceOwner());		
 			
-			if(!StringHelper.IsEmptyOrNull(employee.GetReferenceCode()))
+			if(!StringHelper.IsNullOrEmpty(employee.GetReferenceCode()))
 				ctx.SetOutput("vacationtimeaccrualstartdate", employee.GetReferenceCode());
 			
 			ctx.SetOutput("vacationtimeyearlyreset", employee.GetReferenceActive()?"true":"false");
@@ -709,10 +709,10 @@ namespace MelmeTro.QbOps
 		protected internal void LogRequest(RSBContext ctx, EEmployee eobj)
 		{
 			string logFile = ctx.GetInput("logfile");
-			if (!StringHelper.IsEmptyOrNull(logFile))
+			if (!StringHelper.IsNullOrEmpty(logFile))
 			{
 				string verb = ctx.GetInput("verbosity");
-				if (StringHelper.IsEmptyOrNull(verb))
+				if (StringHelper.IsNullOrEmpty(verb))
 					verb = "2";
 
 				string time = StringHelper.FormatDate(StringHelper.GetCurrentTime(), StringHelper.LogDateTimeFormat);
@@ -736,10 +736,10 @@ namespace MelmeTro.QbOps
 		protected internal void LogResponse(RSBContext ctx, EEmployee eobj)
 		{
 			string logFile = ctx.GetInput("logfile");
-			if (!StringHelper.IsEmptyOrNull(logFile))
+			if (!StringHelper.IsNullOrEmpty(logFile))
 			{
 				string verb = ctx.GetInput("verbosity");
-				if (StringHelper.IsEmptyOrNull(verb))
+				if (StringHelper.IsNullOrEmpty(verb))
 					verb = "2";
 
 				string time = StringHelper.FormatDate(StringHelper.GetCurrentTime(), StringHelper.LogDateTimeFormat);
@@ -752,7 +752,7 @@ namespace MelmeTro.QbOps
 		{
 			string recToFile = ctx.GetInput("recordtofile");
 
-			if (!StringHelper.IsEmptyOrNull(recToFile))
+			if (!StringHelper.IsNullOrEmpty(recToFile))
 				eobj.TransformEmployee(@"RecordToFile=""" + recToFile + @"""");
 		}
 	}

@@ -20,7 +20,6 @@ namespace QbXml.Transactions
 		public static bool isEmpty(string s) { return string.IsNullOrEmpty(s); }
 		public static bool IsNullOrEmpty(string s) { return string.IsNullOrEmpty(s); }
 		public static bool isNullOrEmpty(string s) { return string.IsNullOrEmpty(s); }
-		public static bool IsEmptyOrNull(string s) { return string.IsNullOrEmpty(s); }
 		public static bool IsNull(string s) { return string.IsNullOrEmpty(s); }
 		/// <summary>True when the value is empty; AddCheck sends the check when no writetofile path is given.</summary>
 		public static bool ParseBoolean(string s) { return string.IsNullOrEmpty(s); }
