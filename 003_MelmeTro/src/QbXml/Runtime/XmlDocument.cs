@@ -550,10 +550,6 @@ namespace QbXml.Transactions
             return this.CurrentElement.GetChildren();
         }
 
-        public ConnectionList GetChildElements()
-        {
-            return this.ws();
-        }
 
         public DepositLineCollection GetChildren()
         {

@@ -34,7 +34,7 @@ namespace QbXml.Transactions
 				OutXML.SetQbxmlMode(true);
 				OutXML.wP("<SubscribedServices>" + passedXML + "</SubscribedServices>");
 				OutXML.wm("/SubscribedServices");
-				ConnectionList forSubscribers = OutXML.GetChildElements();
+				ConnectionList forSubscribers = OutXML.ws();
 				int outer = 0;
 				while (outer < forSubscribers.GetCount())
 				{
