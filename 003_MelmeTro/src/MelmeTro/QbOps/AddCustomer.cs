@@ -69,7 +69,7 @@ namespace MelmeTro.QbOps
             {
                 // An empty or missing name is rejected before anything is set on the customer
                 // object, so no partial request is built or logged.
-                if (StringHelper.isEmpty(ctx.GetInput("name")))
+                if (StringHelper.IsNullOrEmpty(ctx.GetInput("name")))
                 {
                     throw new ProviderException("Customer name is missing.");
                 }
@@ -91,7 +91,7 @@ namespace MelmeTro.QbOps
                 // With writetofile empty, the request is sent and its result pushed as output.
                 // With it set, the full request text is only written to a file and nothing is
                 // sent.
-                if (StringHelper.isEmpty(ctx.GetInput("writetofile")))
+                if (StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
                 {
                     customer.migrateOut();
                     // Custom fields are applied after migrateOut and before the push, so they come

@@ -162,7 +162,7 @@ namespace MelmeTro.QbOps
                 {
                     // Every update line needs an explicit behavior. A missing one stops the whole
                     // operation, not just that line.
-                    if (StringHelper.isEmpty(item_behavior))
+                    if (StringHelper.IsNullOrEmpty(item_behavior))
                     {
                         throw new ProviderException("The item_behavior must be specified for Update items.");
                     }
@@ -178,7 +178,7 @@ namespace MelmeTro.QbOps
                     {
                         // Update and delete lines both need a line id found in the current list.
                         // An unknown id raises an error naming that id.
-                        if (!StringHelper.isEmpty(itemlineid))
+                        if (!StringHelper.IsNullOrEmpty(itemlineid))
                         {
                             // The line ids handled here are collected so the absent-line pass
                             // below can skip them.
@@ -223,23 +223,23 @@ namespace MelmeTro.QbOps
 
                 // Fields whose input is empty are left as they are. On an update this keeps the
                 // line's current value for that field.
-                if (!StringHelper.isEmpty(itemaccount))
+                if (!StringHelper.IsNullOrEmpty(itemaccount))
                 {
                     deposit.SetItemCode(index, itemaccount);
                 }
-                if (!StringHelper.isEmpty(itemaccountid))
+                if (!StringHelper.IsNullOrEmpty(itemaccountid))
                 {
                     deposit.SetItemName(index, itemaccountid);
                 }
-                if (!StringHelper.isEmpty(itemamount))
+                if (!StringHelper.IsNullOrEmpty(itemamount))
                 {
                     deposit.SetItemLabel(index, itemamount);
                 }
-                if (!StringHelper.isEmpty(itementityname))
+                if (!StringHelper.IsNullOrEmpty(itementityname))
                 {
                     deposit.SetItemType(index, itementityname);
                 }
-                if (!StringHelper.isEmpty(itementityid))
+                if (!StringHelper.IsNullOrEmpty(itementityid))
                 {
                     deposit.SetItemAmount(index, itementityid);
                 }
@@ -279,7 +279,7 @@ namespace MelmeTro.QbOps
             // With deleteabsentlines containing "depositlineitems" (case-insensitive), original
             // lines not listed in the request are removed. The current list is searched by
             // reference because earlier removals and additions may have moved positions.
-            if (GetJobType() == 1 && !StringHelper.isEmpty(ctx.GetInput("deleteabsentlines")))
+            if (GetJobType() == 1 && !StringHelper.IsNullOrEmpty(ctx.GetInput("deleteabsentlines")))
             {
                 string deleteLineItems = ctx.GetInput("deleteabsentlines").ToLower();
                 if (deleteLineItems.Contains("depositlineitems"))
@@ -325,7 +325,7 @@ namespace MelmeTro.QbOps
             // per line, and a deposit with no lines then gives no row.
             String outputitem = ctx.GetInput("outputitem");
             // the default output item is transaction
-            if (StringHelper.isEmpty(outputitem) || !outputitem.Equals("lineitem"))
+            if (StringHelper.IsNullOrEmpty(outputitem) || !outputitem.Equals("lineitem"))
             {
                 WriteToTransactionItem(ctx, deposit);
                 WriteToDepositLineItem(ctx, deposit, false, outCounter);
@@ -356,16 +356,16 @@ namespace MelmeTro.QbOps
             ctx.SetOutput("memo", deposit.GetBranchCode());
             ctx.SetOutput("totaldeposit", deposit.GetAccountType());
 
-            if (!StringHelper.isEmpty(deposit.GetCompanyName()))
+            if (!StringHelper.IsNullOrEmpty(deposit.GetCompanyName()))
             {
                 ctx.SetOutput("date", deposit.GetCompanyName());
             }
             ctx.SetOutput("txnnumber", deposit.TransformDeposit("TransactionNumber"));
-            if (!StringHelper.isEmpty(deposit.TransformDeposit("TimeCreated")))
+            if (!StringHelper.IsNullOrEmpty(deposit.TransformDeposit("TimeCreated")))
             {
                 ctx.SetOutput("timecreated", deposit.TransformDeposit("TimeCreated"));
             }
-            if (!StringHelper.isEmpty(deposit.TransformDeposit("TimeModified")))
+            if (!StringHelper.IsNullOrEmpty(deposit.TransformDeposit("TimeModified")))
             {
                 ctx.SetOutput("timemodified", deposit.TransformDeposit("TimeModified"));
             }
@@ -425,7 +425,7 @@ namespace MelmeTro.QbOps
             for (int i = 0; i < name_len; ++i)
             {
                 string cf_name = ctx.GetInput("customfield_name", i);
-                if (StringHelper.isEmpty(cf_name))
+                if (StringHelper.IsNullOrEmpty(cf_name))
                     continue;
 
                 string cf_value = ctx.GetInput("customfield_value", i);
@@ -447,10 +447,10 @@ namespace MelmeTro.QbOps
         protected internal void LogRequest(RSBContext ctx, nsoftware.InQB.EDeposit eobj)
         {
             string logfile = ctx.GetInput("logfile");
-            if (!StringHelper.isEmpty(logfile))
+            if (!StringHelper.IsNullOrEmpty(logfile))
             {
                 string verbosity = ctx.GetInput("verbosity");
-                if (StringHelper.isEmpty(verbosity))
+                if (StringHelper.IsNullOrEmpty(verbosity))
                 {
                     verbosity = "2";
                 }
@@ -477,10 +477,10 @@ namespace MelmeTro.QbOps
         protected internal void LogResponse(RSBContext ctx, nsoftware.InQB.EDeposit eobj)
         {
             string logfile = ctx.GetInput("logfile");
-            if (!StringHelper.isEmpty(logfile))
+            if (!StringHelper.IsNullOrEmpty(logfile))
             {
                 string verbosity = ctx.GetInput("verbosity");
-                if (StringHelper.isEmpty(verbosity))
+                if (StringHelper.IsNullOrEmpty(verbosity))
                 {
                     verbosity = "2";
                 }
@@ -548,7 +548,7 @@ namespace MelmeTro.QbOps
 
                 // With writetofile set, the full request is written to a file and nothing is sent
                 // or pushed as output.
-                if (StringHelper.isEmpty(ctx.GetInput("writetofile")))
+                if (StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
                 {
                     deposit.ResetDeposit();
                     UpdateCustomFields(ctx, deposit);

@@ -17,7 +17,6 @@ namespace QbXml.Transactions
 	{
 		#region Empty checks
 
-		public static bool isEmpty(string s) { return string.IsNullOrEmpty(s); }
 		public static bool IsNullOrEmpty(string s) { return string.IsNullOrEmpty(s); }
 		public static bool isNullOrEmpty(string s) { return string.IsNullOrEmpty(s); }
 		public static bool IsNull(string s) { return string.IsNullOrEmpty(s); }
