@@ -486,10 +486,6 @@ namespace QbXml.Transactions
             return this.Resolve(path, out resolved) != null;
         }
 
-        public bool HasPath(string path)
-        {
-            return this.HasXPath(path);
-        }
 
         /// <summary>The element at path, without moving the cursor; null when there is none.</summary>
         public XmlElement wh(string path)

@@ -272,7 +272,7 @@ namespace QbXml.Transactions
 		{
 			ownerId = "";
 			fileId = "";
-			if (passedQBXMLDoc.HasPath("/[1]/DataExtRet/OwnerID") == true)
+			if (passedQBXMLDoc.HasXPath("/[1]/DataExtRet/OwnerID") == true)
 			{
 				passedQBXMLDoc.wm("/[1]/DataExtRet/OwnerID");
 				ownerId = passedQBXMLDoc.wy();
