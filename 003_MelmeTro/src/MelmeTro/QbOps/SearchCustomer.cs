@@ -24,7 +24,7 @@ namespace MelmeTro.QbOps
 
             // Holds any failure so that the finally block can close the connection before
             // rethrowing it as a ProviderException.
-            Exception X = null;
+            Exception exceptionDuringSearch = null;
 			
 			nsoftware.InQB.EObjSearch vS = new nsoftware.InQB.EObjSearch();
             try{
@@ -264,15 +264,15 @@ namespace MelmeTro.QbOps
             } 
             catch (Exception e)
             {
-                X = e;
+                exceptionDuringSearch = e;
             }
             finally
             {
-                if (X != null){
+                if (exceptionDuringSearch != null){
                     // This overload takes no guid; whether it also removes the table entry depends
                     // on CloseQBConnection.
                     CloseQBConnection(ctx, vS);
-                    throw new ProviderException(StringHelper.ExceptionMsg(X));
+                    throw new ProviderException(StringHelper.ExceptionMsg(exceptionDuringSearch));
                 }
             }
         }

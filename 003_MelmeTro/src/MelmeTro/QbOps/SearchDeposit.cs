@@ -20,7 +20,7 @@ namespace MelmeTro.QbOps
             string SNextLoc = ctx.GetInput("rows@next");
             string SConnectionGuid = ctx.GetInput("connectionguid");
 
-            Exception X = null;
+            Exception exceptionDuringSearch = null;
 			
 			nsoftware.InQB.EObjSearch vS = new nsoftware.InQB.EObjSearch();
             try{
@@ -189,14 +189,14 @@ namespace MelmeTro.QbOps
             } 
             catch (Exception e)
             {
-                X = e;
+                exceptionDuringSearch = e;
             }
             finally
             {
-                if (X != null){
+                if (exceptionDuringSearch != null){
                     // Releases the connection before the error is rethrown as a ProviderException.
                     CloseQBConnection(ctx, vS);
-                    throw new ProviderException(StringHelper.ExceptionMsg(X));
+                    throw new ProviderException(StringHelper.ExceptionMsg(exceptionDuringSearch));
                 }
             }
         }
