@@ -52,7 +52,7 @@ namespace MelmeTro.QbOps
 				OpenQBConnection(ctx, customer);
 				// Only customername is checked here, even though Info also lists customerid; an
 				// empty name stops the order before anything is set on it.
-				if (StringHelper.isNullOrEmpty(ctx.GetInput("customername")))
+				if (StringHelper.IsNullOrEmpty(ctx.GetInput("customername")))
 				{
 					throw new ProviderException("Customer name is missing."); 
 				}
@@ -68,7 +68,7 @@ namespace MelmeTro.QbOps
 				LogRequest(ctx, soObj);
 				// Any non-empty writetofile value means the request is written out and nothing is
 				// committed, so custom fields and output are skipped.
-				if (!StringHelper.isNullOrEmpty(ctx.GetInput("writetofile")))
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile")))
 				{
 					// The full request must be generated before GetNotes is read for the file.
 					soObj.LookupCode("FullRequest=True");

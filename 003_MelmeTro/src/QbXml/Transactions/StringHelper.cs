@@ -18,7 +18,6 @@ namespace QbXml.Transactions
 		#region Empty checks
 
 		public static bool IsNullOrEmpty(string s) { return string.IsNullOrEmpty(s); }
-		public static bool isNullOrEmpty(string s) { return string.IsNullOrEmpty(s); }
 		public static bool IsNull(string s) { return string.IsNullOrEmpty(s); }
 		/// <summary>True when the value is empty; AddCheck sends the check when no writetofile path is given.</summary>
 		public static bool ParseBoolean(string s) { return string.IsNullOrEmpty(s); }
