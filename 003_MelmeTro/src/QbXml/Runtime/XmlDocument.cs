@@ -249,10 +249,6 @@ namespace QbXml.Transactions
             this.buildTree = value;
         }
 
-        public void ww(bool value)
-        {
-            this.fragmentMode = value;
-        }
 
         public void Clear()
         {

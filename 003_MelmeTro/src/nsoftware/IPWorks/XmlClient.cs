@@ -15,7 +15,7 @@ try {
 // NullReferenceException instead of IPWorksException.
 this.core = new QbXml.Transactions.xx(this, this);
 this.core.wR(true);
-this.core.ww(true);
+this.core.SetFragmentMode(true);
 this.core.wf(true);
 this.core.wm("");
 } catch (QbXml.Transactions.QbException ) {
