@@ -313,11 +313,11 @@ namespace MelmeTro.QbOps
 /// </summary>
 private void GetTitleRows(RSBContext ctx)
 {
-	string ih = GetXmlValue(GetReportPath() + "/NumColTitleRows");
-	int ih_ = 1;
+	string numColTitleRowsText = GetXmlValue(GetReportPath() + "/NumColTitleRows");
+	int numColTitleRows = 1;
 	try
 	{
-	    ih_ = RSBUtils.GetAsInt(ih);
+	    numColTitleRows = RSBUtils.GetAsInt(numColTitleRowsText);
 	}
 	catch (Exception){}	
 			
