@@ -579,10 +579,6 @@ namespace QbXml.Transactions
             return ((XmlAttribute)this.wO()[index]).GetName();
         }
 
-        public string GetAttributeName(int index)
-        {
-            return this.iL(index);
-        }
 
         public string iz(int index)
         {

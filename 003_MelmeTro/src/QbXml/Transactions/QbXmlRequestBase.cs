@@ -375,7 +375,7 @@ namespace QbXml.Transactions
 				// can later be read through "import-<name>" settings.
 				for (int i=0; i<myParser.GetAttributeCount(); i++)
 				{
-					this.importNames.Add(myParser.GetAttributeName(i));
+					this.importNames.Add(myParser.iL(i));
 					this.importValues.Add(myParser.GetAttributeValue(i));
 				}
 
@@ -576,7 +576,7 @@ namespace QbXml.Transactions
 					int count = Document.GetAttributeCount();
 					for (int i=0; i<count; ++i)
 					{
-						if (Document.GetAttributeName(i).Equals("messageSetStatusCode"))
+						if (Document.iL(i).Equals("messageSetStatusCode"))
 						{
 							failed = new QbStatusException(511, "The QBRequestId has been used previously for another request. Please use a different Id.");
 						}
