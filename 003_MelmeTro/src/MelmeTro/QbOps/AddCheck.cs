@@ -18,7 +18,7 @@ namespace MelmeTro.QbOps
 				// Inputs are read into eCheck before logging so the logged request carries them.
 				GetData(ctx, eCheck);
 				LogRequest(ctx, eCheck);
-				bool writeToFile = StringHelper.ParseBoolean(ctx.GetInput("writetofile"));
+				bool writeToFile = StringHelper.IsNullOrEmpty(ctx.GetInput("writetofile"));
 				if (writeToFile)
 				{
 					eCheck.ValidateSender();

@@ -19,8 +19,6 @@ namespace QbXml.Transactions
 
 		public static bool IsNullOrEmpty(string s) { return string.IsNullOrEmpty(s); }
 		public static bool IsNull(string s) { return string.IsNullOrEmpty(s); }
-		/// <summary>True when the value is empty; AddCheck sends the check when no writetofile path is given.</summary>
-		public static bool ParseBoolean(string s) { return string.IsNullOrEmpty(s); }
 		public static bool IsNullOrWhiteSpace(string s) { return string.IsNullOrWhiteSpace(s); }
 		public static bool isNullOrWhiteSpace(string s) { return string.IsNullOrWhiteSpace(s); }
 
