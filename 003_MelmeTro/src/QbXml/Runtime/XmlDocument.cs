@@ -585,10 +585,6 @@ namespace QbXml.Transactions
             return ((XmlAttribute)this.wO()[index]).GetValue();
         }
 
-        public string GetAttributeValue(int index)
-        {
-            return this.iz(index);
-        }
 
         /// <summary>Value of the named attribute of the current element; status 902 when absent.</summary>
         public string wE(string name)

@@ -376,7 +376,7 @@ namespace QbXml.Transactions
 				for (int i=0; i<myParser.GetAttributeCount(); i++)
 				{
 					this.importNames.Add(myParser.iL(i));
-					this.importValues.Add(myParser.GetAttributeValue(i));
+					this.importValues.Add(myParser.iz(i));
 				}
 
 				DepositLineCollection elements = myParser.GetChildren();
