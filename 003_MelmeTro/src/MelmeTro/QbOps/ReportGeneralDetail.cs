@@ -76,7 +76,7 @@ namespace MelmeTro.QbOps {
 		public void Exec(RSBContext rsbContext) {
 			
 			string reporttype = rsbContext.GetInput("reporttype");
-			if(!StringHelper.IsNull(reporttype)){
+			if(!StringHelper.IsNullOrEmpty(reporttype)){
 				reportType = GeneralDetailReportType.Parse(reporttype);
 			}
 			// This is replaced on every call, so the open balance date is always tied to the

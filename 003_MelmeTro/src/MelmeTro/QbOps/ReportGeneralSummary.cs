@@ -17,7 +17,7 @@ namespace MelmeTro.QbOps {
 		public void Exec(RSBContext rsbContext) {
 			
 			string reporttype = rsbContext.GetInput("reporttype");
-			if(!StringHelper.IsNull(reporttype)){
+			if(!StringHelper.IsNullOrEmpty(reporttype)){
 				reportType = GeneralSummaryReportType.Parse(reporttype);
 			}
 			

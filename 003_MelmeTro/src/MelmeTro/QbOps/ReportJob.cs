@@ -17,7 +17,7 @@ namespace MelmeTro.QbOps {
 		/// </summary>
 		public void Exec(RSBContext rsbContext) {
 			string reporttype = rsbContext.GetInput("reporttype");
-			if(!StringHelper.IsNull(reporttype)){
+			if(!StringHelper.IsNullOrEmpty(reporttype)){
 				reportType = JobReportType.Parse(reporttype);
 			}
 			SendRequest(rsbContext);

@@ -18,7 +18,6 @@ namespace QbXml.Transactions
 		#region Empty checks
 
 		public static bool IsNullOrEmpty(string s) { return string.IsNullOrEmpty(s); }
-		public static bool IsNull(string s) { return string.IsNullOrEmpty(s); }
 		public static bool IsNullOrWhiteSpace(string s) { return string.IsNullOrWhiteSpace(s); }
 		public static bool isNullOrWhiteSpace(string s) { return string.IsNullOrWhiteSpace(s); }
 
