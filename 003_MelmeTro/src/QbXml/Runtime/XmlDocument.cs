@@ -595,10 +595,6 @@ namespace QbXml.Transactions
             return value;
         }
 
-        public string GetAttribute(string name)
-        {
-            return this.wE(name);
-        }
 
         /// <summary>Parser options by name (such as CacheContent); all are accepted.</summary>
         protected internal override string ReadSetting(ConfigSource setting)

@@ -590,8 +590,8 @@ namespace QbXml.Transactions
 					// status 901.
 					Document.wm("/QBXML/QBXMLMsgsRs/[1]");
 
-					int statusCode = int.Parse(Document.GetAttribute("statusCode"));
-					failed = this.MapStatusException(statusCode, XmlTextCodec.Unescape(Document.GetAttribute("statusMessage")), op);
+					int statusCode = int.Parse(Document.wE("statusCode"));
+					failed = this.MapStatusException(statusCode, XmlTextCodec.Unescape(Document.wE("statusMessage")), op);
 					// A mapped error code of 0 means success, and the inner reply XML is returned.
 					if (failed.ReadErrorCode() == 0)
 					{
