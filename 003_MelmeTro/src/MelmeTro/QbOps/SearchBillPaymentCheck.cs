@@ -68,7 +68,7 @@ namespace MelmeTro.QbOps
                 string qbxmlVersion = ctx.GetInput("qbxmlversion");
                 string maxResultsString = ctx.GetInput("maxresults");
                 string pageSizeString = ctx.GetInput("pagesize");
-                if (!StringHelper.isNullOrWhiteSpace(pageSizeString))
+                if (!StringHelper.IsNullOrWhiteSpace(pageSizeString))
                 {
                     try
                     {
@@ -95,7 +95,7 @@ namespace MelmeTro.QbOps
                 if (pageSize > 0)
                 {
                     //If pagesize > 0, check for maxresults:
-                    if (!StringHelper.isNullOrWhiteSpace(maxResultsString))
+                    if (!StringHelper.IsNullOrWhiteSpace(maxResultsString))
                     {
                         // maxresults is only parsed when paging is on. Without paging it stays 0
                         // here, and the raw string still reaches SearchTx.
@@ -116,7 +116,7 @@ namespace MelmeTro.QbOps
                 bool doSearch = true;
 
                 //Determine whether we're being called to see the next page of results or starting anew.
-                if (!StringHelper.isNullOrWhiteSpace(nextResultToken) && !StringHelper.isNullOrWhiteSpace(connectionGuid)
+                if (!StringHelper.IsNullOrWhiteSpace(nextResultToken) && !StringHelper.IsNullOrWhiteSpace(connectionGuid)
                         && connectionTable.ContainsKey(connectionGuid))
                 {
                     // Continuing requires a token, a guid, and a stored search. If any one of
@@ -127,11 +127,11 @@ namespace MelmeTro.QbOps
                 {
                     // A token whose guid has no stored search means the earlier search was already
                     // closed, and it is reported as an error.
-                    if (!StringHelper.isNullOrWhiteSpace(nextResultToken))
+                    if (!StringHelper.IsNullOrWhiteSpace(nextResultToken))
                         throw new RSBException("500", "Unable to retrieve next page of results from a closed connection.");
                     // A known guid with no token is rejected, so a live search is never restarted
                     // under the same key.
-                    if (!StringHelper.isNullOrWhiteSpace(connectionGuid) && connectionTable.ContainsKey(connectionGuid))
+                    if (!StringHelper.IsNullOrWhiteSpace(connectionGuid) && connectionTable.ContainsKey(connectionGuid))
                         throw new RSBException("500", "Attempted to retrieve next page of results without a starting point.");
                 }
 
@@ -159,9 +159,9 @@ namespace MelmeTro.QbOps
                     string refNumber = ctx.GetInput("referencenumber");
                     string sDate = NormalizeDate(ctx.GetInput("startdate"));
                     string eDate = NormalizeDate(ctx.GetInput("enddate"));
-                    if (!StringHelper.isNullOrWhiteSpace(ctx.GetInput("starttxndate")))
+                    if (!StringHelper.IsNullOrWhiteSpace(ctx.GetInput("starttxndate")))
                         sDate = NormalizeDate(ctx.GetInput("starttxndate"));
-                    if (!StringHelper.isNullOrWhiteSpace(ctx.GetInput("endtxndate")))
+                    if (!StringHelper.IsNullOrWhiteSpace(ctx.GetInput("endtxndate")))
                         eDate = NormalizeDate(ctx.GetInput("endtxndate"));
 
                     string modFromDate = NormalizeDateTime(ctx, ctx.GetInput("startmodifieddate"));

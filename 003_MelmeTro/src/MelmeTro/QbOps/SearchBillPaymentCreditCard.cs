@@ -58,7 +58,7 @@ namespace MelmeTro.QbOps {
                 string qbxmlVersion = ctx.GetInput("qbxmlversion");
                 string maxResultsString = ctx.GetInput("maxresults");
                 string pageSizeString = ctx.GetInput("pagesize");
-                if (!StringHelper.isNullOrWhiteSpace(pageSizeString)) {
+                if (!StringHelper.IsNullOrWhiteSpace(pageSizeString)) {
                     try {
                         // The parsed value is cast to int, so an out-of-range pagesize wraps
                         // instead of being rejected.
@@ -78,7 +78,7 @@ namespace MelmeTro.QbOps {
                 //If pagesize <= 0, max results are returned and you get them all. Woo.
                 if (pageSize > 0) {
                     //If pagesize > 0, check for maxresults:
-                    if (!StringHelper.isNullOrWhiteSpace(maxResultsString)) {
+                    if (!StringHelper.IsNullOrWhiteSpace(maxResultsString)) {
                         maxResults = (int)MelmeTro.RSBUtils.GetAsLong(maxResultsString);
                     }
 
@@ -94,16 +94,16 @@ namespace MelmeTro.QbOps {
                 bool doSearch = true;
 
                 //Determine whether we're being called to see the next page of results or starting anew.
-                if (!StringHelper.isNullOrWhiteSpace(nextResultToken) && !StringHelper.isNullOrWhiteSpace(connectionGuid)
+                if (!StringHelper.IsNullOrWhiteSpace(nextResultToken) && !StringHelper.IsNullOrWhiteSpace(connectionGuid)
                         && connectionTable.ContainsKey(connectionGuid)) {
                     // Continuing needs a token, a guid, and a stored search all at once. Partial
                     // combinations are rejected below.
                     doSearch = false;
                 } else {
-                    if (!StringHelper.isNullOrWhiteSpace(nextResultToken))
+                    if (!StringHelper.IsNullOrWhiteSpace(nextResultToken))
                         throw new RSBException("500", "Unable to retrieve next page of results from a closed connection.");
                     // A known guid with no token is rejected, so a live search is not overwritten.
-                    if (!StringHelper.isNullOrWhiteSpace(connectionGuid) && connectionTable.ContainsKey(connectionGuid))
+                    if (!StringHelper.IsNullOrWhiteSpace(connectionGuid) && connectionTable.ContainsKey(connectionGuid))
                         throw new RSBException("500", "Attempted to retrieve next page of results without a starting point.");
                 }
 
@@ -128,9 +128,9 @@ namespace MelmeTro.QbOps {
                     string refNumber = ctx.GetInput("referencenumber");
                     string sDate = NormalizeDate(ctx.GetInput("startdate"));
                     string eDate = NormalizeDate(ctx.GetInput("enddate"));
-                    if (!StringHelper.isNullOrWhiteSpace(ctx.GetInput("starttxndate")))
+                    if (!StringHelper.IsNullOrWhiteSpace(ctx.GetInput("starttxndate")))
                         sDate = NormalizeDate(ctx.GetInput("starttxndate"));
-                    if (!StringHelper.isNullOrWhiteSpace(ctx.GetInput("endtxndate")))
+                    if (!StringHelper.IsNullOrWhiteSpace(ctx.GetInput("endtxndate")))
                         eDate = NormalizeDate(ctx.GetInput("endtxndate"));
 
                     string modFromDate = NormalizeDateTime(ctx, ctx.GetInput("startmodifieddate"));

@@ -29,7 +29,7 @@ namespace MelmeTro.QbOps
                 string qbxmlVersion = ctx.GetInput("qbxmlversion");
                 string maxResultsString = ctx.GetInput("maxresults");
                 string pageSizeString = ctx.GetInput("pagesize");
-                if (!StringHelper.isNullOrWhiteSpace(pageSizeString))
+                if (!StringHelper.IsNullOrWhiteSpace(pageSizeString))
                 {
                     try
                     {
@@ -54,7 +54,7 @@ namespace MelmeTro.QbOps
                 if (pageSize > 0)
                 {
                     //If pagesize > 0, check for maxresults:
-                    if (!StringHelper.isNullOrWhiteSpace(maxResultsString))
+                    if (!StringHelper.IsNullOrWhiteSpace(maxResultsString))
                     {
                         maxResults = (int)RSBUtils.GetAsLong(maxResultsString);
                     }
@@ -71,7 +71,7 @@ namespace MelmeTro.QbOps
                 bool doSearch = true;
 
                 //Determine whether we're being called to see the next page of results or starting anew.
-                if (!StringHelper.isNullOrWhiteSpace(nextResultToken) && !StringHelper.isNullOrWhiteSpace(connectionGuid)
+                if (!StringHelper.IsNullOrWhiteSpace(nextResultToken) && !StringHelper.IsNullOrWhiteSpace(connectionGuid)
                         && connectionTable.ContainsKey(connectionGuid))
                 {
                     // A continuation needs a token, a guid, and a stored search all together.
@@ -79,10 +79,10 @@ namespace MelmeTro.QbOps
                 }
                 else
                 {
-                    if (!StringHelper.isNullOrWhiteSpace(nextResultToken))
+                    if (!StringHelper.IsNullOrWhiteSpace(nextResultToken))
                         throw new RSBException("500", "Unable to retrieve next page of results from a closed connection.");
                     // A known guid without a token is rejected, so a live search is not replaced.
-                    if (!StringHelper.isNullOrWhiteSpace(connectionGuid) && connectionTable.ContainsKey(connectionGuid))
+                    if (!StringHelper.IsNullOrWhiteSpace(connectionGuid) && connectionTable.ContainsKey(connectionGuid))
                         throw new RSBException("500", "Attempted to retrieve next page of results without a starting point.");
                 }
 
@@ -108,9 +108,9 @@ namespace MelmeTro.QbOps
                     string acctId = ctx.GetInput("accountid");
                     string sDate = NormalizeDate(ctx.GetInput("startdate"));
                     string eDate = NormalizeDate(ctx.GetInput("enddate"));
-                    if (!StringHelper.isNullOrWhiteSpace(ctx.GetInput("starttxndate")))
+                    if (!StringHelper.IsNullOrWhiteSpace(ctx.GetInput("starttxndate")))
                         sDate = NormalizeDate(ctx.GetInput("starttxndate"));
-                    if (!StringHelper.isNullOrWhiteSpace(ctx.GetInput("endtxndate")))
+                    if (!StringHelper.IsNullOrWhiteSpace(ctx.GetInput("endtxndate")))
                         eDate = NormalizeDate(ctx.GetInput("endtxndate"));
                     string modFromDate = NormalizeDateTime(ctx, ctx.GetInput("startmodifieddate"));
                     string modToDate = NormalizeDateTime(ctx, ctx.GetInput("endmodifieddate"));

@@ -19,7 +19,6 @@ namespace QbXml.Transactions
 
 		public static bool IsNullOrEmpty(string s) { return string.IsNullOrEmpty(s); }
 		public static bool IsNullOrWhiteSpace(string s) { return string.IsNullOrWhiteSpace(s); }
-		public static bool isNullOrWhiteSpace(string s) { return string.IsNullOrWhiteSpace(s); }
 
 		#endregion
 
