@@ -106,8 +106,8 @@ namespace QbXml.Transactions
                 return;
             XmlTextCodec codec = new XmlTextCodec();
             codec.SetLenient(true);
-            codec.wP("<Dummy>" + xml + "</Dummy>");
-            codec.wm("/[1]");
+            codec.Parse("<Dummy>" + xml + "</Dummy>");
+            codec.SelectPath("/[1]");
             XmlElement root = codec.Current;
             ConnectionList children = root.GetChildren();
             if (children.Count == 1 && this.FindField(((XmlElement)children[0]).GetName()) == null && ((XmlElement)children[0]).GetSize() > 0)

@@ -208,7 +208,7 @@ namespace QbXml.Transactions
     /// </summary>
     internal class QbResponseDocument : Constants
     {
-        protected internal XmlElement w;
+        protected internal XmlElement Root;
         protected internal XmlElement CurrentElement;
         private string currentPath = "";
         private readonly XmlHandlerBase handler;
@@ -232,7 +232,7 @@ namespace QbXml.Transactions
         /// <summary>Drops the parsed document.</summary>
         public void wf()
         {
-            this.w = null;
+            this.Root = null;
             this.CurrentElement = null;
             this.currentPath = "";
         }
@@ -278,7 +278,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// Parses the text; the cursor is then on the first top-level element.
         /// </summary>
-        public void wP(string xml)
+        public void Parse(string xml)
         {
             XmlElement document = new XmlElement("#document", "");
             XmlReaderSettings settings = new XmlReaderSettings();
@@ -288,7 +288,7 @@ namespace QbXml.Transactions
             settings.IgnoreProcessingInstructions = true;
             settings.XmlResolver = null;
             XmlElement current = document;
-            this.w = document;
+            this.Root = document;
             try
             {
                 using (XmlReader reader = XmlReader.Create(new StringReader(xml == null ? "" : xml), settings))
@@ -365,7 +365,7 @@ namespace QbXml.Transactions
         private XmlElement Resolve(string path, out string resolvedPath)
         {
             resolvedPath = this.currentPath;
-            if (this.w == null)
+            if (this.Root == null)
                 return null;
             if (path == null)
                 path = "";
@@ -373,13 +373,13 @@ namespace QbXml.Transactions
             string nodePath;
             if (path.StartsWith("/"))
             {
-                node = this.w;
+                node = this.Root;
                 nodePath = "";
                 if (path.Trim('/').Length == 0)
                 {
-                    if (this.w.Children.Count == 0)
+                    if (this.Root.Children.Count == 0)
                         return null;
-                    XmlElement top = (XmlElement)this.w.Children[0];
+                    XmlElement top = (XmlElement)this.Root.Children[0];
                     resolvedPath = "/" + top.GetName();
                     return top;
                 }
@@ -399,7 +399,7 @@ namespace QbXml.Transactions
                     continue;
                 if (part.Equals(".."))
                 {
-                    if (node.Parent != null && node.Parent != this.w)
+                    if (node.Parent != null && node.Parent != this.Root)
                     {
                         node = node.Parent;
                         int cut = nodePath.LastIndexOf('/');
@@ -443,16 +443,16 @@ namespace QbXml.Transactions
                 node = found;
                 nodePath = nodePath + "/" + part;
             }
-            if (node == this.w)
+            if (node == this.Root)
                 return null;
             resolvedPath = nodePath;
             return node;
         }
 
         /// <summary>Moves the cursor; an unknown path raises status 902.</summary>
-        public void wm(string path)
+        public void SelectPath(string path)
         {
-            if (this.w == null && (path == null || path.Length == 0))
+            if (this.Root == null && (path == null || path.Length == 0))
                 return;
             string resolved;
             XmlElement node = this.Resolve(path, out resolved);
@@ -484,7 +484,7 @@ namespace QbXml.Transactions
 
 
         /// <summary>The element at path, without moving the cursor; null when there is none.</summary>
-        public XmlElement wh(string path)
+        public XmlElement FindElement(string path)
         {
             string resolved;
             return this.Resolve(path, out resolved);
@@ -508,13 +508,13 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Name of the current element.</summary>
-        public string wb()
+        public string GetElementName()
         {
             return this.Cursor().GetName();
         }
 
         /// <summary>XML of the current element.</summary>
-        public string wJ()
+        public string GetElementXml()
         {
             return this.Cursor().GetOuterXml();
         }
@@ -527,7 +527,7 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Text of the current element.</summary>
-        public string wy()
+        public string GetText()
         {
             return this.Cursor().GetText();
         }
@@ -535,7 +535,7 @@ namespace QbXml.Transactions
 
 
         /// <summary>Child elements of the current element.</summary>
-        public ConnectionList ws()
+        public ConnectionList GetChildElements()
         {
             if (this.CurrentElement == null)
                 return new ConnectionList();
@@ -546,17 +546,17 @@ namespace QbXml.Transactions
         public DepositLineCollection GetChildren()
         {
             DepositLineCollection list = new DepositLineCollection();
-            list.AddRange(this.ws());
+            list.AddRange(this.GetChildElements());
             return list;
         }
 
         public int GetChildCount()
         {
-            return this.ws().Count;
+            return this.GetChildElements().Count;
         }
 
         /// <summary>Attributes of the current element.</summary>
-        public ConnectionList wO()
+        public ConnectionList GetAttributes()
         {
             if (this.CurrentElement == null)
                 return new ConnectionList();
@@ -566,7 +566,7 @@ namespace QbXml.Transactions
         /// <summary>Number of attributes of the current element.</summary>
         public int wt()
         {
-            return this.wO().Count;
+            return this.GetAttributes().Count;
         }
 
         public int GetAttributeCount()
@@ -574,20 +574,20 @@ namespace QbXml.Transactions
             return this.wt();
         }
 
-        public string iL(int index)
+        public string GetAttributeName(int index)
         {
-            return ((XmlAttribute)this.wO()[index]).GetName();
+            return ((XmlAttribute)this.GetAttributes()[index]).GetName();
         }
 
 
-        public string iz(int index)
+        public string GetAttributeValue(int index)
         {
-            return ((XmlAttribute)this.wO()[index]).GetValue();
+            return ((XmlAttribute)this.GetAttributes()[index]).GetValue();
         }
 
 
         /// <summary>Value of the named attribute of the current element; status 902 when absent.</summary>
-        public string wE(string name)
+        public string GetAttribute(string name)
         {
             string value = this.Cursor().GetAttribute(name);
             if (value == null)

@@ -314,15 +314,15 @@ namespace QbXml.Transactions
                 {
                     // With wrap set, the fragment is a list of child elements, so it is wrapped in
                     // one root to be parsed; otherwise its first element is the root.
-                    reader.wP("<Dummy>" + xml + "</Dummy>");
-                    reader.wm("/Dummy");
+                    reader.Parse("<Dummy>" + xml + "</Dummy>");
+                    reader.SelectPath("/Dummy");
                 }
                 else
                 {
-                    reader.wP(xml);
-                    reader.wm("/[1]");
+                    reader.Parse(xml);
+                    reader.SelectPath("/[1]");
                 }
-                nodes = reader.ws();
+                nodes = reader.GetChildElements();
                 int count = nodes.Rh();
                 for (int index = 0; index < count; index++)
                 {

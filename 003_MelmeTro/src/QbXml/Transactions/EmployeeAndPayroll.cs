@@ -400,7 +400,7 @@ namespace QbXml.Transactions
             codec.SetFragmentMode(true);
             // Wrapping makes a list of several Earnings elements load as one document; an empty
             // value gives an empty dummy element and no lines.
-            codec.wP("<DummyTag>" + value + "</DummyTag>");
+            codec.Parse("<DummyTag>" + value + "</DummyTag>");
             this.Earnings.ParseLines(codec);
         }
 

@@ -936,13 +936,13 @@ namespace QbXml.Transactions
 				try
 				{
 					codec.wR(true);
-					codec.wP(xml);
+					codec.Parse(xml);
 				}
 				catch (System.Exception)
 				{
 					throw new QbStatusException(901, "Unable to parse CreditCardTxnInfo. (Invalid XML)");
 				}
-				XmlElement inputInfo = codec.wh("/CreditCardTxnInfo/CreditCardTxnInputInfo");
+				XmlElement inputInfo = codec.FindElement("/CreditCardTxnInfo/CreditCardTxnInputInfo");
 				for (index = 0; index < this.resultStart; index++)
 				{
 					XmlElement node = null;
@@ -961,7 +961,7 @@ namespace QbXml.Transactions
 						this.Fields[index].SetValue("");
 					}
 				}
-				XmlElement resultInfo = codec.wh("/CreditCardTxnInfo/CreditCardTxnResultInfo");
+				XmlElement resultInfo = codec.FindElement("/CreditCardTxnInfo/CreditCardTxnResultInfo");
 				for (index = this.resultStart; index < this.FieldCount; index++)
 				{
 					XmlElement node = null;

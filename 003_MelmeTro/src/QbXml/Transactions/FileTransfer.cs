@@ -32,9 +32,9 @@ namespace QbXml.Transactions
 			{
 				XmlTextCodec OutXML = new XmlTextCodec();
 				OutXML.SetQbxmlMode(true);
-				OutXML.wP("<SubscribedServices>" + passedXML + "</SubscribedServices>");
-				OutXML.wm("/SubscribedServices");
-				ConnectionList forSubscribers = OutXML.ws();
+				OutXML.Parse("<SubscribedServices>" + passedXML + "</SubscribedServices>");
+				OutXML.SelectPath("/SubscribedServices");
+				ConnectionList forSubscribers = OutXML.GetChildElements();
 				int outer = 0;
 				while (outer < forSubscribers.GetCount())
 				{
@@ -274,8 +274,8 @@ namespace QbXml.Transactions
 			fileId = "";
 			if (passedQBXMLDoc.HasXPath("/[1]/DataExtRet/OwnerID") == true)
 			{
-				passedQBXMLDoc.wm("/[1]/DataExtRet/OwnerID");
-				ownerId = passedQBXMLDoc.wy();
+				passedQBXMLDoc.SelectPath("/[1]/DataExtRet/OwnerID");
+				ownerId = passedQBXMLDoc.GetText();
 			}
 			if ((ownerId != null) && (ownerId.Length > 0))
 			{

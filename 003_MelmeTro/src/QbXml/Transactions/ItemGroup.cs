@@ -243,7 +243,7 @@ namespace QbXml.Transactions
                 codec.SetLenient(true);
                 // The serialized lines are wrapped in a single root so the lenient parser sees one
                 // document.
-                codec.wP("<Dummy>" + ItemLines.SerializeAt(1) + "</Dummy>");
+                codec.Parse("<Dummy>" + ItemLines.SerializeAt(1) + "</Dummy>");
                 // The lines are re-parsed into a type-specific list so they come out under that
                 // transaction's modify line element, for example InvoiceLineMod for type 3.
                 switch (GetXChildCount())
@@ -295,9 +295,9 @@ namespace QbXml.Transactions
         {
             XmlTextCodec reader = new XmlTextCodec();
             reader.SetLenient(true);
-            reader.wP(xml);
+            reader.Parse(xml);
             // Moves to the first top-level element before reading its children.
-            reader.wm("/[1]");
+            reader.SelectPath("/[1]");
             XmlElement root = reader.Current;
             string rootName = root.GetName();
             ConnectionList children = root.GetChildren();

@@ -107,8 +107,8 @@ namespace QbXml.Transactions
         internal void ParseLines(XmlTextCodec reader)
         {
             Lines = new ConnectionList();
-            reader.wm("/[1]");
-            ConnectionList nodes = reader.ws();
+            reader.SelectPath("/[1]");
+            ConnectionList nodes = reader.GetChildElements();
             int num = 0;
             while (num < nodes.Rh())
             {

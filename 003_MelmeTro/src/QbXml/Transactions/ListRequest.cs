@@ -182,9 +182,9 @@ namespace QbXml.Transactions
                 results = new ConnectionList();
                 base.Document.wf();
                 base.Document.wR(true);
-                base.Document.wP(response);
-                base.Document.wm("/[1]");
-                ConnectionList elements = base.Document.ws();
+                base.Document.Parse(response);
+                base.Document.SelectPath("/[1]");
+                ConnectionList elements = base.Document.GetChildElements();
                 for (int i = 0; i < elements.Rh(); i++)
                 {
                     XmlElement element = (XmlElement)elements.RP(i);
@@ -262,7 +262,7 @@ namespace QbXml.Transactions
             {
                 base.Document.wf();
                 base.Document.wR(true);
-                base.Document.wP(base.LastResponse);
+                base.Document.Parse(base.LastResponse);
                 this.ParseResults();
             }
             string result = base.LastResponse;
@@ -289,7 +289,7 @@ namespace QbXml.Transactions
             {
                 base.Document.wf();
                 base.Document.wR(true);
-                base.Document.wP(response);
+                base.Document.Parse(response);
             }
             catch (QbException)
             {
@@ -309,7 +309,7 @@ namespace QbXml.Transactions
             }
             try
             {
-                base.Document.wm("/QBXML/QBXMLMsgsRs");
+                base.Document.SelectPath("/QBXML/QBXMLMsgsRs");
             }
             catch (QbException)
             {
@@ -320,7 +320,7 @@ namespace QbXml.Transactions
             for (int i = 0; i < num; i++)
             {
                 // Any attribute named messageSetStatusCode is treated as a reused request id.
-                flag = base.Document.iL(i).Equals("messageSetStatusCode");
+                flag = base.Document.GetAttributeName(i).Equals("messageSetStatusCode");
                 if (flag)
                 {
                     throw new QbStatusException(511, "The QBRequestId has been used previously for another request. Please use a different Id.");
@@ -423,16 +423,16 @@ namespace QbXml.Transactions
             bool flag = !base.Document.wt(text);
             if (flag)
             {
-                base.Document.wm("/");
-                flag = base.Document.wb().EndsWith("Ret");
+                base.Document.SelectPath("/");
+                flag = base.Document.GetElementName().EndsWith("Ret");
                 if (flag)
                 {
-                    results.Rw(new ResponseEntry(GetObjectType(base.Document.wb()), base.Document.wJ()));
+                    results.Rw(new ResponseEntry(GetObjectType(base.Document.GetElementName()), base.Document.GetElementXml()));
                 }
             }
             else
             {
-                ConnectionList elements = base.Document.ws();
+                ConnectionList elements = base.Document.GetChildElements();
                 for (int i = 0; i < elements.Rh(); i++)
                 {
                     XmlElement element = (XmlElement)elements.RP(i);

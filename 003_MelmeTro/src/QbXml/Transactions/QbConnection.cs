@@ -785,14 +785,14 @@ namespace QbXml.Transactions
             {
                 parser.wf();
                 parser.wR(true);
-                parser.wP(response);
+                parser.Parse(response);
                 returnedObject = this.ParseReturnedObject(parser, 0, "/QBXML/SignonMsgsRs/SignonDesktopRs");
                 // The session ticket is read and saved into the connection string only when the
                 // status maps to success.
                 if (returnedObject == null)
                 {
-                    parser.wm("/QBXML/SignonMsgsRs/SignonDesktopRs/SessionTicket");
-                    this.qboeFinalSessionTicket = parser.wy();
+                    parser.SelectPath("/QBXML/SignonMsgsRs/SignonDesktopRs/SessionTicket");
+                    this.qboeFinalSessionTicket = parser.GetText();
                     this.AppendConnectionValue("QBOEFinalSessionTicket", this.qboeFinalSessionTicket);
                 }
             }
@@ -862,9 +862,9 @@ namespace QbXml.Transactions
         {
             try
             {
-                parser.wm(path);
-                int status = int.Parse(parser.iz(0));
-                QbStatusException exception = this.MapStatusException(status, "QuickBooks Online login failed: " + XmlTextCodec.Unescape(parser.iz(1)), mode);
+                parser.SelectPath(path);
+                int status = int.Parse(parser.GetAttributeValue(0));
+                QbStatusException exception = this.MapStatusException(status, "QuickBooks Online login failed: " + XmlTextCodec.Unescape(parser.GetAttributeValue(1)), mode);
                 if (exception.ReadErrorCode() == 0)
                 {
                     return null;

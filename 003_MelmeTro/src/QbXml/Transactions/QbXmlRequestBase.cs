@@ -368,15 +368,15 @@ namespace QbXml.Transactions
 				XmlTextCodec myParser = new XmlTextCodec();
 				myParser.Clear();
 				myParser.SetLazyParsing(true);
-				myParser.wP(xml);
-				myParser.wm("/AcctSync-Export");
+				myParser.Parse(xml);
+				myParser.SelectPath("/AcctSync-Export");
 
 				// Every attribute of the root element, such as Version and MIC, is stored so it
 				// can later be read through "import-<name>" settings.
 				for (int i=0; i<myParser.GetAttributeCount(); i++)
 				{
-					this.importNames.Add(myParser.iL(i));
-					this.importValues.Add(myParser.iz(i));
+					this.importNames.Add(myParser.GetAttributeName(i));
+					this.importValues.Add(myParser.GetAttributeValue(i));
 				}
 
 				DepositLineCollection elements = myParser.GetChildren();
@@ -469,7 +469,7 @@ namespace QbXml.Transactions
 		{
 			//We receive from QuickBooks all of our data in one element.
 			//Unpack it.
-			xml.wm("/[1]");
+			xml.SelectPath("/[1]");
 			DepositLineCollection e = xml.GetChildren();
 			
 			int n = e.GetCount();
@@ -546,7 +546,7 @@ namespace QbXml.Transactions
 		{
 			XmlTextCodec tempXml = new XmlTextCodec();
 			tempXml.SetLazyParsing(true);
-			tempXml.wP(str);
+			tempXml.Parse(str);
 			ParseResponse(tempXml, isRead);
 			OnResponseParsed(tempXml);
 		}
@@ -561,7 +561,7 @@ namespace QbXml.Transactions
 			{
 				Document.Clear();
 				Document.SetLazyParsing(true);
-				Document.wP(xml);
+				Document.Parse(xml);
 				
 				// The sign-on reply is checked only when a session ticket is present, which is the
 				// online case.
@@ -572,11 +572,11 @@ namespace QbXml.Transactions
 				
 				if (failed == null)
 				{
-					Document.wm("/QBXML/QBXMLMsgsRs");
+					Document.SelectPath("/QBXML/QBXMLMsgsRs");
 					int count = Document.GetAttributeCount();
 					for (int i=0; i<count; ++i)
 					{
-						if (Document.iL(i).Equals("messageSetStatusCode"))
+						if (Document.GetAttributeName(i).Equals("messageSetStatusCode"))
 						{
 							failed = new QbStatusException(511, "The QBRequestId has been used previously for another request. Please use a different Id.");
 						}
@@ -588,10 +588,10 @@ namespace QbXml.Transactions
 					// The first child of QBXMLMsgsRs is the reply to this request, and its
 					// statusCode decides success. A statusCode that is not an integer ends in
 					// status 901.
-					Document.wm("/QBXML/QBXMLMsgsRs/[1]");
+					Document.SelectPath("/QBXML/QBXMLMsgsRs/[1]");
 
-					int statusCode = int.Parse(Document.wE("statusCode"));
-					failed = this.MapStatusException(statusCode, XmlTextCodec.Unescape(Document.wE("statusMessage")), op);
+					int statusCode = int.Parse(Document.GetAttribute("statusCode"));
+					failed = this.MapStatusException(statusCode, XmlTextCodec.Unescape(Document.GetAttribute("statusMessage")), op);
 					// A mapped error code of 0 means success, and the inner reply XML is returned.
 					if (failed.ReadErrorCode() == 0)
 					{
@@ -1294,7 +1294,7 @@ namespace QbXml.Transactions
 
 		public void NotifyStatusText(string xpath)
 		{
-			Document.wm(xpath);
+			Document.SelectPath(xpath);
 		}
 
 		public string GetXPathText()
@@ -1311,13 +1311,13 @@ namespace QbXml.Transactions
 
 		public string GetXElement()
 		{
-			string result = Document.wJ();
+			string result = Document.GetElementXml();
 			return result;
 		}
 
 		public string GetXText()
 		{
-			string result = Document.wy();
+			string result = Document.GetText();
 			return result;
 		}
 

@@ -1543,7 +1543,7 @@ namespace QbXml.Transactions
                     // Pull Iterator info if specified.
                     try
                     {
-                        this.iteratorIdValue = this.document.wE("iteratorID");
+                        this.iteratorIdValue = this.document.GetAttribute("iteratorID");
                     }
                     catch (Exception)
                     {
@@ -1551,7 +1551,7 @@ namespace QbXml.Transactions
                     }
                     try
                     {
-                        string count = this.document.wE("iteratorRemainingCount");
+                        string count = this.document.GetAttribute("iteratorRemainingCount");
                         // An empty or missing iteratorRemainingCount gives 0. IterateSearch then
                         // refuses to continue, because it requires a remaining count above 0.
                         this.remainingCountValue = (count.Length == 0) ? 0 : int.Parse(count);
@@ -1804,7 +1804,7 @@ namespace QbXml.Transactions
                     this.document = new QbResponseDocument(this, new object());
                     this.document.wR(false);
                     this.document.wf(true);
-                    this.document.wP(response);
+                    this.document.Parse(response);
                     if (this.pendingError != null)
                     {
                         throw this.pendingError;

@@ -240,7 +240,7 @@ namespace QbXml.Transactions
         public string GetValue(XmlElement element)
         {
             string result;
-            bool flag = element == null || w == null;
+            bool flag = element == null || Root == null;
             if (flag)
             {
                 result = "";
@@ -258,7 +258,7 @@ namespace QbXml.Transactions
         public string GetAltValue(XmlElement element)
         {
             string result;
-            bool flag = element == null || w == null;
+            bool flag = element == null || Root == null;
             if (flag)
             {
                 result = "";

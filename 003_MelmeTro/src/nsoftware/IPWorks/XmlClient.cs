@@ -17,7 +17,7 @@ this.core = new QbXml.Transactions.xx(this, this);
 this.core.wR(true);
 this.core.SetFragmentMode(true);
 this.core.wf(true);
-this.core.wm("");
+this.core.SelectPath("");
 } catch (QbXml.Transactions.QbException ) {
 }
 }
@@ -40,46 +40,46 @@ this.core.wR(value);
 }
 public int GetItemCount() {
 // Count and item getters carry no try/catch, so errors from the core escape unwrapped.
-return core.wO().Count;
+return core.GetAttributes().Count;
 }
 
 public string GetItemName(int index) {
 // The element cast assumes the list holds only EPf entries; anything else throws
 // InvalidCastException.
-string result = ((QbXml.Transactions.XmlAttributeView) this.core.wO()[index]).GetName();
+string result = ((QbXml.Transactions.XmlAttributeView) this.core.GetAttributes()[index]).GetName();
 return result;
 }
 public string GetItemValue(int index) {
-return ((QbXml.Transactions.XmlAttributeView) this.core.wO()[index]).GetValue();
+return ((QbXml.Transactions.XmlAttributeView) this.core.GetAttributes()[index]).GetValue();
 }
 public int GetAttributeCount() {
-return core.ws().Count;
+return core.GetChildElements().Count;
 }
 
 public string GetAttributeName(int index) {
-return ((QbXml.Transactions.XmlNodeView) this.core.ws()[index]).GetName();
+return ((QbXml.Transactions.XmlNodeView) this.core.GetChildElements()[index]).GetName();
 }
 public string GetAttributeValue(int index) {
-return ((QbXml.Transactions.XmlNodeView) this.core.ws()[index]).GetText();
+return ((QbXml.Transactions.XmlNodeView) this.core.GetChildElements()[index]).GetText();
 }
 public string GetOutput() {
-return core.wb();
+return core.GetElementName();
 }
 public string GetInput() {
 return core.GetXPath();
 }
 public void SetSource(string value) {
 try {
-this.core.wm(value);
+this.core.SelectPath(value);
 } catch(QbXml.Transactions.QbException ex) {
  throw new IPWorksException(ex);
 }
 }
 public string GetStatus() {
-return core.wJ();
+return core.GetElementXml();
 }
 public string GetVersion() {
-return core.wy();
+return core.GetText();
 }
 /// <summary>
 /// The query and navigate calls translate core failures into IPWorksException so callers see one
@@ -87,7 +87,7 @@ return core.wy();
 /// </summary>
 public string QueryNode(string path) {
 try {
-return this.core.wE(path);
+return this.core.GetAttribute(path);
 } catch(QbXml.Transactions.QbException ex) {
  throw new IPWorksException(ex);
 }
@@ -101,7 +101,7 @@ return this.core.iR(path);
 }
 public void Navigate(string path) {
 try {
-this.core.wP(path);
+this.core.Parse(path);
 } catch(QbXml.Transactions.QbException ex) {
  throw new IPWorksException(ex);
 }
