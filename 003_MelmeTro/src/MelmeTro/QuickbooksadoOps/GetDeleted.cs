@@ -18,7 +18,7 @@ namespace MelmeTro.QuickbooksadoOps {
             CommonSetup(ctx);
 
             string operationName = "";
-            QbSessionScope _qctx = ((QbRequestContext)ctx).GetSessionScope();
+            QbSessionScope _qctx = ((QbRequestContext)ctx).GetSession();
             DataRecord query = _qctx.GetRecord("_query");
             // The modified date bounds are passed on only when set in the query, so an open end
             // leaves that bound off the search.

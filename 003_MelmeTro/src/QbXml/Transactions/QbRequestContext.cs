@@ -120,7 +120,6 @@ namespace QbXml.Transactions
 		public void SetCallback(RSBCallback callback) { this.callback = callback; }
 
 		public QbSessionScope GetSession() { return session; }
-		public QbSessionScope GetSessionScope() { return session; }
 
 		public string GetInput(string name) { return input.GetAttr(name); }
 		public string GetInput(string name, int i) { return input.GetAttr(name, i); }
