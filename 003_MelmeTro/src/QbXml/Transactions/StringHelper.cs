@@ -9,9 +9,8 @@ using System.Web;
 namespace QbXml.Transactions
 {
 	/// <summary>
-	/// Shared string, date, file and log helpers. Many helpers do the same thing under several
-	/// (partly scrambled) names; each name does what its callers use it for, and the pairing is by
-	/// call, not by name (e.g. ParseBoolean tells whether a value is empty).
+	/// Shared string, date, file and log helpers. Some helpers still do the same thing under
+	/// several names; each name does what its callers use it for.
 	/// </summary>
 	public static class StringHelper
 	{
