@@ -8,7 +8,7 @@ namespace QbXml.Transactions
     /// Base of the HTTPS component (EHTTPS): the settings its callers reach through it go to the
     /// HTTP client the component owns, which registers itself here when it is created.
     /// </summary>
-    internal abstract class Etq
+    internal abstract class HttpsComponentBase
     {
         internal HttpDownloader Downloader;
 

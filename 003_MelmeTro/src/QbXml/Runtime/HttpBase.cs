@@ -457,8 +457,8 @@ namespace QbXml.Transactions
     {
         public HttpDownloader(object owner, object config) : base(owner, config)
         {
-            if (owner is Etq)
-                ((Etq)owner).Downloader = this;
+            if (owner is HttpsComponentBase)
+                ((HttpsComponentBase)owner).Downloader = this;
         }
 
         public void iz(string accept) { SetAccept(accept); }

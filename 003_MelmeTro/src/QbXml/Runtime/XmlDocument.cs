@@ -244,7 +244,7 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Whether a tree is kept for the cursor methods after parsing.</summary>
-        public void wR(bool value)
+        public void SetKeepTree(bool value)
         {
             this.buildTree = value;
         }
@@ -257,7 +257,7 @@ namespace QbXml.Transactions
 
         public void SetLazyParsing(bool value)
         {
-            this.wR(true);
+            this.SetKeepTree(true);
         }
 
         public void SetLenient(bool value)
@@ -606,9 +606,9 @@ namespace QbXml.Transactions
     /// <summary>
     /// The parser behind XmlClient.
     /// </summary>
-    internal sealed class xx : QbResponseDocument
+    internal sealed class XmlClientParser : QbResponseDocument
     {
-        public xx(object listener, object owner) : base(listener, owner)
+        public XmlClientParser(object listener, object owner) : base(listener, owner)
         {
         }
     }
@@ -616,7 +616,7 @@ namespace QbXml.Transactions
     /// <summary>
     /// Base of XmlClient.
     /// </summary>
-    public abstract class xv
+    public abstract class XmlClientBase
     {
     }
 }

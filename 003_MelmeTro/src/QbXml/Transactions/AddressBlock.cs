@@ -308,7 +308,7 @@ namespace QbXml.Transactions
             try
             {
                 reader.wf();
-                reader.wR(true);
+                reader.SetKeepTree(true);
                 ConnectionList nodes = null;
                 if (wrap)
                 {

@@ -935,7 +935,7 @@ namespace QbXml.Transactions
 				codec.wf();
 				try
 				{
-					codec.wR(true);
+					codec.SetKeepTree(true);
 					codec.Parse(xml);
 				}
 				catch (System.Exception)

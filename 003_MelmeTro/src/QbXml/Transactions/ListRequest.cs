@@ -181,7 +181,7 @@ namespace QbXml.Transactions
                 // earlier ones.
                 results = new ConnectionList();
                 base.Document.wf();
-                base.Document.wR(true);
+                base.Document.SetKeepTree(true);
                 base.Document.Parse(response);
                 base.Document.SelectPath("/[1]");
                 ConnectionList elements = base.Document.GetChildElements();
@@ -261,7 +261,7 @@ namespace QbXml.Transactions
             if (flag)
             {
                 base.Document.wf();
-                base.Document.wR(true);
+                base.Document.SetKeepTree(true);
                 base.Document.Parse(base.LastResponse);
                 this.ParseResults();
             }
@@ -288,7 +288,7 @@ namespace QbXml.Transactions
             try
             {
                 base.Document.wf();
-                base.Document.wR(true);
+                base.Document.SetKeepTree(true);
                 base.Document.Parse(response);
             }
             catch (QbException)

@@ -784,7 +784,7 @@ namespace QbXml.Transactions
             try
             {
                 parser.wf();
-                parser.wR(true);
+                parser.SetKeepTree(true);
                 parser.Parse(response);
                 returnedObject = this.ParseReturnedObject(parser, 0, "/QBXML/SignonMsgsRs/SignonDesktopRs");
                 // The session ticket is read and saved into the connection string only when the

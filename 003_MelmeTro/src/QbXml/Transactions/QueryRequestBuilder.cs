@@ -1802,7 +1802,7 @@ namespace QbXml.Transactions
                     // value from an earlier parse would otherwise be thrown for a good response.
                     this.pendingError = null;
                     this.document = new QbResponseDocument(this, new object());
-                    this.document.wR(false);
+                    this.document.SetKeepTree(false);
                     this.document.wf(true);
                     this.document.Parse(response);
                     if (this.pendingError != null)

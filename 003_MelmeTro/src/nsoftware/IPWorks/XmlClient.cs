@@ -4,17 +4,17 @@ using System;
 /// Public wrapper around an XML core; like the SSL wrapper, it swallows construction errors and
 /// forwards callbacks only when a handler exists.
 /// </summary>
-public class XmlClient : QbXml.Transactions.xv, IDisposable {
+public class XmlClient : QbXml.Transactions.XmlClientBase, IDisposable {
    public XmlClient() : this(null) { }
-   private QbXml.Transactions.xx core = null;
+   private QbXml.Transactions.XmlClientParser core = null;
    private IEXMLpEvents events = null;
 public XmlClient(IEXMLpEvents handler) {
 events = handler;
 try {
 // Construction failures are swallowed, leaving core null; every later member then throws
 // NullReferenceException instead of IPWorksException.
-this.core = new QbXml.Transactions.xx(this, this);
-this.core.wR(true);
+this.core = new QbXml.Transactions.XmlClientParser(this, this);
+this.core.SetKeepTree(true);
 this.core.SetFragmentMode(true);
 this.core.wf(true);
 this.core.SelectPath("");
@@ -33,7 +33,7 @@ if (core != null) {
 }
 public void SetFlag(bool value) {
 try {
-this.core.wR(value);
+this.core.SetKeepTree(value);
 } catch(QbXml.Transactions.QbException ex) {
  throw new IPWorksException(ex);
 }

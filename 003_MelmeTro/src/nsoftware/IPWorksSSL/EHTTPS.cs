@@ -48,7 +48,7 @@ namespace nsoftware.IPWorksSSL {
 	/// Wraps an HttpDownloader and passes itself in twice, as both the settings object and the
 	/// event sink.
 	/// </summary>
-	internal class EHTTPS : QbXml.Transactions.Etq, QbXml.Transactions.IHttpEventSink, QbXml.Transactions.IChargeSettings, IDisposable {
+	internal class EHTTPS : QbXml.Transactions.HttpsComponentBase, QbXml.Transactions.IHttpEventSink, QbXml.Transactions.IChargeSettings, IDisposable {
 		public EHTTPS() : this(null) { }
 		private QbXml.Transactions.HttpDownloader downloader = null;
 		private IEHTTPSEvents events = null;
