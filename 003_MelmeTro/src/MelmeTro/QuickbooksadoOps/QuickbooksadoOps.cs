@@ -247,7 +247,7 @@ namespace MelmeTro.QuickbooksadoOps
 		{
 
 			QbSessionScope sess = ((QbRequestContext)ctx).GetSession();
-			DataRecord conn = sess.GetHashtable("_connection");
+			DataRecord conn = sess.GetRecord("_connection");
 
 			if(!StringHelper.IsNullOrEmpty(conn["url"]) && !StringHelper.IsNullOrEmpty(conn["companyfile"]))
 			{
@@ -464,7 +464,7 @@ namespace MelmeTro.QuickbooksadoOps
 		{
 
 			QbSessionScope sess = ((QbRequestContext)ctx).GetSession();
-			DataRecord conn = sess.GetHashtable("_connection");
+			DataRecord conn = sess.GetRecord("_connection");
 
 			string version;
 
@@ -480,7 +480,7 @@ namespace MelmeTro.QuickbooksadoOps
 		public static string GetConnectionHashcode(RSBContext ctx)
 		{
 			QbSessionScope sess = ((QbRequestContext)ctx).GetSession();
-			DataRecord conn = sess.GetHashtable("_connection");
+			DataRecord conn = sess.GetRecord("_connection");
 			string hashcode = (string)conn["connectionobject"];
 			return hashcode;
 		}

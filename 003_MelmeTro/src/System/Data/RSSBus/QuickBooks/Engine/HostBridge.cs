@@ -19,7 +19,7 @@ namespace QbXml.Transactions
 		public static List<RSBItem> Call(CacheConnection session, string operation, RSBItem input, RSBItem query)
 		{
 			QbSessionScope scope = Scope(session);
-			DataRecord connection = scope.GetHashtable("_connection");
+			DataRecord connection = scope.GetRecord("_connection");
 			new ConnectionContext(session).Fill(connection);
 			connection[CacheConnection.ConnectionObjectKey] = session.ConnectionKey;
 
