@@ -326,7 +326,7 @@ namespace QbXml.Transactions
                 int count = nodes.Rh();
                 for (int index = 0; index < count; index++)
                 {
-                    XmlElement element = (XmlElement)nodes.RP(index);
+                    XmlElement element = (XmlElement)nodes.GetItem(index);
                     string tag = element.GetName();
                     if (tag.Equals("Addr1"))
                     {

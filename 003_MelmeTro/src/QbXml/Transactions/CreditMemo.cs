@@ -135,33 +135,33 @@ namespace QbXml.Transactions {
 			if (property.fx("LineItems.InventorySiteId")) {
 				index = property.Pf();
 				if (property.PP()) {
-					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().RP(index)).MarkModified();
+					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).MarkModified();
 				} else {
-					((CreditMemoLine) this.CreditMemoLines.GetOwner().RP(index)).SetValueText(property.Ph());
+					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetValueText(property.Ph());
 					result = Constants.dds;
 				}
 			} else if (property.fx("LineItems.InventorySiteName")) {
 				index = property.Pf();
 				if (property.PP()) {
-					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().RP(index)).GetOrdinal();
+					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).GetOrdinal();
 				} else {
-					((CreditMemoLine) this.CreditMemoLines.GetOwner().RP(index)).SetEntityTypeName(property.Ph());
+					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetEntityTypeName(property.Ph());
 					result = Constants.dds;
 				}
 			} else if (property.fx("LineItems.SerialNumber")) {
 				index = property.Pf();
 				if (property.PP()) {
-					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().RP(index)).IsModified();
+					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).IsModified();
 				} else {
-					((CreditMemoLine) this.CreditMemoLines.GetOwner().RP(index)).SetOtherText(property.Ph());
+					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetOtherText(property.Ph());
 					result = Constants.dds;
 				}
 			} else if (property.fx("LineItems.LotNumber")) {
 				index = property.Pf();
 				if (property.PP()) {
-					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().RP(index)).MarkForced();
+					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).MarkForced();
 				} else {
-					((CreditMemoLine) this.CreditMemoLines.GetOwner().RP(index)).SetClassName(property.Ph());
+					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetClassName(property.Ph());
 					result = Constants.dds;
 				}
 			} else {

@@ -477,7 +477,7 @@ namespace QbXml.Transactions {
 				retVal = Constants.dds;
 			} else {
 				// The cast assumes every entry in the ShipToAddresses list is an AddressBlock.
-				address = (AddressBlock)this.ShipToAddresses.GetOwner().RP(index);
+				address = (AddressBlock)this.ShipToAddresses.GetOwner().GetItem(index);
 				retVal = address.IsForced();
 			}
 			return retVal;
@@ -500,7 +500,7 @@ namespace QbXml.Transactions {
 			if (condition) {
 				retVal = Constants.dds;
 			} else {
-				note = (AdditionalNote)this.AdditionalNotes.GetOwner().RP(index);
+				note = (AdditionalNote)this.AdditionalNotes.GetOwner().GetItem(index);
 				retVal = note.OwnerHasKey();
 			}
 			return retVal;
@@ -614,7 +614,7 @@ namespace QbXml.Transactions {
 			if (condition) {
 				return;
 			}
-			address = (AddressBlock)this.ShipToAddresses.GetOwner().RP(index);
+			address = (AddressBlock)this.ShipToAddresses.GetOwner().GetItem(index);
 			address.SetAddressText(value);
 		}
 		public void SetAdditionalNotesIndex(int index)
@@ -632,7 +632,7 @@ namespace QbXml.Transactions {
 			if (condition) {
 				return;
 			}
-			note = (AdditionalNote)this.AdditionalNotes.GetOwner().RP(index);
+			note = (AdditionalNote)this.AdditionalNotes.GetOwner().GetItem(index);
 			((OptionalField)note).GetFieldValue(value);
 			note.SetIncluded(true);
 		}

@@ -220,7 +220,7 @@ namespace QbXml.Transactions {
 
 			ConnectionList newCookies = new ConnectionList();
 			for(int i = 0; i < cookies.Rh(); i++) {
-				Cookie cookie = (Cookie) cookies.RP(i);
+				Cookie cookie = (Cookie) cookies.GetItem(i);
 				if(cookie.RL()) {
 					newCookies.Rw(cookie);
 				}

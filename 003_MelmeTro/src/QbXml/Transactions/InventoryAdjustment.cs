@@ -233,11 +233,11 @@ namespace QbXml.Transactions
 
                 if (property.PP())
                 {
-                    return ((AdjustmentLine)adjustmentLines.GetOwner().RP(index)).MarkForced();
+                    return ((AdjustmentLine)adjustmentLines.GetOwner().GetItem(index)).MarkForced();
                 }
                 else
                 {
-                    ((AdjustmentLine)adjustmentLines.GetOwner().RP(index)).SetEntityTypeName(property.Ph()); 
+                    ((AdjustmentLine)adjustmentLines.GetOwner().GetItem(index)).SetEntityTypeName(property.Ph()); 
                 }
             }
             else if (property.fx("InventorySiteName"))

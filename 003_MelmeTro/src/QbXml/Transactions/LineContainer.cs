@@ -112,7 +112,7 @@ namespace QbXml.Transactions
             int num = 0;
             while (num < nodes.Rh())
             {
-                XmlElement element = (XmlElement)nodes.RP(num);
+                XmlElement element = (XmlElement)nodes.GetItem(num);
                 if (element.GetName().Equals(ItemName) || element.GetName().Equals(Quantity))
                 {
                     SetValue(reader.GetValue(element));

@@ -187,7 +187,7 @@ namespace QbXml.Transactions
                 ConnectionList elements = base.Document.GetChildElements();
                 for (int i = 0; i < elements.Rh(); i++)
                 {
-                    XmlElement element = (XmlElement)elements.RP(i);
+                    XmlElement element = (XmlElement)elements.GetItem(i);
                     string text = element.GetName();
                     string value = "";
                     // Leaf elements supply their own text; elements with children supply the value
@@ -435,7 +435,7 @@ namespace QbXml.Transactions
                 ConnectionList elements = base.Document.GetChildElements();
                 for (int i = 0; i < elements.Rh(); i++)
                 {
-                    XmlElement element = (XmlElement)elements.RP(i);
+                    XmlElement element = (XmlElement)elements.GetItem(i);
                     string objectType = GetObjectType(element.GetName());
                     string text2 = base.Document.FindValueByName(element, "statusCode");
                     flag = text2.Length == 0;

@@ -209,10 +209,10 @@ namespace QbXml.Transactions
             index = property.Pf();
             if (property.PP())
             
-              result = ((SalesOrderLine)SalesOrderLines.GetOwner().RP(index)).MarkModified();
+              result = ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).MarkModified();
             else
             
-              ((SalesOrderLine)SalesOrderLines.GetOwner().RP(index)).SetValueText(property.Ph());
+              ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).SetValueText(property.Ph());
           }
         else
         if (property.fx("LineItems.InventorySiteName"))
@@ -221,10 +221,10 @@ namespace QbXml.Transactions
             index = property.Pf();
             if (property.PP())
             
-              result = ((ItemLineItem)(SalesOrderLine)SalesOrderLines.GetOwner().RP(index)).GetOrdinal();
+              result = ((ItemLineItem)(SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).GetOrdinal();
             else
             
-              ((SalesOrderLine)SalesOrderLines.GetOwner().RP(index)).SetEntityTypeName(property.Ph());
+              ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).SetEntityTypeName(property.Ph());
           }
         else
         if (property.fx("LineItems.SerialNumber"))
@@ -233,10 +233,10 @@ namespace QbXml.Transactions
             index = property.Pf();
             if (property.PP())
             
-              result = ((SalesOrderLine)SalesOrderLines.GetOwner().RP(index)).IsModified();
+              result = ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).IsModified();
             else
             
-              ((SalesOrderLine)SalesOrderLines.GetOwner().RP(index)).SetOtherText(property.Ph());
+              ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).SetOtherText(property.Ph());
           }
         else
         if (property.fx("LineItems.LotNumber"))
@@ -245,10 +245,10 @@ namespace QbXml.Transactions
             index = property.Pf();
             if (property.PP())
             
-              result = ((SalesOrderLine)SalesOrderLines.GetOwner().RP(index)).MarkForced();
+              result = ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).MarkForced();
             else
             
-              ((SalesOrderLine)SalesOrderLines.GetOwner().RP(index)).SetClassName(property.Ph());
+              ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).SetClassName(property.Ph());
           }
         else
           result = base.GetSessionParameter(property);
@@ -535,10 +535,10 @@ namespace QbXml.Transactions
             index = property.Pf();
             if (property.PP())
             
-              result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().RP(index)).MarkModified();
+              result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).MarkModified();
             else
             
-              ((SalesReceiptLine)SalesReceiptLines.GetOwner().RP(index)).SetValueText(property.Ph());
+              ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).SetValueText(property.Ph());
           }
         else
         if (property.fx("LineItems.InventorySiteName"))
@@ -547,10 +547,10 @@ namespace QbXml.Transactions
             index = property.Pf();
             if (property.PP())
             
-              result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().RP(index)).GetOrdinal();
+              result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).GetOrdinal();
             else
             
-              ((SalesReceiptLine)SalesReceiptLines.GetOwner().RP(index)).SetEntityTypeName(property.Ph());
+              ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).SetEntityTypeName(property.Ph());
           }
         else
         if (property.fx("LineItems.SerialNumber"))
@@ -559,10 +559,10 @@ namespace QbXml.Transactions
             index = property.Pf();
             if (property.PP())
             
-              result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().RP(index)).IsModified();
+              result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).IsModified();
             else
             
-              ((SalesReceiptLine)SalesReceiptLines.GetOwner().RP(index)).SetOtherText(property.Ph());
+              ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).SetOtherText(property.Ph());
           }
         else
         if (property.fx("LineItems.LotNumber"))
@@ -571,10 +571,10 @@ namespace QbXml.Transactions
             index = property.Pf();
             if (property.PP())
             
-              result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().RP(index)).MarkForced();
+              result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).MarkForced();
             else
             
-              ((SalesReceiptLine)SalesReceiptLines.GetOwner().RP(index)).SetClassName(property.Ph());
+              ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).SetClassName(property.Ph());
           }
         else
           result = base.GetSessionParameter(property);
