@@ -189,7 +189,7 @@ namespace MelmeTro.QuickbooksadoOps
 
 		public void FireItem(RSBItem item)
 		{
-			DataRecord row = ((QbItemWrapper)item).GetAsHashtable();
+			DataRecord row = ((QbItemWrapper)item).GetRecord();
 			results.Add(row);
 		}
 
@@ -864,7 +864,7 @@ namespace MelmeTro.QuickbooksadoOps
 
 		public void FireItem(RSBItem item)
 		{
-			DataRecord row = ((QbItemWrapper)item).GetAsHashtable();
+			DataRecord row = ((QbItemWrapper)item).GetRecord();
 			results.Add(row);
 		}
 
@@ -926,7 +926,7 @@ namespace MelmeTro.QuickbooksadoOps
 
 		public void FireItem(RSBItem item)
 		{
-			DataRecord row = ((QbItemWrapper)item).GetAsHashtable();
+			DataRecord row = ((QbItemWrapper)item).GetRecord();
 			results.Add(row);
 		}
 
