@@ -13,7 +13,6 @@ namespace QbXml.Transactions
         {
         }
 
-        public object Rf(int index) { return this[index]; }
         public object GetItem(int index) { return this[index]; }
         public object GetAt(int index) { return this[index]; }
         public int Rh() { return this.Count; }

@@ -32,7 +32,7 @@ namespace QbXml.Transactions {
 			} else {
 				xml = "";
 				for (index = 0; index < this.Lines.Rh(); index = index + 1) {
-					note = (AdditionalNote) this.Lines.Rf(index);
+					note = (AdditionalNote) this.Lines.GetItem(index);
 					// Notes not marked Included are skipped.
 					if (!note.Included) {
 						continue;

@@ -1239,7 +1239,7 @@ namespace QbXml.Transactions {
 					if (condition) {
 						// TxnType is read-only per line: the line at the given index is cast to
 						// DepositLine, and a write is ignored and returns an empty string.
-						retVal = ((DepositLine)this.EstablishSession().Rf(lineIndex)).OwnerHasKey();
+						retVal = ((DepositLine)this.EstablishSession().GetItem(lineIndex)).OwnerHasKey();
 					} else {
 						retVal = "";
 					}

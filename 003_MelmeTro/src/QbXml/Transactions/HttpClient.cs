@@ -202,7 +202,7 @@ namespace QbXml.Transactions {
 		/// </summary>
 		public int IndexOfCookie(Cookie cookie) {
 			for(int i = 0; i < cookies.Rh(); i++) {
-				if(cookie.Equals((Cookie) cookies.Rf(i))) {
+				if(cookie.Equals((Cookie) cookies.GetItem(i))) {
 					return i;
 				}
 			}
@@ -2504,7 +2504,7 @@ namespace QbXml.Transactions {
 		/// </summary>
 		public Cookie GetCookie(int index) {
 			EnsureCookie(index);
-			Cookie retVal = (Cookie) cookies.Rf(index);
+			Cookie retVal = (Cookie) cookies.GetItem(index);
 			return retVal;
 		}
 
@@ -2512,7 +2512,7 @@ namespace QbXml.Transactions {
 			if(index < 0 || index >= cookies.Rh()) {
 				throw new QbException(156, @"Invalid cookie index.");
 			}
-			if(null == cookies.Rf(index)) {
+			if(null == cookies.GetItem(index)) {
 				cookies.iN(new Cookie(), index);
 			}
 		}

@@ -23,7 +23,7 @@ namespace QbXml.Transactions
 			int i;
 			for (i = 0; i < this.Lines.Rh(); i++)
 			{
-				((ItemGroupLine)this.Lines.Rf(i)).SetInventoryMode(this.OwnerHasKey());
+				((ItemGroupLine)this.Lines.GetItem(i)).SetInventoryMode(this.OwnerHasKey());
 			}
 			string result = base.ToXml();
 			return result;
@@ -81,7 +81,7 @@ namespace QbXml.Transactions
 			string text = "";
 			for(int i = 0; i < this.Lines.Rh(); i++)
 			{
-				text += ((SalesTaxItem)this.Lines.Rf(i)).GetTaxAsXml();
+				text += ((SalesTaxItem)this.Lines.GetItem(i)).GetTaxAsXml();
 			}
 			string result = text;
 			return result;

@@ -18,8 +18,8 @@ namespace QbXml.Transactions
             // An out-of-range index or a null entry both yield an empty string instead of
             // throwing.
             if ((index >= 0 && index < this.items.Rh()))
-                if (this.items.Rf(index) != null)
-                    return this.items.Rf(index).ToString();
+                if (this.items.GetItem(index) != null)
+                    return this.items.GetItem(index).ToString();
                 else
                     return "";
             else

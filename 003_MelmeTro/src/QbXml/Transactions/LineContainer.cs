@@ -40,7 +40,7 @@ namespace QbXml.Transactions
                 text = "";
                 for (int index = 0; index < Lines.Rh(); index++)
                 {
-                    AddModField line = (AddModField)Lines.Rf(index);
+                    AddModField line = (AddModField)Lines.GetItem(index);
                     // A line with explicit XML text is emitted exactly as it is, with no other
                     // processing.
                     if (line.ExplicitValue.Length > 0)

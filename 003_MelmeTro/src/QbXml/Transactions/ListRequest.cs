@@ -167,7 +167,7 @@ namespace QbXml.Transactions
             }
             else
             {
-                result = (string)fieldValues.Rf(num);
+                result = (string)fieldValues.GetItem(num);
             }
             return result;
         }
@@ -231,9 +231,9 @@ namespace QbXml.Transactions
             MessageBuilder builder = new MessageBuilder();
             for (int i = 0; i < fieldNames.Rh(); i++)
             {
-                builder.Pt("<" + (string)fieldNames.Rf(i) + ">");
-                builder.Pt((string)fieldValues.Rf(i));
-                builder.Pt("</" + (string)fieldNames.Rf(i) + ">");
+                builder.Pt("<" + (string)fieldNames.GetItem(i) + ">");
+                builder.Pt((string)fieldValues.GetItem(i));
+                builder.Pt("</" + (string)fieldNames.GetItem(i) + ">");
                 // Mode 5 writes only the first name/value pair, because the loop index is pushed
                 // to the end.
                 bool flag = mode == 5;

@@ -1034,7 +1034,7 @@ namespace QbXml.Transactions
             this.Results = new ConnectionList();
             for (int i = 0; i < handler.listIds.Rh(); i++)
             {
-                this.Results.Rw(new NameTriple((string)handler.listIds.Rf(i), (string)handler.fullNames.Rf(i), (string)handler.xmlFragments.Rf(i)));
+                this.Results.Rw(new NameTriple((string)handler.listIds.GetItem(i), (string)handler.fullNames.GetItem(i), (string)handler.xmlFragments.GetItem(i)));
             }
 
             // Update our iterator information.
@@ -1659,7 +1659,7 @@ namespace QbXml.Transactions
                 {
                     // Append the text to the current name entry.
                     int last = this.fullNames.Rh() - 1;
-                    string s = (string)this.fullNames.Rf(last);
+                    string s = (string)this.fullNames.GetItem(last);
                     // Each text chunk is appended rather than assigned, so a name delivered in
                     // several chunks is rebuilt in full. The result is stored back at the same
                     // index as the record's ID.

@@ -238,7 +238,7 @@ namespace QbXml.Transactions {
 
 	    try
 	    {
-		    conn = (SyncRequest) connections.Rf(connections.IndexOf(connectionId));
+		    conn = (SyncRequest) connections.GetItem(connections.IndexOf(connectionId));
 	    }
 	    catch (Exception ex)
 	    {
@@ -275,7 +275,7 @@ namespace QbXml.Transactions {
 	    int connectionIndex = conn.MaxResults;
 	    if (connectionIndex != -1)
 	    {
-		    AuthOption item = (AuthOption) authOptions.Rf(connectionIndex);
+		    AuthOption item = (AuthOption) authOptions.GetItem(connectionIndex);
 		    certiPath = item.GetDescription();
 	    }
 	    
@@ -351,7 +351,7 @@ namespace QbXml.Transactions {
 
 	    try
 	    {
-		    conn = (SyncRequest) connections.Rf(connections.IndexOf(connectionId));
+		    conn = (SyncRequest) connections.GetItem(connections.IndexOf(connectionId));
 	    }
 	    catch (Exception ex)
 	    {
@@ -464,7 +464,7 @@ namespace QbXml.Transactions {
 		
 		for (int j=0; j < authOptions.Rh(); j++)
 		{
-			AuthOption item = (AuthOption) authOptions.Rf(j);
+			AuthOption item = (AuthOption) authOptions.GetItem(j);
 			if (HttpText.iz(item.GetName(), user) == true)
 			{
 				i = j;
@@ -502,7 +502,7 @@ namespace QbXml.Transactions {
 		    j = FindAuthOption(username);
             if (j != -1)
             {
-	            AuthOption item = (AuthOption) authOptions.Rf(j);
+	            AuthOption item = (AuthOption) authOptions.GetItem(j);
 			    if (item.GetAuthMode() == 1) // if it's windows user
 			    {
 				    String dm = "";

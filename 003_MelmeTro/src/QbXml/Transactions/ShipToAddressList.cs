@@ -33,7 +33,7 @@ namespace QbXml.Transactions {
 			} else {
 				xml = "";
 				for (index = 0; index < this.Lines.Rh(); index = index + 1) {
-					address = (AddressBlock) this.Lines.Rf(index);
+					address = (AddressBlock) this.Lines.GetItem(index);
 					// This skips every address whose IsEmpty returns false.
 					if (!address.IsEmpty()) {
 						continue;

@@ -64,7 +64,7 @@ namespace QbXml.Transactions
 				}
 
 				// The indexed entry is cast to CompositeField, and its named field is read.
-				return ((CompositeField)GetLineItems().Rf(index)).GetFieldValue(field);
+				return ((CompositeField)GetLineItems().GetItem(index)).GetFieldValue(field);
 			}
 			else
 			{
@@ -99,7 +99,7 @@ namespace QbXml.Transactions
 					throw new QbStatusException(303, "No LineItems collection present.");
 				}
 
-				((CompositeField)GetLineItems().Rf(index)).SetFieldValue(field, value);
+				((CompositeField)GetLineItems().GetItem(index)).SetFieldValue(field, value);
 			}
 			else
             {

@@ -286,7 +286,7 @@ namespace QbXml.Transactions
             {
                 for (int i = 0; i < element.Attributes.Rh(); i++)
                 {
-                    XmlAttribute child = (XmlAttribute)element.Attributes.Rf(i);
+                    XmlAttribute child = (XmlAttribute)element.Attributes.GetItem(i);
                     flag = child.GetName().Equals(name);
                     if (flag)
                     {
