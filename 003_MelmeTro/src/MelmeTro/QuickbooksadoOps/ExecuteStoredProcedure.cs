@@ -39,7 +39,7 @@ namespace MelmeTro.QuickbooksadoOps {
 		public void PushStoredProc() {
 			for(int i = 0; i < results.Count(); i++){
 				DataRecord result = (DataRecord)results.GetItem(i);
-				DataRecord rp = ((QbItemWrapper)_ctx.GetOutputItem()).CreateRs();
+				DataRecord rp = ((QbItemWrapper)_ctx.GetOutputItem()).GetRecord();
 				rp.SetAttrs(result.GetAttrs());
 				_ctx.PushItem();
 			}
@@ -61,7 +61,7 @@ namespace MelmeTro.QuickbooksadoOps {
         /// Only collects rows during the call; nothing is pushed until the call returns.
         /// </summary>
         public void FireItem(MIRORELItem item) {
-			DataRecord tmpPO = ((QbItemWrapper)item).CreateRs();
+			DataRecord tmpPO = ((QbItemWrapper)item).GetRecord();
 			this.results.Add(tmpPO);
         }
     }

@@ -28,7 +28,6 @@ namespace QbXml.Transactions
 
 		/// <summary>The record holding the attributes (the same one under each of its names).</summary>
 		public DataRecord GetRecord() { return record; }
-		public DataRecord CreateRs() { return record; }
 
 		/// <summary>
 		/// Marks the item as built by the engine itself (a cached row, the column list) rather than
