@@ -305,7 +305,7 @@ namespace QbXml.Transactions
             // Unrecognized child elements are ignored.
             for (int index = 0; index < children.GetCount(); ++index)
             {
-                XmlElement child = (XmlElement)children.GetAt(index);
+                XmlElement child = (XmlElement)children.GetItem(index);
                 string name = child.GetName();
                 if (name.Equals("TxnLineID"))
                 {
