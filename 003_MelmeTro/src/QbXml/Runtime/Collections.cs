@@ -14,7 +14,6 @@ namespace QbXml.Transactions
         }
 
         public object GetItem(int index) { return this[index]; }
-        public int Rh() { return this.Count; }
         public int GetCount() { return this.Count; }
         public void Rw(object item) { this.Add(item); }
         public object GetLast() { return this.Count == 0 ? null : this[this.Count - 1]; }

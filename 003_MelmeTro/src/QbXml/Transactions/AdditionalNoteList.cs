@@ -31,7 +31,7 @@ namespace QbXml.Transactions {
 				result = "";
 			} else {
 				xml = "";
-				for (index = 0; index < this.Lines.Rh(); index = index + 1) {
+				for (index = 0; index < this.Lines.GetCount(); index = index + 1) {
 					note = (AdditionalNote) this.Lines.GetItem(index);
 					// Notes not marked Included are skipped.
 					if (!note.Included) {
@@ -57,7 +57,7 @@ namespace QbXml.Transactions {
 		public int OwnerHasKey() {
 			int result;
 
-			result = this.Lines.Rh();
+			result = this.Lines.GetCount();
 			return result;
 		}
 

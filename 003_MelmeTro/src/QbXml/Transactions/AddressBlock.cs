@@ -323,7 +323,7 @@ namespace QbXml.Transactions
                     reader.SelectPath("/[1]");
                 }
                 nodes = reader.GetChildElements();
-                int count = nodes.Rh();
+                int count = nodes.GetCount();
                 for (int index = 0; index < count; index++)
                 {
                     XmlElement element = (XmlElement)nodes.GetItem(index);

@@ -472,7 +472,7 @@ namespace QbXml.Transactions {
 			AddressBlock address;
 			// Index is checked against the count of the owner list; anything from 0 to count minus
 			// one is accepted, and out-of-range indexes return Constants.dds instead of throwing.
-			condition = index < 0 || index >= this.ShipToAddresses.GetOwner().Rh();
+			condition = index < 0 || index >= this.ShipToAddresses.GetOwner().GetCount();
 			if (condition) {
 				retVal = Constants.dds;
 			} else {
@@ -496,7 +496,7 @@ namespace QbXml.Transactions {
 			bool condition;
 			string retVal;
 			AdditionalNote note;
-			condition = index < 0 || index >= this.AdditionalNotes.GetOwner().Rh();
+			condition = index < 0 || index >= this.AdditionalNotes.GetOwner().GetCount();
 			if (condition) {
 				retVal = Constants.dds;
 			} else {

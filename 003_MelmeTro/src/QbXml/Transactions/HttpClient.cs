@@ -201,7 +201,7 @@ namespace QbXml.Transactions {
 		/// This method returns the index of  Cookie  in the collection, and is intended to be used when indexing the Cookie collection by name.
 		/// </summary>
 		public int IndexOfCookie(Cookie cookie) {
-			for(int i = 0; i < cookies.Rh(); i++) {
+			for(int i = 0; i < cookies.GetCount(); i++) {
 				if(cookie.Equals((Cookie) cookies.GetItem(i))) {
 					return i;
 				}
@@ -214,12 +214,12 @@ namespace QbXml.Transactions {
 		/// Clears the temporary cookies.
 		/// </summary>
 		public void ClearTemporaryCookies() {
-			if(dontClearCookies || 0 == cookies.Rh()) {
+			if(dontClearCookies || 0 == cookies.GetCount()) {
 				return;
 			}
 
 			ConnectionList newCookies = new ConnectionList();
-			for(int i = 0; i < cookies.Rh(); i++) {
+			for(int i = 0; i < cookies.GetCount(); i++) {
 				Cookie cookie = (Cookie) cookies.GetItem(i);
 				if(cookie.RL()) {
 					newCookies.Rw(cookie);
@@ -493,9 +493,9 @@ namespace QbXml.Transactions {
 			if(httpCookies.Length > 0) {
 				headers.Pt(@"Cookie: ").Pt(httpCookies).Pt(Constants.i);
 				httpCookies = string.Empty;
-			} else if(cookies.Rh() > 0) {
+			} else if(cookies.GetCount() > 0) {
 				headers.Pt(@"Cookie: ").Pt(GetCookie(0).ToString());
-				for(int i = 1; i < cookies.Rh(); i++)
+				for(int i = 1; i < cookies.GetCount(); i++)
 					headers.Pt(@"; ").Pt(GetCookie(i).ToString());
 				headers.Pt(Constants.i);
 			}
@@ -2509,7 +2509,7 @@ namespace QbXml.Transactions {
 		}
 
 		internal void EnsureCookie(int index) {
-			if(index < 0 || index >= cookies.Rh()) {
+			if(index < 0 || index >= cookies.GetCount()) {
 				throw new QbException(156, @"Invalid cookie index.");
 			}
 			if(null == cookies.GetItem(index)) {
@@ -2819,9 +2819,9 @@ namespace QbXml.Transactions {
 		/// means unlimited) caps storage, but the header event still fires for every line.
 		/// </summary>
 		public void AddHeaderValue(string name, string value) {
-			if(name.Length == 0 && !(maxHeaders != -1 && requestHeaders.Rh() > maxHeaders)) {
+			if(name.Length == 0 && !(maxHeaders != -1 && requestHeaders.GetCount() > maxHeaders)) {
 				((HttpHeader) requestHeaders.Rm()).RP(value);
-			} else if(maxHeaders == -1 || !(requestHeaders.Rh() >= maxHeaders)) {
+			} else if(maxHeaders == -1 || !(requestHeaders.GetCount() >= maxHeaders)) {
 				requestHeaders.Rw(new HttpHeader(name, value));
 			}
 
@@ -2849,7 +2849,7 @@ namespace QbXml.Transactions {
 
 			if(-1 != index) {
 				cookies.iN(cookie, index);
-			} else if(maxCookies == -1 || !(cookies.Rh() >= maxCookies)) {
+			} else if(maxCookies == -1 || !(cookies.GetCount() >= maxCookies)) {
 				cookies.Rw(cookie);
 			}
 

@@ -21,7 +21,7 @@ namespace QbXml.Transactions
 		internal override string ToXml()
 		{
 			int i;
-			for (i = 0; i < this.Lines.Rh(); i++)
+			for (i = 0; i < this.Lines.GetCount(); i++)
 			{
 				((ItemGroupLine)this.Lines.GetItem(i)).SetInventoryMode(this.OwnerHasKey());
 			}
@@ -79,7 +79,7 @@ namespace QbXml.Transactions
 		internal override string ToXml()
 		{
 			string text = "";
-			for(int i = 0; i < this.Lines.Rh(); i++)
+			for(int i = 0; i < this.Lines.GetCount(); i++)
 			{
 				text += ((SalesTaxItem)this.Lines.GetItem(i)).GetTaxAsXml();
 			}

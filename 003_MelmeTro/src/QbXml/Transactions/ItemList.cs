@@ -17,7 +17,7 @@ namespace QbXml.Transactions
         {
             // An out-of-range index or a null entry both yield an empty string instead of
             // throwing.
-            if ((index >= 0 && index < this.items.Rh()))
+            if ((index >= 0 && index < this.items.GetCount()))
                 if (this.items.GetItem(index) != null)
                     return this.items.GetItem(index).ToString();
                 else
@@ -35,7 +35,7 @@ namespace QbXml.Transactions
 
         public int GetCount()
         {
-            return this.items.Rh();
+            return this.items.GetCount();
         }
 
         public int FindIndex(string item)

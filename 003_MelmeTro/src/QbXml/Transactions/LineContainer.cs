@@ -38,7 +38,7 @@ namespace QbXml.Transactions
             else
             {
                 text = "";
-                for (int index = 0; index < Lines.Rh(); index++)
+                for (int index = 0; index < Lines.GetCount(); index++)
                 {
                     AddModField line = (AddModField)Lines.GetItem(index);
                     // A line with explicit XML text is emitted exactly as it is, with no other
@@ -72,7 +72,7 @@ namespace QbXml.Transactions
         /// </summary>
         internal override bool IsEmpty()
         {
-            bool result = Lines != null && Lines.Rh() != 0;
+            bool result = Lines != null && Lines.GetCount() != 0;
             return result;
         }
 
@@ -110,7 +110,7 @@ namespace QbXml.Transactions
             reader.SelectPath("/[1]");
             ConnectionList nodes = reader.GetChildElements();
             int num = 0;
-            while (num < nodes.Rh())
+            while (num < nodes.GetCount())
             {
                 XmlElement element = (XmlElement)nodes.GetItem(num);
                 if (element.GetName().Equals(ItemName) || element.GetName().Equals(Quantity))

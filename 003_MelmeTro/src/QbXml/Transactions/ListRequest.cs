@@ -185,7 +185,7 @@ namespace QbXml.Transactions
                 base.Document.Parse(response);
                 base.Document.SelectPath("/[1]");
                 ConnectionList elements = base.Document.GetChildElements();
-                for (int i = 0; i < elements.Rh(); i++)
+                for (int i = 0; i < elements.GetCount(); i++)
                 {
                     XmlElement element = (XmlElement)elements.GetItem(i);
                     string text = element.GetName();
@@ -229,7 +229,7 @@ namespace QbXml.Transactions
         protected internal override string BuildFieldsXml(int mode)
         {
             MessageBuilder builder = new MessageBuilder();
-            for (int i = 0; i < fieldNames.Rh(); i++)
+            for (int i = 0; i < fieldNames.GetCount(); i++)
             {
                 builder.Pt("<" + (string)fieldNames.GetItem(i) + ">");
                 builder.Pt((string)fieldValues.GetItem(i));
@@ -239,7 +239,7 @@ namespace QbXml.Transactions
                 bool flag = mode == 5;
                 if (flag)
                 {
-                    i = fieldNames.Rh();
+                    i = fieldNames.GetCount();
                 }
             }
             string result = builder.e();
@@ -433,7 +433,7 @@ namespace QbXml.Transactions
             else
             {
                 ConnectionList elements = base.Document.GetChildElements();
-                for (int i = 0; i < elements.Rh(); i++)
+                for (int i = 0; i < elements.GetCount(); i++)
                 {
                     XmlElement element = (XmlElement)elements.GetItem(i);
                     string objectType = GetObjectType(element.GetName());

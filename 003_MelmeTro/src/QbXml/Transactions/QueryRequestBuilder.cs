@@ -1032,7 +1032,7 @@ namespace QbXml.Transactions
 
             // Copy our metadata results.
             this.Results = new ConnectionList();
-            for (int i = 0; i < handler.listIds.Rh(); i++)
+            for (int i = 0; i < handler.listIds.GetCount(); i++)
             {
                 this.Results.Rw(new NameTriple((string)handler.listIds.GetItem(i), (string)handler.fullNames.GetItem(i), (string)handler.xmlFragments.GetItem(i)));
             }
@@ -1616,7 +1616,7 @@ namespace QbXml.Transactions
                             this.captureName = true;
                             // The index Rh() - 1 is the entry added when the ID was captured. If
                             // no ID has been added yet, the index is -1.
-                            this.fullNames.iN("", this.fullNames.Rh() - 1);
+                            this.fullNames.iN("", this.fullNames.GetCount() - 1);
                         }
                     }
                     if (this.lookingForName)
@@ -1658,7 +1658,7 @@ namespace QbXml.Transactions
                 if (this.captureName)
                 {
                     // Append the text to the current name entry.
-                    int last = this.fullNames.Rh() - 1;
+                    int last = this.fullNames.GetCount() - 1;
                     string s = (string)this.fullNames.GetItem(last);
                     // Each text chunk is appended rather than assigned, so a name delivered in
                     // several chunks is rebuilt in full. The result is stored back at the same

@@ -462,7 +462,7 @@ namespace QbXml.Transactions {
 	{
 		int i = -1;
 		
-		for (int j=0; j < authOptions.Rh(); j++)
+		for (int j=0; j < authOptions.GetCount(); j++)
 		{
 			AuthOption item = (AuthOption) authOptions.GetItem(j);
 			if (HttpText.iz(item.GetName(), user) == true)

@@ -391,7 +391,7 @@ namespace QbXml.Transactions
         {
             // In mode 0, a request with auto-apply unset and no applied transactions is rejected
             // before any XML is built.
-            bool flag = mode == 0 && QueryDataExt() == 0 && GetAppliedToTxns().Rh() == 0;
+            bool flag = mode == 0 && QueryDataExt() == 0 && GetAppliedToTxns().GetCount() == 0;
             if (flag)
             {
                 throw new QbStatusException(201, "You must specify either the AutoApply property, or individual transactions in the ApplyTo array properties.");

@@ -32,7 +32,7 @@ namespace QbXml.Transactions {
 				result = "";
 			} else {
 				xml = "";
-				for (index = 0; index < this.Lines.Rh(); index = index + 1) {
+				for (index = 0; index < this.Lines.GetCount(); index = index + 1) {
 					address = (AddressBlock) this.Lines.GetItem(index);
 					// This skips every address whose IsEmpty returns false.
 					if (!address.IsEmpty()) {
@@ -48,7 +48,7 @@ namespace QbXml.Transactions {
 		public int OwnerHasKey() {
 			int result;
 
-			result = this.Lines.Rh();
+			result = this.Lines.GetCount();
 			return result;
 		}
 

@@ -83,9 +83,9 @@ namespace QbXml.Transactions
         protected internal override string BuildFieldsXml(int mode)
         {
             string str;
-            if ((this.itemLines.GetOwner() == null) || (this.itemLines.GetOwner().Rh() == 0))
+            if ((this.itemLines.GetOwner() == null) || (this.itemLines.GetOwner().GetCount() == 0))
             {
-                if ((((TransactionLineBase) this).expenseLines.GetOwner() == null) || (((TransactionLineBase) this).expenseLines.GetOwner().Rh() == 0))
+                if ((((TransactionLineBase) this).expenseLines.GetOwner() == null) || (((TransactionLineBase) this).expenseLines.GetOwner().GetCount() == 0))
                 {
                     throw new QbStatusException(0x3e7, "You must include Items or Expenses in a Vendor Credit.");
                 }

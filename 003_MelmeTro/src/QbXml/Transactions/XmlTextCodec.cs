@@ -284,7 +284,7 @@ namespace QbXml.Transactions
             }
             else
             {
-                for (int i = 0; i < element.Attributes.Rh(); i++)
+                for (int i = 0; i < element.Attributes.GetCount(); i++)
                 {
                     XmlAttribute child = (XmlAttribute)element.Attributes.GetItem(i);
                     flag = child.GetName().Equals(name);
