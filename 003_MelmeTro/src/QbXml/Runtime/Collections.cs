@@ -17,7 +17,6 @@ namespace QbXml.Transactions
         public int GetCount() { return this.Count; }
         public void Rw(object item) { this.Add(item); }
         public object GetLast() { return this.Count == 0 ? null : this[this.Count - 1]; }
-        public object Rm() { return this.GetLast(); }
 
         /// <summary>Replaces the item at index.</summary>
         public void iN(object item, int index) { this[index] = item; }

@@ -2820,7 +2820,7 @@ namespace QbXml.Transactions {
 		/// </summary>
 		public void AddHeaderValue(string name, string value) {
 			if(name.Length == 0 && !(maxHeaders != -1 && requestHeaders.GetCount() > maxHeaders)) {
-				((HttpHeader) requestHeaders.Rm()).RP(value);
+				((HttpHeader) requestHeaders.GetLast()).RP(value);
 			} else if(maxHeaders == -1 || !(requestHeaders.GetCount() >= maxHeaders)) {
 				requestHeaders.Rw(new HttpHeader(name, value));
 			}
