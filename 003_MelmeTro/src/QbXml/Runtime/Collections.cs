@@ -18,9 +18,6 @@ namespace QbXml.Transactions
         public void Rw(object item) { this.Add(item); }
         public object GetLast() { return this.Count == 0 ? null : this[this.Count - 1]; }
 
-        /// <summary>Replaces the item at index.</summary>
-        public void iN(object item, int index) { this[index] = item; }
-
         /// <summary>Keeps only the first count items.</summary>
         public void Ri(int count)
         {

@@ -2513,7 +2513,7 @@ namespace QbXml.Transactions {
 				throw new QbException(156, @"Invalid cookie index.");
 			}
 			if(null == cookies.GetItem(index)) {
-				cookies.iN(new Cookie(), index);
+				cookies.SetItem(new Cookie(), index);
 			}
 		}
 
@@ -2848,7 +2848,7 @@ namespace QbXml.Transactions {
 			int index = IndexOfCookie(cookie);
 
 			if(-1 != index) {
-				cookies.iN(cookie, index);
+				cookies.SetItem(cookie, index);
 			} else if(maxCookies == -1 || !(cookies.GetCount() >= maxCookies)) {
 				cookies.Rw(cookie);
 			}

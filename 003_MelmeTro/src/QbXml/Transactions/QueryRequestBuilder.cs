@@ -1616,7 +1616,7 @@ namespace QbXml.Transactions
                             this.captureName = true;
                             // The index Rh() - 1 is the entry added when the ID was captured. If
                             // no ID has been added yet, the index is -1.
-                            this.fullNames.iN("", this.fullNames.GetCount() - 1);
+                            this.fullNames.SetItem("", this.fullNames.GetCount() - 1);
                         }
                     }
                     if (this.lookingForName)
@@ -1664,7 +1664,7 @@ namespace QbXml.Transactions
                     // several chunks is rebuilt in full. The result is stored back at the same
                     // index as the record's ID.
                     s += HttpText.PA(HttpText.im(9, data));
-                    this.fullNames.iN(s, last);
+                    this.fullNames.SetItem(s, last);
                 }
             }
             public void OnIgnoredText(string text) { }
