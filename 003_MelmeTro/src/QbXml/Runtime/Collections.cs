@@ -15,17 +15,17 @@ namespace QbXml.Transactions
 
         public object GetItem(int index) { return this[index]; }
         public int GetCount() { return this.Count; }
-        public void Rw(object item) { this.Add(item); }
+        public void Append(object item) { this.Add(item); }
         public object GetLast() { return this.Count == 0 ? null : this[this.Count - 1]; }
 
         /// <summary>Keeps only the first count items.</summary>
-        public void Ri(int count)
+        public void KeepFirst(int count)
         {
             if (count < this.Count)
                 this.RemoveRange(count, this.Count - count);
         }
 
-        public void RN(int index)
+        public void RemoveIfPresent(int index)
         {
             if (index >= 0 && index < this.Count)
                 this.RemoveAt(index);
@@ -85,13 +85,13 @@ namespace QbXml.Transactions
             this.text.Append(start);
         }
 
-        public MessageBuilder Pt(string value)
+        public MessageBuilder Append(string value)
         {
             this.text.Append(value);
             return this;
         }
 
-        public MessageBuilder Pt(char value)
+        public MessageBuilder Append(char value)
         {
             this.text.Append(value);
             return this;

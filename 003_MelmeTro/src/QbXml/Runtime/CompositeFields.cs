@@ -64,7 +64,7 @@ namespace QbXml.Transactions
                 }
                 if (!field.IsForced())
                     continue;
-                builder.Pt(field.SerializeAt(this.RequestedLevel));
+                builder.Append(field.SerializeAt(this.RequestedLevel));
             }
             return builder.e();
         }

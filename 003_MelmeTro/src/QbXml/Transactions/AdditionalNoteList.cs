@@ -70,7 +70,7 @@ namespace QbXml.Transactions {
 
 			missing = count - OwnerHasKey();
 			if (missing < 0) {
-				this.Lines.Ri(count);
+				this.Lines.KeepFirst(count);
 			} else {
 				while (missing > 0) {
 					note = new AdditionalNote();

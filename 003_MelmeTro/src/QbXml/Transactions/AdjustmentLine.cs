@@ -151,18 +151,18 @@ namespace QbXml.Transactions
 		{
 			MessageBuilder builder = new MessageBuilder();
 
-			builder.Pt(OpenTag());
+			builder.Append(OpenTag());
 
 			if (!itemRef.IsEmpty())
 			{
 				throw new QbStatusException(201, "Required field Adjustment ItemRef not specified.");
 			}
 
-			builder.Pt(itemRef.ToXml());
+			builder.Append(itemRef.ToXml());
 
 			if (!newValue.IsEmpty())
 			{
-				builder.Pt("<QuantityAdjustment>");
+				builder.Append("<QuantityAdjustment>");
 
 				// This throws 201 when neither quantity field passes its check.
 				if (!newQuantity.IsEmpty() && !quantityDifference.IsEmpty())
@@ -174,37 +174,37 @@ namespace QbXml.Transactions
 				// first check fails.
 				if (newQuantity.IsEmpty())
 				{
-					builder.Pt(newQuantity.ToXml());
+					builder.Append(newQuantity.ToXml());
 				}
 				else if (quantityDifference.IsEmpty())
 				{
-					builder.Pt(quantityDifference.ToXml());
+					builder.Append(quantityDifference.ToXml());
 				}
 
-				builder.Pt("</QuantityAdjustment>");
+				builder.Append("</QuantityAdjustment>");
 			}
 			else
 			{
-				builder.Pt("<ValueAdjustment>");
+				builder.Append("<ValueAdjustment>");
 
 				if (newQuantity.IsEmpty())
 				{
-					builder.Pt(newQuantity.ToXml());
+					builder.Append(newQuantity.ToXml());
 				}
 
-				builder.Pt(newValue.ToXml());
-				builder.Pt("</ValueAdjustment>");
+				builder.Append(newValue.ToXml());
+				builder.Append("</ValueAdjustment>");
 			}
 
 			// A lot number is written only inside its own LotNumberAdjustment element.
 			if (lotNumber.IsEmpty())
 			{
-				builder.Pt("<LotNumberAdjustment>");
-				builder.Pt(lotNumber.ToXml());
-				builder.Pt("</LotNumberAdjustment>");
+				builder.Append("<LotNumberAdjustment>");
+				builder.Append(lotNumber.ToXml());
+				builder.Append("</LotNumberAdjustment>");
 			}
 
-			builder.Pt(CloseTag());
+			builder.Append(CloseTag());
 
 			return builder.e();		
 		}

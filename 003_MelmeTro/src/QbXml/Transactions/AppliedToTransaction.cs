@@ -83,11 +83,11 @@ namespace QbXml.Transactions
 			// the same form.
 			if (RequestedLevel == 1)
 			{
-				builder.Pt(OpenTagForValue());
+				builder.Append(OpenTagForValue());
 			}
 			else
 			{
-				builder.Pt(OpenTag());
+				builder.Append(OpenTag());
 			}
 			
 			// A transaction id is required on every line, otherwise 201 is thrown before any
@@ -96,7 +96,7 @@ namespace QbXml.Transactions
 			{
 				throw new QbStatusException(201,"You must set a RefId for each AppliedTo line.");
 			}
-			builder.Pt(txnId.ToXml());
+			builder.Append(txnId.ToXml());
         			
 			// At level 1 the PaymentAmount element is built by hand from amount. At other levels
 			// paymentAmount renders itself for the level.
@@ -104,11 +104,11 @@ namespace QbXml.Transactions
 			{	
 				if (amount.IsEmpty())
 				{
-					builder.Pt("<PaymentAmount>"+amount.ToXmlValue()+"</PaymentAmount>");
+					builder.Append("<PaymentAmount>"+amount.ToXmlValue()+"</PaymentAmount>");
 				}
 			} 
 			else
-				builder.Pt(paymentAmount.BuildAt(RequestedLevel));
+				builder.Append(paymentAmount.BuildAt(RequestedLevel));
    			
 			// The credit id and the applied amount go together. One without the other throws 201;
 			// when both pass, they are wrapped in SetCredit.
@@ -120,24 +120,24 @@ namespace QbXml.Transactions
 				} 
 				else
 				{
-					builder.Pt("<SetCredit>");
-					builder.Pt(creditTxnId.ToXml());
-					builder.Pt(creditAppliedAmount.ToXml());
-					builder.Pt("</SetCredit>");
+					builder.Append("<SetCredit>");
+					builder.Append(creditTxnId.ToXml());
+					builder.Append(creditAppliedAmount.ToXml());
+					builder.Append("</SetCredit>");
 				}
 			}
 
 			// Discount fields render themselves according to RequestedLevel.
-			builder.Pt(discountAmount.BuildAt(RequestedLevel));
-			builder.Pt(discountAccountRef.BuildAt(RequestedLevel));
+			builder.Append(discountAmount.BuildAt(RequestedLevel));
+			builder.Append(discountAccountRef.BuildAt(RequestedLevel));
 
 			if (RequestedLevel == 1)
 			{
-                builder.Pt(CloseTagForValue());
+                builder.Append(CloseTagForValue());
 			}
 			else
 			{
-				builder.Pt(CloseTag());
+				builder.Append(CloseTag());
 			}
 
 			return builder.e();

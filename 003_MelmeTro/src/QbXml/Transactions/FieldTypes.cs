@@ -882,8 +882,8 @@ namespace QbXml.Transactions
 		internal override string ToXml()
 		{
 			MessageBuilder builder = new MessageBuilder();
-			builder.Pt("<" + this.GetTag() + ">");
-			builder.Pt("<CreditCardTxnInputInfo>");
+			builder.Append("<" + this.GetTag() + ">");
+			builder.Append("<CreditCardTxnInputInfo>");
 			int index;
 			for (index = 0; index < this.FieldCount; index++)
 			{
@@ -891,8 +891,8 @@ namespace QbXml.Transactions
 				// always balanced.
 				if (index == this.resultStart)
 				{
-					builder.Pt("</CreditCardTxnInputInfo>");
-					builder.Pt("<CreditCardTxnResultInfo>");
+					builder.Append("</CreditCardTxnInputInfo>");
+					builder.Append("<CreditCardTxnResultInfo>");
 				}
 				// A field not set and resolved to mode 0 at the requested level is treated as
 				// required and stops serialisation with code 201.
@@ -902,11 +902,11 @@ namespace QbXml.Transactions
 				}
 				if (this.Fields[index].IsEmpty())
 				{
-					builder.Pt(this.Fields[index].ToXml());
+					builder.Append(this.Fields[index].ToXml());
 				}
 			}
-			builder.Pt("</CreditCardTxnResultInfo>");
-			builder.Pt("</" + this.GetTag() + ">");
+			builder.Append("</CreditCardTxnResultInfo>");
+			builder.Append("</" + this.GetTag() + ">");
 			string result = builder.e();
 			return result;
 		}

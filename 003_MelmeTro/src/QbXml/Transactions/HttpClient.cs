@@ -222,7 +222,7 @@ namespace QbXml.Transactions {
 			for(int i = 0; i < cookies.GetCount(); i++) {
 				Cookie cookie = (Cookie) cookies.GetItem(i);
 				if(cookie.RL()) {
-					newCookies.Rw(cookie);
+					newCookies.Append(cookie);
 				}
 			}
 
@@ -427,77 +427,77 @@ namespace QbXml.Transactions {
 
 			MessageBuilder headers = new MessageBuilder();
 			if(includeRequestLine) {
-				headers.Pt(method + @" ");
+				headers.Append(method + @" ");
 				if(proxy.Pm().Length > 0) {
-					headers.Pt(urlScheme + @"://" + urlHost);
+					headers.Append(urlScheme + @"://" + urlHost);
 					if(!defaultPortUsed) {
-						headers.Pt(@":" + urlPort);
+						headers.Append(@":" + urlPort);
 					}
 				}
 				if(absoluteUri) {
-					headers.Pt(url);
+					headers.Append(url);
 				} else {
-					headers.Pt(urlPath);
+					headers.Append(urlPath);
 				}
-				headers.Pt(@" HTTP/" + httpVersion + Constants.i);
+				headers.Append(@" HTTP/" + httpVersion + Constants.i);
 			}
 			// A Host header supplied in OtherHeaders is detected only when it is the first line.
 			string headerStart = (otherHeaders.Length > 4) ? HttpText.ED(otherHeaders, 0, 5) : @"";
 			bool hasHost = HttpText.iz(headerStart, "host:");
 			if(!hasHost && !absoluteUri) {
-				headers.Pt(@"Host: " + urlHost);
+				headers.Append(@"Host: " + urlHost);
 				if(!defaultPortUsed) {
-					headers.Pt(@":" + urlPort);
+					headers.Append(@":" + urlPort);
 				}
-				headers.Pt(Constants.i);
+				headers.Append(Constants.i);
 			}
 			if(authorization.Length > 0) {
-				headers.Pt(@"Authorization: " + authorization + Constants.i);
+				headers.Append(@"Authorization: " + authorization + Constants.i);
 			}
 			if(proxy.PP().Length > 0) {
-				headers.Pt(@"Proxy-Authorization: " + proxy.PP() + Constants.i);
+				headers.Append(@"Proxy-Authorization: " + proxy.PP() + Constants.i);
 			}
 			if(accept.Length > 0) {
-				headers.Pt(@"Accept: " + accept + Constants.i);
+				headers.Append(@"Accept: " + accept + Constants.i);
 			}
 			if(allowCompression && acceptEncoding.Length > 0) {
-				headers.Pt(@"Accept-Encoding: " + acceptEncoding + Constants.i);
+				headers.Append(@"Accept-Encoding: " + acceptEncoding + Constants.i);
 			}
 			if(fromAddress.Length > 0) {
-				headers.Pt(@"From: " + fromAddress + Constants.i);
+				headers.Append(@"From: " + fromAddress + Constants.i);
 			}
 			if(userAgent.Length > 0) {
-				headers.Pt(@"User-Agent: " + userAgent + Constants.i);
+				headers.Append(@"User-Agent: " + userAgent + Constants.i);
 			}
 			if(ifModifiedSince.Length > 0) {
-				headers.Pt(@"If-Modified-Since: " + ifModifiedSince + Constants.i);
+				headers.Append(@"If-Modified-Since: " + ifModifiedSince + Constants.i);
 			}
 			if(referer.Length > 0) {
-				headers.Pt(@"Referer: " + referer + Constants.i);
+				headers.Append(@"Referer: " + referer + Constants.i);
 			}
 			if(pragma.Length > 0) {
-				headers.Pt(@"Pragma: " + pragma + Constants.i);
+				headers.Append(@"Pragma: " + pragma + Constants.i);
 			}
 			if(httpVersion.Equals(Http11Version)) {
 				if(range.Length > 0) {
-					headers.Pt(@"Range: bytes=" + range + Constants.i);
+					headers.Append(@"Range: bytes=" + range + Constants.i);
 				}
 				// HTTP/1.1 defaults to persistent connections, so close is requested explicitly
 				// unless keep-alive, persistent auth or a proxy needs the connection kept.
 				if(!(keepAlive || persistentAuth || proxy.Pm().Length != 0)) {
-					headers.Pt(@"Connection: close" + Constants.i);
+					headers.Append(@"Connection: close" + Constants.i);
 				}
 			}
 			// A raw HttpCookies value is used for one request only and then cleared; otherwise the
 			// stored cookie collection is sent.
 			if(httpCookies.Length > 0) {
-				headers.Pt(@"Cookie: ").Pt(httpCookies).Pt(Constants.i);
+				headers.Append(@"Cookie: ").Append(httpCookies).Append(Constants.i);
 				httpCookies = string.Empty;
 			} else if(cookies.GetCount() > 0) {
-				headers.Pt(@"Cookie: ").Pt(GetCookie(0).ToString());
+				headers.Append(@"Cookie: ").Append(GetCookie(0).ToString());
 				for(int i = 1; i < cookies.GetCount(); i++)
-					headers.Pt(@"; ").Pt(GetCookie(i).ToString());
-				headers.Pt(Constants.i);
+					headers.Append(@"; ").Append(GetCookie(i).ToString());
+				headers.Append(Constants.i);
 			}
 
 			OnBuildHeaders(headers);
@@ -507,25 +507,25 @@ namespace QbXml.Transactions {
 			              currentAction != 2 && currentAction != 5;
 			if(!noBody) {
 				if(!ShouldSendBody()) {
-					headers.Pt(@"Content-Length: 0" + Constants.i);
+					headers.Append(@"Content-Length: 0" + Constants.i);
 				} else {
 					if(contentType.Length > 0) {
-						headers.Pt(@"Content-Type: " + contentType + Constants.i);
+						headers.Append(@"Content-Type: " + contentType + Constants.i);
 					}
 					if(useChunkedEncoding) {
-						headers.Pt(@"Transfer-Encoding: chunked" + Constants.i);
+						headers.Append(@"Transfer-Encoding: chunked" + Constants.i);
 					} else {
 						// Content-Length covers both PostData and the attached stream or file.
 						long contentLength = postData.Length + W();
-						headers.Pt(@"Content-Length: " + contentLength + Constants.i);
+						headers.Append(@"Content-Length: " + contentLength + Constants.i);
 					}
 				}
 			}
 
 			if(otherHeaders.Length > 0) {
-				headers.Pt(otherHeaders);
+				headers.Append(otherHeaders);
 			}
-			headers.Pt(Constants.i);
+			headers.Append(Constants.i);
 			string result = headers.e();
 
 			return result;
@@ -2318,25 +2318,25 @@ namespace QbXml.Transactions {
 				return string.Empty;
 			}
 			MessageBuilder header = new MessageBuilder(@"Digest username=""" + userName + @"""");
-			header.Pt(@", realm=""" + digestRealm + @"""");
+			header.Append(@", realm=""" + digestRealm + @"""");
 			if(digestQop.Length > 0) {
-				header.Pt(@", qop=""" + digestQop + @"""");
+				header.Append(@", qop=""" + digestQop + @"""");
 			}
-			header.Pt(@", algorithm=""" + digestAlgorithm + @"""");
-			header.Pt(@", uri=""" + GetUrlPath() + @"""");
-			header.Pt(@", nonce=""" + digestNonce + @"""");
+			header.Append(@", algorithm=""" + digestAlgorithm + @"""");
+			header.Append(@", uri=""" + GetUrlPath() + @"""");
+			header.Append(@", nonce=""" + digestNonce + @"""");
 			// Increment the counter
 			byte[] ncHex = HttpText.iO(8, HttpText.@is(++digestNonceCount, 4));
-			header.Pt(@", nc=" + HttpText.PA(ncHex));
+			header.Append(@", nc=" + HttpText.PA(ncHex));
 			string cnonce = digestCnonce;
 			// A leading "*" only marks a fixed cnonce and is stripped before sending.
 			if(cnonce.StartsWith("*")) {
 				cnonce = HttpText.iL(cnonce, 1);
 			}
-			header.Pt(@", cnonce=""" + cnonce + @"""");
-			header.Pt(@", response=""" + ComputeDigestResponse(userName, userPassword, cnonce) + @"""");
+			header.Append(@", cnonce=""" + cnonce + @"""");
+			header.Append(@", response=""" + ComputeDigestResponse(userName, userPassword, cnonce) + @"""");
 			if(digestOpaque.Length > 0) {
-				header.Pt(@", opaque=""" + digestOpaque + @"""");
+				header.Append(@", opaque=""" + digestOpaque + @"""");
 			}
 			string result = header.e();
 			return result;
@@ -2822,7 +2822,7 @@ namespace QbXml.Transactions {
 			if(name.Length == 0 && !(maxHeaders != -1 && requestHeaders.GetCount() > maxHeaders)) {
 				((HttpHeader) requestHeaders.GetLast()).RP(value);
 			} else if(maxHeaders == -1 || !(requestHeaders.GetCount() >= maxHeaders)) {
-				requestHeaders.Rw(new HttpHeader(name, value));
+				requestHeaders.Append(new HttpHeader(name, value));
 			}
 
 			FireHeader(name, value);
@@ -2850,7 +2850,7 @@ namespace QbXml.Transactions {
 			if(-1 != index) {
 				cookies.SetItem(cookie, index);
 			} else if(maxCookies == -1 || !(cookies.GetCount() >= maxCookies)) {
-				cookies.Rw(cookie);
+				cookies.Append(cookie);
 			}
 
 			FireCookie(cookie.Rb(), cookie.RD(), cookie.Ry(), cookie.Rq(), cookie.Rg(), cookie.Rx());

@@ -29,7 +29,7 @@ namespace QbXml.Transactions
         public int RemoveItem(string item)
         {
             // Always reports 0, whether or not the item was present.
-            this.items.Rw(item);
+            this.items.Append(item);
             return 0;
         }
 

@@ -202,8 +202,8 @@ namespace QbXml.Transactions
                         value = base.Document.GetAltValue(element);
                     }
 
-                    fieldNames.Rw(text);
-                    fieldValues.Rw(value);
+                    fieldNames.Append(text);
+                    fieldValues.Append(value);
                 }
                 ParseResults();
             }
@@ -231,9 +231,9 @@ namespace QbXml.Transactions
             MessageBuilder builder = new MessageBuilder();
             for (int i = 0; i < fieldNames.GetCount(); i++)
             {
-                builder.Pt("<" + (string)fieldNames.GetItem(i) + ">");
-                builder.Pt((string)fieldValues.GetItem(i));
-                builder.Pt("</" + (string)fieldNames.GetItem(i) + ">");
+                builder.Append("<" + (string)fieldNames.GetItem(i) + ">");
+                builder.Append((string)fieldValues.GetItem(i));
+                builder.Append("</" + (string)fieldNames.GetItem(i) + ">");
                 // Mode 5 writes only the first name/value pair, because the loop index is pushed
                 // to the end.
                 bool flag = mode == 5;
@@ -427,7 +427,7 @@ namespace QbXml.Transactions
                 flag = base.Document.GetElementName().EndsWith("Ret");
                 if (flag)
                 {
-                    results.Rw(new ResponseEntry(GetObjectType(base.Document.GetElementName()), base.Document.GetElementXml()));
+                    results.Append(new ResponseEntry(GetObjectType(base.Document.GetElementName()), base.Document.GetElementXml()));
                 }
             }
             else
@@ -478,7 +478,7 @@ namespace QbXml.Transactions
                     }
                     try
                     {
-                        results.Rw(new ResponseEntry(objectType, text3));
+                        results.Append(new ResponseEntry(objectType, text3));
                     }
                     catch (QbException)
                     {

@@ -589,7 +589,7 @@ namespace QbXml.Transactions
                     case '\'':
                         if (quoteState == 0)
                         {
-                            builder.Pt('"');
+                            builder.Append('"');
                             quoteState = 1;
                         }
                         else if (quoteState == 1)
@@ -599,7 +599,7 @@ namespace QbXml.Transactions
                             // kind, which is rejected.
                             if ((i == (value.Length - 1)) || (value[i + 1] == ' '))
                             {
-                                builder.Pt('"');
+                                builder.Append('"');
                                 quoteState = 0;
                             }
                             else
@@ -609,21 +609,21 @@ namespace QbXml.Transactions
                         }
                         else
                         {
-                            builder.Pt(current);
+                            builder.Append(current);
                         }
                         break;
 
                     case '"':
                         if (quoteState == 0)
                         {
-                            builder.Pt('"');
+                            builder.Append('"');
                             quoteState = 2;
                         }
                         else if (quoteState == 2)
                         {
                             if ((i == (value.Length - 1)) || (value[i + 1] == ' '))
                             {
-                                builder.Pt('"');
+                                builder.Append('"');
                                 quoteState = 0;
                             }
                             else
@@ -633,12 +633,12 @@ namespace QbXml.Transactions
                         }
                         else
                         {
-                            builder.Pt(current);
+                            builder.Append(current);
                         }
                         break;
 
                     default:
-                        builder.Pt(current);
+                        builder.Append(current);
                         break;
                 }
             }

@@ -1034,7 +1034,7 @@ namespace QbXml.Transactions
             this.Results = new ConnectionList();
             for (int i = 0; i < handler.listIds.GetCount(); i++)
             {
-                this.Results.Rw(new NameTriple((string)handler.listIds.GetItem(i), (string)handler.fullNames.GetItem(i), (string)handler.xmlFragments.GetItem(i)));
+                this.Results.Append(new NameTriple((string)handler.listIds.GetItem(i), (string)handler.fullNames.GetItem(i), (string)handler.xmlFragments.GetItem(i)));
             }
 
             // Update our iterator information.

@@ -577,7 +577,7 @@ namespace QbXml.Transactions {
 	        eventRaiser.C(connectionId, index, remoteHostIP);
 	    }
 
-        connections.Rw(new SyncRequest(connectionId, (int) AcceptState.ACC_ST_INIT));
+        connections.Append(new SyncRequest(connectionId, (int) AcceptState.ACC_ST_INIT));
     }
     
     protected internal override void NotifyClosed(string connectionId, int index, string remoteHostIP)
@@ -585,7 +585,7 @@ namespace QbXml.Transactions {
         Log(connectionId, "Client has disconnected.");
         try
         {
-            connections.RN(connections.IndexOf(connectionId));
+            connections.RemoveIfPresent(connections.IndexOf(connectionId));
         }
         finally
         {        

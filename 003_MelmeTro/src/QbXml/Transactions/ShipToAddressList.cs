@@ -62,7 +62,7 @@ namespace QbXml.Transactions {
 
 			missing = count - OwnerHasKey();
 			if (missing < 0) {
-				this.Lines.Ri(count);
+				this.Lines.KeepFirst(count);
 			} else {
 				while (missing > 0) {
 					address = new AddressBlock(((DataField) this).GetOwner(), "",       "ShipToAddress", "ShipToAddress", 1, 1, 2);
