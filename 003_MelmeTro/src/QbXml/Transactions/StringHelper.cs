@@ -186,7 +186,6 @@ namespace QbXml.Transactions
 		public const string csa = LogTimeFormat;
 		public const string TabText = LogTimeFormat;
 
-		public static DateTime CurrDateTime() { return DateTime.Now; }
 		public static DateTime GetCurrentDateTime() { return DateTime.Now; }
 		public static DateTime GetTabs() { return DateTime.Now; }
 		public static DateTime GetUtcDateTime() { return DateTime.UtcNow; }
