@@ -70,7 +70,7 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// Text builder; Pt appends and returns the builder, e() gives the text.
+    /// Text builder; Append appends and returns the builder, e() gives the text.
     /// </summary>
     internal class MessageBuilder
     {
