@@ -187,7 +187,6 @@ namespace QbXml.Transactions
 		public const string TabText = LogTimeFormat;
 
 		public static DateTime GetCurrentDateTime() { return DateTime.Now; }
-		public static DateTime GetTabs() { return DateTime.Now; }
 		public static DateTime GetUtcDateTime() { return DateTime.UtcNow; }
 		/// <summary>Now, in milliseconds since 1970-01-01 UTC.</summary>
 		public static long GetTimeAsLong() { return (DateTime.UtcNow.Ticks - new DateTime(1970, 1, 1).Ticks) / TimeSpan.TicksPerMillisecond; }
