@@ -268,7 +268,7 @@ namespace MelmeTro.QbOps
             string istobeprinted = ctx.GetInput("istobeprinted");
             // A check payment cannot take both a reference number and istobeprinted=true. A
             // credit-card payment is not checked here.
-            if (billPayment.GetPaymentCount() == 0 && StringHelper.ToBool(istobeprinted, false) && !StringHelper.IsNullOrEmpty(referencenumber))
+            if (billPayment.GetPaymentCount() == 0 && StringHelper.GetAsBool(istobeprinted, false) && !StringHelper.IsNullOrEmpty(referencenumber))
             {
                 throw new ProviderException("Can not specify the referencenumber and set the "
                     +"istobeprinted to true for check payment at same time.");
@@ -281,7 +281,7 @@ namespace MelmeTro.QbOps
             }
             else 
             {
-                billPayment.WritePaymentFlag(StringHelper.ToBool(istobeprinted, false));
+                billPayment.WritePaymentFlag(StringHelper.GetAsBool(istobeprinted, false));
             }
 
 

@@ -139,7 +139,7 @@ namespace MelmeTro.QbOps{
 				if (IsPresent(IsTaxIncluded)){
 					// Text that does not parse as a boolean falls back to false, so istaxincluded
 					// is written as False rather than rejected.
-					credit.TranslateCode("IsTaxIncluded=" + StringHelper.ToBool(IsTaxIncluded, false));
+					credit.TranslateCode("IsTaxIncluded=" + StringHelper.GetAsBool(IsTaxIncluded, false));
 				}			
 
 				GetItemData(ctx, credit);

@@ -315,7 +315,7 @@ namespace MelmeTro.QbOps
 			tinput = ctx.GetInput("istaxincluded");
 			if(IsPresent(tinput))
 			{
-				check.GetConfigValue("IsTaxIncluded=" + StringHelper.ToBool(tinput,false));
+				check.GetConfigValue("IsTaxIncluded=" + StringHelper.GetAsBool(tinput,false));
 			}	
 
 			//currencyname 

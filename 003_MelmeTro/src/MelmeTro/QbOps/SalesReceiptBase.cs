@@ -487,7 +487,7 @@ QBBase.GetInputAddrInfo("billing", "SalesReceipt", "billing ")  +
                 if (ctx.GetInput("istobeemailed") != null)
                 {
                     // An input that cannot be read as a boolean is sent as false.
-                    salesreceipt.Config("IsToBeEmailed=" + StringHelper.ToBool(ctx.GetInput("istobeemailed"), false));
+                    salesreceipt.Config("IsToBeEmailed=" + StringHelper.GetAsBool(ctx.GetInput("istobeemailed"), false));
                 }
                 if (ctx.GetInput("istaxincluded") != null)
                 {
