@@ -257,7 +257,7 @@ namespace MelmeTro.QbOps {
             if (IsPresent(istaxincluded)) {
                 // A value that cannot be parsed falls back to false instead of being passed on as
                 // given.
-                bill.ProcessText("IsTaxIncluded=" + StringHelper.ParseBool(istaxincluded, false));
+                bill.ProcessText("IsTaxIncluded=" + StringHelper.GetAsBool(istaxincluded, false));
             }
 
             ParseItemLine(ctx, bill);

@@ -626,7 +626,7 @@ namespace MelmeTro.QbOps
             }
             if (!StringHelper.IsNullOrEmpty(ctx.GetInput("shiptodefaultshipto", index)))
             {
-                if (StringHelper.ParseBool(ctx.GetInput("shiptodefaultshipto", index), false))
+                if (StringHelper.GetAsBool(ctx.GetInput("shiptodefaultshipto", index), false))
                 {
                     aggregate += "<DefaultShipTo>true</DefaultShipTo>";
                 }

@@ -223,7 +223,7 @@ public class InvoiceBase : QBBase
             if (!StringHelper.IsNullOrEmpty(ctx.GetInput("includelinkedtxns")))
                 invoice.SetIsDraft(RSBUtils.GetAsBool(ctx.GetInput("includelinkedtxns")));
             if (!StringHelper.IsNullOrEmpty(ctx.GetInput("istobeemailed")))
-                invoice.TransformText("IsToBeEmailed=" + StringHelper.ParseBool(ctx.GetInput("istobeemailed"), false));
+                invoice.TransformText("IsToBeEmailed=" + StringHelper.GetAsBool(ctx.GetInput("istobeemailed"), false));
             if (!StringHelper.IsNullOrEmpty(ctx.GetInput("istobeprinted")))
                 invoice.SetIsArchived(RSBUtils.GetAsBool(ctx.GetInput("istobeprinted")));
             if (IsPresent(ctx.GetInput("template")))
@@ -724,7 +724,7 @@ public class InvoiceBase : QBBase
             ctx.SetOutput("txnnumber", invoice.TransformText("TransactionNumber"));
             if (!StringHelper.IsNullOrEmpty(invoice.TransformText("TimeCreated"))) ctx.SetOutput("timecreated", invoice.TransformText("TimeCreated"));
             if (!StringHelper.IsNullOrEmpty(invoice.TransformText("TimeModified"))) ctx.SetOutput("timemodified", invoice.TransformText("TimeModified"));
-            ctx.SetOutput("istobeemailed", "" + StringHelper.ParseBool(invoice.TransformText("IsToBeEmailed"), false));
+            ctx.SetOutput("istobeemailed", "" + StringHelper.GetAsBool(invoice.TransformText("IsToBeEmailed"), false));
             ctx.SetOutput("editsequence", invoice.TransformText("EditSequence"));
 
             int tCount = invoice.GetTaxCount();
