@@ -76,7 +76,6 @@ namespace QbXml.Transactions
             get { return this.ValueHolder(); }
         }
 
-
         private XmlElement ValueHolder()
         {
             XmlElement holder = new XmlElement("#values", "");
