@@ -632,7 +632,7 @@ namespace MelmeTro.QbOps
 				{
 					// Only a non-null value reaches this branch, so the flag is always appended as
 					// text after the equals sign.
-					salesorder.LookupCode("IsToBeEmailed=" + StringHelper.IsNull(ctx.GetInput("istobeemailed"), false));
+					salesorder.LookupCode("IsToBeEmailed=" + StringHelper.GetAsBool(ctx.GetInput("istobeemailed"), false));
 				}
 				
 				if (ctx.GetInput("totalamountinhomecurrency") != null)
