@@ -94,7 +94,6 @@ namespace QbXml.Transactions
             return this.name;
         }
 
-
         /// <summary>
         /// First child element with the given name, or null.
         /// </summary>
@@ -113,9 +112,6 @@ namespace QbXml.Transactions
         {
             return this.Text.ToString();
         }
-
-
-
 
         public int GetSize()
         {
@@ -247,7 +243,6 @@ namespace QbXml.Transactions
         {
             this.buildTree = value;
         }
-
 
         public void Clear()
         {
@@ -461,8 +456,6 @@ namespace QbXml.Transactions
             this.currentPath = resolved;
         }
 
-
-
         /// <summary>Moves the cursor when the path exists and tells whether it did.</summary>
         public bool wt(string path)
         {
@@ -480,7 +473,6 @@ namespace QbXml.Transactions
             string resolved;
             return this.Resolve(path, out resolved) != null;
         }
-
 
         /// <summary>The element at path, without moving the cursor; null when there is none.</summary>
         public XmlElement FindElement(string path)
@@ -518,7 +510,6 @@ namespace QbXml.Transactions
             return this.Cursor().GetOuterXml();
         }
 
-
         /// <summary>Content XML of the current element.</summary>
         public string ToXmlContent()
         {
@@ -531,8 +522,6 @@ namespace QbXml.Transactions
             return this.Cursor().GetText();
         }
 
-
-
         /// <summary>Child elements of the current element.</summary>
         public ConnectionList GetChildElements()
         {
@@ -540,7 +529,6 @@ namespace QbXml.Transactions
                 return new ConnectionList();
             return this.CurrentElement.GetChildren();
         }
-
 
         public DepositLineCollection GetChildren()
         {
@@ -578,12 +566,10 @@ namespace QbXml.Transactions
             return ((XmlAttribute)this.GetAttributes()[index]).GetName();
         }
 
-
         public string GetAttributeValue(int index)
         {
             return ((XmlAttribute)this.GetAttributes()[index]).GetValue();
         }
-
 
         /// <summary>Value of the named attribute of the current element; status 902 when absent.</summary>
         public string GetAttribute(string name)
@@ -593,7 +579,6 @@ namespace QbXml.Transactions
                 throw new QbStatusException(902, "Attribute not found: " + name);
             return value;
         }
-
 
         /// <summary>Parser options by name (such as CacheContent); all are accepted.</summary>
         protected internal override string ReadSetting(ConfigSource setting)
