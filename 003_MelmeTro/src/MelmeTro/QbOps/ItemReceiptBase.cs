@@ -140,7 +140,7 @@ namespace MelmeTro.QbOps
 			string isTaxIncluded = ctx.GetInput("istaxincluded");
 			if (IsPresent(isTaxIncluded))
 			{
-				itemReceipt.Lookup("IsTaxIncluded=" + (StringHelper.GetAsBoolean(isTaxIncluded,false)));
+				itemReceipt.Lookup("IsTaxIncluded=" + (StringHelper.GetAsBool(isTaxIncluded,false)));
 			}
 			// Item lines are read before expense lines. Both passes must finish before the
 			// empty-transaction check below can count what is left.
