@@ -233,7 +233,7 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// A local file opened for reading: Rm is its length, Ef reads, RA closes.
+    /// A local file opened for reading: GetLength is its length, Read reads, Close closes.
     /// </summary>
     internal sealed class InputFile
     {

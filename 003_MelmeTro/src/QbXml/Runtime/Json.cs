@@ -31,9 +31,9 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// JSON parser behind EJSONS: fL parses the text, PE moves to a path ("/" the root,
-    /// "/name" a member, "/[2]" an array element, 1-based), Pu lists the members of the current
-    /// node, PP clears. The other setters store the HTTP-side options the component seeds.
+    /// JSON parser behind EJSONS: Parse parses the text, SelectPath moves to a path ("/" the root,
+    /// "/name" a member, "/[2]" an array element, 1-based), GetMembers lists the members of the current
+    /// node, Clear clears. The other setters store the HTTP-side options the component seeds.
     /// </summary>
     internal sealed class JsonParser
     {
