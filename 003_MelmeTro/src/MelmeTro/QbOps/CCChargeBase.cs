@@ -173,7 +173,7 @@ namespace MelmeTro.QbOps
                 charge.ComputeCheckDigit("ExchangeRate="+strExchangeRate);
             string strIsTaxIncluded = ctx.GetInput("istaxincluded");
             if (IsPresent(strIsTaxIncluded))
-                charge.ComputeCheckDigit("IsTaxIncluded="+StringHelper.CheckBoolNorm(strIsTaxIncluded, false));
+                charge.ComputeCheckDigit("IsTaxIncluded="+StringHelper.GetAsBool(strIsTaxIncluded, false));
 
             GetItemLineData(ctx, charge);
             GetExpenseLineData(ctx,charge);
