@@ -49,8 +49,8 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// One parsed element. epb holds its attributes; epd/epe name the value holding its whole
-    /// XML and epf/epg the one holding its content XML (see XmlTextCodec.GetValue/GetAltValue).
+    /// One parsed element. Attributes holds its attributes; Values/OuterValueName name the value holding its whole
+    /// XML and Values/InnerValueName the one holding its content XML (see XmlTextCodec.GetValue/GetAltValue).
     /// </summary>
     internal sealed class XmlElement : XmlNodeView
     {
