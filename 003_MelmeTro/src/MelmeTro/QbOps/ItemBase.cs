@@ -54,7 +54,7 @@ namespace MelmeTro.QbOps
 				{
 					// Any text that does not parse as a boolean counts as false and is stored as
 					// 0.
-					item.ConvertText(StringHelper.GetBoolean(ctx.GetInput("istaxincluded"), false)?"TaxIncluded=1":"TaxIncluded=0");
+					item.ConvertText(StringHelper.GetAsBool(ctx.GetInput("istaxincluded"), false)?"TaxIncluded=1":"TaxIncluded=0");
 				}
 
 				// From here on, the inputs are checked for null only, so an empty string is still

@@ -34,7 +34,6 @@ namespace QbXml.Transactions
 			return v == "true" || v == "yes" || v == "on" || v == "1";
 		}
 
-		public static bool GetBoolean(string s, bool defaultValue) { return GetAsBool(s, defaultValue); }
 		public static bool TestForTrue(string s, bool defaultValue) { return GetAsBool(s, defaultValue); }
 
 		/// <summary>"true" or "false".</summary>
