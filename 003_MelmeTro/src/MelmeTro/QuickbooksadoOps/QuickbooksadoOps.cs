@@ -88,7 +88,7 @@ namespace MelmeTro.QuickbooksadoOps
 				{
 					DataRecord pc = (DataRecord)results[i];
 
-					if(StringHelper.TestForTrue(pc["islist"], false))
+					if(StringHelper.GetAsBool(pc["islist"], false))
 					{
 						lists.Add(((string)pc["columnname"]).ToLower());
 					}

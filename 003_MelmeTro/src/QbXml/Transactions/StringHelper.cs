@@ -34,7 +34,6 @@ namespace QbXml.Transactions
 			return v == "true" || v == "yes" || v == "on" || v == "1";
 		}
 
-		public static bool TestForTrue(string s, bool defaultValue) { return GetAsBool(s, defaultValue); }
 
 		/// <summary>"true" or "false".</summary>
 		public static string BoolToString(bool b) { return b ? "true" : "false"; }
