@@ -261,7 +261,7 @@ namespace MelmeTro.QbOps
 			if (!(StringHelper.IsNullOrWhiteSpace(salesorder.GetShipMethod())))
 				ctx.SetOutput("duedate", salesorder.GetShipMethod());
 			ctx.SetOutput("other", salesorder.ut());
-			ctx.SetOutput("includelinkedtxns", StringHelper.Format(salesorder.GetIsTaxable()));
+			ctx.SetOutput("includelinkedtxns", StringHelper.BoolToString(salesorder.GetIsTaxable()));
 			ctx.SetOutput("shipmethod", salesorder.GetChannel());
 			ctx.SetOutput("shipmethodid", salesorder.GetWarehouse());
 			ctx.SetOutput("memo", salesorder.GetOrderDate());

@@ -37,7 +37,6 @@ namespace QbXml.Transactions
 
 		/// <summary>"true" or "false".</summary>
 		public static string BoolToString(bool b) { return b ? "true" : "false"; }
-		public static string Format(bool b) { return BoolToString(b); }
 
 		/// <summary>The number as text (invariant culture).</summary>
 		public static string IntToString(int i) { return i.ToString(CultureInfo.InvariantCulture); }
