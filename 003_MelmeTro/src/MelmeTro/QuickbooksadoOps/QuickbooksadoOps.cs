@@ -419,7 +419,7 @@ namespace MelmeTro.QuickbooksadoOps
 			int level = 1;
 			if(!StringHelper.IsNullOrEmpty(conn["verbosity"]))
 			{
-				level = StringHelper.ConvertToInt(conn["verbosity"]);
+				level = StringHelper.ParseInt(conn["verbosity"]);
 			}
 			item.SetAttr("Verbosity", "" + level);
 			if(!StringHelper.IsNullOrEmpty(conn["logfile"]) && level > 1)

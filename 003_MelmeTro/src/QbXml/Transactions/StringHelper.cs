@@ -50,7 +50,6 @@ namespace QbXml.Transactions
 
 		/// <summary>The whole number in the text; 0 when there is none (e.g. an unset count).</summary>
 		public static int ParseInt(string s) { return ToInt(s, 0); }
-		public static int ConvertToInt(string s) { return ToInt(s, 0); }
 
 		public static long EvaluateAsLong(string s)
 		{
