@@ -1006,7 +1006,7 @@ namespace MelmeTro
 					}
 					else
 					{
-						log += StringHelper.JobToString(this) + " request sent:\r\n";
+						log += StringHelper.GetTypeName(this) + " request sent:\r\n";
 					}
 					StringHelper.WriteToFile(ctx,log,logfile);
 				}		

@@ -466,7 +466,7 @@ namespace MelmeTro.QbOps
                 }
                 else
                 {
-                    log += StringHelper.getOpName(this) + " request sent\r\n";
+                    log += StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
                 StringHelper.LogString(ctx, log, logfile);
             }

@@ -933,7 +933,7 @@ namespace MelmeTro.QbOps {
                 } else if (GetJobType() == 0) {
                     body = body + "Add request:\r\n" + eobj.ReadBetaText() + "\r\n";
                 } else {
-                    body = body + StringHelper.DisplayJobName(this) + " request sent\r\n";
+                    body = body + StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
                 StringHelper.LogStr(ctx, body, logfile);
             }

@@ -473,7 +473,7 @@ namespace MelmeTro.QbOps
                 }
                 else
                 {
-                    msg = msg + StringHelper.GetSourceTypeName(this) + " request sent\r\n";
+                    msg = msg + StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
                 StringHelper.Log(ctx, msg, logfile);
             }

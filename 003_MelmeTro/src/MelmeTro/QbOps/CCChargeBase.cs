@@ -886,7 +886,7 @@ namespace MelmeTro.QbOps
                 }
                 else
                 {
-                    msg = msg + StringHelper.GetMethodName(this) + " request sent\r\n";
+                    msg = msg + StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
                 StringHelper.Create_Log_Request(ctx, msg, LogFile);
             }

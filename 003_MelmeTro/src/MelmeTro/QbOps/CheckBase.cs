@@ -1183,7 +1183,7 @@ namespace MelmeTro.QbOps
 				}
 				else
 				{
-					log +=StringHelper.GetMethodName(this)+" request sent\r\n";
+					log +=StringHelper.GetTypeName(this)+" request sent\r\n";
 				}
 				StringHelper.WriteLog(ctx, log, lfile);
 			}

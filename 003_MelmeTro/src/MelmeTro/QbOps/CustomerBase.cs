@@ -893,7 +893,7 @@ namespace MelmeTro.QbOps
                 }
                 else
                 {
-                    addInfo += StringHelper.GetClassName(this) + " request sent\r\n";
+                    addInfo += StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
                 StringHelper.WriteDataToFile(ctx, addInfo, logFile);
             }

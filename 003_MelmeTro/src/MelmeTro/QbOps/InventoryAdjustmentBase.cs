@@ -278,7 +278,7 @@ namespace MelmeTro.QbOps
               if (GetJobType() == 0)
                   logbuf += "Add request:\r\n" + eobj.GetLocation() + "\r\n";
               else
-                  logbuf += StringHelper.GetClassName(this) + " request sent\r\n";
+                  logbuf += StringHelper.GetTypeName(this) + " request sent\r\n";
 
               StringHelper.WriteLog(ctx, logbuf, filename);
           }

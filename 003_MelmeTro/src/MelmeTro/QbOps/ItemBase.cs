@@ -773,7 +773,7 @@ namespace MelmeTro.QbOps
 				{
 					// Job types other than update and import log only a summary line, not the item
 					// text.
-					entry += StringHelper.GetJobInfo(this) + " request sent\r\n";
+					entry += StringHelper.GetTypeName(this) + " request sent\r\n";
 				}
 				StringHelper.StreamToFile(ctx,entry,logfile);
 			}

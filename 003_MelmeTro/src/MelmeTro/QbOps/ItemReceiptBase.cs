@@ -994,7 +994,7 @@ namespace MelmeTro.QbOps
 				}
 				else
 				{
-					reportStr += StringHelper.GetObjectName(this) + " request sent\r\n";
+					reportStr += StringHelper.GetTypeName(this) + " request sent\r\n";
 				}
 
 				StringHelper.WriteLogInfo(ctx, reportStr, logFile);

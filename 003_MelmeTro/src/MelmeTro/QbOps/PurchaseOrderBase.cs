@@ -906,7 +906,7 @@ GetInputAddrInfo("shipping", "PurchaseOrder", "shipping ") +
 				} else if (GetJobType() == 0) {
 					msgToLog += "Add request:\r\n" + eobj.GetTerms() + "\r\n";
 				} else {
-					msgToLog += StringHelper.UpperCaseFirstChar(this) + " request sent\r\n";
+					msgToLog += StringHelper.GetTypeName(this) + " request sent\r\n";
 				}
 				StringHelper.Log(ctx, msgToLog, logFile);
 			}

@@ -8,7 +8,7 @@ namespace MelmeTro.QbOps
 		/// <summary>The operation's class name, as the log lines ("X request sent") name it.</summary>
 		protected internal string GetName()
 		{
-			return StringHelper.GetName(this);
+			return StringHelper.GetTypeName(this);
 		}
 	}
 }

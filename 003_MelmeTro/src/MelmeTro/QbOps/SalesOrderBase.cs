@@ -1080,7 +1080,7 @@ namespace MelmeTro.QbOps
 				}
 				else
 				{
-					data = data + StringHelper.GetObjectName(this) + " request sent\r\n";
+					data = data + StringHelper.GetTypeName(this) + " request sent\r\n";
 				}
 				//Just write to the file here.
 				StringHelper.WriteToFile(ctx, data, logfile);

@@ -885,7 +885,7 @@ QBBase.GetInputAddrInfo("billing", "SalesReceipt", "billing ")  +
                 }
                 else
                 {
-                    logstr = logstr + StringHelper.GetName(this) + " request sent\r\n";
+                    logstr = logstr + StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
                 StringHelper.PrintLog(ctx, logstr, log);
             }

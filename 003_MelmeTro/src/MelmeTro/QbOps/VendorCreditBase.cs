@@ -919,7 +919,7 @@ namespace MelmeTro.QbOps
                 }
                 else
                 {
-                    flushStr += StringHelper.GetBaseName(this) + " request sent\r\n";
+                    flushStr += StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
                 StringHelper.LogToFile(ctx, flushStr, logPath);
             }

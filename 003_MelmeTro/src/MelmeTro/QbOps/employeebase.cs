@@ -727,7 +727,7 @@ namespace MelmeTro.QbOps
 					log += "Add request:\r\n" + eobj.GetCostCenter() + "\r\n";
 				}
 				else
-					log += StringHelper.GetJobTypeString(this) + " request sent\r\n";
+					log += StringHelper.GetTypeName(this) + " request sent\r\n";
 
 				StringHelper.AppendToLog(ctx, log, logFile);
 			}

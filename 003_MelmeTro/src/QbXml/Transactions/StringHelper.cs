@@ -136,18 +136,6 @@ namespace QbXml.Transactions
 
 		/// <summary>The class name of the object, used as an error code and in log lines ("X request sent").</summary>
 		public static string GetTypeName(object o) { return o.GetType().Name; }
-		public static string GetClassName(object o) { return GetTypeName(o); }
-		public static string GetObjectName(object o) { return GetTypeName(o); }
-		public static string getOpName(object o) { return GetTypeName(o); }
-		public static string GetName(object o) { return GetTypeName(o); }
-		public static string JobToString(object o) { return GetTypeName(o); }
-		public static string DisplayJobName(object o) { return GetTypeName(o); }
-		public static string GetJobTypeString(object o) { return GetTypeName(o); }
-		public static string GetSourceTypeName(object o) { return GetTypeName(o); }
-		public static string GetJobInfo(object o) { return GetTypeName(o); }
-		public static string GetBaseName(object o) { return GetTypeName(o); }
-		public static string GetMethodName(object o) { return GetTypeName(o); }
-		public static string UpperCaseFirstChar(object o) { return GetTypeName(o); }
 		/// <summary>The exception's message, the text a wrapping ProviderException carries on.</summary>
 		public static string GetMessage(Exception e) { return e.Message; }
 		public static string ToString(Exception e) { return e.Message; }
