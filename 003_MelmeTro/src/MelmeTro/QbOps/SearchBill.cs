@@ -254,7 +254,7 @@ namespace MelmeTro.QbOps {
       finally {
         if (ctxErr is System.Exception) {
             CloseQBConnection(ctx, search);
-            throw new ProviderException(StringHelper.GetExceptMsg(ctxErr));
+            throw new ProviderException(StringHelper.GetMessage(ctxErr));
         }
       }
     }

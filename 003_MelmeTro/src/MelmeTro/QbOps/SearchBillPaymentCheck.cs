@@ -309,7 +309,7 @@ namespace MelmeTro.QbOps
                     // This close call takes no guid argument, unlike the calls on the normal
                     // paths.
                     CloseQBConnection(ctx, bpSearch);
-                    throw new ProviderException(StringHelper.ex2text(err));
+                    throw new ProviderException(StringHelper.GetMessage(err));
                 }
             }
         }

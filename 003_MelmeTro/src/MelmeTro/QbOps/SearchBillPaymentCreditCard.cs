@@ -247,7 +247,7 @@ namespace MelmeTro.QbOps {
                     // On any error the connection is closed without the guid before the error is
                     // rethrown as a ProviderException.
                     CloseQBConnection(ctx, bpSearch);
-                    throw new ProviderException(StringHelper.ex2text(err));
+                    throw new ProviderException(StringHelper.GetMessage(err));
                 }
             }
         }

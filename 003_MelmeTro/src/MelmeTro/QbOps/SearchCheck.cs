@@ -260,7 +260,7 @@ namespace MelmeTro.QbOps
                     // On any failure the connection is closed, without the guid, before the error
                     // is rethrown.
                     CloseQBConnection(ctx, checkSearch);
-                    throw new ProviderException(StringHelper.ex2text(err));
+                    throw new ProviderException(StringHelper.GetMessage(err));
                 }
             }
         }

@@ -217,7 +217,7 @@ namespace MelmeTro.QbOps {
 				if (exc != null)
 				{
 					CloseQBConnection(ctx,search);
-					throw new ProviderException(StringHelper.ToString(exc));
+					throw new ProviderException(StringHelper.GetMessage(exc));
 				}
 			}
 		}

@@ -272,7 +272,7 @@ namespace MelmeTro.QbOps
                     // This overload takes no guid; whether it also removes the table entry depends
                     // on CloseQBConnection.
                     CloseQBConnection(ctx, vS);
-                    throw new ProviderException(StringHelper.ExceptionMsg(exceptionDuringSearch));
+                    throw new ProviderException(StringHelper.GetMessage(exceptionDuringSearch));
                 }
             }
         }

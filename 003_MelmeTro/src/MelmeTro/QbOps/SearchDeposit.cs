@@ -196,7 +196,7 @@ namespace MelmeTro.QbOps
                 if (exceptionDuringSearch != null){
                     // Releases the connection before the error is rethrown as a ProviderException.
                     CloseQBConnection(ctx, vS);
-                    throw new ProviderException(StringHelper.ExceptionMsg(exceptionDuringSearch));
+                    throw new ProviderException(StringHelper.GetMessage(exceptionDuringSearch));
                 }
             }
         }

@@ -228,7 +228,7 @@ namespace MelmeTro.QbOps
 				if (thrown != null)
 				{
 					this.CloseQBConnection(ctx, items);
-					throw new ProviderException(StringHelper.ThrowableToString(thrown));
+					throw new ProviderException(StringHelper.GetMessage(thrown));
 				}
 			}
 		}

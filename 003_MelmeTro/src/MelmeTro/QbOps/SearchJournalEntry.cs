@@ -200,7 +200,7 @@ namespace MelmeTro.QbOps
 				if (thrown != null)
 				{
 					this.CloseQBConnection(ctx, jes);
-					throw new ProviderException(StringHelper.ThrowableToString(thrown));
+					throw new ProviderException(StringHelper.GetMessage(thrown));
 				}
 			}
 		}

@@ -194,7 +194,7 @@ namespace MelmeTro.QbOps
 				if (thrown != null)
 				{
 					CloseQBConnection(ctx, pos);
-					throw new ProviderException(StringHelper.ThrowableToString(thrown));
+					throw new ProviderException(StringHelper.GetMessage(thrown));
 				}
 			}
 		}

@@ -240,7 +240,7 @@ namespace MelmeTro.QbOps
                 if (ex != null)
                 {
                     CloseQBConnection(ctx, search);
-                    throw new ProviderException(StringHelper.Collect(ex));
+                    throw new ProviderException(StringHelper.GetMessage(ex));
                 }
             }
         }

@@ -138,12 +138,6 @@ namespace QbXml.Transactions
 		public static string GetTypeName(object o) { return o.GetType().Name; }
 		/// <summary>The exception's message, the text a wrapping ProviderException carries on.</summary>
 		public static string GetMessage(Exception e) { return e.Message; }
-		public static string ToString(Exception e) { return e.Message; }
-		public static string ThrowableToString(Exception e) { return e.Message; }
-		public static string ex2text(Exception e) { return e.Message; }
-		public static string ExceptionMsg(Exception e) { return e.Message; }
-		public static string Collect(Exception e) { return e.Message; }
-		public static string GetExceptMsg(Exception e) { return e.Message; }
 
 		#endregion
 
