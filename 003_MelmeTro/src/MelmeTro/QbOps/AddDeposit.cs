@@ -454,7 +454,7 @@ namespace MelmeTro.QbOps
                 {
                     verbosity = "2";
                 }
-                string timestamp = StringHelper.CurrDateTimeStr(StringHelper.GetCurrentDateTime(), StringHelper.log_date_format);
+                string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.log_date_format);
                 string log = "\r\n" + timestamp + "\t" + verbosity + "\t";
                 if (GetJobType() == 1)
                 {
@@ -484,7 +484,7 @@ namespace MelmeTro.QbOps
                 {
                     verbosity = "2";
                 }
-                string timestamp = StringHelper.CurrDateTimeStr(StringHelper.GetCurrentDateTime(), StringHelper.log_date_format);
+                string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.log_date_format);
                 string responsestr = eobj.GetTransitCode();
                 StringHelper.LogString(ctx, "\r\n" + timestamp + "\t" + verbosity + "\t" + "Response:\r\n" + responsestr + "\r\n", logfile);
             }

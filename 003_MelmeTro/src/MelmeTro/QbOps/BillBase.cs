@@ -926,7 +926,7 @@ namespace MelmeTro.QbOps {
                 if (StringHelper.IsNullOrEmpty(verbosity)) {
                     verbosity = "2";
                 }
-                String formertime = StringHelper.FormatTime(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
+                String formertime = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
                 string body = "\r\n" + formertime + "\t" + verbosity + "\t";
                 if (GetJobType() == 1) {
                     body = body + "Update request:\r\n" + eobj.ReadBetaText() + "\r\n";
@@ -950,7 +950,7 @@ namespace MelmeTro.QbOps {
                 if (StringHelper.IsNullOrEmpty(verbosity)) {
                     verbosity = "2";
                 }
-                String formertime = StringHelper.FormatTime(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
+                String formertime = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
                 StringHelper.LogStr(ctx, "\r\n" + formertime + "\t" + verbosity + "\tResponse:\r\n" + eobj.ReadGammaText() + "\r\n", logfile);
             }
         }

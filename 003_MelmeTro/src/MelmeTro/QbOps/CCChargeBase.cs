@@ -872,7 +872,7 @@ namespace MelmeTro.QbOps
                 {
                     Verbosity = "2";
                 }
-                String timestamp = StringHelper.FormatTimestamp(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
+                String timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
                 String msg = "\r\n" + timestamp + "\t" + Verbosity + "\t";
                 // Update and add log the request text. Any other job type logs only the method
                 // name.
@@ -905,7 +905,7 @@ namespace MelmeTro.QbOps
                 {
                     Verbosity = "2";
                 }
-                String timestamp = StringHelper.FormatTimestamp(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
+                String timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
                 StringHelper.Create_Log_Request(ctx, "\r\n" + timestamp + "\t" + Verbosity + "\tResponse:\r\n" + eobj.GetTrailerText() + "\r\n", LogFile);
             }
         }

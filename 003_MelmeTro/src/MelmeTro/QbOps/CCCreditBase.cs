@@ -858,7 +858,7 @@ namespace MelmeTro.QbOps{
 					if (StringHelper.IsNullOrEmpty(verbosity)){
 						verbosity = "2";
 					}
-					string timestamp = StringHelper.FormatDateTime(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
+					string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 					string message = "\r\n" + timestamp + "\t" + verbosity + "\t";
 					if (GetJobType()==1){
 						message = message + "Update request:\r\n" + eobj.GetCardType() + "\r\n";
@@ -881,7 +881,7 @@ namespace MelmeTro.QbOps{
 					if (StringHelper.IsNullOrEmpty(verbosity)){
 						verbosity = "2";
 					}
-					string timestamp = StringHelper.FormatDateTime(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
+					string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 					StringHelper.WriteLog(ctx, "\r\n" + timestamp + "\t" + verbosity + "\tResponse:\r\n" + eobj.GetCardIssuer() + "\r\n", logfile);
 				}
 		}

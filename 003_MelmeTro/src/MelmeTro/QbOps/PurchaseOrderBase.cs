@@ -899,7 +899,7 @@ GetInputAddrInfo("shipping", "PurchaseOrder", "shipping ") +
 				if ((StringHelper.IsNullOrEmpty(verbosity))) {
 					verbosity = "2";
 				}
-				String now = StringHelper.DateToString(StringHelper.GetCurrentDateTime(), "");
+				String now = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), "");
 				String msgToLog = "\r\n" + now + "\t" + verbosity + "\t";
 				if (GetJobType() == 1) {
 					msgToLog += "Update request:\r\n" + eobj.GetTerms() + "\r\n";
@@ -919,7 +919,7 @@ GetInputAddrInfo("shipping", "PurchaseOrder", "shipping ") +
 				if ((StringHelper.IsNullOrEmpty(verbosity))) {
 					verbosity = "2";
 				}
-				String now = StringHelper.DateToString(StringHelper.GetCurrentDateTime(), "");
+				String now = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), "");
 				StringHelper.Log(ctx, "\r\n" + now + "\t" + verbosity + "\tResponse:\r\n" + eobj.GetPaymentMethod() + "\r\n", logFile);
 			}
 		}

@@ -557,9 +557,9 @@ namespace MelmeTro.QuickbooksadoOps {
     public void BackwardsCompatibility(MIRORELItem input) {
       // backwards compatibility
       if (!StringHelper.IsNullOrEmpty(_ctx.GetInput("startdate")))
-        input.SetAttr("starttxndate", StringHelper.FormatInputDate(_ctx.GetInput("startdate"), "yyyy-MM-dd"));
+        input.SetAttr("starttxndate", StringHelper.FormatDate(_ctx.GetInput("startdate"), "yyyy-MM-dd"));
       if (!StringHelper.IsNullOrEmpty(_ctx.GetInput("enddate")))
-        input.SetAttr("endtxndate", StringHelper.FormatInputDate(_ctx.GetInput("enddate"), "yyyy-MM-dd"));
+        input.SetAttr("endtxndate", StringHelper.FormatDate(_ctx.GetInput("enddate"), "yyyy-MM-dd"));
     }
 
     /**

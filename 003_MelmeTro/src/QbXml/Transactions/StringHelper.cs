@@ -170,16 +170,6 @@ namespace QbXml.Transactions
 			return t.ToString(string.IsNullOrEmpty(format) ? LogTimeFormat : format, CultureInfo.InvariantCulture);
 		}
 
-		public static string FormatDateTime(DateTime t, string format) { return FormatDate(t, format); }
-		public static string FormatTime(DateTime t, string format) { return FormatDate(t, format); }
-		public static string FormatTimestamp(DateTime t, string format) { return FormatDate(t, format); }
-		public static string GetAsTimeStampTZ(DateTime t, string format) { return FormatDate(t, format); }
-		public static string CurrDateTimeStr(DateTime t, string format) { return FormatDate(t, format); }
-		public static string GetAsUserTimeFormat(DateTime t, string format) { return FormatDate(t, format); }
-		public static string GetFormattedDateTime(DateTime t, string format) { return FormatDate(t, format); }
-		public static string FormatString(DateTime t, string format) { return FormatDate(t, format); }
-		public static string Tab(DateTime t, string format) { return FormatDate(t, format); }
-		public static string DateToString(DateTime t, string format) { return FormatDate(t, format); }
 		/// <summary>The time converted to UTC, in the format.</summary>
 		public static string FormatTimeInstantUTC(DateTime t, string format) { return FormatDate(t.ToUniversalTime(), format); }
 		/// <summary>A time in milliseconds since 1970-01-01 UTC, as local time in the format.</summary>
@@ -198,7 +188,6 @@ namespace QbXml.Transactions
 			return MelmeTro.QbOps.LenientDateTime.Parse(value).ToFormattedString(format);
 		}
 
-		public static string FormatInputDate(string value, string format) { return FormatDate(value, format); }
 
 		/// <summary>As FormatDate(value, outputFormat); the input format is not needed (any usual form is read).</summary>
 		public static string AlterDate(string value, string inputFormat, string outputFormat) { return FormatDate(value, outputFormat); }
