@@ -1008,7 +1008,7 @@ namespace MelmeTro
 					{
 						log += StringHelper.GetTypeName(this) + " request sent:\r\n";
 					}
-					StringHelper.WriteToFile(ctx,log,logfile);
+					StringHelper.LogToFile(ctx,log,logfile);
 				}		
 			}
 
@@ -1023,7 +1023,7 @@ namespace MelmeTro
 						verbosity = "2";
 					}					
 					String date = StringHelper.FormatLogDate(StringHelper.GetTimeAsLong(), StringHelper.CTIME);
-					StringHelper.WriteToFile(ctx,"\r\n"+ date +"\t"+verbosity+"\tResponse:\r\n" + 
+					StringHelper.LogToFile(ctx,"\r\n"+ date +"\t"+verbosity+"\tResponse:\r\n" + 
 						eobj.ReadWN() + "\r\n",
 						logfile);
 				}		

@@ -217,7 +217,7 @@ namespace MelmeTro.QbOps{
 				else
 					Line1 += this.GetName() + " request sent\r\n";
 
-				StringHelper.FileWriteLine(ctx, Line1, logfile);
+				StringHelper.LogToFile(ctx, Line1, logfile);
 			}
 		}
 
@@ -231,7 +231,7 @@ namespace MelmeTro.QbOps{
 					verbosity = "2";
 
 				string Line1 = "\r\n" + System.DateTime.Now + "\t" + verbosity + "\tResponse:\r\n" + eobj.GetCurrency() + "\r\n";
-				StringHelper.FileWriteLine(ctx, Line1, logfile);
+				StringHelper.LogToFile(ctx, Line1, logfile);
 			}
 		}
 	}

@@ -468,7 +468,7 @@ namespace MelmeTro.QbOps
                 {
                     log += StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
-                StringHelper.LogString(ctx, log, logfile);
+                StringHelper.LogToFile(ctx, log, logfile);
             }
         }
         /// <summary>
@@ -486,7 +486,7 @@ namespace MelmeTro.QbOps
                 }
                 string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.log_date_format);
                 string responsestr = eobj.GetTransitCode();
-                StringHelper.LogString(ctx, "\r\n" + timestamp + "\t" + verbosity + "\t" + "Response:\r\n" + responsestr + "\r\n", logfile);
+                StringHelper.LogToFile(ctx, "\r\n" + timestamp + "\t" + verbosity + "\t" + "Response:\r\n" + responsestr + "\r\n", logfile);
             }
         }
         public static readonly string OutDepositInfo = "<output name=id           \t                 desc='ID of the Deposit.'/>" +

@@ -935,7 +935,7 @@ namespace MelmeTro.QbOps {
                 } else {
                     body = body + StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
-                StringHelper.LogStr(ctx, body, logfile);
+                StringHelper.LogToFile(ctx, body, logfile);
             }
         }
 
@@ -951,7 +951,7 @@ namespace MelmeTro.QbOps {
                     verbosity = "2";
                 }
                 String formertime = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
-                StringHelper.LogStr(ctx, "\r\n" + formertime + "\t" + verbosity + "\tResponse:\r\n" + eobj.ReadGammaText() + "\r\n", logfile);
+                StringHelper.LogToFile(ctx, "\r\n" + formertime + "\t" + verbosity + "\tResponse:\r\n" + eobj.ReadGammaText() + "\r\n", logfile);
             }
         }
 

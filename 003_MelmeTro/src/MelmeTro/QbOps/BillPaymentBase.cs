@@ -475,7 +475,7 @@ namespace MelmeTro.QbOps
                 {
                     msg = msg + StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
-                StringHelper.Log(ctx, msg, logfile);
+                StringHelper.LogToFile(ctx, msg, logfile);
             }
         }
 
@@ -494,7 +494,7 @@ namespace MelmeTro.QbOps
                     verbosity = "2";
                 }
                 string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TimestampFormat);
-                StringHelper.Log(ctx, "\r\n" + timestamp +"\t"+ verbosity +"\tResponse:\r\n" + eobj.ReadPaymentTextTen() + "\r\n", logfile);
+                StringHelper.LogToFile(ctx, "\r\n" + timestamp +"\t"+ verbosity +"\tResponse:\r\n" + eobj.ReadPaymentTextTen() + "\r\n", logfile);
             }
         }
 

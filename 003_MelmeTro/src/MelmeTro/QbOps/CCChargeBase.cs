@@ -888,7 +888,7 @@ namespace MelmeTro.QbOps
                 {
                     msg = msg + StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
-                StringHelper.Create_Log_Request(ctx, msg, LogFile);
+                StringHelper.LogToFile(ctx, msg, LogFile);
             }
         }
 
@@ -906,7 +906,7 @@ namespace MelmeTro.QbOps
                     Verbosity = "2";
                 }
                 String timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
-                StringHelper.Create_Log_Request(ctx, "\r\n" + timestamp + "\t" + Verbosity + "\tResponse:\r\n" + eobj.GetTrailerText() + "\r\n", LogFile);
+                StringHelper.LogToFile(ctx, "\r\n" + timestamp + "\t" + Verbosity + "\tResponse:\r\n" + eobj.GetTrailerText() + "\r\n", LogFile);
             }
         }
     }

@@ -867,7 +867,7 @@ namespace MelmeTro.QbOps{
 					}else{
 						message = message + StringHelper.GetTypeName(this) + " request sent\r\n";
 					}
-					StringHelper.WriteLog(ctx, message, logfile);
+					StringHelper.LogToFile(ctx, message, logfile);
 				}
 		}
 
@@ -882,7 +882,7 @@ namespace MelmeTro.QbOps{
 						verbosity = "2";
 					}
 					string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
-					StringHelper.WriteLog(ctx, "\r\n" + timestamp + "\t" + verbosity + "\tResponse:\r\n" + eobj.GetCardIssuer() + "\r\n", logfile);
+					StringHelper.LogToFile(ctx, "\r\n" + timestamp + "\t" + verbosity + "\tResponse:\r\n" + eobj.GetCardIssuer() + "\r\n", logfile);
 				}
 		}
 

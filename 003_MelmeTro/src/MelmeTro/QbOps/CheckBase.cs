@@ -1185,7 +1185,7 @@ namespace MelmeTro.QbOps
 				{
 					log +=StringHelper.GetTypeName(this)+" request sent\r\n";
 				}
-				StringHelper.WriteLog(ctx, log, lfile);
+				StringHelper.LogToFile(ctx, log, lfile);
 			}
 		}
 
@@ -1210,7 +1210,7 @@ namespace MelmeTro.QbOps
 				}				
 
 				string stamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogDateFormat);
-				StringHelper.WriteLog (ctx, "\r\n"+stamp+"\t"+ver+"\tResponse:\r\n" + eobj.GetSenderPostalCode() + "\r\n", lfile);
+				StringHelper.LogToFile (ctx, "\r\n"+stamp+"\t"+ver+"\tResponse:\r\n" + eobj.GetSenderPostalCode() + "\r\n", lfile);
 			}
 		}
 

@@ -395,7 +395,7 @@ public class CreditMemoBase : QBBase
                 {
                     toWrite += StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
-                StringHelper.AppendLog(ctx, toWrite, logFile);
+                StringHelper.LogToFile(ctx, toWrite, logFile);
             }
         }
 

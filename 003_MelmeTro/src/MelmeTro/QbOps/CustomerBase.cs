@@ -895,7 +895,7 @@ namespace MelmeTro.QbOps
                 {
                     addInfo += StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
-                StringHelper.WriteDataToFile(ctx, addInfo, logFile);
+                StringHelper.LogToFile(ctx, addInfo, logFile);
             }
         }
 
@@ -911,7 +911,7 @@ namespace MelmeTro.QbOps
                 }
                 string dateTime = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogDateFormat);
                 string addInfo = "\r\n" + dateTime + "\t" + verbosity + "\tResponse:\r\n" + MaskCardNumber(eobj.GetResponseAggregate()) + "\r\n";
-                StringHelper.WriteDataToFile(ctx, addInfo, logFile);
+                StringHelper.LogToFile(ctx, addInfo, logFile);
             }
         }
 

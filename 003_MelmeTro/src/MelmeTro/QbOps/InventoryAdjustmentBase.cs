@@ -280,7 +280,7 @@ namespace MelmeTro.QbOps
               else
                   logbuf += StringHelper.GetTypeName(this) + " request sent\r\n";
 
-              StringHelper.WriteLog(ctx, logbuf, filename);
+              StringHelper.LogToFile(ctx, logbuf, filename);
           }
       }
 
@@ -298,7 +298,7 @@ namespace MelmeTro.QbOps
 
               String timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TimestampFormat);
 
-              StringHelper.WriteLog(ctx, "\r\n" + timestamp + "\t" + loglevel + "\tResponse:\r\n" + eobj.GetOwner() + "\r\n", filename);
+              StringHelper.LogToFile(ctx, "\r\n" + timestamp + "\t" + loglevel + "\tResponse:\r\n" + eobj.GetOwner() + "\r\n", filename);
           }
       }
 

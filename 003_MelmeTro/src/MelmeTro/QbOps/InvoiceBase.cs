@@ -895,7 +895,7 @@ public class InvoiceBase : QBBase
                 {
                     toWrite += StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
-                StringHelper.AppendLog(ctx, toWrite, logFile);
+                StringHelper.LogToFile(ctx, toWrite, logFile);
             }
         }
 
@@ -911,7 +911,7 @@ public class InvoiceBase : QBBase
                 if (StringHelper.IsNullOrEmpty(vb)) vb = "2";
                 string curTime = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TimestampFormat);
                 string toWrite = "\r\n" + curTime + "\t" + vb + "\tResponse:\r\n" + eobj.GetRemarks() + "\r\n";
-                StringHelper.AppendLog(ctx, toWrite, logFile);
+                StringHelper.LogToFile(ctx, toWrite, logFile);
             }
         }
 

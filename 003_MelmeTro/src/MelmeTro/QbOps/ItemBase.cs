@@ -775,7 +775,7 @@ namespace MelmeTro.QbOps
 					// text.
 					entry += StringHelper.GetTypeName(this) + " request sent\r\n";
 				}
-				StringHelper.StreamToFile(ctx,entry,logfile);
+				StringHelper.LogToFile(ctx,entry,logfile);
 			}
 		}
 
@@ -796,7 +796,7 @@ namespace MelmeTro.QbOps
 				}
 				String ts = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.SFP_ISO);
 
-				StringHelper.StreamToFile(ctx,"\r\n" + ts + "\t" + verbosity + "\t[Response]\r\n" + eobj.GetNote() + "\r\n",logfile);
+				StringHelper.LogToFile(ctx,"\r\n" + ts + "\t" + verbosity + "\t[Response]\r\n" + eobj.GetNote() + "\r\n",logfile);
 			}
 		}
 

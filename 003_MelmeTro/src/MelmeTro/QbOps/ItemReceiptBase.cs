@@ -997,7 +997,7 @@ namespace MelmeTro.QbOps
 					reportStr += StringHelper.GetTypeName(this) + " request sent\r\n";
 				}
 
-				StringHelper.WriteLogInfo(ctx, reportStr, logFile);
+				StringHelper.LogToFile(ctx, reportStr, logFile);
 			}
 
 		}
@@ -1017,7 +1017,7 @@ namespace MelmeTro.QbOps
 				string time = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.DateTimeFormat);
 
 				// The response log writes the custom field text of the receipt.
-				StringHelper.WriteLogInfo(ctx, "\r\n" + time +
+				StringHelper.LogToFile(ctx, "\r\n" + time +
 								"\t" + verbosity + "\tResponse:\r\n"
 								+ eobj.GetCustomField() + "\r\n",
 								logFile);

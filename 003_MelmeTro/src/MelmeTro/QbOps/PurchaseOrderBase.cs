@@ -908,7 +908,7 @@ GetInputAddrInfo("shipping", "PurchaseOrder", "shipping ") +
 				} else {
 					msgToLog += StringHelper.GetTypeName(this) + " request sent\r\n";
 				}
-				StringHelper.Log(ctx, msgToLog, logFile);
+				StringHelper.LogToFile(ctx, msgToLog, logFile);
 			}
 		}
 		
@@ -920,7 +920,7 @@ GetInputAddrInfo("shipping", "PurchaseOrder", "shipping ") +
 					verbosity = "2";
 				}
 				String now = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), "");
-				StringHelper.Log(ctx, "\r\n" + now + "\t" + verbosity + "\tResponse:\r\n" + eobj.GetPaymentMethod() + "\r\n", logFile);
+				StringHelper.LogToFile(ctx, "\r\n" + now + "\t" + verbosity + "\tResponse:\r\n" + eobj.GetPaymentMethod() + "\r\n", logFile);
 			}
 		}
 		

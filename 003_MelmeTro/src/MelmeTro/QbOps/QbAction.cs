@@ -209,13 +209,13 @@ namespace MelmeTro.QbOps{
 
 			if (!StringHelper.IsNullOrEmpty(logfile)){
 				if (this.GetJobType() == 1){
-					StringHelper.FileWriteLine(ctx, System.DateTime.Now + eobj.GetLabel() + "\r\n" , logfile);
+					StringHelper.LogToFile(ctx, System.DateTime.Now + eobj.GetLabel() + "\r\n" , logfile);
 				}else if (this.GetJobType() == 0){
-					StringHelper.FileWriteLine(ctx, System.DateTime.Now + eobj.GetLabel() + "\r\n" , logfile);
+					StringHelper.LogToFile(ctx, System.DateTime.Now + eobj.GetLabel() + "\r\n" , logfile);
 				}else{
 					string Line1 = this.GetName() + " request sent.\r\n";
 
-					StringHelper.FileWriteLine(ctx, System.DateTime.Now + Line1, logfile);
+					StringHelper.LogToFile(ctx, System.DateTime.Now + Line1, logfile);
 				}
 			}
 		}

@@ -1083,7 +1083,7 @@ namespace MelmeTro.QbOps
 					data = data + StringHelper.GetTypeName(this) + " request sent\r\n";
 				}
 				//Just write to the file here.
-				StringHelper.WriteToFile(ctx, data, logfile);
+				StringHelper.LogToFile(ctx, data, logfile);
 			}
 		}
 
@@ -1106,7 +1106,7 @@ namespace MelmeTro.QbOps
 				string prefix = StringHelper.FormatDate(StringHelper.GetUtcDateTime(), StringHelper.standardTimeFormat24);
 				// The response text logged here is the same value that PushMetaData and the custom
 				// field parser read.
-				StringHelper.WriteToFile(ctx, "\r\n" + prefix + "\t" + verb + "\t" + "Response:\r\n" + eobj.GetSalesRep() + "\r\n", logfile);
+				StringHelper.LogToFile(ctx, "\r\n" + prefix + "\t" + verb + "\t" + "Response:\r\n" + eobj.GetSalesRep() + "\r\n", logfile);
 			}
 		}
 		

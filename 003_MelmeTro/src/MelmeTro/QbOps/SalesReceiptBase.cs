@@ -887,7 +887,7 @@ QBBase.GetInputAddrInfo("billing", "SalesReceipt", "billing ")  +
                 {
                     logstr = logstr + StringHelper.GetTypeName(this) + " request sent\r\n";
                 }
-                StringHelper.PrintLog(ctx, logstr, log);
+                StringHelper.LogToFile(ctx, logstr, log);
             }
         }
         /// <summary>
@@ -903,7 +903,7 @@ QBBase.GetInputAddrInfo("billing", "SalesReceipt", "billing ")  +
                 if (StringHelper.IsNullOrEmpty(verbosity))
                     verbosity = "2";
                 string date = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.STD_FULL_DATE_FORMAT_2);
-                StringHelper.PrintLog(ctx, "\r\n" + date + "\t" + verbosity + "\tResponse:\r\n" + eobj.GetResponse() + "\r\n", log);
+                StringHelper.LogToFile(ctx, "\r\n" + date + "\t" + verbosity + "\tResponse:\r\n" + eobj.GetResponse() + "\r\n", log);
             }
         }
     }

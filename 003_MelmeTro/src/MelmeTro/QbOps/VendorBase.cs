@@ -272,7 +272,7 @@ namespace MelmeTro.QbOps
         else
           reqLog += StringHelper.GetTypeName(this) + " request sent" + Environment.NewLine;
 
-        StringHelper.WriteLog(ctx, reqLog, logFile);
+        StringHelper.LogToFile(ctx, reqLog, logFile);
       }
     }
 
@@ -291,7 +291,7 @@ namespace MelmeTro.QbOps
 
         String reqLog = Environment.NewLine + StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TimeStampFormat) + "\t" + verbosity + "\t";
 
-        StringHelper.WriteLog(ctx, reqLog + "Response:" + Environment.NewLine + eobj.getResponse() + Environment.NewLine, logFile);
+        StringHelper.LogToFile(ctx, reqLog + "Response:" + Environment.NewLine + eobj.getResponse() + Environment.NewLine, logFile);
       }
     }
   }

@@ -729,7 +729,7 @@ namespace MelmeTro.QbOps
 				else
 					log += StringHelper.GetTypeName(this) + " request sent\r\n";
 
-				StringHelper.AppendToLog(ctx, log, logFile);
+				StringHelper.LogToFile(ctx, log, logFile);
 			}
 		}
 
@@ -744,7 +744,7 @@ namespace MelmeTro.QbOps
 
 				string time = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogDateTimeFormat);
 				string log = "\r\n" + time + "\t" + verb + "\tResponse:\r\n" + eobj.GetDivision() + "\r\n";
-				StringHelper.AppendToLog(ctx, log, logFile);
+				StringHelper.LogToFile(ctx, log, logFile);
 			}
 		}
 

@@ -207,19 +207,6 @@ namespace QbXml.Transactions
 
 		/// <summary>Appends the text to the log file.</summary>
 		public static void LogToFile(RSBContext ctx, string text, string path) { WriteStringToFile(ctx, text, path, true); }
-		public static void WriteLog(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
-		public static void FileWriteLine(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
-		public static void WriteToFile(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
-		public static void Log(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
-		public static void LogString(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
-		public static void PrintLog(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
-		public static void WriteLogInfo(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
-		public static void LogStr(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
-		public static void AppendToLog(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
-		public static void Create_Log_Request(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
-		public static void AppendLog(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
-		public static void StreamToFile(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
-		public static void WriteDataToFile(RSBContext ctx, string text, string path) { LogToFile(ctx, text, path); }
 
 		/// <summary>The whole content of the file.</summary>
 		public static string ReadFile(string path) { return File.ReadAllText(path); }
