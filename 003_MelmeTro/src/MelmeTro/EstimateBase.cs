@@ -994,7 +994,7 @@ namespace MelmeTro
 						verbosity = "2";
 					}
 
-					String date = StringHelper.FormatLogDate(StringHelper.GetTimeAsLong(), StringHelper.CTIME);
+					String date = StringHelper.FormatLogDate(StringHelper.GetTimeAsLong(), StringHelper.LogTimeFormat);
 					String log = "\r\n"+ date +"\t"+verbosity+"\t";	
 					if (GetJobType() == 1)
 					{				
@@ -1022,7 +1022,7 @@ namespace MelmeTro
 					{
 						verbosity = "2";
 					}					
-					String date = StringHelper.FormatLogDate(StringHelper.GetTimeAsLong(), StringHelper.CTIME);
+					String date = StringHelper.FormatLogDate(StringHelper.GetTimeAsLong(), StringHelper.LogTimeFormat);
 					StringHelper.LogToFile(ctx,"\r\n"+ date +"\t"+verbosity+"\tResponse:\r\n" + 
 						eobj.ReadWN() + "\r\n",
 						logfile);

@@ -454,7 +454,7 @@ namespace MelmeTro.QbOps
                 {
                     verbosity = "2";
                 }
-                string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.log_date_format);
+                string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
                 string log = "\r\n" + timestamp + "\t" + verbosity + "\t";
                 if (GetJobType() == 1)
                 {
@@ -484,7 +484,7 @@ namespace MelmeTro.QbOps
                 {
                     verbosity = "2";
                 }
-                string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.log_date_format);
+                string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
                 string responsestr = eobj.GetTransitCode();
                 StringHelper.LogToFile(ctx, "\r\n" + timestamp + "\t" + verbosity + "\t" + "Response:\r\n" + responsestr + "\r\n", logfile);
             }

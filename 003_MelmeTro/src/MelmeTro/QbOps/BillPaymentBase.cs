@@ -460,7 +460,7 @@ namespace MelmeTro.QbOps
                 {
                     verbosity = "2";
                 }
-                string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TimestampFormat);
+                string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 
                 string msg = "\r\n" + timestamp +"\t"+ verbosity +"\t";
                 if (GetJobType() == (int) JobType.JOBTYPEUPDATE)
@@ -493,7 +493,7 @@ namespace MelmeTro.QbOps
                 {
                     verbosity = "2";
                 }
-                string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TimestampFormat);
+                string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
                 StringHelper.LogToFile(ctx, "\r\n" + timestamp +"\t"+ verbosity +"\tResponse:\r\n" + eobj.ReadPaymentTextTen() + "\r\n", logfile);
             }
         }

@@ -1171,7 +1171,7 @@ namespace MelmeTro.QbOps
 					// When no verbosity is given, 2 is written to the log.
 					ver = "2";
 				}
-				string stamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogDateFormat);
+				string stamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 				string log = "\r\n" + stamp + "\t" + ver + "\t";
 				if(GetJobType()==EJobType.JT_MOD)
 				{
@@ -1209,7 +1209,7 @@ namespace MelmeTro.QbOps
 					ver = "2";
 				}				
 
-				string stamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogDateFormat);
+				string stamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 				StringHelper.LogToFile (ctx, "\r\n"+stamp+"\t"+ver+"\tResponse:\r\n" + eobj.GetSenderPostalCode() + "\r\n", lfile);
 			}
 		}

@@ -381,7 +381,7 @@ public class CreditMemoBase : QBBase
             {
                 String vb = ctx.GetInput("verbosity");
                 if (StringHelper.IsNullOrEmpty(vb)) vb = "2";
-                string curTime = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TimestampFormat);
+                string curTime = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
                 string toWrite = "\r\n" + curTime + "\t" + vb + "\t";
                 if (GetJobType() == 1)
                 {

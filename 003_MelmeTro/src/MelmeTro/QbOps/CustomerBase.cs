@@ -881,7 +881,7 @@ namespace MelmeTro.QbOps
                 {
                     verbosity = "2";
                 }
-                string dateTime = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogDateFormat);
+                string dateTime = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
                 string addInfo = "\r\n" + dateTime + "\t" + verbosity + "\t";
                 if (GetJobType() == JobType.Update)
                 {
@@ -909,7 +909,7 @@ namespace MelmeTro.QbOps
                 {
                     verbosity = "2";
                 }
-                string dateTime = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogDateFormat);
+                string dateTime = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
                 string addInfo = "\r\n" + dateTime + "\t" + verbosity + "\tResponse:\r\n" + MaskCardNumber(eobj.GetResponseAggregate()) + "\r\n";
                 StringHelper.LogToFile(ctx, addInfo, logFile);
             }

@@ -271,7 +271,7 @@ namespace MelmeTro.QbOps
               String loglevel = ctx.GetInput("verbosity");
               if (StringHelper.IsNullOrEmpty(loglevel)) loglevel = "2";
 
-              String timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TimestampFormat);
+              String timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
               String logbuf = "\r\n" + timestamp + "\t" + loglevel + "\t";
 
               // Job type 0 logs the request body; any other type logs only the class name.
@@ -296,7 +296,7 @@ namespace MelmeTro.QbOps
               String loglevel = ctx.GetInput("verbosity");
               if (StringHelper.IsNullOrEmpty(loglevel)) loglevel = "2";
 
-              String timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TimestampFormat);
+              String timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 
               StringHelper.LogToFile(ctx, "\r\n" + timestamp + "\t" + loglevel + "\tResponse:\r\n" + eobj.GetOwner() + "\r\n", filename);
           }

@@ -881,7 +881,7 @@ public class InvoiceBase : QBBase
             {
                 String vb = ctx.GetInput("verbosity");
                 if (StringHelper.IsNullOrEmpty(vb)) vb = "2";
-                string curTime = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TimestampFormat);
+                string curTime = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
                 string toWrite = "\r\n" + curTime + "\t" + vb + "\t";
                 if (GetJobType() == 1)
                 {
@@ -909,7 +909,7 @@ public class InvoiceBase : QBBase
             {
                 String vb = ctx.GetInput("verbosity");
                 if (StringHelper.IsNullOrEmpty(vb)) vb = "2";
-                string curTime = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TimestampFormat);
+                string curTime = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
                 string toWrite = "\r\n" + curTime + "\t" + vb + "\tResponse:\r\n" + eobj.GetRemarks() + "\r\n";
                 StringHelper.LogToFile(ctx, toWrite, logFile);
             }

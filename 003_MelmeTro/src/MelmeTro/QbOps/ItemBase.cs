@@ -758,7 +758,7 @@ namespace MelmeTro.QbOps
 				{
 					verbosity = "2";
 				}
-				String ts = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.SFP_ISO);
+				String ts = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 
 				String entry = "\r\n" + ts + "\t" + verbosity + "\t";
 				if (GetJobType() == JobType.jtUpdate)
@@ -794,7 +794,7 @@ namespace MelmeTro.QbOps
 				{
 					verbosity = "2";
 				}
-				String ts = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.SFP_ISO);
+				String ts = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 
 				StringHelper.LogToFile(ctx,"\r\n" + ts + "\t" + verbosity + "\t[Response]\r\n" + eobj.GetNote() + "\r\n",logfile);
 			}

@@ -980,7 +980,7 @@ namespace MelmeTro.QbOps
 				{
 					verbosity = "2";
 				}
-				string time = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.DateTimeFormat);
+				string time = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 				String reportStr = "\r\n" + time + "\t" + verbosity + "\t";
 				// Updates and adds log the request text. Any other job type logs only the
 				// operation's name.
@@ -1014,7 +1014,7 @@ namespace MelmeTro.QbOps
 				{
 					verbosity = "2";
 				}
-				string time = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.DateTimeFormat);
+				string time = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 
 				// The response log writes the custom field text of the receipt.
 				StringHelper.LogToFile(ctx, "\r\n" + time +

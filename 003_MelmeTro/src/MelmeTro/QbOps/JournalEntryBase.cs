@@ -583,7 +583,7 @@ namespace MelmeTro.QbOps
 					// Verbosity defaults to "2" when not given.
 					verbosity = "2";
 				}
-				string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.csa);
+				string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 
 
 				// Log entries are a CRLF, a timestamp, a tab, the verbosity, a tab and then the
@@ -615,7 +615,7 @@ namespace MelmeTro.QbOps
 				{
 					verbosity = "2";
 				}
-				string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.csa);
+				string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 				StringHelper.LogToFile(ctx, "\r\n" + timestamp + (char)9 + verbosity + "\tResponse:\r\n" + eobj.GetEntryMemo() + "\r\n", log);
 			}
 		}

@@ -1474,7 +1474,7 @@ namespace MelmeTro.QbOps
 				String verbosity = ctx.GetInput("verbosity");
 				if(StringHelper.IsNullOrEmpty(verbosity))
 					verbosity = "2";
-				String now = StringHelper.FormatTimeInstantUTC(StringHelper.GetCurrentDateTime(), StringHelper.DATETIME_FORMAT);
+				String now = StringHelper.FormatTimeInstantUTC(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 
 				StringHelper.LogToFile(ctx, "\r\n" + now + "\t" + verbosity + "\tSearch Request:\r\n"+eobj.ExecuteSearch("SearchAggregate")+"\r\n", logfile);
 			}
@@ -1490,7 +1490,7 @@ namespace MelmeTro.QbOps
 				String verbosity = ctx.GetInput("verbosity");
 				if(StringHelper.IsNullOrEmpty(verbosity))
 					verbosity = "2";
-				String now = StringHelper.FormatTimeInstantUTC(StringHelper.GetCurrentDateTime(), StringHelper.DATETIME_FORMAT);
+				String now = StringHelper.FormatTimeInstantUTC(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 
 				StringHelper.LogToFile(ctx, "\r\n" + now + "\t" + verbosity + "\t"+ text +"\r\n", logfile);
 			}

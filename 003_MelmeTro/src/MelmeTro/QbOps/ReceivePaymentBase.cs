@@ -503,7 +503,7 @@ namespace MelmeTro.QbOps
 					verbosity = "2";
 				}
 
-				string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.csa);
+				string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 				// Entry format: CRLF, timestamp, tab, verbosity, tab, then the label and body.
 				string reqLog = "\r\n" + timestamp + "\t" + verbosity + "\t";
 
@@ -538,7 +538,7 @@ namespace MelmeTro.QbOps
 					verbosity = "2";
 				}
 
-				string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.csa);
+				string timestamp = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 				// The response body is logged from the same object after the request has been
 				// sent.
 				string resLog = "\r\n" + timestamp + "\t" + verbosity + "\tResponse:\r\n" + eobj.GetPaidOn() + "\r\n";

@@ -1066,7 +1066,7 @@ namespace MelmeTro.QbOps
 					verb = "2";
 				}
 				//Prepend the time and the verbosity
-				string prefix = StringHelper.FormatDate(StringHelper.GetUtcDateTime(), StringHelper.standardTimeFormat24);
+				string prefix = StringHelper.FormatDate(StringHelper.GetUtcDateTime(), StringHelper.LogTimeFormat);
 				string data = "\r\n" + prefix + "\t" + verb + "\t";
 				// Job type 1 is logged as an update and 0 as an add, each followed by the request
 				// text; any other job type logs only the object name.
@@ -1103,7 +1103,7 @@ namespace MelmeTro.QbOps
 					verb = "2";
 				}
 				//Prepend the time and the verbosity
-				string prefix = StringHelper.FormatDate(StringHelper.GetUtcDateTime(), StringHelper.standardTimeFormat24);
+				string prefix = StringHelper.FormatDate(StringHelper.GetUtcDateTime(), StringHelper.LogTimeFormat);
 				// The response text logged here is the same value that PushMetaData and the custom
 				// field parser read.
 				StringHelper.LogToFile(ctx, "\r\n" + prefix + "\t" + verb + "\t" + "Response:\r\n" + eobj.GetSalesRep() + "\r\n", logfile);

@@ -873,7 +873,7 @@ QBBase.GetInputAddrInfo("billing", "SalesReceipt", "billing ")  +
                 string verbosity = ctx.GetInput("verbosity");
                 if (StringHelper.IsNullOrEmpty(verbosity))
                     verbosity = "2";
-                string date = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.STD_FULL_DATE_FORMAT_2);
+                string date = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
                 string logstr = "\r\n" + date + "\t" + verbosity + "\t";
                 if (this.GetJobType() == 1)
                 {
@@ -902,7 +902,7 @@ QBBase.GetInputAddrInfo("billing", "SalesReceipt", "billing ")  +
                 string verbosity = ctx.GetInput("verbosity");
                 if (StringHelper.IsNullOrEmpty(verbosity))
                     verbosity = "2";
-                string date = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.STD_FULL_DATE_FORMAT_2);
+                string date = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
                 StringHelper.LogToFile(ctx, "\r\n" + date + "\t" + verbosity + "\tResponse:\r\n" + eobj.GetResponse() + "\r\n", log);
             }
         }

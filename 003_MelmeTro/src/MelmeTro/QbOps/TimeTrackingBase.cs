@@ -208,7 +208,7 @@ namespace MelmeTro.QbOps
         if (StringHelper.IsNullOrEmpty(verbosity))
           verbosity = "2";
 
-        String reqLog = Environment.NewLine + StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TimeStampFormat) + "\t" + verbosity + "\t";
+        String reqLog = Environment.NewLine + StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat) + "\t" + verbosity + "\t";
 
         // Job type 1 logs the update request and 0 the add request; any other value logs only the
         // type name.
@@ -236,7 +236,7 @@ namespace MelmeTro.QbOps
         if (StringHelper.IsNullOrEmpty(verbosity))
           verbosity = "2";
 
-        String reqLog = Environment.NewLine + StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TimeStampFormat) + "\t" + verbosity + "\t";
+        String reqLog = Environment.NewLine + StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat) + "\t" + verbosity + "\t";
 
         StringHelper.LogToFile(ctx, reqLog + "Response:" + Environment.NewLine + eobj.getResponse() + Environment.NewLine, logFile);
       }

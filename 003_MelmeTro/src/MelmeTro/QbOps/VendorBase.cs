@@ -263,7 +263,7 @@ namespace MelmeTro.QbOps
         if (StringHelper.IsNullOrEmpty(verbosity))
           verbosity = "2";
 
-        String reqLog = Environment.NewLine + StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TimeStampFormat) + "\t" + verbosity + "\t";
+        String reqLog = Environment.NewLine + StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat) + "\t" + verbosity + "\t";
 
         if (GetJobType() == 1)
           reqLog += "Update request:" + Environment.NewLine + eobj.getRequest() + Environment.NewLine;
@@ -289,7 +289,7 @@ namespace MelmeTro.QbOps
         if (StringHelper.IsNullOrEmpty(verbosity))
           verbosity = "2";
 
-        String reqLog = Environment.NewLine + StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TimeStampFormat) + "\t" + verbosity + "\t";
+        String reqLog = Environment.NewLine + StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat) + "\t" + verbosity + "\t";
 
         StringHelper.LogToFile(ctx, reqLog + "Response:" + Environment.NewLine + eobj.getResponse() + Environment.NewLine, logFile);
       }

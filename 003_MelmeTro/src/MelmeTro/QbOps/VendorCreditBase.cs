@@ -908,7 +908,7 @@ namespace MelmeTro.QbOps
                 {
                     tmpverbosity = "2";
                 }
-                String flushStr = "\r\n" + StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TabText) + "\t" + tmpverbosity + "\t";
+                String flushStr = "\r\n" + StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat) + "\t" + tmpverbosity + "\t";
                 if(GetJobType() == JobType.UpdateBehavior)
                 {
                     flushStr += "Update request:\r\n" + eobj.GetQBXMLRequestString() + "\r\n";
@@ -935,7 +935,7 @@ namespace MelmeTro.QbOps
                 {
                     tmpverbosity = "2";
                 }
-                StringHelper.LogToFile(ctx, "\r\n" + StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.TabText) + "\t" + tmpverbosity + "\tResponse:\r\n"
+                StringHelper.LogToFile(ctx, "\r\n" + StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat) + "\t" + tmpverbosity + "\tResponse:\r\n"
                    + eobj.GetCustomFieldInfo() + "\r\n", logPath);
             }
         }

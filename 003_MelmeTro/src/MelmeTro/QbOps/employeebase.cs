@@ -715,7 +715,7 @@ namespace MelmeTro.QbOps
 				if (StringHelper.IsNullOrEmpty(verb))
 					verb = "2";
 
-				string time = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogDateTimeFormat);
+				string time = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 				string log = "\r\n" + time + "\t" + verb + "\t";
 
 				if (GetJobType() == JobType.UpdateQBObject)
@@ -742,7 +742,7 @@ namespace MelmeTro.QbOps
 				if (StringHelper.IsNullOrEmpty(verb))
 					verb = "2";
 
-				string time = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogDateTimeFormat);
+				string time = StringHelper.FormatDate(StringHelper.GetCurrentDateTime(), StringHelper.LogTimeFormat);
 				string log = "\r\n" + time + "\t" + verb + "\tResponse:\r\n" + eobj.GetDivision() + "\r\n";
 				StringHelper.LogToFile(ctx, log, logFile);
 			}

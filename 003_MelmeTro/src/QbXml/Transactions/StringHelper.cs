@@ -145,19 +145,6 @@ namespace QbXml.Transactions
 
 		/// <summary>The time stamp format of log lines.</summary>
 		public const string LogTimeFormat = "yyyy-MM-ddTHH:mm:ss.fff";
-		public const string TimestampFormat = LogTimeFormat;
-		public const string TimeStampFormat = LogTimeFormat;
-		public const string LogDateFormat = LogTimeFormat;
-		public const string LogDateTimeFormat = LogTimeFormat;
-		public const string DateTimeFormat = LogTimeFormat;
-		public const string DATETIME_FORMAT = LogTimeFormat;
-		public const string CTIME = LogTimeFormat;
-		public const string log_date_format = LogTimeFormat;
-		public const string standardTimeFormat24 = LogTimeFormat;
-		public const string STD_FULL_DATE_FORMAT_2 = LogTimeFormat;
-		public const string SFP_ISO = LogTimeFormat;
-		public const string csa = LogTimeFormat;
-		public const string TabText = LogTimeFormat;
 
 		public static DateTime GetCurrentDateTime() { return DateTime.Now; }
 		public static DateTime GetUtcDateTime() { return DateTime.UtcNow; }
