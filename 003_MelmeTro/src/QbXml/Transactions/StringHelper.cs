@@ -175,7 +175,6 @@ namespace QbXml.Transactions
 			return MelmeTro.QbOps.LenientDateTime.Parse(value).ToFormattedString(format);
 		}
 
-
 		/// <summary>As FormatDate(value, outputFormat); the input format is not needed (any usual form is read).</summary>
 		public static string AlterDate(string value, string inputFormat, string outputFormat) { return FormatDate(value, outputFormat); }
 

@@ -102,7 +102,7 @@ namespace QbXml.Transactions
 
         /// <summary>
         /// ClearState runs before the listener is assigned, so the fields exist even when the
-        /// listener is not a zy.
+        /// listener is not a TimeTrackingHost.
         /// </summary>
         public TimeTrackingEntry(object listener, object connection) : base(connection)
         {

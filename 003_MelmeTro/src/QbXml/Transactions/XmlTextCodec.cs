@@ -234,8 +234,8 @@ namespace QbXml.Transactions
         }
 
         /// <summary>
-        /// Returns "" when the element is null or w is null; otherwise it looks up the child named
-        /// by the element's epd/epe pair.
+        /// Returns "" when the element is null or Root is null; otherwise it looks up the child named
+        /// by the element's Values/OuterValueName pair.
         /// </summary>
         public string GetValue(XmlElement element)
         {
@@ -253,7 +253,7 @@ namespace QbXml.Transactions
         }
 
         /// <summary>
-        /// Like GetValue, but the lookup uses the element's epf/epg pair.
+        /// Like GetValue, but the lookup uses the element's Values/InnerValueName pair.
         /// </summary>
         public string GetAltValue(XmlElement element)
         {

@@ -339,7 +339,7 @@ Connection.Close();
 }
 }
 private void ParseStatements() {
-// Statements are split and cached only for Text commands when connection.R() is false and no
+// Statements are split and cached only for Text commands when connection.UsesQueryProcessor() is false and no
 // QueryProcessor setting is present; in every other case the whole text becomes one statement,
 // rebuilt on each call.
 if (!connection.UsesQueryProcessor() && this.CommandType == CommandType.Text && string.IsNullOrEmpty(QbXml.Transactions.QuickBooksDefaults.Store.GetConstant("QueryProcessor")))  {

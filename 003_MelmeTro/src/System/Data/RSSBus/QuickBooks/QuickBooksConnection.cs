@@ -274,7 +274,7 @@ namespace System.Data.RSSBus.QuickBooks {
     /// </summary>
     public override void Close() {
       try {
-        // State is captured before Ey so that StateChange fires only when closing actually changes
+        // State is captured before CloseIfOpen so that StateChange fires only when closing actually changes
         // it; closing an already closed connection raises no event.
         ConnectionState cs = State;
         mk.CloseIfOpen();
@@ -356,7 +356,7 @@ namespace System.Data.RSSBus.QuickBooks {
         foreach(KeyValuePair<string,string> kvp in ConnectionOptions.GetExtraProperties()){
           mk.PutSetting(kvp.Key, kvp.Value);
         }
-        // State is captured before Es runs so that StateChange fires only when opening actually
+        // State is captured before Open runs so that StateChange fires only when opening actually
         // changes the state.
         ConnectionState cs = State;
         mk.Open();
