@@ -2103,24 +2103,24 @@ public void InitializeConnection() {
 
 private CacheDbType GetCacheDbType() {
     string dbType = settings.Get("cachedbtype");
-    CacheDbType defaultType = CacheDbType.MySql;
+    CacheDbType defaultType = CacheDbType.Generic;
     if (dbType == null || dbType.Length <= 0) {
         return defaultType;
     }
     if (StringUtil.EqualsIgnoreCase(dbType,"MySQL")) {
-        return CacheDbType.Oracle;
+        return CacheDbType.MySql;
     }
     else if (StringUtil.EqualsIgnoreCase(dbType,"SQLServer")) {
-        return CacheDbType.ade;
+        return CacheDbType.SqlServer;
     }
     else if (StringUtil.EqualsIgnoreCase(dbType,"Oracle")) {
-        return CacheDbType.PostgreSql;
+        return CacheDbType.Oracle;
     }
     else if (StringUtil.EqualsIgnoreCase(dbType,"PostgreSQL")) {
-        return CacheDbType.adi;
+        return CacheDbType.PostgreSql;
     }
     else if (StringUtil.EqualsIgnoreCase(dbType,"Generic")) {
-        return CacheDbType.MySql;
+        return CacheDbType.Generic;
     }
     throw new Exception("Unrecognized 'Cache DB Type' value encountered: [" + dbType + "]. Possible values are: 'MySQL', 'SQLServer', 'Oracle' and 'Generic'.");
 }

@@ -19,7 +19,7 @@ namespace QbXml.Transactions
 		internal CacheConnection Connection;
 		internal bool aip = true;
 
-		public CacheDatabase(string provider, string connectionString) : this(provider, connectionString, CacheDbType.MySql) { }
+		public CacheDatabase(string provider, string connectionString) : this(provider, connectionString, CacheDbType.Generic) { }
 
 		public CacheDatabase(string provider, string connectionString, CacheDbType kind)
 		{
@@ -240,7 +240,7 @@ namespace QbXml.Transactions
 	internal enum TableKind { Generic, anr }
 
 	/// <summary>Cache database kinds.</summary>
-	internal enum CacheDbType { MySql, Oracle, ade, PostgreSql, adi }
+	internal enum CacheDbType { Generic, MySql, SqlServer, Oracle, PostgreSql }
 
 	/// <summary>The default cache provider.</summary>
 	internal static class CacheProviders
