@@ -1679,7 +1679,7 @@ public AttributeList<RSBItem> GetCommandItems(string table) {
 public AttributeList<RSBItem> GetSchemaColumnItems(string table) {
     TableKind tableType = CacheKeyUtil.i(this.GetLocation(),table);
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
-    if (tableType == TableKind.Generic) {
+    if (tableType == TableKind.Script) {
         AttributeList<RSBItem> items = this.GetFilteredItems(table,"*=*");
         using (SnapshotEnumerator<RSBItem> e = items.Enumerate()) {
             while (e.MoveNext()) {
@@ -1691,7 +1691,7 @@ public AttributeList<RSBItem> GetSchemaColumnItems(string table) {
             }
         }
     }
-    else if (tableType == TableKind.anr) {
+    else if (tableType == TableKind.Generic) {
         string pseudoColumns = QuickBooksDefaults.Store.GetConstant("PseudoColumns");
         string[] names = StringHelper.SplitOrNull(pseudoColumns,true,",");
         for(int r = 0;r < names.Length;r++) {
@@ -1742,11 +1742,11 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
             AttributeList<RSBItem> columns = new AttributeList<RSBItem>();
             AttributeList<RSBItem> metadata = new AttributeList<RSBItem>();
             tableType = CacheKeyUtil.i(this.GetLocation(),table);
-            if (tableType == TableKind.anr) {
+            if (tableType == TableKind.Generic) {
                 metadata = this.GetTableColumnItems(table);
                 columns = this.BuildColumnItems(table,metadata);
             }
-            else if (tableType == TableKind.Generic) {
+            else if (tableType == TableKind.Script) {
                 columns = this.GetPatternItems(table);
                 metadata = columns;
             }

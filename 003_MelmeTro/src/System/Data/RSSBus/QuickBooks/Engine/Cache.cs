@@ -146,7 +146,7 @@ namespace QbXml.Transactions
 		public static string CacheTableName(string table) { return "cache_" + table; }
 
 		/// <summary>Tables are defined by the provider's table file, so every table is of the script kind.</summary>
-		public static TableKind i(string location, string table) { return TableKind.Generic; }
+		public static TableKind i(string location, string table) { return TableKind.Script; }
 
 		public static bool m(string location) { return false; }
 
@@ -237,7 +237,7 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>Table kinds: defined by a script (Script) or by the generic script's column list (Generic).</summary>
-	internal enum TableKind { Generic, anr }
+	internal enum TableKind { Script, Generic }
 
 	/// <summary>Cache database kinds.</summary>
 	internal enum CacheDbType { Generic, MySql, SqlServer, Oracle, PostgreSql }
