@@ -204,7 +204,7 @@ private AttributeList<RSBItem> GetCachedColumns(string scope,string table,Schema
     if (cache == null) {
         return null;
     }
-    if (access == SchemaCatalog.CatalogAccess.kU) {
+    if (access == SchemaCatalog.CatalogAccess.Metadata) {
         columns = cache.MetadataColumns.Get(table.ToUpper());
     }
     else {
@@ -229,18 +229,18 @@ private RSBItem GetCachedTable(string scope,string table,SchemaCatalog.CatalogAc
     RSBItem item = null;
 
     if (kind == SchemaKind.Table ){
-        if (access == SchemaCatalog.CatalogAccess.Metadata) {
+        if (access == SchemaCatalog.CatalogAccess.Schema) {
             item = cache.Tables.Get(key);
         }
-        else if (access == SchemaCatalog.CatalogAccess.kU) {
+        else if (access == SchemaCatalog.CatalogAccess.Metadata) {
             item = cache.TableMetadata.Get(key);
         }
     }
     else if (kind == SchemaKind.View){
-        if (access == SchemaCatalog.CatalogAccess.Metadata) {
+        if (access == SchemaCatalog.CatalogAccess.Schema) {
             item = cache.Views.Get(key);
         }
-        else if (access == SchemaCatalog.CatalogAccess.kU) {
+        else if (access == SchemaCatalog.CatalogAccess.Metadata) {
             item = cache.ViewMetadata.Get(key);
         }
     }
@@ -264,7 +264,7 @@ private void StoreCachedColumns(string scope,string table,AttributeList<RSBItem>
         if (cache == null) {
             return;
         }
-        if (access == SchemaCatalog.CatalogAccess.kU) {
+        if (access == SchemaCatalog.CatalogAccess.Metadata) {
             cache.MetadataColumns.Put(table.ToUpper(),columns);
         }
         else{
@@ -284,18 +284,18 @@ private void StoreCachedTable(string scope,string table,RSBItem item,SchemaCatal
     lock (cache) {
         string key = table.ToUpper();
         if (kind == SchemaKind.Table ) {
-            if (access == SchemaCatalog.CatalogAccess.Metadata) {
+            if (access == SchemaCatalog.CatalogAccess.Schema) {
                 cache.Tables.Put(key,item);            
             }
-            else if (access == SchemaCatalog.CatalogAccess.kU) {
+            else if (access == SchemaCatalog.CatalogAccess.Metadata) {
                 cache.TableMetadata.Put(key,item);            
             }
         }
         else if (kind == SchemaKind.View){
-            if (access == SchemaCatalog.CatalogAccess.Metadata) {
+            if (access == SchemaCatalog.CatalogAccess.Schema) {
                 cache.Views.Put(key,item);            
             }
-            else if (access == SchemaCatalog.CatalogAccess.kU) {
+            else if (access == SchemaCatalog.CatalogAccess.Metadata) {
                 cache.ViewMetadata.Put(key,item);            
             }
         }
@@ -1357,8 +1357,8 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
         AttributeList<RSBItem> tables = new AttributeList<RSBItem>();
         AttributeList<RSBItem> metadata = new AttributeList<RSBItem>();
         List<string> names = new List<string>();
-        RSBItem cachedTable = this.GetCachedTable(connectionSignature,pattern,SchemaCatalog.CatalogAccess.Metadata,kind,SchemaCacheDuration);
-        RSBItem cachedMetadata = this.GetCachedTable(connectionSignature,pattern,SchemaCatalog.CatalogAccess.kU,kind,SchemaCacheDuration);
+        RSBItem cachedTable = this.GetCachedTable(connectionSignature,pattern,SchemaCatalog.CatalogAccess.Schema,kind,SchemaCacheDuration);
+        RSBItem cachedMetadata = this.GetCachedTable(connectionSignature,pattern,SchemaCatalog.CatalogAccess.Metadata,kind,SchemaCacheDuration);
         if (cachedTable != null && cachedMetadata != null) {
             metadata.Add(cachedMetadata);
             tables.Add(cachedTable);
@@ -1464,7 +1464,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
                     if (!ColumnNameComparer.AreEqual(tableName,name)) {
                         continue;
                     }
-                    this.StoreCachedTable(connectionSignature,tableName,table,SchemaCatalog.CatalogAccess.Metadata,kind,SchemaCacheDuration);
+                    this.StoreCachedTable(connectionSignature,tableName,table,SchemaCatalog.CatalogAccess.Schema,kind,SchemaCacheDuration);
                     if (!StringHelper.IsNullOrEmpty(pattern) && !ColumnNameComparer.AreEqual(tableName,pattern)) {                
                         continue;
                     }
@@ -1481,7 +1481,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
                     if (!ColumnNameComparer.AreEqual(tableName,name)) {
                         continue;
                     }
-                    this.StoreCachedTable(connectionSignature,tableName,table,SchemaCatalog.CatalogAccess.kU,kind,SchemaCacheDuration);
+                    this.StoreCachedTable(connectionSignature,tableName,table,SchemaCatalog.CatalogAccess.Metadata,kind,SchemaCacheDuration);
 
                     if (!StringHelper.IsNullOrEmpty(pattern) && !ColumnNameComparer.AreEqual(tableName,pattern)) {                
                         continue;
@@ -1672,7 +1672,7 @@ private AttributeList<RSBItem> GetScriptFiles() {
 }
 
 public AttributeList<RSBItem> GetCommandItems(string table) {
-    AttributeList<RSBItem> items = this.QueryColumnSchema(table,SchemaCatalog.CatalogAccess.Metadata);
+    AttributeList<RSBItem> items = this.QueryColumnSchema(table,SchemaCatalog.CatalogAccess.Schema);
     return items;
 }
 
@@ -1703,12 +1703,12 @@ public AttributeList<RSBItem> GetSchemaColumnItems(string table) {
 }
 
 public AttributeList<RSBItem> GetColumnsForKind(string table,int kind) {
-    SchemaCatalog.CatalogAccess access = SchemaCatalog.CatalogAccess.Metadata;     
+    SchemaCatalog.CatalogAccess access = SchemaCatalog.CatalogAccess.Schema;     
     if (kind == 0) {
-        access = SchemaCatalog.CatalogAccess.Metadata;
+        access = SchemaCatalog.CatalogAccess.Schema;
     } 
     else if (kind == 1) {
-        access = SchemaCatalog.CatalogAccess.kU;
+        access = SchemaCatalog.CatalogAccess.Metadata;
     }
     AttributeList<RSBItem> columns = this.QueryColumnSchema(table,access);
     return columns;
@@ -1724,14 +1724,14 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
     TableKind tableType;
     long end;
     try {
-        cachedColumns = this.GetCachedColumns(connectionSignature,table,SchemaCatalog.CatalogAccess.Metadata,SchemaCacheDuration);
-        cachedMetadata = this.GetCachedColumns(connectionSignature,table,SchemaCatalog.CatalogAccess.kU,SchemaCacheDuration);
+        cachedColumns = this.GetCachedColumns(connectionSignature,table,SchemaCatalog.CatalogAccess.Schema,SchemaCacheDuration);
+        cachedMetadata = this.GetCachedColumns(connectionSignature,table,SchemaCatalog.CatalogAccess.Metadata,SchemaCacheDuration);
         if (cachedColumns != null && cachedMetadata != null) {
             if (ResultCache != null) {
                 ResultCache.MetadataByTable.Put(table.ToLower(),cachedMetadata);
                 ResultCache.ColumnsByTable.Put(table.ToLower(),cachedColumns); 
             }
-            if (access == SchemaCatalog.CatalogAccess.Metadata) {
+            if (access == SchemaCatalog.CatalogAccess.Schema) {
                 result = cachedColumns;
             }
             else {
@@ -1754,9 +1754,9 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
                 ResultCache.MetadataByTable.Put(table.ToLower(),metadata);
                 ResultCache.ColumnsByTable.Put(table.ToLower(),columns);
             }
-            this.StoreCachedColumns(connectionSignature,table,columns,SchemaCatalog.CatalogAccess.Metadata,SchemaCacheDuration);
-            this.StoreCachedColumns(connectionSignature,table,metadata,SchemaCatalog.CatalogAccess.kU,SchemaCacheDuration);
-            if (access == SchemaCatalog.CatalogAccess.kU) {
+            this.StoreCachedColumns(connectionSignature,table,columns,SchemaCatalog.CatalogAccess.Schema,SchemaCacheDuration);
+            this.StoreCachedColumns(connectionSignature,table,metadata,SchemaCatalog.CatalogAccess.Metadata,SchemaCacheDuration);
+            if (access == SchemaCatalog.CatalogAccess.Metadata) {
                 result = metadata;
             }
             else {

@@ -195,7 +195,7 @@ namespace QbXml.Transactions
 	/// <summary>The sys_ tables: sys_tables and sys_tablecolumns, from the provider's table definitions.</summary>
 	public class SchemaCatalog
 	{
-		public enum CatalogAccess { Metadata, kU }
+		public enum CatalogAccess { Schema, Metadata }
 
 		private readonly CacheConnection connection;
 
