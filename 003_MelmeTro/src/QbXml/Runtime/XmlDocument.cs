@@ -233,7 +233,7 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Whether the text must be well formed (one top element).</summary>
-        public void wf(bool value)
+        public void SetValidate(bool value)
         {
             this.validate = value;
         }
@@ -457,7 +457,7 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Moves the cursor when the path exists and tells whether it did.</summary>
-        public bool wt(string path)
+        public bool TrySelectPath(string path)
         {
             string resolved;
             XmlElement node = this.Resolve(path, out resolved);

@@ -420,7 +420,7 @@ namespace QbXml.Transactions
             string text = "/QBXML/QBXMLMsgsRs/";
             // Without a QBXMLMsgsRs path, the document is taken to be a bare object, and it is
             // recorded only when the root ends in "Ret".
-            bool flag = !base.Document.wt(text);
+            bool flag = !base.Document.TrySelectPath(text);
             if (flag)
             {
                 base.Document.SelectPath("/");

@@ -1803,7 +1803,7 @@ namespace QbXml.Transactions
                     this.pendingError = null;
                     this.document = new QbResponseDocument(this, new object());
                     this.document.SetKeepTree(false);
-                    this.document.wf(true);
+                    this.document.SetValidate(true);
                     this.document.Parse(response);
                     if (this.pendingError != null)
                     {

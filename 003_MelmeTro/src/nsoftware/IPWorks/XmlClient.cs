@@ -16,7 +16,7 @@ try {
 this.core = new QbXml.Transactions.XmlClientParser(this, this);
 this.core.SetKeepTree(true);
 this.core.SetFragmentMode(true);
-this.core.wf(true);
+this.core.SetValidate(true);
 this.core.SelectPath("");
 } catch (QbXml.Transactions.QbException ) {
 }
