@@ -244,10 +244,6 @@ namespace QbXml.Transactions
             this.buildTree = value;
         }
 
-        public void Clear()
-        {
-            this.wf();
-        }
 
         public void SetLazyParsing(bool value)
         {
@@ -556,10 +552,6 @@ namespace QbXml.Transactions
             return this.GetAttributes().Count;
         }
 
-        public int GetAttributeCount()
-        {
-            return this.wt();
-        }
 
         public string GetAttributeName(int index)
         {
