@@ -773,7 +773,7 @@ public AttributeList<RSBItem> GetFilteredItems(string table,string pattern) {
 }
 
 public AttributeList<RSBItem> FilterItems(string table, AttributeList<RSBItem> items, string pattern) {
-    AttributeList<PseudoColumn> properties = CacheKeyUtil.N(pattern,table);
+    AttributeList<PseudoColumn> properties = CacheKeyUtil.ParsePseudoColumns(pattern,table);
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
     int ordinal = 0;
     for (int index = 0; index < items.Count(); index++) {
@@ -861,7 +861,7 @@ public AttributeList<RSBItem> LoadSchemaItemsFromScript(string script) {
 public string ResolveSchemaScript(string table,bool isTable,bool[] usesGenericScript) { 
     string scriptName = table + "." + CacheKeyUtil.ScriptExtension;
     string scriptPath = StringHelper.CombinePath(this.GetLocation(),scriptName);
-    if (new SettingsFile(scriptPath).Exists() || CacheKeyUtil.IsShippedScript(scriptName) || !isTable || !CacheKeyUtil.m(this.GetLocation())) {
+    if (new SettingsFile(scriptPath).Exists() || CacheKeyUtil.IsShippedScript(scriptName) || !isTable || !CacheKeyUtil.HasGenericScript(this.GetLocation())) {
         usesGenericScript[0] = false;
         return this.GetFilePath(table,isTable);
     }
@@ -1677,7 +1677,7 @@ public AttributeList<RSBItem> GetCommandItems(string table) {
 }
 
 public AttributeList<RSBItem> GetSchemaColumnItems(string table) {
-    TableKind tableType = CacheKeyUtil.i(this.GetLocation(),table);
+    TableKind tableType = CacheKeyUtil.GetTableKind(this.GetLocation(),table);
     AttributeList<RSBItem> result = new AttributeList<RSBItem>();
     if (tableType == TableKind.Script) {
         AttributeList<RSBItem> items = this.GetFilteredItems(table,"*=*");
@@ -1741,7 +1741,7 @@ public AttributeList<RSBItem> QueryColumnSchema(string table,SchemaCatalog.Catal
         else {
             AttributeList<RSBItem> columns = new AttributeList<RSBItem>();
             AttributeList<RSBItem> metadata = new AttributeList<RSBItem>();
-            tableType = CacheKeyUtil.i(this.GetLocation(),table);
+            tableType = CacheKeyUtil.GetTableKind(this.GetLocation(),table);
             if (tableType == TableKind.Generic) {
                 metadata = this.GetTableColumnItems(table);
                 columns = this.BuildColumnItems(table,metadata);

@@ -810,7 +810,7 @@ namespace QbXml.Transactions
 				return false;
 			}
 			string Q = CMD.Statement.Table;
-			return CacheKeyUtil.N(Q);
+			return CacheKeyUtil.IsCacheTable(Q);
 		}
 
 
@@ -822,7 +822,7 @@ namespace QbXml.Transactions
 				return false;
 			}
 			string tableName = CMD.Statement.Table;
-			return CacheKeyUtil.i(tableName);
+			return CacheKeyUtil.IsTempTable(tableName);
 		}
 
 		// Read from the cache database

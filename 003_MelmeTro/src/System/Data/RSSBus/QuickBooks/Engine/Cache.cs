@@ -141,17 +141,17 @@ namespace QbXml.Transactions
 		/// <summary>Whether the statement reads every column.</summary>
 		public static bool ReadsAllColumns(CacheSchema schema) { return schema.AllColumns; }
 
-		public static bool N(string table) { return table != null && table.StartsWith("cache_", StringComparison.OrdinalIgnoreCase); }
-		public static bool i(string table) { return table != null && table.StartsWith("#"); }
+		public static bool IsCacheTable(string table) { return table != null && table.StartsWith("cache_", StringComparison.OrdinalIgnoreCase); }
+		public static bool IsTempTable(string table) { return table != null && table.StartsWith("#"); }
 		public static string CacheTableName(string table) { return "cache_" + table; }
 
 		/// <summary>Tables are defined by the provider's table file, so every table is of the script kind.</summary>
-		public static TableKind i(string location, string table) { return TableKind.Script; }
+		public static TableKind GetTableKind(string location, string table) { return TableKind.Script; }
 
-		public static bool m(string location) { return false; }
+		public static bool HasGenericScript(string location) { return false; }
 
 		/// <summary>The pseudo columns a pattern such as "Table.Col=Value,*=*" allows.</summary>
-		public static AttributeList<QbXml.Transactions.PseudoColumn> N(string pattern, string table)
+		public static AttributeList<QbXml.Transactions.PseudoColumn> ParsePseudoColumns(string pattern, string table)
 		{
 			AttributeList<QbXml.Transactions.PseudoColumn> list = new AttributeList<QbXml.Transactions.PseudoColumn>();
 			foreach (string part in (pattern ?? "").Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries))
