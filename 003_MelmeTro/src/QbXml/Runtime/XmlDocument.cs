@@ -244,7 +244,6 @@ namespace QbXml.Transactions
             this.buildTree = value;
         }
 
-
         public void SetLazyParsing(bool value)
         {
             this.SetKeepTree(true);
@@ -551,7 +550,6 @@ namespace QbXml.Transactions
         {
             return this.GetAttributes().Count;
         }
-
 
         public string GetAttributeName(int index)
         {
