@@ -812,7 +812,7 @@ public AttributeList<RSBItem> FilterItems(string table, AttributeList<RSBItem> i
         columnSize = this.AdjustColumnSize(columnSize,dataType);
         string scale = item.GetAttr("info:scale");
         scale = this.AdjustScale(columnSize,scale,dataType);
-        RSBItem column = CacheKeyUtil.K(table,name,columnSize,ordinal++,dataType,isKey,isReadOnly,isNullable,description,props,scale);
+        RSBItem column = CacheKeyUtil.ColumnItem(table,name,columnSize,ordinal++,dataType,isKey,isReadOnly,isNullable,description,props,scale);
         column.SetAttr("islist",isList);
         column.SetAttr("info:type",type);
         
@@ -1397,7 +1397,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
                         continue;
                     }
 
-                    RSBItem table = CacheKeyUtil.K(item.GetAttr(CacheKeyUtil.TableNameAttr),kind,item.GetAttr(CacheKeyUtil.DescriptionAttr));
+                    RSBItem table = CacheKeyUtil.TableItem(item.GetAttr(CacheKeyUtil.TableNameAttr),kind,item.GetAttr(CacheKeyUtil.DescriptionAttr));
 
                     tables.Add(table);
                     metadata.Add(item);
@@ -1445,7 +1445,7 @@ public AttributeList<RSBItem> QueryTableSchema(SchemaKind kind,string pattern,bo
                             continue;
                         }
                         string tableName = item.GetAttr(CacheKeyUtil.TableNameAttr); 
-                        RSBItem table = CacheKeyUtil.K(tableName,kind,item.GetAttr(CacheKeyUtil.DescriptionAttr));
+                        RSBItem table = CacheKeyUtil.TableItem(tableName,kind,item.GetAttr(CacheKeyUtil.DescriptionAttr));
                         names.Add(tableName);
                         tables.Add(table);
                         metadata.Add(item);
@@ -1696,7 +1696,7 @@ public AttributeList<RSBItem> GetSchemaColumnItems(string table) {
         string[] names = StringHelper.SplitOrNull(pseudoColumns,true,",");
         for(int r = 0;r < names.Length;r++) {
             string name = names[r];
-            result.Add(CacheKeyUtil.K(table,name,0,"string",false,false));
+            result.Add(CacheKeyUtil.ColumnItem(table,name,0,"string",false,false));
         }
     }
     return result;
@@ -1799,7 +1799,7 @@ public AttributeList<RSBItem> BuildColumnItems(string table,AttributeList<RSBIte
         if (isNullable == null) {
             isNullable = item.GetAttr(CacheKeyUtil.AllowDBNullAttr);
         }
-        RSBItem column = CacheKeyUtil.K(table,item.GetAttr(CacheKeyUtil.ColumnNameAttr),
+        RSBItem column = CacheKeyUtil.ColumnItem(table,item.GetAttr(CacheKeyUtil.ColumnNameAttr),
                           columnSize,
                           ordinal++,
                           dataType,

@@ -190,7 +190,7 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>A column item.</summary>
-		public static RSBItem K(string table, string name, string columnSize, int ordinal, string dataType, bool isKey, bool isReadOnly, string isNullable, string description, string properties, string scale)
+		public static RSBItem ColumnItem(string table, string name, string columnSize, int ordinal, string dataType, bool isKey, bool isReadOnly, string isNullable, string description, string properties, string scale)
 		{
 			RSBItem item = ItemFactory.NewItem();
 			item.SetAttr(TableNameAttr, table);
@@ -207,13 +207,13 @@ namespace QbXml.Transactions
 			return item;
 		}
 
-		public static RSBItem K(string table, string name, int ordinal, string dataType, bool isKey, bool isReadOnly)
+		public static RSBItem ColumnItem(string table, string name, int ordinal, string dataType, bool isKey, bool isReadOnly)
 		{
-			return K(table, name, "", ordinal, dataType, isKey, isReadOnly, "true", name, "", null);
+			return ColumnItem(table, name, "", ordinal, dataType, isKey, isReadOnly, "true", name, "", null);
 		}
 
 		/// <summary>A table item.</summary>
-		public static RSBItem K(string table, SchemaKind kind, string description)
+		public static RSBItem TableItem(string table, SchemaKind kind, string description)
 		{
 			RSBItem item = ItemFactory.NewItem();
 			item.SetAttr(TableNameAttr, table);
@@ -222,7 +222,7 @@ namespace QbXml.Transactions
 			return item;
 		}
 
-		public static RSBItem TableItem(string table) { return K(table, SchemaKind.Table, ""); }
+		public static RSBItem TableItem(string table) { return TableItem(table, SchemaKind.Table, ""); }
 
 		public static string GetTableName(RSBItem table) { return table.GetAttr(TableNameAttr); }
 
