@@ -221,11 +221,11 @@ namespace QbXml.Transactions
 
         public void Dispose()
         {
-            this.wf();
+            this.Clear();
         }
 
         /// <summary>Drops the parsed document.</summary>
-        public void wf()
+        public void Clear()
         {
             this.Root = null;
             this.CurrentElement = null;
@@ -546,7 +546,7 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Number of attributes of the current element.</summary>
-        public int wt()
+        public int GetAttributeCount()
         {
             return this.GetAttributes().Count;
         }

@@ -307,7 +307,7 @@ namespace QbXml.Transactions
             XmlTextCodec reader = new XmlTextCodec();
             try
             {
-                reader.wf();
+                reader.Clear();
                 reader.SetKeepTree(true);
                 ConnectionList nodes = null;
                 if (wrap)

@@ -932,7 +932,7 @@ namespace QbXml.Transactions
 			else
 			{
 				XmlTextCodec codec = new XmlTextCodec();
-				codec.wf();
+				codec.Clear();
 				try
 				{
 					codec.SetKeepTree(true);

@@ -180,7 +180,7 @@ namespace QbXml.Transactions
                 // requests use. They are not cleared first, so parsed values build up on top of
                 // earlier ones.
                 results = new ConnectionList();
-                base.Document.wf();
+                base.Document.Clear();
                 base.Document.SetKeepTree(true);
                 base.Document.Parse(response);
                 base.Document.SelectPath("/[1]");
@@ -260,7 +260,7 @@ namespace QbXml.Transactions
             flag = parseResponse;
             if (flag)
             {
-                base.Document.wf();
+                base.Document.Clear();
                 base.Document.SetKeepTree(true);
                 base.Document.Parse(base.LastResponse);
                 this.ParseResults();
@@ -273,7 +273,7 @@ namespace QbXml.Transactions
         {
             results = new ConnectionList();
             RequestBody = new MessageBuilder();
-            base.Document.wf();
+            base.Document.Clear();
             base.ResetState();
         }
 
@@ -287,7 +287,7 @@ namespace QbXml.Transactions
         {
             try
             {
-                base.Document.wf();
+                base.Document.Clear();
                 base.Document.SetKeepTree(true);
                 base.Document.Parse(response);
             }
@@ -316,7 +316,7 @@ namespace QbXml.Transactions
                 throw new QbStatusException(901, "Internal error in XML Parser (ParseForReturnedObject)");
             }
 
-            int num = base.Document.wt();
+            int num = base.Document.GetAttributeCount();
             for (int i = 0; i < num; i++)
             {
                 // Any attribute named messageSetStatusCode is treated as a reused request id.

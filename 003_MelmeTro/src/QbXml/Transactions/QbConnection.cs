@@ -783,7 +783,7 @@ namespace QbXml.Transactions
             XmlTextCodec parser = new XmlTextCodec();
             try
             {
-                parser.wf();
+                parser.Clear();
                 parser.SetKeepTree(true);
                 parser.Parse(response);
                 returnedObject = this.ParseReturnedObject(parser, 0, "/QBXML/SignonMsgsRs/SignonDesktopRs");

@@ -127,7 +127,7 @@ namespace QbXml.Transactions
 			appendAfterNames = new DepositLineCollection();
 			appendAfterValues = new DepositLineCollection();
 
-			Document.wf();
+			Document.Clear();
 			RequestMode = 0;
 		}
 
@@ -366,14 +366,14 @@ namespace QbXml.Transactions
 				importValues = new DepositLineCollection();
 
 				XmlTextCodec myParser = new XmlTextCodec();
-				myParser.wf();
+				myParser.Clear();
 				myParser.SetLazyParsing(true);
 				myParser.Parse(xml);
 				myParser.SelectPath("/AcctSync-Export");
 
 				// Every attribute of the root element, such as Version and MIC, is stored so it
 				// can later be read through "import-<name>" settings.
-				for (int i=0; i<myParser.wt(); i++)
+				for (int i=0; i<myParser.GetAttributeCount(); i++)
 				{
 					this.importNames.Add(myParser.GetAttributeName(i));
 					this.importValues.Add(myParser.GetAttributeValue(i));
@@ -559,7 +559,7 @@ namespace QbXml.Transactions
 			QbStatusException failed = null;
 			try
 			{
-				Document.wf();
+				Document.Clear();
 				Document.SetLazyParsing(true);
 				Document.Parse(xml);
 				
@@ -573,7 +573,7 @@ namespace QbXml.Transactions
 				if (failed == null)
 				{
 					Document.SelectPath("/QBXML/QBXMLMsgsRs");
-					int count = Document.wt();
+					int count = Document.GetAttributeCount();
 					for (int i=0; i<count; ++i)
 					{
 						if (Document.GetAttributeName(i).Equals("messageSetStatusCode"))
