@@ -123,12 +123,6 @@ namespace QbXml.Transactions
             return "";
         }
 
-        /// <summary>The value as text.</summary>
-        internal string wP()
-        {
-            return this.ToXmlValue();
-        }
-
         internal virtual bool IsEmpty()
         {
             return false;

@@ -157,7 +157,7 @@ namespace QbXml.Transactions
 
         public string GetXElement()
         {
-            string result = TransactionDate.wP();
+            string result = TransactionDate.ToXmlValue();
             return result;
         }
 
