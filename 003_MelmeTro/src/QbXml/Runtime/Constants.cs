@@ -183,20 +183,8 @@ namespace QbXml.Transactions
         {
         }
 
-        public bool fx(string name)
-        {
-            return this.NameEquals(name);
-        }
 
-        public bool IsNamed(string name)
-        {
-            return this.NameEquals(name);
-        }
 
-        public bool HasName(string name)
-        {
-            return this.NameEquals(name);
-        }
 
         public bool PP()
         {

@@ -82,9 +82,9 @@ namespace QbXml.Transactions
         /// </summary>
         protected internal override string GetSessionParameter(ConfigSource property)
         {
-            if (property.fx("ListId") || property.fx("ro-ListId"))
+            if (property.NameEquals("ListId") || property.NameEquals("ro-ListId"))
             {
-                string name = property.fx("ListId") ? "Id" : "ro-Id";
+                string name = property.NameEquals("ListId") ? "Id" : "ro-Id";
                 if (property.PP())
                     return base.GetSessionParameter(new ConfigSource(name));
                 return base.GetSessionParameter(new ConfigSource(name + "=" + property.Ph()));

@@ -246,21 +246,21 @@ namespace QbXml.Transactions
 
         protected internal override string ReadSetting(ConfigSource setting)
         {
-            if (setting.fx("LocalHost"))
+            if (setting.NameEquals("LocalHost"))
             {
                 if (setting.PP())
                     return GetLocalHost();
                 SetLocalHost(setting.Ph());
                 return Constants.dds;
             }
-            if (setting.fx("LocalPort"))
+            if (setting.NameEquals("LocalPort"))
             {
                 if (setting.PP())
                     return Constants.dds + GetLocalPort();
                 SetLocalPort(setting.PA());
                 return Constants.dds;
             }
-            if (setting.fx("Timeout"))
+            if (setting.NameEquals("Timeout"))
             {
                 if (setting.PP())
                     return Constants.dds + GetTimeout();

@@ -674,7 +674,7 @@ namespace QbXml.Transactions
         public string GetConfigValue(string property)
         {
             ConfigSource config = new ConfigSource(property);
-            bool flag = config.fx("Name");
+            bool flag = config.NameEquals("Name");
             string result;
             if (flag)
             {
@@ -691,7 +691,7 @@ namespace QbXml.Transactions
             }
             else
             {
-                flag = config.fx("DefaultShipTo");
+                flag = config.NameEquals("DefaultShipTo");
                 if (!flag)
                 {
                     throw new QbException(202, "Unknown config property name.");

@@ -146,14 +146,14 @@ namespace QbXml.Transactions
 		#endregion
 		protected internal override string GetSessionParameter(ConfigSource passedRequestDetail)
 		{
-			if (passedRequestDetail.IsNamed("ApplyCheckToTxnId"))
+			if (passedRequestDetail.NameEquals("ApplyCheckToTxnId"))
 			{
 				if (passedRequestDetail.IsGetRequest())
 					return applyCheckToTxn.GetFieldValue("");
 				applyCheckToTxn.SetFieldValue("TxnID", passedRequestDetail.GetValue());
 				return Constants.EmptyValue;
 			}
-			else if (passedRequestDetail.IsNamed("ApplyCheckToTxnAmount"))
+			else if (passedRequestDetail.NameEquals("ApplyCheckToTxnAmount"))
 			{
 				if (passedRequestDetail.IsGetRequest())
 					return applyCheckToTxn.GetFieldValue("Amount");

@@ -149,7 +149,7 @@ namespace QbXml.Transactions
 		protected internal override string ReadSetting(ConfigSource setting)
 		{
 			string text;
-			if (setting.fx("MaxConnections"))
+			if (setting.NameEquals("MaxConnections"))
 			{
 				if (setting.PP())
 				{
@@ -161,7 +161,7 @@ namespace QbXml.Transactions
 					text = Constants.dds;
 				}
 			}
-			else if (setting.fx("MaxLineLength") || setting.fx("DefaultMaxLineLength"))
+			else if (setting.NameEquals("MaxLineLength") || setting.NameEquals("DefaultMaxLineLength"))
 			{
 				if (setting.PP())
 				{
@@ -174,7 +174,7 @@ namespace QbXml.Transactions
 					text = Constants.dds;
 				}
 			}
-			else if (setting.fx("SSLProvider"))
+			else if (setting.NameEquals("SSLProvider"))
 			{
 				if (setting.PP())
 				{
@@ -186,7 +186,7 @@ namespace QbXml.Transactions
 					text = Constants.dds;
 				}
 			}
-			else if (setting.fx("SSLCipherStrength"))
+			else if (setting.NameEquals("SSLCipherStrength"))
 			{
 				if (setting.PP())
 				{
@@ -198,7 +198,7 @@ namespace QbXml.Transactions
 					text = Constants.dds;
 				}
 			}
-			else if (setting.fx("SSLEnabledProtocols"))
+			else if (setting.NameEquals("SSLEnabledProtocols"))
 			{
 				if (setting.PP())
 				{
@@ -210,7 +210,7 @@ namespace QbXml.Transactions
 					text = Constants.dds;
 				}
 			}
-			else if (setting.fx("SSLSecurityFlags"))
+			else if (setting.NameEquals("SSLSecurityFlags"))
 			{
 				if (setting.PP())
 				{
@@ -222,7 +222,7 @@ namespace QbXml.Transactions
 					text = Constants.dds;
 				}
 			}
-			else if (setting.fx("SSLClientMode"))
+			else if (setting.NameEquals("SSLClientMode"))
 			{
 				if (setting.PP())
 				{
@@ -234,7 +234,7 @@ namespace QbXml.Transactions
 					text = Constants.dds;
 				}
 			}
-			else if (setting.fx("KeepAlive"))
+			else if (setting.NameEquals("KeepAlive"))
 			{
 				if (setting.PP())
 				{
@@ -246,7 +246,7 @@ namespace QbXml.Transactions
 					text = Constants.dds;
 				}
 			}
-			else if (setting.fx("Linger"))
+			else if (setting.NameEquals("Linger"))
 			{
 				if (setting.PP())
 				{

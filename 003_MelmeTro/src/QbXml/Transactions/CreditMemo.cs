@@ -132,7 +132,7 @@ namespace QbXml.Transactions {
 
 			// Line settings use the Pf index to pick a line. A read returns through the method
 			// paired with that name, and a write goes through its setter, as the base class does.
-			if (property.fx("LineItems.InventorySiteId")) {
+			if (property.NameEquals("LineItems.InventorySiteId")) {
 				index = property.Pf();
 				if (property.PP()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).MarkModified();
@@ -140,7 +140,7 @@ namespace QbXml.Transactions {
 					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetValueText(property.Ph());
 					result = Constants.dds;
 				}
-			} else if (property.fx("LineItems.InventorySiteName")) {
+			} else if (property.NameEquals("LineItems.InventorySiteName")) {
 				index = property.Pf();
 				if (property.PP()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).GetOrdinal();
@@ -148,7 +148,7 @@ namespace QbXml.Transactions {
 					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetEntityTypeName(property.Ph());
 					result = Constants.dds;
 				}
-			} else if (property.fx("LineItems.SerialNumber")) {
+			} else if (property.NameEquals("LineItems.SerialNumber")) {
 				index = property.Pf();
 				if (property.PP()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).IsModified();
@@ -156,7 +156,7 @@ namespace QbXml.Transactions {
 					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetOtherText(property.Ph());
 					result = Constants.dds;
 				}
-			} else if (property.fx("LineItems.LotNumber")) {
+			} else if (property.NameEquals("LineItems.LotNumber")) {
 				index = property.Pf();
 				if (property.PP()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).MarkForced();

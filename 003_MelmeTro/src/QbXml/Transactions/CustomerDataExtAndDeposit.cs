@@ -681,7 +681,7 @@ namespace QbXml.Transactions {
 			int index;
 			string retVal;
 			bool condition;
-			condition = property.fx("PrintAs");
+			condition = property.NameEquals("PrintAs");
 			if (condition) {
 				condition = property.PP();
 				if (condition) {
@@ -691,7 +691,7 @@ namespace QbXml.Transactions {
 					retVal = Constants.dds;
 				}
 			} else {
-				condition = property.fx("PreferredDeliveryMethod");
+				condition = property.NameEquals("PreferredDeliveryMethod");
 				if (condition) {
 					condition = property.PP();
 					if (condition) {
@@ -701,7 +701,7 @@ namespace QbXml.Transactions {
 						retVal = Constants.dds;
 					}
 				} else {
-					condition = property.fx("ShipToAddressCount");
+					condition = property.NameEquals("ShipToAddressCount");
 					if (condition) {
 						condition = property.PP();
 						if (condition) {
@@ -713,7 +713,7 @@ namespace QbXml.Transactions {
 							retVal = Constants.dds;
 						}
 					} else {
-						condition = property.fx("ShipToAddressAggregate");
+						condition = property.NameEquals("ShipToAddressAggregate");
 						if (condition) {
 							// For the aggregate properties the element index is read with Pf()
 							// before PP() is checked, so get and set use the same index.
@@ -726,7 +726,7 @@ namespace QbXml.Transactions {
 								retVal = Constants.dds;
 							}
 						} else {
-							condition = property.fx("AdditionalNotesCount");
+							condition = property.NameEquals("AdditionalNotesCount");
 							if (condition) {
 								condition = property.PP();
 								if (condition) {
@@ -736,7 +736,7 @@ namespace QbXml.Transactions {
 									retVal = Constants.dds;
 								}
 							} else {
-								condition = property.fx("AdditionalNotesAggregate");
+								condition = property.NameEquals("AdditionalNotesAggregate");
 								if (condition) {
 									index = property.Pf();
 									condition = property.PP();
@@ -747,7 +747,7 @@ namespace QbXml.Transactions {
 										retVal = Constants.dds;
 									}
 								} else {
-									condition = property.fx("Cc");
+									condition = property.NameEquals("Cc");
 									if (condition) {
 										condition = property.PP();
 										if (condition) {
@@ -1222,7 +1222,7 @@ namespace QbXml.Transactions {
 			int lineIndex;
 			string retVal;
 			bool condition;
-			condition = property.fx("CashBackItemsAggregate");
+			condition = property.NameEquals("CashBackItemsAggregate");
 			if (condition) {
 				condition = property.PP();
 				if (condition) {
@@ -1232,7 +1232,7 @@ namespace QbXml.Transactions {
 					retVal = "";
 				}
 			} else {
-				condition = property.fx("TxnType");
+				condition = property.NameEquals("TxnType");
 				if (condition) {
 					lineIndex = property.Pf();
 					condition = property.PP();

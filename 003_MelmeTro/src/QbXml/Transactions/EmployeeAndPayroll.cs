@@ -925,7 +925,7 @@ namespace QbXml.Transactions
         protected internal override string GetSessionParameter(ConfigSource parameter)
         {
             string result;
-            if (parameter.HasName("ClearEarningsFlag"))
+            if (parameter.NameEquals("ClearEarningsFlag"))
             {
                 if (parameter.IsRead())
                 {

@@ -2534,220 +2534,220 @@ namespace QbXml.Transactions {
 		}
 #endregion
 		protected internal override string Ns(ConfigSource option) {
-			if(option.fx(@"UsePlatformHTTPClient")) {
+			if(option.NameEquals(@"UsePlatformHTTPClient")) {
 				if(option.PP()) {
 					return GetUsePlatformClient().ToString();
 				} else {
 					SetUsePlatformClient(option.Pt());
 				}
-			} else if(option.fx(@"HttpVersion")) {
+			} else if(option.NameEquals(@"HttpVersion")) {
 				if(option.PP()) {
 					return GetHttpVersion();
 				} else {
 					SetHttpVersion(option.Pm());
 				}
-			} else if(option.fx(@"UseChunkedEncoding")) {
+			} else if(option.NameEquals(@"UseChunkedEncoding")) {
 				if(option.PP()) {
 					return GetUseChunkedEncoding().ToString();
 				} else {
 					SetUseChunkedEncoding(option.Pt());
 				}
-			} else if(option.fx(@"IgnoreInvalidChunkHeaders")) {
-			} else if(option.fx(@"AllowHTTPCompression")) {
+			} else if(option.NameEquals(@"IgnoreInvalidChunkHeaders")) {
+			} else if(option.NameEquals(@"AllowHTTPCompression")) {
 				if(option.PP()) {
 					return GetAllowCompression().ToString();
 				} else {
 					SetAllowCompression(option.Pt());
 				}
-			} else if(option.fx(@"UserAgent")) {
+			} else if(option.NameEquals(@"UserAgent")) {
 				if(option.PP()) {
 					return GetUserAgent();
 				} else {
 					SetUserAgent(option.Pm());
 				}
-			} else if(option.fx(@"Authorization")) {
+			} else if(option.NameEquals(@"Authorization")) {
 				if(option.PP()) {
 					return GetAuthorization();
 				} else {
 					SetAuthorization(option.Pm());
 				}
-			} else if(option.fx(@"TransferredDataLimit") || option.fx(@"MaxTransferredData")) {
+			} else if(option.NameEquals(@"TransferredDataLimit") || option.NameEquals(@"MaxTransferredData")) {
 				if(option.PP()) {
 					return Constants.dds + transferredDataLimit;
 				} else {
 					transferredDataLimit = option.PO();
 				}
-			} else if(option.fx(@"TransferredData") && option.PP()) {
+			} else if(option.NameEquals(@"TransferredData") && option.PP()) {
 				return HttpText.PA(GetTransferredData());
-			} else if(option.fx(@"TransferredRequest")) {
+			} else if(option.NameEquals(@"TransferredRequest")) {
 				if(option.PP()) {
 					return GetTransferredRequest() ?? "";
 				} else {
 					SetTransferredRequest(HttpText.iz(option.Ph(), @"On"));
 				}
-			} else if(option.fx(@"SentHeaders") && option.PP()) {
+			} else if(option.NameEquals(@"SentHeaders") && option.PP()) {
 				return HttpText.PA(sentHeaders);
-			} else if(option.fx(@"ReturnedContentType") && option.PP()) {
+			} else if(option.NameEquals(@"ReturnedContentType") && option.PP()) {
 				return GetReturnedContentType();
-			} else if(option.fx(@"KeepAlive")) {
+			} else if(option.NameEquals(@"KeepAlive")) {
 				if(option.PP()) {
 					return Constants.dds + GetKeepAlive();
 				} else {
 					SetKeepAlive(option.Pt());
 				}
-			} else if(option.fx(@"ProxyAuthScheme")) {
+			} else if(option.NameEquals(@"ProxyAuthScheme")) {
 				if(option.PP()) {
 					return Constants.dds + proxy.Pf();
 				} else {
 					proxy.fL(option.PA());
 				}
-			} else if(option.fx(@"ProxyAuthorization")) {
+			} else if(option.NameEquals(@"ProxyAuthorization")) {
 				if(option.PP()) {
 					return proxy.PP();
 				} else {
 					proxy.fz(option.Pm());
 				}
-			} else if(option.fx(@"ProxyPassword")) {
+			} else if(option.NameEquals(@"ProxyPassword")) {
 				if(option.PP()) {
 					return proxy.Pu();
 				} else {
 					proxy.PK(option.Pm());
 				}
-			} else if(option.fx(@"ProxyUser")) {
+			} else if(option.NameEquals(@"ProxyUser")) {
 				if(option.PP()) {
 					return proxy.PA();
 				} else {
 					proxy.Pw(option.Pm());
 				}
-			} else if(option.fx(@"ProxyServer")) {
+			} else if(option.NameEquals(@"ProxyServer")) {
 				if(option.PP()) {
 					return proxy.Pm();
 				} else {
 					proxy.PN(option.Pm());
 				}
-			} else if(option.fx(@"ProxyPort")) {
+			} else if(option.NameEquals(@"ProxyPort")) {
 				if(option.PP()) {
 					return Constants.dds + proxy.Ph();
 				} else {
 					proxy.PE(option.PA());
 				}
-			} else if(option.fx(@"ProxySSL") && base.b) {
+			} else if(option.NameEquals(@"ProxySSL") && base.b) {
 				if(option.PP()) {
 					return Constants.dds + proxy.Pt();
 				} else {
 					proxy.Pi(option.PA());
 				}
-			} else if(option.fx(@"IfModifiedSince")) {
+			} else if(option.NameEquals(@"IfModifiedSince")) {
 				if(option.PP()) {
 					return GetIfModifiedSince();
 				} else {
 					SetIfModifiedSince(option.Ph());
 				}
-			} else if(option.fx(@"LocalFile")) {
+			} else if(option.NameEquals(@"LocalFile")) {
 				if(option.PP()) {
 					return Y();
 				} else {
 					RE(option.Ph());
 				}
-			} else if(option.fx(@"MaxHTTPCookies")) {
+			} else if(option.NameEquals(@"MaxHTTPCookies")) {
 				if(option.PP()) {
 					return Constants.dds + maxCookies;
 				} else {
 					maxCookies = option.PA();
 				}
-			} else if(option.fx(@"MaxHeaders")) {
+			} else if(option.NameEquals(@"MaxHeaders")) {
 				if(option.PP()) {
 					return Constants.dds + maxHeaders;
 				} else {
 					maxHeaders = option.PA();
 				}
-			} else if(option.fx(@"AcceptEncoding")) {
+			} else if(option.NameEquals(@"AcceptEncoding")) {
 				if(option.PP()) {
 					return Constants.dds + acceptEncoding;
 				} else {
 					acceptEncoding = option.Pm();
 				}
-			} else if(option.fx(@"EncodeURL")) {
+			} else if(option.NameEquals(@"EncodeURL")) {
 				if(option.PP()) {
 					return Constants.dds + encodeUrl;
 				} else {
 					encodeUrl = option.Pt();
 				}
-			} else if(option.fx(@"EncodeQueryString")) {
+			} else if(option.NameEquals(@"EncodeQueryString")) {
 				if(option.PP()) {
 					return Constants.dds + encodeQueryString;
 				} else {
 					encodeQueryString = option.Pt();
 				}
-			} else if(option.fx(@"EncodeRedirectLocation")) {
+			} else if(option.NameEquals(@"EncodeRedirectLocation")) {
 				if(option.PP()) {
 					return Constants.dds + encodeRedirectLocation;
 				} else {
 					encodeRedirectLocation = option.Pt();
 				}
-			} else if(option.fx(@"GetOn302Redirect")) {
+			} else if(option.NameEquals(@"GetOn302Redirect")) {
 				if(option.PP()) {
 					return Constants.dds + getOn302Redirect;
 				} else {
 					getOn302Redirect = option.Pt();
 				}
-			} else if(option.fx(@"AbsoluteURI")) {
+			} else if(option.NameEquals(@"AbsoluteURI")) {
 				if(option.PP()) {
 					return Constants.dds + absoluteUri;
 				} else {
 					absoluteUri = option.Pt();
 				}
-			} else if(option.fx(@"AuthenticateAfterHeader")) {
+			} else if(option.NameEquals(@"AuthenticateAfterHeader")) {
 				if(option.PP()) {
 					return Constants.dds + authenticateAfterHeader;
 				} else {
 					authenticateAfterHeader = option.Pt();
 				}
-			} else if(option.fx(@"PostDataAfterNegotiate")) {
+			} else if(option.NameEquals(@"PostDataAfterNegotiate")) {
 				if(option.PP()) {
 					return Constants.dds + postDataAfterNegotiate;
 				} else {
 					postDataAfterNegotiate = option.Pt();
 				}
-			} else if(option.fx(@"DontClearCookiesOnUrlChange")) {
+			} else if(option.NameEquals(@"DontClearCookiesOnUrlChange")) {
 				if(option.PP()) {
 					return Constants.dds + dontClearCookies;
 				} else {
 					dontClearCookies = option.Pt();
 				}
-			} else if(option.fx(@"FollowRedirects")) {
+			} else if(option.NameEquals(@"FollowRedirects")) {
 				if(option.PP()) {
 					return Constants.dds + GetFollowRedirects();
 				} else {
 					SetFollowRedirects(option.PA());
 				}
-			} else if(option.fx(@"MaxRedirectAttempts")) {
+			} else if(option.NameEquals(@"MaxRedirectAttempts")) {
 				if(option.PP()) {
 					return Constants.dds + maxRedirectAttempts;
 				} else {
 					maxRedirectAttempts = option.PA();
 				}
-			} else if(option.fx(@"HttpCookies")) {
+			} else if(option.NameEquals(@"HttpCookies")) {
 				if(option.PP()) {
 					return Constants.dds + httpCookies;
 				} else {
 					httpCookies = option.Pm();
 				}
-			} else if(option.fx(@"BytesTransferred") && option.PP()) {
+			} else if(option.NameEquals(@"BytesTransferred") && option.PP()) {
 				return Constants.dds + bytesTransferred;
-			} else if(option.fx(@"ChunkSize")) {
+			} else if(option.NameEquals(@"ChunkSize")) {
 				if(option.PP()) {
 					return Constants.dds + chunkSize;
 				} else {
 					chunkSize = option.PA();
 				}
-			} else if(option.fx(@"AllowIdenticalRedirectURL")) {
+			} else if(option.NameEquals(@"AllowIdenticalRedirectURL")) {
 				if(option.PP()) {
 					return Constants.dds + allowIdenticalRedirectUrl;
 				} else {
 					allowIdenticalRedirectUrl = option.Pt();
 				}
-			} else if(option.fx(@"ProxyAuthenticateAfterHeader")) {
+			} else if(option.NameEquals(@"ProxyAuthenticateAfterHeader")) {
 				if(option.PP()) {
 					return Constants.dds + proxyAuthenticateAfterHeader;
 				} else {

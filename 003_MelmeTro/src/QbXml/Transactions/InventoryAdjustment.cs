@@ -225,7 +225,7 @@ namespace QbXml.Transactions
         /// </summary>
         protected internal override string GetSessionParameter(ConfigSource property)
         {
-            if (property.fx("Adjustments.LotNumber"))
+            if (property.NameEquals("Adjustments.LotNumber"))
             {
                 // The index selects an adjustment line. Entries in the container are cast to
                 // AdjustmentLine.
@@ -240,7 +240,7 @@ namespace QbXml.Transactions
                     ((AdjustmentLine)adjustmentLines.GetOwner().GetItem(index)).SetEntityTypeName(property.Ph()); 
                 }
             }
-            else if (property.fx("InventorySiteName"))
+            else if (property.NameEquals("InventorySiteName"))
             {
                 if (property.PP())
                 {
@@ -252,7 +252,7 @@ namespace QbXml.Transactions
                 }
 
             }
-            else if (property.fx("InventorySiteId"))
+            else if (property.NameEquals("InventorySiteId"))
             {
                 if (property.PP())
                 {

@@ -517,7 +517,7 @@ namespace QbXml.Transactions
         /// </summary>
         protected internal override string GetSessionParameter(ConfigSource property)
         {
-            bool flag = property.fx("QueueAggregate");
+            bool flag = property.NameEquals("QueueAggregate");
             string result;
             if (flag)
             {
@@ -531,7 +531,7 @@ namespace QbXml.Transactions
             }
             else
             {
-                flag = property.fx("ParseResponse");
+                flag = property.NameEquals("ParseResponse");
                 if (flag)
                 {
                     flag = property.PP();
@@ -547,7 +547,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    flag = property.fx("IncludeLineItems");
+                    flag = property.NameEquals("IncludeLineItems");
                     if (flag)
                     {
                         flag = property.PP();
@@ -563,7 +563,7 @@ namespace QbXml.Transactions
                     }
                     else
                     {
-                        flag = property.fx("IncludeLinkedTxns");
+                        flag = property.NameEquals("IncludeLinkedTxns");
                         if (flag)
                         {
                             flag = property.PP();

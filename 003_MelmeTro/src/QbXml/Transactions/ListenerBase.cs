@@ -47,7 +47,7 @@ namespace QbXml.Transactions
 			string text;
 			// A read returns the current flag as text; a write stores it and returns an empty
 			// string.
-			if (setting.fx("BindExclusively"))
+			if (setting.NameEquals("BindExclusively"))
 			{
 				if (setting.PP())
 				{
@@ -59,7 +59,7 @@ namespace QbXml.Transactions
 					text = Constants.dds;
 				}
 			}
-			else if (setting.fx("ServerSocketHandle") && setting.PP())
+			else if (setting.NameEquals("ServerSocketHandle") && setting.PP())
 			{
 				// Returns an empty string when there is no socket or its handle is zero, not an
 				// error.

@@ -1252,7 +1252,7 @@ namespace QbXml.Transactions
         /// </summary>
         protected internal override string GetSessionParameter(ConfigSource parameter)
         {
-            if (parameter.fx("IgnoreQBOEWarnings") || parameter.fx("QBOEIgnoreUnsupportedFields"))
+            if (parameter.NameEquals("IgnoreQBOEWarnings") || parameter.NameEquals("QBOEIgnoreUnsupportedFields"))
             {
                 if (parameter.PP())
                 {
@@ -1261,7 +1261,7 @@ namespace QbXml.Transactions
                 // Both option names share the same ignoreWarnings flag.
                 this.ignoreWarnings = parameter.Pt();
             }
-            else if (parameter.fx("sslacceptservercert"))
+            else if (parameter.NameEquals("sslacceptservercert"))
             {
                 if (parameter.PP())
                 {
@@ -1269,11 +1269,11 @@ namespace QbXml.Transactions
                 }
                 this.certificateBytes = HttpText.Ps(parameter.Pm());
             }
-            else if (parameter.fx("QBOpenCompanyFile"))
+            else if (parameter.NameEquals("QBOpenCompanyFile"))
             {
                 return this.GetCompanyFileName();
             }
-            else if (parameter.fx("sslacceptservercertfile"))
+            else if (parameter.NameEquals("sslacceptservercertfile"))
             {
                 if (parameter.PP())
                 {
@@ -1281,7 +1281,7 @@ namespace QbXml.Transactions
                 }
                 this.LoadCertificate(parameter.Pm());
             }
-            else if (parameter.fx("DebugTrace"))
+            else if (parameter.NameEquals("DebugTrace"))
             {
                 if (parameter.PP())
                 {
@@ -1289,7 +1289,7 @@ namespace QbXml.Transactions
                 }
                 this.SetDebugTrace(parameter.Pt());
             }
-            else if (parameter.fx("EnforceMaxLength"))
+            else if (parameter.NameEquals("EnforceMaxLength"))
             {
                 if (parameter.PP())
                 {
@@ -1297,7 +1297,7 @@ namespace QbXml.Transactions
                 }
                 this.SetEnforceMaxLength(parameter.Pt());
             }
-            else if (parameter.fx("qboeposturl"))
+            else if (parameter.NameEquals("qboeposturl"))
             {
                 if (parameter.PP())
                 {
@@ -1305,7 +1305,7 @@ namespace QbXml.Transactions
                 }
                 this.postUrl = parameter.Ph();
             }
-            else if (parameter.fx("qboeloginurl"))
+            else if (parameter.NameEquals("qboeloginurl"))
             {
                 if (parameter.PP())
                 {
@@ -1313,7 +1313,7 @@ namespace QbXml.Transactions
                 }
                 this.loginUrl = parameter.Ph();
             }
-            else if (parameter.fx("qboeabsoluteloginurl"))
+            else if (parameter.NameEquals("qboeabsoluteloginurl"))
             {
                 if (parameter.PP())
                 {
@@ -1321,7 +1321,7 @@ namespace QbXml.Transactions
                 }
                 this.absoluteLoginUrl = parameter.Ph();
             }
-            else if (parameter.fx("qbconnectionmode"))
+            else if (parameter.NameEquals("qbconnectionmode"))
             {
                 if (parameter.PP())
                 {
@@ -1329,7 +1329,7 @@ namespace QbXml.Transactions
                 }
                 this.SetConnectionMode(parameter.PA());
             }
-            else if (parameter.fx("UseNewRateUpdatePriority"))
+            else if (parameter.NameEquals("UseNewRateUpdatePriority"))
             {
                 if (parameter.PP())
                 {
@@ -1337,7 +1337,7 @@ namespace QbXml.Transactions
                 }
                 this.UseNewRateUpdatePriority = parameter.Pt();
             }
-            else if (parameter.fx("GetHighestVersion"))
+            else if (parameter.NameEquals("GetHighestVersion"))
             {
                 // The highest version is taken as the last line of the trimmed supported-version
                 // list.
@@ -1345,15 +1345,15 @@ namespace QbXml.Transactions
                 int index = versions.LastIndexOf("\n");
                 return HttpText.iL(versions, index + 1);
             }
-            else if (parameter.fx("GetRequestProcessorDLLVersion"))
+            else if (parameter.NameEquals("GetRequestProcessorDLLVersion"))
             {
                 return this.GetDllVersion();
             }
-            else if (parameter.fx("GetSupportedVersions"))
+            else if (parameter.NameEquals("GetSupportedVersions"))
             {
                 return this.GetSupportedVersions();
             }
-            else if (parameter.fx("AuthFlags"))
+            else if (parameter.NameEquals("AuthFlags"))
             {
                 if (parameter.PP())
                 {
@@ -1362,7 +1362,7 @@ namespace QbXml.Transactions
                 this.RequestHandler.SetAuthFlags(parameter.PA());
                 return "";
             }
-            else if (parameter.fx("IsReadOnly"))
+            else if (parameter.NameEquals("IsReadOnly"))
             {
                 if (parameter.PP())
                 {
@@ -1371,7 +1371,7 @@ namespace QbXml.Transactions
                 this.RequestHandler.SetUnattendedMode(parameter.Pt());
                 return "";
             }
-            else if (parameter.fx("UnattendedModePref"))
+            else if (parameter.NameEquals("UnattendedModePref"))
             {
                 if (parameter.PP())
                 {
@@ -1380,7 +1380,7 @@ namespace QbXml.Transactions
                 this.RequestHandler.SetUserPermissionMode(parameter.Ph());
                 return "";
             }
-            else if (parameter.fx("PersonalDataPref"))
+            else if (parameter.NameEquals("PersonalDataPref"))
             {
                 if (parameter.PP())
                 {
@@ -1389,7 +1389,7 @@ namespace QbXml.Transactions
                 this.RequestHandler.SetPersonalDataMode(parameter.Ph());
                 return "";
             }
-            else if (parameter.fx("StopOnError"))
+            else if (parameter.NameEquals("StopOnError"))
             {
                 if (parameter.PP())
                 {
@@ -1398,7 +1398,7 @@ namespace QbXml.Transactions
                 this.StopOnError = parameter.Pt();
                 return Constants.dds;
             }
-            else if (parameter.fx("RecordToFile"))
+            else if (parameter.NameEquals("RecordToFile"))
             {
                 if (parameter.PP())
                 {
@@ -1406,7 +1406,7 @@ namespace QbXml.Transactions
                 }
                 this.RequestHandler.SetRecordFile(parameter.Ph());
             }
-            else if (parameter.fx("QBOEFinalSessionTicket"))
+            else if (parameter.NameEquals("QBOEFinalSessionTicket"))
             {
                 if (parameter.PP())
                 {

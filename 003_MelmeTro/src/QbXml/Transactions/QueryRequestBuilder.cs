@@ -1045,12 +1045,12 @@ namespace QbXml.Transactions
         {
             string a = "";
 
-            if (setting.fx("ParseResponse"))
+            if (setting.NameEquals("ParseResponse"))
             {
                 this.ParseResponse(setting.Ph());
                 a = "";
             }
-            else if (setting.fx("SearchAggregate"))
+            else if (setting.NameEquals("SearchAggregate"))
             {
                 if (setting.PP())
                 {
@@ -1061,7 +1061,7 @@ namespace QbXml.Transactions
                     a = "";
                 }
             }
-            else if (setting.fx("RefNumberCaseSensitive"))
+            else if (setting.NameEquals("RefNumberCaseSensitive"))
             {
                 if (!setting.PP())
                 {
@@ -1074,7 +1074,7 @@ namespace QbXml.Transactions
                     a = (this.refNumberCaseSensitive) ? "True" : "False";
                 }
             }
-            else if (setting.fx("EntityID"))
+            else if (setting.NameEquals("EntityID"))
             {
                 if (!setting.PP())
                 {
@@ -1085,7 +1085,7 @@ namespace QbXml.Transactions
                     a = this.Criteria.GetCreditBalance();
                 }
             }
-            else if (setting.fx("IterateResults"))
+            else if (setting.NameEquals("IterateResults"))
             {
                 if (!setting.PP())
                 {
@@ -1096,7 +1096,7 @@ namespace QbXml.Transactions
                     a = (this.iterateResults) ? "True" : "False";
                 }
             }
-            else if (setting.fx("IteratorId"))
+            else if (setting.NameEquals("IteratorId"))
             {
                 if (!setting.PP())
                 {
@@ -1107,7 +1107,7 @@ namespace QbXml.Transactions
                     a = this.GetIteratorId();
                 }
             }
-            else if (setting.fx("FindWithChildren"))
+            else if (setting.NameEquals("FindWithChildren"))
             {
                 if (!setting.PP())
                 {
@@ -1118,7 +1118,7 @@ namespace QbXml.Transactions
                     a=(this.findWithChildren) ? "True" : "False";
                 }
             }
-            else if (setting.fx("DeletionType"))
+            else if (setting.NameEquals("DeletionType"))
             {
                 // Criteria can be null because it is a field that code outside this class can
                 // replace. Each criteria setting creates a new one rather than failing.
@@ -1135,7 +1135,7 @@ namespace QbXml.Transactions
                     this.Criteria.SetListId(setting.Ph());
                 }
             }
-            else if (setting.fx("Date"))
+            else if (setting.NameEquals("Date"))
             {
                 if (this.Criteria == null)
                 {
@@ -1150,7 +1150,7 @@ namespace QbXml.Transactions
                     this.Criteria.SetAccountRef(setting.Ph());
                 }
             }
-            else if (setting.fx("CurrencyId"))
+            else if (setting.NameEquals("CurrencyId"))
             {
                 if (this.Criteria == null)
                 {
@@ -1165,7 +1165,7 @@ namespace QbXml.Transactions
                     this.Criteria.SetExternalGuid(setting.Ph());
                 }
             }
-            else if (setting.fx("CurrencyName"))
+            else if (setting.NameEquals("CurrencyName"))
             {
                 if (this.Criteria == null)
                 {
@@ -1180,7 +1180,7 @@ namespace QbXml.Transactions
                     this.Criteria.SetCashFlowCategory(setting.Ph());
                 }
             }
-            else if (setting.fx("RetrieveNamesOnly"))
+            else if (setting.NameEquals("RetrieveNamesOnly"))
             {
                 if (setting.PP())
                 {
@@ -1193,7 +1193,7 @@ namespace QbXml.Transactions
                     a = Constants.dds;
                 }
             }
-            else if (setting.fx("IncludeComponentLineItems"))
+            else if (setting.NameEquals("IncludeComponentLineItems"))
             {
                 if (setting.PP())
                 {
@@ -1205,7 +1205,7 @@ namespace QbXml.Transactions
                     a = Constants.dds;
                 }
             }
-            else if (setting.fx("TxnDateRangeFilterName"))
+            else if (setting.NameEquals("TxnDateRangeFilterName"))
             {
                 if (setting.PP())
                 {
@@ -1217,7 +1217,7 @@ namespace QbXml.Transactions
                     a = Constants.dds;
                 }
             }
-            else if (setting.fx("ModifiedDateRangeFilterName"))
+            else if (setting.NameEquals("ModifiedDateRangeFilterName"))
             {
                 if (setting.PP())
                 {
@@ -1229,7 +1229,7 @@ namespace QbXml.Transactions
                     a = Constants.dds;
                 }
             }
-            else if (setting.fx("TransactionDateStart"))
+            else if (setting.NameEquals("TransactionDateStart"))
             {
                 if (this.Criteria == null)
                 {
@@ -1244,7 +1244,7 @@ namespace QbXml.Transactions
                     this.Criteria.SetCurrencyRefValue(setting.Ph());
                 }
             }
-            else if (setting.fx("TransactionDateEnd"))
+            else if (setting.NameEquals("TransactionDateEnd"))
             {
                 if (this.Criteria == null)
                 {

@@ -638,7 +638,7 @@ namespace QbXml.Transactions {
 
     protected internal override string ReadSetting(ConfigSource objProps)
     {
-	    if (objProps.fx("DefaultAuthFlags") || objProps.fx("AuthFlags"))
+	    if (objProps.NameEquals("DefaultAuthFlags") || objProps.NameEquals("AuthFlags"))
 	    {
 		    if (objProps.PP())
 		    {
@@ -651,7 +651,7 @@ namespace QbXml.Transactions {
 		    }
 	    }
 	    
-	    if (objProps.fx("DefaultConnectionString"))
+	    if (objProps.NameEquals("DefaultConnectionString"))
 	    {
 		    if (objProps.PP())
 		    {
@@ -664,7 +664,7 @@ namespace QbXml.Transactions {
 		    }
 	    }
 
-	    if (objProps.fx("ConnectedToQB"))
+	    if (objProps.NameEquals("ConnectedToQB"))
 	    {
 		    if (objProps.PP())
 		    {
@@ -691,7 +691,7 @@ namespace QbXml.Transactions {
 		    }
 	    }
 	    
-	    if (objProps.fx("UseInteractiveLogon"))
+	    if (objProps.NameEquals("UseInteractiveLogon"))
 	    {
 		    if (objProps.PP())
 		    {
@@ -704,7 +704,7 @@ namespace QbXml.Transactions {
 		    }
 	    }
 
-	    if (objProps.fx("PersistentIdleTimeout"))
+	    if (objProps.NameEquals("PersistentIdleTimeout"))
 	    {
 	        if (objProps.PP())
 	        {

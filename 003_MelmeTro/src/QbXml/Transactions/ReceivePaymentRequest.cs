@@ -306,7 +306,7 @@ namespace QbXml.Transactions
 
         protected internal override string GetSessionParameter(ConfigSource property)
         {
-            bool flag = property.fx("CreditCardTxnInfo") || property.fx("CCAggregate");
+            bool flag = property.NameEquals("CreditCardTxnInfo") || property.NameEquals("CCAggregate");
             string result;
             if (flag)
             {

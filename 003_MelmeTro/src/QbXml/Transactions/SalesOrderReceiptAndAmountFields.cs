@@ -203,7 +203,7 @@ namespace QbXml.Transactions
         // otherwise. The line index comes from the property, and an index outside the line list
         // fails inside RP. Properties with no branch here fall through to the base class.
         string result = Constants.dds;
-        if (property.fx("LineItems.InventorySiteId"))
+        if (property.NameEquals("LineItems.InventorySiteId"))
         
           {
             index = property.Pf();
@@ -215,7 +215,7 @@ namespace QbXml.Transactions
               ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).SetValueText(property.Ph());
           }
         else
-        if (property.fx("LineItems.InventorySiteName"))
+        if (property.NameEquals("LineItems.InventorySiteName"))
         
           {
             index = property.Pf();
@@ -227,7 +227,7 @@ namespace QbXml.Transactions
               ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).SetEntityTypeName(property.Ph());
           }
         else
-        if (property.fx("LineItems.SerialNumber"))
+        if (property.NameEquals("LineItems.SerialNumber"))
         
           {
             index = property.Pf();
@@ -239,7 +239,7 @@ namespace QbXml.Transactions
               ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).SetOtherText(property.Ph());
           }
         else
-        if (property.fx("LineItems.LotNumber"))
+        if (property.NameEquals("LineItems.LotNumber"))
         
           {
             index = property.Pf();
@@ -499,7 +499,7 @@ namespace QbXml.Transactions
         // The whole credit card block is reached under either of two property names. The prefix
         // branches below pass the property path and a fixed number to HttpText.iL to pick out the
         // sub-field name under the input or result section.
-        if (property.fx("CreditCardTxnInfo") || property.fx("CCAggregate"))
+        if (property.NameEquals("CreditCardTxnInfo") || property.NameEquals("CCAggregate"))
         
           {
             if (property.PP())
@@ -529,7 +529,7 @@ namespace QbXml.Transactions
               CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.Pu(),42),property.Ph());
           }
         else
-        if (property.fx("LineItems.InventorySiteId"))
+        if (property.NameEquals("LineItems.InventorySiteId"))
         
           {
             index = property.Pf();
@@ -541,7 +541,7 @@ namespace QbXml.Transactions
               ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).SetValueText(property.Ph());
           }
         else
-        if (property.fx("LineItems.InventorySiteName"))
+        if (property.NameEquals("LineItems.InventorySiteName"))
         
           {
             index = property.Pf();
@@ -553,7 +553,7 @@ namespace QbXml.Transactions
               ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).SetEntityTypeName(property.Ph());
           }
         else
-        if (property.fx("LineItems.SerialNumber"))
+        if (property.NameEquals("LineItems.SerialNumber"))
         
           {
             index = property.Pf();
@@ -565,7 +565,7 @@ namespace QbXml.Transactions
               ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).SetOtherText(property.Ph());
           }
         else
-        if (property.fx("LineItems.LotNumber"))
+        if (property.NameEquals("LineItems.LotNumber"))
         
           {
             index = property.Pf();

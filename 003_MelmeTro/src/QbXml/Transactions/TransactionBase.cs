@@ -380,7 +380,7 @@ namespace QbXml.Transactions {
 		protected internal override string GetSessionParameter(ConfigSource property) {
 			string result;
 
-			if (property.fx("IsToBeEmailed")) {
+			if (property.NameEquals("IsToBeEmailed")) {
 				if (property.PP()) {
 					if (this.GetIsToBeEmailed()) {
 						result = "True";
@@ -391,7 +391,7 @@ namespace QbXml.Transactions {
 						this.SetIsToBeEmailed(property.Pt());
 						result = Constants.dds;
 				}
-			} else if (property.fx("TaxItem.AlteredByUser")) {
+			} else if (property.NameEquals("TaxItem.AlteredByUser")) {
 				if (property.PP()) {
 					if (this.TaxItem.IsIncluded()) {
 						result = "True";

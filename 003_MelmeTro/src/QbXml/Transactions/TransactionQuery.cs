@@ -71,7 +71,7 @@ namespace QbXml.Transactions
         /// </summary>
         protected internal override string GetSessionParameter(ConfigSource property)
         {
-            if (property.fx("TransactionId"))
+            if (property.NameEquals("TransactionId"))
             {
                 if (property.PP())
                 {
@@ -81,7 +81,7 @@ namespace QbXml.Transactions
                 property = new ConfigSource("Id=" + property.Ph());
                 return base.GetSessionParameter(property);
             }
-            if (property.fx("ro-TransactionId"))
+            if (property.NameEquals("ro-TransactionId"))
             {
                 if (property.PP())
                 {
@@ -91,7 +91,7 @@ namespace QbXml.Transactions
                 property = new ConfigSource("ro-Id=" + property.Ph());
                 return base.GetSessionParameter(property);
             }
-            if (property.fx("ExchangeRate"))
+            if (property.NameEquals("ExchangeRate"))
             {
                 if (property.PP())
                 {

@@ -193,7 +193,7 @@ namespace QbXml.Transactions
 		/// </summary>
 		protected internal override string GetSessionParameter(ConfigSource property)
 		{
-			if (property.fx("ClearExpenseLinesFlag")) 
+			if (property.NameEquals("ClearExpenseLinesFlag")) 
 			{
 				if (property.PP() == false)
 				{
@@ -202,7 +202,7 @@ namespace QbXml.Transactions
 				}
 				return GetCompanyFileName() ? "True" : "False";
 			} 
-			else if (property.fx("ClearItemLinesFlag")) 
+			else if (property.NameEquals("ClearItemLinesFlag")) 
 			{
 				if (property.PP() == false)
 				{
