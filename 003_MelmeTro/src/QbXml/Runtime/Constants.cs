@@ -186,15 +186,7 @@ namespace QbXml.Transactions
 
 
 
-        public bool PP()
-        {
-            return this.Read;
-        }
 
-        public bool IsGetRequest()
-        {
-            return this.Read;
-        }
 
         public string Ph()
         {

@@ -85,7 +85,7 @@ namespace QbXml.Transactions
             if (property.NameEquals("ListId") || property.NameEquals("ro-ListId"))
             {
                 string name = property.NameEquals("ListId") ? "Id" : "ro-Id";
-                if (property.PP())
+                if (property.IsRead())
                     return base.GetSessionParameter(new ConfigSource(name));
                 return base.GetSessionParameter(new ConfigSource(name + "=" + property.Ph()));
             }

@@ -248,21 +248,21 @@ namespace QbXml.Transactions
         {
             if (setting.NameEquals("LocalHost"))
             {
-                if (setting.PP())
+                if (setting.IsRead())
                     return GetLocalHost();
                 SetLocalHost(setting.Ph());
                 return Constants.dds;
             }
             if (setting.NameEquals("LocalPort"))
             {
-                if (setting.PP())
+                if (setting.IsRead())
                     return Constants.dds + GetLocalPort();
                 SetLocalPort(setting.PA());
                 return Constants.dds;
             }
             if (setting.NameEquals("Timeout"))
             {
-                if (setting.PP())
+                if (setting.IsRead())
                     return Constants.dds + GetTimeout();
                 Nv(setting.PA());
                 return Constants.dds;

@@ -678,7 +678,7 @@ namespace QbXml.Transactions
             string result;
             if (flag)
             {
-                flag = config.PP();
+                flag = config.IsRead();
                 if (flag)
                 {
                     result = IsModified();
@@ -696,7 +696,7 @@ namespace QbXml.Transactions
                 {
                     throw new QbException(202, "Unknown config property name.");
                 }
-                flag = config.PP();
+                flag = config.IsRead();
                 if (flag)
                 {
                     result = MarkForced().ToString();

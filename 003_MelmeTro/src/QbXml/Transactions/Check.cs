@@ -148,14 +148,14 @@ namespace QbXml.Transactions
 		{
 			if (passedRequestDetail.NameEquals("ApplyCheckToTxnId"))
 			{
-				if (passedRequestDetail.IsGetRequest())
+				if (passedRequestDetail.IsRead())
 					return applyCheckToTxn.GetFieldValue("");
 				applyCheckToTxn.SetFieldValue("TxnID", passedRequestDetail.GetValue());
 				return Constants.EmptyValue;
 			}
 			else if (passedRequestDetail.NameEquals("ApplyCheckToTxnAmount"))
 			{
-				if (passedRequestDetail.IsGetRequest())
+				if (passedRequestDetail.IsRead())
 					return applyCheckToTxn.GetFieldValue("Amount");
 				applyCheckToTxn.SetFieldValue("Amount", passedRequestDetail.GetValue());
 				return Constants.EmptyValue;

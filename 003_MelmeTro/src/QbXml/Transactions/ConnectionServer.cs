@@ -151,7 +151,7 @@ namespace QbXml.Transactions
 			string text;
 			if (setting.NameEquals("MaxConnections"))
 			{
-				if (setting.PP())
+				if (setting.IsRead())
 				{
 					text = Constants.dds + this.GetMaxConnections();
 				}
@@ -163,7 +163,7 @@ namespace QbXml.Transactions
 			}
 			else if (setting.NameEquals("MaxLineLength") || setting.NameEquals("DefaultMaxLineLength"))
 			{
-				if (setting.PP())
+				if (setting.IsRead())
 				{
 					// The getters return the value as text; the setters return an empty string.
 					text = string.Concat(this.GetMaxLineLength());
@@ -176,7 +176,7 @@ namespace QbXml.Transactions
 			}
 			else if (setting.NameEquals("SSLProvider"))
 			{
-				if (setting.PP())
+				if (setting.IsRead())
 				{
 					text = Constants.dds + this.wP();
 				}
@@ -188,7 +188,7 @@ namespace QbXml.Transactions
 			}
 			else if (setting.NameEquals("SSLCipherStrength"))
 			{
-				if (setting.PP())
+				if (setting.IsRead())
 				{
 					text = Constants.dds + this.wu();
 				}
@@ -200,7 +200,7 @@ namespace QbXml.Transactions
 			}
 			else if (setting.NameEquals("SSLEnabledProtocols"))
 			{
-				if (setting.PP())
+				if (setting.IsRead())
 				{
 					text = Constants.dds + this.wh();
 				}
@@ -212,7 +212,7 @@ namespace QbXml.Transactions
 			}
 			else if (setting.NameEquals("SSLSecurityFlags"))
 			{
-				if (setting.PP())
+				if (setting.IsRead())
 				{
 					text = Constants.dds + this.wm();
 				}
@@ -224,7 +224,7 @@ namespace QbXml.Transactions
 			}
 			else if (setting.NameEquals("SSLClientMode"))
 			{
-				if (setting.PP())
+				if (setting.IsRead())
 				{
 					text = Constants.dds + this.wA();
 				}
@@ -236,7 +236,7 @@ namespace QbXml.Transactions
 			}
 			else if (setting.NameEquals("KeepAlive"))
 			{
-				if (setting.PP())
+				if (setting.IsRead())
 				{
 					text = Constants.dds + this.fi();
 				}
@@ -248,7 +248,7 @@ namespace QbXml.Transactions
 			}
 			else if (setting.NameEquals("Linger"))
 			{
-				if (setting.PP())
+				if (setting.IsRead())
 				{
 					text = Constants.dds + this.fK();
 				}

@@ -134,7 +134,7 @@ namespace QbXml.Transactions {
 			// paired with that name, and a write goes through its setter, as the base class does.
 			if (property.NameEquals("LineItems.InventorySiteId")) {
 				index = property.Pf();
-				if (property.PP()) {
+				if (property.IsRead()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).MarkModified();
 				} else {
 					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetValueText(property.Ph());
@@ -142,7 +142,7 @@ namespace QbXml.Transactions {
 				}
 			} else if (property.NameEquals("LineItems.InventorySiteName")) {
 				index = property.Pf();
-				if (property.PP()) {
+				if (property.IsRead()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).GetOrdinal();
 				} else {
 					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetEntityTypeName(property.Ph());
@@ -150,7 +150,7 @@ namespace QbXml.Transactions {
 				}
 			} else if (property.NameEquals("LineItems.SerialNumber")) {
 				index = property.Pf();
-				if (property.PP()) {
+				if (property.IsRead()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).IsModified();
 				} else {
 					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetOtherText(property.Ph());
@@ -158,7 +158,7 @@ namespace QbXml.Transactions {
 				}
 			} else if (property.NameEquals("LineItems.LotNumber")) {
 				index = property.Pf();
-				if (property.PP()) {
+				if (property.IsRead()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).MarkForced();
 				} else {
 					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetClassName(property.Ph());

@@ -683,7 +683,7 @@ namespace QbXml.Transactions {
 			bool condition;
 			condition = property.NameEquals("PrintAs");
 			if (condition) {
-				condition = property.PP();
+				condition = property.IsRead();
 				if (condition) {
 					retVal = this.PrintAs.OwnerLacksValue();
 				} else {
@@ -693,7 +693,7 @@ namespace QbXml.Transactions {
 			} else {
 				condition = property.NameEquals("PreferredDeliveryMethod");
 				if (condition) {
-					condition = property.PP();
+					condition = property.IsRead();
 					if (condition) {
 						retVal = this.GetPreferredDeliveryMethod();
 					} else {
@@ -703,7 +703,7 @@ namespace QbXml.Transactions {
 				} else {
 					condition = property.NameEquals("ShipToAddressCount");
 					if (condition) {
-						condition = property.PP();
+						condition = property.IsRead();
 						if (condition) {
 							// An empty-string prefix turns the int count into text, so a count of
 							// 3 comes back as "3".
@@ -718,7 +718,7 @@ namespace QbXml.Transactions {
 							// For the aggregate properties the element index is read with Pf()
 							// before PP() is checked, so get and set use the same index.
 							index = property.Pf();
-							condition = property.PP();
+							condition = property.IsRead();
 							if (condition) {
 								retVal = this.GetShipToAddress(index);
 							} else {
@@ -728,7 +728,7 @@ namespace QbXml.Transactions {
 						} else {
 							condition = property.NameEquals("AdditionalNotesCount");
 							if (condition) {
-								condition = property.PP();
+								condition = property.IsRead();
 								if (condition) {
 									retVal = "" + this.GetAdditionalNotesCount();
 								} else {
@@ -739,7 +739,7 @@ namespace QbXml.Transactions {
 								condition = property.NameEquals("AdditionalNotesAggregate");
 								if (condition) {
 									index = property.Pf();
-									condition = property.PP();
+									condition = property.IsRead();
 									if (condition) {
 										retVal = this.GetAdditionalNote(index);
 									} else {
@@ -749,7 +749,7 @@ namespace QbXml.Transactions {
 								} else {
 									condition = property.NameEquals("Cc");
 									if (condition) {
-										condition = property.PP();
+										condition = property.IsRead();
 										if (condition) {
 											retVal = this.GetCc();
 										} else {
@@ -1224,7 +1224,7 @@ namespace QbXml.Transactions {
 			bool condition;
 			condition = property.NameEquals("CashBackItemsAggregate");
 			if (condition) {
-				condition = property.PP();
+				condition = property.IsRead();
 				if (condition) {
 					retVal = this.CashBack.ToXml();
 				} else {
@@ -1235,7 +1235,7 @@ namespace QbXml.Transactions {
 				condition = property.NameEquals("TxnType");
 				if (condition) {
 					lineIndex = property.Pf();
-					condition = property.PP();
+					condition = property.IsRead();
 					if (condition) {
 						// TxnType is read-only per line: the line at the given index is cast to
 						// DepositLine, and a write is ignored and returns an empty string.

@@ -2535,220 +2535,220 @@ namespace QbXml.Transactions {
 #endregion
 		protected internal override string Ns(ConfigSource option) {
 			if(option.NameEquals(@"UsePlatformHTTPClient")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return GetUsePlatformClient().ToString();
 				} else {
 					SetUsePlatformClient(option.Pt());
 				}
 			} else if(option.NameEquals(@"HttpVersion")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return GetHttpVersion();
 				} else {
 					SetHttpVersion(option.Pm());
 				}
 			} else if(option.NameEquals(@"UseChunkedEncoding")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return GetUseChunkedEncoding().ToString();
 				} else {
 					SetUseChunkedEncoding(option.Pt());
 				}
 			} else if(option.NameEquals(@"IgnoreInvalidChunkHeaders")) {
 			} else if(option.NameEquals(@"AllowHTTPCompression")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return GetAllowCompression().ToString();
 				} else {
 					SetAllowCompression(option.Pt());
 				}
 			} else if(option.NameEquals(@"UserAgent")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return GetUserAgent();
 				} else {
 					SetUserAgent(option.Pm());
 				}
 			} else if(option.NameEquals(@"Authorization")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return GetAuthorization();
 				} else {
 					SetAuthorization(option.Pm());
 				}
 			} else if(option.NameEquals(@"TransferredDataLimit") || option.NameEquals(@"MaxTransferredData")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + transferredDataLimit;
 				} else {
 					transferredDataLimit = option.PO();
 				}
-			} else if(option.NameEquals(@"TransferredData") && option.PP()) {
+			} else if(option.NameEquals(@"TransferredData") && option.IsRead()) {
 				return HttpText.PA(GetTransferredData());
 			} else if(option.NameEquals(@"TransferredRequest")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return GetTransferredRequest() ?? "";
 				} else {
 					SetTransferredRequest(HttpText.iz(option.Ph(), @"On"));
 				}
-			} else if(option.NameEquals(@"SentHeaders") && option.PP()) {
+			} else if(option.NameEquals(@"SentHeaders") && option.IsRead()) {
 				return HttpText.PA(sentHeaders);
-			} else if(option.NameEquals(@"ReturnedContentType") && option.PP()) {
+			} else if(option.NameEquals(@"ReturnedContentType") && option.IsRead()) {
 				return GetReturnedContentType();
 			} else if(option.NameEquals(@"KeepAlive")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + GetKeepAlive();
 				} else {
 					SetKeepAlive(option.Pt());
 				}
 			} else if(option.NameEquals(@"ProxyAuthScheme")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + proxy.Pf();
 				} else {
 					proxy.fL(option.PA());
 				}
 			} else if(option.NameEquals(@"ProxyAuthorization")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return proxy.PP();
 				} else {
 					proxy.fz(option.Pm());
 				}
 			} else if(option.NameEquals(@"ProxyPassword")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return proxy.Pu();
 				} else {
 					proxy.PK(option.Pm());
 				}
 			} else if(option.NameEquals(@"ProxyUser")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return proxy.PA();
 				} else {
 					proxy.Pw(option.Pm());
 				}
 			} else if(option.NameEquals(@"ProxyServer")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return proxy.Pm();
 				} else {
 					proxy.PN(option.Pm());
 				}
 			} else if(option.NameEquals(@"ProxyPort")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + proxy.Ph();
 				} else {
 					proxy.PE(option.PA());
 				}
 			} else if(option.NameEquals(@"ProxySSL") && base.b) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + proxy.Pt();
 				} else {
 					proxy.Pi(option.PA());
 				}
 			} else if(option.NameEquals(@"IfModifiedSince")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return GetIfModifiedSince();
 				} else {
 					SetIfModifiedSince(option.Ph());
 				}
 			} else if(option.NameEquals(@"LocalFile")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Y();
 				} else {
 					RE(option.Ph());
 				}
 			} else if(option.NameEquals(@"MaxHTTPCookies")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + maxCookies;
 				} else {
 					maxCookies = option.PA();
 				}
 			} else if(option.NameEquals(@"MaxHeaders")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + maxHeaders;
 				} else {
 					maxHeaders = option.PA();
 				}
 			} else if(option.NameEquals(@"AcceptEncoding")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + acceptEncoding;
 				} else {
 					acceptEncoding = option.Pm();
 				}
 			} else if(option.NameEquals(@"EncodeURL")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + encodeUrl;
 				} else {
 					encodeUrl = option.Pt();
 				}
 			} else if(option.NameEquals(@"EncodeQueryString")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + encodeQueryString;
 				} else {
 					encodeQueryString = option.Pt();
 				}
 			} else if(option.NameEquals(@"EncodeRedirectLocation")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + encodeRedirectLocation;
 				} else {
 					encodeRedirectLocation = option.Pt();
 				}
 			} else if(option.NameEquals(@"GetOn302Redirect")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + getOn302Redirect;
 				} else {
 					getOn302Redirect = option.Pt();
 				}
 			} else if(option.NameEquals(@"AbsoluteURI")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + absoluteUri;
 				} else {
 					absoluteUri = option.Pt();
 				}
 			} else if(option.NameEquals(@"AuthenticateAfterHeader")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + authenticateAfterHeader;
 				} else {
 					authenticateAfterHeader = option.Pt();
 				}
 			} else if(option.NameEquals(@"PostDataAfterNegotiate")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + postDataAfterNegotiate;
 				} else {
 					postDataAfterNegotiate = option.Pt();
 				}
 			} else if(option.NameEquals(@"DontClearCookiesOnUrlChange")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + dontClearCookies;
 				} else {
 					dontClearCookies = option.Pt();
 				}
 			} else if(option.NameEquals(@"FollowRedirects")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + GetFollowRedirects();
 				} else {
 					SetFollowRedirects(option.PA());
 				}
 			} else if(option.NameEquals(@"MaxRedirectAttempts")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + maxRedirectAttempts;
 				} else {
 					maxRedirectAttempts = option.PA();
 				}
 			} else if(option.NameEquals(@"HttpCookies")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + httpCookies;
 				} else {
 					httpCookies = option.Pm();
 				}
-			} else if(option.NameEquals(@"BytesTransferred") && option.PP()) {
+			} else if(option.NameEquals(@"BytesTransferred") && option.IsRead()) {
 				return Constants.dds + bytesTransferred;
 			} else if(option.NameEquals(@"ChunkSize")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + chunkSize;
 				} else {
 					chunkSize = option.PA();
 				}
 			} else if(option.NameEquals(@"AllowIdenticalRedirectURL")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + allowIdenticalRedirectUrl;
 				} else {
 					allowIdenticalRedirectUrl = option.Pt();
 				}
 			} else if(option.NameEquals(@"ProxyAuthenticateAfterHeader")) {
-				if(option.PP()) {
+				if(option.IsRead()) {
 					return Constants.dds + proxyAuthenticateAfterHeader;
 				} else {
 					proxyAuthenticateAfterHeader = option.Pt();

@@ -231,7 +231,7 @@ namespace QbXml.Transactions
                 // AdjustmentLine.
                 var index = property.Pf();
 
-                if (property.PP())
+                if (property.IsRead())
                 {
                     return ((AdjustmentLine)adjustmentLines.GetOwner().GetItem(index)).MarkForced();
                 }
@@ -242,7 +242,7 @@ namespace QbXml.Transactions
             }
             else if (property.NameEquals("InventorySiteName"))
             {
-                if (property.PP())
+                if (property.IsRead())
                 {
                     return inventorySiteRef.GetOrdinal();
                 }
@@ -254,7 +254,7 @@ namespace QbXml.Transactions
             }
             else if (property.NameEquals("InventorySiteId"))
             {
-                if (property.PP())
+                if (property.IsRead())
                 {
                     return inventorySiteRef.OwnerLacksValue();
                 }

@@ -521,7 +521,7 @@ namespace QbXml.Transactions
             string result;
             if (flag)
             {
-                flag = property.PP();
+                flag = property.IsRead();
                 if (flag)
                 {
                     result = this.GetXChildCount();
@@ -534,7 +534,7 @@ namespace QbXml.Transactions
                 flag = property.NameEquals("ParseResponse");
                 if (flag)
                 {
-                    flag = property.PP();
+                    flag = property.IsRead();
                     if (flag)
                     {
                         result = string.Concat((parseResponse));
@@ -550,7 +550,7 @@ namespace QbXml.Transactions
                     flag = property.NameEquals("IncludeLineItems");
                     if (flag)
                     {
-                        flag = property.PP();
+                        flag = property.IsRead();
                         if (flag)
                         {
                             result = string.Concat((includeLineItems));
@@ -566,7 +566,7 @@ namespace QbXml.Transactions
                         flag = property.NameEquals("IncludeLinkedTxns");
                         if (flag)
                         {
-                            flag = property.PP();
+                            flag = property.IsRead();
                             if (flag)
                             {
                                 result = string.Concat((includeLinkedTxns));

@@ -49,7 +49,7 @@ namespace QbXml.Transactions
 			// string.
 			if (setting.NameEquals("BindExclusively"))
 			{
-				if (setting.PP())
+				if (setting.IsRead())
 				{
 					text = Constants.dds + this.GetExclusiveAddress();
 				}
@@ -59,7 +59,7 @@ namespace QbXml.Transactions
 					text = Constants.dds;
 				}
 			}
-			else if (setting.NameEquals("ServerSocketHandle") && setting.PP())
+			else if (setting.NameEquals("ServerSocketHandle") && setting.IsRead())
 			{
 				// Returns an empty string when there is no socket or its handle is zero, not an
 				// error.

@@ -1254,7 +1254,7 @@ namespace QbXml.Transactions
         {
             if (parameter.NameEquals("IgnoreQBOEWarnings") || parameter.NameEquals("QBOEIgnoreUnsupportedFields"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return this.ignoreWarnings.ToString();
                 }
@@ -1263,7 +1263,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("sslacceptservercert"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return HttpText.PA(this.certificateBytes);
                 }
@@ -1275,7 +1275,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("sslacceptservercertfile"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return "";
                 }
@@ -1283,7 +1283,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("DebugTrace"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return this.IsDebugTrace() ? "True" : "False";
                 }
@@ -1291,7 +1291,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("EnforceMaxLength"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return this.IsEnforceMaxLength() ? "True" : "False";
                 }
@@ -1299,7 +1299,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("qboeposturl"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return this.postUrl;
                 }
@@ -1307,7 +1307,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("qboeloginurl"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return this.loginUrl;
                 }
@@ -1315,7 +1315,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("qboeabsoluteloginurl"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return this.absoluteLoginUrl;
                 }
@@ -1323,7 +1323,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("qbconnectionmode"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return this.GetConnectionMode().ToString();
                 }
@@ -1331,7 +1331,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("UseNewRateUpdatePriority"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return this.UseNewRateUpdatePriority ? "True" : "False";
                 }
@@ -1355,7 +1355,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("AuthFlags"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return this.RequestHandler.GetAuthFlags().ToString();
                 }
@@ -1364,7 +1364,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("IsReadOnly"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return this.RequestHandler.IsUnattendedMode() ? "True" : "False";
                 }
@@ -1373,7 +1373,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("UnattendedModePref"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return this.RequestHandler.GetUserPermissionMode();
                 }
@@ -1382,7 +1382,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("PersonalDataPref"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return this.RequestHandler.GetPersonalDataMode();
                 }
@@ -1391,7 +1391,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("StopOnError"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return this.StopOnError ? "True" : "False";
                 }
@@ -1400,7 +1400,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("RecordToFile"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return this.RequestHandler.GetRecordFile();
                 }
@@ -1408,7 +1408,7 @@ namespace QbXml.Transactions
             }
             else if (parameter.NameEquals("QBOEFinalSessionTicket"))
             {
-                if (parameter.PP())
+                if (parameter.IsRead())
                 {
                     return this.qboeFinalSessionTicket;
                 }

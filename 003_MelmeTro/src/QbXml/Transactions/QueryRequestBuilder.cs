@@ -1052,7 +1052,7 @@ namespace QbXml.Transactions
             }
             else if (setting.NameEquals("SearchAggregate"))
             {
-                if (setting.PP())
+                if (setting.IsRead())
                 {
                     a = this.CloseSession();
                 }
@@ -1063,7 +1063,7 @@ namespace QbXml.Transactions
             }
             else if (setting.NameEquals("RefNumberCaseSensitive"))
             {
-                if (!setting.PP())
+                if (!setting.IsRead())
                 {
                     this.refNumberCaseSensitive = setting.Pt();
                 }
@@ -1076,7 +1076,7 @@ namespace QbXml.Transactions
             }
             else if (setting.NameEquals("EntityID"))
             {
-                if (!setting.PP())
+                if (!setting.IsRead())
                 {
                     this.Criteria.SetCreditBalance(setting.Ph());
                 }
@@ -1087,7 +1087,7 @@ namespace QbXml.Transactions
             }
             else if (setting.NameEquals("IterateResults"))
             {
-                if (!setting.PP())
+                if (!setting.IsRead())
                 {
                     this.iterateResults = setting.Pt();
                 }
@@ -1098,7 +1098,7 @@ namespace QbXml.Transactions
             }
             else if (setting.NameEquals("IteratorId"))
             {
-                if (!setting.PP())
+                if (!setting.IsRead())
                 {
                     this.SetConnectionString(setting.Ph());
                 }
@@ -1109,7 +1109,7 @@ namespace QbXml.Transactions
             }
             else if (setting.NameEquals("FindWithChildren"))
             {
-                if (!setting.PP())
+                if (!setting.IsRead())
                 {
                     this.findWithChildren = setting.Pt();
                 }
@@ -1126,7 +1126,7 @@ namespace QbXml.Transactions
                 {
                     this.Criteria = new AccountRecord();
                 }
-                if (setting.PP())
+                if (setting.IsRead())
                 {
                     a=this.Criteria.GetListId();
                 }
@@ -1141,7 +1141,7 @@ namespace QbXml.Transactions
                 {
                     this.Criteria = new AccountRecord();
                 }
-                if (setting.PP())
+                if (setting.IsRead())
                 {
                     a=(this.Criteria.GetAccountRef());
                 }
@@ -1156,7 +1156,7 @@ namespace QbXml.Transactions
                 {
                     this.Criteria = new AccountRecord();
                 }
-                if (setting.PP())
+                if (setting.IsRead())
                 {
                     a = this.Criteria.GetExternalGuid();
                 }
@@ -1171,7 +1171,7 @@ namespace QbXml.Transactions
                 {
                     this.Criteria = new AccountRecord();
                 }
-                if (setting.PP())
+                if (setting.IsRead())
                 {
                     a = this.Criteria.GetCashFlowCategory();
                 }
@@ -1182,7 +1182,7 @@ namespace QbXml.Transactions
             }
             else if (setting.NameEquals("RetrieveNamesOnly"))
             {
-                if (setting.PP())
+                if (setting.IsRead())
                 {
                     a=(this.retrieveNamesOnly) ? "True" : "False";
                 }
@@ -1195,7 +1195,7 @@ namespace QbXml.Transactions
             }
             else if (setting.NameEquals("IncludeComponentLineItems"))
             {
-                if (setting.PP())
+                if (setting.IsRead())
                 {
                     a=(this.includeComponentLineItems) ? "True" : "False";
                 }
@@ -1207,7 +1207,7 @@ namespace QbXml.Transactions
             }
             else if (setting.NameEquals("TxnDateRangeFilterName"))
             {
-                if (setting.PP())
+                if (setting.IsRead())
                 {
                     a = this.txnDateRangeFilterName;
                 }
@@ -1219,7 +1219,7 @@ namespace QbXml.Transactions
             }
             else if (setting.NameEquals("ModifiedDateRangeFilterName"))
             {
-                if (setting.PP())
+                if (setting.IsRead())
                 {
                     a = this.modifiedDateRangeFilterName;
                 }
@@ -1235,7 +1235,7 @@ namespace QbXml.Transactions
                 {
                     this.Criteria = new AccountRecord();
                 }
-                if (setting.PP())
+                if (setting.IsRead())
                 {
                     a=this.Criteria.GetCurrencyRef();
                 }
@@ -1250,7 +1250,7 @@ namespace QbXml.Transactions
                 {
                     this.Criteria = new AccountRecord();
                 }
-                if (setting.PP())
+                if (setting.IsRead())
                 {
                     a=(this.Criteria.GetTaxCodeRef());
                 }

@@ -640,7 +640,7 @@ namespace QbXml.Transactions {
     {
 	    if (objProps.NameEquals("DefaultAuthFlags") || objProps.NameEquals("AuthFlags"))
 	    {
-		    if (objProps.PP())
+		    if (objProps.IsRead())
 		    {
 			    return authFlags+"";
 		    }
@@ -653,7 +653,7 @@ namespace QbXml.Transactions {
 	    
 	    if (objProps.NameEquals("DefaultConnectionString"))
 	    {
-		    if (objProps.PP())
+		    if (objProps.IsRead())
 		    {
 			    return defaultConnectionString;
 		    }
@@ -666,7 +666,7 @@ namespace QbXml.Transactions {
 
 	    if (objProps.NameEquals("ConnectedToQB"))
 	    {
-		    if (objProps.PP())
+		    if (objProps.IsRead())
 		    {
 			    return ((GetExclusiveAddress()) ? "True" : "False");
 		    }
@@ -693,7 +693,7 @@ namespace QbXml.Transactions {
 	    
 	    if (objProps.NameEquals("UseInteractiveLogon"))
 	    {
-		    if (objProps.PP())
+		    if (objProps.IsRead())
 		    {
 			    return useInteractiveLogon+"";
 		    }
@@ -706,7 +706,7 @@ namespace QbXml.Transactions {
 
 	    if (objProps.NameEquals("PersistentIdleTimeout"))
 	    {
-	        if (objProps.PP())
+	        if (objProps.IsRead())
 	        {
 	            return qb.RequestHandler.wA()+"";
 	        }

@@ -310,7 +310,7 @@ namespace QbXml.Transactions
             string result;
             if (flag)
             {
-                flag = property.PP();
+                flag = property.IsRead();
                 if (!flag)
                 {
                     SetCreditCardTxnInfo(property.Ph());
@@ -326,7 +326,7 @@ namespace QbXml.Transactions
                 flag = property.Pu().StartsWith("CreditCardTxnInfo/CreditCardTxnInputInfo/");
                 if (flag)
                 {
-                    flag = property.PP();
+                    flag = property.IsRead();
                     if (!flag)
                     {
                         // The input-info path prefix is 41 characters long, and HttpText.iL with
@@ -344,7 +344,7 @@ namespace QbXml.Transactions
                     flag = property.Pu().StartsWith("CreditCardTxnInfo/CreditCardTxnResultInfo/");
                     if (flag)
                     {
-                        flag = property.PP();
+                        flag = property.IsRead();
                         if (!flag)
                         {
                             // The result-info path prefix is 42 characters long, so it is cut at

@@ -207,7 +207,7 @@ namespace QbXml.Transactions
         
           {
             index = property.Pf();
-            if (property.PP())
+            if (property.IsRead())
             
               result = ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).MarkModified();
             else
@@ -219,7 +219,7 @@ namespace QbXml.Transactions
         
           {
             index = property.Pf();
-            if (property.PP())
+            if (property.IsRead())
             
               result = ((ItemLineItem)(SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).GetOrdinal();
             else
@@ -231,7 +231,7 @@ namespace QbXml.Transactions
         
           {
             index = property.Pf();
-            if (property.PP())
+            if (property.IsRead())
             
               result = ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).IsModified();
             else
@@ -243,7 +243,7 @@ namespace QbXml.Transactions
         
           {
             index = property.Pf();
-            if (property.PP())
+            if (property.IsRead())
             
               result = ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).MarkForced();
             else
@@ -502,7 +502,7 @@ namespace QbXml.Transactions
         if (property.NameEquals("CreditCardTxnInfo") || property.NameEquals("CCAggregate"))
         
           {
-            if (property.PP())
+            if (property.IsRead())
             
               result = GetCompanyFileName();
             else
@@ -512,7 +512,7 @@ namespace QbXml.Transactions
         if (property.Pu().StartsWith("CreditCardTxnInfo/CreditCardTxnInputInfo/"))
         
           {
-            if (property.PP())
+            if (property.IsRead())
             
               result = CreditCardTxnInfo.GetFieldValue(HttpText.iL(property.Pu(),41));
             else
@@ -522,7 +522,7 @@ namespace QbXml.Transactions
         if (property.Pu().StartsWith("CreditCardTxnInfo/CreditCardTxnResultInfo/"))
         
           {
-            if (property.PP())
+            if (property.IsRead())
             
               result = CreditCardTxnInfo.GetFieldValue(HttpText.iL(property.Pu(),42));
             else
@@ -533,7 +533,7 @@ namespace QbXml.Transactions
         
           {
             index = property.Pf();
-            if (property.PP())
+            if (property.IsRead())
             
               result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).MarkModified();
             else
@@ -545,7 +545,7 @@ namespace QbXml.Transactions
         
           {
             index = property.Pf();
-            if (property.PP())
+            if (property.IsRead())
             
               result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).GetOrdinal();
             else
@@ -557,7 +557,7 @@ namespace QbXml.Transactions
         
           {
             index = property.Pf();
-            if (property.PP())
+            if (property.IsRead())
             
               result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).IsModified();
             else
@@ -569,7 +569,7 @@ namespace QbXml.Transactions
         
           {
             index = property.Pf();
-            if (property.PP())
+            if (property.IsRead())
             
               result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).MarkForced();
             else

@@ -381,7 +381,7 @@ namespace QbXml.Transactions {
 			string result;
 
 			if (property.NameEquals("IsToBeEmailed")) {
-				if (property.PP()) {
+				if (property.IsRead()) {
 					if (this.GetIsToBeEmailed()) {
 						result = "True";
 					} else {
@@ -392,7 +392,7 @@ namespace QbXml.Transactions {
 						result = Constants.dds;
 				}
 			} else if (property.NameEquals("TaxItem.AlteredByUser")) {
-				if (property.PP()) {
+				if (property.IsRead()) {
 					if (this.TaxItem.IsIncluded()) {
 						result = "True";
 					} else {

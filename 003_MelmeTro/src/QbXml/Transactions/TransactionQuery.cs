@@ -73,7 +73,7 @@ namespace QbXml.Transactions
         {
             if (property.NameEquals("TransactionId"))
             {
-                if (property.PP())
+                if (property.IsRead())
                 {
                     property = new ConfigSource("Id");
                     return base.GetSessionParameter(property);
@@ -83,7 +83,7 @@ namespace QbXml.Transactions
             }
             if (property.NameEquals("ro-TransactionId"))
             {
-                if (property.PP())
+                if (property.IsRead())
                 {
                     property = new ConfigSource("ro-Id");
                     return base.GetSessionParameter(property);
@@ -93,7 +93,7 @@ namespace QbXml.Transactions
             }
             if (property.NameEquals("ExchangeRate"))
             {
-                if (property.PP())
+                if (property.IsRead())
                 {
                     return ExchangeRate.OwnerLacksValue();
                 }

@@ -195,7 +195,7 @@ namespace QbXml.Transactions
 		{
 			if (property.NameEquals("ClearExpenseLinesFlag")) 
 			{
-				if (property.PP() == false)
+				if (property.IsRead() == false)
 				{
 					RequestClearExpenseLines(property.Pt());
 					return "";
@@ -204,7 +204,7 @@ namespace QbXml.Transactions
 			} 
 			else if (property.NameEquals("ClearItemLinesFlag")) 
 			{
-				if (property.PP() == false)
+				if (property.IsRead() == false)
 				{
 					RequestClearItemLines(property.Pt());
 					return "";
