@@ -188,15 +188,7 @@ namespace QbXml.Transactions
 
 
 
-        public string Ph()
-        {
-            return this.Value;
-        }
 
-        public string Pm()
-        {
-            return this.Value;
-        }
 
         public bool Pt()
         {

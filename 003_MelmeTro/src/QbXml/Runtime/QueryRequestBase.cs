@@ -87,7 +87,7 @@ namespace QbXml.Transactions
                 string name = property.NameEquals("ListId") ? "Id" : "ro-Id";
                 if (property.IsRead())
                     return base.GetSessionParameter(new ConfigSource(name));
-                return base.GetSessionParameter(new ConfigSource(name + "=" + property.Ph()));
+                return base.GetSessionParameter(new ConfigSource(name + "=" + property.GetValue()));
             }
             return base.GetSessionParameter(property);
         }

@@ -250,7 +250,7 @@ namespace QbXml.Transactions
             {
                 if (setting.IsRead())
                     return GetLocalHost();
-                SetLocalHost(setting.Ph());
+                SetLocalHost(setting.GetValue());
                 return Constants.dds;
             }
             if (setting.NameEquals("LocalPort"))

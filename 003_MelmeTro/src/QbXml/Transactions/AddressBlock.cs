@@ -685,7 +685,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    SetName(config.Ph());
+                    SetName(config.GetValue());
                     result = "";
                 }
             }

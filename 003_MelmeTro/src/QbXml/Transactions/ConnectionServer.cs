@@ -182,7 +182,7 @@ namespace QbXml.Transactions
 				}
 				else
 				{
-					this.iz(setting.Ph());
+					this.iz(setting.GetValue());
 					text = Constants.dds;
 				}
 			}

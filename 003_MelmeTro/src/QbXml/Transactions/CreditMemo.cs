@@ -137,7 +137,7 @@ namespace QbXml.Transactions {
 				if (property.IsRead()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).MarkModified();
 				} else {
-					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetValueText(property.Ph());
+					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetValueText(property.GetValue());
 					result = Constants.dds;
 				}
 			} else if (property.NameEquals("LineItems.InventorySiteName")) {
@@ -145,7 +145,7 @@ namespace QbXml.Transactions {
 				if (property.IsRead()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).GetOrdinal();
 				} else {
-					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetEntityTypeName(property.Ph());
+					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetEntityTypeName(property.GetValue());
 					result = Constants.dds;
 				}
 			} else if (property.NameEquals("LineItems.SerialNumber")) {
@@ -153,7 +153,7 @@ namespace QbXml.Transactions {
 				if (property.IsRead()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).IsModified();
 				} else {
-					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetOtherText(property.Ph());
+					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetOtherText(property.GetValue());
 					result = Constants.dds;
 				}
 			} else if (property.NameEquals("LineItems.LotNumber")) {
@@ -161,7 +161,7 @@ namespace QbXml.Transactions {
 				if (property.IsRead()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).MarkForced();
 				} else {
-					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetClassName(property.Ph());
+					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetClassName(property.GetValue());
 					result = Constants.dds;
 				}
 			} else {

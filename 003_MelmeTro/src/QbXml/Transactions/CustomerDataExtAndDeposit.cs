@@ -687,7 +687,7 @@ namespace QbXml.Transactions {
 				if (condition) {
 					retVal = this.PrintAs.OwnerLacksValue();
 				} else {
-					this.PrintAs.SetValueAndMark(property.Ph());
+					this.PrintAs.SetValueAndMark(property.GetValue());
 					retVal = Constants.dds;
 				}
 			} else {
@@ -697,7 +697,7 @@ namespace QbXml.Transactions {
 					if (condition) {
 						retVal = this.GetPreferredDeliveryMethod();
 					} else {
-						this.SetPreferredDeliveryMethod(property.Ph());
+						this.SetPreferredDeliveryMethod(property.GetValue());
 						retVal = Constants.dds;
 					}
 				} else {
@@ -722,7 +722,7 @@ namespace QbXml.Transactions {
 							if (condition) {
 								retVal = this.GetShipToAddress(index);
 							} else {
-								this.SetShipToAddress(index,property.Ph());
+								this.SetShipToAddress(index,property.GetValue());
 								retVal = Constants.dds;
 							}
 						} else {
@@ -743,7 +743,7 @@ namespace QbXml.Transactions {
 									if (condition) {
 										retVal = this.GetAdditionalNote(index);
 									} else {
-										this.SetAdditionalNote(index,property.Ph());
+										this.SetAdditionalNote(index,property.GetValue());
 										retVal = Constants.dds;
 									}
 								} else {
@@ -753,7 +753,7 @@ namespace QbXml.Transactions {
 										if (condition) {
 											retVal = this.GetCc();
 										} else {
-											this.SetCc(property.Ph());
+											this.SetCc(property.GetValue());
 											retVal = Constants.dds;
 										}
 									} else {
@@ -1228,7 +1228,7 @@ namespace QbXml.Transactions {
 				if (condition) {
 					retVal = this.CashBack.ToXml();
 				} else {
-					this.CashBack.SetValue(property.Ph());
+					this.CashBack.SetValue(property.GetValue());
 					retVal = "";
 				}
 			} else {

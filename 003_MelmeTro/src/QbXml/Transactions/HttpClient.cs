@@ -2544,7 +2544,7 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return GetHttpVersion();
 				} else {
-					SetHttpVersion(option.Pm());
+					SetHttpVersion(option.GetValue());
 				}
 			} else if(option.NameEquals(@"UseChunkedEncoding")) {
 				if(option.IsRead()) {
@@ -2563,13 +2563,13 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return GetUserAgent();
 				} else {
-					SetUserAgent(option.Pm());
+					SetUserAgent(option.GetValue());
 				}
 			} else if(option.NameEquals(@"Authorization")) {
 				if(option.IsRead()) {
 					return GetAuthorization();
 				} else {
-					SetAuthorization(option.Pm());
+					SetAuthorization(option.GetValue());
 				}
 			} else if(option.NameEquals(@"TransferredDataLimit") || option.NameEquals(@"MaxTransferredData")) {
 				if(option.IsRead()) {
@@ -2583,7 +2583,7 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return GetTransferredRequest() ?? "";
 				} else {
-					SetTransferredRequest(HttpText.iz(option.Ph(), @"On"));
+					SetTransferredRequest(HttpText.iz(option.GetValue(), @"On"));
 				}
 			} else if(option.NameEquals(@"SentHeaders") && option.IsRead()) {
 				return HttpText.PA(sentHeaders);
@@ -2605,25 +2605,25 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return proxy.PP();
 				} else {
-					proxy.fz(option.Pm());
+					proxy.fz(option.GetValue());
 				}
 			} else if(option.NameEquals(@"ProxyPassword")) {
 				if(option.IsRead()) {
 					return proxy.Pu();
 				} else {
-					proxy.PK(option.Pm());
+					proxy.PK(option.GetValue());
 				}
 			} else if(option.NameEquals(@"ProxyUser")) {
 				if(option.IsRead()) {
 					return proxy.PA();
 				} else {
-					proxy.Pw(option.Pm());
+					proxy.Pw(option.GetValue());
 				}
 			} else if(option.NameEquals(@"ProxyServer")) {
 				if(option.IsRead()) {
 					return proxy.Pm();
 				} else {
-					proxy.PN(option.Pm());
+					proxy.PN(option.GetValue());
 				}
 			} else if(option.NameEquals(@"ProxyPort")) {
 				if(option.IsRead()) {
@@ -2641,13 +2641,13 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return GetIfModifiedSince();
 				} else {
-					SetIfModifiedSince(option.Ph());
+					SetIfModifiedSince(option.GetValue());
 				}
 			} else if(option.NameEquals(@"LocalFile")) {
 				if(option.IsRead()) {
 					return Y();
 				} else {
-					RE(option.Ph());
+					RE(option.GetValue());
 				}
 			} else if(option.NameEquals(@"MaxHTTPCookies")) {
 				if(option.IsRead()) {
@@ -2665,7 +2665,7 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return Constants.dds + acceptEncoding;
 				} else {
-					acceptEncoding = option.Pm();
+					acceptEncoding = option.GetValue();
 				}
 			} else if(option.NameEquals(@"EncodeURL")) {
 				if(option.IsRead()) {
@@ -2731,7 +2731,7 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return Constants.dds + httpCookies;
 				} else {
-					httpCookies = option.Pm();
+					httpCookies = option.GetValue();
 				}
 			} else if(option.NameEquals(@"BytesTransferred") && option.IsRead()) {
 				return Constants.dds + bytesTransferred;

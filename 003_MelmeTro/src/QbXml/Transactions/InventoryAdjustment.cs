@@ -237,7 +237,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    ((AdjustmentLine)adjustmentLines.GetOwner().GetItem(index)).SetEntityTypeName(property.Ph()); 
+                    ((AdjustmentLine)adjustmentLines.GetOwner().GetItem(index)).SetEntityTypeName(property.GetValue()); 
                 }
             }
             else if (property.NameEquals("InventorySiteName"))
@@ -248,7 +248,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    inventorySiteRef.SetFullName(property.Ph());
+                    inventorySiteRef.SetFullName(property.GetValue());
                 }
 
             }
@@ -260,7 +260,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    inventorySiteRef.SetXmlTag(property.Ph()); 
+                    inventorySiteRef.SetXmlTag(property.GetValue()); 
                 }
 
             }

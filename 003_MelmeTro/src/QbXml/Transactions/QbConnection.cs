@@ -1267,7 +1267,7 @@ namespace QbXml.Transactions
                 {
                     return HttpText.PA(this.certificateBytes);
                 }
-                this.certificateBytes = HttpText.Ps(parameter.Pm());
+                this.certificateBytes = HttpText.Ps(parameter.GetValue());
             }
             else if (parameter.NameEquals("QBOpenCompanyFile"))
             {
@@ -1279,7 +1279,7 @@ namespace QbXml.Transactions
                 {
                     return "";
                 }
-                this.LoadCertificate(parameter.Pm());
+                this.LoadCertificate(parameter.GetValue());
             }
             else if (parameter.NameEquals("DebugTrace"))
             {
@@ -1303,7 +1303,7 @@ namespace QbXml.Transactions
                 {
                     return this.postUrl;
                 }
-                this.postUrl = parameter.Ph();
+                this.postUrl = parameter.GetValue();
             }
             else if (parameter.NameEquals("qboeloginurl"))
             {
@@ -1311,7 +1311,7 @@ namespace QbXml.Transactions
                 {
                     return this.loginUrl;
                 }
-                this.loginUrl = parameter.Ph();
+                this.loginUrl = parameter.GetValue();
             }
             else if (parameter.NameEquals("qboeabsoluteloginurl"))
             {
@@ -1319,7 +1319,7 @@ namespace QbXml.Transactions
                 {
                     return this.absoluteLoginUrl;
                 }
-                this.absoluteLoginUrl = parameter.Ph();
+                this.absoluteLoginUrl = parameter.GetValue();
             }
             else if (parameter.NameEquals("qbconnectionmode"))
             {
@@ -1377,7 +1377,7 @@ namespace QbXml.Transactions
                 {
                     return this.RequestHandler.GetUserPermissionMode();
                 }
-                this.RequestHandler.SetUserPermissionMode(parameter.Ph());
+                this.RequestHandler.SetUserPermissionMode(parameter.GetValue());
                 return "";
             }
             else if (parameter.NameEquals("PersonalDataPref"))
@@ -1386,7 +1386,7 @@ namespace QbXml.Transactions
                 {
                     return this.RequestHandler.GetPersonalDataMode();
                 }
-                this.RequestHandler.SetPersonalDataMode(parameter.Ph());
+                this.RequestHandler.SetPersonalDataMode(parameter.GetValue());
                 return "";
             }
             else if (parameter.NameEquals("StopOnError"))
@@ -1404,7 +1404,7 @@ namespace QbXml.Transactions
                 {
                     return this.RequestHandler.GetRecordFile();
                 }
-                this.RequestHandler.SetRecordFile(parameter.Ph());
+                this.RequestHandler.SetRecordFile(parameter.GetValue());
             }
             else if (parameter.NameEquals("QBOEFinalSessionTicket"))
             {
@@ -1414,7 +1414,7 @@ namespace QbXml.Transactions
                 }
                 // The ticket is also written into the connection string so that a later re-parse
                 // keeps it.
-                this.qboeFinalSessionTicket = parameter.Ph();
+                this.qboeFinalSessionTicket = parameter.GetValue();
                 this.AppendConnectionValue("QBOEFinalSessionTicket", this.qboeFinalSessionTicket);
             }
             else

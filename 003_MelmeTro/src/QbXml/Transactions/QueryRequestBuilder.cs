@@ -1047,7 +1047,7 @@ namespace QbXml.Transactions
 
             if (setting.NameEquals("ParseResponse"))
             {
-                this.ParseResponse(setting.Ph());
+                this.ParseResponse(setting.GetValue());
                 a = "";
             }
             else if (setting.NameEquals("SearchAggregate"))
@@ -1078,7 +1078,7 @@ namespace QbXml.Transactions
             {
                 if (!setting.IsRead())
                 {
-                    this.Criteria.SetCreditBalance(setting.Ph());
+                    this.Criteria.SetCreditBalance(setting.GetValue());
                 }
                 else
                 {
@@ -1100,7 +1100,7 @@ namespace QbXml.Transactions
             {
                 if (!setting.IsRead())
                 {
-                    this.SetConnectionString(setting.Ph());
+                    this.SetConnectionString(setting.GetValue());
                 }
                 else
                 {
@@ -1132,7 +1132,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    this.Criteria.SetListId(setting.Ph());
+                    this.Criteria.SetListId(setting.GetValue());
                 }
             }
             else if (setting.NameEquals("Date"))
@@ -1147,7 +1147,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    this.Criteria.SetAccountRef(setting.Ph());
+                    this.Criteria.SetAccountRef(setting.GetValue());
                 }
             }
             else if (setting.NameEquals("CurrencyId"))
@@ -1162,7 +1162,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    this.Criteria.SetExternalGuid(setting.Ph());
+                    this.Criteria.SetExternalGuid(setting.GetValue());
                 }
             }
             else if (setting.NameEquals("CurrencyName"))
@@ -1177,7 +1177,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    this.Criteria.SetCashFlowCategory(setting.Ph());
+                    this.Criteria.SetCashFlowCategory(setting.GetValue());
                 }
             }
             else if (setting.NameEquals("RetrieveNamesOnly"))
@@ -1213,7 +1213,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    this.txnDateRangeFilterName = setting.Ph();
+                    this.txnDateRangeFilterName = setting.GetValue();
                     a = Constants.dds;
                 }
             }
@@ -1225,7 +1225,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    this.modifiedDateRangeFilterName = setting.Ph();
+                    this.modifiedDateRangeFilterName = setting.GetValue();
                     a = Constants.dds;
                 }
             }
@@ -1241,7 +1241,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    this.Criteria.SetCurrencyRefValue(setting.Ph());
+                    this.Criteria.SetCurrencyRefValue(setting.GetValue());
                 }
             }
             else if (setting.NameEquals("TransactionDateEnd"))
@@ -1256,7 +1256,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    this.Criteria.SetTaxCodeRefValue(setting.Ph());
+                    this.Criteria.SetTaxCodeRefValue(setting.GetValue());
                 }
             }
             else

@@ -659,7 +659,7 @@ namespace QbXml.Transactions {
 		    }
 		    else
 		    {
-			    this.defaultConnectionString = objProps.Ph();
+			    this.defaultConnectionString = objProps.GetValue();
 			    return Constants.dds;
 		    }
 	    }

@@ -313,7 +313,7 @@ namespace QbXml.Transactions
                 flag = property.IsRead();
                 if (!flag)
                 {
-                    SetCreditCardTxnInfo(property.Ph());
+                    SetCreditCardTxnInfo(property.GetValue());
                 }
                 else
                 {
@@ -331,7 +331,7 @@ namespace QbXml.Transactions
                     {
                         // The input-info path prefix is 41 characters long, and HttpText.iL with
                         // 41 keeps only the subfield name after it.
-                        CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.Pu(), 41), property.Ph());
+                        CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.Pu(), 41), property.GetValue());
                     }
                     else
                     {
@@ -349,7 +349,7 @@ namespace QbXml.Transactions
                         {
                             // The result-info path prefix is 42 characters long, so it is cut at
                             // 42.
-                            CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.Pu(), 42), property.Ph());
+                            CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.Pu(), 42), property.GetValue());
                         }
                         else
                         {

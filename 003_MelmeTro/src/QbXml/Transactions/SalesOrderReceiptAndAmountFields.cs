@@ -212,7 +212,7 @@ namespace QbXml.Transactions
               result = ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).MarkModified();
             else
             
-              ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).SetValueText(property.Ph());
+              ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).SetValueText(property.GetValue());
           }
         else
         if (property.NameEquals("LineItems.InventorySiteName"))
@@ -224,7 +224,7 @@ namespace QbXml.Transactions
               result = ((ItemLineItem)(SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).GetOrdinal();
             else
             
-              ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).SetEntityTypeName(property.Ph());
+              ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).SetEntityTypeName(property.GetValue());
           }
         else
         if (property.NameEquals("LineItems.SerialNumber"))
@@ -236,7 +236,7 @@ namespace QbXml.Transactions
               result = ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).IsModified();
             else
             
-              ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).SetOtherText(property.Ph());
+              ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).SetOtherText(property.GetValue());
           }
         else
         if (property.NameEquals("LineItems.LotNumber"))
@@ -248,7 +248,7 @@ namespace QbXml.Transactions
               result = ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).MarkForced();
             else
             
-              ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).SetClassName(property.Ph());
+              ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).SetClassName(property.GetValue());
           }
         else
           result = base.GetSessionParameter(property);
@@ -506,7 +506,7 @@ namespace QbXml.Transactions
             
               result = GetCompanyFileName();
             else
-              SetCustomerMessageFullName(property.Ph());
+              SetCustomerMessageFullName(property.GetValue());
           }
         else
         if (property.Pu().StartsWith("CreditCardTxnInfo/CreditCardTxnInputInfo/"))
@@ -516,7 +516,7 @@ namespace QbXml.Transactions
             
               result = CreditCardTxnInfo.GetFieldValue(HttpText.iL(property.Pu(),41));
             else
-              CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.Pu(),41),property.Ph());
+              CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.Pu(),41),property.GetValue());
           }
         else
         if (property.Pu().StartsWith("CreditCardTxnInfo/CreditCardTxnResultInfo/"))
@@ -526,7 +526,7 @@ namespace QbXml.Transactions
             
               result = CreditCardTxnInfo.GetFieldValue(HttpText.iL(property.Pu(),42));
             else
-              CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.Pu(),42),property.Ph());
+              CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.Pu(),42),property.GetValue());
           }
         else
         if (property.NameEquals("LineItems.InventorySiteId"))
@@ -538,7 +538,7 @@ namespace QbXml.Transactions
               result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).MarkModified();
             else
             
-              ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).SetValueText(property.Ph());
+              ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).SetValueText(property.GetValue());
           }
         else
         if (property.NameEquals("LineItems.InventorySiteName"))
@@ -550,7 +550,7 @@ namespace QbXml.Transactions
               result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).GetOrdinal();
             else
             
-              ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).SetEntityTypeName(property.Ph());
+              ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).SetEntityTypeName(property.GetValue());
           }
         else
         if (property.NameEquals("LineItems.SerialNumber"))
@@ -562,7 +562,7 @@ namespace QbXml.Transactions
               result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).IsModified();
             else
             
-              ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).SetOtherText(property.Ph());
+              ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).SetOtherText(property.GetValue());
           }
         else
         if (property.NameEquals("LineItems.LotNumber"))
@@ -574,7 +574,7 @@ namespace QbXml.Transactions
               result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).MarkForced();
             else
             
-              ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).SetClassName(property.Ph());
+              ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).SetClassName(property.GetValue());
           }
         else
           result = base.GetSessionParameter(property);

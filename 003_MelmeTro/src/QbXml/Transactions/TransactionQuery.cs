@@ -78,7 +78,7 @@ namespace QbXml.Transactions
                     property = new ConfigSource("Id");
                     return base.GetSessionParameter(property);
                 }
-                property = new ConfigSource("Id=" + property.Ph());
+                property = new ConfigSource("Id=" + property.GetValue());
                 return base.GetSessionParameter(property);
             }
             if (property.NameEquals("ro-TransactionId"))
@@ -88,7 +88,7 @@ namespace QbXml.Transactions
                     property = new ConfigSource("ro-Id");
                     return base.GetSessionParameter(property);
                 }
-                property = new ConfigSource("ro-Id=" + property.Ph());
+                property = new ConfigSource("ro-Id=" + property.GetValue());
                 return base.GetSessionParameter(property);
             }
             if (property.NameEquals("ExchangeRate"))
@@ -98,8 +98,8 @@ namespace QbXml.Transactions
                     return ExchangeRate.OwnerLacksValue();
                 }
                 // Setting ExchangeRate writes the same text into the currency code field as well.
-                ExchangeRate.SetXmlTag(property.Ph());
-                CurrencyCode.SetValueAndMark(property.Ph());
+                ExchangeRate.SetXmlTag(property.GetValue());
+                CurrencyCode.SetValueAndMark(property.GetValue());
                 return Constants.dds;
             }
             return base.GetSessionParameter(property);
