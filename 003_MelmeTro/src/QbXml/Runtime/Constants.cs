@@ -190,15 +190,7 @@ namespace QbXml.Transactions
 
 
 
-        public bool Pt()
-        {
-            return this.GetBoolValue();
-        }
 
-        public bool ToBoolean()
-        {
-            return this.GetBoolValue();
-        }
 
         public int PA()
         {

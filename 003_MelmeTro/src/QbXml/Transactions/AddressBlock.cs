@@ -703,7 +703,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    SetDefaultShipTo(config.Pt());
+                    SetDefaultShipTo(config.GetBoolValue());
                     result = "";
                 }
             }

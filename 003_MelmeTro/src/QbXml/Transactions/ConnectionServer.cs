@@ -230,7 +230,7 @@ namespace QbXml.Transactions
 				}
 				else
 				{
-					this.Ri(setting.Pt());
+					this.Ri(setting.GetBoolValue());
 					text = Constants.dds;
 				}
 			}
@@ -242,7 +242,7 @@ namespace QbXml.Transactions
 				}
 				else
 				{
-					this.Rz(setting.Pt());
+					this.Rz(setting.GetBoolValue());
 					text = Constants.dds;
 				}
 			}
@@ -254,7 +254,7 @@ namespace QbXml.Transactions
 				}
 				else
 				{
-					this.Rg(setting.Pt());
+					this.Rg(setting.GetBoolValue());
 					text = Constants.dds;
 				}
 			}

@@ -936,7 +936,7 @@ namespace QbXml.Transactions
                 else
                 {
                     // A false value leaves both the flag and the current earning lines unchanged.
-                    this.PayrollSettings.ResetEarnings(parameter.ToBoolean());
+                    this.PayrollSettings.ResetEarnings(parameter.GetBoolValue());
                     result = string.Empty;
                 }
             }

@@ -2538,7 +2538,7 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return GetUsePlatformClient().ToString();
 				} else {
-					SetUsePlatformClient(option.Pt());
+					SetUsePlatformClient(option.GetBoolValue());
 				}
 			} else if(option.NameEquals(@"HttpVersion")) {
 				if(option.IsRead()) {
@@ -2550,14 +2550,14 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return GetUseChunkedEncoding().ToString();
 				} else {
-					SetUseChunkedEncoding(option.Pt());
+					SetUseChunkedEncoding(option.GetBoolValue());
 				}
 			} else if(option.NameEquals(@"IgnoreInvalidChunkHeaders")) {
 			} else if(option.NameEquals(@"AllowHTTPCompression")) {
 				if(option.IsRead()) {
 					return GetAllowCompression().ToString();
 				} else {
-					SetAllowCompression(option.Pt());
+					SetAllowCompression(option.GetBoolValue());
 				}
 			} else if(option.NameEquals(@"UserAgent")) {
 				if(option.IsRead()) {
@@ -2593,7 +2593,7 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return Constants.dds + GetKeepAlive();
 				} else {
-					SetKeepAlive(option.Pt());
+					SetKeepAlive(option.GetBoolValue());
 				}
 			} else if(option.NameEquals(@"ProxyAuthScheme")) {
 				if(option.IsRead()) {
@@ -2671,49 +2671,49 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return Constants.dds + encodeUrl;
 				} else {
-					encodeUrl = option.Pt();
+					encodeUrl = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"EncodeQueryString")) {
 				if(option.IsRead()) {
 					return Constants.dds + encodeQueryString;
 				} else {
-					encodeQueryString = option.Pt();
+					encodeQueryString = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"EncodeRedirectLocation")) {
 				if(option.IsRead()) {
 					return Constants.dds + encodeRedirectLocation;
 				} else {
-					encodeRedirectLocation = option.Pt();
+					encodeRedirectLocation = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"GetOn302Redirect")) {
 				if(option.IsRead()) {
 					return Constants.dds + getOn302Redirect;
 				} else {
-					getOn302Redirect = option.Pt();
+					getOn302Redirect = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"AbsoluteURI")) {
 				if(option.IsRead()) {
 					return Constants.dds + absoluteUri;
 				} else {
-					absoluteUri = option.Pt();
+					absoluteUri = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"AuthenticateAfterHeader")) {
 				if(option.IsRead()) {
 					return Constants.dds + authenticateAfterHeader;
 				} else {
-					authenticateAfterHeader = option.Pt();
+					authenticateAfterHeader = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"PostDataAfterNegotiate")) {
 				if(option.IsRead()) {
 					return Constants.dds + postDataAfterNegotiate;
 				} else {
-					postDataAfterNegotiate = option.Pt();
+					postDataAfterNegotiate = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"DontClearCookiesOnUrlChange")) {
 				if(option.IsRead()) {
 					return Constants.dds + dontClearCookies;
 				} else {
-					dontClearCookies = option.Pt();
+					dontClearCookies = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"FollowRedirects")) {
 				if(option.IsRead()) {
@@ -2745,13 +2745,13 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return Constants.dds + allowIdenticalRedirectUrl;
 				} else {
-					allowIdenticalRedirectUrl = option.Pt();
+					allowIdenticalRedirectUrl = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"ProxyAuthenticateAfterHeader")) {
 				if(option.IsRead()) {
 					return Constants.dds + proxyAuthenticateAfterHeader;
 				} else {
-					proxyAuthenticateAfterHeader = option.Pt();
+					proxyAuthenticateAfterHeader = option.GetBoolValue();
 				}
 			} else {
 				return base.Ns(option);

@@ -541,7 +541,7 @@ namespace QbXml.Transactions
                     }
                     else
                     {
-                        parseResponse = property.Pt();
+                        parseResponse = property.GetBoolValue();
                         result = Constants.dds;
                     }
                 }
@@ -557,7 +557,7 @@ namespace QbXml.Transactions
                         }
                         else
                         {
-                            includeLineItems = property.Pt();
+                            includeLineItems = property.GetBoolValue();
                             result = Constants.dds;
                         }
                     }
@@ -573,7 +573,7 @@ namespace QbXml.Transactions
                             }
                             else
                             {
-                                includeLinkedTxns = property.Pt();
+                                includeLinkedTxns = property.GetBoolValue();
                                 result = Constants.dds;
                             }
                         }

@@ -55,7 +55,7 @@ namespace QbXml.Transactions
 				}
 				else
 				{
-					this.SetExclusiveAddress(setting.Pt());
+					this.SetExclusiveAddress(setting.GetBoolValue());
 					text = Constants.dds;
 				}
 			}

@@ -1259,7 +1259,7 @@ namespace QbXml.Transactions
                     return this.ignoreWarnings.ToString();
                 }
                 // Both option names share the same ignoreWarnings flag.
-                this.ignoreWarnings = parameter.Pt();
+                this.ignoreWarnings = parameter.GetBoolValue();
             }
             else if (parameter.NameEquals("sslacceptservercert"))
             {
@@ -1287,7 +1287,7 @@ namespace QbXml.Transactions
                 {
                     return this.IsDebugTrace() ? "True" : "False";
                 }
-                this.SetDebugTrace(parameter.Pt());
+                this.SetDebugTrace(parameter.GetBoolValue());
             }
             else if (parameter.NameEquals("EnforceMaxLength"))
             {
@@ -1295,7 +1295,7 @@ namespace QbXml.Transactions
                 {
                     return this.IsEnforceMaxLength() ? "True" : "False";
                 }
-                this.SetEnforceMaxLength(parameter.Pt());
+                this.SetEnforceMaxLength(parameter.GetBoolValue());
             }
             else if (parameter.NameEquals("qboeposturl"))
             {
@@ -1335,7 +1335,7 @@ namespace QbXml.Transactions
                 {
                     return this.UseNewRateUpdatePriority ? "True" : "False";
                 }
-                this.UseNewRateUpdatePriority = parameter.Pt();
+                this.UseNewRateUpdatePriority = parameter.GetBoolValue();
             }
             else if (parameter.NameEquals("GetHighestVersion"))
             {
@@ -1368,7 +1368,7 @@ namespace QbXml.Transactions
                 {
                     return this.RequestHandler.IsUnattendedMode() ? "True" : "False";
                 }
-                this.RequestHandler.SetUnattendedMode(parameter.Pt());
+                this.RequestHandler.SetUnattendedMode(parameter.GetBoolValue());
                 return "";
             }
             else if (parameter.NameEquals("UnattendedModePref"))
@@ -1395,7 +1395,7 @@ namespace QbXml.Transactions
                 {
                     return this.StopOnError ? "True" : "False";
                 }
-                this.StopOnError = parameter.Pt();
+                this.StopOnError = parameter.GetBoolValue();
                 return Constants.dds;
             }
             else if (parameter.NameEquals("RecordToFile"))

@@ -1065,7 +1065,7 @@ namespace QbXml.Transactions
             {
                 if (!setting.IsRead())
                 {
-                    this.refNumberCaseSensitive = setting.Pt();
+                    this.refNumberCaseSensitive = setting.GetBoolValue();
                 }
                 else
                 {
@@ -1089,7 +1089,7 @@ namespace QbXml.Transactions
             {
                 if (!setting.IsRead())
                 {
-                    this.iterateResults = setting.Pt();
+                    this.iterateResults = setting.GetBoolValue();
                 }
                 else
                 {
@@ -1111,7 +1111,7 @@ namespace QbXml.Transactions
             {
                 if (!setting.IsRead())
                 {
-                    this.findWithChildren = setting.Pt();
+                    this.findWithChildren = setting.GetBoolValue();
                 }
                 else
                 {
@@ -1188,7 +1188,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    this.retrieveNamesOnly = setting.Pt();
+                    this.retrieveNamesOnly = setting.GetBoolValue();
                     // A successful write returns Constants.dds rather than an empty string.
                     a = Constants.dds;
                 }
@@ -1201,7 +1201,7 @@ namespace QbXml.Transactions
                 }
                 else
                 {
-                    this.includeComponentLineItems = setting.Pt();
+                    this.includeComponentLineItems = setting.GetBoolValue();
                     a = Constants.dds;
                 }
             }

@@ -672,7 +672,7 @@ namespace QbXml.Transactions {
 		    }
 		    else
 		    {
-			    if (objProps.Pt() == false)
+			    if (objProps.GetBoolValue() == false)
 			    {
 				    qb.CloseSession();
 				    return Constants.dds;
@@ -699,7 +699,7 @@ namespace QbXml.Transactions {
 		    }
 		    else
 		    {
-			    useInteractiveLogon = objProps.Pt();
+			    useInteractiveLogon = objProps.GetBoolValue();
 			    return Constants.dds;
 		    }
 	    }

@@ -388,7 +388,7 @@ namespace QbXml.Transactions {
 						result = "False";
 					}
 				} else {
-						this.SetIsToBeEmailed(property.Pt());
+						this.SetIsToBeEmailed(property.GetBoolValue());
 						result = Constants.dds;
 				}
 			} else if (property.NameEquals("TaxItem.AlteredByUser")) {
@@ -399,7 +399,7 @@ namespace QbXml.Transactions {
 						result = "False";
 					}
 				} else {
-						this.TaxItem.SetIncluded(property.Pt());
+						this.TaxItem.SetIncluded(property.GetBoolValue());
 						result = Constants.dds;
 				}
 			} else {

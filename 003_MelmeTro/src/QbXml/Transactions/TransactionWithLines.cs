@@ -197,7 +197,7 @@ namespace QbXml.Transactions
 			{
 				if (property.IsRead() == false)
 				{
-					RequestClearExpenseLines(property.Pt());
+					RequestClearExpenseLines(property.GetBoolValue());
 					return "";
 				}
 				return GetCompanyFileName() ? "True" : "False";
@@ -206,7 +206,7 @@ namespace QbXml.Transactions
 			{
 				if (property.IsRead() == false)
 				{
-					RequestClearItemLines(property.Pt());
+					RequestClearItemLines(property.GetBoolValue());
 					return "";
 				}
 				return IsClearItemLinesRequested() ? "True" : "False";	
