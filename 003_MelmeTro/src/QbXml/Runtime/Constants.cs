@@ -208,15 +208,7 @@ namespace QbXml.Transactions
             return value;
         }
 
-        public int Pf()
-        {
-            return this.Index;
-        }
 
-        public string Pu()
-        {
-            return this.Name;
-        }
     }
 
     /// <summary>

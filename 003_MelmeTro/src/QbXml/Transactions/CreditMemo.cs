@@ -133,7 +133,7 @@ namespace QbXml.Transactions {
 			// Line settings use the Pf index to pick a line. A read returns through the method
 			// paired with that name, and a write goes through its setter, as the base class does.
 			if (property.NameEquals("LineItems.InventorySiteId")) {
-				index = property.Pf();
+				index = property.GetIndex();
 				if (property.IsRead()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).MarkModified();
 				} else {
@@ -141,7 +141,7 @@ namespace QbXml.Transactions {
 					result = Constants.dds;
 				}
 			} else if (property.NameEquals("LineItems.InventorySiteName")) {
-				index = property.Pf();
+				index = property.GetIndex();
 				if (property.IsRead()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).GetOrdinal();
 				} else {
@@ -149,7 +149,7 @@ namespace QbXml.Transactions {
 					result = Constants.dds;
 				}
 			} else if (property.NameEquals("LineItems.SerialNumber")) {
-				index = property.Pf();
+				index = property.GetIndex();
 				if (property.IsRead()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).IsModified();
 				} else {
@@ -157,7 +157,7 @@ namespace QbXml.Transactions {
 					result = Constants.dds;
 				}
 			} else if (property.NameEquals("LineItems.LotNumber")) {
-				index = property.Pf();
+				index = property.GetIndex();
 				if (property.IsRead()) {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).MarkForced();
 				} else {

@@ -717,7 +717,7 @@ namespace QbXml.Transactions {
 						if (condition) {
 							// For the aggregate properties the element index is read with Pf()
 							// before PP() is checked, so get and set use the same index.
-							index = property.Pf();
+							index = property.GetIndex();
 							condition = property.IsRead();
 							if (condition) {
 								retVal = this.GetShipToAddress(index);
@@ -738,7 +738,7 @@ namespace QbXml.Transactions {
 							} else {
 								condition = property.NameEquals("AdditionalNotesAggregate");
 								if (condition) {
-									index = property.Pf();
+									index = property.GetIndex();
 									condition = property.IsRead();
 									if (condition) {
 										retVal = this.GetAdditionalNote(index);
@@ -1234,7 +1234,7 @@ namespace QbXml.Transactions {
 			} else {
 				condition = property.NameEquals("TxnType");
 				if (condition) {
-					lineIndex = property.Pf();
+					lineIndex = property.GetIndex();
 					condition = property.IsRead();
 					if (condition) {
 						// TxnType is read-only per line: the line at the given index is cast to

@@ -229,7 +229,7 @@ namespace QbXml.Transactions
             {
                 // The index selects an adjustment line. Entries in the container are cast to
                 // AdjustmentLine.
-                var index = property.Pf();
+                var index = property.GetIndex();
 
                 if (property.IsRead())
                 {

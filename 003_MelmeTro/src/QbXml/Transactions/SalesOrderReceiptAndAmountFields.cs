@@ -206,7 +206,7 @@ namespace QbXml.Transactions
         if (property.NameEquals("LineItems.InventorySiteId"))
         
           {
-            index = property.Pf();
+            index = property.GetIndex();
             if (property.IsRead())
             
               result = ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).MarkModified();
@@ -218,7 +218,7 @@ namespace QbXml.Transactions
         if (property.NameEquals("LineItems.InventorySiteName"))
         
           {
-            index = property.Pf();
+            index = property.GetIndex();
             if (property.IsRead())
             
               result = ((ItemLineItem)(SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).GetOrdinal();
@@ -230,7 +230,7 @@ namespace QbXml.Transactions
         if (property.NameEquals("LineItems.SerialNumber"))
         
           {
-            index = property.Pf();
+            index = property.GetIndex();
             if (property.IsRead())
             
               result = ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).IsModified();
@@ -242,7 +242,7 @@ namespace QbXml.Transactions
         if (property.NameEquals("LineItems.LotNumber"))
         
           {
-            index = property.Pf();
+            index = property.GetIndex();
             if (property.IsRead())
             
               result = ((SalesOrderLine)SalesOrderLines.GetOwner().GetItem(index)).MarkForced();
@@ -509,30 +509,30 @@ namespace QbXml.Transactions
               SetCustomerMessageFullName(property.GetValue());
           }
         else
-        if (property.Pu().StartsWith("CreditCardTxnInfo/CreditCardTxnInputInfo/"))
+        if (property.GetName().StartsWith("CreditCardTxnInfo/CreditCardTxnInputInfo/"))
         
           {
             if (property.IsRead())
             
-              result = CreditCardTxnInfo.GetFieldValue(HttpText.iL(property.Pu(),41));
+              result = CreditCardTxnInfo.GetFieldValue(HttpText.iL(property.GetName(),41));
             else
-              CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.Pu(),41),property.GetValue());
+              CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.GetName(),41),property.GetValue());
           }
         else
-        if (property.Pu().StartsWith("CreditCardTxnInfo/CreditCardTxnResultInfo/"))
+        if (property.GetName().StartsWith("CreditCardTxnInfo/CreditCardTxnResultInfo/"))
         
           {
             if (property.IsRead())
             
-              result = CreditCardTxnInfo.GetFieldValue(HttpText.iL(property.Pu(),42));
+              result = CreditCardTxnInfo.GetFieldValue(HttpText.iL(property.GetName(),42));
             else
-              CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.Pu(),42),property.GetValue());
+              CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.GetName(),42),property.GetValue());
           }
         else
         if (property.NameEquals("LineItems.InventorySiteId"))
         
           {
-            index = property.Pf();
+            index = property.GetIndex();
             if (property.IsRead())
             
               result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).MarkModified();
@@ -544,7 +544,7 @@ namespace QbXml.Transactions
         if (property.NameEquals("LineItems.InventorySiteName"))
         
           {
-            index = property.Pf();
+            index = property.GetIndex();
             if (property.IsRead())
             
               result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).GetOrdinal();
@@ -556,7 +556,7 @@ namespace QbXml.Transactions
         if (property.NameEquals("LineItems.SerialNumber"))
         
           {
-            index = property.Pf();
+            index = property.GetIndex();
             if (property.IsRead())
             
               result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).IsModified();
@@ -568,7 +568,7 @@ namespace QbXml.Transactions
         if (property.NameEquals("LineItems.LotNumber"))
         
           {
-            index = property.Pf();
+            index = property.GetIndex();
             if (property.IsRead())
             
               result = ((SalesReceiptLine)SalesReceiptLines.GetOwner().GetItem(index)).MarkForced();
