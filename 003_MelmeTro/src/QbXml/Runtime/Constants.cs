@@ -192,7 +192,7 @@ namespace QbXml.Transactions
 
 
 
-        public int PA()
+        public int GetIntValue()
         {
             int value;
             if (!int.TryParse(this.Value.Trim(), out value))
@@ -200,7 +200,7 @@ namespace QbXml.Transactions
             return value;
         }
 
-        public long PO()
+        public long GetLongValue()
         {
             long value;
             if (!long.TryParse(this.Value.Trim(), out value))

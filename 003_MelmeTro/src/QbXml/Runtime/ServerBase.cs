@@ -257,14 +257,14 @@ namespace QbXml.Transactions
             {
                 if (setting.IsRead())
                     return Constants.dds + GetLocalPort();
-                SetLocalPort(setting.PA());
+                SetLocalPort(setting.GetIntValue());
                 return Constants.dds;
             }
             if (setting.NameEquals("Timeout"))
             {
                 if (setting.IsRead())
                     return Constants.dds + GetTimeout();
-                Nv(setting.PA());
+                Nv(setting.GetIntValue());
                 return Constants.dds;
             }
             return base.ReadSetting(setting);

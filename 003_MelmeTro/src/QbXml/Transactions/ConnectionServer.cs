@@ -157,7 +157,7 @@ namespace QbXml.Transactions
 				}
 				else
 				{
-					this.SetMaxConnections(setting.PA());
+					this.SetMaxConnections(setting.GetIntValue());
 					text = Constants.dds;
 				}
 			}
@@ -170,7 +170,7 @@ namespace QbXml.Transactions
 				}
 				else
 				{
-					this.SetMaxLineLength(setting.PA());
+					this.SetMaxLineLength(setting.GetIntValue());
 					text = Constants.dds;
 				}
 			}
@@ -194,7 +194,7 @@ namespace QbXml.Transactions
 				}
 				else
 				{
-					this.wK(setting.PA());
+					this.wK(setting.GetIntValue());
 					text = Constants.dds;
 				}
 			}
@@ -206,7 +206,7 @@ namespace QbXml.Transactions
 				}
 				else
 				{
-					this.wE(setting.PA());
+					this.wE(setting.GetIntValue());
 					text = Constants.dds;
 				}
 			}
@@ -218,7 +218,7 @@ namespace QbXml.Transactions
 				}
 				else
 				{
-					this.wN(setting.PA());
+					this.wN(setting.GetIntValue());
 					text = Constants.dds;
 				}
 			}

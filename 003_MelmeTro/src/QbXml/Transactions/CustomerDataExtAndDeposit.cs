@@ -709,7 +709,7 @@ namespace QbXml.Transactions {
 							// 3 comes back as "3".
 							retVal = "" + this.GetShipToAddressCount();
 						} else {
-							this.SetShipToAddressIndex(property.PA());
+							this.SetShipToAddressIndex(property.GetIntValue());
 							retVal = Constants.dds;
 						}
 					} else {
@@ -732,7 +732,7 @@ namespace QbXml.Transactions {
 								if (condition) {
 									retVal = "" + this.GetAdditionalNotesCount();
 								} else {
-									this.SetAdditionalNotesIndex(property.PA());
+									this.SetAdditionalNotesIndex(property.GetIntValue());
 									retVal = Constants.dds;
 								}
 							} else {

@@ -2575,7 +2575,7 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return Constants.dds + transferredDataLimit;
 				} else {
-					transferredDataLimit = option.PO();
+					transferredDataLimit = option.GetLongValue();
 				}
 			} else if(option.NameEquals(@"TransferredData") && option.IsRead()) {
 				return HttpText.PA(GetTransferredData());
@@ -2599,7 +2599,7 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return Constants.dds + proxy.Pf();
 				} else {
-					proxy.fL(option.PA());
+					proxy.fL(option.GetIntValue());
 				}
 			} else if(option.NameEquals(@"ProxyAuthorization")) {
 				if(option.IsRead()) {
@@ -2629,13 +2629,13 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return Constants.dds + proxy.Ph();
 				} else {
-					proxy.PE(option.PA());
+					proxy.PE(option.GetIntValue());
 				}
 			} else if(option.NameEquals(@"ProxySSL") && base.b) {
 				if(option.IsRead()) {
 					return Constants.dds + proxy.Pt();
 				} else {
-					proxy.Pi(option.PA());
+					proxy.Pi(option.GetIntValue());
 				}
 			} else if(option.NameEquals(@"IfModifiedSince")) {
 				if(option.IsRead()) {
@@ -2653,13 +2653,13 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return Constants.dds + maxCookies;
 				} else {
-					maxCookies = option.PA();
+					maxCookies = option.GetIntValue();
 				}
 			} else if(option.NameEquals(@"MaxHeaders")) {
 				if(option.IsRead()) {
 					return Constants.dds + maxHeaders;
 				} else {
-					maxHeaders = option.PA();
+					maxHeaders = option.GetIntValue();
 				}
 			} else if(option.NameEquals(@"AcceptEncoding")) {
 				if(option.IsRead()) {
@@ -2719,13 +2719,13 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return Constants.dds + GetFollowRedirects();
 				} else {
-					SetFollowRedirects(option.PA());
+					SetFollowRedirects(option.GetIntValue());
 				}
 			} else if(option.NameEquals(@"MaxRedirectAttempts")) {
 				if(option.IsRead()) {
 					return Constants.dds + maxRedirectAttempts;
 				} else {
-					maxRedirectAttempts = option.PA();
+					maxRedirectAttempts = option.GetIntValue();
 				}
 			} else if(option.NameEquals(@"HttpCookies")) {
 				if(option.IsRead()) {
@@ -2739,7 +2739,7 @@ namespace QbXml.Transactions {
 				if(option.IsRead()) {
 					return Constants.dds + chunkSize;
 				} else {
-					chunkSize = option.PA();
+					chunkSize = option.GetIntValue();
 				}
 			} else if(option.NameEquals(@"AllowIdenticalRedirectURL")) {
 				if(option.IsRead()) {

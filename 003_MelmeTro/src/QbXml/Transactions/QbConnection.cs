@@ -1327,7 +1327,7 @@ namespace QbXml.Transactions
                 {
                     return this.GetConnectionMode().ToString();
                 }
-                this.SetConnectionMode(parameter.PA());
+                this.SetConnectionMode(parameter.GetIntValue());
             }
             else if (parameter.NameEquals("UseNewRateUpdatePriority"))
             {
@@ -1359,7 +1359,7 @@ namespace QbXml.Transactions
                 {
                     return this.RequestHandler.GetAuthFlags().ToString();
                 }
-                this.RequestHandler.SetAuthFlags(parameter.PA());
+                this.RequestHandler.SetAuthFlags(parameter.GetIntValue());
                 return "";
             }
             else if (parameter.NameEquals("IsReadOnly"))

@@ -646,7 +646,7 @@ namespace QbXml.Transactions {
 		    }
 		    else
 		    {
-			    authFlags = objProps.PA();
+			    authFlags = objProps.GetIntValue();
 			    return Constants.dds;
 		    }
 	    }
@@ -712,7 +712,7 @@ namespace QbXml.Transactions {
 	        }
 	        else
 	        {
-	            qb.RequestHandler.ww(objProps.PA());
+	            qb.RequestHandler.ww(objProps.GetIntValue());
 	            return Constants.dds;
 	        }
 	    }
