@@ -23,12 +23,12 @@ namespace QbXml.Transactions
         public void mi(int firewallPort) { Downloader.Rs().Rm(firewallPort); }
         /// <summary>Takes the proxy from the system settings.</summary>
         public void Px() { Downloader.SetProxyFromUrl(""); }
-        public void mh(string proxyServer) { Downloader.GetProxy().PN(proxyServer); }
-        public void mu(int proxyPort) { Downloader.GetProxy().PE(proxyPort); }
-        public void mt(string proxyUser) { Downloader.GetProxy().Pw(proxyUser); }
-        public void mP(string proxyPassword) { Downloader.GetProxy().PK(proxyPassword); }
-        public void mf(int proxyAuthScheme) { Downloader.GetProxy().fL(proxyAuthScheme); }
-        public void mm(int proxySsl) { Downloader.GetProxy().Pi(proxySsl); }
+        public void mh(string proxyServer) { Downloader.GetProxy().SetServer(proxyServer); }
+        public void mu(int proxyPort) { Downloader.GetProxy().SetPort(proxyPort); }
+        public void mt(string proxyUser) { Downloader.GetProxy().SetUser(proxyUser); }
+        public void mP(string proxyPassword) { Downloader.GetProxy().SetPassword(proxyPassword); }
+        public void mf(int proxyAuthScheme) { Downloader.GetProxy().SetAuthScheme(proxyAuthScheme); }
+        public void mm(int proxySsl) { Downloader.GetProxy().SetSsl(proxySsl); }
     }
 
     /// <summary>

@@ -470,7 +470,7 @@ namespace QbXml.Transactions
     /// </summary>
     internal sealed class ProxySettings
     {
-        public string K = "";
+        public string ComputedAuthorization = "";
         private string server = "";
         private int port = 80;
         private string user = "";
@@ -480,26 +480,26 @@ namespace QbXml.Transactions
         private int ssl;
         private bool autoDetect;
 
-        public string Pm() { return server; }
-        public void PN(string value) { server = value ?? ""; }
-        public int Ph() { return port; }
-        public void PE(int value) { port = value; }
-        public string PA() { return user; }
-        public void Pw(string value) { user = value ?? ""; }
-        public string Pu() { return password; }
-        public void PK(string value) { password = value ?? ""; }
-        public int Pf() { return authScheme; }
-        public void fL(int value) { authScheme = value; }
-        public string PP() { return authorization; }
-        public void fz(string value) { authorization = value ?? ""; }
-        public int Pt() { return ssl; }
-        public void Pi(int value) { ssl = value; }
-        public bool PO() { return autoDetect; }
+        public string GetServer() { return server; }
+        public void SetServer(string value) { server = value ?? ""; }
+        public int GetPort() { return port; }
+        public void SetPort(int value) { port = value; }
+        public string GetUser() { return user; }
+        public void SetUser(string value) { user = value ?? ""; }
+        public string GetPassword() { return password; }
+        public void SetPassword(string value) { password = value ?? ""; }
+        public int GetAuthScheme() { return authScheme; }
+        public void SetAuthScheme(int value) { authScheme = value; }
+        public string GetAuthorization() { return authorization; }
+        public void SetAuthorization(string value) { authorization = value ?? ""; }
+        public int GetSsl() { return ssl; }
+        public void SetSsl(int value) { ssl = value; }
+        public bool GetAutoDetect() { return autoDetect; }
 
         /// <summary>
         /// How to reach the proxy for an http or https target: 1 over SSL, 2 plain, 3 tunnel.
         /// </summary>
-        public int fx(bool httpsTarget)
+        public int GetEffectiveSsl(bool httpsTarget)
         {
             if (ssl == 0)
                 return httpsTarget ? 3 : 2;
@@ -507,13 +507,13 @@ namespace QbXml.Transactions
         }
 
         /// <summary>True when a system proxy list is present.</summary>
-        public static bool PR(string proxyList)
+        public static bool HasSystemProxies(string proxyList)
         {
             return proxyList != null && proxyList.Length > 0;
         }
 
         /// <summary>The system proxy list, entries separated by ';'.</summary>
-        public static string Pf(string proxyList)
+        public static string SystemProxies(string proxyList)
         {
             return proxyList ?? "";
         }

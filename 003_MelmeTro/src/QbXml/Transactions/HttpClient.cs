@@ -266,11 +266,11 @@ namespace QbXml.Transactions {
 		/// any scheme except socks. The first match wins.
 		/// </summary>
 		private string GetAutoProxyHost(string scheme) {
-			if(!ProxySettings.PR(eag)) {
+			if(!ProxySettings.HasSystemProxies(eag)) {
 				return string.Empty;
 			}
 
-			Tokenizer allProxies = new Tokenizer(ProxySettings.Pf(eag), ";");
+			Tokenizer allProxies = new Tokenizer(ProxySettings.SystemProxies(eag), ";");
 			string retVal = string.Empty;
 			while(allProxies.HasMoreTokens()) {
 				string curProxy = allProxies.NextToken();
@@ -289,10 +289,10 @@ namespace QbXml.Transactions {
 		}
 
 		private int GetAutoProxyPort(string scheme) {
-			if(!ProxySettings.PR(eag)) {
+			if(!ProxySettings.HasSystemProxies(eag)) {
 				return 0;
 			}
-			Tokenizer allProxies = new Tokenizer(ProxySettings.Pf(eag), ";");
+			Tokenizer allProxies = new Tokenizer(ProxySettings.SystemProxies(eag), ";");
 			int firstPort = 0;
 			while(allProxies.HasMoreTokens()) {
 				string curProxy = allProxies.NextToken();
@@ -320,8 +320,8 @@ namespace QbXml.Transactions {
 			if(0 == dyu.Rg()) {
 				SetupFirewall("socks");
 			} else if(scheme.Equals("http")) {
-				proxy.PN(dyu.RD());
-				proxy.PE(dyu.Rq());
+				proxy.SetServer(dyu.RD());
+				proxy.SetPort(dyu.Rq());
 				dyu.Rt(0);
 			}
 		}
@@ -344,13 +344,13 @@ namespace QbXml.Transactions {
 				}
 			}
 
-			if(proxy.PO()) {
+			if(proxy.GetAutoDetect()) {
 				SetProxyFromUrl(urlScheme);
 			}
 
-			if(proxy.Pm().Length > 0 && proxy.fx(HttpText.iz(urlScheme, httpsSchemeName)) != 3) {
-				RA(proxy.Pm());
-				RO(proxy.Ph());
+			if(proxy.GetServer().Length > 0 && proxy.GetEffectiveSsl(HttpText.iz(urlScheme, httpsSchemeName)) != 3) {
+				RA(proxy.GetServer());
+				RO(proxy.GetPort());
 			} else {
 				RA(urlHost);
 				RO(urlPort);
@@ -366,8 +366,8 @@ namespace QbXml.Transactions {
 				throw new QbException(153, @"Specified URLScheme is invalid.");
 			}
 
-			if(proxy.Pm().Length > 0) {
-				switch(proxy.fx(HttpText.iz(urlScheme, httpsSchemeName))) {
+			if(proxy.GetServer().Length > 0) {
+				switch(proxy.GetEffectiveSsl(HttpText.iz(urlScheme, httpsSchemeName))) {
 					case 1: {
 						RN(1);
 						break;
@@ -377,7 +377,7 @@ namespace QbXml.Transactions {
 						break;
 					}
 					case 3: {
-						switch(proxy.Pf()) {
+						switch(proxy.GetAuthScheme()) {
 							case 0:
 							case 3: {
 								dyu.Rt(1);
@@ -395,10 +395,10 @@ namespace QbXml.Transactions {
 							}
 						}
 
-						dyu.Ru(proxy.Pm());
-						dyu.Rm(proxy.Ph());
-						dyu.RA(proxy.PA());
-						dyu.Rh(proxy.Pu());
+						dyu.Ru(proxy.GetServer());
+						dyu.Rm(proxy.GetPort());
+						dyu.RA(proxy.GetUser());
+						dyu.Rh(proxy.GetPassword());
 						break;
 					}
 				}
@@ -428,7 +428,7 @@ namespace QbXml.Transactions {
 			MessageBuilder headers = new MessageBuilder();
 			if(includeRequestLine) {
 				headers.Append(method + @" ");
-				if(proxy.Pm().Length > 0) {
+				if(proxy.GetServer().Length > 0) {
 					headers.Append(urlScheme + @"://" + urlHost);
 					if(!defaultPortUsed) {
 						headers.Append(@":" + urlPort);
@@ -454,8 +454,8 @@ namespace QbXml.Transactions {
 			if(authorization.Length > 0) {
 				headers.Append(@"Authorization: " + authorization + Constants.i);
 			}
-			if(proxy.PP().Length > 0) {
-				headers.Append(@"Proxy-Authorization: " + proxy.PP() + Constants.i);
+			if(proxy.GetAuthorization().Length > 0) {
+				headers.Append(@"Proxy-Authorization: " + proxy.GetAuthorization() + Constants.i);
 			}
 			if(accept.Length > 0) {
 				headers.Append(@"Accept: " + accept + Constants.i);
@@ -484,7 +484,7 @@ namespace QbXml.Transactions {
 				}
 				// HTTP/1.1 defaults to persistent connections, so close is requested explicitly
 				// unless keep-alive, persistent auth or a proxy needs the connection kept.
-				if(!(keepAlive || persistentAuth || proxy.Pm().Length != 0)) {
+				if(!(keepAlive || persistentAuth || proxy.GetServer().Length != 0)) {
 					headers.Append(@"Connection: close" + Constants.i);
 				}
 			}
@@ -1093,7 +1093,7 @@ namespace QbXml.Transactions {
 				throw new QbException(160, @"Server requires authentication and AuthScheme was set to authNone.");
 			}
 
-			if(proxyAuthenticate.Length > 0 && (proxy.Pf() == 3)) {
+			if(proxyAuthenticate.Length > 0 && (proxy.GetAuthScheme() == 3)) {
 				throw new QbException(160, @"Server requires proxy authentication and proxy AuthScheme was set to authNone.");
 			}
 
@@ -1273,7 +1273,7 @@ namespace QbXml.Transactions {
 					ParseAuthChallenge(wwwAuthenticate);
 				}
 			} else if(name.StartsWith(@"proxy-authenticate")) { //ProxyAuthorization
-				int proxyScheme = proxy.Pf();
+				int proxyScheme = proxy.GetAuthScheme();
 				string lowerValue = value.ToLower();
 				if((proxyScheme == 6 || proxyScheme == 0) && lowerValue.IndexOf(@"basic") > -1) {
 					proxyAuthenticate = value;
@@ -1650,9 +1650,9 @@ namespace QbXml.Transactions {
 			persistentAuth = (authScheme == 4 || authScheme == 5);
 			authToken = wwwAuthenticate = proxyAuthenticate = "";
 			authAttempts = 0;
-			proxy.Pw("");
-			proxy.PK("");
-			proxy.K = "";
+			proxy.SetUser("");
+			proxy.SetPassword("");
+			proxy.ComputedAuthorization = "";
 			user = password = authorization = string.Empty;
 			cookies.Clear();
 			requestHeaders.Clear();
@@ -1735,7 +1735,7 @@ namespace QbXml.Transactions {
 			if(!(wwwAuthenticate.Length == 0 && proxyAuthenticate.Length == 0)) {
 				bool proxyOnly = wwwAuthenticate.Length == 0;
 				string authHeader = proxyOnly ? proxyAuthenticate.ToLower() : wwwAuthenticate.ToLower();
-				int authType = proxyOnly ? proxy.Pf() : authScheme;
+				int authType = proxyOnly ? proxy.GetAuthScheme() : authScheme;
 				switch(authType) {
 					case 1: {
 						if(authHeader.StartsWith(@"digest")) {
@@ -1752,7 +1752,7 @@ namespace QbXml.Transactions {
 								// For a proxy NTLM/Negotiate handshake, a credential already sent
 								// with no new token means the handshake failed, so the error is
 								// kept and no retry happens.
-								if(!(proxy.K.Length != 0 && authToken.Length == 0)) {
+								if(!(proxy.ComputedAuthorization.Length != 0 && authToken.Length == 0)) {
 									NO(null);
 								}
 								HttpHeader connectionHeader = HttpHeaderParser.im(requestHeaders, @"Proxy-Connection");
@@ -1826,7 +1826,7 @@ namespace QbXml.Transactions {
 						// request is not sent again and a 160 error is stored instead.
 						if(currentAction != 4 && wwwAuthenticate.Length > 0 && authorization.Length == 0) {
 							NO(new QbException(160, @"Server requires authentication but valid authorization credentials could not be found."));
-						} else if(currentAction != 4 && proxyAuthenticate.Length > 0 && proxy.K.Length == 0) {
+						} else if(currentAction != 4 && proxyAuthenticate.Length > 0 && proxy.ComputedAuthorization.Length == 0) {
 							NO(new QbException(160, @"Server requires proxy authentication but valid proxy authorization credentials could not be found."));
 						} else {
 							switch(currentAction) {
@@ -2250,26 +2250,26 @@ namespace QbXml.Transactions {
 		}
 
 		private void BuildProxyAuthorization() {
-			int proxyScheme = proxy.Pf();
+			int proxyScheme = proxy.GetAuthScheme();
 			switch(proxyScheme) {
 				case 0: {
-					proxy.K = Constants.dds;
-					if(proxy.PA().Length != 0 || proxy.Pu().Length != 0) {
-						proxy.K = @"Basic " + HttpText.iA(1, proxy.PA() + Constants.w + proxy.Pu());
+					proxy.ComputedAuthorization = Constants.dds;
+					if(proxy.GetUser().Length != 0 || proxy.GetPassword().Length != 0) {
+						proxy.ComputedAuthorization = @"Basic " + HttpText.iA(1, proxy.GetUser() + Constants.w + proxy.GetPassword());
 					}
 					break;
 				}
 				case 1: {
-					proxy.K = Constants.dds;
-					if((proxy.PA().Length != 0 || proxy.Pu().Length != 0) && digestNonce.Length > 0) {
-						proxy.K = BuildDigestHeader(proxy.PA(), proxy.Pu(), proxyAuthenticate);
+					proxy.ComputedAuthorization = Constants.dds;
+					if((proxy.GetUser().Length != 0 || proxy.GetPassword().Length != 0) && digestNonce.Length > 0) {
+						proxy.ComputedAuthorization = BuildDigestHeader(proxy.GetUser(), proxy.GetPassword(), proxyAuthenticate);
 					}
 					break;
 				}
 				case 4: {
-					proxy.K = Constants.dds;
+					proxy.ComputedAuthorization = Constants.dds;
 					if(!proxyAuthenticateAfterHeader || proxyAuthenticate.Length != 0) {
-						proxy.K = authMechanism + @" " + this.m(authMechanism, proxy.PA(), proxy.Pu(), urlHost, authToken);
+						proxy.ComputedAuthorization = authMechanism + @" " + this.m(authMechanism, proxy.GetUser(), proxy.GetPassword(), urlHost, authToken);
 					}
 					break;
 				}
@@ -2597,45 +2597,45 @@ namespace QbXml.Transactions {
 				}
 			} else if(option.NameEquals(@"ProxyAuthScheme")) {
 				if(option.IsRead()) {
-					return Constants.dds + proxy.Pf();
+					return Constants.dds + proxy.GetAuthScheme();
 				} else {
-					proxy.fL(option.GetIntValue());
+					proxy.SetAuthScheme(option.GetIntValue());
 				}
 			} else if(option.NameEquals(@"ProxyAuthorization")) {
 				if(option.IsRead()) {
-					return proxy.PP();
+					return proxy.GetAuthorization();
 				} else {
-					proxy.fz(option.GetValue());
+					proxy.SetAuthorization(option.GetValue());
 				}
 			} else if(option.NameEquals(@"ProxyPassword")) {
 				if(option.IsRead()) {
-					return proxy.Pu();
+					return proxy.GetPassword();
 				} else {
-					proxy.PK(option.GetValue());
+					proxy.SetPassword(option.GetValue());
 				}
 			} else if(option.NameEquals(@"ProxyUser")) {
 				if(option.IsRead()) {
-					return proxy.PA();
+					return proxy.GetUser();
 				} else {
-					proxy.Pw(option.GetValue());
+					proxy.SetUser(option.GetValue());
 				}
 			} else if(option.NameEquals(@"ProxyServer")) {
 				if(option.IsRead()) {
-					return proxy.Pm();
+					return proxy.GetServer();
 				} else {
-					proxy.PN(option.GetValue());
+					proxy.SetServer(option.GetValue());
 				}
 			} else if(option.NameEquals(@"ProxyPort")) {
 				if(option.IsRead()) {
-					return Constants.dds + proxy.Ph();
+					return Constants.dds + proxy.GetPort();
 				} else {
-					proxy.PE(option.GetIntValue());
+					proxy.SetPort(option.GetIntValue());
 				}
 			} else if(option.NameEquals(@"ProxySSL") && base.b) {
 				if(option.IsRead()) {
-					return Constants.dds + proxy.Pt();
+					return Constants.dds + proxy.GetSsl();
 				} else {
-					proxy.Pi(option.GetIntValue());
+					proxy.SetSsl(option.GetIntValue());
 				}
 			} else if(option.NameEquals(@"IfModifiedSince")) {
 				if(option.IsRead()) {

@@ -903,12 +903,12 @@ namespace QbXml.Transactions
                         ((ServerBase)processor).Rs().Rm(((QbConnection)context).FirewallPort);
                         ((ServerBase)processor).Rs().Rt(((QbConnection)context).FirewallType);
                         ((ServerBase)processor).Rs().RA(((QbConnection)context).FirewallUser);
-                        processor.Rq().fz(((QbConnection)context).ProxyAuthorization);
-                        processor.Rq().PK(((QbConnection)context).ProxyPassword);
-                        processor.Rq().PE(((QbConnection)context).ProxyPort);
-                        processor.Rq().Pi(((QbConnection)context).ProxySsl);
-                        processor.Rq().PN(((QbConnection)context).ProxyServer);
-                        processor.Rq().Pw(((QbConnection)context).ProxyUser);
+                        processor.Rq().SetAuthorization(((QbConnection)context).ProxyAuthorization);
+                        processor.Rq().SetPassword(((QbConnection)context).ProxyPassword);
+                        processor.Rq().SetPort(((QbConnection)context).ProxyPort);
+                        processor.Rq().SetSsl(((QbConnection)context).ProxySsl);
+                        processor.Rq().SetServer(((QbConnection)context).ProxyServer);
+                        processor.Rq().SetUser(((QbConnection)context).ProxyUser);
                         processor.wf(((QbConnection)context).LocalHost);
                         processor.wP(((QbConnection)context).LocalPort);
                     }
@@ -1027,12 +1027,12 @@ namespace QbXml.Transactions
                         ((ServerBase)qbxmlop).Rs().Rm(((QbConnection)context).FirewallPort);
                         ((ServerBase)qbxmlop).Rs().Rt(((QbConnection)context).FirewallType);
                         ((ServerBase)qbxmlop).Rs().RA(((QbConnection)context).FirewallUser);
-                        qbxmlop.Rq().fz(((QbConnection)context).ProxyAuthorization);
-                        qbxmlop.Rq().PK(((QbConnection)context).ProxyPassword);
-                        qbxmlop.Rq().PE(((QbConnection)context).ProxyPort);
-                        qbxmlop.Rq().Pi(((QbConnection)context).ProxySsl);
-                        qbxmlop.Rq().PN(((QbConnection)context).ProxyServer);
-                        qbxmlop.Rq().Pw(((QbConnection)context).ProxyUser);
+                        qbxmlop.Rq().SetAuthorization(((QbConnection)context).ProxyAuthorization);
+                        qbxmlop.Rq().SetPassword(((QbConnection)context).ProxyPassword);
+                        qbxmlop.Rq().SetPort(((QbConnection)context).ProxyPort);
+                        qbxmlop.Rq().SetSsl(((QbConnection)context).ProxySsl);
+                        qbxmlop.Rq().SetServer(((QbConnection)context).ProxyServer);
+                        qbxmlop.Rq().SetUser(((QbConnection)context).ProxyUser);
                     }
                 }
 

@@ -158,42 +158,42 @@ namespace nsoftware.IPWorksSSL {
 		/// </summary>
 		public void set_Expires(int value) {
 			try {
-				this.downloader.Rq().fL(value);
+				this.downloader.Rq().SetAuthScheme(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
 		}
 		public void set_NewCookieName(string value) {
 			try {
-				this.downloader.Rq().PK(value);
+				this.downloader.Rq().SetPassword(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
 		}
 		public void set_NewCookieValue(int value) {
 			try {
-				this.downloader.Rq().PE(value);
+				this.downloader.Rq().SetPort(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
 		}
 		public void set_Path(string value) {
 			try {
-				this.downloader.Rq().PN(value);
+				this.downloader.Rq().SetServer(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
 		}
 		public void set_RequestSettingInt(int value) {
 			try {
-				this.downloader.Rq().Pi(value);
+				this.downloader.Rq().SetSsl(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
 		}
 		public void set_RequestSettingString(string value) {
 			try {
-				this.downloader.Rq().Pw(value);
+				this.downloader.Rq().SetUser(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
