@@ -183,15 +183,6 @@ namespace QbXml.Transactions
         {
         }
 
-
-
-
-
-
-
-
-
-
         public int GetIntValue()
         {
             int value;
@@ -207,8 +198,6 @@ namespace QbXml.Transactions
                 throw new QbStatusException(105, "Failure to parse integer " + this.Value);
             return value;
         }
-
-
     }
 
     /// <summary>
