@@ -18,9 +18,9 @@ namespace QbXml.Transactions
         public void ms(string url) { Downloader.Post(url); }
         public void mK(string contentType) { Downloader.SetContentType(contentType); }
         public void mA(int seconds) { Downloader.Nv(seconds); }
-        public void mE(int firewallType) { Downloader.Rs().Rt(firewallType); }
-        public void mN(string firewallHost) { Downloader.Rs().Ru(firewallHost); }
-        public void mi(int firewallPort) { Downloader.Rs().Rm(firewallPort); }
+        public void mE(int firewallType) { Downloader.Rs().SetTunnelType(firewallType); }
+        public void mN(string firewallHost) { Downloader.Rs().SetHost(firewallHost); }
+        public void mi(int firewallPort) { Downloader.Rs().SetPort(firewallPort); }
         /// <summary>Takes the proxy from the system settings.</summary>
         public void Px() { Downloader.SetProxyFromUrl(""); }
         public void mh(string proxyServer) { Downloader.GetProxy().SetServer(proxyServer); }

@@ -99,8 +99,8 @@ namespace QbXml.Transactions
             Nb(false, false);
             string host = remoteHost;
             int port = remotePort;
-            bool tunnel = dyu != null && dyu.Rg() == 1 && dyu.RD().Length > 0;
-            if (dyu != null && dyu.Rg() > 1)
+            bool tunnel = dyu != null && dyu.GetTunnelType() == 1 && dyu.GetHost().Length > 0;
+            if (dyu != null && dyu.GetTunnelType() > 1)
                 throw new QbException(118, "Only HTTP firewall tunnels are supported.");
             try
             {
@@ -112,7 +112,7 @@ namespace QbXml.Transactions
                     client.SendTimeout = seconds * 1000;
                 }
                 if (tunnel)
-                    client.Connect(dyu.RD(), dyu.Rq() == 0 ? 80 : dyu.Rq());
+                    client.Connect(dyu.GetHost(), dyu.GetPort() == 0 ? 80 : dyu.GetPort());
                 else
                     client.Connect(host, port);
                 stream = client.GetStream();
@@ -142,8 +142,8 @@ namespace QbXml.Transactions
             try
             {
                 string request = "CONNECT " + host + ":" + port + " HTTP/1.1" + Constants.i + "Host: " + host + ":" + port + Constants.i;
-                if (dyu.Rx().Length > 0)
-                    request += "Proxy-Authorization: Basic " + HttpText.iA(1, dyu.Rx() + Constants.w + dyu.Ry()) + Constants.i;
+                if (dyu.GetUser().Length > 0)
+                    request += "Proxy-Authorization: Basic " + HttpText.iA(1, dyu.GetUser() + Constants.w + dyu.GetPassword()) + Constants.i;
                 request += Constants.i;
                 byte[] bytes = HttpText.Ps(request);
                 stream.Write(bytes, 0, bytes.Length);

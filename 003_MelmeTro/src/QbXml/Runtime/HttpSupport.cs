@@ -533,17 +533,17 @@ namespace QbXml.Transactions
         private string password = "";
         internal bool Busy;
 
-        public string RD() { return host; }
-        public void Ru(string value) { host = value ?? ""; }
-        public int Rq() { return port; }
-        public void Rm(int value) { port = value; }
-        public int Rg() { return type; }
-        public void Rt(int value) { type = value; }
-        public string Rx() { return user; }
-        public void RA(string value) { user = value ?? ""; }
-        public string Ry() { return password; }
-        public void Rh(string value) { password = value ?? ""; }
-        public bool Rz() { return false; }
-        public bool RL() { return Busy; }
+        public string GetHost() { return host; }
+        public void SetHost(string value) { host = value ?? ""; }
+        public int GetPort() { return port; }
+        public void SetPort(int value) { port = value; }
+        public int GetTunnelType() { return type; }
+        public void SetTunnelType(int value) { type = value; }
+        public string GetUser() { return user; }
+        public void SetUser(string value) { user = value ?? ""; }
+        public string GetPassword() { return password; }
+        public void SetPassword(string value) { password = value ?? ""; }
+        public bool UsesSystemProxy() { return false; }
+        public bool IsBusy() { return Busy; }
     }
 }

@@ -244,20 +244,20 @@ namespace QbXml.Transactions {
 			if(null == dyu) {
 				dyu = new FirewallTunnel();
 			}
-			dyu.Ru(GetAutoProxyHost(scheme));
-			dyu.Rm(GetAutoProxyPort(scheme));
-			string firewallHost = dyu.RD();
-			int firewallPort = dyu.Rq();
+			dyu.SetHost(GetAutoProxyHost(scheme));
+			dyu.SetPort(GetAutoProxyPort(scheme));
+			string firewallHost = dyu.GetHost();
+			int firewallPort = dyu.GetPort();
 			if(0 == firewallHost.Length || 0 == firewallPort) {
-				dyu.Rt(0);
+				dyu.SetTunnelType(0);
 			} else if(scheme.Equals("http")) {
-				dyu.Rt(7);
+				dyu.SetTunnelType(7);
 			} else if(scheme.Equals("https")) {
-				dyu.Rt(1);
+				dyu.SetTunnelType(1);
 			} else if(scheme.Equals("socks")) {
-				dyu.Rt(3);
+				dyu.SetTunnelType(3);
 			} else {
-				dyu.Rt(0);
+				dyu.SetTunnelType(0);
 			}
 		}
 
@@ -317,12 +317,12 @@ namespace QbXml.Transactions {
 
 			// If no firewall could be set automatically, check to see if
 			//  there might be a standard Http proxy.
-			if(0 == dyu.Rg()) {
+			if(0 == dyu.GetTunnelType()) {
 				SetupFirewall("socks");
 			} else if(scheme.Equals("http")) {
-				proxy.SetServer(dyu.RD());
-				proxy.SetPort(dyu.Rq());
-				dyu.Rt(0);
+				proxy.SetServer(dyu.GetHost());
+				proxy.SetPort(dyu.GetPort());
+				dyu.SetTunnelType(0);
 			}
 		}
 #endregion
@@ -380,25 +380,25 @@ namespace QbXml.Transactions {
 						switch(proxy.GetAuthScheme()) {
 							case 0:
 							case 3: {
-								dyu.Rt(1);
+								dyu.SetTunnelType(1);
 								break;
 							}
 
 							case 4: {
-								dyu.Rt(4);
+								dyu.SetTunnelType(4);
 								break;
 							}
 
 							case 5: {
-								dyu.Rt(5);
+								dyu.SetTunnelType(5);
 								break;
 							}
 						}
 
-						dyu.Ru(proxy.GetServer());
-						dyu.Rm(proxy.GetPort());
-						dyu.RA(proxy.GetUser());
-						dyu.Rh(proxy.GetPassword());
+						dyu.SetHost(proxy.GetServer());
+						dyu.SetPort(proxy.GetPort());
+						dyu.SetUser(proxy.GetUser());
+						dyu.SetPassword(proxy.GetPassword());
 						break;
 					}
 				}
@@ -662,16 +662,16 @@ namespace QbXml.Transactions {
 				request.Headers[header.Rb()] = header.RD();
 			}
 
-			if(dyu.Rz()) {
+			if(dyu.UsesSystemProxy()) {
 				request.Proxy = System.Net.WebProxy.GetDefaultProxy();
 			} else {
-				switch(dyu.Rg()) {
+				switch(dyu.GetTunnelType()) {
 					case 1:
 					case 4:
 					case 5: {
-						request.Proxy = new System.Net.WebProxy(dyu.RD(), dyu.Rq());
-						if(dyu.Rx() != null && dyu.Rx().Length > 0) {
-							request.Proxy.Credentials = new System.Net.NetworkCredential(dyu.Rx(), dyu.Ry());
+						request.Proxy = new System.Net.WebProxy(dyu.GetHost(), dyu.GetPort());
+						if(dyu.GetUser() != null && dyu.GetUser().Length > 0) {
+							request.Proxy.Credentials = new System.Net.NetworkCredential(dyu.GetUser(), dyu.GetPassword());
 						} else {
 							request.Proxy.Credentials = System.Net.CredentialCache.DefaultCredentials;
 						}
@@ -1895,7 +1895,7 @@ namespace QbXml.Transactions {
 						finished = true;
 					}
 					if(finished) {
-						while(base.Ry() || (null != dyu && dyu.RL())) {
+						while(base.Ry() || (null != dyu && dyu.IsBusy())) {
 							wz();
 						}
 					}

@@ -898,11 +898,11 @@ namespace QbXml.Transactions
                 {
                     if (context is QbConnection)
                     {
-                        ((ServerBase)processor).Rs().Ru(((QbConnection)context).FirewallHost);
-                        ((ServerBase)processor).Rs().Rh(((QbConnection)context).FirewallPassword);
-                        ((ServerBase)processor).Rs().Rm(((QbConnection)context).FirewallPort);
-                        ((ServerBase)processor).Rs().Rt(((QbConnection)context).FirewallType);
-                        ((ServerBase)processor).Rs().RA(((QbConnection)context).FirewallUser);
+                        ((ServerBase)processor).Rs().SetHost(((QbConnection)context).FirewallHost);
+                        ((ServerBase)processor).Rs().SetPassword(((QbConnection)context).FirewallPassword);
+                        ((ServerBase)processor).Rs().SetPort(((QbConnection)context).FirewallPort);
+                        ((ServerBase)processor).Rs().SetTunnelType(((QbConnection)context).FirewallType);
+                        ((ServerBase)processor).Rs().SetUser(((QbConnection)context).FirewallUser);
                         processor.Rq().SetAuthorization(((QbConnection)context).ProxyAuthorization);
                         processor.Rq().SetPassword(((QbConnection)context).ProxyPassword);
                         processor.Rq().SetPort(((QbConnection)context).ProxyPort);
@@ -1022,11 +1022,11 @@ namespace QbXml.Transactions
                 {
                     if (context is QbConnection)
                     {
-                        ((ServerBase)qbxmlop).Rs().Ru(((QbConnection)context).FirewallHost);
-                        ((ServerBase)qbxmlop).Rs().Rh(((QbConnection)context).FirewallPassword);
-                        ((ServerBase)qbxmlop).Rs().Rm(((QbConnection)context).FirewallPort);
-                        ((ServerBase)qbxmlop).Rs().Rt(((QbConnection)context).FirewallType);
-                        ((ServerBase)qbxmlop).Rs().RA(((QbConnection)context).FirewallUser);
+                        ((ServerBase)qbxmlop).Rs().SetHost(((QbConnection)context).FirewallHost);
+                        ((ServerBase)qbxmlop).Rs().SetPassword(((QbConnection)context).FirewallPassword);
+                        ((ServerBase)qbxmlop).Rs().SetPort(((QbConnection)context).FirewallPort);
+                        ((ServerBase)qbxmlop).Rs().SetTunnelType(((QbConnection)context).FirewallType);
+                        ((ServerBase)qbxmlop).Rs().SetUser(((QbConnection)context).FirewallUser);
                         qbxmlop.Rq().SetAuthorization(((QbConnection)context).ProxyAuthorization);
                         qbxmlop.Rq().SetPassword(((QbConnection)context).ProxyPassword);
                         qbxmlop.Rq().SetPort(((QbConnection)context).ProxyPort);
