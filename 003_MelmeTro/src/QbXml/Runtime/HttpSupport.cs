@@ -14,12 +14,12 @@ namespace QbXml.Transactions
     {
         private readonly MemoryStream data = new MemoryStream();
 
-        public void Pt()
+        public void Clear()
         {
             data.SetLength(0);
         }
 
-        public DataBuffer Pf(byte[] bytes)
+        public DataBuffer Append(byte[] bytes)
         {
             data.Write(bytes, 0, bytes.Length);
             return this;
@@ -27,30 +27,30 @@ namespace QbXml.Transactions
 
         public DataBuffer Pu(byte[] bytes)
         {
-            return Pf(bytes);
+            return Append(bytes);
         }
 
         public void Pw(byte[] bytes)
         {
-            Pf(bytes);
+            Append(bytes);
         }
 
-        public void Pm(byte value)
+        public void AppendByte(byte value)
         {
             data.WriteByte(value);
         }
 
-        public void EC(byte[] bytes, int offset, int count)
+        public void Append(byte[] bytes, int offset, int count)
         {
             data.Write(bytes, offset, count);
         }
 
-        public byte[] PA()
+        public byte[] ToArray()
         {
             return data.ToArray();
         }
 
-        public string Pv()
+        public string GetText()
         {
             return HttpText.PA(data.ToArray());
         }
@@ -63,17 +63,17 @@ namespace QbXml.Transactions
     {
         private readonly MemoryStream data = new MemoryStream();
 
-        public void EP(byte[] bytes, int offset, int count)
+        public void Append(byte[] bytes, int offset, int count)
         {
             data.Write(bytes, offset, count);
         }
 
-        public byte[] Ps()
+        public byte[] ToArray()
         {
             return data.ToArray();
         }
 
-        public void Pv()
+        public void Clear()
         {
             data.SetLength(0);
         }

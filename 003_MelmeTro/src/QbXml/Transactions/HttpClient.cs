@@ -812,7 +812,7 @@ namespace QbXml.Transactions {
 					using(System.IO.Stream responseStream = response.GetResponseStream()) {
 						H();
 
-						transferredData.Pt();
+						transferredData.Clear();
 
 						if(M()) {
 							bodyMode = 2;
@@ -836,7 +836,7 @@ namespace QbXml.Transactions {
 								}
 
 								if(read > 0) {
-									transferredData.EC(buffer, 0, read);
+									transferredData.Append(buffer, 0, read);
 								}
 
 								this.Ew(1, bytesTransferred, HttpText.EA(buffer, 0, read));
@@ -882,7 +882,7 @@ namespace QbXml.Transactions {
 			wwwAuthenticate = "";
 			proxyAuthenticate = "";
 			requestHeaders.Clear();
-			headerBuffer.Pt();
+			headerBuffer.Clear();
 
 			if(!base.Ry()) {
 				SetupConnection();
@@ -1050,7 +1050,7 @@ namespace QbXml.Transactions {
 					}
 
 					statusLine = eae;
-					headerBuffer.Pt();
+					headerBuffer.Clear();
 					requestHeaders.Clear();
 					responseState = 1;
 					RJ(true);
@@ -1330,7 +1330,7 @@ namespace QbXml.Transactions {
 			switch(responseState) {
 				case 1: {
 					if(data.Length > 0) {
-						headerBuffer.Pf(data).Pu(Constants.ddv);
+						headerBuffer.Append(data).Pu(Constants.ddv);
 						string line = HttpText.PO(data);
 						string headerName = HttpHeaderParser.fL(line);
 						string headerValue = HttpHeaderParser.fz(line);
@@ -1432,7 +1432,7 @@ namespace QbXml.Transactions {
 						}
 					} else if(transferMode == 4) {
 						if(data.Length > 0) {
-							headerBuffer.Pf(data).Pu(Constants.ddv);
+							headerBuffer.Append(data).Pu(Constants.ddv);
 
 							string line = HttpText.PO(data);
 							string headerName = HttpHeaderParser.fL(line);
@@ -1522,11 +1522,11 @@ namespace QbXml.Transactions {
 								int outLength = 0;
 								do {
 									outLength = decompressor.Ni(decompressBuffer, 0, decompressBuffer.Length);
-									decompressedOutput.EP(decompressBuffer, 0, outLength);
+									decompressedOutput.Append(decompressBuffer, 0, outLength);
 								} while(decompressor.Pq() > 0);
-								data = decompressedOutput.Ps();
+								data = decompressedOutput.ToArray();
 								length = data.Length;
-								decompressedOutput.Pv();
+								decompressedOutput.Clear();
 							}
 
 							// The limit trims only what is kept in memory; bytes beyond it are
@@ -1542,7 +1542,7 @@ namespace QbXml.Transactions {
 							bytesTransferred += receivedLength;
 							if(bodyMode == 1) {
 								if(length > 0) {
-									transferredData.EC(data, 0, length);
+									transferredData.Append(data, 0, length);
 								}
 
 								this.Ew(1, bytesTransferred, data);
@@ -1674,7 +1674,7 @@ namespace QbXml.Transactions {
 			transferMode = 0;
 			bodyMode = 0;
 			if(null != requestLog) {
-				requestLog.Pt();
+				requestLog.Clear();
 			}
 		}
 
@@ -1813,8 +1813,8 @@ namespace QbXml.Transactions {
 					redirectLocation = "";
 					returnedContentType = "";
 					responseState = 0;
-					headerBuffer.Pt();
-					transferredData.Pt();
+					headerBuffer.Clear();
+					transferredData.Clear();
 
 					try {
 						if(currentAction != 4) {
@@ -2211,7 +2211,7 @@ namespace QbXml.Transactions {
 			if(null == requestLog) {
 				retVal = string.Empty;
 			} else {
-				retVal = HttpText.PA(requestLog.PA());
+				retVal = HttpText.PA(requestLog.ToArray());
 			}
 			return retVal;
 		}
@@ -2521,7 +2521,7 @@ namespace QbXml.Transactions {
 		/// Returns the response body collected in memory.
 		/// </summary>
 		public byte[] GetTransferredData() {
-			byte[] retVal = transferredData.PA();
+			byte[] retVal = transferredData.ToArray();
 			return retVal;
 		}
 
@@ -2529,7 +2529,7 @@ namespace QbXml.Transactions {
 		/// Returns the response headers received from the server.
 		/// </summary>
 		public string GetTransferredHeaders() {
-			string retVal = headerBuffer.Pv();
+			string retVal = headerBuffer.GetText();
 			return retVal;
 		}
 #endregion
@@ -2796,7 +2796,7 @@ namespace QbXml.Transactions {
 
 		public override void NJ(int direction, byte[] data) {
 			if(requestLog != null) {
-				requestLog.EC(data, 0, data.Length);
+				requestLog.Append(data, 0, data.Length);
 			}
 
 			base.NJ(direction, data);

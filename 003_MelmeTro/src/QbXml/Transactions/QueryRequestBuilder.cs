@@ -1580,7 +1580,7 @@ namespace QbXml.Transactions
                         // Copy in the open carrot.
                         this.buffer.Pw(new byte[] { this.openBracket });
                         this.buffer.Pu(HttpText.Pv(name));
-                        this.buffer.Pm(this.closeBracket);
+                        this.buffer.AppendByte(this.closeBracket);
                     }
                 }
                 else if (this.capturing)
@@ -1635,9 +1635,9 @@ namespace QbXml.Transactions
                             }
                         }
                     }
-                    this.buffer.Pm(this.openBracket);
+                    this.buffer.AppendByte(this.openBracket);
                     this.buffer.Pu(HttpText.Pv(name));
-                    this.buffer.Pm(this.closeBracket);
+                    this.buffer.AppendByte(this.closeBracket);
                 }
             }
             public void OnTextData(byte[] data)
@@ -1673,11 +1673,11 @@ namespace QbXml.Transactions
                 if (this.capturing)
                 {
                     // Copy in the open carrot.
-                    this.buffer.Pm(this.openBracket);
+                    this.buffer.AppendByte(this.openBracket);
                     // Copy the close slash.
-                    this.buffer.Pm(this.slash);
+                    this.buffer.AppendByte(this.slash);
                     this.buffer.Pu(HttpText.Pv(name));
-                    this.buffer.Pm(this.closeBracket);
+                    this.buffer.AppendByte(this.closeBracket);
 
                     if (this.MatchesRequestName(name))
                     {
@@ -1691,7 +1691,7 @@ namespace QbXml.Transactions
                         // One fragment is added per matched record, even when its ID is missing.
                         // In that case xmlFragments can hold more entries than listIds, but the
                         // pending error is thrown before the lists are used.
-                        this.xmlFragments.Add(this.buffer.Pv());
+                        this.xmlFragments.Add(this.buffer.GetText());
                         this.waitingForRecord = true;
                         this.capturing = false;
                     }
