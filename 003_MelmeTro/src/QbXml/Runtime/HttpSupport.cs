@@ -25,15 +25,7 @@ namespace QbXml.Transactions
             return this;
         }
 
-        public DataBuffer Pu(byte[] bytes)
-        {
-            return Append(bytes);
-        }
 
-        public void Pw(byte[] bytes)
-        {
-            Append(bytes);
-        }
 
         public void AppendByte(byte value)
         {

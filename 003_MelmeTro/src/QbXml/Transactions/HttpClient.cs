@@ -1330,7 +1330,7 @@ namespace QbXml.Transactions {
 			switch(responseState) {
 				case 1: {
 					if(data.Length > 0) {
-						headerBuffer.Append(data).Pu(Constants.ddv);
+						headerBuffer.Append(data).Append(Constants.ddv);
 						string line = HttpText.PO(data);
 						string headerName = HttpHeaderParser.fL(line);
 						string headerValue = HttpHeaderParser.fz(line);
@@ -1432,7 +1432,7 @@ namespace QbXml.Transactions {
 						}
 					} else if(transferMode == 4) {
 						if(data.Length > 0) {
-							headerBuffer.Append(data).Pu(Constants.ddv);
+							headerBuffer.Append(data).Append(Constants.ddv);
 
 							string line = HttpText.PO(data);
 							string headerName = HttpHeaderParser.fL(line);

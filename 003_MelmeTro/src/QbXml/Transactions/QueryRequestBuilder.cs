@@ -1578,8 +1578,8 @@ namespace QbXml.Transactions
                         this.captureName = false; // Simple logic for grabbing ParentRef's full name.
                         this.nameNeedsFullName = false;
                         // Copy in the open carrot.
-                        this.buffer.Pw(new byte[] { this.openBracket });
-                        this.buffer.Pu(HttpText.Pv(name));
+                        this.buffer.Append(new byte[] { this.openBracket });
+                        this.buffer.Append(HttpText.Pv(name));
                         this.buffer.AppendByte(this.closeBracket);
                     }
                 }
@@ -1636,7 +1636,7 @@ namespace QbXml.Transactions
                         }
                     }
                     this.buffer.AppendByte(this.openBracket);
-                    this.buffer.Pu(HttpText.Pv(name));
+                    this.buffer.Append(HttpText.Pv(name));
                     this.buffer.AppendByte(this.closeBracket);
                 }
             }
@@ -1644,7 +1644,7 @@ namespace QbXml.Transactions
             {
                 if (this.capturing)
                 {
-                    this.buffer.Pu(data);
+                    this.buffer.Append(data);
                 }
                 // A new listIds entry and its empty fullNames entry are always added together, so
                 // the two lists keep the same length and the same index for each record. Results
@@ -1676,7 +1676,7 @@ namespace QbXml.Transactions
                     this.buffer.AppendByte(this.openBracket);
                     // Copy the close slash.
                     this.buffer.AppendByte(this.slash);
-                    this.buffer.Pu(HttpText.Pv(name));
+                    this.buffer.Append(HttpText.Pv(name));
                     this.buffer.AppendByte(this.closeBracket);
 
                     if (this.MatchesRequestName(name))
