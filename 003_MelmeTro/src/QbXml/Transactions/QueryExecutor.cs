@@ -309,7 +309,7 @@ namespace QbXml.Transactions
 							try
 							{
 								newCommand = SqlCommand.Parse(newCmdText, true);
-								newCmdText = cacheDb.q(newCommand);
+								newCmdText = cacheDb.ToCacheSql(newCommand);
 							}
 							catch (System.Exception _ex)
 							{
@@ -320,11 +320,11 @@ namespace QbXml.Transactions
 						{
 							CommandBehavior eVb = ColumnLookup.BehaviorOf(MODE) | CommandBehavior.KeyInfo;
 
-							System.Data.IDataReader reader = cacheDb.K(newCmdText, eVb, P);
+							System.Data.IDataReader reader = cacheDb.ExecuteReader(newCmdText, eVb, P);
 
 							if (bAutoCache && (newCommand != null))
 							{
-								return new ReaderResult(cacheDb, reader, Session.QueryProcessorStore.K(newCommand, reader, P));
+								return new ReaderResult(cacheDb, reader, Session.QueryProcessorStore.CreateWriter(newCommand, reader, P));
 							}
 							else
 							{
@@ -334,7 +334,7 @@ namespace QbXml.Transactions
 						else
 						{
 							// The non-query branch runs against the unnormalized text.
-							REC[0] = cacheDb.h(Command.GetText(), P);
+							REC[0] = cacheDb.ExecuteNonQuery(Command.GetText(), P);
 
 							// flush db
 
@@ -872,7 +872,7 @@ namespace QbXml.Transactions
 
 			// query final statement and the temp / actual table name might be different. 
 			// ex: its possible that the server returns same data with "one" and "ONE" as tablenames..
-			string sQuery = bTempCache ? CMD.GetText() : DB.q(CMD);
+			string sQuery = bTempCache ? CMD.GetText() : DB.ToCacheSql(CMD);
 
 			// access only the required cache..
 			DB.Open();
@@ -909,12 +909,12 @@ namespace QbXml.Transactions
 				if (HasResultSet(CMD))
 				{
 					CommandBehavior eVT = ColumnLookup.BehaviorOf(MODE) | CommandBehavior.KeyInfo;
-					System.Data.IDataReader reader = DB.K(sQuery, eVT, PARAMS);
+					System.Data.IDataReader reader = DB.ExecuteReader(sQuery, eVT, PARAMS);
 					DataResult ds = new ReaderResult(DB, reader);
 					return ds;
 				}
 
-				REC[0] = DB.h(sQuery, PARAMS);
+				REC[0] = DB.ExecuteNonQuery(sQuery, PARAMS);
 
 				// flush db
 				DB.Flush();
@@ -1001,7 +1001,7 @@ namespace QbXml.Transactions
 				string sTableName = Command.GetInternalQuery().Table;
 
 				// execute the final..
-				IDataReader reader = cacheDb.K(Command.GetInternalQuery().Sql, CommandBehavior.KeyInfo, Parameters);
+				IDataReader reader = cacheDb.ExecuteReader(Command.GetInternalQuery().Sql, CommandBehavior.KeyInfo, Parameters);
 
 				//get columninfo of this table
 
@@ -1046,7 +1046,7 @@ namespace QbXml.Transactions
 				// reaches the cleanup below.
 				if (cacheDb != null)
 				{
-					IDataReader reader = cacheDb.K(Command.GetDesignTimeSchemaQuery().Sql, CommandBehavior.Default, Parameters);
+					IDataReader reader = cacheDb.ExecuteReader(Command.GetDesignTimeSchemaQuery().Sql, CommandBehavior.Default, Parameters);
 
 					ReaderResult result = new ReaderResult(cacheDb, reader);
 					result.SetCloseDatabase(false);

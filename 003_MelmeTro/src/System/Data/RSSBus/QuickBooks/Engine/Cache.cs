@@ -40,12 +40,12 @@ namespace QbXml.Transactions
 		public void Eb() { }
 		public void Ev() { }
 
-		public IDataReader K(string sql, CommandBehavior behavior, AttributeList<ColumnInfo> parameters) { throw NotAvailable(); }
+		public IDataReader ExecuteReader(string sql, CommandBehavior behavior, AttributeList<ColumnInfo> parameters) { throw NotAvailable(); }
 		public IDataReader N(string sql, CommandBehavior behavior, AttributeList<ColumnInfo> parameters) { throw NotAvailable(); }
-		public object K(SqlCommand command, IDataReader reader, AttributeList<ColumnInfo> parameters) { throw NotAvailable(); }
-		public int h(string sql, AttributeList<ColumnInfo> parameters) { throw NotAvailable(); }
+		public object CreateWriter(SqlCommand command, IDataReader reader, AttributeList<ColumnInfo> parameters) { throw NotAvailable(); }
+		public int ExecuteNonQuery(string sql, AttributeList<ColumnInfo> parameters) { throw NotAvailable(); }
 		public void h(string table, bool isProcedure, AttributeList<RSBItem> columns) { throw NotAvailable(); }
-		public string q(SqlCommand command) { throw NotAvailable(); }
+		public string ToCacheSql(SqlCommand command) { throw NotAvailable(); }
 		public bool TableExists(string table) { return false; }
 		public void TruncateTable(string table) { throw NotAvailable(); }
 		public void PrepareTable(string table, CacheSchema schema, bool alterSchema, bool autoCommit) { throw NotAvailable(); }
