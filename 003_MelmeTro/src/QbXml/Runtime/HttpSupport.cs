@@ -7,8 +7,8 @@ using System.Text;
 namespace QbXml.Transactions
 {
     /// <summary>
-    /// Growable byte buffer: Pt clears, Pf/Pu/Pw append bytes, Pm one byte, EC a slice; PA gives
-    /// the bytes and Pv the text.
+    /// Growable byte buffer: Clear clears, Append appends bytes or a slice, AppendByte one byte;
+    /// ToArray gives the bytes and GetText the text.
     /// </summary>
     internal sealed class DataBuffer
     {
@@ -24,8 +24,6 @@ namespace QbXml.Transactions
             data.Write(bytes, 0, bytes.Length);
             return this;
         }
-
-
 
         public void AppendByte(byte value)
         {
@@ -49,7 +47,7 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// Output of the decompressor: EP appends, Ps gives the bytes, Pv clears.
+    /// Output of the decompressor: Append appends, ToArray gives the bytes, Clear clears.
     /// </summary>
     internal sealed class OutputBuffer
     {
@@ -454,11 +452,10 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// Proxy settings: server (Pm/PN), port (Ph/PE), user (PA/Pw), password (Pu/PK), auth
-    /// scheme (Pf/fL: 0 basic, 1 digest, 3 none, 4 NTLM, 5 negotiate), explicit
-    /// Proxy-Authorization (PP/fz), SSL mode (Pt/Pi: 0 automatic, 1 always, 2 never,
-    /// 3 tunnel) and PO, whether to take the proxy from the system. K holds the computed
-    /// Proxy-Authorization value.
+    /// Proxy settings: server, port, user, password, auth scheme (0 basic, 1 digest, 3 none,
+    /// 4 NTLM, 5 negotiate), explicit Proxy-Authorization, SSL mode (0 automatic, 1 always,
+    /// 2 never, 3 tunnel) and GetAutoDetect, whether to take the proxy from the system.
+    /// ComputedAuthorization holds the computed Proxy-Authorization value.
     /// </summary>
     internal sealed class ProxySettings
     {
@@ -512,9 +509,9 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// Firewall (tunnel) settings: host (RD/Ru), port (Rq/Rm), type (Rg/Rt: 0 none,
-    /// 1 HTTP CONNECT tunnel), user (Rx/RA) and password (Ry/Rh). Rz tells whether the system
-    /// proxy is used; RL whether a tunnel is being set up.
+    /// Firewall (tunnel) settings: host, port, tunnel type (0 none, 1 HTTP CONNECT tunnel),
+    /// user and password. UsesSystemProxy tells whether the system proxy is used; IsBusy
+    /// whether a tunnel is being set up.
     /// </summary>
     internal sealed class FirewallTunnel
     {
