@@ -2326,7 +2326,7 @@ internal  void RefreshDesignTimeCache() {
             for(;e.MoveNext();) {
                 string name = e.get_Current();
                 AttributeList<RSBItem> columns = this.GetSchemaItems(name);
-                DesignTimeStore.h(name,false,columns);
+                DesignTimeStore.SaveColumns(name,false,columns);
             }
         }
         names = new AttributeList<string>();
@@ -2341,7 +2341,7 @@ internal  void RefreshDesignTimeCache() {
             for(;e.MoveNext();) {
                 string name = e.get_Current();
                 AttributeList<RSBItem> columns = this.GetSchemaItems(name);
-                DesignTimeStore.h(name,true,columns);
+                DesignTimeStore.SaveColumns(name,true,columns);
             }
         }
 
@@ -2351,7 +2351,7 @@ internal  void RefreshDesignTimeCache() {
                 RSBItem table = e.get_Current();
                 string name = table.GetAttr(CacheKeyUtil.TableNameAttr);
                 AttributeList<RSBItem> inputs = this.GetTableInputItems(name);
-                DesignTimeStore.b(name,inputs);
+                DesignTimeStore.SaveInputs(name,inputs);
             }
         }
     }

@@ -522,7 +522,7 @@ namespace QbXml.Transactions
 					catch (System.Exception _ex)
 					{
 						Session.WriteCacheEnd(tableName, false);
-						cache.A(false);
+						cache.Finish(false);
 					}
 				}
 				else
@@ -542,7 +542,7 @@ namespace QbXml.Transactions
 				void OnCompleteCached(bool success)
 				{
 					Session.WriteCacheEnd(tableName, success);
-					cache.A(success);
+					cache.Finish(success);
 				}
 
 			}
@@ -629,7 +629,7 @@ namespace QbXml.Transactions
 
 				while (rows.Read())
 				{
-					DB.b((CacheRow)rows);
+					DB.DeleteRow((CacheRow)rows);
 					// Only rows whose removal affected records are counted and logged.
 					if (DB.RowsAffected() > 0)
 					{
@@ -640,7 +640,7 @@ namespace QbXml.Transactions
 						nCount++;
 					}
 				}
-				DB.A(true);	// flush cache
+				DB.Finish(true);	// flush cache
 
 				// save tableinfo..
 				if (bSave)
@@ -653,7 +653,7 @@ namespace QbXml.Transactions
 			}
 			catch (System.Exception E_)
 			{
-				DB.A(false);	// flush cache
+				DB.Finish(false);	// flush cache
 
 				// save tableinfo..
 				if (bSave)
@@ -769,7 +769,7 @@ namespace QbXml.Transactions
 					Session.WriteCacheEnd(Q, true);
 				}
 
-				DB.A(true);	// flush cache
+				DB.Finish(true);	// flush cache
 				REC[0] = nCount;
 			}
 			catch (System.Exception E_)
@@ -780,7 +780,7 @@ namespace QbXml.Transactions
 					Session.WriteCacheEnd(Q, false);
 				}
 
-				DB.A(false);	// flush cache
+				DB.Finish(false);	// flush cache
 
 				// A partial update is reported in the error, e.g. "... Cache update affected: 42."
 				if ((nCount > 0) && (SIR.AutoCommit))

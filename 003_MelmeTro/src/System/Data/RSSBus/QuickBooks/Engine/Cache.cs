@@ -35,7 +35,7 @@ namespace QbXml.Transactions
 		public void Open() { }
 		public void Flush() { }
 		public void Close() { }
-		public void A(bool commit) { }
+		public void Finish(bool commit) { }
 		public bool EC() { return false; }
 		public void Eb() { }
 		public void Ev() { }
@@ -44,15 +44,15 @@ namespace QbXml.Transactions
 		public IDataReader N(string sql, CommandBehavior behavior, AttributeList<ColumnInfo> parameters) { throw NotAvailable(); }
 		public object CreateWriter(SqlCommand command, IDataReader reader, AttributeList<ColumnInfo> parameters) { throw NotAvailable(); }
 		public int ExecuteNonQuery(string sql, AttributeList<ColumnInfo> parameters) { throw NotAvailable(); }
-		public void h(string table, bool isProcedure, AttributeList<RSBItem> columns) { throw NotAvailable(); }
+		public void SaveColumns(string table, bool isProcedure, AttributeList<RSBItem> columns) { throw NotAvailable(); }
 		public string ToCacheSql(SqlCommand command) { throw NotAvailable(); }
 		public bool TableExists(string table) { return false; }
 		public void TruncateTable(string table) { throw NotAvailable(); }
 		public void PrepareTable(string table, CacheSchema schema, bool alterSchema, bool autoCommit) { throw NotAvailable(); }
 		public void InsertRow(CacheRow row) { throw NotAvailable(); }
 		public void C(CacheRow row) { throw NotAvailable(); }
-		public void b(CacheRow row) { throw NotAvailable(); }
-		public void b(string table, AttributeList<RSBItem> inputs) { throw NotAvailable(); }
+		public void DeleteRow(CacheRow row) { throw NotAvailable(); }
+		public void SaveInputs(string table, AttributeList<RSBItem> inputs) { throw NotAvailable(); }
 		public int RowsAffected() { return 0; }
 		public void RenameTable(string table, string newName) { throw NotAvailable(); }
 
