@@ -143,9 +143,9 @@ namespace QbXml.Transactions
             {
                 string request = "CONNECT " + host + ":" + port + " HTTP/1.1" + Constants.i + "Host: " + host + ":" + port + Constants.i;
                 if (dyu.GetUser().Length > 0)
-                    request += "Proxy-Authorization: Basic " + HttpText.iA(1, dyu.GetUser() + Constants.w + dyu.GetPassword()) + Constants.i;
+                    request += "Proxy-Authorization: Basic " + HttpText.ToBase64(1, dyu.GetUser() + Constants.w + dyu.GetPassword()) + Constants.i;
                 request += Constants.i;
-                byte[] bytes = HttpText.Ps(request);
+                byte[] bytes = HttpText.GetBytes(request);
                 stream.Write(bytes, 0, bytes.Length);
                 string status = RO();
                 if (status.Split(' ').Length < 2 || !status.Split(' ')[1].StartsWith("2"))
@@ -202,7 +202,7 @@ namespace QbXml.Transactions
             if (stream == null)
                 throw new QbException(151, "Not connected.");
             stream.Write(buffer, offset, count);
-            NJ(0, HttpText.EA(buffer, offset, count));
+            NJ(0, HttpText.CopyBytes(buffer, offset, count));
         }
 
         public override void RD(byte[] data)
@@ -271,7 +271,7 @@ namespace QbXml.Transactions
                 string text = RO();
                 if (!Ry() && text.Length == 0)
                     return;
-                ProcessResponseData(HttpText.Ps(text), true);
+                ProcessResponseData(HttpText.GetBytes(text), true);
                 return;
             }
             int max = dyo.MaxRead > 0 ? dyo.MaxRead : (int)RL();
@@ -401,7 +401,7 @@ namespace QbXml.Transactions
         /// <summary>Reports count bytes of buffer as transferred.</summary>
         public void m(int direction, long total, byte[] buffer, int offset, int count)
         {
-            Ew(direction, total, HttpText.EA(buffer, offset, count));
+            Ew(direction, total, HttpText.CopyBytes(buffer, offset, count));
         }
 
         /// <summary>
@@ -473,7 +473,7 @@ namespace QbXml.Transactions
         public void wL(string url) { Post(url); }
         public void wx(string url) { Get(url); }
         public byte[] fm() { return GetTransferredData(); }
-        public string ft() { return HttpText.PA(GetTransferredData()); }
+        public string ft() { return HttpText.GetString(GetTransferredData()); }
         public string Rx() { return GetTransferredHeaders(); }
         public void RL(string contentType) { SetContentType(contentType); }
         public void ff(string accept) { SetAccept(accept); }

@@ -42,7 +42,7 @@ namespace QbXml.Transactions
 
         public string GetText()
         {
-            return HttpText.PA(data.ToArray());
+            return HttpText.GetString(data.ToArray());
         }
     }
 

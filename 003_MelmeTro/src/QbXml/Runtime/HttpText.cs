@@ -11,7 +11,7 @@ namespace QbXml.Transactions
     internal static class HttpText
     {
         /// <summary>Substring from start up to (not including) end, clipped to the text.</summary>
-        public static string ED(string text, int start, int end)
+        public static string Slice(string text, int start, int end)
         {
             if (text == null)
                 return "";
@@ -25,7 +25,7 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Substring from start to the end of the text.</summary>
-        public static string iL(string text, int start)
+        public static string Slice(string text, int start)
         {
             if (text == null || start >= text.Length)
                 return "";
@@ -33,65 +33,65 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Equal, ignoring case; null equals only null.</summary>
-        public static bool iz(string a, string b)
+        public static bool EqualsIgnoreCase(string a, string b)
         {
             if (a == null || b == null)
                 return a == b;
             return String.Compare(a, b, StringComparison.OrdinalIgnoreCase) == 0;
         }
 
-        public static bool iz(object a, string b)
+        public static bool EqualsIgnoreCase(object a, string b)
         {
-            return iz(a == null ? null : a.ToString(), b);
+            return EqualsIgnoreCase(a == null ? null : a.ToString(), b);
         }
 
         /// <summary>Null or empty.</summary>
-        public static bool Px(string text)
+        public static bool IsNullOrEmpty(string text)
         {
             return text == null || text.Length == 0;
         }
 
         /// <summary>UTF-8 bytes of the text.</summary>
-        public static byte[] Ps(string text)
+        public static byte[] GetBytes(string text)
         {
             return Encoding.UTF8.GetBytes(text == null ? "" : text);
         }
 
         /// <summary>The text, usable as text or as its UTF-8 bytes.</summary>
-        public static TextBytes Pv(string text)
+        public static TextBytes ToTextBytes(string text)
         {
             return new TextBytes(text);
         }
 
         public static byte[] fz(string text)
         {
-            return Ps(text);
+            return GetBytes(text);
         }
 
         /// <summary>Copy of the bytes (an empty array for null).</summary>
-        public static byte[] fz(byte[] data)
+        public static byte[] CopyBytes(byte[] data)
         {
             return data == null ? new byte[0] : (byte[])data.Clone();
         }
 
         /// <summary>Text of UTF-8 bytes.</summary>
-        public static string PA(byte[] data)
+        public static string GetString(byte[] data)
         {
             return data == null ? "" : Encoding.UTF8.GetString(data);
         }
 
         public static string PO(byte[] data)
         {
-            return PA(data);
+            return GetString(data);
         }
 
-        public static string Eq(byte[] data, int start, int count)
+        public static string GetString(byte[] data, int start, int count)
         {
             return Encoding.UTF8.GetString(data, start, count);
         }
 
         /// <summary>Copy of count bytes from start.</summary>
-        public static byte[] EA(byte[] data, int start, int count)
+        public static byte[] CopyBytes(byte[] data, int start, int count)
         {
             byte[] copy = new byte[count];
             Array.Copy(data, start, copy, 0, count);
@@ -101,36 +101,36 @@ namespace QbXml.Transactions
         /// <summary>Text of count bytes from start.</summary>
         public static string Ey(byte[] data, int start, int count)
         {
-            return Eq(data, start, count);
+            return GetString(data, start, count);
         }
 
         /// <summary>Decodes Base64 bytes.</summary>
-        public static byte[] PE(byte[] data)
+        public static byte[] FromBase64(byte[] data)
         {
             return Convert.FromBase64String(Encoding.ASCII.GetString(data).Trim());
         }
 
         /// <summary>Base64 of the UTF-8 text (kind 1 is the only kind used).</summary>
-        public static string iA(int kind, string text)
+        public static string ToBase64(int kind, string text)
         {
-            return Convert.ToBase64String(Ps(text));
+            return Convert.ToBase64String(GetBytes(text));
         }
 
         /// <summary>Integer in the text; anything else gives 0.</summary>
-        public static int PK(string text)
+        public static int ParseInt(string text)
         {
             int value;
             return int.TryParse(text == null ? "" : text.Trim(), out value) ? value : 0;
         }
 
         /// <summary>Hexadecimal form of a number (chunk sizes).</summary>
-        public static string PC(int value)
+        public static string ToHex(int value)
         {
             return value.ToString("X");
         }
 
         /// <summary>Splits on the separator, optionally dropping empty and trimming parts.</summary>
-        public static string[] EJ(string text, string separator, bool removeEmpty)
+        public static string[] Split(string text, string separator, bool removeEmpty)
         {
             string[] parts = (text == null ? "" : text).Split(new string[] { separator }, removeEmpty ? StringSplitOptions.RemoveEmptyEntries : StringSplitOptions.None);
             if (removeEmpty)
@@ -142,13 +142,13 @@ namespace QbXml.Transactions
         }
 
         /// <summary>URL-decoded text (user names and passwords taken from a URL).</summary>
-        public static string fx(string text)
+        public static string UrlDecode(string text)
         {
             return text == null ? "" : Uri.UnescapeDataString(text);
         }
 
         /// <summary>The value as count big-endian bytes.</summary>
-        public static byte[] @is(int value, int count)
+        public static byte[] ToBigEndian(int value, int count)
         {
             byte[] bytes = new byte[count];
             for (int i = count - 1; i >= 0; i--)
@@ -162,7 +162,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// Transforms bytes: kind 8 gives lower-case hex text, 6 the MD5 digest, 2 the SHA-1 digest.
         /// </summary>
-        public static byte[] iO(int kind, byte[] data)
+        public static byte[] Transform(int kind, byte[] data)
         {
             switch (kind)
             {
@@ -185,7 +185,7 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Same bytes.</summary>
-        public static bool ib(byte[] a, byte[] b)
+        public static bool BytesEqual(byte[] a, byte[] b)
         {
             if (a == null || b == null)
                 return a == b;
@@ -200,9 +200,9 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Kind 9: XML text with its character references decoded.</summary>
-        public static byte[] im(int kind, byte[] data)
+        public static byte[] DecodeXmlEntities(int kind, byte[] data)
         {
-            return Ps(XmlTextCodec.Unescape(PA(data)));
+            return GetBytes(XmlTextCodec.Unescape(GetString(data)));
         }
     }
 }

@@ -278,7 +278,7 @@ namespace QbXml.Transactions
     {
         public byte[] PK(string text)
         {
-            return HttpText.Ps(text);
+            return HttpText.GetBytes(text);
         }
     }
 

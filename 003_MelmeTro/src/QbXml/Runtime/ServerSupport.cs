@@ -139,7 +139,7 @@ namespace QbXml.Transactions
 
         public void uE(byte[] data)
         {
-            text = HttpText.PA(data);
+            text = HttpText.GetString(data);
         }
 
         public string Pq()
@@ -337,7 +337,7 @@ namespace QbXml.Transactions
 
         public static implicit operator byte[](TextBytes value)
         {
-            return HttpText.Ps(value.text);
+            return HttpText.GetBytes(value.text);
         }
     }
 }

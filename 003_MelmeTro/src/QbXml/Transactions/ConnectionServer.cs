@@ -366,12 +366,12 @@ namespace QbXml.Transactions
 		{
 			try
 			{
-				if (!HttpText.Px(this.ig()))
+				if (!HttpText.IsNullOrEmpty(this.ig()))
 				{
 					// An invalid culture name leaves the worker thread with its current culture.
 					Thread.CurrentThread.CurrentUICulture = new CultureInfo(this.ig());
 				}
-				if (!HttpText.Px(this.iq()))
+				if (!HttpText.IsNullOrEmpty(this.iq()))
 				{
 					Thread.CurrentThread.CurrentCulture = new CultureInfo(this.iq());
 				}

@@ -225,17 +225,17 @@ namespace QbXml.Transactions
 					if (hourPos != -1)
 					{
 						// "PT2H15M" gives hours 2 and minutes 15, so Value is 135.
-						hours = int.Parse(HttpText.ED(text, timePos + 1, hourPos));
+						hours = int.Parse(HttpText.Slice(text, timePos + 1, hourPos));
 						if (minutePos != -1)
 						{
-							minutes = int.Parse(HttpText.ED(text, hourPos + 1, minutePos));
+							minutes = int.Parse(HttpText.Slice(text, hourPos + 1, minutePos));
 						}
 					}
 					else
 					{
 						// With no "H", minutes alone are read between "T" and "M"; a missing "M"
 						// makes the parse fail and report code 110.
-						minutes = int.Parse(HttpText.ED(text, timePos + 1, minutePos));
+						minutes = int.Parse(HttpText.Slice(text, timePos + 1, minutePos));
 					}
 					this.Value = (60 * hours + minutes) * sign;
 				}
@@ -308,7 +308,7 @@ namespace QbXml.Transactions
 			if (text[0] == '-')
 			{
 				sign = -1;
-				text = HttpText.iL(text, 1);
+				text = HttpText.Slice(text, 1);
 			}
 			int colon = text.IndexOf(':');
 			if (colon == -1)
@@ -316,10 +316,10 @@ namespace QbXml.Transactions
 				throw new QbStatusException(110, "This property must be in the format hours:minutes. The colon is required.");
 			}
 			// "2:30" gives 150 minutes; "-2:30" gives -150 since the sign was removed first.
-			hours = int.Parse(HttpText.ED(text, 0, colon));
+			hours = int.Parse(HttpText.Slice(text, 0, colon));
 			if (colon + 1 < text.Length)
 			{
-				minutes = int.Parse(HttpText.iL(text, colon + 1));
+				minutes = int.Parse(HttpText.Slice(text, colon + 1));
 			}
 			else
 			{
@@ -338,7 +338,7 @@ namespace QbXml.Transactions
 			if (text[0] == '-')
 			{
 				sign = -1;
-				text = HttpText.iL(text, 1);
+				text = HttpText.Slice(text, 1);
 			}
 			int dot = text.IndexOf('.');
 			if (dot == -1)
@@ -347,8 +347,8 @@ namespace QbXml.Transactions
 			}
 			else
 			{
-				hours = int.Parse(HttpText.ED(text, 0, dot));
-				string fraction = HttpText.iL(text, dot + 1);
+				hours = int.Parse(HttpText.Slice(text, 0, dot));
+				string fraction = HttpText.Slice(text, dot + 1);
 				minutes = int.Parse(fraction) / System.Math.Pow(10.0, fraction.Length);
 			}
 			// A second shrink for fractions that still reach 1.0 or more; for "1.5" the fraction
@@ -720,7 +720,7 @@ namespace QbXml.Transactions
 				{
 					// The offset 8 is the length of "<ListID>"; the 10 below is the length of
 					// "<FullName>".
-					this.listId = HttpText.ED(text, start + 8, end);
+					this.listId = HttpText.Slice(text, start + 8, end);
 				}
 			}
 			start = text.IndexOf("<FullName>");
@@ -731,7 +731,7 @@ namespace QbXml.Transactions
 				{
 					// Only the full name is unescaped here and escaped on output; the list id is
 					// copied as is.
-					this.fullName = XmlTextCodec.Unescape(HttpText.ED(text, start + 10, end));
+					this.fullName = XmlTextCodec.Unescape(HttpText.Slice(text, start + 10, end));
 				}
 			}
 		}

@@ -277,10 +277,10 @@ namespace QbXml.Transactions {
 				int eq_ind = curProxy.IndexOf("=");
 				int colon_ind = curProxy.IndexOf(":");
 				if(eq_ind < 0 && colon_ind > -1 && !scheme.Equals("socks")) {
-					retVal = HttpText.ED(curProxy, 0, colon_ind);
+					retVal = HttpText.Slice(curProxy, 0, colon_ind);
 					break;
 				} else if(colon_ind > -1 && curProxy.StartsWith(scheme + "=")) {
-					retVal = HttpText.ED(curProxy, eq_ind + 1, colon_ind);
+					retVal = HttpText.Slice(curProxy, eq_ind + 1, colon_ind);
 					break;
 				}
 			}
@@ -300,7 +300,7 @@ namespace QbXml.Transactions {
 				int colon_ind = curProxy.IndexOf(":");
 				if(colon_ind > -1 && (eq_ind < 0 && !scheme.Equals("socks") || curProxy.StartsWith(scheme + "="))) {
 					// int.Parse throws on a non-numeric port; that error is not caught here.
-					return int.Parse(HttpText.iL(curProxy, colon_ind + 1));
+					return int.Parse(HttpText.Slice(curProxy, colon_ind + 1));
 				}
 			}
 			return firstPort;
@@ -336,8 +336,8 @@ namespace QbXml.Transactions {
 				throw new QbException(152, @"No server specified in URL.");
 			}
 
-			if(!HttpText.iz(urlScheme, httpSchemeName)) {
-				if(!HttpText.iz(urlScheme, httpsSchemeName)) {
+			if(!HttpText.EqualsIgnoreCase(urlScheme, httpSchemeName)) {
+				if(!HttpText.EqualsIgnoreCase(urlScheme, httpsSchemeName)) {
 					throw new QbException(153, @"Specified URLScheme (" + urlScheme + @") is invalid.");
 				} else if(!base.b) {
 					throw new QbException(153, @"Specified URLScheme (" + urlScheme + @") is invalid: this edition does not support SSL URLs.");
@@ -348,7 +348,7 @@ namespace QbXml.Transactions {
 				SetProxyFromUrl(urlScheme);
 			}
 
-			if(proxy.GetServer().Length > 0 && proxy.GetEffectiveSsl(HttpText.iz(urlScheme, httpsSchemeName)) != 3) {
+			if(proxy.GetServer().Length > 0 && proxy.GetEffectiveSsl(HttpText.EqualsIgnoreCase(urlScheme, httpsSchemeName)) != 3) {
 				RA(proxy.GetServer());
 				RO(proxy.GetPort());
 			} else {
@@ -358,16 +358,16 @@ namespace QbXml.Transactions {
 
 			// Only http and https (https only when SSL is supported) are accepted; anything else
 			// throws 153.
-			if(HttpText.iz(urlScheme, httpSchemeName)) {
+			if(HttpText.EqualsIgnoreCase(urlScheme, httpSchemeName)) {
 				RN(3);
-			} else if(base.b && HttpText.iz(urlScheme, httpsSchemeName)) {
+			} else if(base.b && HttpText.EqualsIgnoreCase(urlScheme, httpsSchemeName)) {
 				RN(1);
 			} else {
 				throw new QbException(153, @"Specified URLScheme is invalid.");
 			}
 
 			if(proxy.GetServer().Length > 0) {
-				switch(proxy.GetEffectiveSsl(HttpText.iz(urlScheme, httpsSchemeName))) {
+				switch(proxy.GetEffectiveSsl(HttpText.EqualsIgnoreCase(urlScheme, httpsSchemeName))) {
 					case 1: {
 						RN(1);
 						break;
@@ -442,8 +442,8 @@ namespace QbXml.Transactions {
 				headers.Append(@" HTTP/" + httpVersion + Constants.i);
 			}
 			// A Host header supplied in OtherHeaders is detected only when it is the first line.
-			string headerStart = (otherHeaders.Length > 4) ? HttpText.ED(otherHeaders, 0, 5) : @"";
-			bool hasHost = HttpText.iz(headerStart, "host:");
+			string headerStart = (otherHeaders.Length > 4) ? HttpText.Slice(otherHeaders, 0, 5) : @"";
+			bool hasHost = HttpText.EqualsIgnoreCase(headerStart, "host:");
 			if(!hasHost && !absoluteUri) {
 				headers.Append(@"Host: " + urlHost);
 				if(!defaultPortUsed) {
@@ -839,7 +839,7 @@ namespace QbXml.Transactions {
 									transferredData.Append(buffer, 0, read);
 								}
 
-								this.Ew(1, bytesTransferred, HttpText.EA(buffer, 0, read));
+								this.Ew(1, bytesTransferred, HttpText.CopyBytes(buffer, 0, read));
 							} else if(bodyMode == 2) {
 								try {
 									this.v(buffer, 0, read, Constants.ddq);
@@ -981,7 +981,7 @@ namespace QbXml.Transactions {
 
 				while( (read = source.Read(buffer, 0, buffer.Length)) > 0) {
 					if(useChunkedEncoding) {
-						base.iK(HttpText.PC(read) + Constants.i, 1);
+						base.iK(HttpText.ToHex(read) + Constants.i, 1);
 					}
 					this.v(buffer, 0, read, 2);
 					if(useChunkedEncoding) {
@@ -1022,7 +1022,7 @@ namespace QbXml.Transactions {
 				Tokenizer tokens = new Tokenizer(line);
 				tokens.NextToken();
 				string code = tokens.NextToken();
-				return HttpText.iL(line, line.IndexOf(code) + code.Length + 1);
+				return HttpText.Slice(line, line.IndexOf(code) + code.Length + 1);
 			} catch(Exception) {
 			}
 
@@ -1068,7 +1068,7 @@ namespace QbXml.Transactions {
 
 				// A send error is raised only when no status line arrived; if the server answered,
 				// its status is checked instead.
-				if(null != error && HttpText.Px(statusLine)) {
+				if(null != error && HttpText.IsNullOrEmpty(statusLine)) {
 					throw new QbException(error);
 				}
 
@@ -1122,7 +1122,7 @@ namespace QbXml.Transactions {
 					}
 					eeh = null;
 				}
-				string message = @"HTTP protocol error. " + HttpText.iL(statusLine, statusLine.IndexOf(' ') + 1) + @".";
+				string message = @"HTTP protocol error. " + HttpText.Slice(statusLine, statusLine.IndexOf(' ') + 1) + @".";
 				throw new QbException(151, message);
 			}
 		}
@@ -1185,7 +1185,7 @@ namespace QbXml.Transactions {
 					end--; //exclude trailing "
 				}
 			}
-			return HttpText.ED(header, start, end);
+			return HttpText.Slice(header, start, end);
 		}
 
 		/// <summary>
@@ -1223,7 +1223,7 @@ namespace QbXml.Transactions {
 				// neither is offered, qop is left empty and the legacy digest form without
 				// nc/cnonce is used.
 				if(digestQop.Length > 0) {
-					String[] qopValues = HttpText.EJ(digestQop, ",", true);
+					String[] qopValues = HttpText.Split(digestQop, ",", true);
 					digestQop = "";
 					for(int i = 0; i < qopValues.Length; ++i) {
 						if(qopValues[i].Equals("auth") || qopValues[i].Equals("auth-int")) {
@@ -1317,7 +1317,7 @@ namespace QbXml.Transactions {
 				if(end == -1) {
 					end = value.Length;
 				}
-				returnedContentType = HttpText.ED(value, 0, end);
+				returnedContentType = HttpText.Slice(value, 0, end);
 			} else if(name.StartsWith(@"set-cookie")) {
 				Cookie cookie = Cookie.RP(value);
 				if(null != cookie) {
@@ -1413,7 +1413,7 @@ namespace QbXml.Transactions {
 								string sizeText = HttpText.PO(data).Trim();
 								int extensionIndex = sizeText.IndexOf(";");
 								if(extensionIndex > 0) {
-									sizeText = HttpText.ED(sizeText, 0, extensionIndex);
+									sizeText = HttpText.Slice(sizeText, 0, extensionIndex);
 								}
 								remainingLength = ParseLength(sizeText, 16);
 								if(remainingLength == 0) {
@@ -1699,7 +1699,7 @@ namespace QbXml.Transactions {
 						string[] allowedUserNames = new string[] {user};
 						string[] allowedPasswords = new string[] {password};
 						SplitUrl(redirectLocation, allowedProtocols, allowedHosts, allowedPaths, allowedUserNames, allowedPasswords, allowedPorts, true);
-						redirectOK = HttpText.iz(urlScheme, allowedProtocols[0]);
+						redirectOK = HttpText.EqualsIgnoreCase(urlScheme, allowedProtocols[0]);
 						break;
 					}
 					default: {
@@ -1758,7 +1758,7 @@ namespace QbXml.Transactions {
 								HttpHeader connectionHeader = HttpHeaderParser.im(requestHeaders, @"Proxy-Connection");
 								// The proxy can ask to close the connection during the handshake;
 								// then the next round must reconnect.
-								closeConnection[0] = (connectionHeader != null && HttpText.iz(connectionHeader.RD(), @"close"));
+								closeConnection[0] = (connectionHeader != null && HttpText.EqualsIgnoreCase(connectionHeader.RD(), @"close"));
 							} else {
 								if(!(authorization.Length != 0 && authToken.Length == 0)) {
 									NO(null);
@@ -1948,7 +1948,7 @@ namespace QbXml.Transactions {
 				if(isRedirect) {
 					// An identical redirect target would loop forever, so it is rejected unless
 					// allowed.
-					if(!allowIdenticalRedirectUrl && HttpText.iz(address, url)) {//check for identical redirects
+					if(!allowIdenticalRedirectUrl && HttpText.EqualsIgnoreCase(address, url)) {//check for identical redirects
 						Nb(false, false);
 						string message = @"Attempting to redirect to identical URL.  Aborting connection.";
 						throw new QbException(151, message);
@@ -1973,8 +1973,8 @@ namespace QbXml.Transactions {
 				SplitUrl(address, prot, host, tmpstr, uname, pword, tmpint, isRedirect);
 				urlPath = tmpstr[0];
 
-				bool keepConnection = (HttpText.iz(urlScheme, prot[0])
-				                       && HttpText.iz(urlHost, host[0]) && urlPort == tmpint[0]);
+				bool keepConnection = (HttpText.EqualsIgnoreCase(urlScheme, prot[0])
+				                       && HttpText.EqualsIgnoreCase(urlHost, host[0]) && urlPort == tmpint[0]);
 
 				if(false == keepConnection) {
 					Nb(false, false);
@@ -2008,7 +2008,7 @@ namespace QbXml.Transactions {
 				// Temporary cookies are dropped only when a user-set URL moves to another host or
 				// port, never on a redirect.
 				if(false == isRedirect) {
-					if(urlPort != oldport || !HttpText.iz(urlHost, oldhost)) {
+					if(urlPort != oldport || !HttpText.EqualsIgnoreCase(urlHost, oldhost)) {
 						ClearTemporaryCookies(); //clear temporary cookies
 					}
 				}
@@ -2030,28 +2030,28 @@ namespace QbXml.Transactions {
 			int start1 = address.IndexOf(@"[");
 			if(start1 > -1) {
 				int end1 = address.IndexOf(@"]", start1);
-				bracketHost = HttpText.ED(address, start1, end1 + 1);
-				address = HttpText.ED(address, 0, start1) + HttpText.iL(address, end1 + 1);
+				bracketHost = HttpText.Slice(address, start1, end1 + 1);
+				address = HttpText.Slice(address, 0, start1) + HttpText.Slice(address, end1 + 1);
 			}
 
 			// The query is split off before the path so "?" never becomes part of the encoded
 			// path.
 			int start = address.IndexOf(@"?");
 			if(start > -1) {
-				fragment = HttpText.iL(address, start + 1);
-				address = HttpText.ED(address, 0, start);
+				fragment = HttpText.Slice(address, start + 1);
+				address = HttpText.Slice(address, 0, start);
 			}
 
 			start = address.IndexOf(@"://");
 			if(start > -1) {
-				string prot = scheme[0] = HttpText.ED(address, 0, start);
-				if(HttpText.iz(prot, httpSchemeName)) {
+				string prot = scheme[0] = HttpText.Slice(address, 0, start);
+				if(HttpText.EqualsIgnoreCase(prot, httpSchemeName)) {
 					port[0] = 80;
-				} else if(HttpText.iz(prot, httpsSchemeName)) {
+				} else if(HttpText.EqualsIgnoreCase(prot, httpsSchemeName)) {
 					port[0] = 443;
 				}
 
-				address = HttpText.iL(address, start + 3); //Remove the protocol & slashes.
+				address = HttpText.Slice(address, start + 3); //Remove the protocol & slashes.
 				path[0] = "";
 			}
 
@@ -2062,7 +2062,7 @@ namespace QbXml.Transactions {
 					path[0] = address;
 				} else {
 					if(address[0] == '.' && address[1] == '/') {
-						address = HttpText.iL(address, 2);
+						address = HttpText.Slice(address, 2);
 					}
 
 					int len = path[0].Length;
@@ -2079,8 +2079,8 @@ namespace QbXml.Transactions {
 			} else {
 				start = address.IndexOf(@"/");
 				if(start > -1) {
-					path[0] = HttpText.iL(address, start);
-					address = HttpText.ED(address, 0, start);
+					path[0] = HttpText.Slice(address, start);
+					address = HttpText.Slice(address, 0, start);
 				}
 
 				start = address.IndexOf(@":");
@@ -2093,19 +2093,19 @@ namespace QbXml.Transactions {
 					}
 				}
 				if(start > -1) {
-					port[0] = Int32.Parse(HttpText.iL(address, start + 1));
-					address = HttpText.ED(address, 0, start);
+					port[0] = Int32.Parse(HttpText.Slice(address, start + 1));
+					address = HttpText.Slice(address, 0, start);
 				}
 
 				host[0] = address;
 				start = address.IndexOf(@"@");
 				if(start > -1) {
-					host[0] = HttpText.iL(address, start + 1);
-					address = HttpText.ED(address, 0, start);
+					host[0] = HttpText.Slice(address, start + 1);
+					address = HttpText.Slice(address, 0, start);
 					start = address.IndexOf(@":");
 					if(start > -1) {
-						userPassword[0] = HttpText.iL(address, start + 1);
-						address = HttpText.ED(address, 0, start);
+						userPassword[0] = HttpText.Slice(address, start + 1);
+						address = HttpText.Slice(address, 0, start);
 					}
 					userName[0] = address;
 				}
@@ -2140,9 +2140,9 @@ namespace QbXml.Transactions {
 		protected internal string EncodeUrlPart(string text, bool isQuery) {
 			urlEncoder.it('/', !isQuery);
 			urlEncoder.it('=', isQuery);
-			urlEncoder.fL(HttpText.Ps(text));
+			urlEncoder.fL(HttpText.GetBytes(text));
 			urlEncoder.PP();
-			string retVal = HttpText.PA(urlEncoder.Ph());
+			string retVal = HttpText.GetString(urlEncoder.Ph());
 			return retVal;
 		}
 
@@ -2175,7 +2175,7 @@ namespace QbXml.Transactions {
 		}
 
 		public void SetPostData(byte[] value) {
-			postData = HttpText.fz(value);
+			postData = HttpText.CopyBytes(value);
 		}
 
 		/// <summary>
@@ -2211,7 +2211,7 @@ namespace QbXml.Transactions {
 			if(null == requestLog) {
 				retVal = string.Empty;
 			} else {
-				retVal = HttpText.PA(requestLog.ToArray());
+				retVal = HttpText.GetString(requestLog.ToArray());
 			}
 			return retVal;
 		}
@@ -2255,7 +2255,7 @@ namespace QbXml.Transactions {
 				case 0: {
 					proxy.ComputedAuthorization = Constants.dds;
 					if(proxy.GetUser().Length != 0 || proxy.GetPassword().Length != 0) {
-						proxy.ComputedAuthorization = @"Basic " + HttpText.iA(1, proxy.GetUser() + Constants.w + proxy.GetPassword());
+						proxy.ComputedAuthorization = @"Basic " + HttpText.ToBase64(1, proxy.GetUser() + Constants.w + proxy.GetPassword());
 					}
 					break;
 				}
@@ -2281,7 +2281,7 @@ namespace QbXml.Transactions {
 				case 0: {
 					authorization = Constants.dds;
 					if(user.Length != 0 || password.Length != 0) {
-						authorization = @"Basic " + HttpText.iA(1, user + Constants.w + password);
+						authorization = @"Basic " + HttpText.ToBase64(1, user + Constants.w + password);
 					}
 					break;
 				}
@@ -2326,12 +2326,12 @@ namespace QbXml.Transactions {
 			header.Append(@", uri=""" + GetUrlPath() + @"""");
 			header.Append(@", nonce=""" + digestNonce + @"""");
 			// Increment the counter
-			byte[] ncHex = HttpText.iO(8, HttpText.@is(++digestNonceCount, 4));
-			header.Append(@", nc=" + HttpText.PA(ncHex));
+			byte[] ncHex = HttpText.Transform(8, HttpText.ToBigEndian(++digestNonceCount, 4));
+			header.Append(@", nc=" + HttpText.GetString(ncHex));
 			string cnonce = digestCnonce;
 			// A leading "*" only marks a fixed cnonce and is stripped before sending.
 			if(cnonce.StartsWith("*")) {
-				cnonce = HttpText.iL(cnonce, 1);
+				cnonce = HttpText.Slice(cnonce, 1);
 			}
 			header.Append(@", cnonce=""" + cnonce + @"""");
 			header.Append(@", response=""" + ComputeDigestResponse(userName, userPassword, cnonce) + @"""");
@@ -2358,12 +2358,12 @@ namespace QbXml.Transactions {
 				}
 			}
 			string a2 = requestMethod + Constants.w + GetUrlPath();
-			if(HttpText.iz(digestQop, "auth-int")) {
-				a2 = a2 + Constants.w + HashHex(hashKind, HttpText.PA(GetPostData()));
+			if(HttpText.EqualsIgnoreCase(digestQop, "auth-int")) {
+				a2 = a2 + Constants.w + HashHex(hashKind, HttpText.GetString(GetPostData()));
 			}
 			string data = digestNonce + Constants.w;
 			if(digestQop.Length > 0) {
-				string nonceCount = HttpText.PA(HttpText.iO(8, HttpText.@is(digestNonceCount, 4)));
+				string nonceCount = HttpText.GetString(HttpText.Transform(8, HttpText.ToBigEndian(digestNonceCount, 4)));
 				data = data + nonceCount + Constants.w + cnonce + Constants.w + digestQop + Constants.w;
 			}
 			data = data + HashHex(hashKind, a2);
@@ -2377,10 +2377,10 @@ namespace QbXml.Transactions {
 		/// auth works on hex strings.
 		/// </summary>
 		private static string HashHex(int hashKind, string text) {
-			byte[] bytes = HttpText.Ps(text);
-			bytes = HttpText.iO(hashKind, bytes);
-			bytes = HttpText.iO(8, bytes);
-			string result = HttpText.PA(bytes);
+			byte[] bytes = HttpText.GetBytes(text);
+			bytes = HttpText.Transform(hashKind, bytes);
+			bytes = HttpText.Transform(8, bytes);
+			string result = HttpText.GetString(bytes);
 			return result;
 		}
 
@@ -2390,18 +2390,18 @@ namespace QbXml.Transactions {
 		}
 
 		public void SetUser(string value) {
-			user = HttpText.fx(value);
+			user = HttpText.UrlDecode(value);
 		}
 
 		public void SetPassword(string value) {
-			password = HttpText.fx(value);
+			password = HttpText.UrlDecode(value);
 		}
 
 		/// <summary>
 		/// Setting a raw Authorization switches the scheme to 2 unless it is already 2 or 6.
 		/// </summary>
 		public void SetAuthorization(string value) {
-			authorization = HttpText.fx(value);
+			authorization = HttpText.UrlDecode(value);
 			if(authScheme != 2 && authScheme != 6) {
 				authScheme = 2;
 			}
@@ -2578,15 +2578,15 @@ namespace QbXml.Transactions {
 					transferredDataLimit = option.GetLongValue();
 				}
 			} else if(option.NameEquals(@"TransferredData") && option.IsRead()) {
-				return HttpText.PA(GetTransferredData());
+				return HttpText.GetString(GetTransferredData());
 			} else if(option.NameEquals(@"TransferredRequest")) {
 				if(option.IsRead()) {
 					return GetTransferredRequest() ?? "";
 				} else {
-					SetTransferredRequest(HttpText.iz(option.GetValue(), @"On"));
+					SetTransferredRequest(HttpText.EqualsIgnoreCase(option.GetValue(), @"On"));
 				}
 			} else if(option.NameEquals(@"SentHeaders") && option.IsRead()) {
-				return HttpText.PA(sentHeaders);
+				return HttpText.GetString(sentHeaders);
 			} else if(option.NameEquals(@"ReturnedContentType") && option.IsRead()) {
 				return GetReturnedContentType();
 			} else if(option.NameEquals(@"KeepAlive")) {

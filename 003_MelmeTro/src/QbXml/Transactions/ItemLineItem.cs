@@ -308,7 +308,7 @@ namespace QbXml.Transactions
         protected internal override string BuildFieldsXml()
         {
             string obj;
-            if (RequestedLevel != 1 || !HttpText.iz(base.GetOwner(), "subtotal"))
+            if (RequestedLevel != 1 || !HttpText.EqualsIgnoreCase(base.GetOwner(), "subtotal"))
             {
                 obj = base.BuildFieldsXml();
             }

@@ -377,7 +377,7 @@ namespace QbXml.Transactions
                                 flag = elementName.EndsWith("QueryRs");
                                 if (flag)
                                 {
-                                    result = HttpText.ED(elementName, 0, elementName.Length - "QueryRs".Length);
+                                    result = HttpText.Slice(elementName, 0, elementName.Length - "QueryRs".Length);
                                 }
                                 else
                                 {
@@ -386,14 +386,14 @@ namespace QbXml.Transactions
                                     {
                                         // "AddRs" and "ModRs" are both five characters long, so
                                         // one cut handles both.
-                                        result = HttpText.ED(elementName, 0, elementName.Length - 5);
+                                        result = HttpText.Slice(elementName, 0, elementName.Length - 5);
                                     }
                                     else
                                     {
                                         flag = elementName.EndsWith("Ret");
                                         if (flag)
                                         {
-                                            result = HttpText.ED(elementName, 0, elementName.Length - 3);
+                                            result = HttpText.Slice(elementName, 0, elementName.Length - 3);
                                         }
                                         else
                                         {

@@ -103,7 +103,7 @@ namespace QbXml.Transactions
 					throw new QbException(107, "Cannot change LocalHost when Listening is true.");
 				}
 				this.dym = host;
-				this.dyo.fR(HttpText.fx(host));
+				this.dyo.fR(HttpText.UrlDecode(host));
 			}
 			finally
 			{
@@ -355,12 +355,12 @@ namespace QbXml.Transactions
 		/// </summary>
 		private static int NextPortInRange(string ranges, int current)
 		{
-			string[] parts = HttpText.EJ(ranges, ",", true);
+			string[] parts = HttpText.Split(ranges, ",", true);
 			for (int i = 0; i < parts.Length; i++)
 			{
 				if (parts[i].Length != 0)
 				{
-					string[] array = HttpText.EJ(parts[i], "-", true);
+					string[] array = HttpText.Split(parts[i], "-", true);
 					int num = 0;
 					int num2 = 0;
 					try

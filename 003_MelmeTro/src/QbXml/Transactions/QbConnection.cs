@@ -109,7 +109,7 @@ namespace QbXml.Transactions
             // Region versions reach this branch only when they fail to parse above.
             if (this.QbxmlVersion.StartsWith("CA") || this.QbxmlVersion.StartsWith("OZ") || this.QbxmlVersion.StartsWith("AU") || this.QbxmlVersion.StartsWith("UK"))
             {
-                return "<?xml version=\"1.0\" ?>\n<?qbxml version=\"" + HttpText.iL(this.QbxmlVersion, 2) + "\"?>\n<QBXML>";
+                return "<?xml version=\"1.0\" ?>\n<?qbxml version=\"" + HttpText.Slice(this.QbxmlVersion, 2) + "\"?>\n<QBXML>";
             }
             return "<?xml version=\"1.0\" ?>\n<?qbxml version=\"" + this.QbxmlVersion + "\"?>\n<QBXML>";
         }
@@ -155,20 +155,20 @@ namespace QbXml.Transactions
             // sides, so only the numeric part is compared.
             if (current.StartsWith("CA") || current.StartsWith("OZ") || current.StartsWith("AU") || current.StartsWith("UK"))
             {
-                current = HttpText.iL(current, 2);
+                current = HttpText.Slice(current, 2);
             }
             if (version.StartsWith("CA") || version.StartsWith("OZ") || version.StartsWith("AU") || version.StartsWith("UK"))
             {
-                version = HttpText.iL(version, 2);
+                version = HttpText.Slice(version, 2);
             }
             try
             {
                 int dot = current.IndexOf(".");
-                currentMajor = int.Parse(HttpText.ED(current, 0, dot));
-                currentMinor = int.Parse(HttpText.iL(current, dot + 1));
+                currentMajor = int.Parse(HttpText.Slice(current, 0, dot));
+                currentMinor = int.Parse(HttpText.Slice(current, dot + 1));
                 dot = version.IndexOf(".");
-                major = int.Parse(HttpText.ED(version, 0, dot));
-                minor = int.Parse(HttpText.iL(version, dot + 1));
+                major = int.Parse(HttpText.Slice(version, 0, dot));
+                minor = int.Parse(HttpText.Slice(version, dot + 1));
             }
             catch (Exception)
             {
@@ -201,8 +201,8 @@ namespace QbXml.Transactions
             {
                 if (current.StartsWith("CA") || current.StartsWith("OZ") || current.StartsWith("AU") || current.StartsWith("UK"))
                 {
-                    current = HttpText.iL(current, 2);
-                    required = HttpText.iL(required, 2);
+                    current = HttpText.Slice(current, 2);
+                    required = HttpText.Slice(required, 2);
                 }
                 else
                 {
@@ -211,7 +211,7 @@ namespace QbXml.Transactions
             }
             if (current.StartsWith("CA") || current.StartsWith("OZ") || current.StartsWith("AU") || current.StartsWith("UK"))
             {
-                current = HttpText.iL(current, 2);
+                current = HttpText.Slice(current, 2);
             }
             // Either version lacking a dot gives false before any parsing. Non-numeric parts
             // around the dot still make int.Parse throw.
@@ -224,15 +224,15 @@ namespace QbXml.Transactions
             {
                 return false;
             }
-            int currentMajor = int.Parse(HttpText.ED(current, 0, dot));
-            int currentMinor = int.Parse(HttpText.iL(current, dot + 1));
+            int currentMajor = int.Parse(HttpText.Slice(current, 0, dot));
+            int currentMinor = int.Parse(HttpText.Slice(current, dot + 1));
             dot = required.IndexOf(".");
             if (dot == -1)
             {
                 return false;
             }
-            int major = int.Parse(HttpText.ED(required, 0, dot));
-            int minor = int.Parse(HttpText.iL(required, dot + 1));
+            int major = int.Parse(HttpText.Slice(required, 0, dot));
+            int minor = int.Parse(HttpText.Slice(required, dot + 1));
             if (currentMajor > major)
             {
                 return true;
@@ -350,7 +350,7 @@ namespace QbXml.Transactions
             ItemList values = new ItemList();
             try
             {
-                byte[] bytes = HttpText.Ps(this.connectionString);
+                byte[] bytes = HttpText.GetBytes(this.connectionString);
                 bool inQuotes = false;
                 int start = 0;
                 for (int i = 0; i < bytes.Length; i++)
@@ -362,7 +362,7 @@ namespace QbXml.Transactions
                             {
                                 break;
                             }
-                            keys.RemoveItem(HttpText.Eq(bytes, start, i - start).Trim().ToLower());
+                            keys.RemoveItem(HttpText.GetString(bytes, start, i - start).Trim().ToLower());
                             start = i + 1;
                             inQuotes = false;
                             break;
@@ -370,7 +370,7 @@ namespace QbXml.Transactions
                         case '"':
                             if (inQuotes)
                             {
-                                values.RemoveItem(HttpText.Eq(bytes, start, i - start));
+                                values.RemoveItem(HttpText.GetString(bytes, start, i - start));
                             }
                             start = i + 1;
                             inQuotes = !inQuotes;
@@ -525,20 +525,20 @@ namespace QbXml.Transactions
                 if (singleQuote != -1)
                 {
                     int end = this.connectionString.IndexOf("'", singleQuote + 1);
-                    string result = HttpText.ED(this.connectionString, 0, position);
+                    string result = HttpText.Slice(this.connectionString, 0, position);
                     if (end < this.connectionString.Length)
                     {
-                        result = result + HttpText.iL(this.connectionString, end + 1);
+                        result = result + HttpText.Slice(this.connectionString, end + 1);
                     }
                     this.connectionString = result;
                 }
                 else if (doubleQuote != -1)
                 {
                     int end = this.connectionString.IndexOf("\"", doubleQuote + 1);
-                    string result = HttpText.ED(this.connectionString, 0, position);
+                    string result = HttpText.Slice(this.connectionString, 0, position);
                     if (end < this.connectionString.Length)
                     {
-                        result = result + HttpText.iL(this.connectionString, end + 1);
+                        result = result + HttpText.Slice(this.connectionString, end + 1);
                     }
                     this.connectionString = result;
                 }
@@ -837,7 +837,7 @@ namespace QbXml.Transactions
             connection.fO(0L);
             connection.wx(url);
             byte[] bytes = connection.fm();
-            string text = HttpText.PA(bytes);
+            string text = HttpText.GetString(bytes);
             // The response starts with a three-character status, and everything after it is the
             // ticket. For example, "000XYZ" gives "XYZ". Fewer than four characters means no
             // ticket was returned.
@@ -845,12 +845,12 @@ namespace QbXml.Transactions
             {
                 throw new QbStatusException(651, "Unable to connect to QuickBooks Online. (Could not obtain final session ticket.)");
             }
-            string status = HttpText.ED(text, 0, 3);
+            string status = HttpText.Slice(text, 0, 3);
             if (!status.Equals("000"))
             {
                 throw new QbStatusException(651, "Unable to connect to QuickBooks Online. (Could not obtain final session ticket.)");
             }
-            this.qboeFinalSessionTicket = HttpText.iL(text, 3);
+            this.qboeFinalSessionTicket = HttpText.Slice(text, 3);
             this.AppendConnectionValue("QBOEFinalSessionTicket", this.qboeFinalSessionTicket);
         }
 
@@ -1231,7 +1231,7 @@ namespace QbXml.Transactions
                     }
                     // Only errors that reach the default branch get the raw code and the handler's
                     // last error appended.
-                    message = message + " (Error: " + HttpText.PC(error);
+                    message = message + " (Error: " + HttpText.ToHex(error);
                     if (this.RequestHandler.LastError.Length > 0)
                     {
                         message = message + " - " + this.RequestHandler.LastError;
@@ -1265,9 +1265,9 @@ namespace QbXml.Transactions
             {
                 if (parameter.IsRead())
                 {
-                    return HttpText.PA(this.certificateBytes);
+                    return HttpText.GetString(this.certificateBytes);
                 }
-                this.certificateBytes = HttpText.Ps(parameter.GetValue());
+                this.certificateBytes = HttpText.GetBytes(parameter.GetValue());
             }
             else if (parameter.NameEquals("QBOpenCompanyFile"))
             {
@@ -1343,7 +1343,7 @@ namespace QbXml.Transactions
                 // list.
                 string versions = this.GetSupportedVersions().Trim();
                 int index = versions.LastIndexOf("\n");
-                return HttpText.iL(versions, index + 1);
+                return HttpText.Slice(versions, index + 1);
             }
             else if (parameter.NameEquals("GetRequestProcessorDLLVersion"))
             {
@@ -1448,7 +1448,7 @@ namespace QbXml.Transactions
                 {
                     throw new QbStatusException(401, name + " may not be accessed by SetSpecialField");
                 }
-                this.SetConnectionMode(HttpText.PK(value));
+                this.SetConnectionMode(HttpText.ParseInt(value));
             }
         }
 
@@ -1530,12 +1530,12 @@ namespace QbXml.Transactions
             {
                 return;
             }
-            if (HttpText.ED(response, 0, 6).Equals("Error:"))
+            if (HttpText.Slice(response, 0, 6).Equals("Error:"))
             {
                 int error;
                 try
                 {
-                    error = int.Parse(HttpText.iL(response, 7));
+                    error = int.Parse(HttpText.Slice(response, 7));
                 }
                 catch (Exception)
                 {

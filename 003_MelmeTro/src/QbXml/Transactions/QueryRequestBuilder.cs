@@ -1579,7 +1579,7 @@ namespace QbXml.Transactions
                         this.nameNeedsFullName = false;
                         // Copy in the open carrot.
                         this.buffer.Append(new byte[] { this.openBracket });
-                        this.buffer.Append(HttpText.Pv(name));
+                        this.buffer.Append(HttpText.ToTextBytes(name));
                         this.buffer.AppendByte(this.closeBracket);
                     }
                 }
@@ -1636,7 +1636,7 @@ namespace QbXml.Transactions
                         }
                     }
                     this.buffer.AppendByte(this.openBracket);
-                    this.buffer.Append(HttpText.Pv(name));
+                    this.buffer.Append(HttpText.ToTextBytes(name));
                     this.buffer.AppendByte(this.closeBracket);
                 }
             }
@@ -1651,7 +1651,7 @@ namespace QbXml.Transactions
                 // are built from them by index.
                 if (this.captureId)
                 {
-                    this.listIds.Add(HttpText.PA(data));
+                    this.listIds.Add(HttpText.GetString(data));
                     this.fullNames.Add("");
                     this.captureId = false;
                 }
@@ -1663,7 +1663,7 @@ namespace QbXml.Transactions
                     // Each text chunk is appended rather than assigned, so a name delivered in
                     // several chunks is rebuilt in full. The result is stored back at the same
                     // index as the record's ID.
-                    s += HttpText.PA(HttpText.im(9, data));
+                    s += HttpText.GetString(HttpText.DecodeXmlEntities(9, data));
                     this.fullNames.SetItem(s, last);
                 }
             }
@@ -1676,7 +1676,7 @@ namespace QbXml.Transactions
                     this.buffer.AppendByte(this.openBracket);
                     // Copy the close slash.
                     this.buffer.AppendByte(this.slash);
-                    this.buffer.Append(HttpText.Pv(name));
+                    this.buffer.Append(HttpText.ToTextBytes(name));
                     this.buffer.AppendByte(this.closeBracket);
 
                     if (this.MatchesRequestName(name))
@@ -1739,7 +1739,7 @@ namespace QbXml.Transactions
                 // for statusMessage=" in the same way.
                 int codeStart = RequireFound(text.IndexOf("statusCode=\"", sectionStart)) + 12;
                 int codeEnd = RequireFound(text.IndexOf("\"", codeStart));
-                a = HttpText.ED(text, codeStart, codeEnd);
+                a = HttpText.Slice(text, codeStart, codeEnd);
                 int messageStart, messageEnd, o;
                 // The status message is read only for a nonzero code, so ErrorMessage keeps
                 // whatever value it had before when the status is "0". A code that is not a valid
@@ -1750,7 +1750,7 @@ namespace QbXml.Transactions
                     // Check for QuickBooks error message
                     messageStart = RequireFound(text.IndexOf("statusMessage=\"", sectionStart)) + 15;
                     messageEnd = RequireFound(text.IndexOf("\"", messageStart));
-                    this.ErrorMessage = XmlTextCodec.Unescape(HttpText.ED(text, messageStart, messageEnd));
+                    this.ErrorMessage = XmlTextCodec.Unescape(HttpText.Slice(text, messageStart, messageEnd));
                 }
                 o = c;
                 return o;
@@ -1771,7 +1771,7 @@ namespace QbXml.Transactions
                     // SignonMsgsRs and QBXMLMsgsRs headers with their statusCode attributes must
                     // appear near the start of the response. A status placed further in throws
                     // from RequireFound, which surfaces as error 901.
-                    string s = (response.Length > 1000) ? HttpText.ED(response, 0, 1000) : response;
+                    string s = (response.Length > 1000) ? HttpText.Slice(response, 0, 1000) : response;
                     if (this.checkSignonMessages)
                     {
                         a = this.ReadStatusCode(s, "SignonMsgsRs");

@@ -260,7 +260,7 @@ namespace QbXml.Transactions {
 		    htmlResponse += "Connection: close\r\n";
 		    htmlResponse += "\r\n\r\n";
 		    
-		    Log(connectionId, HttpText.Pv(htmlResponse));
+		    Log(connectionId, HttpText.ToTextBytes(htmlResponse));
 
 		    // Close the connection
 		    CloseConnection(connectionId, false);
@@ -295,7 +295,7 @@ namespace QbXml.Transactions {
             htmlResponse += "X-AcctSyncConnectorVersion: 2.0\r\n";
 		    htmlResponse += "\r\n" + errMsg + "\r\n";
 
-		    Log(connectionId, HttpText.Pv(htmlResponse));
+		    Log(connectionId, HttpText.ToTextBytes(htmlResponse));
 
 		    // Close the connection
 		    CloseConnection(connectionId, false);
@@ -310,7 +310,7 @@ namespace QbXml.Transactions {
 
         try
         {
-            Log(connectionId, HttpText.Pv(htmlResponse));
+            Log(connectionId, HttpText.ToTextBytes(htmlResponse));
         }
         catch (QbException ex)
         {
@@ -331,7 +331,7 @@ namespace QbXml.Transactions {
     
     private void SendRaw(string connectionId, string data, int dataLen)
     {
-	    GetConnection(connectionId).EP(HttpText.Pv(data), 0, dataLen);
+	    GetConnection(connectionId).EP(HttpText.ToTextBytes(data), 0, dataLen);
     }
     
     private string GetRemoteHost(string connectionId)
@@ -372,7 +372,7 @@ namespace QbXml.Transactions {
 			    else
 			    {
 				    Log(connectionId, "Invalid request refused: " + myData.Pq());
-				    Log(connectionId, HttpText.Pv("HTTP/1.0 404 Not Found\r\nConnection: close\r\n\r\n\r\n"));
+				    Log(connectionId, HttpText.ToTextBytes("HTTP/1.0 404 Not Found\r\nConnection: close\r\n\r\n\r\n"));
 				    CloseConnection(connectionId, false);
 				    if (conn != null)
 				    {
@@ -465,7 +465,7 @@ namespace QbXml.Transactions {
 		for (int j=0; j < authOptions.GetCount(); j++)
 		{
 			AuthOption item = (AuthOption) authOptions.GetItem(j);
-			if (HttpText.iz(item.GetName(), user) == true)
+			if (HttpText.EqualsIgnoreCase(item.GetName(), user) == true)
 			{
 				i = j;
 				break;
@@ -482,7 +482,7 @@ namespace QbXml.Transactions {
 		if (basicAuth.StartsWith("Basic ") == true)
 			basicAuth = basicAuth.Substring(6).Trim();
 		
-		basicAuth = HttpText.PO(HttpText.PE(HttpText.Pv(basicAuth))).Trim();
+		basicAuth = HttpText.PO(HttpText.FromBase64(HttpText.ToTextBytes(basicAuth))).Trim();
 		
 		string username = HttpHeaderParser.fL(basicAuth);
 		string password = HttpHeaderParser.fz(basicAuth);
@@ -551,7 +551,7 @@ namespace QbXml.Transactions {
 			    response += "Connection: close\r\n";
 			    response += "\r\n\r\n";
 
-			    Log(connectionId, HttpText.Pv(response));
+			    Log(connectionId, HttpText.ToTextBytes(response));
 			
 			    // Close the connection
 			    CloseConnection(connectionId, false);

@@ -331,11 +331,11 @@ namespace QbXml.Transactions
                     {
                         // The input-info path prefix is 41 characters long, and HttpText.iL with
                         // 41 keeps only the subfield name after it.
-                        CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.GetName(), 41), property.GetValue());
+                        CreditCardTxnInfo.SetFieldValue(HttpText.Slice(property.GetName(), 41), property.GetValue());
                     }
                     else
                     {
-                        result = CreditCardTxnInfo.GetFieldValue(HttpText.iL(property.GetName(), 41));
+                        result = CreditCardTxnInfo.GetFieldValue(HttpText.Slice(property.GetName(), 41));
                         return result;
                     }
                 }
@@ -349,11 +349,11 @@ namespace QbXml.Transactions
                         {
                             // The result-info path prefix is 42 characters long, so it is cut at
                             // 42.
-                            CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.GetName(), 42), property.GetValue());
+                            CreditCardTxnInfo.SetFieldValue(HttpText.Slice(property.GetName(), 42), property.GetValue());
                         }
                         else
                         {
-                            result = CreditCardTxnInfo.GetFieldValue(HttpText.iL(property.GetName(), 42));
+                            result = CreditCardTxnInfo.GetFieldValue(HttpText.Slice(property.GetName(), 42));
                             return result;
                         }
                     }

@@ -514,9 +514,9 @@ namespace QbXml.Transactions
           {
             if (property.IsRead())
             
-              result = CreditCardTxnInfo.GetFieldValue(HttpText.iL(property.GetName(),41));
+              result = CreditCardTxnInfo.GetFieldValue(HttpText.Slice(property.GetName(),41));
             else
-              CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.GetName(),41),property.GetValue());
+              CreditCardTxnInfo.SetFieldValue(HttpText.Slice(property.GetName(),41),property.GetValue());
           }
         else
         if (property.GetName().StartsWith("CreditCardTxnInfo/CreditCardTxnResultInfo/"))
@@ -524,9 +524,9 @@ namespace QbXml.Transactions
           {
             if (property.IsRead())
             
-              result = CreditCardTxnInfo.GetFieldValue(HttpText.iL(property.GetName(),42));
+              result = CreditCardTxnInfo.GetFieldValue(HttpText.Slice(property.GetName(),42));
             else
-              CreditCardTxnInfo.SetFieldValue(HttpText.iL(property.GetName(),42),property.GetValue());
+              CreditCardTxnInfo.SetFieldValue(HttpText.Slice(property.GetName(),42),property.GetValue());
           }
         else
         if (property.NameEquals("LineItems.InventorySiteId"))

@@ -916,7 +916,7 @@ namespace QbXml.Transactions
 
 
                 //Set temp XML document buffer to Response XML buffer
-                processor.Rx(HttpText.Ps(requestXml));
+                processor.Rx(HttpText.GetBytes(requestXml));
                 //Set XML document size to zero
                 processor.fO(0);
 
@@ -935,7 +935,7 @@ namespace QbXml.Transactions
                 //Display the response
                 if (IsTraceEnabled())
                 {
-                    ReportProgress(HttpText.PA(temp));
+                    ReportProgress(HttpText.GetString(temp));
                 }
 
                 if (temp.Length > 1)
@@ -948,17 +948,17 @@ namespace QbXml.Transactions
                         }
                         else
                         {
-                            resp = HttpText.PA(temp);
+                            resp = HttpText.GetString(temp);
                         }
                     }
                     else
                     {
-                        resp = HttpText.PA(temp);
+                        resp = HttpText.GetString(temp);
                     }
                 }
                 else
                 {
-                    resp = HttpText.PA(temp);
+                    resp = HttpText.GetString(temp);
                 }
             }
             catch (System.Exception e)
@@ -971,7 +971,7 @@ namespace QbXml.Transactions
                 int truncPos = responsexml.IndexOf(header, 0);
                 if (truncPos != -1)
                 {
-                    responsexml = HttpText.ED(responsexml, 0, truncPos) + HttpText.iL(responsexml, truncPos + header.Length);
+                    responsexml = HttpText.Slice(responsexml, 0, truncPos) + HttpText.Slice(responsexml, truncPos + header.Length);
                 }
                 
                 LastError = responsexml;
@@ -1000,7 +1000,7 @@ namespace QbXml.Transactions
                 qbxmlop = new HttpDownloader(this, new System.Object());
 
                 //Set temp XML document buffer to Response XML buffer
-                qbxmlop.Rx(HttpText.Ps(requestXml));
+                qbxmlop.Rx(HttpText.GetBytes(requestXml));
 
                 //Set XML document size to zero
                 qbxmlop.fO(0);
@@ -1042,19 +1042,19 @@ namespace QbXml.Transactions
                 if (IsTraceEnabled())
                 {
                     ReportProgress("Received Response.");
-                    ReportProgress(HttpText.PA(qbxmlop.fm()));
+                    ReportProgress(HttpText.GetString(qbxmlop.fm()));
                 }
 
                 //return the response
-                return HttpText.PA(qbxmlop.fm());
+                return HttpText.GetString(qbxmlop.fm());
 
             }
             catch (QbException qbxmlopEe)
             {
-                string xmlPacket = HttpText.PA(qbxmlop.fm());
+                string xmlPacket = HttpText.GetString(qbxmlop.fm());
                 if (xmlPacket.Length > 500)
                 {
-                    xmlPacket = HttpText.ED(xmlPacket, 0, 500);
+                    xmlPacket = HttpText.Slice(xmlPacket, 0, 500);
                 }
 
                 LastError = qbxmlopEe.ReadDescription() + ": " + xmlPacket;
@@ -1080,7 +1080,7 @@ namespace QbXml.Transactions
         {         
             if (previousDigest != null)
             {
-                if (HttpText.ib(mic, previousDigest))
+                if (HttpText.BytesEqual(mic, previousDigest))
                 {
                     identical[0] = true;
                 }

@@ -54,9 +54,9 @@ namespace QbXml.Transactions
 
 			// Only these names, or str, reach the line collection. Any other name throws 401,
 			// reported as name.field[index].
-			if (HttpText.iz(name, "LineItem") || HttpText.iz(name, "LineItems") ||
-				HttpText.iz(name, "Items") || HttpText.iz(name, "Item") ||
-				HttpText.iz(name, str))
+			if (HttpText.EqualsIgnoreCase(name, "LineItem") || HttpText.EqualsIgnoreCase(name, "LineItems") ||
+				HttpText.EqualsIgnoreCase(name, "Items") || HttpText.EqualsIgnoreCase(name, "Item") ||
+				HttpText.EqualsIgnoreCase(name, str))
 			{
 				if (GetLineItems() == null)
 				{
@@ -90,9 +90,9 @@ namespace QbXml.Transactions
 			// aliases.
 			string str = GetSecondaryLinkIndex() == -1 ? Constants.dds : Fields[GetSecondaryLinkIndex()].GetFieldName();
 
-			if (HttpText.iz(name, "LineItem") || HttpText.iz(name, "LineItems") ||
-				HttpText.iz(name, "Items") ||HttpText.iz(name, "Item") ||
-				HttpText.iz(name, str))
+			if (HttpText.EqualsIgnoreCase(name, "LineItem") || HttpText.EqualsIgnoreCase(name, "LineItems") ||
+				HttpText.EqualsIgnoreCase(name, "Items") ||HttpText.EqualsIgnoreCase(name, "Item") ||
+				HttpText.EqualsIgnoreCase(name, str))
 			{
 				if (GetLineItems() == null)
 				{

@@ -26,7 +26,7 @@ namespace QbXml.Transactions
                 {
                     // HttpText.ED is called with start and end positions here, so "&lt;" covers
                     // num..num+4, four characters.
-                    flag = HttpText.ED(value, num, num + 4).Equals("&lt;");
+                    flag = HttpText.Slice(value, num, num + 4).Equals("&lt;");
                     if (flag)
                     {
                         text = text + '<';
@@ -35,7 +35,7 @@ namespace QbXml.Transactions
                     }
                     else
                     {
-                        flag = HttpText.ED(value, num, num + 4).Equals("&gt;");
+                        flag = HttpText.Slice(value, num, num + 4).Equals("&gt;");
                         if (flag)
                         {
                             text = text + '>';
@@ -43,7 +43,7 @@ namespace QbXml.Transactions
                         }
                         else
                         {
-                            flag = HttpText.ED(value, num, num + 5).Equals("&amp;");
+                            flag = HttpText.Slice(value, num, num + 5).Equals("&amp;");
                             if (flag)
                             {
                                 text = text + '&';
@@ -53,7 +53,7 @@ namespace QbXml.Transactions
                             }
                             else
                             {
-                                flag = HttpText.ED(value, num, num + 6).Equals("&apos;");
+                                flag = HttpText.Slice(value, num, num + 6).Equals("&apos;");
                                 if (flag)
                                 {
                                     text = text + '\'';
@@ -63,7 +63,7 @@ namespace QbXml.Transactions
                                 }
                                 else
                                 {
-                                    flag = HttpText.ED(value, num, num + 6).Equals("&quot;");
+                                    flag = HttpText.Slice(value, num, num + 6).Equals("&quot;");
                                     if (flag)
                                     {
                                         text = text + '"';
@@ -75,7 +75,7 @@ namespace QbXml.Transactions
                                         // only the '&' is copied, and the "#x..." that follows
                                         // passes through as plain characters. The match ignores
                                         // case.
-                                        flag = HttpText.ED(value, num, num + 3).ToLower().Equals("&#x");
+                                        flag = HttpText.Slice(value, num, num + 3).ToLower().Equals("&#x");
                                         if (flag)
                                         {
                                             text = text + '&';
@@ -106,7 +106,7 @@ namespace QbXml.Transactions
                                                         bool skip = false;
                                                         try
                                                         {
-                                                            string text2 = HttpText.ED(value, num + 2, num2);
+                                                            string text2 = HttpText.Slice(value, num + 2, num2);
                                                             flag = !(text2.Length == 0);
                                                             if (flag)
                                                             {

@@ -138,7 +138,7 @@ namespace nsoftware.IPWorksSSL {
 		/// </summary>
 		public void SetBodyText(string value) {
 			try {
-				this.downloader.Rx(QbXml.Transactions.HttpText.Ps(value));
+				this.downloader.Rx(QbXml.Transactions.HttpText.GetBytes(value));
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
