@@ -63,10 +63,6 @@ namespace QbXml.Transactions
             return new TextBytes(text);
         }
 
-        public static byte[] fz(string text)
-        {
-            return GetBytes(text);
-        }
 
         /// <summary>Copy of the bytes (an empty array for null).</summary>
         public static byte[] CopyBytes(byte[] data)
@@ -80,10 +76,6 @@ namespace QbXml.Transactions
             return data == null ? "" : Encoding.UTF8.GetString(data);
         }
 
-        public static string PO(byte[] data)
-        {
-            return GetString(data);
-        }
 
         public static string GetString(byte[] data, int start, int count)
         {
@@ -96,12 +88,6 @@ namespace QbXml.Transactions
             byte[] copy = new byte[count];
             Array.Copy(data, start, copy, 0, count);
             return copy;
-        }
-
-        /// <summary>Text of count bytes from start.</summary>
-        public static string Ey(byte[] data, int start, int count)
-        {
-            return GetString(data, start, count);
         }
 
         /// <summary>Decodes Base64 bytes.</summary>

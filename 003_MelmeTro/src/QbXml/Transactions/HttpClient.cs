@@ -1331,7 +1331,7 @@ namespace QbXml.Transactions {
 				case 1: {
 					if(data.Length > 0) {
 						headerBuffer.Append(data).Append(Constants.ddv);
-						string line = HttpText.PO(data);
+						string line = HttpText.GetString(data);
 						string headerName = HttpHeaderParser.fL(line);
 						string headerValue = HttpHeaderParser.fz(line);
 						ProcessHeader(headerName, headerValue);
@@ -1410,7 +1410,7 @@ namespace QbXml.Transactions {
 						if(data.Length > 0) {
 							try {
 								//	Parse out any potential chunk extensions.
-								string sizeText = HttpText.PO(data).Trim();
+								string sizeText = HttpText.GetString(data).Trim();
 								int extensionIndex = sizeText.IndexOf(";");
 								if(extensionIndex > 0) {
 									sizeText = HttpText.Slice(sizeText, 0, extensionIndex);
@@ -1434,7 +1434,7 @@ namespace QbXml.Transactions {
 						if(data.Length > 0) {
 							headerBuffer.Append(data).Append(Constants.ddv);
 
-							string line = HttpText.PO(data);
+							string line = HttpText.GetString(data);
 							string headerName = HttpHeaderParser.fL(line);
 							string headerValue = HttpHeaderParser.fz(line);
 

@@ -482,7 +482,7 @@ namespace QbXml.Transactions {
 		if (basicAuth.StartsWith("Basic ") == true)
 			basicAuth = basicAuth.Substring(6).Trim();
 		
-		basicAuth = HttpText.PO(HttpText.FromBase64(HttpText.ToTextBytes(basicAuth))).Trim();
+		basicAuth = HttpText.GetString(HttpText.FromBase64(HttpText.ToTextBytes(basicAuth))).Trim();
 		
 		string username = HttpHeaderParser.fL(basicAuth);
 		string password = HttpHeaderParser.fz(basicAuth);

@@ -944,7 +944,7 @@ namespace QbXml.Transactions
                     {
                         if (temp[temp.Length - 2] == '\r')
                         {
-                            resp = HttpText.Ey(temp, 0, temp.Length - 2);
+                            resp = HttpText.GetString(temp, 0, temp.Length - 2);
                         }
                         else
                         {
