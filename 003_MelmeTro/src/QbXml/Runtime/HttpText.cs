@@ -63,7 +63,6 @@ namespace QbXml.Transactions
             return new TextBytes(text);
         }
 
-
         /// <summary>Copy of the bytes (an empty array for null).</summary>
         public static byte[] CopyBytes(byte[] data)
         {
@@ -76,7 +75,7 @@ namespace QbXml.Transactions
             return data == null ? "" : Encoding.UTF8.GetString(data);
         }
 
-
+        /// <summary>Text of count bytes from start.</summary>
         public static string GetString(byte[] data, int start, int count)
         {
             return Encoding.UTF8.GetString(data, start, count);
