@@ -461,7 +461,6 @@ namespace QbXml.Transactions
                 ((HttpsComponentBase)owner).Downloader = this;
         }
 
-        public void iz(string accept) { SetAccept(accept); }
         public void fN(string user) { SetUser(user); }
         public void fi(string password) { SetPassword(password); }
         public void fh(string headers) { SetOtherHeaders(headers); }

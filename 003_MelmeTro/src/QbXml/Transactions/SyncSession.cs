@@ -852,7 +852,7 @@ namespace QbXml.Transactions
 
                 try
                 {
-                    processor.iz("*");
+                    processor.SetAccept("*");
                 }            
                 catch (QbException)
                 {
