@@ -459,7 +459,7 @@ namespace QbXml.Transactions
 				// CachePartial is set.
 				if (save || _myPreCache)
 				{
-					indexer.K(tableName, listener);
+					indexer.Begin(tableName, listener);
 					try
 					{
 						// The wrapper calls OnRow for each row and OnComplete when reading ends,
@@ -468,7 +468,7 @@ namespace QbXml.Transactions
 					}
 					catch (System.Exception _ex)
 					{
-						indexer.K(false);
+						indexer.Finish(false);
 					}
 				}
 			}
@@ -483,7 +483,7 @@ namespace QbXml.Transactions
 
 			void OnComplete(bool success)
 			{
-				indexer.K(success);
+				indexer.Finish(success);
 			}
 		}
 

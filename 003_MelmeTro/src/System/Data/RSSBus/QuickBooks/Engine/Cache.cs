@@ -414,8 +414,8 @@ namespace QbXml.Transactions
 	internal class AutoIndexer
 	{
 		public AutoIndexer(string indexLocation, string location) { throw new NotSupportedException("AutoIndex is not available in this build of the provider."); }
-		public void K(string table, CacheSchema schema) { }
-		public void K(bool success) { }
+		public void Begin(string table, CacheSchema schema) { }
+		public void Finish(bool success) { }
 		public void AddRow(CacheRow row, object writer) { }
 	}
 
