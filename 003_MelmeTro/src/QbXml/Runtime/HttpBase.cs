@@ -461,28 +461,8 @@ namespace QbXml.Transactions
                 ((HttpsComponentBase)owner).Downloader = this;
         }
 
-        public void fN(string user) { SetUser(user); }
-        public void fi(string password) { SetPassword(password); }
-        public void fh(string headers) { SetOtherHeaders(headers); }
-        public ProxySettings Rq() { return GetProxy(); }
-        public void Rg(ProxySettings proxy) { SetProxy(proxy); }
-        public void Rx(byte[] data) { SetPostData(data); }
-        public byte[] Rg() { return GetPostData(); }
-        public void fO(long limit) { SetTransferredDataLimit(limit); }
-        public void wL(string url) { Post(url); }
-        public void wx(string url) { Get(url); }
-        public byte[] fm() { return GetTransferredData(); }
         public string ft() { return HttpText.GetString(GetTransferredData()); }
-        public string Rx() { return GetTransferredHeaders(); }
-        public void RL(string contentType) { SetContentType(contentType); }
-        public void ff(string accept) { SetAccept(accept); }
-        public void fK(bool keepAlive) { SetKeepAlive(keepAlive); }
-        public void fw(string contentType) { SetContentType(contentType); }
-        public void fR(int followRedirects) { SetFollowRedirects(followRedirects); }
-        public void fA(int authScheme) { SetAuthScheme(authScheme); }
-        public void RN(string range) { SetRange(range); }
         public void Rq(string authorization) { if (authorization.Length > 0) SetAuthorization(authorization); }
-        public void Rm() { ResetRequest(); }
 
         /// <summary>
         /// A "Name=Value" setting is configuration; a bare name reads that response header.

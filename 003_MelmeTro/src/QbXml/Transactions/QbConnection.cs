@@ -834,9 +834,9 @@ namespace QbXml.Transactions
             {
                 url = this.absoluteLoginUrl;
             }
-            connection.fO(0L);
-            connection.wx(url);
-            byte[] bytes = connection.fm();
+            connection.SetTransferredDataLimit(0L);
+            connection.Get(url);
+            byte[] bytes = connection.GetTransferredData();
             string text = HttpText.GetString(bytes);
             // The response starts with a three-character status, and everything after it is the
             // ticket. For example, "000XYZ" gives "XYZ". Fewer than four characters means no

@@ -858,9 +858,9 @@ namespace QbXml.Transactions
                 {
                 }
 
-                processor.fN(connectorUser);
+                processor.SetUser(connectorUser);
                                
-                processor.fi(connectorPassword);
+                processor.SetPassword(connectorPassword);
 
                 //Set timeout for the transaction (QBP)
                 processor.Nv(requestTimeout != 0 ? requestTimeout : 30);
@@ -887,7 +887,7 @@ namespace QbXml.Transactions
                     header += "\r\nX-AcctSyncAuthFlags: " + authFlags;
                 }
 
-                processor.fh(header);
+                processor.SetOtherHeaders(header);
 
                 if ((recordFile != null) && (recordFile.Equals("") == false))
                 {
@@ -903,12 +903,12 @@ namespace QbXml.Transactions
                         ((ServerBase)processor).Rs().SetPort(((QbConnection)context).FirewallPort);
                         ((ServerBase)processor).Rs().SetTunnelType(((QbConnection)context).FirewallType);
                         ((ServerBase)processor).Rs().SetUser(((QbConnection)context).FirewallUser);
-                        processor.Rq().SetAuthorization(((QbConnection)context).ProxyAuthorization);
-                        processor.Rq().SetPassword(((QbConnection)context).ProxyPassword);
-                        processor.Rq().SetPort(((QbConnection)context).ProxyPort);
-                        processor.Rq().SetSsl(((QbConnection)context).ProxySsl);
-                        processor.Rq().SetServer(((QbConnection)context).ProxyServer);
-                        processor.Rq().SetUser(((QbConnection)context).ProxyUser);
+                        processor.GetProxy().SetAuthorization(((QbConnection)context).ProxyAuthorization);
+                        processor.GetProxy().SetPassword(((QbConnection)context).ProxyPassword);
+                        processor.GetProxy().SetPort(((QbConnection)context).ProxyPort);
+                        processor.GetProxy().SetSsl(((QbConnection)context).ProxySsl);
+                        processor.GetProxy().SetServer(((QbConnection)context).ProxyServer);
+                        processor.GetProxy().SetUser(((QbConnection)context).ProxyUser);
                         processor.wf(((QbConnection)context).LocalHost);
                         processor.wP(((QbConnection)context).LocalPort);
                     }
@@ -916,9 +916,9 @@ namespace QbXml.Transactions
 
 
                 //Set temp XML document buffer to Response XML buffer
-                processor.Rx(HttpText.GetBytes(requestXml));
+                processor.SetPostData(HttpText.GetBytes(requestXml));
                 //Set XML document size to zero
-                processor.fO(0);
+                processor.SetTransferredDataLimit(0);
 
                 //Send Request XML and get Response from the AsynchProcessRequest
                 ReportProgress("Posting data to Remote Connector.");
@@ -927,10 +927,10 @@ namespace QbXml.Transactions
                     ReportProgress(requestXml);
                 }
 
-                processor.wL(connectorUrl);
+                processor.Post(connectorUrl);
                 ReportProgress("Response received from Remote Connector.");
 
-                Byte[] temp = processor.fm();
+                Byte[] temp = processor.GetTransferredData();
 
                 //Display the response
                 if (IsTraceEnabled())
@@ -1000,17 +1000,17 @@ namespace QbXml.Transactions
                 qbxmlop = new HttpDownloader(this, new System.Object());
 
                 //Set temp XML document buffer to Response XML buffer
-                qbxmlop.Rx(HttpText.GetBytes(requestXml));
+                qbxmlop.SetPostData(HttpText.GetBytes(requestXml));
 
                 //Set XML document size to zero
-                qbxmlop.fO(0);
+                qbxmlop.SetTransferredDataLimit(0);
 
                 //Set Timeout for the request            
                 int tm = ((QbConnection)context).dej;
                 qbxmlop.Nv(tm != 0 ? tm : 30);
 
                 //Set emplty message to the Request Processor                
-                qbxmlop.RL("");
+                qbxmlop.SetContentType("");
 
                 //Set record file
                 if ((recordFile != null) && (recordFile.Equals("") == false))
@@ -1027,31 +1027,31 @@ namespace QbXml.Transactions
                         ((ServerBase)qbxmlop).Rs().SetPort(((QbConnection)context).FirewallPort);
                         ((ServerBase)qbxmlop).Rs().SetTunnelType(((QbConnection)context).FirewallType);
                         ((ServerBase)qbxmlop).Rs().SetUser(((QbConnection)context).FirewallUser);
-                        qbxmlop.Rq().SetAuthorization(((QbConnection)context).ProxyAuthorization);
-                        qbxmlop.Rq().SetPassword(((QbConnection)context).ProxyPassword);
-                        qbxmlop.Rq().SetPort(((QbConnection)context).ProxyPort);
-                        qbxmlop.Rq().SetSsl(((QbConnection)context).ProxySsl);
-                        qbxmlop.Rq().SetServer(((QbConnection)context).ProxyServer);
-                        qbxmlop.Rq().SetUser(((QbConnection)context).ProxyUser);
+                        qbxmlop.GetProxy().SetAuthorization(((QbConnection)context).ProxyAuthorization);
+                        qbxmlop.GetProxy().SetPassword(((QbConnection)context).ProxyPassword);
+                        qbxmlop.GetProxy().SetPort(((QbConnection)context).ProxyPort);
+                        qbxmlop.GetProxy().SetSsl(((QbConnection)context).ProxySsl);
+                        qbxmlop.GetProxy().SetServer(((QbConnection)context).ProxyServer);
+                        qbxmlop.GetProxy().SetUser(((QbConnection)context).ProxyUser);
                     }
                 }
 
-                qbxmlop.wL(requestUrl);
+                qbxmlop.Post(requestUrl);
 
                 //Display response            
                 if (IsTraceEnabled())
                 {
                     ReportProgress("Received Response.");
-                    ReportProgress(HttpText.GetString(qbxmlop.fm()));
+                    ReportProgress(HttpText.GetString(qbxmlop.GetTransferredData()));
                 }
 
                 //return the response
-                return HttpText.GetString(qbxmlop.fm());
+                return HttpText.GetString(qbxmlop.GetTransferredData());
 
             }
             catch (QbException qbxmlopEe)
             {
-                string xmlPacket = HttpText.GetString(qbxmlop.fm());
+                string xmlPacket = HttpText.GetString(qbxmlop.GetTransferredData());
                 if (xmlPacket.Length > 500)
                 {
                     xmlPacket = HttpText.Slice(xmlPacket, 0, 500);

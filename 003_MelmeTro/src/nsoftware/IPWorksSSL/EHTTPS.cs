@@ -58,19 +58,19 @@ namespace nsoftware.IPWorksSSL {
 			// the settings applied before the failure.
 			try {
 				this.downloader = new QbXml.Transactions.HttpDownloader(this, this);
-				this.downloader.ff("");
-				this.downloader.fK(false);
-				this.downloader.fw("");
-				this.downloader.fR(0);
-				this.downloader.fA(0);
+				this.downloader.SetAccept("");
+				this.downloader.SetKeepAlive(false);
+				this.downloader.SetContentType("");
+				this.downloader.SetFollowRedirects(0);
+				this.downloader.SetAuthScheme(0);
 				this.downloader.RE("");
-				this.downloader.fi("");
-				this.downloader.RN("");
+				this.downloader.SetPassword("");
+				this.downloader.SetRange("");
 				// 60 is the default for the setting later written by set_TimeOut.
 				this.downloader.Nv(60);
-				this.downloader.fO(0L);
+				this.downloader.SetTransferredDataLimit(0L);
 				this.downloader.Rq("");
-				this.downloader.fN("");
+				this.downloader.SetUser("");
 			} catch (QbXml.Transactions.QbException e) { } 
 		}
 		/// <summary>
@@ -87,12 +87,12 @@ namespace nsoftware.IPWorksSSL {
 		/// Getters here have no try block, so engine exceptions escape without being wrapped.
 		/// </summary>
 		public string GetLastError() {
-			string ret = this.downloader.Rx();
+			string ret = this.downloader.GetTransferredHeaders();
 			return (ret);
 		}
 		public void set_Body(string value) {
 			try {
-				this.downloader.RL(value);
+				this.downloader.SetContentType(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
@@ -123,12 +123,12 @@ namespace nsoftware.IPWorksSSL {
 			}
 		}
 		public byte[] GetBody() {
-			byte[] ret = this.downloader.Rg();
+			byte[] ret = this.downloader.GetPostData();
 			return (ret);
 		}
 		public void SetBody(byte[] value) {
 			try {
-				this.downloader.Rx(value);
+				this.downloader.SetPostData(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
@@ -138,7 +138,7 @@ namespace nsoftware.IPWorksSSL {
 		/// </summary>
 		public void SetBodyText(string value) {
 			try {
-				this.downloader.Rx(QbXml.Transactions.HttpText.GetBytes(value));
+				this.downloader.SetPostData(QbXml.Transactions.HttpText.GetBytes(value));
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
@@ -148,7 +148,7 @@ namespace nsoftware.IPWorksSSL {
 		/// </summary>
 		public void RemoveAllCookies() {
 			try {
-				this.downloader.Rg(new QbXml.Transactions.ProxySettings());
+				this.downloader.SetProxy(new QbXml.Transactions.ProxySettings());
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
@@ -158,42 +158,42 @@ namespace nsoftware.IPWorksSSL {
 		/// </summary>
 		public void set_Expires(int value) {
 			try {
-				this.downloader.Rq().SetAuthScheme(value);
+				this.downloader.GetProxy().SetAuthScheme(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
 		}
 		public void set_NewCookieName(string value) {
 			try {
-				this.downloader.Rq().SetPassword(value);
+				this.downloader.GetProxy().SetPassword(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
 		}
 		public void set_NewCookieValue(int value) {
 			try {
-				this.downloader.Rq().SetPort(value);
+				this.downloader.GetProxy().SetPort(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
 		}
 		public void set_Path(string value) {
 			try {
-				this.downloader.Rq().SetServer(value);
+				this.downloader.GetProxy().SetServer(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
 		}
 		public void set_RequestSettingInt(int value) {
 			try {
-				this.downloader.Rq().SetSsl(value);
+				this.downloader.GetProxy().SetSsl(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
 		}
 		public void set_RequestSettingString(string value) {
 			try {
-				this.downloader.Rq().SetUser(value);
+				this.downloader.GetProxy().SetUser(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
@@ -206,7 +206,7 @@ namespace nsoftware.IPWorksSSL {
 			}
 		}
 		public byte[] GetResponseBody() {
-			byte[] ret = this.downloader.fm();
+			byte[] ret = this.downloader.GetTransferredData();
 			return (ret);
 		}
 		public string GetResponseText() {
@@ -226,14 +226,14 @@ namespace nsoftware.IPWorksSSL {
 		}
 		public void FTPPut(string fileName) {
 			try {
-				this.downloader.wL(fileName);
+				this.downloader.Post(fileName);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
 		}
 		public void Reset() {
 			try {
-				this.downloader.Rm();
+				this.downloader.ResetRequest();
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
