@@ -461,8 +461,8 @@ namespace QbXml.Transactions
                 ((HttpsComponentBase)owner).Downloader = this;
         }
 
-        public string ft() { return HttpText.GetString(GetTransferredData()); }
-        public void Rq(string authorization) { if (authorization.Length > 0) SetAuthorization(authorization); }
+        public string GetTransferredText() { return HttpText.GetString(GetTransferredData()); }
+        public void SetAuthorizationIfAny(string authorization) { if (authorization.Length > 0) SetAuthorization(authorization); }
 
         /// <summary>
         /// A "Name=Value" setting is configuration; a bare name reads that response header.

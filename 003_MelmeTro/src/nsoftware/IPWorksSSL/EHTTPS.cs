@@ -69,7 +69,7 @@ namespace nsoftware.IPWorksSSL {
 				// 60 is the default for the setting later written by set_TimeOut.
 				this.downloader.Nv(60);
 				this.downloader.SetTransferredDataLimit(0L);
-				this.downloader.Rq("");
+				this.downloader.SetAuthorizationIfAny("");
 				this.downloader.SetUser("");
 			} catch (QbXml.Transactions.QbException e) { } 
 		}
@@ -210,7 +210,7 @@ namespace nsoftware.IPWorksSSL {
 			return (ret);
 		}
 		public string GetResponseText() {
-			string ret = this.downloader.ft();
+			string ret = this.downloader.GetTransferredText();
 			return (ret);
 		}
 		/// <summary>
