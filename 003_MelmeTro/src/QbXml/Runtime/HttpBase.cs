@@ -32,7 +32,7 @@ namespace QbXml.Transactions
     internal class HttpBase : ServerBase
     {
         /// <summary>Local file the response body is written to.</summary>
-        protected internal string N = "";
+        protected internal string localFile = "";
         /// <summary>Authentication scheme: 0 basic, 1 digest, 2 raw, 3 none, 4 NTLM, 5 negotiate, 6 OAuth, 7 any.</summary>
         protected internal int authScheme;
         /// <summary>System proxy list (http_proxy).</summary>
@@ -354,28 +354,28 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Local file name of the response body.</summary>
-        public string Y() { return N; }
-        public void RE(string path) { N = path ?? ""; }
+        public string GetLocalFile() { return localFile; }
+        public void SetLocalFile(string path) { localFile = path ?? ""; }
         /// <summary>Whether the body goes to the local file.</summary>
-        public bool M() { return N != null && N.Length > 0; }
+        public bool WritesToLocalFile() { return localFile != null && localFile.Length > 0; }
 
         /// <summary>Opens the local file at the given offset.</summary>
-        public void Rw(long offset)
+        public void OpenLocalFile(long offset)
         {
-            H();
+            CloseLocalFile();
             try
             {
-                outputFile = new FileStream(N, offset == 0 ? FileMode.Create : FileMode.OpenOrCreate, FileAccess.Write);
+                outputFile = new FileStream(localFile, offset == 0 ? FileMode.Create : FileMode.OpenOrCreate, FileAccess.Write);
                 outputFile.Seek(offset, SeekOrigin.Begin);
             }
             catch (IOException ex)
             {
-                throw new QbException(ex, 151, "Cannot open LocalFile " + N + ": " + QbException.GetMessageOf(ex));
+                throw new QbException(ex, 151, "Cannot open LocalFile " + localFile + ": " + QbException.GetMessageOf(ex));
             }
         }
 
         /// <summary>Writes received body bytes to the local file.</summary>
-        public void v(byte[] buffer, int offset, int count, byte[] unused)
+        public void WriteToLocalFile(byte[] buffer, int offset, int count, byte[] unused)
         {
             if (outputFile == null)
                 return;
@@ -383,7 +383,7 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Closes the local file.</summary>
-        public void H()
+        public void CloseLocalFile()
         {
             if (outputFile != null)
             {
@@ -395,7 +395,7 @@ namespace QbXml.Transactions
         /// <summary>Ends the action: closes the local file.</summary>
         public new void wL()
         {
-            H();
+            CloseLocalFile();
         }
 
         /// <summary>Reports count bytes of buffer as transferred.</summary>
@@ -445,7 +445,7 @@ namespace QbXml.Transactions
 
         public override void Dispose2(bool disposing)
         {
-            H();
+            CloseLocalFile();
             base.Dispose2(disposing);
         }
     }

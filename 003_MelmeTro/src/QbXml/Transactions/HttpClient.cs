@@ -810,14 +810,14 @@ namespace QbXml.Transactions {
 
 				try {
 					using(System.IO.Stream responseStream = response.GetResponseStream()) {
-						H();
+						CloseLocalFile();
 
 						transferredData.Clear();
 
-						if(M()) {
+						if(WritesToLocalFile()) {
 							bodyMode = 2;
-							if(null != base.N && base.N.Length > 0) {
-								Rw(0L);
+							if(null != base.localFile && base.localFile.Length > 0) {
+								OpenLocalFile(0L);
 							}
 						} else {
 							bodyMode = 1;
@@ -842,7 +842,7 @@ namespace QbXml.Transactions {
 								this.Ew(1, bytesTransferred, HttpText.CopyBytes(buffer, 0, read));
 							} else if(bodyMode == 2) {
 								try {
-									this.v(buffer, 0, read, Constants.ddq);
+									this.WriteToLocalFile(buffer, 0, read, Constants.ddq);
 									this.Ew(1, bytesTransferred, Constants.ddq);
 								} catch(QbException e) {
 									bodyMode = 0;
@@ -1364,7 +1364,7 @@ namespace QbXml.Transactions {
 							responseState = 2; //now the content
 
 							if(redirectLocation.Length == 0) {
-								bool writeToFile = M();
+								bool writeToFile = WritesToLocalFile();
 								// Body goes to the local file only for 200, 206, or when a range
 								// was requested; any other status keeps the body in memory so
 								// error pages never overwrite the target file.
@@ -1374,9 +1374,9 @@ namespace QbXml.Transactions {
 
 								if(writeToFile) {
 									bodyMode = 2;
-									if(base.N.Length != 0) {
+									if(base.localFile.Length != 0) {
 										try {
-											Rw(0L);
+											OpenLocalFile(0L);
 										} catch(QbException ex) {
 											NO(ex);
 											this.@if(ex);
@@ -1548,7 +1548,7 @@ namespace QbXml.Transactions {
 								this.Ew(1, bytesTransferred, data);
 							} else if(bodyMode == 2) {
 								try {
-									this.v(data, 0, length, Constants.ddq);
+									this.WriteToLocalFile(data, 0, length, Constants.ddq);
 									this.Ew(1, bytesTransferred, Constants.ddq);
 								} catch(QbException e) {
 									bodyMode = 0;
@@ -1645,7 +1645,7 @@ namespace QbXml.Transactions {
 			urlPort = defaultPort;
 			urlScheme = defaultScheme;
 			postData = Constants.ddq;
-			url = urlHost = urlPath = contentType = returnedContentType = accept = fromAddress = ifModifiedSince = referer = pragma = otherHeaders = statusLine = eei = base.N = methodOverride = redirectLocation = range = requestMethod = "";
+			url = urlHost = urlPath = contentType = returnedContentType = accept = fromAddress = ifModifiedSince = referer = pragma = otherHeaders = statusLine = eei = base.localFile = methodOverride = redirectLocation = range = requestMethod = "";
 			ResetDigest();
 			persistentAuth = (authScheme == 4 || authScheme == 5);
 			authToken = wwwAuthenticate = proxyAuthenticate = "";
@@ -1910,7 +1910,7 @@ namespace QbXml.Transactions {
 				wwwAuthenticate = Constants.dds;
 				proxyAuthenticate = Constants.dds;
 				ResetDecompression();
-				H();
+				CloseLocalFile();
 			}
 			ig();
 		}
@@ -2645,9 +2645,9 @@ namespace QbXml.Transactions {
 				}
 			} else if(option.NameEquals(@"LocalFile")) {
 				if(option.IsRead()) {
-					return Y();
+					return GetLocalFile();
 				} else {
-					RE(option.GetValue());
+					SetLocalFile(option.GetValue());
 				}
 			} else if(option.NameEquals(@"MaxHTTPCookies")) {
 				if(option.IsRead()) {

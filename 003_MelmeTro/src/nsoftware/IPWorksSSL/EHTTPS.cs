@@ -63,7 +63,7 @@ namespace nsoftware.IPWorksSSL {
 				this.downloader.SetContentType("");
 				this.downloader.SetFollowRedirects(0);
 				this.downloader.SetAuthScheme(0);
-				this.downloader.RE("");
+				this.downloader.SetLocalFile("");
 				this.downloader.SetPassword("");
 				this.downloader.SetRange("");
 				// 60 is the default for the setting later written by set_TimeOut.
