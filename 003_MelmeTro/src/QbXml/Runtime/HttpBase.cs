@@ -40,7 +40,7 @@ namespace QbXml.Transactions
         /// <summary>Domain for NTLM credentials.</summary>
         protected internal string dyp = "";
         /// <summary>Last line read.</summary>
-        protected internal string eae = "";
+        protected internal string lastLine = "";
         /// <summary>Upload stream and attached file; dzf closes the stream after use.</summary>
         protected internal IUploadSource eeh;
         protected internal string eei = "";
@@ -66,26 +66,26 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Host to connect to.</summary>
-        public void RA(string host) { remoteHost = host ?? ""; }
+        public void SetTargetHost(string host) { remoteHost = host ?? ""; }
         /// <summary>Port to connect to.</summary>
-        public void RO(int port) { remotePort = port; }
+        public void SetTargetPort(int port) { remotePort = port; }
         /// <summary>Host the request is for (used as the SPN target).</summary>
-        public string RN() { return remoteHost; }
+        public string GetTargetHost() { return remoteHost; }
 
         /// <summary>Whether the socket is connected.</summary>
-        public bool Ry()
+        public bool IsConnected()
         {
             return client != null && stream != null && (client.Connected || pending.Length > 0);
         }
 
         /// <summary>Largest raw read.</summary>
-        public long RL()
+        public long GetMaxRead()
         {
             return Math.Max(ff(), 4096);
         }
 
-        public void RJ(bool on) { receiving = on; }
-        public bool Rq() { return receiving; }
+        public void SetReceiving(bool on) { receiving = on; }
+        public bool IsReceiving() { return receiving; }
         public new void wC(bool line) { lineMode = line; }
 
         /// <summary>Bytes to be sent for the chunked body; nothing to prepare.</summary>
@@ -94,7 +94,7 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Connects.</summary>
-        public void F()
+        public void Connect()
         {
             Nb(false, false);
             string host = remoteHost;
@@ -147,10 +147,10 @@ namespace QbXml.Transactions
                 request += Constants.i;
                 byte[] bytes = HttpText.GetBytes(request);
                 stream.Write(bytes, 0, bytes.Length);
-                string status = RO();
+                string status = ReadLine();
                 if (status.Split(' ').Length < 2 || !status.Split(' ')[1].StartsWith("2"))
                     throw new QbException(118, "Firewall tunnel refused: " + status);
-                while (RO().Length > 0)
+                while (ReadLine().Length > 0)
                 {
                 }
             }
@@ -179,13 +179,13 @@ namespace QbXml.Transactions
             SetActive(false);
         }
 
-        public void iw()
+        public void Disconnect()
         {
             Nb(false, false);
         }
 
         /// <summary>Sends text.</summary>
-        public void iK(string text, int mode)
+        public void SendText(string text, int mode)
         {
             WriteBody(deb.PK(text), mode);
         }
@@ -193,11 +193,11 @@ namespace QbXml.Transactions
         /// <summary>Sends bytes.</summary>
         public void WriteBody(byte[] data, int mode)
         {
-            v(data, 0, data.Length, mode);
+            Send(data, 0, data.Length, mode);
         }
 
         /// <summary>Sends count bytes of buffer from offset.</summary>
-        public void v(byte[] buffer, int offset, int count, int mode)
+        public void Send(byte[] buffer, int offset, int count, int mode)
         {
             if (stream == null)
                 throw new QbException(151, "Not connected.");
@@ -211,7 +211,7 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Reads one line from the connection (without its line end).</summary>
-        public string RO()
+        public string ReadLine()
         {
             MemoryStream line = new MemoryStream();
             while (true)
@@ -230,8 +230,8 @@ namespace QbXml.Transactions
             int length = bytes.Length;
             if (length > 0 && bytes[length - 1] == '\r')
                 length--;
-            eae = Encoding.UTF8.GetString(bytes, 0, length);
-            return eae;
+            lastLine = Encoding.UTF8.GetString(bytes, 0, length);
+            return lastLine;
         }
 
         private int ReadByte()
@@ -261,20 +261,20 @@ namespace QbXml.Transactions
         /// </summary>
         public new void wz()
         {
-            if (!receiving || !Ry())
+            if (!receiving || !IsConnected())
             {
                 Thread.Sleep(1);
                 return;
             }
             if (lineMode)
             {
-                string text = RO();
-                if (!Ry() && text.Length == 0)
+                string text = ReadLine();
+                if (!IsConnected() && text.Length == 0)
                     return;
                 ProcessResponseData(HttpText.GetBytes(text), true);
                 return;
             }
-            int max = dyo.MaxRead > 0 ? dyo.MaxRead : (int)RL();
+            int max = dyo.MaxRead > 0 ? dyo.MaxRead : (int)GetMaxRead();
             byte[] buffer = new byte[max];
             int read;
             if (pending.Length > 0)

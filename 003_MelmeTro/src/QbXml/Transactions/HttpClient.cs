@@ -105,7 +105,7 @@ namespace QbXml.Transactions {
 			urlEncoder = new UrlBuilder(null, config);
 			urlEncoder.fz(3);
 			urlEncoder.it('&', true);
-			RJ(false);
+			SetReceiving(false);
 			eep = 80;
 			ResetState();
 			wu(262144);
@@ -130,8 +130,8 @@ namespace QbXml.Transactions {
 		/// </summary>
 		public void SetKeepAlive(bool value) {
 			keepAlive = value;
-			if(!value && base.Ry()) {
-				iw();
+			if(!value && base.IsConnected()) {
+				Disconnect();
 			}
 		}
 
@@ -349,11 +349,11 @@ namespace QbXml.Transactions {
 			}
 
 			if(proxy.GetServer().Length > 0 && proxy.GetEffectiveSsl(HttpText.EqualsIgnoreCase(urlScheme, httpsSchemeName)) != 3) {
-				RA(proxy.GetServer());
-				RO(proxy.GetPort());
+				SetTargetHost(proxy.GetServer());
+				SetTargetPort(proxy.GetPort());
 			} else {
-				RA(urlHost);
-				RO(urlPort);
+				SetTargetHost(urlHost);
+				SetTargetPort(urlPort);
 			}
 
 			// Only http and https (https only when SSL is supported) are accepted; anything else
@@ -884,7 +884,7 @@ namespace QbXml.Transactions {
 			requestHeaders.Clear();
 			headerBuffer.Clear();
 
-			if(!base.Ry()) {
+			if(!base.IsConnected()) {
 				SetupConnection();
 			}
 
@@ -898,8 +898,8 @@ namespace QbXml.Transactions {
 				return;
 			}
 
-			if(!base.Ry()) {
-				F();
+			if(!base.IsConnected()) {
+				Connect();
 			}
 
 			sentHeaders = GetRequestBytes(method);
@@ -943,7 +943,7 @@ namespace QbXml.Transactions {
 
 					if(useChunkedEncoding) {
 						// Chunked bodies end with a zero-size chunk and an empty line.
-						base.iK(@"0" + Constants.i + Constants.i, 1);
+						base.SendText(@"0" + Constants.i + Constants.i, 1);
 					}
 
 					if(redirectLocation.Length == 0) {
@@ -981,9 +981,9 @@ namespace QbXml.Transactions {
 
 				while( (read = source.Read(buffer, 0, buffer.Length)) > 0) {
 					if(useChunkedEncoding) {
-						base.iK(HttpText.ToHex(read) + Constants.i, 1);
+						base.SendText(HttpText.ToHex(read) + Constants.i, 1);
 					}
-					this.v(buffer, 0, read, 2);
+					this.Send(buffer, 0, read, 2);
 					if(useChunkedEncoding) {
 						WriteBody(Constants.ddv, 1);
 					}
@@ -1038,31 +1038,31 @@ namespace QbXml.Transactions {
 
 				// Each pass reads one status line and its headers; 1xx interim responses set the
 				// state back to 0 to loop again.
-				while(base.Ry() && responseState == 0) {
-					statusLine = base.RO();
+				while(base.IsConnected() && responseState == 0) {
+					statusLine = base.ReadLine();
 					try {
 						string statusCode = GetStatusCode(statusLine);
 						string statusText = GetStatusText(statusLine);
 						FireStatus(GetHttpVersion(), int.Parse(statusCode), statusText);
 					} catch(System.FormatException) {
-						string message = @"Http protocol error. Cannot parse response code in """ + eae + @""".";
+						string message = @"Http protocol error. Cannot parse response code in """ + lastLine + @""".";
 						throw new QbException(151, message);
 					}
 
-					statusLine = eae;
+					statusLine = lastLine;
 					headerBuffer.Clear();
 					requestHeaders.Clear();
 					responseState = 1;
-					RJ(true);
+					SetReceiving(true);
 
-					while(base.Ry() && responseState == 1) {
+					while(base.IsConnected() && responseState == 1) {
 						wz();
 					}
 				}
 
 				// HEAD finishes once headers are read (state 2); every other method waits for the
 				// full body (state 3) or for the connection to drop.
-				while(base.Ry() && responseState != 3 && (currentAction != 3 || responseState != 2)) {
+				while(base.IsConnected() && responseState != 3 && (currentAction != 3 || responseState != 2)) {
 					wz();
 				}
 
@@ -1074,7 +1074,7 @@ namespace QbXml.Transactions {
 
 				CheckStatus();
 			} finally {
-				RJ(false);
+				SetReceiving(false);
 				dyo.Rb(false);
 			}
 
@@ -1344,7 +1344,7 @@ namespace QbXml.Transactions {
 							        (!GetStatusCode(statusLine).StartsWith("1") || GetStatusCode(statusLine).StartsWith("101")))) {
 								transferMode = 0;
 								responseState = 0; //reset
-								RJ(false);
+								SetReceiving(false);
 								break;
 							}
 						} catch(QbException ex) {
@@ -1392,10 +1392,10 @@ namespace QbXml.Transactions {
 							// raw reads are capped at the remaining Content-Length or the base
 							// buffer size.
 							if(transferMode != 2) {
-								if(transferMode == 1 && remainingLength < base.RL()) {
+								if(transferMode == 1 && remainingLength < base.GetMaxRead()) {
 									SetLineMode(false, remainingLength);
 								} else {
-									SetLineMode(false, base.RL());
+									SetLineMode(false, base.GetMaxRead());
 								}
 							}
 						}
@@ -1571,7 +1571,7 @@ namespace QbXml.Transactions {
 								if(remainingLength == 0) {
 									transferMode = 2;
 									SetLineMode(true, 0);
-								} else if(remainingLength < base.RL()) {
+								} else if(remainingLength < base.GetMaxRead()) {
 									SetLineMode(false, remainingLength);
 								}
 								break;
@@ -1580,7 +1580,7 @@ namespace QbXml.Transactions {
 								if(remainingLength == 0) {
 									responseState = 3;
 									SetLineMode(true, 0);
-								} else if(remainingLength < base.RL()) {
+								} else if(remainingLength < base.GetMaxRead()) {
 									SetLineMode(false, remainingLength);
 								}
 
@@ -1615,12 +1615,12 @@ namespace QbXml.Transactions {
 		/// under a half-applied mode.
 		/// </summary>
 		protected internal void SetLineMode(bool lineMode, long maxLength) {
-			bool previous = base.Rq();
-			RJ(false);
+			bool previous = base.IsReceiving();
+			SetReceiving(false);
 			wC(lineMode);
 			RC(lineMode ? Constants.ddv : Constants.ddq);
 			dyo.RC((int) maxLength);
-			RJ(previous);
+			SetReceiving(previous);
 		}
 
 		protected internal virtual void Reset() {
@@ -1790,7 +1790,7 @@ namespace QbXml.Transactions {
 		/// </summary>
 		public void RunAction(int action) {
 			if(0 == action) {
-				iw();
+				Disconnect();
 				return;
 			}
 
@@ -1895,7 +1895,7 @@ namespace QbXml.Transactions {
 						finished = true;
 					}
 					if(finished) {
-						while(base.Ry() || (null != dyu && dyu.IsBusy())) {
+						while(base.IsConnected() || (null != dyu && dyu.IsBusy())) {
 							wz();
 						}
 					}
@@ -2302,7 +2302,7 @@ namespace QbXml.Transactions {
 				case 5: {
 					authorization = Constants.dds;
 					if(!(authenticateAfterHeader && !(wwwAuthenticate.Length > 0))) {
-						string target = RN();
+						string target = GetTargetHost();
 						if(null == target || 0 == target.Length) {
 							target = @"HTTP/" + urlHost;
 						}
