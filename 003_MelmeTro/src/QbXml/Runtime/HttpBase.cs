@@ -12,13 +12,13 @@ namespace QbXml.Transactions
     /// </summary>
     internal sealed class TransferCounter
     {
-        public long v;
+        public long Total;
 
-        public int RP(long done)
+        public int Percent(long done)
         {
-            if (v <= 0)
+            if (Total <= 0)
                 return 0;
-            return (int)Math.Min(100, done * 100 / v);
+            return (int)Math.Min(100, done * 100 / Total);
         }
     }
 
@@ -42,13 +42,13 @@ namespace QbXml.Transactions
         /// <summary>Last line read.</summary>
         protected internal string lastLine = "";
         /// <summary>Upload stream and attached file; dzf closes the stream after use.</summary>
-        protected internal IUploadSource eeh;
-        protected internal string eei = "";
-        protected internal bool dzf;
+        protected internal IUploadSource uploadSource;
+        protected internal string attachedFile = "";
+        protected internal bool closeUploadStream;
         /// <summary>Bytes sent of the body.</summary>
-        protected internal long een;
+        protected internal long bytesSent;
         /// <summary>Counters of the upload (0) and download (1).</summary>
-        protected internal TransferCounter[] eeo = { new TransferCounter(), new TransferCounter() };
+        protected internal TransferCounter[] transferCounters = { new TransferCounter(), new TransferCounter() };
         /// <summary>Default port.</summary>
         protected internal int eep = 80;
 
@@ -336,20 +336,20 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Clears the counters of a new transfer.</summary>
-        public void e()
+        public void ResetCounters()
         {
-            een = 0;
-            eeo[0].v = 0;
-            eeo[1].v = 0;
+            bytesSent = 0;
+            transferCounters[0].Total = 0;
+            transferCounters[1].Total = 0;
         }
 
         /// <summary>Length of the upload stream or attached file.</summary>
-        public long W()
+        public long GetUploadLength()
         {
-            if (eeh is ByteArrayUploadSource)
+            if (uploadSource is ByteArrayUploadSource)
                 return 0;
-            if (eei != null && eei.Length > 0 && File.Exists(eei))
-                return new FileInfo(eei).Length;
+            if (attachedFile != null && attachedFile.Length > 0 && File.Exists(attachedFile))
+                return new FileInfo(attachedFile).Length;
             return 0;
         }
 
@@ -399,7 +399,7 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Reports count bytes of buffer as transferred.</summary>
-        public void m(int direction, long total, byte[] buffer, int offset, int count)
+        public void ReportTransfer(int direction, long total, byte[] buffer, int offset, int count)
         {
             Ew(direction, total, HttpText.CopyBytes(buffer, offset, count));
         }

@@ -502,8 +502,8 @@ namespace QbXml.Transactions {
 
 			OnBuildHeaders(headers);
 			bool noBody = (null == postData || postData.Length <= 0) &&
-			              null == eeh &&
-			              (null == eei || eei.Length <= 0) &&
+			              null == uploadSource &&
+			              (null == attachedFile || attachedFile.Length <= 0) &&
 			              currentAction != 2 && currentAction != 5;
 			if(!noBody) {
 				if(!ShouldSendBody()) {
@@ -516,7 +516,7 @@ namespace QbXml.Transactions {
 						headers.Append(@"Transfer-Encoding: chunked" + Constants.i);
 					} else {
 						// Content-Length covers both PostData and the attached stream or file.
-						long contentLength = postData.Length + W();
+						long contentLength = postData.Length + GetUploadLength();
 						headers.Append(@"Content-Length: " + contentLength + Constants.i);
 					}
 				}
@@ -706,13 +706,13 @@ namespace QbXml.Transactions {
 				}
 
 				using(requestStream) {
-					System.IO.Stream uploadStream = (System.IO.Stream) eeh;
-					bool closeUpload = dzf;
+					System.IO.Stream uploadStream = (System.IO.Stream) uploadSource;
+					bool closeUpload = closeUploadStream;
 					string uploadName = @"UploadStream";
 
-					if(null == uploadStream && null != eei && eei.Length > 0) {
+					if(null == uploadStream && null != attachedFile && attachedFile.Length > 0) {
 						try {
-							uploadStream = new System.IO.FileStream(eei, System.IO.FileMode.Open, System.IO.FileAccess.Read);
+							uploadStream = new System.IO.FileStream(attachedFile, System.IO.FileMode.Open, System.IO.FileAccess.Read);
 							uploadName = @"AttachedFile";
 							closeUpload = true;
 						} catch(System.IO.IOException ex) {
@@ -720,14 +720,14 @@ namespace QbXml.Transactions {
 						}
 					}
 
-					een = 0;
-					eeo[0].v = 0;
+					bytesSent = 0;
+					transferCounters[0].Total = 0;
 					if(null != postData) {
-						eeo[0].v += postData.Length;
+						transferCounters[0].Total += postData.Length;
 					}
 
 					if(null != uploadStream) {
-						eeo[0].v += uploadStream.Length;
+						transferCounters[0].Total += uploadStream.Length;
 					}
 
 					if(null != postData) {
@@ -738,8 +738,8 @@ namespace QbXml.Transactions {
 							while(count > 0) {
 								CheckInterrupted(request);
 								requestStream.Write(postData, offset, count);
-								een += count;
-								this.Ew(0, een, postData);
+								bytesSent += count;
+								this.Ew(0, bytesSent, postData);
 								remaining -= count;
 								offset += count;
 								count = Math.Min(remaining, 4096);
@@ -756,8 +756,8 @@ namespace QbXml.Transactions {
 							while( (read = uploadStream.Read(buffer, 0, buffer.Length)) > 0) {
 								CheckInterrupted(request);
 								requestStream.Write(buffer, 0, read);
-								een += read;
-								this.m(0, een, buffer, 0, read);
+								bytesSent += read;
+								this.ReportTransfer(0, bytesSent, buffer, 0, read);
 							}
 						} catch(System.IO.IOException ex) {
 							throw new QbException(ex, 151, @"Cannot upload " + uploadName + @": " + QbException.GetMessageOf(ex));
@@ -877,7 +877,7 @@ namespace QbXml.Transactions {
 		/// is open, so keep-alive reuses the existing one.
 		/// </summary>
 		protected internal void StartRequest(string method, bool sendBody) {
-			eeo[1].v = 0;
+			transferCounters[1].Total = 0;
 			statusLine = "";
 			wwwAuthenticate = "";
 			proxyAuthenticate = "";
@@ -914,12 +914,12 @@ namespace QbXml.Transactions {
 
 				long bodyLength = 0;
 				if(sendBody && ShouldSendBody()) {
-					bodyLength = W() + postData.Length;
+					bodyLength = GetUploadLength() + postData.Length;
 				}
 				// A chunked body with a stream is sent even when its length is unknown (0).
-				if(bodyLength > 0 || (useChunkedEncoding && eeh != null)) {
-					eeo[0].v = bodyLength;
-					een = 0;
+				if(bodyLength > 0 || (useChunkedEncoding && uploadSource != null)) {
+					transferCounters[0].Total = bodyLength;
+					bytesSent = 0;
 					if(redirectLocation.Length == 0) {
 						wq(0);
 					}
@@ -928,14 +928,14 @@ namespace QbXml.Transactions {
 						UploadBody(new ByteArrayUploadSource(postData), @"PostData", true);
 					}
 
-					if(eeh != null) {
-						UploadBody(eeh, @"UploadStream", dzf);
-						if(dzf) {
-							eeh = null;
+					if(uploadSource != null) {
+						UploadBody(uploadSource, @"UploadStream", closeUploadStream);
+						if(closeUploadStream) {
+							uploadSource = null;
 						}
-					} else if(null != eei && eei.Length > 0) {
+					} else if(null != attachedFile && attachedFile.Length > 0) {
 						try {
-							UploadBody(new FileUploadSource(new InputFile(eei)), @"AttachedFile", true);
+							UploadBody(new FileUploadSource(new InputFile(attachedFile)), @"AttachedFile", true);
 						} catch(System.IO.IOException ex) {
 							throw new QbException(ex, 151, @"Cannot open AttachedFile: " + QbException.GetMessageOf(ex));
 						}
@@ -1114,13 +1114,13 @@ namespace QbXml.Transactions {
 				        || (statusCode.Equals("302") && getOn302Redirect)) {
 					currentAction = 1;
 					postData = Constants.ddq;
-					if(dzf && eeh != null) {
+					if(closeUploadStream && uploadSource != null) {
 						try {
-							eeh.Close();
+							uploadSource.Close();
 						} catch(System.IO.IOException) {
 						}
 					}
-					eeh = null;
+					uploadSource = null;
 				}
 				string message = @"HTTP protocol error. " + HttpText.Slice(statusLine, statusLine.IndexOf(' ') + 1) + @".";
 				throw new QbException(151, message);
@@ -1300,7 +1300,7 @@ namespace QbXml.Transactions {
 			} else if(name.StartsWith(@"content-length") && transferMode == 0) {
 				try {
 					remainingLength = ParseLength(value.Trim(), 10);
-					eeo[1].v = this.remainingLength;
+					transferCounters[1].Total = this.remainingLength;
 					transferMode = 1;
 				} catch(QbException ex) {
 					@if(ex);
@@ -1645,7 +1645,7 @@ namespace QbXml.Transactions {
 			urlPort = defaultPort;
 			urlScheme = defaultScheme;
 			postData = Constants.ddq;
-			url = urlHost = urlPath = contentType = returnedContentType = accept = fromAddress = ifModifiedSince = referer = pragma = otherHeaders = statusLine = eei = base.localFile = methodOverride = redirectLocation = range = requestMethod = "";
+			url = urlHost = urlPath = contentType = returnedContentType = accept = fromAddress = ifModifiedSince = referer = pragma = otherHeaders = statusLine = attachedFile = base.localFile = methodOverride = redirectLocation = range = requestMethod = "";
 			ResetDigest();
 			persistentAuth = (authScheme == 4 || authScheme == 5);
 			authToken = wwwAuthenticate = proxyAuthenticate = "";
@@ -1668,7 +1668,7 @@ namespace QbXml.Transactions {
 		}
 
 		internal void ResetTransfer() {
-			e();
+			ResetCounters();
 			remainingLength = 0;
 			bytesTransferred = 0;
 			transferMode = 0;
@@ -2785,7 +2785,7 @@ namespace QbXml.Transactions {
 		}
 
 		public override void Ew(int direction, long bytes, byte[] data) {
-			FireTransfer(direction, bytes, eeo[direction].RP(bytes), data);
+			FireTransfer(direction, bytes, transferCounters[direction].Percent(bytes), data);
 		}
 
 		public virtual void FireTransfer(int direction, long bytes, int percent, byte[] data) {
