@@ -36,9 +36,9 @@ namespace QbXml.Transactions
         /// <summary>Authentication scheme: 0 basic, 1 digest, 2 raw, 3 none, 4 NTLM, 5 negotiate, 6 OAuth, 7 any.</summary>
         protected internal int authScheme;
         /// <summary>System proxy list (http_proxy).</summary>
-        protected internal string eag = Environment.GetEnvironmentVariable("http_proxy") ?? "";
+        protected internal string systemProxies = Environment.GetEnvironmentVariable("http_proxy") ?? "";
         /// <summary>Domain for NTLM credentials.</summary>
-        protected internal string dyp = "";
+        protected internal string credentialDomain = "";
         /// <summary>Last line read.</summary>
         protected internal string lastLine = "";
         /// <summary>Upload stream and attached file; dzf closes the stream after use.</summary>
@@ -202,7 +202,7 @@ namespace QbXml.Transactions
             if (stream == null)
                 throw new QbException(151, "Not connected.");
             stream.Write(buffer, offset, count);
-            NJ(0, HttpText.CopyBytes(buffer, offset, count));
+            OnDataSent(0, HttpText.CopyBytes(buffer, offset, count));
         }
 
         public override void RD(byte[] data)
@@ -312,14 +312,14 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Interrupts the current action.</summary>
-        public virtual void ii()
+        public virtual void Interrupt()
         {
             NO(new QbException(154, "Interrupted."));
             Nb(false, false);
         }
 
         /// <summary>Raises the pending error, if any.</summary>
-        public void ig()
+        public void ThrowPendingError()
         {
             if (dec != null)
             {
@@ -330,9 +330,9 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Reports an error as the error event.</summary>
-        public void @if(QbException error)
+        public void ReportError(QbException error)
         {
-            NK(error.ReadErrorCode(), QbException.GetMessageOf(error));
+            OnError(error.ReadErrorCode(), QbException.GetMessageOf(error));
         }
 
         /// <summary>Clears the counters of a new transfer.</summary>
@@ -401,19 +401,19 @@ namespace QbXml.Transactions
         /// <summary>Reports count bytes of buffer as transferred.</summary>
         public void ReportTransfer(int direction, long total, byte[] buffer, int offset, int count)
         {
-            Ew(direction, total, HttpText.CopyBytes(buffer, offset, count));
+            OnTransfer(direction, total, HttpText.CopyBytes(buffer, offset, count));
         }
 
         /// <summary>
         /// NTLM and Negotiate tokens need the platform client (UsePlatformHTTPClient=True).
         /// </summary>
-        public string m(string mechanism, string user, string password, string host, string token)
+        public string GetAuthToken(string mechanism, string user, string password, string host, string token)
         {
             throw new QbException(160, mechanism + " authentication needs UsePlatformHTTPClient=True.");
         }
 
         /// <summary>Other header lines, each ended by CR LF.</summary>
-        public static string Ri(string headers)
+        public static string FormatOtherHeaders(string headers)
         {
             if (headers == null || headers.Length == 0)
                 return "";
@@ -426,21 +426,21 @@ namespace QbXml.Transactions
         public virtual void Ns(int code, string description) { }
         public virtual void O(string name, int code, string description, string detail) { }
         public virtual void NC(int code, string description) { }
-        public virtual void wq(int direction) { }
-        public virtual void Ew(int direction, long bytes, byte[] data) { }
-        public virtual void NJ(int direction, byte[] data) { }
-        public virtual void wg(int direction) { }
-        public virtual void NK(int code, string description) { }
+        public virtual void OnStartTransfer(int direction) { }
+        public virtual void OnTransfer(int direction, long bytes, byte[] data) { }
+        public virtual void OnDataSent(int direction, byte[] data) { }
+        public virtual void OnEndTransfer(int direction) { }
+        public virtual void OnError(int code, string description) { }
 
         /// <summary>HTTP settings by name; what no subclass knows is a socket setting.</summary>
-        protected internal virtual string Ns(ConfigSource option)
+        protected internal virtual string ReadHttpSetting(ConfigSource option)
         {
             return base.ReadSetting(option);
         }
 
         protected internal override string ReadSetting(ConfigSource setting)
         {
-            return Ns(setting);
+            return ReadHttpSetting(setting);
         }
 
         public override void Dispose2(bool disposing)

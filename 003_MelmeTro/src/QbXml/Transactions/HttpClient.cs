@@ -169,9 +169,9 @@ namespace QbXml.Transactions {
 		/// <summary>
 		/// Interrupts the action currently being performed.
 		/// </summary>
-		public override void ii() {
+		public override void Interrupt() {
 			interrupted = true;
-			base.ii();
+			base.Interrupt();
 		}
 
 		/// <summary>
@@ -266,11 +266,11 @@ namespace QbXml.Transactions {
 		/// any scheme except socks. The first match wins.
 		/// </summary>
 		private string GetAutoProxyHost(string scheme) {
-			if(!ProxySettings.HasSystemProxies(eag)) {
+			if(!ProxySettings.HasSystemProxies(systemProxies)) {
 				return string.Empty;
 			}
 
-			Tokenizer allProxies = new Tokenizer(ProxySettings.SystemProxies(eag), ";");
+			Tokenizer allProxies = new Tokenizer(ProxySettings.SystemProxies(systemProxies), ";");
 			string retVal = string.Empty;
 			while(allProxies.HasMoreTokens()) {
 				string curProxy = allProxies.NextToken();
@@ -289,10 +289,10 @@ namespace QbXml.Transactions {
 		}
 
 		private int GetAutoProxyPort(string scheme) {
-			if(!ProxySettings.HasSystemProxies(eag)) {
+			if(!ProxySettings.HasSystemProxies(systemProxies)) {
 				return 0;
 			}
-			Tokenizer allProxies = new Tokenizer(ProxySettings.SystemProxies(eag), ";");
+			Tokenizer allProxies = new Tokenizer(ProxySettings.SystemProxies(systemProxies), ";");
 			int firstPort = 0;
 			while(allProxies.HasMoreTokens()) {
 				string curProxy = allProxies.NextToken();
@@ -592,7 +592,7 @@ namespace QbXml.Transactions {
 			if((null == user || user.Length == 0) && (authScheme == 4 || authScheme == 5)) {
 				request.Credentials = System.Net.CredentialCache.DefaultCredentials;
 			} else if(null != user && user.Length != 0) {
-				request.Credentials = new System.Net.NetworkCredential(user, password, dyp);
+				request.Credentials = new System.Net.NetworkCredential(user, password, credentialDomain);
 			} else if(authScheme != 2) {
 				copyAuthorization = true;
 			}
@@ -739,7 +739,7 @@ namespace QbXml.Transactions {
 								CheckInterrupted(request);
 								requestStream.Write(postData, offset, count);
 								bytesSent += count;
-								this.Ew(0, bytesSent, postData);
+								this.OnTransfer(0, bytesSent, postData);
 								remaining -= count;
 								offset += count;
 								count = Math.Min(remaining, 4096);
@@ -839,15 +839,15 @@ namespace QbXml.Transactions {
 									transferredData.Append(buffer, 0, read);
 								}
 
-								this.Ew(1, bytesTransferred, HttpText.CopyBytes(buffer, 0, read));
+								this.OnTransfer(1, bytesTransferred, HttpText.CopyBytes(buffer, 0, read));
 							} else if(bodyMode == 2) {
 								try {
 									this.WriteToLocalFile(buffer, 0, read, Constants.ddq);
-									this.Ew(1, bytesTransferred, Constants.ddq);
+									this.OnTransfer(1, bytesTransferred, Constants.ddq);
 								} catch(QbException e) {
 									bodyMode = 0;
 									NO(e);
-									this.@if(e);
+									this.ReportError(e);
 								}
 							}
 						}
@@ -868,7 +868,7 @@ namespace QbXml.Transactions {
 		private void CheckInterrupted(System.Net.HttpWebRequest request) {
 			if(interrupted) {
 				request.Abort();
-				ig();
+				ThrowPendingError();
 			}
 		}
 
@@ -921,7 +921,7 @@ namespace QbXml.Transactions {
 					transferCounters[0].Total = bodyLength;
 					bytesSent = 0;
 					if(redirectLocation.Length == 0) {
-						wq(0);
+						OnStartTransfer(0);
 					}
 
 					if(postData.Length > 0) {
@@ -947,7 +947,7 @@ namespace QbXml.Transactions {
 					}
 
 					if(redirectLocation.Length == 0) {
-						wg(0);
+						OnEndTransfer(0);
 					}
 				}
 			} catch(Exception ex) {
@@ -1079,7 +1079,7 @@ namespace QbXml.Transactions {
 			}
 
 			if(redirectLocation.Length == 0) {
-				wg(1);
+				OnEndTransfer(1);
 			}
 		}
 
@@ -1303,7 +1303,7 @@ namespace QbXml.Transactions {
 					transferCounters[1].Total = this.remainingLength;
 					transferMode = 1;
 				} catch(QbException ex) {
-					@if(ex);
+					ReportError(ex);
 					try {
 						Rs(false);
 					} catch(QbException) {
@@ -1348,7 +1348,7 @@ namespace QbXml.Transactions {
 								break;
 							}
 						} catch(QbException ex) {
-							this.@if(ex);
+							this.ReportError(ex);
 						}
 						int statusCode = int.Parse(GetStatusCode(statusLine));
 						// These responses carry no body: Content-Length 0, 204, 304 and 101. The
@@ -1379,13 +1379,13 @@ namespace QbXml.Transactions {
 											OpenLocalFile(0L);
 										} catch(QbException ex) {
 											NO(ex);
-											this.@if(ex);
+											this.ReportError(ex);
 										}
 									}
 								} else {
 									bodyMode = 1;
 								}
-								wq(1);
+								OnStartTransfer(1);
 							}
 
 							// Chunked transfers stay in line mode to read the size line; otherwise
@@ -1545,15 +1545,15 @@ namespace QbXml.Transactions {
 									transferredData.Append(data, 0, length);
 								}
 
-								this.Ew(1, bytesTransferred, data);
+								this.OnTransfer(1, bytesTransferred, data);
 							} else if(bodyMode == 2) {
 								try {
 									this.WriteToLocalFile(data, 0, length, Constants.ddq);
-									this.Ew(1, bytesTransferred, Constants.ddq);
+									this.OnTransfer(1, bytesTransferred, Constants.ddq);
 								} catch(QbException e) {
 									bodyMode = 0;
 									NO(e);
-									this.@if(e);
+									this.ReportError(e);
 								}
 							}
 						} else {
@@ -1912,7 +1912,7 @@ namespace QbXml.Transactions {
 				ResetDecompression();
 				CloseLocalFile();
 			}
-			ig();
+			ThrowPendingError();
 		}
 
 		/// <summary>
@@ -2269,7 +2269,7 @@ namespace QbXml.Transactions {
 				case 4: {
 					proxy.ComputedAuthorization = Constants.dds;
 					if(!proxyAuthenticateAfterHeader || proxyAuthenticate.Length != 0) {
-						proxy.ComputedAuthorization = authMechanism + @" " + this.m(authMechanism, proxy.GetUser(), proxy.GetPassword(), urlHost, authToken);
+						proxy.ComputedAuthorization = authMechanism + @" " + this.GetAuthToken(authMechanism, proxy.GetUser(), proxy.GetPassword(), urlHost, authToken);
 					}
 					break;
 				}
@@ -2295,7 +2295,7 @@ namespace QbXml.Transactions {
 				case 4: {
 					authorization = Constants.dds;
 					if(!(authenticateAfterHeader && !(wwwAuthenticate.Length > 0))) {
-						authorization = authMechanism + @" " + this.m(authMechanism, user, password, urlHost, authToken);
+						authorization = authMechanism + @" " + this.GetAuthToken(authMechanism, user, password, urlHost, authToken);
 					}
 					break;
 				}
@@ -2306,7 +2306,7 @@ namespace QbXml.Transactions {
 						if(null == target || 0 == target.Length) {
 							target = @"HTTP/" + urlHost;
 						}
-						authorization = @"Negotiate " + this.m(@"Negotiate", user, password, target, authToken);
+						authorization = @"Negotiate " + this.GetAuthToken(@"Negotiate", user, password, target, authToken);
 					}
 					break;
 				}
@@ -2453,7 +2453,7 @@ namespace QbXml.Transactions {
 		/// Additional header lines to be sent.
 		/// </summary>
 		public void SetOtherHeaders(string value) {
-			otherHeaders = HttpBase.Ri(value);
+			otherHeaders = HttpBase.FormatOtherHeaders(value);
 		}
 
 		/// <summary>
@@ -2533,7 +2533,7 @@ namespace QbXml.Transactions {
 			return retVal;
 		}
 #endregion
-		protected internal override string Ns(ConfigSource option) {
+		protected internal override string ReadHttpSetting(ConfigSource option) {
 			if(option.NameEquals(@"UsePlatformHTTPClient")) {
 				if(option.IsRead()) {
 					return GetUsePlatformClient().ToString();
@@ -2754,7 +2754,7 @@ namespace QbXml.Transactions {
 					proxyAuthenticateAfterHeader = option.GetBoolValue();
 				}
 			} else {
-				return base.Ns(option);
+				return base.ReadHttpSetting(option);
 			}
 
 			return Constants.dds;
@@ -2778,13 +2778,13 @@ namespace QbXml.Transactions {
 			}
 		}
 
-		public override void wq(int direction) {
+		public override void OnStartTransfer(int direction) {
 			if(eventSink != null) {
 				eventSink.Pw(direction);
 			}
 		}
 
-		public override void Ew(int direction, long bytes, byte[] data) {
+		public override void OnTransfer(int direction, long bytes, byte[] data) {
 			FireTransfer(direction, bytes, transferCounters[direction].Percent(bytes), data);
 		}
 
@@ -2794,21 +2794,21 @@ namespace QbXml.Transactions {
 			}
 		}
 
-		public override void NJ(int direction, byte[] data) {
+		public override void OnDataSent(int direction, byte[] data) {
 			if(requestLog != null) {
 				requestLog.Append(data, 0, data.Length);
 			}
 
-			base.NJ(direction, data);
+			base.OnDataSent(direction, data);
 		}
 
-		public override void wg(int direction) {
+		public override void OnEndTransfer(int direction) {
 			if(eventSink != null) {
 				eventSink.Pi(direction);
 			}
 		}
 
-		public override void NK(int code, string description) {
+		public override void OnError(int code, string description) {
 			if(eventSink != null) {
 				eventSink.iC(code, description);
 			}
