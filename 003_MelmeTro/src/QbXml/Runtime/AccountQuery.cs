@@ -77,8 +77,8 @@ namespace QbXml.Transactions
             TaxLineId.SetRequiredVersion("7.0");
             Currency.SetRequiredVersion("8.0");
             CashFlowClassification.SetRequiredVersion("7.0");
-            TaxLineId.MarkModified();
-            Currency.MarkModified();
+            TaxLineId.MarkOfflineOnly();
+            Currency.MarkOfflineOnly();
             TaxLineInfo = new TaxLineInfoField(this);
             Fields = new DataField[] { ListId, TimeCreated, TimeModified, EditSequence, Name, FullName, IsActive, Parent, Sublevel, AccountType, SpecialAccountType, AccountNumber, BankNumber, Desc, Balance, TotalBalance, OpenBalance, OpenBalanceDate, TaxLineId, CashFlowClassification, Currency, TaxLineInfo };
             FieldCount = Fields.Length;

@@ -62,7 +62,7 @@ namespace QbXml.Transactions
                         throw new QbStatusException(201, "Required field " + field.GetFieldName() + " not specified.");
                     continue;
                 }
-                if (!field.IsForced())
+                if (!field.IsSupported())
                     continue;
                 builder.Append(field.SerializeAt(this.RequestedLevel));
             }

@@ -167,7 +167,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// Marks the field as one QuickBooks Online does not take.
         /// </summary>
-        internal void MarkModified()
+        internal void MarkOfflineOnly()
         {
             this.offlineOnly = true;
         }
@@ -175,7 +175,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// True when the field may be sent to QuickBooks Online.
         /// </summary>
-        internal bool IsModified()
+        internal bool IsOnlineAllowed()
         {
             return !this.offlineOnly;
         }
@@ -183,7 +183,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// True when the connection's qbXML version supports this field.
         /// </summary>
-        internal bool IsForced()
+        internal bool IsSupported()
         {
             QbConnection owner = this.GetOwner();
             if (owner == null)

@@ -14,7 +14,7 @@ namespace QbXml.Transactions
 			Fields[FieldCount++] = txnId;
 			Fields[FieldCount++] = amount;
 			SetRequiredVersion("7.0");
-			MarkModified();
+			MarkOfflineOnly();
 		}
 		public override string OpenTag()
 		{

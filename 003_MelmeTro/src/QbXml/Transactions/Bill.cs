@@ -56,7 +56,7 @@ namespace QbXml.Transactions
                 2, 2, 0);
 
 			linkToTxnId.SetRequiredVersion("4.0");
-			linkToTxnId.MarkModified();		
+			linkToTxnId.MarkOfflineOnly();		
 
 			Fields[0] = txnId;
 			Fields[1] = timeCreated;

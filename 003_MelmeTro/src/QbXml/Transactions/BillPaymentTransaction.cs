@@ -81,7 +81,7 @@ namespace QbXml.Transactions
 			AddressBlockOut.SetIsLocked(true);
 			ExchangeRate.SetRequiredVersion("8.0");
 			Currency.SetRequiredVersion("8.0");
-			Currency.MarkModified();
+			Currency.MarkOfflineOnly();
 
 			//Setup the folders
 			FieldCount = 0;

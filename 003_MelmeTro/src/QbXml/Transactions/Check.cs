@@ -48,10 +48,10 @@ namespace QbXml.Transactions
 			isTaxIncluded2.SetRequiredVersion("6.0");
 			salesTaxCode.SetRequiredVersion("6.0");
 			applyCheckToTxn.SetRequiredVersion("7.0");
-			((DataField)address).MarkModified();
-			salesTaxCode.MarkModified();
-			isTaxIncluded2.MarkModified();
-			applyCheckToTxn.MarkModified();
+			((DataField)address).MarkOfflineOnly();
+			salesTaxCode.MarkOfflineOnly();
+			isTaxIncluded2.MarkOfflineOnly();
+			applyCheckToTxn.MarkOfflineOnly();
 
 			Fields[0] = txnId;
 			Fields[1] = timeCreated;

@@ -49,7 +49,7 @@ namespace QbXml.Transactions
             // Marking after setting the version makes the aggregate count as modified from the
             // start.
             this.SetRequiredVersion("3.0");
-            base.MarkModified();
+            base.MarkOfflineOnly();
         }
 
         public string OwnerLacksValue()

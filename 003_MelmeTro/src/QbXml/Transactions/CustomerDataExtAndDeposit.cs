@@ -184,30 +184,30 @@ namespace QbXml.Transactions {
 
 			// These fields get MarkModified at reset, while PrintAs alone gets MarkForced; Phone,
 			// Email, Terms and the name fields are left unmarked.
-			this.PriceLevel.MarkModified();
-			this.Notes.MarkModified();
+			this.PriceLevel.MarkOfflineOnly();
+			this.Notes.MarkOfflineOnly();
 			this.Jobs.MarkModified();
-			this.JobStatus.MarkModified();
-			this.JobStartDate.MarkModified();
-			this.JobProjectedEndDate.MarkModified();
-			this.JobEndDate.MarkModified();
-			this.JobDescription.MarkModified();
-			this.JobType.MarkModified();
-			this.AccountNumber.MarkModified();
-            this.PreferredPaymentMethod.MarkModified();
-            this.CreditLimit.MarkModified();
-			this.SalesTaxCountry.MarkModified();
-			this.ItemSalesTax.MarkModified();
-			this.SalesTaxCode.MarkModified();
-			this.SalesRep.MarkModified();
-			this.CustomerType.MarkModified();
-			this.Contact.MarkModified();
-			this.AltContact.MarkModified();
-			this.IsActive.MarkModified();
-			this.Currency.MarkModified();
-			this.ExternalGuid.MarkModified();
-			this.PreferredDeliveryMethod.MarkModified();
-			this.ParentRef.MarkModified();
+			this.JobStatus.MarkOfflineOnly();
+			this.JobStartDate.MarkOfflineOnly();
+			this.JobProjectedEndDate.MarkOfflineOnly();
+			this.JobEndDate.MarkOfflineOnly();
+			this.JobDescription.MarkOfflineOnly();
+			this.JobType.MarkOfflineOnly();
+			this.AccountNumber.MarkOfflineOnly();
+            this.PreferredPaymentMethod.MarkOfflineOnly();
+            this.CreditLimit.MarkOfflineOnly();
+			this.SalesTaxCountry.MarkOfflineOnly();
+			this.ItemSalesTax.MarkOfflineOnly();
+			this.SalesTaxCode.MarkOfflineOnly();
+			this.SalesRep.MarkOfflineOnly();
+			this.CustomerType.MarkOfflineOnly();
+			this.Contact.MarkOfflineOnly();
+			this.AltContact.MarkOfflineOnly();
+			this.IsActive.MarkOfflineOnly();
+			this.Currency.MarkOfflineOnly();
+			this.ExternalGuid.MarkOfflineOnly();
+			this.PreferredDeliveryMethod.MarkOfflineOnly();
+			this.ParentRef.MarkOfflineOnly();
 			this.PrintAs.MarkForced();
 
 			// SalesTaxCode gets the text "TaxCodeRef" while ItemSalesTax and PriceLevel get
@@ -1062,7 +1062,7 @@ namespace QbXml.Transactions {
 			this.ExchangeRate.SetRequiredVersion("8.0");
 			this.Currency.SetRequiredVersion("8.0");
 
-			this.Currency.MarkModified();
+			this.Currency.MarkOfflineOnly();
 
 			FieldCount = 0;
 			Fields[FieldCount++] = this.Id;

@@ -373,7 +373,7 @@ namespace QbXml.Transactions
             // The whole payroll block needs schema version 2.0; the boolean needs 2.1 and the enum
             // 3.0, so newer requests can carry either form.
             this.SetRequiredVersion("2.0");
-            base.MarkModified();
+            base.MarkOfflineOnly();
             this.IsUsingTimeDataToCreatePaychecks.SetTagPath("2.1");
             this.UseTimeDataToCreatePaychecks.SetRequiredVersion("3.0");
             this.UseTimeDataToCreatePaychecks.SetChoice("NotSet", 0);

@@ -876,7 +876,7 @@ namespace QbXml.Transactions
 			this.Fields = fields;
 			this.FieldCount = 19;
 			this.SetRequiredVersion("4.1");
-			this.MarkModified();
+			this.MarkOfflineOnly();
 		}
 
 		internal override string ToXml()

@@ -123,7 +123,7 @@ namespace QbXml.Transactions
             CurrencyCode.SetTagPath("CA3.0");
             Currency.SetRequiredVersion("8.0");
             // Currency is flagged as modified right away, before any value is assigned to it.
-            Currency.MarkModified();
+            Currency.MarkOfflineOnly();
             // Slot order is set by index and not by the order of the assignments; anything that
             // reads fields by index depends on these numbers.
             Fields[0] = this.Id;

@@ -227,7 +227,7 @@ namespace QbXml.Transactions
 			{
 				// When online tickets are in use, only modified fields are sent. Otherwise only
 				// fields flagged as forced are sent.
-				if ((Fields[i] != null) && ((base.HasOnlineTickets() && Fields[i].IsModified()) || (!base.HasOnlineTickets() && Fields[i].IsForced())))
+				if ((Fields[i] != null) && ((base.HasOnlineTickets() && Fields[i].IsOnlineAllowed()) || (!base.HasOnlineTickets() && Fields[i].IsSupported())))
 				{
 					start = Fields[i].ResolveMode(type);
 					// A mode of 3 means the field needs special handling and is resolved by

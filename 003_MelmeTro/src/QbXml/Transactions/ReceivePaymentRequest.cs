@@ -76,11 +76,11 @@ namespace QbXml.Transactions
             // Card transaction info needs version 4.1 and starts out set to "EXCLUDE". Currency
             // and exchange rate need version 8.0.
             CreditCardTxnInfo.SetRequiredVersion("4.1");
-            CreditCardTxnInfo.MarkModified();
+            CreditCardTxnInfo.MarkOfflineOnly();
             CreditCardTxnInfo.SetValueText("EXCLUDE");
             AutoApplyPart = new AutoApplyPart(this);
             Currency.SetRequiredVersion("8.0");
-            Currency.MarkModified();
+            Currency.MarkOfflineOnly();
             ExchangeRate.SetRequiredVersion("8.0");
             // By default, auto-apply is on (mode 2, which writes IsAutoApply 1).
             AutoApplyMode = 2;

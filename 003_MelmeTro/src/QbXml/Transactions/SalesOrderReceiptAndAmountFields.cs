@@ -377,7 +377,7 @@ namespace QbXml.Transactions
         // text "EXCLUDE" as its starting state. That state is set right after construction, so the
         // ClearState order matters.
         CreditCardTxnInfo.SetRequiredVersion("4.1");
-        CreditCardTxnInfo.MarkModified();
+        CreditCardTxnInfo.MarkOfflineOnly();
         CreditCardTxnInfo.SetValueText("EXCLUDE");
         ItemRef.SetRequiredVersion("3.0");
         Fields[0] = TxnId;

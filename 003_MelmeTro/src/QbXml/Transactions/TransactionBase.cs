@@ -114,9 +114,9 @@ namespace QbXml.Transactions {
 
 			// These fields are marked modified at once, so they go into the request even when the
 			// caller never sets them.
-			IsToBeEmailed.MarkModified();
-			IsTaxIncluded.MarkModified();
-			Currency.MarkModified();
+			IsToBeEmailed.MarkOfflineOnly();
+			IsTaxIncluded.MarkOfflineOnly();
+			Currency.MarkOfflineOnly();
 			// TaxItem, SalesTaxTotal and SalesTaxPercentage start with the EXCLUDE value text, and
 			// CustomerSalesTax starts with the CustomerTaxCodeRef text.
 			CustomerSalesTax.SetValueText("CustomerTaxCodeRef");

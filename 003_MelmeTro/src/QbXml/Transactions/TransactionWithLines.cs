@@ -66,9 +66,9 @@ namespace QbXml.Transactions
 			salesTaxCodeRef = new ListReferenceField(this, "", "SalesTaxCode", "SalesTaxCodeRef", 1, 1, 2);
 			isTaxIncluded.SetRequiredVersion("6.0");
 			salesTaxCodeRef.SetRequiredVersion("6.0");
-			isTaxIncluded.MarkModified();
-			salesTaxCodeRef.MarkModified();
-			currencyRef.MarkModified();
+			isTaxIncluded.MarkOfflineOnly();
+			salesTaxCodeRef.MarkOfflineOnly();
+			currencyRef.MarkOfflineOnly();
 			// The clear flags start false and are set only through the Request methods or their
 			// setters.
 			clearItemLines = new BooleanField(this, false, "ClearItemLines", "ClearItemLines", 2, 1, 2);

@@ -108,17 +108,17 @@ namespace QbXml.Transactions
             // Sets the alternate element name IsVendorEligibleForT4A for the 1099 flag.
             this.EligibleFor1099.SetValueText("IsVendorEligibleForT4A");
             // These fields are marked as modified as soon as the record is cleared.
-            this.Notes.MarkModified();
-            this.SeparateContact.MarkModified();
-            this.AltContactName.MarkModified();
-            this.IsActive.MarkModified();
-            this.VendorType.MarkModified();
-            this.CreditLimit.MarkModified();
-            this.BillingRate.MarkModified();
-            this.ExternalGuid.MarkModified();
-            this.SalesTaxCountry.MarkModified();
-            this.PrefillAccount.MarkModified();
-            this.Currency.MarkModified();
+            this.Notes.MarkOfflineOnly();
+            this.SeparateContact.MarkOfflineOnly();
+            this.AltContactName.MarkOfflineOnly();
+            this.IsActive.MarkOfflineOnly();
+            this.VendorType.MarkOfflineOnly();
+            this.CreditLimit.MarkOfflineOnly();
+            this.BillingRate.MarkOfflineOnly();
+            this.ExternalGuid.MarkOfflineOnly();
+            this.SalesTaxCountry.MarkOfflineOnly();
+            this.PrefillAccount.MarkOfflineOnly();
+            this.Currency.MarkOfflineOnly();
             this.Fields[0] = this.ListId;
             this.Fields[1] = this.TimeCreated;
             this.Fields[2] = this.TimeModified;
