@@ -471,8 +471,8 @@ namespace QbXml.Transactions
         {
             if (text.IndexOf('=') >= 0)
                 return base.iR(text);
-            HttpHeader header = HttpHeaderParser.im(requestHeaders, text);
-            return header == null ? "" : header.RD();
+            HttpHeader header = HttpHeaderParser.Find(requestHeaders, text);
+            return header == null ? "" : header.GetValue();
         }
     }
 }

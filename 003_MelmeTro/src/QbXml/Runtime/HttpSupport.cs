@@ -331,10 +331,10 @@ namespace QbXml.Transactions
             this.value = value;
         }
 
-        public string Rb() { return name; }
-        public string RD() { return value; }
+        public string GetName() { return name; }
+        public string GetValue() { return value; }
 
-        public void RP(string more)
+        public void AppendFolded(string more)
         {
             value = value + " " + more.Trim();
         }
@@ -346,7 +346,7 @@ namespace QbXml.Transactions
     /// </summary>
     internal static class HttpHeaderParser
     {
-        public static string fL(string line)
+        public static string GetName(string line)
         {
             if (line == null)
                 return "";
@@ -356,7 +356,7 @@ namespace QbXml.Transactions
             return colon < 0 ? line.Trim() : line.Substring(0, colon).Trim();
         }
 
-        public static string fz(string line)
+        public static string GetValue(string line)
         {
             if (line == null)
                 return "";
@@ -366,27 +366,27 @@ namespace QbXml.Transactions
             return colon < 0 ? "" : line.Substring(colon + 1).Trim();
         }
 
-        public static void ih(ConnectionList list, string headers)
+        public static void Parse(ConnectionList list, string headers)
         {
             foreach (string raw in headers.Split('\n'))
             {
                 string line = raw.TrimEnd('\r');
                 if (line.Length == 0)
                     continue;
-                string name = fL(line);
+                string name = GetName(line);
                 if (name.Length == 0 && list.Count > 0)
-                    ((HttpHeader)list[list.Count - 1]).RP(fz(line));
+                    ((HttpHeader)list[list.Count - 1]).AppendFolded(GetValue(line));
                 else
-                    list.Add(new HttpHeader(name, fz(line)));
+                    list.Add(new HttpHeader(name, GetValue(line)));
             }
         }
 
-        public static HttpHeader im(ConnectionList list, string name)
+        public static HttpHeader Find(ConnectionList list, string name)
         {
             foreach (object item in list)
             {
                 HttpHeader header = (HttpHeader)item;
-                if (String.Compare(header.Rb(), name, StringComparison.OrdinalIgnoreCase) == 0)
+                if (String.Compare(header.GetName(), name, StringComparison.OrdinalIgnoreCase) == 0)
                     return header;
             }
             return null;

@@ -611,10 +611,10 @@ namespace QbXml.Transactions {
 			}
 
 			ConnectionList headerList = new ConnectionList();
-			HttpHeaderParser.ih(headerList, BuildRequestHeaders(method, false));
+			HttpHeaderParser.Parse(headerList, BuildRequestHeaders(method, false));
 
 			foreach(HttpHeader header in headerList) {
-				switch(header.Rb()) {
+				switch(header.GetName()) {
 					case @"Authorization": {
 						if(!copyAuthorization) {
 							continue;
@@ -629,37 +629,37 @@ namespace QbXml.Transactions {
 
 					}
 					case @"Accept": {
-						request.Accept = header.RD();
+						request.Accept = header.GetValue();
 						continue;
 
 					}
 					case @"Content-Type": {
-						request.ContentType = header.RD();
+						request.ContentType = header.GetValue();
 						continue;
 
 					}
 					case @"Content-Length": {
-						request.ContentLength = Int64.Parse(header.RD());
+						request.ContentLength = Int64.Parse(header.GetValue());
 						continue;
 
 					}
 					case @"If-Modified-Since": {
-						request.IfModifiedSince = DateTime.Parse(header.RD());
+						request.IfModifiedSince = DateTime.Parse(header.GetValue());
 						continue;
 
 					}
 					case @"Referer": {
-						request.Referer = header.RD();
+						request.Referer = header.GetValue();
 						continue;
 
 					}
 					case @"User-Agent": {
-						request.UserAgent = header.RD();
+						request.UserAgent = header.GetValue();
 						continue;
 
 					}
 				}
-				request.Headers[header.Rb()] = header.RD();
+				request.Headers[header.GetName()] = header.GetValue();
 			}
 
 			if(dyu.UsesSystemProxy()) {
@@ -1332,8 +1332,8 @@ namespace QbXml.Transactions {
 					if(data.Length > 0) {
 						headerBuffer.Append(data).Append(Constants.ddv);
 						string line = HttpText.GetString(data);
-						string headerName = HttpHeaderParser.fL(line);
-						string headerValue = HttpHeaderParser.fz(line);
+						string headerName = HttpHeaderParser.GetName(line);
+						string headerValue = HttpHeaderParser.GetValue(line);
 						ProcessHeader(headerName, headerValue);
 					} else {
 						try {
@@ -1435,8 +1435,8 @@ namespace QbXml.Transactions {
 							headerBuffer.Append(data).Append(Constants.ddv);
 
 							string line = HttpText.GetString(data);
-							string headerName = HttpHeaderParser.fL(line);
-							string headerValue = HttpHeaderParser.fz(line);
+							string headerName = HttpHeaderParser.GetName(line);
+							string headerValue = HttpHeaderParser.GetValue(line);
 
 							if(redirectLocation.Length == 0) {
 								AddHeaderValue(headerName, headerValue);
@@ -1755,10 +1755,10 @@ namespace QbXml.Transactions {
 								if(!(proxy.ComputedAuthorization.Length != 0 && authToken.Length == 0)) {
 									NO(null);
 								}
-								HttpHeader connectionHeader = HttpHeaderParser.im(requestHeaders, @"Proxy-Connection");
+								HttpHeader connectionHeader = HttpHeaderParser.Find(requestHeaders, @"Proxy-Connection");
 								// The proxy can ask to close the connection during the handshake;
 								// then the next round must reconnect.
-								closeConnection[0] = (connectionHeader != null && HttpText.EqualsIgnoreCase(connectionHeader.RD(), @"close"));
+								closeConnection[0] = (connectionHeader != null && HttpText.EqualsIgnoreCase(connectionHeader.GetValue(), @"close"));
 							} else {
 								if(!(authorization.Length != 0 && authToken.Length == 0)) {
 									NO(null);
@@ -2820,7 +2820,7 @@ namespace QbXml.Transactions {
 		/// </summary>
 		public void AddHeaderValue(string name, string value) {
 			if(name.Length == 0 && !(maxHeaders != -1 && requestHeaders.GetCount() > maxHeaders)) {
-				((HttpHeader) requestHeaders.GetLast()).RP(value);
+				((HttpHeader) requestHeaders.GetLast()).AppendFolded(value);
 			} else if(maxHeaders == -1 || !(requestHeaders.GetCount() >= maxHeaders)) {
 				requestHeaders.Append(new HttpHeader(name, value));
 			}

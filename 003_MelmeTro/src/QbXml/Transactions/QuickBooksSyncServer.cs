@@ -382,8 +382,8 @@ namespace QbXml.Transactions {
 			    break;
 		    case 2:
 			    {
-				    String strKey = HttpHeaderParser.fL(myData.Pq());
-				    String strValue = HttpHeaderParser.fz(myData.Pq());
+				    String strKey = HttpHeaderParser.GetName(myData.Pq());
+				    String strValue = HttpHeaderParser.GetValue(myData.Pq());
 				    NotifyHeader(connectionId, strKey, strValue);
 				
 				    if (strKey.Equals("Content-Length"))
@@ -484,8 +484,8 @@ namespace QbXml.Transactions {
 		
 		basicAuth = HttpText.GetString(HttpText.FromBase64(HttpText.ToTextBytes(basicAuth))).Trim();
 		
-		string username = HttpHeaderParser.fL(basicAuth);
-		string password = HttpHeaderParser.fz(basicAuth);
+		string username = HttpHeaderParser.GetName(basicAuth);
+		string password = HttpHeaderParser.GetValue(basicAuth);
 
 		if (username == null)
 			username = "";
