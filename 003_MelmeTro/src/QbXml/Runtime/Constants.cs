@@ -10,10 +10,7 @@ namespace QbXml.Transactions
     /// </summary>
     public class Constants
     {
-        /// <summary>Result of a setting write.</summary>
-        public static readonly string dds = "";
         public static readonly string EmptyValue = "";
-        public static readonly string OkResult = "";
         /// <summary>Line end of the HTTP and connector protocols.</summary>
         public static readonly string i = "\r\n";
         /// <summary>Separator of user and password in Basic authentication and of digest parts.</summary>
@@ -54,7 +51,7 @@ namespace QbXml.Transactions
         {
             ConfigSource source = new ConfigSource(setting == null ? "" : setting);
             if (source.GetName().Length == 0)
-                return dds;
+                return EmptyValue;
             return this.ReadSetting(source);
         }
 

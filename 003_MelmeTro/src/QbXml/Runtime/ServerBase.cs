@@ -251,21 +251,21 @@ namespace QbXml.Transactions
                 if (setting.IsRead())
                     return GetLocalHost();
                 SetLocalHost(setting.GetValue());
-                return Constants.dds;
+                return Constants.EmptyValue;
             }
             if (setting.NameEquals("LocalPort"))
             {
                 if (setting.IsRead())
-                    return Constants.dds + GetLocalPort();
+                    return Constants.EmptyValue + GetLocalPort();
                 SetLocalPort(setting.GetIntValue());
-                return Constants.dds;
+                return Constants.EmptyValue;
             }
             if (setting.NameEquals("Timeout"))
             {
                 if (setting.IsRead())
-                    return Constants.dds + GetTimeout();
+                    return Constants.EmptyValue + GetTimeout();
                 Nv(setting.GetIntValue());
-                return Constants.dds;
+                return Constants.EmptyValue;
             }
             return base.ReadSetting(setting);
         }

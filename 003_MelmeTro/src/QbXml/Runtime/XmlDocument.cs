@@ -573,7 +573,7 @@ namespace QbXml.Transactions
         /// <summary>Parser options by name (such as CacheContent); all are accepted.</summary>
         protected internal override string ReadSetting(ConfigSource setting)
         {
-            return Constants.dds;
+            return Constants.EmptyValue;
         }
     }
 

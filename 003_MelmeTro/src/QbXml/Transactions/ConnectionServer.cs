@@ -153,12 +153,12 @@ namespace QbXml.Transactions
 			{
 				if (setting.IsRead())
 				{
-					text = Constants.dds + this.GetMaxConnections();
+					text = Constants.EmptyValue + this.GetMaxConnections();
 				}
 				else
 				{
 					this.SetMaxConnections(setting.GetIntValue());
-					text = Constants.dds;
+					text = Constants.EmptyValue;
 				}
 			}
 			else if (setting.NameEquals("MaxLineLength") || setting.NameEquals("DefaultMaxLineLength"))
@@ -171,91 +171,91 @@ namespace QbXml.Transactions
 				else
 				{
 					this.SetMaxLineLength(setting.GetIntValue());
-					text = Constants.dds;
+					text = Constants.EmptyValue;
 				}
 			}
 			else if (setting.NameEquals("SSLProvider"))
 			{
 				if (setting.IsRead())
 				{
-					text = Constants.dds + this.wP();
+					text = Constants.EmptyValue + this.wP();
 				}
 				else
 				{
 					this.iz(setting.GetValue());
-					text = Constants.dds;
+					text = Constants.EmptyValue;
 				}
 			}
 			else if (setting.NameEquals("SSLCipherStrength"))
 			{
 				if (setting.IsRead())
 				{
-					text = Constants.dds + this.wu();
+					text = Constants.EmptyValue + this.wu();
 				}
 				else
 				{
 					this.wK(setting.GetIntValue());
-					text = Constants.dds;
+					text = Constants.EmptyValue;
 				}
 			}
 			else if (setting.NameEquals("SSLEnabledProtocols"))
 			{
 				if (setting.IsRead())
 				{
-					text = Constants.dds + this.wh();
+					text = Constants.EmptyValue + this.wh();
 				}
 				else
 				{
 					this.wE(setting.GetIntValue());
-					text = Constants.dds;
+					text = Constants.EmptyValue;
 				}
 			}
 			else if (setting.NameEquals("SSLSecurityFlags"))
 			{
 				if (setting.IsRead())
 				{
-					text = Constants.dds + this.wm();
+					text = Constants.EmptyValue + this.wm();
 				}
 				else
 				{
 					this.wN(setting.GetIntValue());
-					text = Constants.dds;
+					text = Constants.EmptyValue;
 				}
 			}
 			else if (setting.NameEquals("SSLClientMode"))
 			{
 				if (setting.IsRead())
 				{
-					text = Constants.dds + this.wA();
+					text = Constants.EmptyValue + this.wA();
 				}
 				else
 				{
 					this.Ri(setting.GetBoolValue());
-					text = Constants.dds;
+					text = Constants.EmptyValue;
 				}
 			}
 			else if (setting.NameEquals("KeepAlive"))
 			{
 				if (setting.IsRead())
 				{
-					text = Constants.dds + this.fi();
+					text = Constants.EmptyValue + this.fi();
 				}
 				else
 				{
 					this.Rz(setting.GetBoolValue());
-					text = Constants.dds;
+					text = Constants.EmptyValue;
 				}
 			}
 			else if (setting.NameEquals("Linger"))
 			{
 				if (setting.IsRead())
 				{
-					text = Constants.dds + this.fK();
+					text = Constants.EmptyValue + this.fK();
 				}
 				else
 				{
 					this.Rg(setting.GetBoolValue());
-					text = Constants.dds;
+					text = Constants.EmptyValue;
 				}
 			}
 			else
@@ -321,7 +321,7 @@ namespace QbXml.Transactions
 			{
 				// The connection id is the socket hash code as text, which is also the key in
 				// Connections.
-				string text = Constants.dds + socket.GetHashCode();
+				string text = Constants.EmptyValue + socket.GetHashCode();
 				ServerBase connection = this.CreateConnection(socket, text);
 				connection.wA(false);
 				connection.Nv(this.GetTimeout());

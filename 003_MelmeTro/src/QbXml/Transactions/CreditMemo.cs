@@ -138,7 +138,7 @@ namespace QbXml.Transactions {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).MarkModified();
 				} else {
 					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetValueText(property.GetValue());
-					result = Constants.dds;
+					result = Constants.EmptyValue;
 				}
 			} else if (property.NameEquals("LineItems.InventorySiteName")) {
 				index = property.GetIndex();
@@ -146,7 +146,7 @@ namespace QbXml.Transactions {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).GetOrdinal();
 				} else {
 					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetEntityTypeName(property.GetValue());
-					result = Constants.dds;
+					result = Constants.EmptyValue;
 				}
 			} else if (property.NameEquals("LineItems.SerialNumber")) {
 				index = property.GetIndex();
@@ -154,7 +154,7 @@ namespace QbXml.Transactions {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).IsModified();
 				} else {
 					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetOtherText(property.GetValue());
-					result = Constants.dds;
+					result = Constants.EmptyValue;
 				}
 			} else if (property.NameEquals("LineItems.LotNumber")) {
 				index = property.GetIndex();
@@ -162,7 +162,7 @@ namespace QbXml.Transactions {
 					result = ((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).MarkForced();
 				} else {
 					((CreditMemoLine) this.CreditMemoLines.GetOwner().GetItem(index)).SetClassName(property.GetValue());
-					result = Constants.dds;
+					result = Constants.EmptyValue;
 				}
 			} else {
 				result = base.GetSessionParameter(property);

@@ -474,7 +474,7 @@ namespace QbXml.Transactions {
 			// one is accepted, and out-of-range indexes return Constants.dds instead of throwing.
 			condition = index < 0 || index >= this.ShipToAddresses.GetOwner().GetCount();
 			if (condition) {
-				retVal = Constants.dds;
+				retVal = Constants.EmptyValue;
 			} else {
 				// The cast assumes every entry in the ShipToAddresses list is an AddressBlock.
 				address = (AddressBlock)this.ShipToAddresses.GetOwner().GetItem(index);
@@ -498,7 +498,7 @@ namespace QbXml.Transactions {
 			AdditionalNote note;
 			condition = index < 0 || index >= this.AdditionalNotes.GetOwner().GetCount();
 			if (condition) {
-				retVal = Constants.dds;
+				retVal = Constants.EmptyValue;
 			} else {
 				note = (AdditionalNote)this.AdditionalNotes.GetOwner().GetItem(index);
 				retVal = note.OwnerHasKey();
@@ -688,7 +688,7 @@ namespace QbXml.Transactions {
 					retVal = this.PrintAs.OwnerLacksValue();
 				} else {
 					this.PrintAs.SetValueAndMark(property.GetValue());
-					retVal = Constants.dds;
+					retVal = Constants.EmptyValue;
 				}
 			} else {
 				condition = property.NameEquals("PreferredDeliveryMethod");
@@ -698,7 +698,7 @@ namespace QbXml.Transactions {
 						retVal = this.GetPreferredDeliveryMethod();
 					} else {
 						this.SetPreferredDeliveryMethod(property.GetValue());
-						retVal = Constants.dds;
+						retVal = Constants.EmptyValue;
 					}
 				} else {
 					condition = property.NameEquals("ShipToAddressCount");
@@ -710,7 +710,7 @@ namespace QbXml.Transactions {
 							retVal = "" + this.GetShipToAddressCount();
 						} else {
 							this.SetShipToAddressIndex(property.GetIntValue());
-							retVal = Constants.dds;
+							retVal = Constants.EmptyValue;
 						}
 					} else {
 						condition = property.NameEquals("ShipToAddressAggregate");
@@ -723,7 +723,7 @@ namespace QbXml.Transactions {
 								retVal = this.GetShipToAddress(index);
 							} else {
 								this.SetShipToAddress(index,property.GetValue());
-								retVal = Constants.dds;
+								retVal = Constants.EmptyValue;
 							}
 						} else {
 							condition = property.NameEquals("AdditionalNotesCount");
@@ -733,7 +733,7 @@ namespace QbXml.Transactions {
 									retVal = "" + this.GetAdditionalNotesCount();
 								} else {
 									this.SetAdditionalNotesIndex(property.GetIntValue());
-									retVal = Constants.dds;
+									retVal = Constants.EmptyValue;
 								}
 							} else {
 								condition = property.NameEquals("AdditionalNotesAggregate");
@@ -744,7 +744,7 @@ namespace QbXml.Transactions {
 										retVal = this.GetAdditionalNote(index);
 									} else {
 										this.SetAdditionalNote(index,property.GetValue());
-										retVal = Constants.dds;
+										retVal = Constants.EmptyValue;
 									}
 								} else {
 									condition = property.NameEquals("Cc");
@@ -754,7 +754,7 @@ namespace QbXml.Transactions {
 											retVal = this.GetCc();
 										} else {
 											this.SetCc(property.GetValue());
-											retVal = Constants.dds;
+											retVal = Constants.EmptyValue;
 										}
 									} else {
 										retVal = base.GetSessionParameter(property);

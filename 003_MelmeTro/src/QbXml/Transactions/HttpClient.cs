@@ -1906,9 +1906,9 @@ namespace QbXml.Transactions {
 			} finally {
 				currentAction = 0;
 				wL();
-				redirectLocation = Constants.dds;
-				wwwAuthenticate = Constants.dds;
-				proxyAuthenticate = Constants.dds;
+				redirectLocation = Constants.EmptyValue;
+				wwwAuthenticate = Constants.EmptyValue;
+				proxyAuthenticate = Constants.EmptyValue;
 				ResetDecompression();
 				CloseLocalFile();
 			}
@@ -2253,21 +2253,21 @@ namespace QbXml.Transactions {
 			int proxyScheme = proxy.GetAuthScheme();
 			switch(proxyScheme) {
 				case 0: {
-					proxy.ComputedAuthorization = Constants.dds;
+					proxy.ComputedAuthorization = Constants.EmptyValue;
 					if(proxy.GetUser().Length != 0 || proxy.GetPassword().Length != 0) {
 						proxy.ComputedAuthorization = @"Basic " + HttpText.ToBase64(1, proxy.GetUser() + Constants.w + proxy.GetPassword());
 					}
 					break;
 				}
 				case 1: {
-					proxy.ComputedAuthorization = Constants.dds;
+					proxy.ComputedAuthorization = Constants.EmptyValue;
 					if((proxy.GetUser().Length != 0 || proxy.GetPassword().Length != 0) && digestNonce.Length > 0) {
 						proxy.ComputedAuthorization = BuildDigestHeader(proxy.GetUser(), proxy.GetPassword(), proxyAuthenticate);
 					}
 					break;
 				}
 				case 4: {
-					proxy.ComputedAuthorization = Constants.dds;
+					proxy.ComputedAuthorization = Constants.EmptyValue;
 					if(!proxyAuthenticateAfterHeader || proxyAuthenticate.Length != 0) {
 						proxy.ComputedAuthorization = authMechanism + @" " + this.GetAuthToken(authMechanism, proxy.GetUser(), proxy.GetPassword(), urlHost, authToken);
 					}
@@ -2279,28 +2279,28 @@ namespace QbXml.Transactions {
 		private void BuildAuthorization() {
 			switch(authScheme) {
 				case 0: {
-					authorization = Constants.dds;
+					authorization = Constants.EmptyValue;
 					if(user.Length != 0 || password.Length != 0) {
 						authorization = @"Basic " + HttpText.ToBase64(1, user + Constants.w + password);
 					}
 					break;
 				}
 				case 1: {
-					authorization = Constants.dds;
+					authorization = Constants.EmptyValue;
 					if((user.Length != 0 || password.Length != 0) && wwwAuthenticate.Length > 0 && digestNonce.Length > 0) {
 						authorization = BuildDigestHeader(user, password, wwwAuthenticate);
 					}
 					break;
 				}
 				case 4: {
-					authorization = Constants.dds;
+					authorization = Constants.EmptyValue;
 					if(!(authenticateAfterHeader && !(wwwAuthenticate.Length > 0))) {
 						authorization = authMechanism + @" " + this.GetAuthToken(authMechanism, user, password, urlHost, authToken);
 					}
 					break;
 				}
 				case 5: {
-					authorization = Constants.dds;
+					authorization = Constants.EmptyValue;
 					if(!(authenticateAfterHeader && !(wwwAuthenticate.Length > 0))) {
 						string target = GetTargetHost();
 						if(null == target || 0 == target.Length) {
@@ -2349,7 +2349,7 @@ namespace QbXml.Transactions {
 		/// </summary>
 		private string ComputeDigestResponse(string userName, string userPassword, string cnonce) {
 			int hashKind = -1;
-			string a1 = Constants.dds;
+			string a1 = Constants.EmptyValue;
 			if(digestAlgorithm.StartsWith("MD5")) {
 				hashKind = 6;
 				a1 = userName + Constants.w + digestRealm + Constants.w + userPassword;
@@ -2573,7 +2573,7 @@ namespace QbXml.Transactions {
 				}
 			} else if(option.NameEquals(@"TransferredDataLimit") || option.NameEquals(@"MaxTransferredData")) {
 				if(option.IsRead()) {
-					return Constants.dds + transferredDataLimit;
+					return Constants.EmptyValue + transferredDataLimit;
 				} else {
 					transferredDataLimit = option.GetLongValue();
 				}
@@ -2591,13 +2591,13 @@ namespace QbXml.Transactions {
 				return GetReturnedContentType();
 			} else if(option.NameEquals(@"KeepAlive")) {
 				if(option.IsRead()) {
-					return Constants.dds + GetKeepAlive();
+					return Constants.EmptyValue + GetKeepAlive();
 				} else {
 					SetKeepAlive(option.GetBoolValue());
 				}
 			} else if(option.NameEquals(@"ProxyAuthScheme")) {
 				if(option.IsRead()) {
-					return Constants.dds + proxy.GetAuthScheme();
+					return Constants.EmptyValue + proxy.GetAuthScheme();
 				} else {
 					proxy.SetAuthScheme(option.GetIntValue());
 				}
@@ -2627,13 +2627,13 @@ namespace QbXml.Transactions {
 				}
 			} else if(option.NameEquals(@"ProxyPort")) {
 				if(option.IsRead()) {
-					return Constants.dds + proxy.GetPort();
+					return Constants.EmptyValue + proxy.GetPort();
 				} else {
 					proxy.SetPort(option.GetIntValue());
 				}
 			} else if(option.NameEquals(@"ProxySSL") && base.b) {
 				if(option.IsRead()) {
-					return Constants.dds + proxy.GetSsl();
+					return Constants.EmptyValue + proxy.GetSsl();
 				} else {
 					proxy.SetSsl(option.GetIntValue());
 				}
@@ -2651,105 +2651,105 @@ namespace QbXml.Transactions {
 				}
 			} else if(option.NameEquals(@"MaxHTTPCookies")) {
 				if(option.IsRead()) {
-					return Constants.dds + maxCookies;
+					return Constants.EmptyValue + maxCookies;
 				} else {
 					maxCookies = option.GetIntValue();
 				}
 			} else if(option.NameEquals(@"MaxHeaders")) {
 				if(option.IsRead()) {
-					return Constants.dds + maxHeaders;
+					return Constants.EmptyValue + maxHeaders;
 				} else {
 					maxHeaders = option.GetIntValue();
 				}
 			} else if(option.NameEquals(@"AcceptEncoding")) {
 				if(option.IsRead()) {
-					return Constants.dds + acceptEncoding;
+					return Constants.EmptyValue + acceptEncoding;
 				} else {
 					acceptEncoding = option.GetValue();
 				}
 			} else if(option.NameEquals(@"EncodeURL")) {
 				if(option.IsRead()) {
-					return Constants.dds + encodeUrl;
+					return Constants.EmptyValue + encodeUrl;
 				} else {
 					encodeUrl = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"EncodeQueryString")) {
 				if(option.IsRead()) {
-					return Constants.dds + encodeQueryString;
+					return Constants.EmptyValue + encodeQueryString;
 				} else {
 					encodeQueryString = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"EncodeRedirectLocation")) {
 				if(option.IsRead()) {
-					return Constants.dds + encodeRedirectLocation;
+					return Constants.EmptyValue + encodeRedirectLocation;
 				} else {
 					encodeRedirectLocation = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"GetOn302Redirect")) {
 				if(option.IsRead()) {
-					return Constants.dds + getOn302Redirect;
+					return Constants.EmptyValue + getOn302Redirect;
 				} else {
 					getOn302Redirect = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"AbsoluteURI")) {
 				if(option.IsRead()) {
-					return Constants.dds + absoluteUri;
+					return Constants.EmptyValue + absoluteUri;
 				} else {
 					absoluteUri = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"AuthenticateAfterHeader")) {
 				if(option.IsRead()) {
-					return Constants.dds + authenticateAfterHeader;
+					return Constants.EmptyValue + authenticateAfterHeader;
 				} else {
 					authenticateAfterHeader = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"PostDataAfterNegotiate")) {
 				if(option.IsRead()) {
-					return Constants.dds + postDataAfterNegotiate;
+					return Constants.EmptyValue + postDataAfterNegotiate;
 				} else {
 					postDataAfterNegotiate = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"DontClearCookiesOnUrlChange")) {
 				if(option.IsRead()) {
-					return Constants.dds + dontClearCookies;
+					return Constants.EmptyValue + dontClearCookies;
 				} else {
 					dontClearCookies = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"FollowRedirects")) {
 				if(option.IsRead()) {
-					return Constants.dds + GetFollowRedirects();
+					return Constants.EmptyValue + GetFollowRedirects();
 				} else {
 					SetFollowRedirects(option.GetIntValue());
 				}
 			} else if(option.NameEquals(@"MaxRedirectAttempts")) {
 				if(option.IsRead()) {
-					return Constants.dds + maxRedirectAttempts;
+					return Constants.EmptyValue + maxRedirectAttempts;
 				} else {
 					maxRedirectAttempts = option.GetIntValue();
 				}
 			} else if(option.NameEquals(@"HttpCookies")) {
 				if(option.IsRead()) {
-					return Constants.dds + httpCookies;
+					return Constants.EmptyValue + httpCookies;
 				} else {
 					httpCookies = option.GetValue();
 				}
 			} else if(option.NameEquals(@"BytesTransferred") && option.IsRead()) {
-				return Constants.dds + bytesTransferred;
+				return Constants.EmptyValue + bytesTransferred;
 			} else if(option.NameEquals(@"ChunkSize")) {
 				if(option.IsRead()) {
-					return Constants.dds + chunkSize;
+					return Constants.EmptyValue + chunkSize;
 				} else {
 					chunkSize = option.GetIntValue();
 				}
 			} else if(option.NameEquals(@"AllowIdenticalRedirectURL")) {
 				if(option.IsRead()) {
-					return Constants.dds + allowIdenticalRedirectUrl;
+					return Constants.EmptyValue + allowIdenticalRedirectUrl;
 				} else {
 					allowIdenticalRedirectUrl = option.GetBoolValue();
 				}
 			} else if(option.NameEquals(@"ProxyAuthenticateAfterHeader")) {
 				if(option.IsRead()) {
-					return Constants.dds + proxyAuthenticateAfterHeader;
+					return Constants.EmptyValue + proxyAuthenticateAfterHeader;
 				} else {
 					proxyAuthenticateAfterHeader = option.GetBoolValue();
 				}
@@ -2757,7 +2757,7 @@ namespace QbXml.Transactions {
 				return base.ReadHttpSetting(option);
 			}
 
-			return Constants.dds;
+			return Constants.EmptyValue;
 		}
 
 		public override void Ns(int code, string description) {

@@ -269,7 +269,7 @@ namespace QbXml.Transactions
                 return base.GetSessionParameter(property);
             }
 
-            return Constants.dds;
+            return Constants.EmptyValue;
         }
 	}
 }

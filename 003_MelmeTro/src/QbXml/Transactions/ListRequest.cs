@@ -542,7 +542,7 @@ namespace QbXml.Transactions
                     else
                     {
                         parseResponse = property.GetBoolValue();
-                        result = Constants.dds;
+                        result = Constants.EmptyValue;
                     }
                 }
                 else
@@ -558,7 +558,7 @@ namespace QbXml.Transactions
                         else
                         {
                             includeLineItems = property.GetBoolValue();
-                            result = Constants.dds;
+                            result = Constants.EmptyValue;
                         }
                     }
                     else
@@ -574,7 +574,7 @@ namespace QbXml.Transactions
                             else
                             {
                                 includeLinkedTxns = property.GetBoolValue();
-                                result = Constants.dds;
+                                result = Constants.EmptyValue;
                             }
                         }
                         else

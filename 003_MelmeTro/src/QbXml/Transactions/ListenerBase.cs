@@ -23,7 +23,7 @@ namespace QbXml.Transactions
 		protected internal bool HasDefaultHost = false;
 		protected internal bool UseAnyAddress = false;
 
-		private string portRange = Constants.dds;
+		private string portRange = Constants.EmptyValue;
 		private int currentPort = -1;
 
 		internal ListenerBase(object owner, object context) : base(owner, context)
@@ -51,19 +51,19 @@ namespace QbXml.Transactions
 			{
 				if (setting.IsRead())
 				{
-					text = Constants.dds + this.GetExclusiveAddress();
+					text = Constants.EmptyValue + this.GetExclusiveAddress();
 				}
 				else
 				{
 					this.SetExclusiveAddress(setting.GetBoolValue());
-					text = Constants.dds;
+					text = Constants.EmptyValue;
 				}
 			}
 			else if (setting.NameEquals("ServerSocketHandle") && setting.IsRead())
 			{
 				// Returns an empty string when there is no socket or its handle is zero, not an
 				// error.
-				text = ((this.serverSocket != null && this.serverSocket.Handle != IntPtr.Zero) ? this.serverSocket.Handle.ToString() : Constants.dds);
+				text = ((this.serverSocket != null && this.serverSocket.Handle != IntPtr.Zero) ? this.serverSocket.Handle.ToString() : Constants.EmptyValue);
 			}
 			else
 			{

@@ -1396,7 +1396,7 @@ namespace QbXml.Transactions
                     return this.StopOnError ? "True" : "False";
                 }
                 this.StopOnError = parameter.GetBoolValue();
-                return Constants.dds;
+                return Constants.EmptyValue;
             }
             else if (parameter.NameEquals("RecordToFile"))
             {
@@ -1421,7 +1421,7 @@ namespace QbXml.Transactions
             {
                 return base.GetSessionParameter(parameter);
             }
-            return Constants.dds;
+            return Constants.EmptyValue;
         }
 
         /// <summary>

@@ -1144,13 +1144,13 @@ namespace QbXml.Transactions
 			if (field.NameEquals("acctsync-import") && !field.IsRead())
 			{
 				this.ImportAcctSync(field.GetValue());
-				return Constants.OkResult;
+				return Constants.EmptyValue;
 			}
 
 			if (field.NameEquals("AXMImport") && !field.IsRead())
 			{
 				this.ImportAcctSync(field.GetValue());
-				return Constants.OkResult;
+				return Constants.EmptyValue;
 			}
 
 			if (field.NameEquals("AXMExport"))
@@ -1159,7 +1159,7 @@ namespace QbXml.Transactions
 			if (field.NameEquals("WebExport"))
 			{
 				this.GetQbxmlVersion();
-				return Constants.OkResult;
+				return Constants.EmptyValue;
 			}
 
 			if (field.NameEquals("forcelineitemupdate"))

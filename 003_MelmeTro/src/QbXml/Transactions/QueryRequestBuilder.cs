@@ -1190,7 +1190,7 @@ namespace QbXml.Transactions
                 {
                     this.retrieveNamesOnly = setting.GetBoolValue();
                     // A successful write returns Constants.dds rather than an empty string.
-                    a = Constants.dds;
+                    a = Constants.EmptyValue;
                 }
             }
             else if (setting.NameEquals("IncludeComponentLineItems"))
@@ -1202,7 +1202,7 @@ namespace QbXml.Transactions
                 else
                 {
                     this.includeComponentLineItems = setting.GetBoolValue();
-                    a = Constants.dds;
+                    a = Constants.EmptyValue;
                 }
             }
             else if (setting.NameEquals("TxnDateRangeFilterName"))
@@ -1214,7 +1214,7 @@ namespace QbXml.Transactions
                 else
                 {
                     this.txnDateRangeFilterName = setting.GetValue();
-                    a = Constants.dds;
+                    a = Constants.EmptyValue;
                 }
             }
             else if (setting.NameEquals("ModifiedDateRangeFilterName"))
@@ -1226,7 +1226,7 @@ namespace QbXml.Transactions
                 else
                 {
                     this.modifiedDateRangeFilterName = setting.GetValue();
-                    a = Constants.dds;
+                    a = Constants.EmptyValue;
                 }
             }
             else if (setting.NameEquals("TransactionDateStart"))

@@ -647,7 +647,7 @@ namespace QbXml.Transactions {
 		    else
 		    {
 			    authFlags = objProps.GetIntValue();
-			    return Constants.dds;
+			    return Constants.EmptyValue;
 		    }
 	    }
 	    
@@ -660,7 +660,7 @@ namespace QbXml.Transactions {
 		    else
 		    {
 			    this.defaultConnectionString = objProps.GetValue();
-			    return Constants.dds;
+			    return Constants.EmptyValue;
 		    }
 	    }
 
@@ -675,7 +675,7 @@ namespace QbXml.Transactions {
 			    if (objProps.GetBoolValue() == false)
 			    {
 				    qb.CloseSession();
-				    return Constants.dds;
+				    return Constants.EmptyValue;
 			    }
 			    else
 			    {
@@ -686,7 +686,7 @@ namespace QbXml.Transactions {
 				    qb.SetConnectionString(this.defaultConnectionString);
 				    qb.EstablishSession();
 				    Log("", "Opened persistent connection to QuickBooks.");
-				    return Constants.dds;
+				    return Constants.EmptyValue;
 			    }
 		    }
 	    }
@@ -700,7 +700,7 @@ namespace QbXml.Transactions {
 		    else
 		    {
 			    useInteractiveLogon = objProps.GetBoolValue();
-			    return Constants.dds;
+			    return Constants.EmptyValue;
 		    }
 	    }
 
@@ -713,7 +713,7 @@ namespace QbXml.Transactions {
 	        else
 	        {
 	            qb.RequestHandler.ww(objProps.GetIntValue());
-	            return Constants.dds;
+	            return Constants.EmptyValue;
 	        }
 	    }
 

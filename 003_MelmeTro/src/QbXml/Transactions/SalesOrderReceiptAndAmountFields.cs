@@ -202,7 +202,7 @@ namespace QbXml.Transactions
         // Each branch reads the value when the property is a get request (PP) and writes it
         // otherwise. The line index comes from the property, and an index outside the line list
         // fails inside RP. Properties with no branch here fall through to the base class.
-        string result = Constants.dds;
+        string result = Constants.EmptyValue;
         if (property.NameEquals("LineItems.InventorySiteId"))
         
           {
@@ -495,7 +495,7 @@ namespace QbXml.Transactions
     protected internal override string GetSessionParameter(ConfigSource property)
       {
         int index;
-        string result = Constants.dds;
+        string result = Constants.EmptyValue;
         // The whole credit card block is reached under either of two property names. The prefix
         // branches below pass the property path and a fixed number to HttpText.iL to pick out the
         // sub-field name under the input or result section.

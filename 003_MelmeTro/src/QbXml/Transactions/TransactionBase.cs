@@ -389,7 +389,7 @@ namespace QbXml.Transactions {
 					}
 				} else {
 						this.SetIsToBeEmailed(property.GetBoolValue());
-						result = Constants.dds;
+						result = Constants.EmptyValue;
 				}
 			} else if (property.NameEquals("TaxItem.AlteredByUser")) {
 				if (property.IsRead()) {
@@ -400,7 +400,7 @@ namespace QbXml.Transactions {
 					}
 				} else {
 						this.TaxItem.SetIncluded(property.GetBoolValue());
-						result = Constants.dds;
+						result = Constants.EmptyValue;
 				}
 			} else {
 				result = base.GetSessionParameter(property);

@@ -50,7 +50,7 @@ namespace QbXml.Transactions
 		{
 			// str is the field name of the secondary-link slot, or Constants.dds when the index is
 			// -1. This lets the collection's own name be used as an alias.
-			string str = GetSecondaryLinkIndex() == -1 ? Constants.dds : Fields[GetSecondaryLinkIndex()].GetFieldName();
+			string str = GetSecondaryLinkIndex() == -1 ? Constants.EmptyValue : Fields[GetSecondaryLinkIndex()].GetFieldName();
 
 			// Only these names, or str, reach the line collection. Any other name throws 401,
 			// reported as name.field[index].
@@ -88,7 +88,7 @@ namespace QbXml.Transactions
 		{
 			// Uses the same name matching as the getter, so reading and writing accept identical
 			// aliases.
-			string str = GetSecondaryLinkIndex() == -1 ? Constants.dds : Fields[GetSecondaryLinkIndex()].GetFieldName();
+			string str = GetSecondaryLinkIndex() == -1 ? Constants.EmptyValue : Fields[GetSecondaryLinkIndex()].GetFieldName();
 
 			if (HttpText.EqualsIgnoreCase(name, "LineItem") || HttpText.EqualsIgnoreCase(name, "LineItems") ||
 				HttpText.EqualsIgnoreCase(name, "Items") ||HttpText.EqualsIgnoreCase(name, "Item") ||

@@ -100,7 +100,7 @@ namespace QbXml.Transactions
                 // Setting ExchangeRate writes the same text into the currency code field as well.
                 ExchangeRate.SetXmlTag(property.GetValue());
                 CurrencyCode.SetValueAndMark(property.GetValue());
-                return Constants.dds;
+                return Constants.EmptyValue;
             }
             return base.GetSessionParameter(property);
         }
