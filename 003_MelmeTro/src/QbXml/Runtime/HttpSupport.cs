@@ -263,7 +263,7 @@ namespace QbXml.Transactions
         private string path = "";
         private bool secure;
 
-        public static Cookie RP(string setCookie)
+        public static Cookie Parse(string setCookie)
         {
             if (setCookie == null)
                 return null;
@@ -292,13 +292,13 @@ namespace QbXml.Transactions
             return cookie;
         }
 
-        public string Rb() { return name; }
-        public string RD() { return value; }
-        public string Ry() { return expires; }
-        public string Rq() { return domain; }
-        public string Rg() { return path; }
-        public bool Rx() { return secure; }
-        public bool RL() { return expires.Length > 0; }
+        public string GetName() { return name; }
+        public string GetValue() { return value; }
+        public string GetExpires() { return expires; }
+        public string GetDomain() { return domain; }
+        public string GetPath() { return path; }
+        public bool IsSecure() { return secure; }
+        public bool IsPersistent() { return expires.Length > 0; }
 
         public override string ToString()
         {

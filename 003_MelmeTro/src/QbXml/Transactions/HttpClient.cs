@@ -221,7 +221,7 @@ namespace QbXml.Transactions {
 			ConnectionList newCookies = new ConnectionList();
 			for(int i = 0; i < cookies.GetCount(); i++) {
 				Cookie cookie = (Cookie) cookies.GetItem(i);
-				if(cookie.RL()) {
+				if(cookie.IsPersistent()) {
 					newCookies.Append(cookie);
 				}
 			}
@@ -1319,7 +1319,7 @@ namespace QbXml.Transactions {
 				}
 				returnedContentType = HttpText.Slice(value, 0, end);
 			} else if(name.StartsWith(@"set-cookie")) {
-				Cookie cookie = Cookie.RP(value);
+				Cookie cookie = Cookie.Parse(value);
 				if(null != cookie) {
 					AddCookie(cookie);
 				}
@@ -2853,7 +2853,7 @@ namespace QbXml.Transactions {
 				cookies.Append(cookie);
 			}
 
-			FireCookie(cookie.Rb(), cookie.RD(), cookie.Ry(), cookie.Rq(), cookie.Rg(), cookie.Rx());
+			FireCookie(cookie.GetName(), cookie.GetValue(), cookie.GetExpires(), cookie.GetDomain(), cookie.GetPath(), cookie.IsSecure());
 		}
 
 		public virtual void FireCookie(string name, string value, string expires, string domain, string path, bool secure) {
