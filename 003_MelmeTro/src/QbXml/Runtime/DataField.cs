@@ -75,7 +75,7 @@ namespace QbXml.Transactions
         /// Element name used by Canadian editions; "EXCLUDE" leaves the field out there and
         /// "EXCLUDEOLD" leaves it out before qbXML 3.0.
         /// </summary>
-        internal void SetValueText(string tag)
+        internal void SetCanadianTag(string tag)
         {
             this.caTag = tag;
         }
@@ -83,7 +83,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// Element name used by UK and Australian editions, with the same EXCLUDE markers.
         /// </summary>
-        internal void SetOtherText(string tag)
+        internal void SetUkTag(string tag)
         {
             this.ukTag = tag;
         }
@@ -151,7 +151,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// A second minimum version, checked as well as the required one.
         /// </summary>
-        internal void SetExtraTag(string version)
+        internal void SetExtraVersion(string version)
         {
             this.extraVersion = version;
         }
@@ -159,7 +159,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// A further minimum version, such as "CA3.0".
         /// </summary>
-        internal void SetTagPath(string version)
+        internal void SetRegionVersion(string version)
         {
             this.regionVersion = version;
         }

@@ -16,7 +16,7 @@ namespace QbXml.Transactions {
 			}
 			note = new AdditionalNote();
 			note.SetRequiredVersion("12.0");
-			note.SetExtraTag("12.0");
+			note.SetExtraVersion("12.0");
 			note.SetValue(value);
 			this.Lines.Add(note);
 		}
@@ -75,7 +75,7 @@ namespace QbXml.Transactions {
 				while (missing > 0) {
 					note = new AdditionalNote();
 					note.SetRequiredVersion("12.0");
-					note.SetExtraTag("12.0");
+					note.SetExtraVersion("12.0");
 					this.Lines.Add(note);
 					missing--;
 				}

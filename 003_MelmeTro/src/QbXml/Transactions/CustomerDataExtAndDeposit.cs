@@ -212,30 +212,30 @@ namespace QbXml.Transactions {
 
 			// SalesTaxCode gets the text "TaxCodeRef" while ItemSalesTax and PriceLevel get
 			// "EXCLUDEOLD", so these three references are set up differently from the others.
-			this.SalesTaxCode.SetValueText("TaxCodeRef");
-			this.ItemSalesTax.SetValueText("EXCLUDEOLD");
-			this.PriceLevel.SetValueText("EXCLUDEOLD");
+			this.SalesTaxCode.SetCanadianTag("TaxCodeRef");
+			this.ItemSalesTax.SetCanadianTag("EXCLUDEOLD");
+			this.PriceLevel.SetCanadianTag("EXCLUDEOLD");
 
 			// Most fields here get the extra tag "3.0"; Cc, PreferredDeliveryMethod and
 			// ShipToAddresses get "12.0", the same as their required version. AdditionalNotes gets
 			// no extra tag.
-			this.ParentRef.SetExtraTag("3.0");
-			this.IsActive.SetExtraTag("3.0");
-			this.CustomerType.SetExtraTag("3.0");
-			this.Terms.SetExtraTag("3.0");
-			this.SalesRep.SetExtraTag("3.0");
-			this.SalesTaxCode.SetExtraTag("3.0");
-			this.ItemSalesTax.SetExtraTag("3.0");
-			this.ResaleNumber.SetExtraTag("3.0");
-			this.JobStatus.SetExtraTag("3.0");
-			this.JobStartDate.SetExtraTag("3.0");
-			this.JobProjectedEndDate.SetExtraTag("3.0");
-			this.JobEndDate.SetExtraTag("3.0");
-			this.JobDescription.SetExtraTag("3.0");
-			this.JobType.SetExtraTag("3.0");
-			this.Cc.SetExtraTag("12.0");
-			this.PreferredDeliveryMethod.SetExtraTag("12.0");
-            this.ShipToAddresses.SetExtraTag("12.0");
+			this.ParentRef.SetExtraVersion("3.0");
+			this.IsActive.SetExtraVersion("3.0");
+			this.CustomerType.SetExtraVersion("3.0");
+			this.Terms.SetExtraVersion("3.0");
+			this.SalesRep.SetExtraVersion("3.0");
+			this.SalesTaxCode.SetExtraVersion("3.0");
+			this.ItemSalesTax.SetExtraVersion("3.0");
+			this.ResaleNumber.SetExtraVersion("3.0");
+			this.JobStatus.SetExtraVersion("3.0");
+			this.JobStartDate.SetExtraVersion("3.0");
+			this.JobProjectedEndDate.SetExtraVersion("3.0");
+			this.JobEndDate.SetExtraVersion("3.0");
+			this.JobDescription.SetExtraVersion("3.0");
+			this.JobType.SetExtraVersion("3.0");
+			this.Cc.SetExtraVersion("12.0");
+			this.PreferredDeliveryMethod.SetExtraVersion("12.0");
+            this.ShipToAddresses.SetExtraVersion("12.0");
 
 			// Slots are assigned out of source order (ParentRef at 7 before FullName at 5,
 			// PriceLevel at 49, ShipToAddresses at 16), so the slot number, not the line order,

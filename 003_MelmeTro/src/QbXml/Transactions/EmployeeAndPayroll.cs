@@ -374,7 +374,7 @@ namespace QbXml.Transactions
             // 3.0, so newer requests can carry either form.
             this.SetRequiredVersion("2.0");
             base.MarkOfflineOnly();
-            this.IsUsingTimeDataToCreatePaychecks.SetTagPath("2.1");
+            this.IsUsingTimeDataToCreatePaychecks.SetRegionVersion("2.1");
             this.UseTimeDataToCreatePaychecks.SetRequiredVersion("3.0");
             this.UseTimeDataToCreatePaychecks.SetChoice("NotSet", 0);
             this.UseTimeDataToCreatePaychecks.SetChoice("UseTimeData", 1);
@@ -641,7 +641,7 @@ namespace QbXml.Transactions
             this.PayrollSettings = new PayrollInfo(this, "PayrollInfo", "EmployeePayrollInfo", 1, 1, 2);
             this.BillingRate = new ListReferenceField(this, "", "BillingRate", "BillingRateRef", 1, 1, 2);
             // IsActive is tied to schema version 3.0 through this setting.
-            this.IsActive.SetExtraTag("3.0");
+            this.IsActive.SetExtraVersion("3.0");
             this.Address.SetIsEmployeeAddress(true);
             this.Mobile.SetRequiredVersion("2.1");
             this.Pager.SetRequiredVersion("2.1");
@@ -650,9 +650,9 @@ namespace QbXml.Transactions
             this.BirthDate.SetRequiredVersion("2.0");
             // Billing rate is sent only from schema version 6.0.
             this.BillingRate.SetRequiredVersion("6.0");
-            this.Ssn.SetValueText("SIN");
-            this.Ssn.SetOtherText("NiNumber");
-            this.Gender.SetOtherText("Sex");
+            this.Ssn.SetCanadianTag("SIN");
+            this.Ssn.SetUkTag("NiNumber");
+            this.Gender.SetUkTag("Sex");
             // Employee types run from 1 to 4; 0 stays the unset value.
             this.EmployeeType.SetChoice("Regular", 1);
             this.EmployeeType.SetChoice("Officer", 2);

@@ -64,8 +64,8 @@ namespace QbXml.Transactions
             SalesTaxCode.SetRequiredVersion("1.0");
             SerialNumber.SetRequiredVersion("11.0");
             LotNumber.SetRequiredVersion("11.0");
-            SalesTaxCode.SetValueText("TaxCodeRef");
-            SalesTaxCode.SetOtherText("TaxCodeRef");
+            SalesTaxCode.SetCanadianTag("TaxCodeRef");
+            SalesTaxCode.SetUkTag("TaxCodeRef");
             // The element order differs from the base: rate, rate percent and price level come
             // after unit of measure, and cost, customer and billable status are left out of this
             // array.

@@ -118,9 +118,9 @@ namespace QbXml.Transactions
             IsTaxIncluded.SetRequiredVersion("6.0");
             SalesTaxCode.SetRequiredVersion("6.0");
             // Besides the CA2.0 minimum, the tax fields receive "CA3.0" as their tag path.
-            Subtotal.SetTagPath("CA3.0");
-            Balance.SetTagPath("CA3.0");
-            CurrencyCode.SetTagPath("CA3.0");
+            Subtotal.SetRegionVersion("CA3.0");
+            Balance.SetRegionVersion("CA3.0");
+            CurrencyCode.SetRegionVersion("CA3.0");
             Currency.SetRequiredVersion("8.0");
             // Currency is flagged as modified right away, before any value is assigned to it.
             Currency.MarkOfflineOnly();

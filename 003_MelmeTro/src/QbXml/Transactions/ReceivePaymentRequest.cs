@@ -77,7 +77,7 @@ namespace QbXml.Transactions
             // and exchange rate need version 8.0.
             CreditCardTxnInfo.SetRequiredVersion("4.1");
             CreditCardTxnInfo.MarkOfflineOnly();
-            CreditCardTxnInfo.SetValueText("EXCLUDE");
+            CreditCardTxnInfo.SetCanadianTag("EXCLUDE");
             AutoApplyPart = new AutoApplyPart(this);
             Currency.SetRequiredVersion("8.0");
             Currency.MarkOfflineOnly();

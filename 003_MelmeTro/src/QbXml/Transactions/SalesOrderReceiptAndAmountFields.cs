@@ -60,7 +60,7 @@ namespace QbXml.Transactions
         TotalAmountInHomeCurrency.SetRequiredVersion("8.0");
         // The currency code is tied to a tag path rather than a minimum version, unlike the fields
         // above it.
-        CurrencyCode.SetTagPath("CA3.0");
+        CurrencyCode.SetRegionVersion("CA3.0");
         Fields[25] = IsManuallyClosed;
         Fields[26] = IsFullyInvoiced;
         Fields[23] = TotalAmount;
@@ -378,7 +378,7 @@ namespace QbXml.Transactions
         // ClearState order matters.
         CreditCardTxnInfo.SetRequiredVersion("4.1");
         CreditCardTxnInfo.MarkOfflineOnly();
-        CreditCardTxnInfo.SetValueText("EXCLUDE");
+        CreditCardTxnInfo.SetCanadianTag("EXCLUDE");
         ItemRef.SetRequiredVersion("3.0");
         Fields[0] = TxnId;
         Fields[1] = TimeCreated;

@@ -17,7 +17,7 @@ namespace QbXml.Transactions {
 			}
 			address = new AddressBlock(((DataField) this).GetOwner(), "",       "ShipToAddress", "ShipToAddress",        1, 1, 2);
 			((DataField) address).SetRequiredVersion("12.0");
-			((DataField) address).SetExtraTag("12.0");
+			((DataField) address).SetExtraVersion("12.0");
 			address.ResetAndParse(value, false);
 			this.Lines.Add(address);
 		}
@@ -67,7 +67,7 @@ namespace QbXml.Transactions {
 				while (missing > 0) {
 					address = new AddressBlock(((DataField) this).GetOwner(), "",       "ShipToAddress", "ShipToAddress", 1, 1, 2);
 					((DataField) address).SetRequiredVersion("12.0");
-					((DataField) address).SetExtraTag("12.0");
+					((DataField) address).SetExtraVersion("12.0");
 					this.Lines.Add(address);
 					missing--;
 				}

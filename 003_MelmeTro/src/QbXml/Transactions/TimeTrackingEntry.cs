@@ -80,8 +80,8 @@ namespace QbXml.Transactions
             // BillableStatus applies only from request version 6.0; IsBillable and IsBilled are
             // given a 5.0 tag path instead.
             this.BillableStatus.SetRequiredVersion("6.0");
-            this.IsBillable.SetTagPath("5.0");
-            this.IsBilled.SetTagPath("5.0");
+            this.IsBillable.SetRegionVersion("5.0");
+            this.IsBilled.SetRegionVersion("5.0");
             this.Fields[0] = this.TxnId;
             this.Fields[1] = this.TimeCreated;
             this.Fields[2] = this.TimeModified;

@@ -108,9 +108,9 @@ namespace QbXml.Transactions {
 			Currency.SetRequiredVersion("8.0");
 
 			// From CA3.0 on, these three fields take a different tag path.
-			Subtotal.SetTagPath("CA3.0");
-			Balance.SetTagPath("CA3.0");
-			CurrencyCode.SetTagPath("CA3.0");
+			Subtotal.SetRegionVersion("CA3.0");
+			Balance.SetRegionVersion("CA3.0");
+			CurrencyCode.SetRegionVersion("CA3.0");
 
 			// These fields are marked modified at once, so they go into the request even when the
 			// caller never sets them.
@@ -119,10 +119,10 @@ namespace QbXml.Transactions {
 			Currency.MarkOfflineOnly();
 			// TaxItem, SalesTaxTotal and SalesTaxPercentage start with the EXCLUDE value text, and
 			// CustomerSalesTax starts with the CustomerTaxCodeRef text.
-			CustomerSalesTax.SetValueText("CustomerTaxCodeRef");
-			TaxItem.SetValueText("EXCLUDE");
-			SalesTaxTotal.SetValueText("EXCLUDE");
-			SalesTaxPercentage.SetValueText("EXCLUDE");
+			CustomerSalesTax.SetCanadianTag("CustomerTaxCodeRef");
+			TaxItem.SetCanadianTag("EXCLUDE");
+			SalesTaxTotal.SetCanadianTag("EXCLUDE");
+			SalesTaxPercentage.SetCanadianTag("EXCLUDE");
 		}
 
 

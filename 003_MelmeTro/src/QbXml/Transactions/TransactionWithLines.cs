@@ -56,9 +56,9 @@ namespace QbXml.Transactions
 			Subtotal.SetRequiredVersion("CA2.0");
 			Balance.SetRequiredVersion("CA2.0");
 			CurrencyCode.SetRequiredVersion("CA2.0");
-			Subtotal.SetTagPath("6.0");
-			Balance.SetTagPath("CA3.0");
-			CurrencyCode.SetTagPath("CA3.0");
+			Subtotal.SetRegionVersion("6.0");
+			Balance.SetRegionVersion("CA3.0");
+			CurrencyCode.SetRegionVersion("CA3.0");
 			ExchangeRate.SetRequiredVersion("8.0");
 			currencyRef.SetRequiredVersion("8.0");
 

@@ -99,14 +99,14 @@ namespace QbXml.Transactions
             this.ExternalGuid.SetRequiredVersion("8.0");
             this.PrefillAccount.SetRequiredVersion("8.0");
             this.Currency.SetRequiredVersion("8.0");
-            this.IsActive.SetExtraTag("3.0");
-            this.VendorType.SetExtraTag("3.0");
-            this.Terms.SetExtraTag("3.0");
-            this.CreditLimit.SetExtraTag("3.0");
-            this.TaxIdentity.SetExtraTag("3.0");
-            this.EligibleFor1099.SetExtraTag("3.0");
+            this.IsActive.SetExtraVersion("3.0");
+            this.VendorType.SetExtraVersion("3.0");
+            this.Terms.SetExtraVersion("3.0");
+            this.CreditLimit.SetExtraVersion("3.0");
+            this.TaxIdentity.SetExtraVersion("3.0");
+            this.EligibleFor1099.SetExtraVersion("3.0");
             // Sets the alternate element name IsVendorEligibleForT4A for the 1099 flag.
-            this.EligibleFor1099.SetValueText("IsVendorEligibleForT4A");
+            this.EligibleFor1099.SetCanadianTag("IsVendorEligibleForT4A");
             // These fields are marked as modified as soon as the record is cleared.
             this.Notes.MarkOfflineOnly();
             this.SeparateContact.MarkOfflineOnly();
