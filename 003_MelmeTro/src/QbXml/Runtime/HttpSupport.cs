@@ -80,13 +80,13 @@ namespace QbXml.Transactions
         private int taken;
         private bool pending;
 
-        public void NN(byte[] bytes, int offset, int count)
+        public void AddInput(byte[] bytes, int offset, int count)
         {
             input.Write(bytes, offset, count);
             pending = true;
         }
 
-        public int Ni(byte[] buffer, int offset, int count)
+        public int Read(byte[] buffer, int offset, int count)
         {
             if (pending)
                 Inflate();
@@ -96,7 +96,7 @@ namespace QbXml.Transactions
             return n;
         }
 
-        public int Pq()
+        public int GetAvailable()
         {
             if (pending)
                 Inflate();
@@ -147,7 +147,7 @@ namespace QbXml.Transactions
     /// </summary>
     internal sealed class AsyncFlag
     {
-        public volatile bool K;
+        public volatile bool Completed;
     }
 
     /// <summary>
@@ -409,22 +409,22 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Encoding mode; spaces are always written as %20.</summary>
-        public void fz(int value)
+        public void SetMode(int value)
         {
             mode = value;
         }
 
-        public void it(char c, bool keep)
+        public void SetKept(char c, bool keep)
         {
             kept[c] = keep;
         }
 
-        public void fL(byte[] bytes)
+        public void SetInput(byte[] bytes)
         {
             input = bytes;
         }
 
-        public void PP()
+        public void Encode()
         {
             StringBuilder sb = new StringBuilder();
             foreach (byte b in input)
@@ -441,7 +441,7 @@ namespace QbXml.Transactions
             output = Encoding.ASCII.GetBytes(sb.ToString());
         }
 
-        public byte[] Ph()
+        public byte[] GetOutput()
         {
             return output;
         }

@@ -103,8 +103,8 @@ namespace QbXml.Transactions {
 				eventSink = (IHttpEventSink) owner;
 			}
 			urlEncoder = new UrlBuilder(null, config);
-			urlEncoder.fz(3);
-			urlEncoder.it('&', true);
+			urlEncoder.SetMode(3);
+			urlEncoder.SetKept('&', true);
 			SetReceiving(false);
 			eep = 80;
 			ResetState();
@@ -695,7 +695,7 @@ namespace QbXml.Transactions {
 					asyncResult = request.BeginGetRequestStream(new System.AsyncCallback(OnAsyncComplete), completion);
 					// Blocks while waiting but polls for interruption and pumps events between
 					// waits.
-					while(!completion.K) {
+					while(!completion.Completed) {
 						CheckInterrupted(request);
 						wz();
 						asyncResult.AsyncWaitHandle.WaitOne();
@@ -772,11 +772,11 @@ namespace QbXml.Transactions {
 
 			int statusCode = 0;
 			string statusText = "";
-			completion.K = false;
+			completion.Completed = false;
 			System.Net.HttpWebResponse response = null;
 			try {
 				asyncResult = request.BeginGetResponse(new System.AsyncCallback(OnAsyncComplete), completion);
-				while(!completion.K) {
+				while(!completion.Completed) {
 					CheckInterrupted(request);
 					wz();
 					asyncResult.AsyncWaitHandle.WaitOne();
@@ -862,7 +862,7 @@ namespace QbXml.Transactions {
 
 		private void OnAsyncComplete(System.IAsyncResult asyncResult) {
 			AsyncFlag result = asyncResult.AsyncState as AsyncFlag;
-			result.K = true;
+			result.Completed = true;
 		}
 
 		private void CheckInterrupted(System.Net.HttpWebRequest request) {
@@ -1518,12 +1518,12 @@ namespace QbXml.Transactions {
 								// Only bytes after the header are fed to the decompressor; the
 								// inner loop drains output until the decompressor reports nothing
 								// pending, so one input block may yield several output blocks.
-								decompressor.NN(data, offset, length - offset);
+								decompressor.AddInput(data, offset, length - offset);
 								int outLength = 0;
 								do {
-									outLength = decompressor.Ni(decompressBuffer, 0, decompressBuffer.Length);
+									outLength = decompressor.Read(decompressBuffer, 0, decompressBuffer.Length);
 									decompressedOutput.Append(decompressBuffer, 0, outLength);
-								} while(decompressor.Pq() > 0);
+								} while(decompressor.GetAvailable() > 0);
 								data = decompressedOutput.ToArray();
 								length = data.Length;
 								decompressedOutput.Clear();
@@ -2138,11 +2138,11 @@ namespace QbXml.Transactions {
 		}
 
 		protected internal string EncodeUrlPart(string text, bool isQuery) {
-			urlEncoder.it('/', !isQuery);
-			urlEncoder.it('=', isQuery);
-			urlEncoder.fL(HttpText.GetBytes(text));
-			urlEncoder.PP();
-			string retVal = HttpText.GetString(urlEncoder.Ph());
+			urlEncoder.SetKept('/', !isQuery);
+			urlEncoder.SetKept('=', isQuery);
+			urlEncoder.SetInput(HttpText.GetBytes(text));
+			urlEncoder.Encode();
+			string retVal = HttpText.GetString(urlEncoder.GetOutput());
 			return retVal;
 		}
 
