@@ -12,13 +12,13 @@ namespace QbXml.Transactions
     {
         public static readonly string EmptyValue = "";
         /// <summary>Line end of the HTTP and connector protocols.</summary>
-        public static readonly string i = "\r\n";
+        public static readonly string CrLf = "\r\n";
         /// <summary>Separator of user and password in Basic authentication and of digest parts.</summary>
-        public static readonly string w = ":";
+        public static readonly string Colon = ":";
         /// <summary>No bytes.</summary>
-        public static readonly byte[] ddq = new byte[0];
+        public static readonly byte[] NoBytes = new byte[0];
         /// <summary>CR LF as bytes.</summary>
-        public static readonly byte[] ddv = new byte[] { 13, 10 };
+        public static readonly byte[] CrLfBytes = new byte[] { 13, 10 };
 
         protected internal int SocketTimeout = 60;
         protected internal int SocketBufferSize = 0;

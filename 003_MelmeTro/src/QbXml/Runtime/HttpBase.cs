@@ -141,10 +141,10 @@ namespace QbXml.Transactions
             dyu.Busy = true;
             try
             {
-                string request = "CONNECT " + host + ":" + port + " HTTP/1.1" + Constants.i + "Host: " + host + ":" + port + Constants.i;
+                string request = "CONNECT " + host + ":" + port + " HTTP/1.1" + Constants.CrLf + "Host: " + host + ":" + port + Constants.CrLf;
                 if (dyu.GetUser().Length > 0)
-                    request += "Proxy-Authorization: Basic " + HttpText.ToBase64(1, dyu.GetUser() + Constants.w + dyu.GetPassword()) + Constants.i;
-                request += Constants.i;
+                    request += "Proxy-Authorization: Basic " + HttpText.ToBase64(1, dyu.GetUser() + Constants.Colon + dyu.GetPassword()) + Constants.CrLf;
+                request += Constants.CrLf;
                 byte[] bytes = HttpText.GetBytes(request);
                 stream.Write(bytes, 0, bytes.Length);
                 string status = ReadLine();

@@ -26,7 +26,7 @@ namespace QbXml.Transactions
 
 		public Hashtable Connections = new Hashtable();
 
-		private byte[] key = Constants.ddq;
+		private byte[] key = Constants.NoBytes;
 
 		private bool connectionFlag = false;
 
@@ -76,7 +76,7 @@ namespace QbXml.Transactions
 
 		public void SendText(object connectionId, string text)
 		{
-			this.GetConnection(connectionId).RD(this.deb.PK(text + Constants.i));
+			this.GetConnection(connectionId).RD(this.deb.PK(text + Constants.CrLf));
 		}
 
 		public void GetDefaultHost()

@@ -439,7 +439,7 @@ namespace QbXml.Transactions {
 				} else {
 					headers.Append(urlPath);
 				}
-				headers.Append(@" HTTP/" + httpVersion + Constants.i);
+				headers.Append(@" HTTP/" + httpVersion + Constants.CrLf);
 			}
 			// A Host header supplied in OtherHeaders is detected only when it is the first line.
 			string headerStart = (otherHeaders.Length > 4) ? HttpText.Slice(otherHeaders, 0, 5) : @"";
@@ -449,55 +449,55 @@ namespace QbXml.Transactions {
 				if(!defaultPortUsed) {
 					headers.Append(@":" + urlPort);
 				}
-				headers.Append(Constants.i);
+				headers.Append(Constants.CrLf);
 			}
 			if(authorization.Length > 0) {
-				headers.Append(@"Authorization: " + authorization + Constants.i);
+				headers.Append(@"Authorization: " + authorization + Constants.CrLf);
 			}
 			if(proxy.GetAuthorization().Length > 0) {
-				headers.Append(@"Proxy-Authorization: " + proxy.GetAuthorization() + Constants.i);
+				headers.Append(@"Proxy-Authorization: " + proxy.GetAuthorization() + Constants.CrLf);
 			}
 			if(accept.Length > 0) {
-				headers.Append(@"Accept: " + accept + Constants.i);
+				headers.Append(@"Accept: " + accept + Constants.CrLf);
 			}
 			if(allowCompression && acceptEncoding.Length > 0) {
-				headers.Append(@"Accept-Encoding: " + acceptEncoding + Constants.i);
+				headers.Append(@"Accept-Encoding: " + acceptEncoding + Constants.CrLf);
 			}
 			if(fromAddress.Length > 0) {
-				headers.Append(@"From: " + fromAddress + Constants.i);
+				headers.Append(@"From: " + fromAddress + Constants.CrLf);
 			}
 			if(userAgent.Length > 0) {
-				headers.Append(@"User-Agent: " + userAgent + Constants.i);
+				headers.Append(@"User-Agent: " + userAgent + Constants.CrLf);
 			}
 			if(ifModifiedSince.Length > 0) {
-				headers.Append(@"If-Modified-Since: " + ifModifiedSince + Constants.i);
+				headers.Append(@"If-Modified-Since: " + ifModifiedSince + Constants.CrLf);
 			}
 			if(referer.Length > 0) {
-				headers.Append(@"Referer: " + referer + Constants.i);
+				headers.Append(@"Referer: " + referer + Constants.CrLf);
 			}
 			if(pragma.Length > 0) {
-				headers.Append(@"Pragma: " + pragma + Constants.i);
+				headers.Append(@"Pragma: " + pragma + Constants.CrLf);
 			}
 			if(httpVersion.Equals(Http11Version)) {
 				if(range.Length > 0) {
-					headers.Append(@"Range: bytes=" + range + Constants.i);
+					headers.Append(@"Range: bytes=" + range + Constants.CrLf);
 				}
 				// HTTP/1.1 defaults to persistent connections, so close is requested explicitly
 				// unless keep-alive, persistent auth or a proxy needs the connection kept.
 				if(!(keepAlive || persistentAuth || proxy.GetServer().Length != 0)) {
-					headers.Append(@"Connection: close" + Constants.i);
+					headers.Append(@"Connection: close" + Constants.CrLf);
 				}
 			}
 			// A raw HttpCookies value is used for one request only and then cleared; otherwise the
 			// stored cookie collection is sent.
 			if(httpCookies.Length > 0) {
-				headers.Append(@"Cookie: ").Append(httpCookies).Append(Constants.i);
+				headers.Append(@"Cookie: ").Append(httpCookies).Append(Constants.CrLf);
 				httpCookies = string.Empty;
 			} else if(cookies.GetCount() > 0) {
 				headers.Append(@"Cookie: ").Append(GetCookie(0).ToString());
 				for(int i = 1; i < cookies.GetCount(); i++)
 					headers.Append(@"; ").Append(GetCookie(i).ToString());
-				headers.Append(Constants.i);
+				headers.Append(Constants.CrLf);
 			}
 
 			OnBuildHeaders(headers);
@@ -507,17 +507,17 @@ namespace QbXml.Transactions {
 			              currentAction != 2 && currentAction != 5;
 			if(!noBody) {
 				if(!ShouldSendBody()) {
-					headers.Append(@"Content-Length: 0" + Constants.i);
+					headers.Append(@"Content-Length: 0" + Constants.CrLf);
 				} else {
 					if(contentType.Length > 0) {
-						headers.Append(@"Content-Type: " + contentType + Constants.i);
+						headers.Append(@"Content-Type: " + contentType + Constants.CrLf);
 					}
 					if(useChunkedEncoding) {
-						headers.Append(@"Transfer-Encoding: chunked" + Constants.i);
+						headers.Append(@"Transfer-Encoding: chunked" + Constants.CrLf);
 					} else {
 						// Content-Length covers both PostData and the attached stream or file.
 						long contentLength = postData.Length + GetUploadLength();
-						headers.Append(@"Content-Length: " + contentLength + Constants.i);
+						headers.Append(@"Content-Length: " + contentLength + Constants.CrLf);
 					}
 				}
 			}
@@ -525,7 +525,7 @@ namespace QbXml.Transactions {
 			if(otherHeaders.Length > 0) {
 				headers.Append(otherHeaders);
 			}
-			headers.Append(Constants.i);
+			headers.Append(Constants.CrLf);
 			string result = headers.e();
 
 			return result;
@@ -842,8 +842,8 @@ namespace QbXml.Transactions {
 								this.OnTransfer(1, bytesTransferred, HttpText.CopyBytes(buffer, 0, read));
 							} else if(bodyMode == 2) {
 								try {
-									this.WriteToLocalFile(buffer, 0, read, Constants.ddq);
-									this.OnTransfer(1, bytesTransferred, Constants.ddq);
+									this.WriteToLocalFile(buffer, 0, read, Constants.NoBytes);
+									this.OnTransfer(1, bytesTransferred, Constants.NoBytes);
 								} catch(QbException e) {
 									bodyMode = 0;
 									NO(e);
@@ -943,7 +943,7 @@ namespace QbXml.Transactions {
 
 					if(useChunkedEncoding) {
 						// Chunked bodies end with a zero-size chunk and an empty line.
-						base.SendText(@"0" + Constants.i + Constants.i, 1);
+						base.SendText(@"0" + Constants.CrLf + Constants.CrLf, 1);
 					}
 
 					if(redirectLocation.Length == 0) {
@@ -981,11 +981,11 @@ namespace QbXml.Transactions {
 
 				while( (read = source.Read(buffer, 0, buffer.Length)) > 0) {
 					if(useChunkedEncoding) {
-						base.SendText(HttpText.ToHex(read) + Constants.i, 1);
+						base.SendText(HttpText.ToHex(read) + Constants.CrLf, 1);
 					}
 					this.Send(buffer, 0, read, 2);
 					if(useChunkedEncoding) {
-						WriteBody(Constants.ddv, 1);
+						WriteBody(Constants.CrLfBytes, 1);
 					}
 				}
 
@@ -1113,7 +1113,7 @@ namespace QbXml.Transactions {
 				if(statusCode.Equals("303")
 				        || (statusCode.Equals("302") && getOn302Redirect)) {
 					currentAction = 1;
-					postData = Constants.ddq;
+					postData = Constants.NoBytes;
 					if(closeUploadStream && uploadSource != null) {
 						try {
 							uploadSource.Close();
@@ -1330,7 +1330,7 @@ namespace QbXml.Transactions {
 			switch(responseState) {
 				case 1: {
 					if(data.Length > 0) {
-						headerBuffer.Append(data).Append(Constants.ddv);
+						headerBuffer.Append(data).Append(Constants.CrLfBytes);
 						string line = HttpText.GetString(data);
 						string headerName = HttpHeaderParser.GetName(line);
 						string headerValue = HttpHeaderParser.GetValue(line);
@@ -1432,7 +1432,7 @@ namespace QbXml.Transactions {
 						}
 					} else if(transferMode == 4) {
 						if(data.Length > 0) {
-							headerBuffer.Append(data).Append(Constants.ddv);
+							headerBuffer.Append(data).Append(Constants.CrLfBytes);
 
 							string line = HttpText.GetString(data);
 							string headerName = HttpHeaderParser.GetName(line);
@@ -1548,8 +1548,8 @@ namespace QbXml.Transactions {
 								this.OnTransfer(1, bytesTransferred, data);
 							} else if(bodyMode == 2) {
 								try {
-									this.WriteToLocalFile(data, 0, length, Constants.ddq);
-									this.OnTransfer(1, bytesTransferred, Constants.ddq);
+									this.WriteToLocalFile(data, 0, length, Constants.NoBytes);
+									this.OnTransfer(1, bytesTransferred, Constants.NoBytes);
 								} catch(QbException e) {
 									bodyMode = 0;
 									NO(e);
@@ -1618,7 +1618,7 @@ namespace QbXml.Transactions {
 			bool previous = base.IsReceiving();
 			SetReceiving(false);
 			wC(lineMode);
-			RC(lineMode ? Constants.ddv : Constants.ddq);
+			RC(lineMode ? Constants.CrLfBytes : Constants.NoBytes);
 			dyo.RC((int) maxLength);
 			SetReceiving(previous);
 		}
@@ -1644,7 +1644,7 @@ namespace QbXml.Transactions {
 		private void ResetState() {
 			urlPort = defaultPort;
 			urlScheme = defaultScheme;
-			postData = Constants.ddq;
+			postData = Constants.NoBytes;
 			url = urlHost = urlPath = contentType = returnedContentType = accept = fromAddress = ifModifiedSince = referer = pragma = otherHeaders = statusLine = attachedFile = base.localFile = methodOverride = redirectLocation = range = requestMethod = "";
 			ResetDigest();
 			persistentAuth = (authScheme == 4 || authScheme == 5);
@@ -1663,7 +1663,7 @@ namespace QbXml.Transactions {
 			decompressor = null;
 			compressionKind = -1;
 			decompressedOutput = null;
-			decompressBuffer = Constants.ddq;
+			decompressBuffer = Constants.NoBytes;
 			gzipHeaderRead = false;
 		}
 
@@ -2255,7 +2255,7 @@ namespace QbXml.Transactions {
 				case 0: {
 					proxy.ComputedAuthorization = Constants.EmptyValue;
 					if(proxy.GetUser().Length != 0 || proxy.GetPassword().Length != 0) {
-						proxy.ComputedAuthorization = @"Basic " + HttpText.ToBase64(1, proxy.GetUser() + Constants.w + proxy.GetPassword());
+						proxy.ComputedAuthorization = @"Basic " + HttpText.ToBase64(1, proxy.GetUser() + Constants.Colon + proxy.GetPassword());
 					}
 					break;
 				}
@@ -2281,7 +2281,7 @@ namespace QbXml.Transactions {
 				case 0: {
 					authorization = Constants.EmptyValue;
 					if(user.Length != 0 || password.Length != 0) {
-						authorization = @"Basic " + HttpText.ToBase64(1, user + Constants.w + password);
+						authorization = @"Basic " + HttpText.ToBase64(1, user + Constants.Colon + password);
 					}
 					break;
 				}
@@ -2352,19 +2352,19 @@ namespace QbXml.Transactions {
 			string a1 = Constants.EmptyValue;
 			if(digestAlgorithm.StartsWith("MD5")) {
 				hashKind = 6;
-				a1 = userName + Constants.w + digestRealm + Constants.w + userPassword;
+				a1 = userName + Constants.Colon + digestRealm + Constants.Colon + userPassword;
 				if(digestAlgorithm.Equals("MD5-sess")) {
-					a1 = HashHex(hashKind, a1) + Constants.w + digestNonce + Constants.w + cnonce;
+					a1 = HashHex(hashKind, a1) + Constants.Colon + digestNonce + Constants.Colon + cnonce;
 				}
 			}
-			string a2 = requestMethod + Constants.w + GetUrlPath();
+			string a2 = requestMethod + Constants.Colon + GetUrlPath();
 			if(HttpText.EqualsIgnoreCase(digestQop, "auth-int")) {
-				a2 = a2 + Constants.w + HashHex(hashKind, HttpText.GetString(GetPostData()));
+				a2 = a2 + Constants.Colon + HashHex(hashKind, HttpText.GetString(GetPostData()));
 			}
-			string data = digestNonce + Constants.w;
+			string data = digestNonce + Constants.Colon;
 			if(digestQop.Length > 0) {
 				string nonceCount = HttpText.GetString(HttpText.Transform(8, HttpText.ToBigEndian(digestNonceCount, 4)));
-				data = data + nonceCount + Constants.w + cnonce + Constants.w + digestQop + Constants.w;
+				data = data + nonceCount + Constants.Colon + cnonce + Constants.Colon + digestQop + Constants.Colon;
 			}
 			data = data + HashHex(hashKind, a2);
 			data = HashJoined(hashKind, HashHex(hashKind, a1), data);
@@ -2385,7 +2385,7 @@ namespace QbXml.Transactions {
 		}
 
 		private static string HashJoined(int hashKind, string first, string second) {
-			string result = HashHex(hashKind, first + Constants.w + second);
+			string result = HashHex(hashKind, first + Constants.Colon + second);
 			return result;
 		}
 
