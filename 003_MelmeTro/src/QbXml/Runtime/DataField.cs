@@ -251,7 +251,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// True for a regional (non-US) edition, whose element names differ.
         /// </summary>
-        internal bool OwnerHasName()
+        internal bool IsRegionalEdition()
         {
             QbConnection owner = this.GetOwner();
             if (owner == null)
@@ -263,7 +263,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// True when text lengths are to be enforced.
         /// </summary>
-        internal bool OwnerLacksValue()
+        internal bool EnforcesMaxLength()
         {
             QbConnection owner = this.GetOwner();
             if (owner == null)
@@ -274,7 +274,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// True when references are to be written by full name first (QuickBooks Online).
         /// </summary>
-        internal bool OwnerHasKey()
+        internal bool UsesOnlineTickets()
         {
             QbConnection owner = this.GetOwner();
             if (owner == null)

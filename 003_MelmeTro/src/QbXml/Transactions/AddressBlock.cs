@@ -508,7 +508,7 @@ namespace QbXml.Transactions
 
         internal bool IsCompleteAddress()
         {
-            if (base.OwnerHasName())
+            if (base.IsRegionalEdition())
             {
                 return true;
             }
@@ -579,7 +579,7 @@ namespace QbXml.Transactions
             // Before 7.0 the region tag depends on the regional edition: a version starting with
             // "CA" uses Province, employee addresses may not carry a region at all, and the rest
             // use County; otherwise State.
-            if (!SupportsVersion("7.0") && base.OwnerHasName())
+            if (!SupportsVersion("7.0") && base.IsRegionalEdition())
             {
                 if (base.GetOwner().QbxmlVersion.StartsWith("CA"))
                 {

@@ -762,7 +762,7 @@ namespace QbXml.Transactions
 			string xml = "<" + this.GetTag() + ">";
 			// When OwnerHasKey is true the full name wins over the list id; otherwise the list id
 			// wins and the full name is the fallback, even if it is empty.
-			if (this.OwnerHasKey())
+			if (this.UsesOnlineTickets())
 			{
 				if (!this.fullName.Equals(this.emptyValue))
 				{

@@ -24,7 +24,7 @@ namespace QbXml.Transactions
             {
                 throw new QbStatusException(0x66);
             }
-            if (this.OwnerHasName())
+            if (this.IsRegionalEdition())
             {
                 this.Value = value.Trim();
             }

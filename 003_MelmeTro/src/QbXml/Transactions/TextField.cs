@@ -37,7 +37,7 @@ namespace QbXml.Transactions
             {
                 this.Value = "";
             }
-            else if (!base.OwnerLacksValue())
+            else if (!base.EnforcesMaxLength())
             {
                 this.Value = value;
             }
