@@ -8,7 +8,7 @@ using System.Threading;
 namespace QbXml.Transactions
 {
     /// <summary>
-    /// Counter of one transfer direction: v the total expected, RP the percentage of a count.
+    /// Counter of one transfer direction: Total the total expected, Percent the percentage of a count.
     /// </summary>
     internal sealed class TransferCounter
     {
@@ -23,11 +23,11 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// Client socket engine under HttpClient. F connects to RA/RO (through an HTTP CONNECT
-    /// tunnel when the firewall type is 1, over SSL when the type RN is 1); iK, WriteBody and v
-    /// send; RO reads one line; while receiving is on (RJ) every wz call reads what has arrived
+    /// Client socket engine under HttpClient. Connect connects to SetTargetHost/SetTargetPort (through an HTTP CONNECT
+    /// tunnel when the firewall type is 1, over SSL when the type RR is 1); SendText, WriteBody and Send
+    /// send; ReadLine reads one line; while receiving is on (SetReceiving) every wz call reads what has arrived
     /// and hands it to ProcessResponseData, as lines (line mode, wC) or as raw blocks of at most
-    /// dyo.RC bytes. The body can go to a local file (N, RE/Y, Rw, v with a byte[] tag).
+    /// dyo.MaxRead bytes. The body can go to a local file (localFile, SetLocalFile/GetLocalFile, OpenLocalFile, WriteToLocalFile).
     /// </summary>
     internal class HttpBase : ServerBase
     {

@@ -70,8 +70,8 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// Inflates a raw deflate stream fed in pieces: NN adds compressed bytes, Ni takes inflated
-    /// bytes out, Pq tells how many inflated bytes are still waiting.
+    /// Inflates a raw deflate stream fed in pieces: AddInput adds compressed bytes, Read takes
+    /// inflated bytes out, GetAvailable tells how many inflated bytes are still waiting.
     /// </summary>
     internal sealed class Decompressor
     {
@@ -251,8 +251,8 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// One cookie: Rb name, RD value, Ry expires, Rq domain, Rg path, Rx secure; RL tells a
-    /// persistent cookie (one with an expiry). RP parses a Set-Cookie value.
+    /// One cookie: name, value, expires, domain, path, secure; IsPersistent tells a
+    /// persistent cookie (one with an expiry). Parse parses a Set-Cookie value.
     /// </summary>
     internal sealed class Cookie
     {
@@ -318,7 +318,7 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// One header: Rb the name, RD the value; RP appends a folded continuation line.
+    /// One header: GetName the name, GetValue the value; AppendFolded appends a folded continuation line.
     /// </summary>
     internal sealed class HttpHeader
     {
@@ -341,8 +341,8 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// Header line helpers: fL the name, fz the value of "Name: value"; ih parses a header
-    /// block into HttpHeader entries; im finds a header by name.
+    /// Header line helpers: GetName the name, GetValue the value of "Name: value"; Parse parses a header
+    /// block into HttpHeader entries; Find finds a header by name.
     /// </summary>
     internal static class HttpHeaderParser
     {
@@ -394,8 +394,8 @@ namespace QbXml.Transactions
     }
 
     /// <summary>
-    /// URL encoder: it(c, keep) lists characters kept as they are; fL takes the bytes, PP
-    /// encodes them and Ph gives the result. Letters, digits and "-_.~" are always kept.
+    /// URL encoder: SetKept(c, keep) lists characters kept as they are; SetInput takes the bytes, Encode
+    /// encodes them and GetOutput gives the result. Letters, digits and "-_.~" are always kept.
     /// </summary>
     internal sealed class UrlBuilder
     {
