@@ -48,7 +48,7 @@ namespace QbXml.Transactions
 
         /// <summary>
         /// The element name for the connection's edition: a Canadian or UK/Australian name set
-        /// through SetValueText/SetOtherText replaces the US one.
+        /// through SetCanadianTag/SetUkTag replaces the US one.
         /// </summary>
         internal string GetTag()
         {
