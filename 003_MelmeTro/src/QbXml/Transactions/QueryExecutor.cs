@@ -386,7 +386,7 @@ namespace QbXml.Transactions
 					if (queryCache != null && !Session.IsOffline() && (MODE & 2) == 0 &&
 						Command.GetSelect() != null && Command.GetSelect().Joins.Count() <= 0)
 					{
-						ds = queryCache.R(this);
+						ds = queryCache.GetResult(this);
 					}
 
 					if (ds == null)

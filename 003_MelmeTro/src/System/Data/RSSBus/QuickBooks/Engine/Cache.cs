@@ -290,7 +290,7 @@ namespace QbXml.Transactions
 
 		public static QueryCacheManager Find(string key) { lock (managers) return managers.Get(key); }
 		public static QueryCacheManager Create(string key) { lock (managers) { QueryCacheManager m = new QueryCacheManager(); managers.Put(key, m); return m; } }
-		public DataResult R(QueryExecutor executor) { return null; }
+		public DataResult GetResult(QueryExecutor executor) { return null; }
 	}
 
 	/// <summary>The open connections by key (Instance), and the limit on them (SetMaxConnections).</summary>
