@@ -56,7 +56,7 @@ namespace QbXml.Transactions
                 int mode = field.ResolveMode(this.RequestedLevel);
                 if (mode == 2)
                     continue;
-                if (!field.IsEmpty())
+                if (!field.HoldsValue())
                 {
                     if (mode == 0)
                         throw new QbStatusException(201, "Required field " + field.GetFieldName() + " not specified.");
@@ -81,11 +81,11 @@ namespace QbXml.Transactions
             return this.BuildFieldsXml();
         }
 
-        internal override bool IsEmpty()
+        internal override bool HoldsValue()
         {
             for (int i = 0; i < this.FieldCount; i++)
             {
-                if (this.Fields[i] != null && this.Fields[i].IsEmpty())
+                if (this.Fields[i] != null && this.Fields[i].HoldsValue())
                     return true;
             }
             return false;
@@ -347,7 +347,7 @@ namespace QbXml.Transactions
         /// </summary>
         protected internal override string BuildFieldsXml()
         {
-            if (this.RequestedLevel == 1 && this.ListIdField != null && !this.ListIdField.IsEmpty())
+            if (this.RequestedLevel == 1 && this.ListIdField != null && !this.ListIdField.HoldsValue())
             {
                 this.ListIdField.SetValue("-1");
                 string xml = base.BuildFieldsXml();

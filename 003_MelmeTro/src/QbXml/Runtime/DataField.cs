@@ -123,7 +123,7 @@ namespace QbXml.Transactions
             return "";
         }
 
-        internal virtual bool IsEmpty()
+        internal virtual bool HoldsValue()
         {
             return false;
         }
@@ -232,7 +232,7 @@ namespace QbXml.Transactions
 
         internal virtual bool ShouldEmit(int mode)
         {
-            return this.IsEmpty() || (this.forced && this.Included);
+            return this.HoldsValue() || (this.forced && this.Included);
         }
 
         internal string SerializeAt(int level)
@@ -243,7 +243,7 @@ namespace QbXml.Transactions
 
         internal string BuildAt(int level)
         {
-            if (!this.IsEmpty())
+            if (!this.HoldsValue())
                 return "";
             return this.SerializeAt(level);
         }

@@ -152,7 +152,7 @@ namespace QbXml.Transactions
                 case 1:
                 case 3:
                 case 8:
-                    if (PurchaseDescription.IsEmpty() || PurchaseCost.IsEmpty() || ExpenseAccount.IsEmpty() || PreferredVendor.IsEmpty())
+                    if (PurchaseDescription.HoldsValue() || PurchaseCost.HoldsValue() || ExpenseAccount.HoldsValue() || PreferredVendor.HoldsValue())
                     {
                         Description.Tag = "SalesDesc";
                         Price.Tag = "SalesPrice";

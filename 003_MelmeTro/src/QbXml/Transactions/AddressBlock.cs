@@ -398,7 +398,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// Returns true when any part holds a value, so an address with content reports true here.
         /// </summary>
-        internal override bool IsEmpty()
+        internal override bool HoldsValue()
         {
             bool q;
             if (!addr1.Equals(""))

@@ -153,30 +153,30 @@ namespace QbXml.Transactions
 
 			builder.Append(OpenTag());
 
-			if (!itemRef.IsEmpty())
+			if (!itemRef.HoldsValue())
 			{
 				throw new QbStatusException(201, "Required field Adjustment ItemRef not specified.");
 			}
 
 			builder.Append(itemRef.ToXml());
 
-			if (!newValue.IsEmpty())
+			if (!newValue.HoldsValue())
 			{
 				builder.Append("<QuantityAdjustment>");
 
 				// This throws 201 when neither quantity field passes its check.
-				if (!newQuantity.IsEmpty() && !quantityDifference.IsEmpty())
+				if (!newQuantity.HoldsValue() && !quantityDifference.HoldsValue())
 				{
 					throw new QbStatusException(201, "You must set a NewValue, NewQuantity, or QuantityDifference for each adjustment line.");
 				}
 
 				// newQuantity takes precedence, so quantityDifference is written only when the
 				// first check fails.
-				if (newQuantity.IsEmpty())
+				if (newQuantity.HoldsValue())
 				{
 					builder.Append(newQuantity.ToXml());
 				}
-				else if (quantityDifference.IsEmpty())
+				else if (quantityDifference.HoldsValue())
 				{
 					builder.Append(quantityDifference.ToXml());
 				}
@@ -187,7 +187,7 @@ namespace QbXml.Transactions
 			{
 				builder.Append("<ValueAdjustment>");
 
-				if (newQuantity.IsEmpty())
+				if (newQuantity.HoldsValue())
 				{
 					builder.Append(newQuantity.ToXml());
 				}
@@ -197,7 +197,7 @@ namespace QbXml.Transactions
 			}
 
 			// A lot number is written only inside its own LotNumberAdjustment element.
-			if (lotNumber.IsEmpty())
+			if (lotNumber.HoldsValue())
 			{
 				builder.Append("<LotNumberAdjustment>");
 				builder.Append(lotNumber.ToXml());

@@ -92,7 +92,7 @@ namespace QbXml.Transactions
 			
 			// A transaction id is required on every line, otherwise 201 is thrown before any
 			// further output.
-			if (!txnId.IsEmpty()) 
+			if (!txnId.HoldsValue()) 
 			{
 				throw new QbStatusException(201,"You must set a RefId for each AppliedTo line.");
 			}
@@ -100,9 +100,9 @@ namespace QbXml.Transactions
         			
 			// At level 1 the PaymentAmount element is built by hand from amount. At other levels
 			// paymentAmount renders itself for the level.
-			if (RequestedLevel == 1 && !paymentAmount.IsEmpty()) 
+			if (RequestedLevel == 1 && !paymentAmount.HoldsValue()) 
 			{	
-				if (amount.IsEmpty())
+				if (amount.HoldsValue())
 				{
 					builder.Append("<PaymentAmount>"+amount.ToXmlValue()+"</PaymentAmount>");
 				}
@@ -112,9 +112,9 @@ namespace QbXml.Transactions
    			
 			// The credit id and the applied amount go together. One without the other throws 201;
 			// when both pass, they are wrapped in SetCredit.
-			if (creditTxnId.IsEmpty() || creditAppliedAmount.IsEmpty()) 
+			if (creditTxnId.HoldsValue() || creditAppliedAmount.HoldsValue()) 
 			{
-				if (!creditTxnId.IsEmpty() || !creditAppliedAmount.IsEmpty())
+				if (!creditTxnId.HoldsValue() || !creditAppliedAmount.HoldsValue())
 				{
 					throw new QbStatusException(201, "CreditMemoId and CreditMemoAppliedAmount must either both be present, or neither be present in an AppliedTo line.");
 				} 

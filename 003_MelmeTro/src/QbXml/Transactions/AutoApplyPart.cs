@@ -47,7 +47,7 @@ namespace QbXml.Transactions
             return result;
         }
 
-        internal override bool IsEmpty()
+        internal override bool HoldsValue()
         {
             bool result = true;
             return result;
@@ -80,7 +80,7 @@ namespace QbXml.Transactions
                 // otherwise it throws code 141.
                 case 3:
                     {
-                        bool flag = owner.AppliedToTxns.IsEmpty();
+                        bool flag = owner.AppliedToTxns.HoldsValue();
                         if (flag)
                         {
                             result = "";

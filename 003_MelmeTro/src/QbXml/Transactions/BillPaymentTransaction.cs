@@ -127,7 +127,7 @@ namespace QbXml.Transactions
 		{
 			if (IsIncludeLinkedTxns() == 0)
 			{
-				if ((IsToBePrinted.IsEmpty() == false) && (RefNumber.IsEmpty() == false))
+				if ((IsToBePrinted.HoldsValue() == false) && (RefNumber.HoldsValue() == false))
 					throw new QbStatusException(201, "You must set IsToBePrinted or RefNumber when adding Bill Payment Check transactions.");
 			}
 			base.AddObject();
@@ -137,7 +137,7 @@ namespace QbXml.Transactions
 		{
 			if (someFieldCode == mnPOSubStart)
 			{
-				if ((compMode == 1) && (RefNumber.IsEmpty()))
+				if ((compMode == 1) && (RefNumber.HoldsValue()))
 					return 2; //must do an update to set the RefNumber
 				else
 					return 1;

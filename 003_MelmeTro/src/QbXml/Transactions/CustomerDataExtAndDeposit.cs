@@ -935,9 +935,9 @@ namespace QbXml.Transactions {
 		/// <summary>
 		/// Cash back counts as empty whenever Account is empty, whatever Memo or Amount hold.
 		/// </summary>
-		internal override bool IsEmpty() {
+		internal override bool HoldsValue() {
 			bool retVal;
-			retVal = this.Account.IsEmpty();
+			retVal = this.Account.HoldsValue();
 			return retVal;
 		}
 		public string OwnerHasKey() {

@@ -96,7 +96,7 @@ namespace QbXml.Transactions
         /// </summary>
         protected internal override string BuildFieldsXml()
         {
-            bool value = this.PaymentTxnId.IsEmpty();
+            bool value = this.PaymentTxnId.HoldsValue();
             string text;
             if (!value)
             {
@@ -106,22 +106,22 @@ namespace QbXml.Transactions
             {
                 text = "";
                 text += this.PaymentTxnId.ToXml();
-                value = this.PaymentTxnLineId.IsEmpty();
+                value = this.PaymentTxnLineId.HoldsValue();
                 if (value)
                 {
                     text += this.PaymentTxnLineId.ToXml();
                 }
-                value = this.OverrideMemo.IsEmpty();
+                value = this.OverrideMemo.HoldsValue();
                 if (value)
                 {
                     text += this.OverrideMemo.ToXml();
                 }
-                value = this.OverrideCheckNumber.IsEmpty();
+                value = this.OverrideCheckNumber.HoldsValue();
                 if (value)
                 {
                     text += this.OverrideCheckNumber.ToXml();
                 }
-                value = this.OverrideClassRef.IsEmpty();
+                value = this.OverrideClassRef.HoldsValue();
                 if (value)
                 {
                     text += this.OverrideClassRef.ToXml();
@@ -951,9 +951,9 @@ namespace QbXml.Transactions
         {
             if (index == 0)
             {
-                if (!this.EmployeeName.IsEmpty())
+                if (!this.EmployeeName.HoldsValue())
                 {
-                    if (!(this.Salutation.IsEmpty() || this.FirstName.IsEmpty() || this.MiddleName.IsEmpty() || this.LastName.IsEmpty()))
+                    if (!(this.Salutation.HoldsValue() || this.FirstName.HoldsValue() || this.MiddleName.HoldsValue() || this.LastName.HoldsValue()))
                     {
                         throw new QbStatusException(201, "You must specify an employee name.");
                     }
@@ -1274,11 +1274,11 @@ namespace QbXml.Transactions
             }
         }
 
-        internal override bool IsEmpty()
+        internal override bool HoldsValue()
         {
             for (int index = 0; index < this.FieldCount; index++)
             {
-                if (base.Fields[index].IsEmpty())
+                if (base.Fields[index].HoldsValue())
                 {
                     return true;
                 }

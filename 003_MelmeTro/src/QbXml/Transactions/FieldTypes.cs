@@ -64,7 +64,7 @@ namespace QbXml.Transactions
 		/// IsEmpty is true when the value differs from the one given at construction, and callers
 		/// emit the field only then.
 		/// </summary>
-		internal override bool IsEmpty()
+		internal override bool HoldsValue()
 		{
 			bool result = this.Value != this.DefaultValue4;
 			return result;
@@ -375,7 +375,7 @@ namespace QbXml.Transactions
 		/// IsEmpty returns true when the value was set from duration text; the field is written
 		/// only in that case.
 		/// </summary>
-		internal override bool IsEmpty()
+		internal override bool HoldsValue()
 		{
 			bool result = this.UsesDurationFormat;
 			return result;
@@ -461,7 +461,7 @@ namespace QbXml.Transactions
 			return result;
 		}
 
-		internal override bool IsEmpty()
+		internal override bool HoldsValue()
 		{
 			bool result = this.state > 0;
 			return result;
@@ -539,7 +539,7 @@ namespace QbXml.Transactions
 			return result;
 		}
 
-		internal override bool IsEmpty()
+		internal override bool HoldsValue()
 		{
 			bool result = !this.Value.Equals(this.DefaultValue3);
 			return result;
@@ -638,7 +638,7 @@ namespace QbXml.Transactions
 			return result;
 		}
 
-		internal override bool IsEmpty()
+		internal override bool HoldsValue()
 		{
 			bool result = this.assigned;
 			return result;
@@ -751,7 +751,7 @@ namespace QbXml.Transactions
 			}
 		}
 
-		internal override bool IsEmpty()
+		internal override bool HoldsValue()
 		{
 			bool result = !this.listId.Equals(this.emptyValue) || !this.fullName.Equals(this.emptyValue);
 			return result;
@@ -896,11 +896,11 @@ namespace QbXml.Transactions
 				}
 				// A field not set and resolved to mode 0 at the requested level is treated as
 				// required and stops serialisation with code 201.
-				if (!this.Fields[index].IsEmpty() && this.Fields[index].ResolveMode(this.RequestedLevel) == 0)
+				if (!this.Fields[index].HoldsValue() && this.Fields[index].ResolveMode(this.RequestedLevel) == 0)
 				{
 					throw new QbStatusException(201, "Required property '" + this.Fields[index].GetFieldName() + "' missing.");
 				}
-				if (this.Fields[index].IsEmpty())
+				if (this.Fields[index].HoldsValue())
 				{
 					builder.Append(this.Fields[index].ToXml());
 				}
@@ -1097,11 +1097,11 @@ namespace QbXml.Transactions
 				this.suffix.SetValue2(parser.GetMiddleName());
 			}
 			// Presence levels of the other parts follow whether the first field holds a value.
-			if (this.first.IsEmpty() && this.middle.GetPresence() != 0)
+			if (this.first.HoldsValue() && this.middle.GetPresence() != 0)
 			{
 				this.SetOverrideLevel(2);
 			}
-			else if (!this.first.IsEmpty())
+			else if (!this.first.HoldsValue())
 			{
 				this.SetOverrideLevel(1);
 			}

@@ -15,7 +15,7 @@ namespace QbXml.Transactions
 		{
 			return "";
 		}
-		internal override bool IsEmpty()
+		internal override bool HoldsValue()
 		{
 			return false;
 		}

@@ -226,7 +226,7 @@ namespace QbXml.Transactions
                 "<TxnLineID>"+TxnLineId+"</TxnLineID>"+
                 ItemGroupRef.ToXml();
             // Quantity is written when it is empty or has been marked included.
-            if (Quantity.IsEmpty() || Quantity.Included)
+            if (Quantity.HoldsValue() || Quantity.Included)
             {
                 xml = xml + Quantity.ToXml();
             }
@@ -236,7 +236,7 @@ namespace QbXml.Transactions
                 xml= xml + "<UnitOfMeasure>"+this.UnitOfMeasure+"</UnitOfMeasure>";
 
             }
-            if (ItemLines.IsEmpty())
+            if (ItemLines.HoldsValue())
             {
                 XmlTextCodec codec;
                 codec = new XmlTextCodec();

@@ -51,7 +51,7 @@ namespace QbXml.Transactions
                     {
                         // Lines for which IsEmpty returns false are skipped; the rest get the four
                         // container values and this container's level before serializing.
-                        if (!line.IsEmpty())
+                        if (!line.HoldsValue())
                         {
                             continue;
                         }
@@ -70,7 +70,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// Returns true only when there is at least one line.
         /// </summary>
-        internal override bool IsEmpty()
+        internal override bool HoldsValue()
         {
             bool result = Lines != null && Lines.GetCount() != 0;
             return result;

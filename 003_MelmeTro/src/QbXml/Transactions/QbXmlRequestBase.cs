@@ -206,7 +206,7 @@ namespace QbXml.Transactions
 		cf.SetValue(values[loc]);
 		// Only a read (an import) marks a field with a non-empty value as included. A normal
 		// response only sets the value.
-		if (isRead && !cf.IsEmpty())
+		if (isRead && !cf.HoldsValue())
 		{
 		    cf.SetIncluded(true);
 		}
@@ -246,9 +246,9 @@ namespace QbXml.Transactions
 						this.NotifyStatus(801, "User-set value of "+Fields[i].GetFieldName()+": "+Fields[i].ToXmlValue()+" cannot be set for this operation. Ignoring.");
 					}
 					
-					if (start == 0 && !Fields[i].IsEmpty() && special)
+					if (start == 0 && !Fields[i].HoldsValue() && special)
 						throw new QbStatusException(201, "Field "+Fields[i].GetFieldName()+" is required in this context.");
-					if (start == 0 && !Fields[i].IsEmpty())
+					if (start == 0 && !Fields[i].HoldsValue())
 						throw new QbStatusException(201, "Required field "+Fields[i].GetFieldName()+" not specified.");
 
 					if (start != 2 && Fields[i].ShouldEmit(type))
@@ -289,7 +289,7 @@ namespace QbXml.Transactions
 				{
 					if (Fields[i].GetFieldName().Equals("Id"))
 					{
-						if (Fields[i].IsEmpty())
+						if (Fields[i].HoldsValue())
 						{
 							return true;
 						}

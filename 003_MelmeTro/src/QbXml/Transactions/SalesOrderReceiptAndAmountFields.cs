@@ -1161,7 +1161,7 @@ namespace QbXml.Transactions
           {
             return Value;
           }
-        internal override bool IsEmpty()
+        internal override bool HoldsValue()
           {
             // The field reports true when the value differs from the default it was built with.
             // Callers treat the result as "changed from the initial value", not as "has no text".
@@ -1178,13 +1178,13 @@ namespace QbXml.Transactions
                 int queryLevel) : base(owner,defaultValue,fieldName,xmlTag,addLevel,modLevel,queryLevel)
       {
       }
-    internal override bool IsEmpty()
+    internal override bool HoldsValue()
       {
         // Outside an online-ticket connection the amount never reports a change, so it is left out
         // of whatever the change check drives.
         if (((QbConnection)GetOwner()).HasOnlineTickets())
         
-          return base.IsEmpty();
+          return base.HoldsValue();
         else
           return false;
       }

@@ -35,7 +35,7 @@ namespace QbXml.Transactions {
 				for (index = 0; index < this.Lines.GetCount(); index = index + 1) {
 					address = (AddressBlock) this.Lines.GetItem(index);
 					// This skips every address whose IsEmpty returns false.
-					if (!address.IsEmpty()) {
+					if (!address.HoldsValue()) {
 						continue;
 					}
 					xml += address.ToXml();

@@ -77,7 +77,7 @@ namespace QbXml.Transactions
             return str;
         }
 
-        internal override bool IsEmpty()
+        internal override bool HoldsValue()
         {
             // Returns true when the value differs from the default, the opposite of what the name
             // suggests.
