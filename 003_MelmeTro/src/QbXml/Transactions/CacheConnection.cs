@@ -1241,7 +1241,7 @@ internal LineItemGroupList ExecuteQuery(string script,ParameterMap parameters, i
                     ColumnDefinition column = columns.get_Current();
                     output.SetAttr("columnname#",column.Name);
                     output.SetAttr("datatype#",column.DataType);
-                    output.SetAttr("rsbdatatype#", column.A());
+                    output.SetAttr("rsbdatatype#", column.EngineDataType());
                     output.SetAttr("iskey#",""+column.IsKey);
                     output.SetAttr("columnsize#",column.ColumnSize ?? "");
                     output.SetAttr("isnullable#",""+column.IsNullable);

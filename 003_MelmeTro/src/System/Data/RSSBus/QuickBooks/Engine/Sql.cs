@@ -235,7 +235,7 @@ namespace QbXml.Transactions
 		public bool IsNullable;
 		public string DefaultValue;
 		public bool AutoIncrement;
-		public string A() { return DataType; }
+		public string EngineDataType() { return DataType; }
 	}
 
 	/// <summary>A WHERE condition.</summary>
