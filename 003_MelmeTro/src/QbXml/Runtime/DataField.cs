@@ -7,7 +7,7 @@ namespace QbXml.Transactions
     /// how it takes part in an add (ConditionalValue), a modify (DefaultValue) and whether it may be
     /// written at all (Ordinal): 0 = required, 1 = optional, 2 = not sent for that operation;
     /// an Ordinal of 0 marks a read-only field.
-    /// IsEmpty() is true when the field holds a value, which is when it is written.
+    /// HoldsValue() is true when the field holds a value, which is when it is written.
     /// </summary>
     internal class DataField
     {

@@ -144,7 +144,7 @@ namespace QbXml.Transactions
 
 		/// <summary>
 		/// The item reference is checked first, and code 201 is thrown before any body is written.
-		/// The result of newValue.IsEmpty() decides between the QuantityAdjustment and
+		/// The result of newValue.HoldsValue() decides between the QuantityAdjustment and
 		/// ValueAdjustment wrappers.
 		/// </summary>
 		internal override string ToXml()
