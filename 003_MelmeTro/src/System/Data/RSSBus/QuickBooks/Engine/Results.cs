@@ -13,7 +13,7 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>
-	/// A result of one statement: w reads the next row, R releases it. ni holds the next page when the source
+	/// A result of one statement: Read reads the next row, Close releases it. NextPage holds the next page when the source
 	/// pages.
 	/// </summary>
 	public abstract class DataResult : CacheRow
@@ -169,7 +169,7 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>
-	/// Reads a statement from its source: E sets the statement, K runs it against QuickBooks through the bridge
+	/// Reads a statement from its source: SetCommand sets the statement, Execute runs it against QuickBooks through the bridge
 	/// operations.
 	/// </summary>
 	public class ResultCache
@@ -188,8 +188,8 @@ namespace QbXml.Transactions
 	}
 
 	/// <summary>
-	/// A command's core: its timeout (h/i), command type (u/N: 1 text, 4 procedure, 512 table) and the
-	/// connection engine it runs on (w).
+	/// A command's core: its timeout (GetTimeout/SetTimeout), command type (GetCommandType/SetCommandType: 1 text, 4 procedure, 512 table) and the
+	/// connection engine it runs on (SetConnection).
 	/// </summary>
 	public class CommandCore : ResultCache
 	{
@@ -242,7 +242,7 @@ namespace QbXml.Transactions
 		internal TransactionContext(SqlCommand command, AttributeList<ColumnInfo> parameters) { Command = command; }
 	}
 
-	/// <summary>The next page of a paged read: its token (E), parameters (tc), statement (td) and script (K).</summary>
+	/// <summary>The next page of a paged read: its Token, Parameters, statement (ResultCache) and Script.</summary>
 	internal class PendingQuery
 	{
 		public string Token;
@@ -251,7 +251,7 @@ namespace QbXml.Transactions
 		public string Script;
 	}
 
-	/// <summary>What a query attribute is computed from: the statement (K), its parameters (ov) and the table item.</summary>
+	/// <summary>What a query attribute is computed from: the statement (Command), its Parameters and the table item.</summary>
 	public class QueryContext
 	{
 		internal SqlCommand Command;
@@ -269,9 +269,9 @@ namespace QbXml.Transactions
 		internal RSBItem GetTable(bool required) { return table; }
 	}
 
-	/// <summary>How a script is run: offline info (ria), schema (ril), data (rij), test (rii), given path (rig), disconnect (rif).</summary>
+	/// <summary>How a script is run: offline info (Info), schema (Schema), data (Data), test (Test), given path (ScriptPath), disconnect (Disconnect).</summary>
 	public enum RequestType { Info, Schema, Data, Test, ScriptPath, Disconnect }
 
-	/// <summary>Kinds of schema entries: tables (aet), read-only tables and procedures (aen), table metadata (aeo).</summary>
+	/// <summary>Kinds of schema entries: tables (Table), read-only tables and procedures (View), table metadata (Metadata).</summary>
 	public enum SchemaKind { Table, View, Metadata }
 }
