@@ -32,20 +32,8 @@ namespace QbXml.Transactions
             return false;
         }
 
-        public string iR(string setting)
-        {
-            return this.Config(setting);
-        }
 
-        public string ProcessXml(string setting)
-        {
-            return this.Config(setting);
-        }
 
-        public string Translate(string setting)
-        {
-            return this.Config(setting);
-        }
 
         public string Config(string setting)
         {

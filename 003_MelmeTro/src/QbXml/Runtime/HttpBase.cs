@@ -470,7 +470,7 @@ namespace QbXml.Transactions
         public new string iR(string text)
         {
             if (text.IndexOf('=') >= 0)
-                return base.iR(text);
+                return base.Config(text);
             HttpHeader header = HttpHeaderParser.Find(requestHeaders, text);
             return header == null ? "" : header.GetValue();
         }

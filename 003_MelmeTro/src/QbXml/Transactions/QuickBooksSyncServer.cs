@@ -80,7 +80,7 @@ namespace QbXml.Transactions {
         RN((int) SOCKET_STATUS.STATE_CLOSED);
         SetLocalPort(2080);
         qb.ResetState();
-        ((Constants)qb).iR("ParseResponse=False");
+        ((Constants)qb).Config("ParseResponse=False");
         this.currentUser = "";
         defaultConnectionString = "";
         authFlags = 0;
@@ -168,18 +168,18 @@ namespace QbXml.Transactions {
             {
                 qb.CloseSession();
                 qb.ResetState();
-                ((Constants)qb).iR("ParseResponse=False");
+                ((Constants)qb).Config("ParseResponse=False");
             }
 	    }
 
 	    if (GetExclusiveAddress() == false)
 	    {
             qb.SetConnectionString(User);
-            ((Constants)qb).iR("ParseResponse=False");
+            ((Constants)qb).Config("ParseResponse=False");
             this.currentUser = User;
 	    }
 
-        ((Constants)qb).iR("AuthFlags=" + authFlags);
+        ((Constants)qb).Config("AuthFlags=" + authFlags);
 
 	    switch (authMode)
 	    {

@@ -94,7 +94,7 @@ return this.core.GetAttribute(path);
 }
 public string QueryValue(string path) {
 try {
-return this.core.iR(path);
+return this.core.Config(path);
 } catch(QbXml.Transactions.QbException ex) {
  throw new IPWorksException(ex);
 }

@@ -309,7 +309,7 @@ namespace nsoftware.InQB
             try
             {
                 // Runs the call through the Constants view of the query.
-                return ((QbXml.Transactions.Constants)this.query).iR(value);
+                return ((QbXml.Transactions.Constants)this.query).Config(value);
             }
             catch (QbXml.Transactions.QbException ex)
             {

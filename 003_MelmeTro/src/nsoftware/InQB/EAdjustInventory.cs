@@ -400,7 +400,7 @@ namespace nsoftware.InQB
         {
             try
             {
-                return ((QbXml.Transactions.Constants)this.adjustment).iR(value);
+                return ((QbXml.Transactions.Constants)this.adjustment).Config(value);
             }
             catch (QbXml.Transactions.QbException ex)
             {

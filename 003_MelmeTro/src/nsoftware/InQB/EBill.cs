@@ -217,7 +217,7 @@ public class EBill : IBillCallbacks, IComponentHost, IChargeSettings, System.IDi
   /// The only operation with a result. The returned string is passed back as produced by
   /// ProcessXml, and a QbException is translated like the others.
   /// </summary>
-  public String ProcessText(String value)  {     try {      return ((Constants)this.bill).ProcessXml(value);    } catch (QbException e) {      throw new InQBException(e);    }  }
+  public String ProcessText(String value)  {     try {      return ((Constants)this.bill).Config(value);    } catch (QbException e) {      throw new InQBException(e);    }  }
   public void ExecuteOperationThree()  {     try {      ((QbXmlRequestBase)bill).QueryDataExt();    } catch (QbException e) {      throw new InQBException(e);    }  }
   public void ExecuteOperationFour(String value)  {     try {      this.bill.SendGet(value);    } catch (QbException e) {      throw new InQBException(e);    }  }
   public void ExecuteOperationFive()  {     try {      bill.EstablishSession();    } catch (QbException e) {      throw new InQBException(e);    }  }

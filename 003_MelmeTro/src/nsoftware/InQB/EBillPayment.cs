@@ -119,7 +119,7 @@ public class EBillPayment : IBillPaymentCallbacks, IComponentHost, IChargeSettin
   /// <summary>
   /// Returns the ProcessXml result. A QbException is translated.
   /// </summary>
-  public String ProcessPaymentText(String value)  {     try {      return ((Constants)this.payment).ProcessXml(value);    } catch (QbException e) {      throw new InQBException(e);    }  }
+  public String ProcessPaymentText(String value)  {     try {      return ((Constants)this.payment).Config(value);    } catch (QbException e) {      throw new InQBException(e);    }  }
   public void ExecutePaymentOperationFive()  {     try {      ((QbXmlRequestBase)payment).QueryDataExt();    } catch (QbException e) {      throw new InQBException(e);    }  }
   public void ExecutePaymentOperationSix(String value)  {     try {      this.payment.SendGet(value);    } catch (QbException e) {      throw new InQBException(e);    }  }
   public void ExecutePaymentOperationSeven()  {     try {      ((QbConnection)payment).EstablishSession();    } catch (QbException e) {      throw new InQBException(e);    }  }

@@ -565,7 +565,7 @@ namespace nsoftware.InQB {
 			try {
 				// The property id is passed to the charge through its Constants base and the
 				// result is returned unchanged.
-				return ((Constants)charge).iR(propId);
+				return ((Constants)charge).Config(propId);
 			}
 			catch (QbException ex) {
 				throw new InQBException(ex);

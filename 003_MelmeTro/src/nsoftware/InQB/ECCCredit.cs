@@ -660,7 +660,7 @@ namespace nsoftware.InQB {
     /// </summary>
     public string TranslateCode(string val) {
 	try {
-		return ((QbXml.Transactions.Constants) instance).Translate(val);
+		return ((QbXml.Transactions.Constants) instance).Config(val);
 	} catch(QbXml.Transactions.QbException err) {
 		throw new InQBException(err);
 	}

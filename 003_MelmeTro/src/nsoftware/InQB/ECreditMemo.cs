@@ -794,7 +794,7 @@ namespace nsoftware.InQB {
     /// </summary>
     public string ProcessXml(string value) {
       try {
-        return ((Constants)creditMemo).ProcessXml(value);
+        return ((Constants)creditMemo).Config(value);
       } catch (QbException e) {
         throw new InQBException(e);
       }

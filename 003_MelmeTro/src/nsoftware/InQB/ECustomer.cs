@@ -547,7 +547,7 @@ namespace nsoftware.InQB {
 
     public string ProcessXml(string value) {
       try {
-        return ((Constants)customer).ProcessXml(value);
+        return ((Constants)customer).Config(value);
       } catch (QbException e) {
         throw new InQBException(e);
       }

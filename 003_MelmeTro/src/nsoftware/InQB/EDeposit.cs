@@ -444,7 +444,7 @@ public  class EDeposit : QbXml.Transactions.DepositComponentBase, QbXml.Transact
 	/// </summary>
 	public string TransformDeposit(string sValue) {
 		try {
-			return (string)(((QbXml.Transactions.Constants)_EDeposit).iR(sValue));
+			return (string)(((QbXml.Transactions.Constants)_EDeposit).Config(sValue));
 		} catch(QbXml.Transactions.QbException e) {
 			throw new InQBException(e);
 		}

@@ -602,7 +602,7 @@ public  class EEmployee : QbXml.Transactions.EmployeeComponentBase, QbXml.Transa
 	/// </summary>
 	public string TransformEmployee(string sValue) {
 		try {
-			return (string)(((QbXml.Transactions.Constants)_EEmployee).iR(sValue));
+			return (string)(((QbXml.Transactions.Constants)_EEmployee).Config(sValue));
 		} catch(QbXml.Transactions.QbException e) {
 			throw new InQBException(e);
 		}

@@ -673,7 +673,7 @@ namespace nsoftware.InQB {
       try {
         // The cast to Constants selects that type's ProcessXml, and its result is returned to the
         // caller unchanged.
-        return ((QbXml.Transactions.Constants) m_object).ProcessXml(cUrl);
+        return ((QbXml.Transactions.Constants) m_object).Config(cUrl);
       } catch (QbXml.Transactions.QbException ex) {
         throw new InQBException(ex);
       }

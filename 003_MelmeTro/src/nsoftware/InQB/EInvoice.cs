@@ -990,7 +990,7 @@ public class EInvoice : InvoiceComponentBase, IComponentHost, IChargeSettings, I
   /// </summary>
   public String /*string*/ TransformText(String /*string*/ idfn) {
     try {
-      return ((Constants) transaction).ProcessXml(idfn);
+      return ((Constants) transaction).Config(idfn);
     }
     catch(QbException ex) {
       throw new InQBException(ex);

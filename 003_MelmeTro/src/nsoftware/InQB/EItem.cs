@@ -595,7 +595,7 @@ public class EItem : ItemComponentBase, IComponentHost, IChargeSettings, IDispos
   /// </summary>
   public String /*string*/ ConvertText(String /*string*/ idfn) {
     try {
-      return ((Constants) item).ProcessXml(idfn);
+      return ((Constants) item).Config(idfn);
     }
     catch(QbException ex) {
       throw new InQBException(ex);

@@ -373,7 +373,7 @@ public class EObjSearch : QbXml.Transactions.SearchHostBase, QbXml.Transactions.
   try {
    // The returned string is the builder's response to the supplied XML. A QbException during
    // processing is rethrown as InQBException with the original inside.
-   return this.search.ProcessXml(value);
+   return this.search.Config(value);
   }
   catch (QbXml.Transactions.QbException ex) {
    throw new InQBException(ex);

@@ -1030,7 +1030,7 @@ namespace nsoftware.InQB
         {
             try
             {
-                return ((QbXml.Transactions.Constants)this.purchaseOrder).ProcessXml(value);
+                return ((QbXml.Transactions.Constants)this.purchaseOrder).Config(value);
             }
             catch (QbXml.Transactions.QbException ex)
             {

@@ -208,7 +208,7 @@ namespace nsoftware.InQB
         {
             try
             {
-                return ((QbXml.Transactions.Constants)this.request).ProcessXml(value);
+                return ((QbXml.Transactions.Constants)this.request).Config(value);
             }
             catch (QbXml.Transactions.QbException ex)
             {

@@ -568,7 +568,7 @@ namespace nsoftware.InQB
         {
             try
             {
-                return ((QbXml.Transactions.Constants)this.payment).ProcessXml(value);
+                return ((QbXml.Transactions.Constants)this.payment).Config(value);
             }
             catch (QbXml.Transactions.QbException ex)
             {

@@ -766,7 +766,7 @@ namespace nsoftware.InQB {
 			try {
 				// The cast reaches the Constants overload of ProcessXml; the prefix is passed
 				// through unchanged.
-				return ((Constants)m_ESalesOrder).ProcessXml(prefix);
+				return ((Constants)m_ESalesOrder).Config(prefix);
 			} catch (QbException e) {
 				throw new InQBException(e);
 			}

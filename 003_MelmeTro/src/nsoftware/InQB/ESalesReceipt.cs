@@ -846,7 +846,7 @@ namespace nsoftware.InQB {
     /// </summary>
     public string Transform(string mapblob) {
       try {
-        return ((QbXml.Transactions.Constants)_instance).ProcessXml(mapblob);
+        return ((QbXml.Transactions.Constants)_instance).Config(mapblob);
       } catch (QbXml.Transactions.QbException ex) {
         throw new InQBException(ex);
       }

@@ -660,7 +660,7 @@ public class EVendorCredit : QbXml.Transactions.VendorCreditComponentBase, QbXml
 	/// </summary>
 	public string GetFaultMessage(string value) {
 		try {
-			return ((QbXml.Transactions.Constants) this.entry).iR(value);
+			return ((QbXml.Transactions.Constants) this.entry).Config(value);
 		} catch (QbXml.Transactions.QbException e) {
 			throw new InQBException(e);
 		}
