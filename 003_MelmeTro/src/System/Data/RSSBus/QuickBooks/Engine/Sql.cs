@@ -86,7 +86,7 @@ namespace QbXml.Transactions
 			return list.ToArray();
 		}
 
-		/// <summary>One statement; text that is not SQL stays unparsed (E is null).</summary>
+		/// <summary>One statement; text that is not SQL stays unparsed (Statement is null).</summary>
 		public static CommandStatement FromText(string sql)
 		{
 			CommandStatement c = new CommandStatement();
@@ -99,7 +99,7 @@ namespace QbXml.Transactions
 		}
 	}
 
-	/// <summary>Base of the statement trees: the table (afq), its criteria (afr), columns (afp) and joins (afu).</summary>
+	/// <summary>Base of the statement trees: the Table, its Criteria, SelectColumns and Joins.</summary>
 	public class SqlStatement
 	{
 		public string Table;
@@ -139,14 +139,14 @@ namespace QbXml.Transactions
 	{
 	}
 
-	/// <summary>EXEC[UTE] procedure [@name = value, ...]; afq holds the procedure name.</summary>
+	/// <summary>EXEC[UTE] procedure [@name = value, ...]; Table holds the procedure name.</summary>
 	public class ExecStatement : SqlStatement
 	{
 		public List<string> Names = new List<string>();
 		public List<QueryValue> Values = new List<QueryValue>();
 	}
 
-	/// <summary>A CACHE statement (its inner statement agc, target table afq); this engine parses none.</summary>
+	/// <summary>A CACHE statement (its Inner statement, target Table); this engine parses none.</summary>
 	public class CacheStatement : SqlStatement
 	{
 		public SqlStatement Inner;
@@ -168,7 +168,7 @@ namespace QbXml.Transactions
 		public AttributeList<ColumnDefinition> Columns = new AttributeList<ColumnDefinition>();
 	}
 
-	/// <summary>A RESET CACHE: all (K) or a count (agw).</summary>
+	/// <summary>A RESET CACHE: all (All) or a count (agw).</summary>
 	public class ResetCacheQuery
 	{
 		public bool All;
@@ -210,7 +210,7 @@ namespace QbXml.Transactions
 	/// <summary>Kinds of column definitions.</summary>
 	public enum SelectColumnKind { Column, TableSchema }
 
-	/// <summary>A selected column: its name (E), alias (N), kind (K) and table schema (agf).</summary>
+	/// <summary>A selected column: its Name, Alias, Kind and TableSchema.</summary>
 	public class SelectColumn
 	{
 		public string Name;
@@ -219,7 +219,7 @@ namespace QbXml.Transactions
 		public TableSchema TableSchema;
 	}
 
-	/// <summary>A function in a select list: its name (E) and arguments (K: iR, iv or QueryValue).</summary>
+	/// <summary>A function in a select list: its Name and Arguments (SelectColumn, SelectFunction or QueryValue).</summary>
 	public class SelectFunction : SelectColumn
 	{
 		public LineItemGroupList Arguments = new LineItemGroupList();
@@ -248,7 +248,7 @@ namespace QbXml.Transactions
 
 	public enum ValueKind { String, Number, Column, Parameter, Null }
 
-	/// <summary>A literal, column or parameter in a condition or values list; agy holds its text.</summary>
+	/// <summary>A literal, column or parameter in a condition or values list; Text holds its text.</summary>
 	public class QueryValue
 	{
 		public string Text;
@@ -317,7 +317,7 @@ namespace QbXml.Transactions
 		}
 	}
 
-	/// <summary>left (agk) AND/OR right (E).</summary>
+	/// <summary>Left AND/OR Right.</summary>
 	public class CompoundCriterion : ICriterion
 	{
 		public ICriterion Left;
