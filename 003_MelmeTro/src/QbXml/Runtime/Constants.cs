@@ -54,7 +54,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// Integer value of a protocol header; anything not a number gives 0.
         /// </summary>
-        public int iP(string text)
+        public int ParseHeaderInt(string text)
         {
             int value;
             if (int.TryParse(text, out value))
@@ -63,19 +63,19 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Socket timeout in seconds.</summary>
-        public int iD()
+        public int GetSocketTimeout()
         {
             return this.SocketTimeout;
         }
 
         /// <summary>Socket buffer size, 0 for the system default.</summary>
-        public int iy()
+        public int GetSocketBufferSize()
         {
             return this.SocketBufferSize;
         }
 
         /// <summary>The lock object of this instance.</summary>
-        public object ib()
+        public object GetSyncRoot()
         {
             return this.syncRoot;
         }

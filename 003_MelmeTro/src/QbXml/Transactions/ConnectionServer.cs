@@ -337,8 +337,8 @@ namespace QbXml.Transactions
 				connection.wu(this.ff());
 				connection.wJ(base.wz());
 				connection.fN(this.fu());
-				connection.NA(((Constants)this).iD());
-				connection.iw(((Constants)this).iy());
+				connection.NA(((Constants)this).GetSocketTimeout());
+				connection.iw(((Constants)this).GetSocketBufferSize());
 				connection.@if(this.iq());
 				connection.iP(this.ig());
 				connection.wO(((ServerBase)this).wq());
@@ -380,7 +380,7 @@ namespace QbXml.Transactions
 			{
 			}
 			ClientConnection connection = (ClientConnection)state;
-			object obj = ((Constants)connection).ib();
+			object obj = ((Constants)connection).GetSyncRoot();
 			Monitor.Enter(obj);
 			try
 			{

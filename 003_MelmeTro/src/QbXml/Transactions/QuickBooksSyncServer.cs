@@ -388,7 +388,7 @@ namespace QbXml.Transactions {
 				
 				    if (strKey.Equals("Content-Length"))
 				    {
-					    conn.Flags = ((Constants)this).iP(strValue.Trim());
+					    conn.Flags = ((Constants)this).ParseHeaderInt(strValue.Trim());
 				    }
 				    else if (strKey.Equals("Authorization"))
 				    {
@@ -404,7 +404,7 @@ namespace QbXml.Transactions {
 				    }
 				    else if (strKey.Equals("X-AcctSyncInteractionType"))
 				    {
-					    conn.ErrorCode = ((Constants)this).iP(strValue.Trim());
+					    conn.ErrorCode = ((Constants)this).ParseHeaderInt(strValue.Trim());
 				    }
 				    else if (strKey.Equals("X-AcctSyncApplicationName"))
 				    {
@@ -416,7 +416,7 @@ namespace QbXml.Transactions {
 				    }
                     else if (strKey.Equals("X-AcctSyncConnectionMode"))
                     {
-                        conn.StatusCode = ((Constants)this).iP(strValue.Trim());
+                        conn.StatusCode = ((Constants)this).ParseHeaderInt(strValue.Trim());
                     }
                     else if (strKey.Equals("X-AcctSyncMIC"))
                     {
