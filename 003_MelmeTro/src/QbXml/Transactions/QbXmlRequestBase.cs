@@ -225,8 +225,8 @@ namespace QbXml.Transactions
 			//First, go through our normal fields and add those.
 			for (int i=0; i<FieldCount; i++)
 			{
-				// When online tickets are in use, only modified fields are sent. Otherwise only
-				// fields flagged as forced are sent.
+				// When online tickets are in use, only fields QuickBooks Online takes are sent. Otherwise
+				// only fields that the connection's qbXML version supports are sent.
 				if ((Fields[i] != null) && ((base.HasOnlineTickets() && Fields[i].IsOnlineAllowed()) || (!base.HasOnlineTickets() && Fields[i].IsSupported())))
 				{
 					start = Fields[i].ResolveMode(type);

@@ -710,7 +710,7 @@ namespace QbXml.Transactions
 			int tt = 0;
 			if (SIR.SchemaOnly)
 			{
-				// SIR.E selects schema-only fetching (mode 2), so no rows are read.
+				// SIR.SchemaOnly selects schema-only fetching (mode 2), so no rows are read.
 				tt = 2;
 			}
 			DataResult rows = ResultCache.Execute(tt, PARAMS, REC);
@@ -1042,7 +1042,7 @@ namespace QbXml.Transactions
 
 				Session.RefreshDesignTimeCache();
 
-				// The null check comes after cacheDb.Em(), so a null store throws earlier and
+				// The null check comes after cacheDb.Open(), so a null store throws earlier and
 				// reaches the cleanup below.
 				if (cacheDb != null)
 				{

@@ -1798,7 +1798,7 @@ namespace QbXml.Transactions
                 if (a == 0)
                 {
                     // pendingError must be cleared before the walk, because the handler sets it
-                    // from inside OnEndElement and it is only raised after wP finishes. A leftover
+                    // from inside OnEndElement and it is only raised after Parse finishes. A leftover
                     // value from an earlier parse would otherwise be thrown for a good response.
                     this.pendingError = null;
                     this.document = new QbResponseDocument(this, new object());

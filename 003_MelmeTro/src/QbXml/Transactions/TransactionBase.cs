@@ -107,7 +107,7 @@ namespace QbXml.Transactions {
 			CurrencyCode.SetRequiredVersion("CA2.0");
 			Currency.SetRequiredVersion("8.0");
 
-			// From CA3.0 on, these three fields take a different tag path.
+			// These three fields are sent only from CA3.0 on.
 			Subtotal.SetRegionVersion("CA3.0");
 			Balance.SetRegionVersion("CA3.0");
 			CurrencyCode.SetRegionVersion("CA3.0");
