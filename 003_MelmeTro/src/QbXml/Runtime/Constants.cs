@@ -32,9 +32,6 @@ namespace QbXml.Transactions
             return false;
         }
 
-
-
-
         public string Config(string setting)
         {
             ConfigSource source = new ConfigSource(setting == null ? "" : setting);
