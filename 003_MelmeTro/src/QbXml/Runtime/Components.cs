@@ -18,9 +18,9 @@ namespace QbXml.Transactions
         public void ms(string url) { Downloader.Post(url); }
         public void mK(string contentType) { Downloader.SetContentType(contentType); }
         public void mA(int seconds) { Downloader.Nv(seconds); }
-        public void mE(int firewallType) { Downloader.Rs().SetTunnelType(firewallType); }
-        public void mN(string firewallHost) { Downloader.Rs().SetHost(firewallHost); }
-        public void mi(int firewallPort) { Downloader.Rs().SetPort(firewallPort); }
+        public void mE(int firewallType) { Downloader.GetFirewall().SetTunnelType(firewallType); }
+        public void mN(string firewallHost) { Downloader.GetFirewall().SetHost(firewallHost); }
+        public void mi(int firewallPort) { Downloader.GetFirewall().SetPort(firewallPort); }
         /// <summary>Takes the proxy from the system settings.</summary>
         public void Px() { Downloader.SetProxyFromUrl(""); }
         public void mh(string proxyServer) { Downloader.GetProxy().SetServer(proxyServer); }

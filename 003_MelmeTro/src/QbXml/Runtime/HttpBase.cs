@@ -99,8 +99,8 @@ namespace QbXml.Transactions
             Nb(false, false);
             string host = remoteHost;
             int port = remotePort;
-            bool tunnel = dyu != null && dyu.GetTunnelType() == 1 && dyu.GetHost().Length > 0;
-            if (dyu != null && dyu.GetTunnelType() > 1)
+            bool tunnel = FirewallSettings != null && FirewallSettings.GetTunnelType() == 1 && FirewallSettings.GetHost().Length > 0;
+            if (FirewallSettings != null && FirewallSettings.GetTunnelType() > 1)
                 throw new QbException(118, "Only HTTP firewall tunnels are supported.");
             try
             {
@@ -112,7 +112,7 @@ namespace QbXml.Transactions
                     client.SendTimeout = seconds * 1000;
                 }
                 if (tunnel)
-                    client.Connect(dyu.GetHost(), dyu.GetPort() == 0 ? 80 : dyu.GetPort());
+                    client.Connect(FirewallSettings.GetHost(), FirewallSettings.GetPort() == 0 ? 80 : FirewallSettings.GetPort());
                 else
                     client.Connect(host, port);
                 stream = client.GetStream();
@@ -138,12 +138,12 @@ namespace QbXml.Transactions
 
         private void OpenTunnel(string host, int port)
         {
-            dyu.Busy = true;
+            FirewallSettings.Busy = true;
             try
             {
                 string request = "CONNECT " + host + ":" + port + " HTTP/1.1" + Constants.CrLf + "Host: " + host + ":" + port + Constants.CrLf;
-                if (dyu.GetUser().Length > 0)
-                    request += "Proxy-Authorization: Basic " + HttpText.ToBase64(1, dyu.GetUser() + Constants.Colon + dyu.GetPassword()) + Constants.CrLf;
+                if (FirewallSettings.GetUser().Length > 0)
+                    request += "Proxy-Authorization: Basic " + HttpText.ToBase64(1, FirewallSettings.GetUser() + Constants.Colon + FirewallSettings.GetPassword()) + Constants.CrLf;
                 request += Constants.CrLf;
                 byte[] bytes = HttpText.GetBytes(request);
                 stream.Write(bytes, 0, bytes.Length);
@@ -156,7 +156,7 @@ namespace QbXml.Transactions
             }
             finally
             {
-                dyu.Busy = false;
+                FirewallSettings.Busy = false;
             }
         }
 

@@ -27,7 +27,7 @@ namespace QbXml.Transactions
         /// <summary>Local host name set for binding.</summary>
         protected internal string dym = "";
         /// <summary>Firewall settings.</summary>
-        protected internal FirewallTunnel dyu;
+        protected internal FirewallTunnel FirewallSettings;
         /// <summary>Pending error, raised by ig().</summary>
         protected internal QbException dec;
 
@@ -63,13 +63,13 @@ namespace QbXml.Transactions
 
         public ServerBase(object owner, object context) : base(owner)
         {
-            dyu = new FirewallTunnel();
+            FirewallSettings = new FirewallTunnel();
         }
 
         /// <summary>The firewall settings.</summary>
-        public FirewallTunnel Rs()
+        public FirewallTunnel GetFirewall()
         {
-            return dyu;
+            return FirewallSettings;
         }
 
         public virtual void SetLocalHost(string host) { localHost = host ?? ""; }
@@ -129,8 +129,8 @@ namespace QbXml.Transactions
         /// <summary>Prepares the socket settings before listening or connecting.</summary>
         public void wv()
         {
-            if (dyu == null)
-                dyu = new FirewallTunnel();
+            if (FirewallSettings == null)
+                FirewallSettings = new FirewallTunnel();
         }
 
         public string iq() { return culture; }

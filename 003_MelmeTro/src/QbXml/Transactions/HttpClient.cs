@@ -241,23 +241,23 @@ namespace QbXml.Transactions {
 
 			firewallScheme = scheme;
 
-			if(null == dyu) {
-				dyu = new FirewallTunnel();
+			if(null == FirewallSettings) {
+				FirewallSettings = new FirewallTunnel();
 			}
-			dyu.SetHost(GetAutoProxyHost(scheme));
-			dyu.SetPort(GetAutoProxyPort(scheme));
-			string firewallHost = dyu.GetHost();
-			int firewallPort = dyu.GetPort();
+			FirewallSettings.SetHost(GetAutoProxyHost(scheme));
+			FirewallSettings.SetPort(GetAutoProxyPort(scheme));
+			string firewallHost = FirewallSettings.GetHost();
+			int firewallPort = FirewallSettings.GetPort();
 			if(0 == firewallHost.Length || 0 == firewallPort) {
-				dyu.SetTunnelType(0);
+				FirewallSettings.SetTunnelType(0);
 			} else if(scheme.Equals("http")) {
-				dyu.SetTunnelType(7);
+				FirewallSettings.SetTunnelType(7);
 			} else if(scheme.Equals("https")) {
-				dyu.SetTunnelType(1);
+				FirewallSettings.SetTunnelType(1);
 			} else if(scheme.Equals("socks")) {
-				dyu.SetTunnelType(3);
+				FirewallSettings.SetTunnelType(3);
 			} else {
-				dyu.SetTunnelType(0);
+				FirewallSettings.SetTunnelType(0);
 			}
 		}
 
@@ -317,12 +317,12 @@ namespace QbXml.Transactions {
 
 			// If no firewall could be set automatically, check to see if
 			//  there might be a standard Http proxy.
-			if(0 == dyu.GetTunnelType()) {
+			if(0 == FirewallSettings.GetTunnelType()) {
 				SetupFirewall("socks");
 			} else if(scheme.Equals("http")) {
-				proxy.SetServer(dyu.GetHost());
-				proxy.SetPort(dyu.GetPort());
-				dyu.SetTunnelType(0);
+				proxy.SetServer(FirewallSettings.GetHost());
+				proxy.SetPort(FirewallSettings.GetPort());
+				FirewallSettings.SetTunnelType(0);
 			}
 		}
 #endregion
@@ -380,25 +380,25 @@ namespace QbXml.Transactions {
 						switch(proxy.GetAuthScheme()) {
 							case 0:
 							case 3: {
-								dyu.SetTunnelType(1);
+								FirewallSettings.SetTunnelType(1);
 								break;
 							}
 
 							case 4: {
-								dyu.SetTunnelType(4);
+								FirewallSettings.SetTunnelType(4);
 								break;
 							}
 
 							case 5: {
-								dyu.SetTunnelType(5);
+								FirewallSettings.SetTunnelType(5);
 								break;
 							}
 						}
 
-						dyu.SetHost(proxy.GetServer());
-						dyu.SetPort(proxy.GetPort());
-						dyu.SetUser(proxy.GetUser());
-						dyu.SetPassword(proxy.GetPassword());
+						FirewallSettings.SetHost(proxy.GetServer());
+						FirewallSettings.SetPort(proxy.GetPort());
+						FirewallSettings.SetUser(proxy.GetUser());
+						FirewallSettings.SetPassword(proxy.GetPassword());
 						break;
 					}
 				}
@@ -662,16 +662,16 @@ namespace QbXml.Transactions {
 				request.Headers[header.GetName()] = header.GetValue();
 			}
 
-			if(dyu.UsesSystemProxy()) {
+			if(FirewallSettings.UsesSystemProxy()) {
 				request.Proxy = System.Net.WebProxy.GetDefaultProxy();
 			} else {
-				switch(dyu.GetTunnelType()) {
+				switch(FirewallSettings.GetTunnelType()) {
 					case 1:
 					case 4:
 					case 5: {
-						request.Proxy = new System.Net.WebProxy(dyu.GetHost(), dyu.GetPort());
-						if(dyu.GetUser() != null && dyu.GetUser().Length > 0) {
-							request.Proxy.Credentials = new System.Net.NetworkCredential(dyu.GetUser(), dyu.GetPassword());
+						request.Proxy = new System.Net.WebProxy(FirewallSettings.GetHost(), FirewallSettings.GetPort());
+						if(FirewallSettings.GetUser() != null && FirewallSettings.GetUser().Length > 0) {
+							request.Proxy.Credentials = new System.Net.NetworkCredential(FirewallSettings.GetUser(), FirewallSettings.GetPassword());
 						} else {
 							request.Proxy.Credentials = System.Net.CredentialCache.DefaultCredentials;
 						}
@@ -1895,7 +1895,7 @@ namespace QbXml.Transactions {
 						finished = true;
 					}
 					if(finished) {
-						while(base.IsConnected() || (null != dyu && dyu.IsBusy())) {
+						while(base.IsConnected() || (null != FirewallSettings && FirewallSettings.IsBusy())) {
 							wz();
 						}
 					}

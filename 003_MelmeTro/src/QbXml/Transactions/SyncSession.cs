@@ -898,11 +898,11 @@ namespace QbXml.Transactions
                 {
                     if (context is QbConnection)
                     {
-                        ((ServerBase)processor).Rs().SetHost(((QbConnection)context).FirewallHost);
-                        ((ServerBase)processor).Rs().SetPassword(((QbConnection)context).FirewallPassword);
-                        ((ServerBase)processor).Rs().SetPort(((QbConnection)context).FirewallPort);
-                        ((ServerBase)processor).Rs().SetTunnelType(((QbConnection)context).FirewallType);
-                        ((ServerBase)processor).Rs().SetUser(((QbConnection)context).FirewallUser);
+                        ((ServerBase)processor).GetFirewall().SetHost(((QbConnection)context).FirewallHost);
+                        ((ServerBase)processor).GetFirewall().SetPassword(((QbConnection)context).FirewallPassword);
+                        ((ServerBase)processor).GetFirewall().SetPort(((QbConnection)context).FirewallPort);
+                        ((ServerBase)processor).GetFirewall().SetTunnelType(((QbConnection)context).FirewallType);
+                        ((ServerBase)processor).GetFirewall().SetUser(((QbConnection)context).FirewallUser);
                         processor.GetProxy().SetAuthorization(((QbConnection)context).ProxyAuthorization);
                         processor.GetProxy().SetPassword(((QbConnection)context).ProxyPassword);
                         processor.GetProxy().SetPort(((QbConnection)context).ProxyPort);
@@ -1022,11 +1022,11 @@ namespace QbXml.Transactions
                 {
                     if (context is QbConnection)
                     {
-                        ((ServerBase)qbxmlop).Rs().SetHost(((QbConnection)context).FirewallHost);
-                        ((ServerBase)qbxmlop).Rs().SetPassword(((QbConnection)context).FirewallPassword);
-                        ((ServerBase)qbxmlop).Rs().SetPort(((QbConnection)context).FirewallPort);
-                        ((ServerBase)qbxmlop).Rs().SetTunnelType(((QbConnection)context).FirewallType);
-                        ((ServerBase)qbxmlop).Rs().SetUser(((QbConnection)context).FirewallUser);
+                        ((ServerBase)qbxmlop).GetFirewall().SetHost(((QbConnection)context).FirewallHost);
+                        ((ServerBase)qbxmlop).GetFirewall().SetPassword(((QbConnection)context).FirewallPassword);
+                        ((ServerBase)qbxmlop).GetFirewall().SetPort(((QbConnection)context).FirewallPort);
+                        ((ServerBase)qbxmlop).GetFirewall().SetTunnelType(((QbConnection)context).FirewallType);
+                        ((ServerBase)qbxmlop).GetFirewall().SetUser(((QbConnection)context).FirewallUser);
                         qbxmlop.GetProxy().SetAuthorization(((QbConnection)context).ProxyAuthorization);
                         qbxmlop.GetProxy().SetPassword(((QbConnection)context).ProxyPassword);
                         qbxmlop.GetProxy().SetPort(((QbConnection)context).ProxyPort);

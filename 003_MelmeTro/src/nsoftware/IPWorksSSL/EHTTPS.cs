@@ -103,21 +103,21 @@ namespace nsoftware.IPWorksSSL {
 		/// </summary>
 		public void set_CookieCount(int value) {
 			try {
-				((QbXml.Transactions.ServerBase) this.downloader).Rs().SetTunnelType(value);
+				((QbXml.Transactions.ServerBase) this.downloader).GetFirewall().SetTunnelType(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
 		}
 		public void set_CookieName(string value) {
 			try {
-				((QbXml.Transactions.ServerBase) this.downloader).Rs().SetHost(value);
+				((QbXml.Transactions.ServerBase) this.downloader).GetFirewall().SetHost(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
 		}
 		public void set_CookieValue(int value) {
 			try {
-				((QbXml.Transactions.ServerBase) this.downloader).Rs().SetPort(value);
+				((QbXml.Transactions.ServerBase) this.downloader).GetFirewall().SetPort(value);
 			} catch (QbXml.Transactions.QbException e) {
 				throw new nsoftware.IPWorksSSL.IPWorksSSLException(e);
 			}
