@@ -314,17 +314,17 @@ namespace QbXml.Transactions
         /// <summary>Interrupts the current action.</summary>
         public virtual void Interrupt()
         {
-            NO(new QbException(154, "Interrupted."));
+            SetPendingError(new QbException(154, "Interrupted."));
             Nb(false, false);
         }
 
         /// <summary>Raises the pending error, if any.</summary>
         public void ThrowPendingError()
         {
-            if (dec != null)
+            if (PendingError != null)
             {
-                QbException error = dec;
-                dec = null;
+                QbException error = PendingError;
+                PendingError = null;
                 throw error;
             }
         }

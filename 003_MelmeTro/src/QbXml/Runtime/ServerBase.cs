@@ -29,7 +29,7 @@ namespace QbXml.Transactions
         /// <summary>Firewall settings.</summary>
         protected internal FirewallTunnel FirewallSettings;
         /// <summary>Pending error, raised by ig().</summary>
-        protected internal QbException dec;
+        protected internal QbException PendingError;
 
         private string localHost = "";
         private int localPort;
@@ -191,12 +191,12 @@ namespace QbXml.Transactions
         }
 
         /// <summary>Stores an error to raise later (null clears it).</summary>
-        public void NO(Exception error)
+        public void SetPendingError(Exception error)
         {
             if (error == null)
-                dec = null;
-            else if (dec == null)
-                dec = error as QbException ?? new QbException(error);
+                PendingError = null;
+            else if (PendingError == null)
+                PendingError = error as QbException ?? new QbException(error);
         }
 
         /// <summary>Reports a server error; the servers pass it to their owner.</summary>

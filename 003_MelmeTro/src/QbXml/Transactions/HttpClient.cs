@@ -846,7 +846,7 @@ namespace QbXml.Transactions {
 									this.OnTransfer(1, bytesTransferred, Constants.NoBytes);
 								} catch(QbException e) {
 									bodyMode = 0;
-									NO(e);
+									SetPendingError(e);
 									this.ReportError(e);
 								}
 							}
@@ -1308,7 +1308,7 @@ namespace QbXml.Transactions {
 						Rs(false);
 					} catch(QbException) {
 					}
-					NO(ex);
+					SetPendingError(ex);
 				}
 			} else if(name.StartsWith(@"transfer-encoding")) {
 				transferMode = 2;
@@ -1378,7 +1378,7 @@ namespace QbXml.Transactions {
 										try {
 											OpenLocalFile(0L);
 										} catch(QbException ex) {
-											NO(ex);
+											SetPendingError(ex);
 											this.ReportError(ex);
 										}
 									}
@@ -1427,7 +1427,7 @@ namespace QbXml.Transactions {
 									Nb(false, false);
 								} catch(QbException) {
 								}
-								NO(ex);
+								SetPendingError(ex);
 							}
 						}
 					} else if(transferMode == 4) {
@@ -1552,7 +1552,7 @@ namespace QbXml.Transactions {
 									this.OnTransfer(1, bytesTransferred, Constants.NoBytes);
 								} catch(QbException e) {
 									bodyMode = 0;
-									NO(e);
+									SetPendingError(e);
 									this.ReportError(e);
 								}
 							}
@@ -1712,13 +1712,13 @@ namespace QbXml.Transactions {
 						bool[] doGetOn302Redirect = new bool[] {true};
 						OnRedirectCheck(redirectLocation, doGetOn302Redirect);
 						if(doGetOn302Redirect[0]) {
-							NO(null);
+							SetPendingError(null);
 							ApplyUrl(redirectLocation, true);
 						}
 						return doGetOn302Redirect[0];
 					} else {
-						NO(null);
-						NO(new QbException(310, @"There were too many redirects."));
+						SetPendingError(null);
+						SetPendingError(new QbException(310, @"There were too many redirects."));
 						return false;
 					}
 				}
@@ -1740,7 +1740,7 @@ namespace QbXml.Transactions {
 					case 1: {
 						if(authHeader.StartsWith(@"digest")) {
 							if(authAttempts == 0) {
-								NO(null);
+								SetPendingError(null);
 							}
 						}
 						break;
@@ -1753,7 +1753,7 @@ namespace QbXml.Transactions {
 								// with no new token means the handshake failed, so the error is
 								// kept and no retry happens.
 								if(!(proxy.ComputedAuthorization.Length != 0 && authToken.Length == 0)) {
-									NO(null);
+									SetPendingError(null);
 								}
 								HttpHeader connectionHeader = HttpHeaderParser.Find(requestHeaders, @"Proxy-Connection");
 								// The proxy can ask to close the connection during the handshake;
@@ -1761,7 +1761,7 @@ namespace QbXml.Transactions {
 								closeConnection[0] = (connectionHeader != null && HttpText.EqualsIgnoreCase(connectionHeader.GetValue(), @"close"));
 							} else {
 								if(!(authorization.Length != 0 && authToken.Length == 0)) {
-									NO(null);
+									SetPendingError(null);
 									closeConnection[0] = false;
 								}
 							}
@@ -1770,7 +1770,7 @@ namespace QbXml.Transactions {
 					break;
 				}
 			}
-			bool retVal = dec == null;
+			bool retVal = PendingError == null;
 			return retVal;
 		}
 
@@ -1825,9 +1825,9 @@ namespace QbXml.Transactions {
 						// When a challenge was received but no credential could be built, the
 						// request is not sent again and a 160 error is stored instead.
 						if(currentAction != 4 && wwwAuthenticate.Length > 0 && authorization.Length == 0) {
-							NO(new QbException(160, @"Server requires authentication but valid authorization credentials could not be found."));
+							SetPendingError(new QbException(160, @"Server requires authentication but valid authorization credentials could not be found."));
 						} else if(currentAction != 4 && proxyAuthenticate.Length > 0 && proxy.ComputedAuthorization.Length == 0) {
-							NO(new QbException(160, @"Server requires proxy authentication but valid proxy authorization credentials could not be found."));
+							SetPendingError(new QbException(160, @"Server requires proxy authentication but valid proxy authorization credentials could not be found."));
 						} else {
 							switch(currentAction) {
 								case 1: {
@@ -1857,14 +1857,14 @@ namespace QbXml.Transactions {
 							}
 						}
 					} catch(QbException ex) {
-						NO(new QbException(ex));
+						SetPendingError(new QbException(ex));
 					}
 
 					bool[] closeConnection = new bool[] {!keepAlive};
 					bool doRetry = false;
 					bool doAuthenticate = false;
-					if(null != dec) {
-						switch(dec.ReadErrorCode()) {
+					if(null != PendingError) {
+						switch(PendingError.ReadErrorCode()) {
 							// Code 151 (and 32000) covers the HTTP status errors raised by
 							// CheckStatus, which may be redirects or challenges worth retrying.
 							case 151:
@@ -2829,7 +2829,7 @@ namespace QbXml.Transactions {
 		}
 
 		public virtual void FireHeader(string name, string value) {
-			if(eventSink != null && dec == null) {
+			if(eventSink != null && PendingError == null) {
 				eventSink.ib(name, value);
 			}
 		}
@@ -2857,7 +2857,7 @@ namespace QbXml.Transactions {
 		}
 
 		public virtual void FireCookie(string name, string value, string expires, string domain, string path, bool secure) {
-			if(eventSink != null && dec == null) {
+			if(eventSink != null && PendingError == null) {
 				eventSink.R(name, value, expires, domain, path, secure);
 			}
 		}

@@ -529,7 +529,7 @@ namespace QbXml.Transactions
 								}
 								string message = "Listening error: " + QbException.GetMessageOf(ex);
 								this.ReportServerError(0, message);
-								this.NO(ex);
+								this.SetPendingError(ex);
 							}
 						}
 					}
