@@ -7,7 +7,7 @@ namespace QbXml.Transactions
     /// <summary>
     /// Base of the socket objects: the HTTP client, the listening servers and each accepted
     /// connection. It keeps the socket settings the servers copy to their connections, the
-    /// local address, the firewall settings (Rs) and a pending error (NO/dec).
+    /// local address, the firewall settings (GetFirewall) and a pending error (SetPendingError/PendingError).
     /// Setting pairs (getter / setter): SSL provider wP/iz, cipher strength wu/wK, enabled
     /// protocols wh/wE, security flags wm/wN, SSL client mode wA/Ri, keep-alive fi/Rz,
     /// linger fK/Rg, connection type RR/RN (1 SSL, 3 plain), certificate ws/ww.
