@@ -127,7 +127,7 @@ namespace QbXml.Transactions
     {
         public int wf() { return OwnerHasKey(); }
         public void iA(int value) { SetAccrualPeriod(value); }
-        public new string wP() { return OwnerLacksValue(); }
+        public string wP() { return OwnerLacksValue(); }
         public void iO(string value) { SetAccrualStartDate(value); }
         public string wu() { return GetOrdinal(); }
         public void @is(string value) { SetHoursAccrued(value); }

@@ -281,12 +281,12 @@ namespace QbXml.Transactions
         /// <summary>
         /// The line's id (TxnLineID); -1 set on a line of a modify adds it as a new line.
         /// </summary>
-        internal new string OwnerLacksValue()
+        internal string OwnerLacksValue()
         {
             return this.ListIdField == null ? "" : this.ListIdField.OwnerLacksValue();
         }
 
-        internal new void SetValueText(string lineId)
+        internal void SetValueText(string lineId)
         {
             if (this.ListIdField != null)
                 this.ListIdField.SetValueAndMark(lineId == null ? "" : lineId);
@@ -332,7 +332,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// True for a line read from a line group; such lines are edited as part of their group.
         /// </summary>
-        internal new bool OwnerHasName()
+        internal bool OwnerHasName()
         {
             return this.groupLine;
         }

@@ -467,7 +467,7 @@ namespace QbXml.Transactions
         /// <summary>
         /// A "Name=Value" setting is configuration; a bare name reads that response header.
         /// </summary>
-        public new string iR(string text)
+        public string iR(string text)
         {
             if (text.IndexOf('=') >= 0)
                 return base.Config(text);
