@@ -101,7 +101,6 @@ namespace QbXml.Transactions
 			return v.Count > 0 ? v[0] : null;
 		}
 
-
 		/// <summary>The value at position index (from 1), or null.</summary>
 		public string GetValue(string name, int index)
 		{

@@ -41,7 +41,6 @@ namespace QbXml.Transactions
 		/// <summary>The session's language service ("language.service").</summary>
 		public TextService GetLanguageService() { return language; }
 
-
 		/// <summary>The options of the table script the session runs.</summary>
 		public ScriptOptions GetScriptOptions() { return scriptOptions; }
 

@@ -34,7 +34,6 @@ namespace QbXml.Transactions
 			return v == "true" || v == "yes" || v == "on" || v == "1";
 		}
 
-
 		/// <summary>"true" or "false".</summary>
 		public static string BoolToString(bool b) { return b ? "true" : "false"; }
 
@@ -93,7 +92,6 @@ namespace QbXml.Transactions
 			if (string.IsNullOrEmpty(s)) return new string[0];
 			return s.Split(new string[] { delimiter }, StringSplitOptions.None);
 		}
-
 
 		/// <summary>
 		/// Splits on any of the delimiter characters; with trim set, parts are trimmed and empty
