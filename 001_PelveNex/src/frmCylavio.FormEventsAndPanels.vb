@@ -86,10 +86,10 @@ Partial Public Class frmCylavio
             My.Settings.CylavioHeight = Me.Height
 
             My.Settings.UserName = General.Username
-            ' The password is stored only when Remember Password is ticked. Otherwise the stored
-            ' value is cleared.
+            ' The password is stored only when Remember Password is ticked, protected for the
+            ' current user (not as plain text). Otherwise the stored value is cleared.
             If PnlAccount.ckRememberPassword.Checked Then
-                My.Settings.Password = General.Password
+                My.Settings.Password = Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(General.Password), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
             Else
                 My.Settings.Password = ""
             End If
@@ -258,9 +258,14 @@ Partial Public Class frmCylavio
         End Try
 
         PnlAccount.txtUserName.Text = My.Settings.UserName
-        ' The saved password is put back only when SavePassword is set.
+        ' The saved password is put back only when SavePassword is set. One saved in plain text
+        ' by an earlier version is put back as it is.
         If My.Settings.SavePassword Then
-            PnlAccount.txtPassword.Text = My.Settings.Password
+            Try
+                PnlAccount.txtPassword.Text = System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(My.Settings.Password), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+            Catch
+                PnlAccount.txtPassword.Text = My.Settings.Password
+            End Try
         End If
         LoadPropertyListLayout()
         Me.Activate()
