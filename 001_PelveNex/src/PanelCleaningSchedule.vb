@@ -201,14 +201,13 @@ Public Class PanelCleaningSchedule
     Private Sub GridViewCleaningSchedule_DoubleClick(sender As Object, e As EventArgs) Handles GridViewCleaningSchedule.DoubleClick
         ' Position is -1 when the list is empty.
         If BSCleans.Position >= 0 Then
-            ' Save first: AcceptChanges below clears the change flags on every row, so edits not
-            ' yet sent would never reach the server.
+            ' Save first, so edits not yet sent go out before the flag is toggled and saved.
             SaveCleans()
             GridViewCleaningSchedule.BeginUpdate()
             ' Rows where this field equals 1 are drawn grey and struck out by a format rule in the
             ' designer.
             BSCleans.Current("ScheduledWithCleaner") = Not BSCleans.Current("ScheduledWithCleaner")
-            dsCleans.AcceptChanges()
+            SaveCleans()
             GridViewCleaningSchedule.EndUpdate()
         End If
     End Sub

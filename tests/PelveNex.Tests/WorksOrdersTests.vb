@@ -184,6 +184,33 @@ Public Class WorksOrdersTests
     End Sub
 
     <Fact>
+    Public Sub ADoubleClickedCleanIsMarkedScheduledAndSentWithTheEditsBeforeIt()
+        Using Job As New CompanyJob("cleans-mark")
+            ClickNav(Job.Main, "navcleaningschedule")
+            Dim Panel As PanelCleaningSchedule = GeneralValue("pnlCleaningSchedule")
+            Panel.GotoClean(200)
+            Member(Of BindingSource)(Panel, "BSCleans").Current("CleanComments") = "Keys under the mat"
+            ' In demo mode the double-click sends nothing; the edit and the mark go with the next save.
+            Dim DoubleClick = Sub() GetType(PanelCleaningSchedule).GetMethod("GridViewCleaningSchedule_DoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Panel, New Object() {Nothing, EventArgs.Empty})
+            SetGeneral("DemoMode", True)
+            DoubleClick()
+            SetGeneral("DemoMode", False)
+            Job.Main.SaveAllSettings()
+            Dim Stored As DataRow
+            SyncLock Job.Store.Lock
+                Stored = Job.Store.Table("Cleans").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 200)
+                Assert.Equal("Keys under the mat", CStr(Stored("Comments")))
+                Assert.True(CBool(Stored("ScheduledWithCleaner")))
+            End SyncLock
+            ' Out of demo mode a double-click sends the mark at once.
+            DoubleClick()
+            SyncLock Job.Store.Lock
+                Assert.False(CBool(Stored("ScheduledWithCleaner")))
+            End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ListsAddsAndRecategorisesContacts()
         Using Job As New CompanyJob("contacts-test")
             ClickNav(Job.Main, "navcontacts")
