@@ -379,11 +379,12 @@ Partial Public Class PanelQuoteSettings
                     Try
                         str = VS.DeleteTerms(Username, Password, UserID, ID)
                         If str = "" Then
+                            Dim Row As DataRow = CType(BSTerms.Current, DataRowView).Row
                             BSTerms.RemoveCurrent()
                             ' The server has already deleted this set, so AcceptChanges drops the
                             ' removed row from the change set. Otherwise the next SaveTerms call
                             ' would send it again as a pending delete.
-                            dsTerms.AcceptChanges()
+                            Row.AcceptChanges()
                         End If
                     Catch ex As Exception
                         Cursor = Cursors.Default

@@ -198,6 +198,31 @@ Public Class QuotesTests
     End Sub
 
     <Fact>
+    Public Sub DeletingASetOfTermsKeepsTheUnsavedTextOfAnother()
+        Using Job As New QuotesJob
+            Job.UsePanel("pnlQuoteSettings", Nothing)
+            ClickNav(Job.Main, "navgeneralquotesettings")
+            Dim Panel As PanelQuoteSettings = Job.Panel("pnlQuoteSettings")
+            Click(Panel, "btnAdd")
+            Click(Panel, "btnAdd")
+            Dim Terms As BindingSource = Member(Of BindingSource)(Panel, "BSTerms")
+            Terms.Position = 0
+            Dim KeptID As Integer = CInt(Terms.Current("ID"))
+            Terms.Current("Terms") = "Pay on arrival"
+            Terms.EndEdit()
+            ' The other set is deleted before the text is saved; the text still goes with the save.
+            Terms.Position = 1
+            Job.Closer.Answer("Are you sure you would like to delete", DialogResult.Yes)
+            Click(Panel, "btnDelete")
+            Assert.Equal(1, Terms.Count)
+            Job.Main.SaveAllSettings()
+            SyncLock Job.Store.Lock
+                Assert.Equal("Pay on arrival", CStr(Job.Store.Table("TermsAndConditions").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = KeptID)("Terms")))
+            End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ACartExtraIsAddedAndOfferedOnAProperty()
         Using Job As New QuotesJob
             Job.UsePanel("pnlQuoteAdditions", Nothing)
