@@ -79,9 +79,9 @@ namespace MelmeTro.QbOps
 		}
 
 		/// <summary>
-		/// Reads the customer named by customername so its stored billing and shipping addresses
-		/// can serve as defaults. The customer object has its own connection, closed in the finally
-		/// block whatever happens.
+		/// Reads the customer named by customername (or given by customerid) so its stored billing
+		/// and shipping addresses can serve as defaults. The customer object has its own
+		/// connection, closed in the finally block whatever happens.
 		/// </summary>
 		private void AddCreditMemoRecord(RSBContext ctx, ECreditMemo creditMemo)
 		{
@@ -91,16 +91,24 @@ namespace MelmeTro.QbOps
 			{
 				OpenQBConnection(ctx, objCustomer);	//Initiates a connection. This needs to be called before any other operations below
 
-				// Only customername is checked, so a call that supplies customerid alone fails
-				// here.
-				if (StringHelper.IsNullOrEmpty(ctx.GetInput("customername")))
+				// Either customername or customerid names the customer; when both are given,
+				// customername is used.
+				if (StringHelper.IsNullOrEmpty(ctx.GetInput("customername")) && StringHelper.IsNullOrEmpty(ctx.GetInput("customerid")))
 				{
 					throw new ProviderException("Customer name is missing.");
 				}
 
-				objCustomer.setListBy(ctx.GetInput("customername"));	//Set the desired customer to read from.
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("customername")))
+				{
+					objCustomer.setListBy(ctx.GetInput("customername"));	//Set the desired customer to read from.
 
-				creditMemo.setCustomerName(ctx.GetInput("customername"));
+					creditMemo.setCustomerName(ctx.GetInput("customername"));
+				}
+				else
+				{
+					objCustomer.SetCustomerFilterId(ctx.GetInput("customerid"));
+					creditMemo.Config("CustomerId=" + ctx.GetInput("customerid"));
+				}
 
 				// Each address starts from the customer's own address, and the billing or shipping
 				// inputs are merged over it by InputAddress.

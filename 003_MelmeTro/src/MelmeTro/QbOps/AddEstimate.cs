@@ -65,15 +65,22 @@ namespace MelmeTro.QbOps
           {
               OpenQBConnection(ctx, customer);
 
-              // Only customername is checked here; customerid is listed as an input but is not
-              // read in this method.
-              if (StringHelper.IsNullOrEmpty(ctx.GetInput("customername")))
+              // Either customername or customerid names the customer; when both are given,
+              // customername is used.
+              if (StringHelper.IsNullOrEmpty(ctx.GetInput("customername")) && StringHelper.IsNullOrEmpty(ctx.GetInput("customerid")))
                   throw new QbXml.Transactions.ProviderException("Customer name is missing.");
               // Loads the customer so its stored billing and shipping addresses can serve as the
               // base that InputAddress combines with the request inputs.
-              customer.GetByName(ctx.GetInput("customername"));
-
-              estimate.WriteIa(ctx.GetInput("customername"));
+              if (!StringHelper.IsNullOrEmpty(ctx.GetInput("customername")))
+              {
+                  customer.GetByName(ctx.GetInput("customername"));
+                  estimate.WriteIa(ctx.GetInput("customername"));
+              }
+              else
+              {
+                  customer.SetCustomerFilterId(ctx.GetInput("customerid"));
+                  estimate.ProcessIR("CustomerId=" + ctx.GetInput("customerid"));
+              }
               estimate.WriteIc(InputAddress(ctx, "billing", customer.GetBillingAddress()));
               // The shipping address goes through a configuration string rather than a setter, so
               // its value is appended to "ShippingAddress=" as it stands.

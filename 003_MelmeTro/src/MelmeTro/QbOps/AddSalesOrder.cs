@@ -50,15 +50,23 @@ namespace MelmeTro.QbOps
 			try
 			{
 				OpenQBConnection(ctx, customer);
-				// Only customername is checked here, even though Info also lists customerid; an
-				// empty name stops the order before anything is set on it.
-				if (StringHelper.IsNullOrEmpty(ctx.GetInput("customername")))
+				// Either customername or customerid names the customer; when both are given,
+				// customername is used. Neither stops the order before anything is set on it.
+				if (StringHelper.IsNullOrEmpty(ctx.GetInput("customername")) && StringHelper.IsNullOrEmpty(ctx.GetInput("customerid")))
 				{
 					throw new ProviderException("Customer name is missing."); 
 				}
-				customer.setName(ctx.GetInput("customername"));
-				customer.GetByName(ctx.GetInput("customername"));
-				soObj.SetCustomerName(ctx.GetInput("customername"));
+				if (!StringHelper.IsNullOrEmpty(ctx.GetInput("customername")))
+				{
+					customer.setName(ctx.GetInput("customername"));
+					customer.GetByName(ctx.GetInput("customername"));
+					soObj.SetCustomerName(ctx.GetInput("customername"));
+				}
+				else
+				{
+					customer.SetCustomerFilterId(ctx.GetInput("customerid"));
+					soObj.LookupCode("CustomerId=" + ctx.GetInput("customerid"));
+				}
 				// The customer's stored billing address is passed as the default for the "billing"
 				// inputs, so a sales order gets the customer's address unless inputs override it.
 				soObj.SetBillingAddress(InputAddress(ctx, "billing", customer.getBillAddress()));

@@ -6,8 +6,8 @@ using nsoftware.InQB;
 namespace MelmeTro.QbOps
 {
   /// <summary>
-  /// Operation that adds one sales receipt for an existing customer, looked up by name; on request
-  /// it writes the add request to a file instead of sending it.
+  /// Operation that adds one sales receipt for an existing customer, looked up by name or id; on
+  /// request it writes the add request to a file instead of sending it.
   /// </summary>
   public class AddSalesReceipt : SalesReceiptBase, RSBOperation
   {
@@ -71,14 +71,22 @@ namespace MelmeTro.QbOps
       {
         OpenQBConnection(ctx, customer);
 
-        // The name is checked after the customer connection is open, so the finally block still
-        // closes that connection when the name is missing.
-        if (StringHelper.IsNullOrEmpty(ctx.GetInput("customername")))
+        // The name or id is checked after the customer connection is open, so the finally block
+        // still closes that connection when both are missing. A given name is used over the id.
+        if (StringHelper.IsNullOrEmpty(ctx.GetInput("customername")) && StringHelper.IsNullOrEmpty(ctx.GetInput("customerid")))
           throw new ProviderException("Customer name is missing.");
 
-        customer.setName(ctx.GetInput("customername"));
-        customer.GetByName(ctx.GetInput("customername"));
-        receipt.setCustomerName(ctx.GetInput("customername"));
+        if (!StringHelper.IsNullOrEmpty(ctx.GetInput("customername")))
+        {
+          customer.setName(ctx.GetInput("customername"));
+          customer.GetByName(ctx.GetInput("customername"));
+          receipt.setCustomerName(ctx.GetInput("customername"));
+        }
+        else
+        {
+          customer.SetCustomerFilterId(ctx.GetInput("customerid"));
+          receipt.Config("CustomerId=" + ctx.GetInput("customerid"));
+        }
         // The customer's stored billing and shipping addresses are passed as the starting values
         // for the receipt addresses; the address inputs are applied over them.
         receipt.setBillAddress(InputAddress(ctx, "billing", customer.getBillAddress()));
