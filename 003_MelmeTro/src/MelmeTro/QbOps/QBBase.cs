@@ -1334,7 +1334,7 @@ namespace MelmeTro.QbOps
 				cost = ToDouble(lineGroup.GetItemOption(rowIndex));
 				if (quantity >= 0 && cost >= 0) 
 				{
-					lineGroup.SetItemCaption(rowIndex, ToString((quantity + newAmount) * cost));
+					lineGroup.SetItemCaption(rowIndex, ToString(quantity * cost));
 				}
 			}
 
