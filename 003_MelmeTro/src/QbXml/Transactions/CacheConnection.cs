@@ -638,12 +638,14 @@ internal string GetCacheFilePath() {
         } 
         string fileName = "cache.db";
         bool writable = false;  
+        bool existed = false;
         FileStream probe = null;
         try {
             Assembly scriptAssembly = Assembly.GetExecutingAssembly();
             fileName = scriptAssembly.GetName().Name + ".db";
             if (!scriptAssembly.GlobalAssemblyCache) {
                 cachePath = ResolveFilePath(fileName,true);
+                existed = File.Exists(cachePath);
                 probe = File.Open(cachePath,FileMode.OpenOrCreate,FileAccess.ReadWrite);
                 writable = true;
             }
@@ -654,7 +656,7 @@ internal string GetCacheFilePath() {
             if (probe != null) {
                 probe.Close();
                 try {
-                    File.Delete(cachePath);
+                    if (!existed) File.Delete(cachePath);
                 }
                 catch {}
             }
