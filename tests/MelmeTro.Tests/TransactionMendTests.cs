@@ -30,5 +30,22 @@ namespace MelmeTro.Tests
                 File.Delete(cache);
             }
         }
+
+        [Fact]
+        public void TimeTrackingComponentSendsTheEmployeeByNameAndReadsItBack()
+        {
+            string employeeId = Run("qbAddEmployee", "name=Ann Lee")[0].GetAttr("id");
+            ETimeTracking entry = new ETimeTracking();
+            entry.SetQBConnectionString("CompanyFile=\"" + CompanyFile + "\"");
+            entry.SetEmployeeName("Ann Lee");
+            entry.SetTransactionDate("2026-12-10");
+            entry.SetDuration("2:00");
+            entry.OpenQBConnection();
+            entry.doAdd();
+            entry.CloseQBConnection();
+
+            Assert.Equal("Ann Lee", entry.GetEmployeeName());
+            Assert.Equal(employeeId, entry.GetEmployeeId());
+        }
     }
 }

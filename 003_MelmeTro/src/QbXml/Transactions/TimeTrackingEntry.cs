@@ -120,12 +120,12 @@ namespace QbXml.Transactions
 
         public void SetEmployeeById(string value)
         {
-            this.Employee.SetFullName(value);
+            this.Employee.SetXmlTag(value);
         }
 
         public void SetEmployeeByName(string value)
         {
-            this.Employee.SetXmlTag(value);
+            this.Employee.SetFullName(value);
         }
 
         public void SetCustomerByName(string value)
@@ -150,12 +150,12 @@ namespace QbXml.Transactions
 
         public void SetPayrollWageItemById(string value)
         {
-            this.PayrollWageItem.SetFullName(value);
+            this.PayrollWageItem.SetXmlTag(value);
         }
 
         public void SetPayrollWageItemByName(string value)
         {
-            this.PayrollWageItem.SetXmlTag(value);
+            this.PayrollWageItem.SetFullName(value);
         }
 
         public void SetDuration(string value)
@@ -182,13 +182,13 @@ namespace QbXml.Transactions
 
         public string GetXChildCount()
         {
-            string str = this.Employee.GetOrdinal();
+            string str = this.Employee.OwnerLacksValue();
             return str;
         }
 
         public string GetXElement()
         {
-            string str = this.Employee.OwnerLacksValue();
+            string str = this.Employee.GetOrdinal();
             return str;
         }
 
@@ -212,13 +212,13 @@ namespace QbXml.Transactions
 
         public string GetCompanyFileName()
         {
-            string str = this.PayrollWageItem.GetOrdinal();
+            string str = this.PayrollWageItem.OwnerLacksValue();
             return str;
         }
 
         public string GetDllVersion()
         {
-            string str = this.PayrollWageItem.OwnerLacksValue();
+            string str = this.PayrollWageItem.GetOrdinal();
             return str;
         }
 
