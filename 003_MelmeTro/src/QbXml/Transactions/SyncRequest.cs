@@ -56,6 +56,8 @@ namespace QbXml.Transactions
                 if (this.RequestXml.Equals(obj))
                     return true;
             }
+            if (obj is SyncRequest)
+                return this.RequestXml.Equals(((SyncRequest)obj).RequestXml);
             return false;
         }
 
