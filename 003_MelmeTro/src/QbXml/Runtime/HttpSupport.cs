@@ -252,7 +252,9 @@ namespace QbXml.Transactions
 
     /// <summary>
     /// One cookie: name, value, expires, domain, path, secure; IsPersistent tells a
-    /// persistent cookie (one with an expiry). Parse parses a Set-Cookie value.
+    /// persistent cookie (one with an expiry). Parse parses a Set-Cookie value received from
+    /// host, which is the domain when the value names none; Matches tells whether the cookie
+    /// goes with a request to a host and path.
     /// </summary>
     internal sealed class Cookie
     {
@@ -263,7 +265,7 @@ namespace QbXml.Transactions
         private string path = "";
         private bool secure;
 
-        public static Cookie Parse(string setCookie)
+        public static Cookie Parse(string setCookie, string host)
         {
             if (setCookie == null)
                 return null;
@@ -274,6 +276,7 @@ namespace QbXml.Transactions
             Cookie cookie = new Cookie();
             cookie.name = parts[0].Substring(0, eq).Trim();
             cookie.value = parts[0].Substring(eq + 1).Trim();
+            cookie.domain = host;
             for (int i = 1; i < parts.Length; i++)
             {
                 string part = parts[i].Trim();
@@ -299,6 +302,13 @@ namespace QbXml.Transactions
         public string GetPath() { return path; }
         public bool IsSecure() { return secure; }
         public bool IsPersistent() { return expires.Length > 0; }
+
+        public bool Matches(string host, string requestPath)
+        {
+            string bare = domain.TrimStart('.');
+            return (String.Compare(host, bare, StringComparison.OrdinalIgnoreCase) == 0 || host.EndsWith("." + bare, StringComparison.OrdinalIgnoreCase))
+                && requestPath.StartsWith(path);
+        }
 
         public override string ToString()
         {

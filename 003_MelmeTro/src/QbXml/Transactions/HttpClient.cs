@@ -489,15 +489,17 @@ namespace QbXml.Transactions {
 				}
 			}
 			// A raw HttpCookies value is used for one request only and then cleared; otherwise the
-			// stored cookie collection is sent.
+			// stored cookies whose domain and path match the URL are sent.
 			if(httpCookies.Length > 0) {
 				headers.Append(@"Cookie: ").Append(httpCookies).Append(Constants.CrLf);
 				httpCookies = string.Empty;
-			} else if(cookies.GetCount() > 0) {
-				headers.Append(@"Cookie: ").Append(GetCookie(0).ToString());
-				for(int i = 1; i < cookies.GetCount(); i++)
-					headers.Append(@"; ").Append(GetCookie(i).ToString());
-				headers.Append(Constants.CrLf);
+			} else {
+				string cookieHeader = "";
+				for(int i = 0; i < cookies.GetCount(); i++)
+					if(GetCookie(i).Matches(urlHost, urlPath))
+						cookieHeader += (cookieHeader.Length > 0 ? @"; " : "") + GetCookie(i).ToString();
+				if(cookieHeader.Length > 0)
+					headers.Append(@"Cookie: ").Append(cookieHeader).Append(Constants.CrLf);
 			}
 
 			OnBuildHeaders(headers);
@@ -1319,7 +1321,7 @@ namespace QbXml.Transactions {
 				}
 				returnedContentType = HttpText.Slice(value, 0, end);
 			} else if(name.StartsWith(@"set-cookie")) {
-				Cookie cookie = Cookie.Parse(value);
+				Cookie cookie = Cookie.Parse(value, urlHost);
 				if(null != cookie) {
 					AddCookie(cookie);
 				}

@@ -1,0 +1,64 @@
+// Tests of 003_MelmeTro's HTTP client and QuickBooks session worker: the internal classes are created and called
+// as 003's own code creates and calls them, against a local HttpListener on 127.0.0.1.
+
+using System;
+using System.Net;
+using System.Net.Sockets;
+using System.Reflection;
+using System.Threading;
+using QbXml.Transactions;
+using Xunit;
+
+namespace MelmeTro.Tests
+{
+    public class HttpAndSessionMendTests
+    {
+        private static readonly Assembly Product = typeof(QbRequestContext).Assembly;
+
+        private static int FreePort()
+        {
+            TcpListener probe = new TcpListener(IPAddress.Loopback, 0);
+            probe.Start();
+            int port = ((IPEndPoint)probe.LocalEndpoint).Port;
+            probe.Stop();
+            return port;
+        }
+
+        [Fact]
+        public void CookieIsNotSentToTheHostARedirectLeadsTo()
+        {
+            int port = FreePort();
+            HttpListener listener = new HttpListener();
+            listener.Prefixes.Add("http://127.0.0.1:" + port + "/");
+            listener.Prefixes.Add("http://localhost:" + port + "/");
+            listener.Start();
+            string cookieAtOtherHost = "none";
+            Thread server = new Thread(() =>
+            {
+                HttpListenerContext first = listener.GetContext();
+                first.Response.StatusCode = 302;
+                first.Response.AddHeader("Set-Cookie", "sid=secret");
+                first.Response.AddHeader("Location", "http://localhost:" + port + "/next");
+                first.Response.Close();
+                HttpListenerContext second = listener.GetContext();
+                cookieAtOtherHost = second.Request.Headers["Cookie"];
+                second.Response.Close();
+            });
+            server.Start();
+            try
+            {
+                // The client as the connector session creates it, following redirects.
+                Type type = Product.GetType("QbXml.Transactions.HttpDownloader", true);
+                object client = Activator.CreateInstance(type, new object(), new object());
+                type.GetMethod("SetFollowRedirects").Invoke(client, new object[] { 1 });
+                type.GetMethod("Get").Invoke(client, new object[] { "http://127.0.0.1:" + port + "/start" });
+                Assert.True(server.Join(10000));
+                Assert.Null(cookieAtOtherHost);
+            }
+            finally
+            {
+                listener.Close();
+            }
+        }
+    }
+}
