@@ -2,10 +2,12 @@
 // as 003's own code creates and calls them, against a local HttpListener on 127.0.0.1.
 
 using System;
+using System.IO;
 using System.Net;
 using System.Net.Sockets;
 using System.Reflection;
 using System.Threading;
+using System.Threading.Tasks;
 using QbXml.Transactions;
 using Xunit;
 
@@ -58,6 +60,31 @@ namespace MelmeTro.Tests
             finally
             {
                 listener.Close();
+            }
+        }
+
+        [Fact]
+        public async Task SessionRequestAfterARemoteOneStillGetsItsWorker()
+        {
+            string file = Path.Combine(Path.GetTempPath(), "melmetro-session-" + Guid.NewGuid().ToString("N") + ".xml");
+            Type type = Product.GetType("QbXml.Transactions.QbConnection", true);
+            object qb = Activator.CreateInstance(type, new object());
+            MethodInfo setConnection = type.GetMethod("SetConnectionString");
+            try
+            {
+                setConnection.Invoke(qb, new object[] { "CompanyFile=\"" + file + "\"" });
+                type.GetMethod("EstablishSession").Invoke(qb, null);
+                // A request to a Remote Connector (none listens there) while the persistent session is open.
+                setConnection.Invoke(qb, new object[] { "CompanyFile=\"" + file + "\" URL=\"http://127.0.0.1:" + FreePort() + "/\"" });
+                type.GetMethod("GetCompanyFileName").Invoke(qb, null);
+                setConnection.Invoke(qb, new object[] { "CompanyFile=\"" + file + "\"" });
+                Task<object> local = Task.Run(() => type.GetMethod("GetCompanyFileName").Invoke(qb, null));
+                Assert.Same(local, await Task.WhenAny(local, Task.Delay(10000)));
+                type.GetMethod("CloseSession").Invoke(qb, null);
+            }
+            finally
+            {
+                File.Delete(file);
             }
         }
     }

@@ -318,15 +318,21 @@ namespace QbXml.Transactions
             this.requestXml = request;
             requestUrl = url;
 
-            //Create A New THread and execute THE JOB.
-            this.StartWorker();
+            //Create A New THread and execute THE JOB; an open persistent session's thread runs it instead.
+            if (ticket.Equals(""))
+            {
+                this.StartWorker();
+            }
 
             pendingJob = 5;
             //KEEP CHECKING THE JOB is complete or not
             this.WaitForJob();
 
-            //EXIT FROM A NEW THREAD
-            workerRunning = false;		
+            if (ticket.Equals(""))
+            {
+                //EXIT FROM A NEW THREAD
+                workerRunning = false;
+            }
             
             return result;
         }
@@ -368,15 +374,21 @@ namespace QbXml.Transactions
             previousDigest = digest;
                      
 
-            //Create A New THread and execute THE JOB.
-            this.StartWorker();
+            //Create A New THread and execute THE JOB; an open persistent session's thread runs it instead.
+            if (ticket.Equals(""))
+            {
+                this.StartWorker();
+            }
             pendingJob = 2;
             
             //KEEP CHECKING THE JOB is complete or not
             this.WaitForJob();
 
-            //EXIT FROM A NEW THREAD
-            workerRunning = false;
+            if (ticket.Equals(""))
+            {
+                //EXIT FROM A NEW THREAD
+                workerRunning = false;
+            }
 
             return result;
         }
