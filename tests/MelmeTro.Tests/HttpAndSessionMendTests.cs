@@ -87,5 +87,16 @@ namespace MelmeTro.Tests
                 File.Delete(file);
             }
         }
+
+        [Fact]
+        public void ClosingAfterAFailedOpenDoesNotRepeatItsError()
+        {
+            Type type = Product.GetType("QbXml.Transactions.QbConnection", true);
+            object qb = Activator.CreateInstance(type, new object());
+            type.GetMethod("SetConnectionString").Invoke(qb, new object[] { "CompanyFile=\"" + Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "none.qbw") + "\"" });
+            Assert.Throws<TargetInvocationException>(() => type.GetMethod("EstablishSession").Invoke(qb, null));
+
+            type.GetMethod("CloseSession").Invoke(qb, null);
+        }
     }
 }

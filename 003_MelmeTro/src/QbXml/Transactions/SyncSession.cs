@@ -493,6 +493,7 @@ namespace QbXml.Transactions
                                 break;
                             case 4:
                                 CloseSession();
+                                result = "";
                                 break;
                             case 5:
                                 result = ProcessDirectRequest();
