@@ -61,7 +61,7 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>
-		/// IsEmpty is true when the value differs from the one given at construction, and callers
+		/// HoldsValue is true when the value differs from the one given at construction, and callers
 		/// emit the field only then.
 		/// </summary>
 		internal override bool HoldsValue()
@@ -372,7 +372,7 @@ namespace QbXml.Transactions
 		}
 
 		/// <summary>
-		/// IsEmpty returns true when the value was set from duration text; the field is written
+		/// HoldsValue returns true when the value was set from duration text; the field is written
 		/// only in that case.
 		/// </summary>
 		internal override bool HoldsValue()
