@@ -778,7 +778,7 @@ namespace MelmeTro.QbOps
 				{
 					check.SetEntryPostalCode(index,itemqty);
 				}
-				// IsPresent is used where a field may be cleared, while StringHelper.IsEmpty
+				// IsPresent is used where a field may be cleared, while StringHelper.IsNullOrEmpty
 				// guards fields that are only set when they have a value; the exact difference
 				// rests on IsPresent.
 				if(IsPresent(itemunitofmeasure))

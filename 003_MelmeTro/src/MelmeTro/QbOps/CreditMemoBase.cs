@@ -122,7 +122,7 @@ public class CreditMemoBase : QBBase
 
         /// <summary>
         /// Copies the header inputs onto the credit memo. Fields checked with != null also pass an
-        /// empty string through, while fields checked with IsEmpty skip empty values. The
+        /// empty string through, while fields checked with IsNullOrEmpty skip empty values. The
         /// component's member names do not say which field they set; the pairing follows the
         /// field each member reaches.
         /// </summary>

@@ -189,7 +189,7 @@ public class InvoiceBase : QBBase
 
         /// <summary>
         /// Copies the header inputs onto the invoice. Fields checked with != null also pass an
-        /// empty string through, while fields checked with IsEmpty or IsPresent skip empty values.
+        /// empty string through, while fields checked with IsNullOrEmpty or IsPresent skip empty values.
         /// </summary>
         protected internal void GetOtherData(RSBContext ctx, EInvoice invoice)
         {

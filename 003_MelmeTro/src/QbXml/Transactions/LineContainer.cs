@@ -49,7 +49,7 @@ namespace QbXml.Transactions
                     }
                     else
                     {
-                        // Lines for which IsEmpty returns false are skipped; the rest get the four
+                        // Lines for which HoldsValue returns false are skipped; the rest get the four
                         // container values and this container's level before serializing.
                         if (!line.HoldsValue())
                         {

@@ -34,7 +34,7 @@ namespace QbXml.Transactions {
 				xml = "";
 				for (index = 0; index < this.Lines.GetCount(); index = index + 1) {
 					address = (AddressBlock) this.Lines.GetItem(index);
-					// This skips every address whose IsEmpty returns false.
+					// This skips every address whose HoldsValue returns false.
 					if (!address.HoldsValue()) {
 						continue;
 					}
