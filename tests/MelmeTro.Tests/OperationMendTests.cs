@@ -25,5 +25,21 @@ namespace MelmeTro.Tests
                 Assert.Equal("Acme", Assert.Single(Run("qbGet" + document, "id=" + id)).GetAttr("customername"));
             }
         }
+
+        [Fact]
+        public void SalesDocumentsAreMovedToACustomerGivenByIdAlone()
+        {
+            Run("qbAddCustomer", "name=Acme");
+            string otherId = Run("qbAddCustomer", "name=Bolt")[0].GetAttr("id");
+            Run("qbAddItem", "name=Widget", "type=Service");
+
+            foreach (string document in new[] { "SalesOrder", "Estimate", "CreditMemo" })
+            {
+                string id = Run("qbAdd" + document, "customername=Acme",
+                    "itemname=Widget", "itemquantity=1", "itemrate=10")[0].GetAttr("id");
+                Run("qbUpdate" + document, "id=" + id, "customerid=" + otherId);
+                Assert.Equal("Bolt", Assert.Single(Run("qbGet" + document, "id=" + id)).GetAttr("customername"));
+            }
+        }
     }
 }

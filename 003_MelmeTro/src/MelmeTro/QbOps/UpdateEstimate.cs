@@ -66,9 +66,9 @@ namespace MelmeTro.QbOps
             return result;
         }
         /// <summary>
-        /// Loads the estimate by ID. If customername is given, the new customer's addresses become
-        /// the base. Otherwise the estimate's current addresses are used. Address inputs are then
-        /// merged over that base.
+        /// Loads the estimate by ID. If customername (or else customerid) is given, the new
+        /// customer's addresses become the base. Otherwise the estimate's current addresses are
+        /// used. Address inputs are then merged over that base.
         /// </summary>
         internal void ApplyEstimateChanges(RSBContext ctx, EEstimate estimate)
         {
@@ -90,13 +90,20 @@ namespace MelmeTro.QbOps
                     throw new ProviderException("Please enter Estimate ID.");
                 }
 
-                // Only customername is checked here, so a customerid on its own does not change
-                // the address base.
+                // customername is checked first; a customerid on its own names the new customer
+                // the same way.
                 missing = StringHelper.IsNullOrEmpty(ctx.GetInput("customername"));
                 if (!missing)
                 {
                     estimate.WriteIa(ctx.GetInput("customername"));
                     customer.mf(ctx.GetInput("customername"));
+                    billingAddress = customer.Pz();
+                    shippingAddress = customer.hK();
+                }
+                else if (!StringHelper.IsNullOrEmpty(ctx.GetInput("customerid")))
+                {
+                    estimate.ProcessIR("CustomerId=" + ctx.GetInput("customerid"));
+                    customer.mR(ctx.GetInput("customerid"));
                     billingAddress = customer.Pz();
                     shippingAddress = customer.hK();
                 }

@@ -5,8 +5,8 @@ using QbXml.Transactions;
 namespace MelmeTro.QbOps
 {
     /// <summary>
-    /// Updates one existing sales order; a new customer can be given by name, and its addresses
-    /// become the defaults.
+    /// Updates one existing sales order; a new customer can be given by name or id, and its
+    /// addresses become the defaults.
     /// </summary>
     public class UpdateSalesOrder : SalesOrderBase, MIRORELOperation
     {
@@ -53,7 +53,7 @@ namespace MelmeTro.QbOps
 
         private void doExec(MIRORELContext ctx, ESalesOrder salesorder)
         {
-            // Used only when customername is set, but closed in finally on every path.
+            // Used only when customername or customerid is set, but closed in finally on every path.
             ECustomer cust = new ECustomer();
 
             try
@@ -71,8 +71,8 @@ namespace MelmeTro.QbOps
 
                 string customer;
                 string shipping;
-                // Only customername triggers the lookup; customerid is advertised in Info but not
-                // read here.
+                // customername or customerid names the new customer; when both are given,
+                // customername is used.
                 if (!String.IsNullOrEmpty(ctx.GetInput("customername")))
                 {
                     salesorder.SetCustomerName(ctx.GetInput("customername"));
@@ -80,6 +80,14 @@ namespace MelmeTro.QbOps
                     cust.setName(ctx.GetInput("customername"));
                     // The customer's bill and ship addresses seed the defaults that InputAddress
                     // overlays with any explicit "billing" or "shipping" inputs.
+                    customer = cust.getBillAddress();
+                    shipping = cust.getShipAddress();
+                }
+                else if (!String.IsNullOrEmpty(ctx.GetInput("customerid")))
+                {
+                    salesorder.LookupCode("CustomerId=" + ctx.GetInput("customerid"));
+                    OpenQBConnection(ctx, cust);
+                    cust.SetCustomerFilterId(ctx.GetInput("customerid"));
                     customer = cust.getBillAddress();
                     shipping = cust.getShipAddress();
                 }
