@@ -41,5 +41,18 @@ namespace MelmeTro.Tests
                 Assert.Equal("Bolt", Assert.Single(Run("qbGet" + document, "id=" + id)).GetAttr("customername"));
             }
         }
+
+        [Fact]
+        public void SalesOrderMovedToACustomerByNameTakesItsStoredBillingAddress()
+        {
+            Run("qbAddCustomer", "name=Acme", "billingline1=1 Acme St");
+            Run("qbAddCustomer", "name=Bolt", "billingline1=2 Bolt St");
+            Run("qbAddItem", "name=Widget", "type=Service");
+            string id = Run("qbAddSalesOrder", "customername=Acme", "itemname=Widget", "itemquantity=1", "itemrate=10")[0].GetAttr("id");
+
+            Run("qbUpdateSalesOrder", "id=" + id, "customername=Bolt");
+
+            Assert.Equal("2 Bolt St", Run("qbGetSalesOrder", "id=" + id)[0].GetAttr("billingline1"));
+        }
     }
 }

@@ -78,6 +78,7 @@ namespace MelmeTro.QbOps
                     salesorder.SetCustomerName(ctx.GetInput("customername"));
                     OpenQBConnection(ctx, cust);
                     cust.setName(ctx.GetInput("customername"));
+                    cust.GetByName(ctx.GetInput("customername"));
                     // The customer's bill and ship addresses seed the defaults that InputAddress
                     // overlays with any explicit "billing" or "shipping" inputs.
                     customer = cust.getBillAddress();
