@@ -63,7 +63,7 @@ namespace QbXml.Transactions
 
         public override int GetHashCode()
         {
-            return base.GetHashCode();
+            return this.RequestXml.GetHashCode();
         }
     }
 }
