@@ -1,4 +1,4 @@
-// Tests of 003_MelmeTro's qbXML layer (QbXml.Transactions) mended in issue 51: each runs the public components or
+// Tests of 003_MelmeTro's qbXML layer (QbXml.Transactions): each runs the public components or
 // the provider the way the operations and 001 use them, against the QuickBooks stand-in with the temporary company
 // file of OperationTests.
 
