@@ -60,5 +60,16 @@ namespace MelmeTro.Tests
         {
             Assert.Equal(CompanyFile, Assert.Single(Run("qbGetCompany")).GetAttr("openedcompanyfile"));
         }
+
+        [Fact]
+        public void DepositSearchFiltersByTheReferenceNumberItsInfoNames()
+        {
+            Run("qbAddAccount", "name=Checking", "type=Bank");
+            Run("qbAddAccount", "name=Rental Income", "type=Income");
+            Run("qbAddDeposit", "deposittoaccount=Checking", "itemaccount=Rental Income", "itemamount=100");
+
+            Assert.Single(Run("qbSearchDeposit"));
+            Assert.Empty(Run("qbSearchDeposit", "referencenumber=D-9"));
+        }
     }
 }

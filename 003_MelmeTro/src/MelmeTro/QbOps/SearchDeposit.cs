@@ -81,7 +81,7 @@ namespace MelmeTro.QbOps
 
                     vS.SetStartIndex(20);//deposit
 
-                    string SRefNumber = ctx.GetInput("refnumber");
+                    string SRefNumber = ctx.GetInput("referencenumber");
                     string SCustomerName = ctx.GetInput("entity");
                     string SCustomerId = ctx.GetInput("entityid");
                     string SAccRecName = ctx.GetInput("deposittoaccount");
