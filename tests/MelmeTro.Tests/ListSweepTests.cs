@@ -71,5 +71,27 @@ namespace MelmeTro.Tests
             Assert.Single(Run("qbSearchDeposit"));
             Assert.Empty(Run("qbSearchDeposit", "referencenumber=D-9"));
         }
+
+        [Fact]
+        public void SearchGivenABadNextPageTokenFailsAsASearchAndClosesItsConnection()
+        {
+            Run("qbAddCustomer", "name=Acme");
+            Run("qbAddItem", "name=Widget", "type=Service");
+            Run("qbAddAccount", "name=Shrinkage", "type=CostOfGoodsSold");
+            Run("qbAddItem", "name=Bolt", "type=Inventory");
+            foreach (string n in new[] { "1", "2", "3" })
+            {
+                Run("qbAddEstimate", "customername=Acme", "itemname=Widget", "itemquantity=" + n, "itemrate=7");
+                Run("qbAddInventoryAdjustment", "account=Shrinkage", "itemname=Bolt", "itemquantitydiff=" + n);
+            }
+
+            foreach (string op in new[] { "qbSearchEstimate", "qbSearchInventoryAdjustment" })
+            {
+                string guid = op + dir;
+                Assert.Equal(2, Run(op, "pagesize=2", "connectionguid=" + guid).Count);
+                Assert.ThrowsAny<RSBException>(() => Run(op, "pagesize=2", "connectionguid=" + guid, "rows@next=two"));
+                Assert.ThrowsAny<RSBException>(() => Run(op, "pagesize=2", "connectionguid=" + guid, "rows@next=2"));
+            }
+        }
     }
 }

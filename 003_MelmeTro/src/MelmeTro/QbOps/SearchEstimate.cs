@@ -169,11 +169,10 @@ namespace MelmeTro.QbOps {
 						CloseQBConnection(ctx,eobjSearch,connectionGuid);
 					}
 				}
-			} catch(MIRORELException x) {
+			} catch(System.Exception x) {
 				exception = x;
 			} finally {
-				// Only MIRORELException is caught and wrapped here, after the connection is
-				// closed; other exceptions propagate without closing it.
+				// Any failure is wrapped here, after the connection is closed.
 				if(exception != null) {
 					CloseQBConnection(ctx,eobjSearch);
 					throw new ProviderException(StringHelper.GetMessage(exception));

@@ -270,7 +270,7 @@ namespace MelmeTro.QbOps
           }
         }
       }
-      catch (MIRORELException ex) 
+      catch (Exception ex) 
       {
         e = ex;
       }
