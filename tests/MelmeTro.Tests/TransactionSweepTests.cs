@@ -5,6 +5,10 @@
 using System;
 using System.Collections.Generic;
 using System.IO;
+using System.Linq;
+using System.Security.Cryptography;
+using System.Text;
+using System.Text.RegularExpressions;
 using QbXml.Transactions;
 using Xunit;
 
@@ -136,6 +140,30 @@ namespace MelmeTro.Tests
                 "itemaccount=Rental Income", "itemamount=100"));
             Assert.Contains("\"Petty Cash\"", e.Message);
             Assert.DoesNotContain("Petty Cash", File.ReadAllText(CompanyFile));
+        }
+
+        [Fact]
+        public void OAuthSignsASecondAuthorizationStringAfresh()
+        {
+            var oauth = new MelmeTro.oputils.oauth.OAuth(null);
+            oauth.SetClientId("key");
+            oauth.SetClientSecret("secret");
+            oauth.SetToken("tok");
+            oauth.SetTokenSecret("tsecret");
+            Func<string, Dictionary<string, string>> check = url =>
+            {
+                var p = new Dictionary<string, string>();
+                foreach (Match m in Regex.Matches(oauth.Do_GetAuthorizationString("GET", url), "(\\w+)=\"([^\"]*)\""))
+                    p[m.Groups[1].Value] = m.Groups[2].Value;
+                var pairs = p.Keys.Where(k => k != "oauth_signature").Select(k => k + "=" + p[k]).OrderBy(x => x, StringComparer.Ordinal);
+                string text = "GET&" + Uri.EscapeDataString(url) + "&" + Uri.EscapeDataString(string.Join("&", pairs));
+                using (var hmac = new HMACSHA1(Encoding.UTF8.GetBytes("secret&tsecret")))
+                    Assert.Equal(Convert.ToBase64String(hmac.ComputeHash(Encoding.UTF8.GetBytes(text))), Uri.UnescapeDataString(p["oauth_signature"]));
+                return p;
+            };
+
+            string nonce = check("http://example.com/a")["oauth_nonce"];
+            Assert.NotEqual(nonce, check("http://example.com/b")["oauth_nonce"]);
         }
     }
 }

@@ -506,10 +506,11 @@ namespace MelmeTro.oputils.oauth {
 		/// <summary>
 		/// Fills the protocol parameters and signs the request, then renders every request
 		/// parameter either as a header (OAuth name="v",…) or as a query string (name=v&amp;…).
-		/// Since setParam never overwrites, a repeated call reuses the nonce, timestamp and
-		/// signature stored earlier unless the parameters are cleared first.
+		/// The protocol parameters added here are removed again afterwards, so each call signs with
+		/// a fresh nonce and timestamp; parameters set beforehand are kept and used.
 		/// </summary>
 		private String Do_Sign(string tMethod, String tURL, int tAuthStringType) {
+		  int tCount = tParams.GetCount();
 		  setParam("oauth_token", token);
 		  setParam("oauth_version", GetOAuthVersion());
 		  setParam("oauth_signature_method", GetSignatureMethodString());
@@ -568,6 +569,7 @@ namespace MelmeTro.oputils.oauth {
 		  // Drops the trailing separator; with the header form and no parameters it removes the
 		  // space after "OAuth".
 		  string tAuthStr = StringUtil.Substring(tAuth, 0, tAuth.GetLength() - 1);
+		  tParams.RemoveRange(tCount, tParams.GetCount() - tCount);
 		  return tAuthStr;
 		}
   
