@@ -89,6 +89,36 @@ namespace MelmeTro.Tests
         }
 
         [Fact]
+        public async Task SessionWorkerHandsAFailureToTheCallerAndOutlivesAnInterrupt()
+        {
+            string file = Path.Combine(Path.GetTempPath(), "melmetro-session-" + Guid.NewGuid().ToString("N") + ".xml");
+            Type type = Product.GetType("QbXml.Transactions.QbConnection", true);
+            object qb = Activator.CreateInstance(type, new object());
+            MethodInfo setConnection = type.GetMethod("SetConnectionString");
+            try
+            {
+                // An empty company file: QuickBooks fails to read it while the worker opens the session.
+                File.WriteAllText(file, "");
+                setConnection.Invoke(qb, new object[] { "CompanyFile=\"" + file + "\"" });
+                Task<Exception> open = Task.Run(() => Record.Exception(() => type.GetMethod("EstablishSession").Invoke(qb, null)));
+                Assert.Same(open, await Task.WhenAny(open, Task.Delay(10000)));
+                Assert.Contains("Root element is missing", (await open).InnerException.Message);
+
+                // An interrupt while the open session's worker is idle.
+                File.Delete(file);
+                type.GetMethod("EstablishSession").Invoke(qb, null);
+                setConnection.Invoke(qb, new object[] { "interrupt" });
+                Task<object> local = Task.Run(() => type.GetMethod("GetCompanyFileName").Invoke(qb, null));
+                Assert.Same(local, await Task.WhenAny(local, Task.Delay(10000)));
+                type.GetMethod("CloseSession").Invoke(qb, null);
+            }
+            finally
+            {
+                File.Delete(file);
+            }
+        }
+
+        [Fact]
         public void ClosingAfterAFailedOpenDoesNotRepeatItsError()
         {
             Type type = Product.GetType("QbXml.Transactions.QbConnection", true);

@@ -478,32 +478,45 @@ namespace QbXml.Transactions
             {
                 while (workerRunning)
                 {
-                    if (pendingJob != 0)
+                    try
                     {
-                        switch (pendingJob)
+                        if (pendingJob != 0)
                         {
-                            case 1:
-                                result = ProcessLocalRequest();
-                                break;
-                            case 2:
-                                result = ProcessRemoteRequest();
-                                break;
-                            case 3:
-                                result = OpenSession();
-                                break;
-                            case 4:
-                                CloseSession();
-                                result = "";
-                                break;
-                            case 5:
-                                result = ProcessDirectRequest();
-                                break;
+                            switch (pendingJob)
+                            {
+                                case 1:
+                                    result = ProcessLocalRequest();
+                                    break;
+                                case 2:
+                                    result = ProcessRemoteRequest();
+                                    break;
+                                case 3:
+                                    result = OpenSession();
+                                    break;
+                                case 4:
+                                    CloseSession();
+                                    result = "";
+                                    break;
+                                case 5:
+                                    result = ProcessDirectRequest();
+                                    break;
+                            }
+                            pendingJob = 0;
                         }
-                        pendingJob = 0;
+
+                        SocketUtil.fx(syncRoot);
+                        SocketUtil.ih(syncRoot, 100);
                     }
-                    
-                    SocketUtil.fx(syncRoot);
-                    SocketUtil.ih(syncRoot, 100);
+                    catch (System.Exception e)
+                    {
+                        //A failed job (or an interrupt) ends the job with an error for the waiting caller; the thread keeps running
+                        if (pendingJob != 0)
+                        {
+                            LastError = QbException.GetMessageOf(e);
+                            result = "Error: -" + 4;
+                            pendingJob = 0;
+                        }
+                    }
                 }   
             }            
             finally
