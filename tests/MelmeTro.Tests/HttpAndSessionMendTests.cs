@@ -1,4 +1,4 @@
-// Tests of 003_MelmeTro's HTTP client and QuickBooks session worker: the internal classes are created and called
+// Tests of 003_MelmeTro's HTTP client, connector server and QuickBooks session worker: the internal classes are created and called
 // as 003's own code creates and calls them, against a local HttpListener on 127.0.0.1.
 
 using System;
@@ -115,6 +115,27 @@ namespace MelmeTro.Tests
             finally
             {
                 File.Delete(file);
+            }
+        }
+
+        [Fact]
+        public async Task ServerKeepAliveLeavesTheLockFreeBetweenItsChecks()
+        {
+            // A listening connector server with a persistent idle timeout runs its keep-alive thread.
+            Type type = Product.GetType("QbXml.Transactions.QuickBooksSyncServer", true);
+            object server = Activator.CreateInstance(type, new object(), new object());
+            ((Constants)server).Config("PersistentIdleTimeout=60");
+            type.GetMethod("SetLocalPort").Invoke(server, new object[] { FreePort() });
+            type.GetMethod("SetListening").Invoke(server, new object[] { true });
+            try
+            {
+                // Reading the port takes the server's lock; 20 reads 10 ms apart.
+                Task reads = Task.Run(() => { for (int i = 0; i < 20; i++) { Thread.Sleep(10); type.GetMethod("GetLocalPort").Invoke(server, null); } });
+                Assert.Same(reads, await Task.WhenAny(reads, Task.Delay(2000)));
+            }
+            finally
+            {
+                Product.GetType("QbXml.Transactions.ListenerBase", true).GetMethod("ShutdownListener", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(server, new object[] { false });
             }
         }
 

@@ -136,7 +136,7 @@ namespace QbXml.Transactions {
                     
                 qb.RequestHandler.wy();
                 SocketUtil.fx(deg);
-	        Thread.Sleep(100);
+	        SocketUtil.ih(deg, 100);
             }
         }
     }
