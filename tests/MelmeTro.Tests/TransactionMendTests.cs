@@ -2,8 +2,13 @@
 // the provider the way the operations and 001 use them, against the QuickBooks stand-in with the temporary company
 // file of OperationTests.
 
+using System;
+using System.Data;
 using System.IO;
+using System.Reflection;
 using System.Data.RSSBus.QuickBooks;
+using MelmeTro;
+using QbXml.Transactions;
 using nsoftware.InQB;
 using Xunit;
 
@@ -29,6 +34,26 @@ namespace MelmeTro.Tests
             {
                 File.Delete(cache);
             }
+        }
+
+        [Fact]
+        public void CacheDeleteScriptGetsEveryColumnOfTheDeletedRow()
+        {
+            // A cache location with a delete script, and a deleted row of two columns.
+            File.WriteAllText(Path.Combine(dir, "cache_delete.rsb"), "");
+            CacheConnection cache = new CacheConnection(dir, null, null);
+            DataTable table = new DataTable("Accounts");
+            table.Columns.Add("Name", typeof(string));
+            table.Columns.Add("Balance", typeof(decimal));
+            table.Rows.Add("Savings", 12m);
+            TableResult row = new TableResult(table);
+            row.Read();
+            // This build of the provider runs no script; the item handed to it is what the script would see.
+            Assert.IsType<NotSupportedException>(Record.Exception(() => typeof(CacheConnection).GetMethod("WriteCacheDelete", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(cache, new object[] { "Accounts", row })).InnerException);
+
+            RSBItem item = (RSBItem)cache.CacheWriter.GetItem();
+            Assert.Equal(new[] { "Name", "Balance" }, new[] { item.GetAttr("colName", 0), item.GetAttr("colName", 1) });
+            Assert.Equal(new[] { "Savings", "12" }, new[] { item.GetAttr("colValue", 0), item.GetAttr("colValue", 1) });
         }
 
         [Fact]

@@ -1055,10 +1055,10 @@ internal void WriteCacheDelete(string table, CacheRow row) {
     item.SetAttr("transactionid", transactionId);
     for (int index = 0; index < row.GetSchemaTable().Rows.Count; index++) {
         System.Data.DataRow column = row.GetSchemaTable().Rows[index];
-        item.SetAttr("colName",column["ColumnName"].ToString());
-        item.SetAttr("colType",ColumnLookup.EngineTypeName((Type)column["SystemDataType"]));
+        item.SetAttr("colName",column[CacheKeyUtil.ColumnNameAttr].ToString(),index);
+        item.SetAttr("colType",ColumnLookup.EngineTypeName((Type)column[CacheKeyUtil.DataTypeAttr]),index);
         object value = row.GetValue(index);
-        item.SetAttr("colValue",value == null?"":value.ToString());
+        item.SetAttr("colValue",value == null?"":value.ToString(),index);
     }
     CacheWriter.SetItem(item);
     CacheWriter.RunScript(script);
