@@ -140,6 +140,14 @@ namespace MelmeTro.Tests
         }
 
         [Fact]
+        public void InterruptBeforeAnyRequestIsAccepted()
+        {
+            Type type = Product.GetType("QbXml.Transactions.QbConnection", true);
+            object qb = Activator.CreateInstance(type, new object());
+            type.GetMethod("SetConnectionString").Invoke(qb, new object[] { "interrupt" });
+        }
+
+        [Fact]
         public void ClosingAfterAFailedOpenDoesNotRepeatItsError()
         {
             Type type = Product.GetType("QbXml.Transactions.QbConnection", true);

@@ -463,7 +463,10 @@ namespace QbXml.Transactions
         public void Abort()
         {
             interrupted = true;
-            workerThread.Interrupt();
+            if (workerThread != null)
+            {
+                workerThread.Interrupt();
+            }
               
         }
 
