@@ -220,6 +220,8 @@ Partial Public Class PanelGeneralSettings
                 Me.Cursor = Cursors.Default
                 If sCode <> "" Then
                     MsgBoxDX("Error saving AOA Categories: " & sCode, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Else
+                    dsAOACategories.AcceptChanges()
                 End If
             End If
         Catch ex As Exception

@@ -346,6 +346,33 @@ Public Class SettingsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ASavedAOACategoryIsNotSentAgainOverAnotherSessionsChange()
+        Using Job As New ServiceJob(Of MessageBoxCloser)("aoa-resend-test", AddressOf SeedAOACategory)
+            SignOnPastLicence("pw-test", "")
+            Job.Boxes.Texts.Clear()
+            Dim Panel As New PanelGeneralSettings
+            Using Window As Form = Host(Panel)
+                Panel.GetMCSettings()
+                ShowPageOf(Member(Of Control)(Panel, "GridAOACategories"))
+                Dim Categories As BindingSource = Member(Of BindingSource)(Panel, "BSAOACategories")
+                CType(Categories(0), DataRowView)("Description") = "Gold"
+                Categories.EndEdit()
+                Panel.SaveMCSettings()
+                ' Another session renames it meanwhile; this one saves again (each menu click saves).
+                SyncLock Job.Store.Lock
+                    Job.Store.Table("AOACategories").Rows(0)("Description") = "Platinum"
+                    Job.Store.Save()
+                End SyncLock
+                Panel.SaveMCSettings()
+                Assert.Empty(Job.Boxes.Texts)
+                SyncLock Job.Store.Lock
+                    Assert.Equal("Platinum", CStr(Job.Store.Table("AOACategories").Rows(0)("Description")))
+                End SyncLock
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The booking requirements of the settings panel: tab Cleans, then tab Bookings, whose
     ''' selection loads them.
@@ -364,6 +391,18 @@ Public Class SettingsTests
         SyncLock Store.Lock
             Store.Table("BookingRequirements").Rows.Add(1, 1, "Passport copy", "PASS")
             Store.Table("BookingRequirements").Rows.Add(2, 1, "Deposit paid", "DEP")
+            Store.Save()
+        End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' Seed's company with AOA on and one AOA category: 1 Silver.
+    ''' </summary>
+    Private Shared Sub SeedAOACategory(ByVal Store As CylavioServer.DataStore)
+        Seed(Store, False)
+        SyncLock Store.Lock
+            Store.Table("Users").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 1)("AOAEnabed") = True
+            Store.Table("AOACategories").Rows.Add(1, 1, "Silver", 1)
             Store.Save()
         End SyncLock
     End Sub
