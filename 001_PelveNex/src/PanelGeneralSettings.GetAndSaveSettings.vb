@@ -271,6 +271,9 @@ Partial Public Class PanelGeneralSettings
                 Dim sCode As String = VS.SaveTwilioSettings(General.Username, General.Password, General.UserID, dsTwilioSettings.GetChanges)
                 If sCode = "" Then
                     dsTwilioSettings.AcceptChanges()
+                Else
+                    Me.Cursor = Cursors.Default
+                    MsgBoxDX("Error saving telephone settings: " & sCode, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
                 Me.Cursor = Cursors.Default
             Catch ex As Exception

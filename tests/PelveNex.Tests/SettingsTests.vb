@@ -373,6 +373,35 @@ Public Class SettingsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ATelephoneSettingsSaveTheServiceRefusesIsReported()
+        Using Job As New ServiceJob(Of MessageBoxCloser)("telephone-refused-test", Sub(Store) Seed(Store, False))
+            SignOnPastLicence("pw-test", "")
+            Job.Boxes.Texts.Clear()
+            Dim Panel As New PanelGeneralSettings
+            Dim Service As CylavioWS.Cylavio = GeneralValue("VS")
+            Dim Url As String = Service.Url
+            Using Window As Form = Host(Panel)
+                Dim Tick As DevExpress.XtraEditors.CheckEdit = Member(Of DevExpress.XtraEditors.CheckEdit)(Panel, "ckCleanerMustCallFromVilla")
+                ShowPageOf(Tick)
+                Tick.Checked = True
+                Tick.DataBindings(0).WriteValue()
+                ' The service answers this save with what is wrong.
+                Dim Port As Integer = FreePort()
+                Dim Refusing As New CylavioServer.SoapHost(Port, Job.Store)
+                Refusing.AddService("/Cylavio.asmx", New TelephoneSaveRefused)
+                Refusing.Start()
+                Try
+                    Service.Url = "http://127.0.0.1:" & Port & "/Cylavio.asmx"
+                    Panel.SaveMCSettings()
+                Finally
+                    Service.Url = Url
+                End Try
+                Assert.Contains("Error saving telephone settings: Telephone settings are locked", Job.Boxes.Texts)
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The booking requirements of the settings panel: tab Cleans, then tab Bookings, whose
     ''' selection loads them.
@@ -430,5 +459,14 @@ Public Class SettingsTests
             Store.Save()
         End SyncLock
     End Sub
+
+    ''' <summary>
+    ''' A service whose telephone settings save answers what is wrong.
+    ''' </summary>
+    Public Class TelephoneSaveRefused
+        Public Function SaveTwilioSettings(ByVal Username As String, ByVal Password As String, ByVal MCUserID As Integer, ByVal ds As DataSet) As String
+            Return "Telephone settings are locked"
+        End Function
+    End Class
 
 End Class
