@@ -413,14 +413,12 @@ Partial Public Class PanelGeneralSettings
             Cursor = Cursors.WaitCursor
             dsDefaultBookingCategories = VS.GetDefaultBookingCategories(General.Username, General.Password, General.UserID)
             BSDefaultBookingCategories.DataSource = dsDefaultBookingCategories.Tables(0)
+            BindDefaultBookingCategories()
         Catch ex As Exception
             Cursor = Cursors.Default
             MsgBoxDX("Error reading default booking categories: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
         Cursor = Cursors.Default
-
-
-        BindDefaultBookingCategories()
     End Sub
 
     Public Sub BindDefaultBookingCategories()

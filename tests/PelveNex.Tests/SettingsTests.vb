@@ -402,6 +402,28 @@ Public Class SettingsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub BookingCategoriesThatCannotBeReadOnTheFirstVisitAreReported()
+        Using Job As New ServiceJob(Of MessageBoxCloser)("categories-unread-test", Sub(Store) Seed(Store, False))
+            SignOnPastLicence("pw-test", "")
+            Job.Boxes.Texts.Clear()
+            Dim Panel As New PanelGeneralSettings
+            Dim Service As CylavioWS.Cylavio = GeneralValue("VS")
+            Dim Url As String = Service.Url
+            Using Window As Form = Host(Panel)
+                ' The service cannot be reached when the user opens the Booking Categories tab.
+                Try
+                    Service.Url = "http://127.0.0.1:" & FreePort() & "/Cylavio.asmx"
+                    ShowPageOf(Member(Of Control)(Panel, "pnlBookingCategoryColors"))
+                Finally
+                    Service.Url = Url
+                End Try
+                Assert.Equal(2, Job.Boxes.Texts.Count)
+                Assert.StartsWith("Error reading default booking categories: ", Job.Boxes.Texts(1))
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The booking requirements of the settings panel: tab Cleans, then tab Bookings, whose
     ''' selection loads them.
