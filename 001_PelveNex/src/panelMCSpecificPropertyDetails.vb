@@ -253,21 +253,24 @@ Partial Public Class panelMCSpecificPropertyDetails
         If General.DemoMode Then Exit Sub
         If BSSecurePropertyDetails.Position >= 0 Then
 
-            Dim SecurePropertyDetailID As Integer = BSSecurePropertyDetails.Current("ID")
+            Dim Row As DataRowView = BSSecurePropertyDetails.Current
             Dim ContactID As Integer = BSSecurePropertyDetails.Current("ContactID")
 
             ' Saving comes first because a successful change reloads the grid through
             ' GetPropertyDetails, which would throw away any unsaved edits.
             SavePropertyDetails()
+            ' A row added since the load has no ID until it is saved; the reload lists it with its ID
+            ' and the values it was saved with.
+            Dim Saved As DataRowView = If(IsDBNull(Row("ID")), BSSecurePropertyDetails.List.Cast(Of DataRowView).FirstOrDefault(Function(R) Not IsDBNull(R("ID")) AndAlso {"CategoryID", "Item", "AccountReference", "ContactID"}.All(Function(Name) R(Name).Equals(Row(Name)))), Row)
 
             ' Rows without a contact (ContactID 0 or less) cannot become the default account, and
             ' the click does nothing for them.
-            If ContactID > 0 Then
+            If ContactID > 0 AndAlso Saved IsNot Nothing Then
                 Me.Cursor = Cursors.WaitCursor
 
                 Dim sError As String
                 Try
-                    sError = General.VS.SetDefaultInvoiceAccount(General.Username, General.Password, General.UserID, General.PropertyID, SecurePropertyDetailID, ContactID)
+                    sError = General.VS.SetDefaultInvoiceAccount(General.Username, General.Password, General.UserID, General.PropertyID, Saved("ID"), ContactID)
                 Catch ex As Exception
                     sError = ex.Message
                 End Try

@@ -287,6 +287,35 @@ Public Class PropertiesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MakesANewItemTheDefaultAccountOfItsSupplier()
+        Using Job As New ServiceJob(Of MessageBoxCloser)("new-default-account-test", AddressOf SeedCompany)
+            SyncLock Job.Store.Lock
+                Job.Store.Table("Contacts").Rows.Add(NewRow(Job.Store, "Contacts", New Dictionary(Of String, Object) From {{"ID", 7}, {"MCUserID", 1}, {"FileAs", "Power Co"}}))
+                Job.Store.Table("SecurePropertyDetails").Rows.Add(NewRow(Job.Store, "SecurePropertyDetails", New Dictionary(Of String, Object) From {
+                    {"ID", 1}, {"PropertyID", 10}, {"CategoryID", 0}, {"Item", "Electricity"}, {"ContactID", 7}, {"DefaultAccount", -1}}))
+            End SyncLock
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Job.Boxes.Captions, Job.Boxes.Texts)
+            Click(Main, "btnManagementCompany")
+            ClickNav(Main, "navmcpropertydetails")
+            Job.Boxes.Captions.Clear()
+            Dim Details As panelMCSpecificPropertyDetails = GeneralValue("pnlMCPropertyDetails")
+            ' A second account with the same supplier is added, chosen and made the default.
+            Dim Items As BindingSource = Member(Of BindingSource)(Details, "BSSecurePropertyDetails")
+            Dim Annex As DataRowView = Items.AddNew()
+            Annex("Item") = "Annex electricity"
+            Annex("ContactID") = 7
+            Annex.EndEdit()
+            Items.Position = Items.IndexOf(Annex)
+            Click(Details, "btnSetDefaultAccountNumber")
+            Assert.Empty(Job.Boxes.Captions)
+            SyncLock Job.Store.Lock
+                Dim Rows = Job.Store.Table("SecurePropertyDetails").Rows.Cast(Of DataRow).Where(Function(R) CInt(R("PropertyID")) = 10).ToList
+                Assert.Equal({"Annex electricity"}, Rows.Where(Function(R) CInt(R("DefaultAccount")) = -1).Select(Function(R) CStr(R("Item"))).ToArray)
+            End SyncLock
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A management company (its licence long expired, as the stand-in reports for everyone), its
     ''' owner and the owner's property, with its features, class and lock-box code.
