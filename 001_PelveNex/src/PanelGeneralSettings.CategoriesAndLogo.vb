@@ -230,9 +230,12 @@ Partial Public Class PanelGeneralSettings
                     Me.Cursor = Cursors.WaitCursor
                     Dim Result As String = VS.DeleteAOACategory(Username, Password, UserID, ID)
                     ' An empty result means the delete succeeded. Only then is the list reloaded;
-                    ' otherwise it stays as it was and no message is shown.
+                    ' otherwise it stays as it was and the service's answer is shown.
                     If Result = "" Then
                         GetAOACategories()
+                    Else
+                        Me.Cursor = Cursors.Default
+                        MsgBoxDX("Error deleting AOA Category: " & Result, "Oops!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                     Me.Cursor = Cursors.Default
                 End If

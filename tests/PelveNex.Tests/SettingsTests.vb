@@ -424,6 +424,26 @@ Public Class SettingsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AnAOACategoryTheServiceWillNotDeleteIsReported()
+        Using Job As New ServiceJob(Of MessageBoxAnswerer)("aoa-delete-refused-test", AddressOf SeedAOACategory)
+            SyncLock Job.Store.Lock
+                Job.Store.Table("Properties").Rows(0)("AOACategory") = 1
+                Job.Store.Save()
+            End SyncLock
+            SignOnPastLicence("pw-test", "")
+            Job.Boxes.Texts.Clear()
+            Dim Panel As New PanelGeneralSettings
+            Using Window As Form = Host(Panel)
+                Panel.GetMCSettings()
+                ShowPageOf(Member(Of Control)(Panel, "GridAOACategories"))
+                Click(Panel, "btnDeleteAOACategory")
+                Assert.Equal({"Are you sure you want to delete this category?", "Error deleting AOA Category: Properties are still in this category."}, Job.Boxes.Texts)
+                Assert.Equal(1, Member(Of BindingSource)(Panel, "BSAOACategories").Count)
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The booking requirements of the settings panel: tab Cleans, then tab Bookings, whose
     ''' selection loads them.
