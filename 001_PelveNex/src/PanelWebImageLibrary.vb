@@ -49,7 +49,13 @@ Public Class PanelWebImageLibrary
 
         r = VS.SaveWebImageDescriptions(Username, Password, UserID, ds2)
 
-        HasEditedDescriptions = False
+        ' An empty reply means the server stored the captions. Otherwise they stay edited, so the
+        ' next save sends them again.
+        If r = "" Then
+            HasEditedDescriptions = False
+        Else
+            MsgBox("Error saving image descriptions: " & vbNewLine & vbNewLine & r)
+        End If
         Me.Cursor = Cursors.Default
         Status("")
 

@@ -251,6 +251,59 @@ Public Class WebsiteTests
     End Sub
 
     <Fact>
+    Public Sub ALibraryCaptionTheServiceRefusesIsReportedAndSentWithTheNextSave()
+        SignedOut()
+        Dim DataFile As String = NewDataFile("web-library-test")
+        Dim Store As New CylavioServer.DataStore(DataFile)
+        SeedCompany(Store)
+        SyncLock Store.Lock
+            Store.Table("ImageLibrary").Rows.Add(1, 1, "webtest-logo.jpg", "Logo", 0)
+            Store.Save()
+        End SyncLock
+        StartService(Store)
+        ' The thumbnail as the program keeps it after downloading it (the service serves none).
+        Dim Kept As String = CStr(GeneralValue("ApplicationDataFolder")) & "webtest-logo.jpg"
+        Directory.CreateDirectory(Path.GetDirectoryName(Kept))
+        Using Thumbnail As New Drawing.Bitmap(20, 13)
+            Thumbnail.Save(Kept, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim RootPath As String = CStr(GeneralValue("RootPath"))
+        SetGeneral("RootPath", New Uri(New Uri(CStr(GeneralValue("VS").Url)), "/").ToString)
+        Dim Boxes As New MessageBoxAnswerer
+        Try
+            Dim Main As frmCylavio = CompanyPastTheLicenceCheck(Boxes.Captions, Boxes.Texts)
+            Click(Main, "btnWebsiteEditor")
+            ClickNav(Main, "navimagelibrary")
+            Dim Panel As PanelWebImageLibrary = GeneralValue("pnlWebImageLibrary")
+            Dim Tree As TreeView = Member(Of TreeView)(Panel, "tvImages")
+            Assert.Equal({"Logo"}, Tree.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text).ToArray)
+            Tree.Nodes(0).Text = "Company logo"
+            GetType(TreeView).GetMethod("OnAfterLabelEdit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Tree, New Object() {New NodeLabelEditEventArgs(Tree.Nodes(0), "Company logo")})
+
+            ' The service answers the save of the captions with an error.
+            Dim Port As Integer = FreePort()
+            Dim Refusing As New CylavioServer.SoapHost(Port, Store)
+            Refusing.AddService("/Cylavio.asmx", New CaptionsRefused)
+            Refusing.Start()
+            Dim Url As String = CStr(GeneralValue("VS").Url)
+            GeneralValue("VS").Url = "http://127.0.0.1:" & Port & "/Cylavio.asmx"
+            Panel.SaveImageDescriptions()
+            GeneralValue("VS").Url = Url
+            Assert.Contains("The image library is being moved", Boxes.Texts.Single)
+            Main.SaveAllSettings()
+            SyncLock Store.Lock
+                Assert.Equal("Company logo", CStr(Store.Table("ImageLibrary").Rows(0)("Description")))
+            End SyncLock
+        Finally
+            SignedOut()
+            SetGeneral("RootPath", RootPath)
+            Boxes.Dispose()
+            File.Delete(Kept)
+            File.Delete(DataFile)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SavesAndLoadsTheGeneralWebsiteSettingsAndCurrencyConversions()
         Using Job As New ServiceJob(Of MessageBoxAnswerer)("web-general-test", AddressOf SeedCompany)
             SyncLock Job.Store.Lock
@@ -333,6 +386,16 @@ Public Class WebsiteTests
             Assert.Empty(Job.Boxes.Captions)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The service while its image library is out of order: it answers a save of the library's
+    ''' captions with the reason.
+    ''' </summary>
+    Private Class CaptionsRefused
+        Public Function SaveWebImageDescriptions(ByVal UserName As String, ByVal Password As String, ByVal UserID As Integer, ByVal dsImages As DataSet) As String
+            Return "The image library is being moved, please try again later."
+        End Function
+    End Class
 
     ''' <summary>
     ''' A management company (its licence long expired, as the stand-in reports for everyone), its
