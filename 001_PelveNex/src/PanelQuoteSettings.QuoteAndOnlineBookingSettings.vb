@@ -344,6 +344,10 @@ Partial Public Class PanelQuoteSettings
     End Sub
     Public Sub AddTerms()
         If DemoMode Then Exit Sub
+        ' Pending edits are saved first, because the reload below replaces dsTerms and
+        ' dsOnlineBookingSettings and would drop unsaved changes.
+        SaveOnlineBookingSettings()
+        If dsTerms.HasChanges OrElse dsOnlineBookingSettings.HasChanges Then Exit Sub
 
         Cursor = Cursors.WaitCursor
         ' The service returns the new set's ID; 0 means nothing was added.

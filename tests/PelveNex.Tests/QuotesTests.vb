@@ -223,6 +223,29 @@ Public Class QuotesTests
     End Sub
 
     <Fact>
+    Public Sub AddingASetOfTermsKeepsTheUnsavedTextAndDownPayment()
+        Using Job As New QuotesJob
+            Job.UsePanel("pnlQuoteSettings", Nothing)
+            ClickNav(Job.Main, "navgeneralquotesettings")
+            Dim Panel As PanelQuoteSettings = Job.Panel("pnlQuoteSettings")
+            Click(Panel, "btnAdd")
+            Dim Terms As BindingSource = Member(Of BindingSource)(Panel, "BSTerms")
+            Dim KeptID As Integer = CInt(Terms.Current("ID"))
+            Terms.Current("Terms") = "Pay on arrival"
+            Terms.EndEdit()
+            Job.Enter(Panel, "txtC1Amount", 250D)
+            ' Another set is added before the text and amount are saved; both still go with the save.
+            Click(Panel, "btnAdd")
+            Assert.Equal(2, Terms.Count)
+            Job.Main.SaveAllSettings()
+            SyncLock Job.Store.Lock
+                Assert.Equal("Pay on arrival", CStr(Job.Store.Table("TermsAndConditions").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = KeptID)("Terms")))
+                Assert.Equal(250D, CDec(Job.Store.Table("QuoteOptions").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("PropertyID")) = 10)("OnlineBookingsDownPaymentC1")))
+            End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ACartExtraIsAddedAndOfferedOnAProperty()
         Using Job As New QuotesJob
             Job.UsePanel("pnlQuoteAdditions", Nothing)
