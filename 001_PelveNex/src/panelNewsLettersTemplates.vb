@@ -63,8 +63,10 @@ Public Class panelNewsLettersTemplates
 
     Public Sub AddNewTemplate()
         If DemoMode Then Exit Sub
-        ' Saves pending edits before the reload below would throw them away.
+        ' Saves pending edits before the reload below would throw them away. Nothing is added
+        ' while they could not be saved.
         SaveTemplates()
+        If dsEmailTemplates.HasChanges Then Exit Sub
 
         ' Checked after the save, so edits are kept even when the name is empty.
         If txtNewTemplateDescription.Text.Trim = "" Then
@@ -118,8 +120,9 @@ Public Class panelNewsLettersTemplates
             strMessage = strMessage & BSTemplates.Current("TemplateName")
             If MsgBoxDX(strMessage, "Delete Template", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 ' Saves before the delete, because a successful delete reloads the list and would
-                ' drop unsaved edits.
+                ' drop unsaved edits. Nothing is deleted while they could not be saved.
                 SaveTemplates()
+                If dsEmailTemplates.HasChanges Then Exit Sub
                 Try
                     Me.Cursor = Cursors.WaitCursor
                     Dim result As String = VS.DeleteEmailTemplate(Username, Password, UserID, BSTemplates.Current("ID"))

@@ -267,6 +267,35 @@ Public Class WebPagesTests
     End Sub
 
     <Fact>
+    Public Sub TemplateEditsTheServiceRefusesStayWhenATemplateIsAdded()
+        Using Job As New WebPagesJob
+            SyncLock Job.Store.Lock
+                For Each T As Object() In {New Object() {1, "Welcome"}, New Object() {2, "Reminder"}}
+                    Job.Store.Table("EmailTemplates").Rows.Add(NewRow(Job.Store, "EmailTemplates", New Dictionary(Of String, Object) From {
+                        {"ID", T(0)}, {"MCUserID", 1}, {"TemplateName", T(1)}}))
+                Next
+                Job.Store.Save()
+            End SyncLock
+            MainForm().ShowTemplates()
+            Dim Panel As panelNewsLettersTemplates = GeneralValue("pnlTemplates")
+            Dim Templates As BindingSource = Member(Of BindingSource)(Panel, "BSTemplates")
+            Dim Welcome As DataRowView = Templates.Cast(Of DataRowView).Single(Function(R) CStr(R("TemplateName")) = "Welcome")
+            Welcome("Subject") = "Welcome to [MCCompanyName]"
+            Templates.Cast(Of DataRowView).Single(Function(R) CStr(R("TemplateName")) = "Reminder")("Subject") = "Your balance is due"
+            ' Meanwhile the reminder is deleted at another desk, so the service refuses the save.
+            SyncLock Job.Store.Lock
+                Job.Store.Table("EmailTemplates").Rows.Cast(Of DataRow).Single(Function(R) CInt(R("ID")) = 2).Delete()
+                Job.Store.Save()
+            End SyncLock
+            Member(Of DevExpress.XtraEditors.TextEdit)(Panel, "txtNewTemplateDescription").Text = "Newsletter"
+            Click(Panel, "btnAddTemplate")
+            Assert.Contains("Error saving email templates: There is no template with ID 2", Job.Answers.Texts)
+            ' The edits are still there, not replaced by the list read again.
+            Assert.Equal("Welcome to [MCCompanyName]", CStr(Templates.Cast(Of DataRowView).Single(Function(R) CInt(R("ID")) = 1)("Subject")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheConceptLabWindowWithItsTemplatesCloses()
         Using Job As New WebPagesJob
             Dim Templates As Integer
