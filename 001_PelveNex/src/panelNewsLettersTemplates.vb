@@ -263,6 +263,9 @@ Public Class panelNewsLettersTemplates
 
     Private Sub btnCreateDefaultTemplates_Click(sender As Object, e As EventArgs) Handles btnCreateDefaultTemplates.Click
         If DemoMode Then Exit Sub
+        ' Saves pending edits first, because the reload below would drop them.
+        SaveTemplates()
+        If dsEmailTemplates.HasChanges Then Exit Sub
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim strResult As String = Cylavio.CreateDefaultGuestOwnerQuoteTemplates(Username, Password, UserID)
@@ -286,6 +289,9 @@ Public Class panelNewsLettersTemplates
             If MsgBoxDX(strMsg, "Set as default", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 ' DemoMode is checked only after the question, so demo users still see the prompt.
                 If DemoMode Then Exit Sub
+                ' Saves pending edits first, because the reload below would drop them.
+                SaveTemplates()
+                If dsEmailTemplates.HasChanges Then Exit Sub
                 Try
                     Me.Cursor = Cursors.WaitCursor
                     Dim result As String = VS.SetDefaultQuoteTemplate(Username, Password, UserID, BSTemplates.Current("ID"))

@@ -296,6 +296,29 @@ Public Class WebPagesTests
     End Sub
 
     <Fact>
+    Public Sub AQuoteTemplateMadeTheDefaultKeepsItsUnsavedSubject()
+        Using Job As New WebPagesJob
+            SyncLock Job.Store.Lock
+                Job.Store.Table("EmailTemplates").Rows.Add(NewRow(Job.Store, "EmailTemplates", New Dictionary(Of String, Object) From {
+                    {"ID", 1}, {"MCUserID", 1}, {"TemplateName", "Quote"}, {"TemplateCategory", 7}}))
+                Job.Store.Save()
+            End SyncLock
+            MainForm().ShowTemplates()
+            Dim Panel As panelNewsLettersTemplates = GeneralValue("pnlTemplates")
+            Dim Templates As BindingSource = Member(Of BindingSource)(Panel, "BSTemplates")
+            Templates.Current("Subject") = "Your quote from [MCCompanyName]"
+            Job.Answers.Answer("Would you like to set this quote template as the default?", DialogResult.Yes)
+            Click(Panel, "btnSetDefaultQuoteTemplate")
+            Assert.Equal("Your quote from [MCCompanyName]", CStr(Templates.Current("Subject")))
+            SyncLock Job.Store.Lock
+                Dim Stored As DataRow = Job.Store.Table("EmailTemplates").Rows.Cast(Of DataRow).Single()
+                Assert.True(CBool(Stored("IsDefault")))
+                Assert.Equal("Your quote from [MCCompanyName]", CStr(Stored("Subject")))
+            End SyncLock
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheConceptLabWindowWithItsTemplatesCloses()
         Using Job As New WebPagesJob
             Dim Templates As Integer
