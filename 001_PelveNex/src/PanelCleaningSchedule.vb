@@ -201,12 +201,11 @@ Public Class PanelCleaningSchedule
     Private Sub GridViewCleaningSchedule_DoubleClick(sender As Object, e As EventArgs) Handles GridViewCleaningSchedule.DoubleClick
         ' Position is -1 when the list is empty.
         If BSCleans.Position >= 0 Then
-            ' Save first, so edits not yet sent go out before the flag is toggled and saved.
-            SaveCleans()
             GridViewCleaningSchedule.BeginUpdate()
             ' Rows where this field equals 1 are drawn grey and struck out by a format rule in the
             ' designer.
             BSCleans.Current("ScheduledWithCleaner") = Not BSCleans.Current("ScheduledWithCleaner")
+            ' The save sends the flag together with any edits not yet sent.
             SaveCleans()
             GridViewCleaningSchedule.EndUpdate()
         End If
