@@ -322,9 +322,11 @@ Partial Public Class PanelOwnerAccount
             ' and the owner's user ID.
             If Sendtest Then
                 Dim Result As String = VS.SendEmailTemplate(Username, Password, UserID, TemplateID, True, eUser.Email, OwnerUserID, 0, 0, True, strHTML, CopyToMC, ReadRecipt, DeliveryReceipt, General.PropertyID)
+                If Result <> "" Then Throw New Exception(Result)
                 Status("Test Email sent")
             Else
                 Dim Result As String = VS.SendEmailTemplate(Username, Password, UserID, TemplateID, False, "", OwnerUserID, 0, 0, True, strHTML, CopyToMC, ReadRecipt, DeliveryReceipt, General.PropertyID)
+                If Result <> "" Then Throw New Exception(Result)
                 Status("Email sent")
             End If
             popupEmailOwner.HidePopup()

@@ -151,6 +151,21 @@ Public Class OwnerAccountsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AStatementTheServiceDoesNotSendIsReportedNotShownAsSent()
+        Using Job As New OwnerAccountJob
+            Dim Panel As PanelOwnerAccount = Job.ShowStatement()
+            ' The owner has no e-mail address, so the service refuses to send the statement.
+            SyncLock Job.Store.Lock
+                Job.Store.UserByID(2)("Email") = ""
+                Job.Store.Table("EmailTemplates").Rows.Add(NewRow(Job.Store, "EmailTemplates", New Dictionary(Of String, Object) From {
+                    {"ID", 4}, {"MCUserID", 1}, {"TemplateCategory", 1}, {"TemplateName", "Monthly statement"}, {"Subject", "Your statement"}}))
+            End SyncLock
+            Panel.EmailOwner(False, 4, False, False, False)
+            Assert.Contains(Job.Closer.Texts, Function(T) T.StartsWith("Error sending email for ") AndAlso T.EndsWith("has no e-mail address."))
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The company (SeedCompanyAndOwner) with its office manager, a second owner, a property of
     ''' each owner and an owners' e-mail template.
